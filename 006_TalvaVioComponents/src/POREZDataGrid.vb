@@ -1,0 +1,297 @@
+Imports System.ComponentModel
+Imports System.Resources
+Imports System.Reflection
+Imports System.Security.Principal
+Imports System.Threading
+Imports Infragistics.Win.UltraWinGrid
+Imports NorveLio
+
+''' <summary>
+''' Grid over the POREZ table of its own POREZDataSet. It loads through the POREZ data adapter and
+''' fetches further pages as the user scrolls to the end of the loaded rows.
+''' </summary>
+Public Class POREZDataGrid
+Inherits VallevanDataGrid
+
+    Private dsPOREZDataSet1 As NorveLio.POREZDataSet
+    Private dv1 As DataView
+#Region "Data Adapter Export Namespace"
+    <Browsable(False), Category("Vallevan Work With ")> _
+    Public Overridable Property DataSet() As NorveLio.POREZDataSet
+        Get
+            Return dsPOREZDataSet1
+        End Get
+        Set(ByVal Value As NorveLio.POREZDataSet)
+            dsPOREZDataSet1 = Value
+        End Set
+    End Property
+
+    <Category("Vallevan Work With "), Browsable(False)> _
+    Public Overridable ReadOnly Property DataAdapter() As NorveLio.IPOREZDataAdapter
+        Get
+            ' If no provider has been set, a SimpleDataAdapterFactory is installed before the
+            ' adapter is requested. A provider set earlier is kept.
+            If DataAdapterFactory.Provider Is Nothing Then
+                DataAdapterFactory.Provider = New SimpleDataAdapterFactory()
+            End If
+            If Not DataAdapterFactory.Provider Is Nothing Then
+                Return NorveLio.DataAdapterFactory.GetPOREZDataAdapter()
+            Else
+                Return Nothing
+            End If
+        End Get
+    End Property
+
+    <Browsable(False), Category("Vallevan Work With ")> _
+    Public Overridable ReadOnly Property DataView() As DataView
+        Get
+            Return dv1
+        End Get
+    End Property
+
+#End Region
+
+    Private m_FillByPage As Boolean = False
+    <DefaultValue(True), Category("Vallevan Work With ")> _
+    Public Overridable Property FillByPage() As Boolean
+        Get
+            Return m_FillByPage
+        End Get
+        Set(ByVal Value As Boolean)
+            m_FillByPage = Value
+        End Set
+    End Property
+
+    <Category("Vallevan Work With "), DefaultValue(60)> _
+    Public Overridable Property PageSize() As Integer
+        Get
+            Return m_PageSize
+        End Get
+        Set(ByVal Value As Integer)
+            m_PageSize = Value
+        End Set
+    End Property
+
+    <DefaultValue(False), Browsable(False)> _
+    Public Overridable ReadOnly Property GridLoading() As Boolean
+        Get
+            Return m_GridLoading
+        End Get
+    End Property
+
+    Private m_FillMethod As String = "Fill"
+    <Category("Vallevan Work With "), DefaultValue("Fill"), TypeConverter(GetType(VallevanDataGrid.FillMethodsConverter))> _
+    Public Overridable Property FillMethod() As String
+        Get
+            Return m_FillMethod
+        End Get
+        Set(ByVal Value As String)
+            m_FillMethod = Value
+        End Set
+    End Property
+
+    Private m_Resources As ResourceManager = Vallevan.Resources.ResourcesManager.Instance
+
+    Public Sub New()
+        MyBase.New()
+        Me.dsPOREZDataSet1 = New NorveLio.POREZDataSet
+        dv1 = New DataView
+        dv1.Table = Me.dsPOREZDataSet1.POREZ
+        Me.DataSource = dv1
+    End Sub
+
+#Region "User Implemented Code"
+
+#End Region
+
+#Region "Generated Fill Methods That Do Not Preserve Context And External Data Provider"
+
+    Protected Overrides Sub InitLayout()
+        MyBase.InitLayout()
+        ' Nothing is loaded at design time, so the designer never calls the data adapter.
+        If Not Me.DesignMode Then
+            MyLoadData()
+        End If
+    End Sub
+    Public Overridable Sub MyLoadData()
+        If Me.FillAtStartup Then
+            Fill()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Loads on the calling thread, unlike Refill. The data set is cleared and paging restarts at
+    ''' row 0. PreFill must run first, because ResumeBindingPostThread undoes its suspends.
+    ''' </summary>
+    Public Overridable Sub Fill()
+        PreFill()
+        Me.dsPOREZDataSet1.Clear()
+        m_StartRow = 0
+        Me.Cursor = Cursors.WaitCursor
+        m_GridLoading = True
+        DataAdapter.Fill(Me.dsPOREZDataSet1)
+
+        ' Control members must run on the UI thread. Invoke is only taken when Fill is called from
+        ' another thread.
+        Dim updateAfterFillAsync As New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)
+        If Me.InvokeRequired Then
+            Me.Invoke(updateAfterFillAsync)
+        Else
+            ResumeBindingPostThread()
+        End If
+    End Sub
+
+    Private Sub FillDataThread(ByVal state As Object)
+        Thread.CurrentPrincipal = state
+        Try
+            If FillByPage Then
+                If FillMethod = "Fill" Then
+                    DataAdapter.FillPage(Me.dsPOREZDataSet1, 0, Me.PageSize)
+                Else
+                    Dim pageFillMethod As MethodInfo = DataAdapter.GetType().GetMethod("FillPageBy" + FillMethod.Substring(6))
+                    InvokeFillByMethod(FillMethod, DataAdapter, dsPOREZDataSet1, pageFillMethod, 0, Me.PageSize)
+                End If
+            Else
+                If FillMethod = "Fill" Then
+                    DataAdapter.Fill(Me.dsPOREZDataSet1)
+                Else
+                    Dim fillMeth As MethodInfo = DataAdapter.GetType().GetMethod(FillMethod)
+                    InvokeFillByMethod(FillMethod, DataAdapter, dsPOREZDataSet1, fillMeth)
+                End If
+            End If
+            Dim updateAfterFillAsync As New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)
+            If Me.InvokeRequired Then
+                Me.Invoke(updateAfterFillAsync)
+            Else
+                ResumeBindingPostThread()
+            End If
+        Catch de As Vallevan.Exception
+            ShowMessage(de.Message)
+        End Try
+    End Sub
+
+    Private currentRow As Integer
+    Private startRowThread As Integer
+
+    'Utility function that is called before the Grid is filled with data
+    Private Sub PreFill()
+        ' Records the list index before loading starts, so ResumeBindingPostThread can restore the
+        ' row afterwards.
+        currentRow = Me.CurrentRowIndex
+        Me.SuspendLayout()
+        Me.BindingContext(Me.DataView).SuspendBinding()
+        Me.BeginUpdate()
+    End Sub
+
+    'Utility function that is called after the Grid is filled with data
+    Private Sub ResumeBindingPostThread()
+        Me.Cursor = Cursors.Default
+        ' The count is formatted with InvariantCulture, so the caption does not depend on the
+        ' user's culture.
+        Me.Text = "Porezi : " + Me.DataView.Count.ToString(System.Globalization.CultureInfo.InvariantCulture) + " " + m_Resources.GetString("Rows")
+        m_GridLoading = False
+        Me.EndUpdate()
+        Me.BindingContext(Me.DataView).ResumeBinding()
+        Me.ResumeLayout()
+
+        Me.ActiveRow = Me.Rows.GetRowWithListIndex(Me.currentRow)
+        If Not Me.ActiveRow Is Nothing Then
+            Me.ActiveRow.Selected = True
+        End If
+    End Sub
+
+    Public ReadOnly Property CurrentRowIndex() As Integer
+        Get
+            ' Returns -1 while a load is running, so a PreFill called during a load records no
+            ' row.
+            If GridLoading Then
+                Return -1
+            End If
+            If Not Me.ActiveRow Is Nothing Then
+                Dim currRow As UltraGridRow = Me.ActiveRow
+                ' Climbs to the top-level row, stopping below a group-by row, so the index refers
+                ' to the bound list rather than a child band.
+                While (Not currRow.ParentRow Is Nothing) AndAlso (Not (TypeOf currRow.ParentRow Is UltraGridGroupByRow))
+                    currRow = currRow.ParentRow
+                End While
+                Return currRow.ListIndex
+            End If
+            Return -1
+        End Get
+    End Property
+
+#End Region
+
+#Region "Generated Fill Methods That Do Not Preserve Context But Use External Data Provider"
+#End Region
+
+#Region "Generated Fill Methods That Preserve Context And Use External Data Provider"
+
+#End Region
+
+
+#Region "Generated Paged Grid Methods"
+    Private m_StartRow As Integer
+    Private m_PageSize As Integer = 60
+    Private m_GridLoading As Boolean
+
+    ''' <summary>
+    ''' Unlike Fill, the data set is not cleared here and the load runs on a thread-pool thread. The
+    ''' caller's principal is handed over so the adapter runs under the same identity.
+    ''' </summary>
+    Public Overridable Sub Refill(ByVal startRow As Integer)
+        PreFill()
+        Me.Cursor = Cursors.WaitCursor
+        m_GridLoading = True
+        ' Kept in a field because the pool callback only receives the principal.
+        startRowThread = startRow
+        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+    End Sub
+    Private Sub ReFillDataThread(ByVal state As Object)
+        Thread.CurrentPrincipal = state
+        Try
+            ' With FillByPage off nothing is loaded, but the binding is still resumed, so the grid
+            ' leaves the loading state.
+            If FillByPage Then
+                If FillMethod = "Fill" Then
+                    DataAdapter.FillPage(Me.dsPOREZDataSet1, startRowThread, Me.PageSize)
+                Else
+                    ' The first six characters of FillMethod are replaced, so "FillByName" becomes
+                    ' "FillPageByName". Any other FillMethod shorter than six characters makes
+                    ' Substring throw.
+                    Dim pageNavMethod As MethodInfo = DataAdapter.GetType().GetMethod("FillPageBy" + FillMethod.Substring(6))
+                    InvokeFillByMethod(FillMethod, DataAdapter, dsPOREZDataSet1, pageNavMethod, startRowThread, Me.PageSize)
+                End If
+            End If
+            Dim updateAfterFillAsync As New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)
+            If Me.InvokeRequired Then
+                Me.Invoke(updateAfterFillAsync)
+            Else
+                ResumeBindingPostThread()
+            End If
+        Catch de As Vallevan.Exception
+            ShowMessage(de.Message)
+        End Try
+    End Sub
+
+    Private Sub Grid_AfterRowRegionScroll(ByVal sender As Object, ByVal e As RowScrollRegionEventArgs) Handles MyBase.AfterRowRegionScroll
+        Dim fRow As UltraGridRow = Me.ActiveRowScrollRegion.FirstRow
+        If Not (TypeOf fRow Is UltraGridGroupByRow) Then
+            ' A page is already loading. Without this check, every scroll event during the load
+            ' would start another Refill and skip a further page.
+            If GridLoading Then
+                Return
+            End If
+            ' Requests the next page once the last visible row reaches the end of the loaded rows.
+            ' For example, with PageSize 60, first row 45 and 15 rows visible, 45 + 15 = 60 >= 60,
+            ' so loading resumes from row 60.
+            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count Then
+                m_StartRow += m_PageSize
+                Refill(m_StartRow)
+            End If
+        End If
+    End Sub
+
+
+#End Region
+End Class

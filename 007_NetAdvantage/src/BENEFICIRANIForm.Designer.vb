@@ -1,0 +1,162 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class BENEFICIRANIForm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer = Nothing
+
+    Private WithEvents ultraToolbarsManager1 As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+
+    Private _Form_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Private _Form_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Private _Form_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Private _Form_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Private imageList1 As System.Windows.Forms.ImageList
+    Private Form_Fill_Panel As System.Windows.Forms.Panel
+    Private BENEFICIRANIFormUserControl1 As BENEFICIRANIFormUserControl
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(BENEFICIRANIForm))
+        Dim Appearance1 As Infragistics.Win.Appearance
+        Dim ultraToolbar1 As Infragistics.Win.UltraWinToolbars.UltraToolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbar("Main")
+        Dim ButtonTool1 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Save and Close")
+        Dim ButtonTool2 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Save and Close")
+        Appearance1 = New Infragistics.Win.Appearance()
+        Me.ultraToolbarsManager1 = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(Me.components)
+        Me.imageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.Form_Fill_Panel = New System.Windows.Forms.Panel()
+        Me._Form_Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
+        Me._Form_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
+        Me._Form_Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
+        Me._Form_Toolbars_Dock_Area_Bottom = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
+        Me.BENEFICIRANIFormUserControl1 = New NetAdvantage.BENEFICIRANIFormUserControl()
+        CType(Me.ultraToolbarsManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Form_Fill_Panel.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'BENEFICIRANIFormUserControl1
+        '
+        Me.BENEFICIRANIFormUserControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.BENEFICIRANIFormUserControl1.Location = New System.Drawing.Point(0, 0)
+        Me.BENEFICIRANIFormUserControl1.Name = "BENEFICIRANIFormUserControl1"
+        '
+        'ultraToolbarsManager1
+        '
+        Me.ultraToolbarsManager1.DockWithinContainer = Me
+        Me.ultraToolbarsManager1.ImageListLarge = Me.imageList1
+        Me.ultraToolbarsManager1.ImageListSmall = Me.imageList1
+        Me.ultraToolbarsManager1.LockToolbars = True
+        Me.ultraToolbarsManager1.ShowFullMenusDelay = 500
+        Me.ultraToolbarsManager1.Style = Infragistics.Win.UltraWinToolbars.ToolbarStyle.Office2003
+        ultraToolbar1.DockedColumn = 0
+        ultraToolbar1.DockedRow = 0
+        ultraToolbar1.IsMainMenuBar = True
+        ultraToolbar1.Settings.ToolDisplayStyle = Infragistics.Win.UltraWinToolbars.ToolDisplayStyle.ImageAndText
+        ultraToolbar1.Text = "Main"
+        ultraToolbar1.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool1})
+        Me.ultraToolbarsManager1.Toolbars.AddRange(New Infragistics.Win.UltraWinToolbars.UltraToolbar() {ultraToolbar1})
+        Appearance1.Image = 6
+        ButtonTool2.SharedProps.AppearancesSmall.Appearance = Appearance1
+        ButtonTool2.SharedProps.Caption = "Save and Close"
+        ButtonTool2.SharedProps.CustomizerCaption = "Save and Close"
+        Me.ultraToolbarsManager1.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool2})
+        AddHandler Me.ultraToolbarsManager1.ToolClick, AddressOf Me.ultraToolbarsManager1_ToolClick
+        '
+        'imageList1
+        '
+        Me.imageList1.ImageSize = New System.Drawing.Size(16, 16)
+        Me.imageList1.ImageStream = CType(resources.GetObject("imageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imageList1.TransparentColor = System.Drawing.Color.Transparent
+        '
+        'Form_Fill_Panel
+        '
+        Me.Form_Fill_Panel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Form_Fill_Panel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Form_Fill_Panel.Location = New System.Drawing.Point(0, 27)
+        Me.Form_Fill_Panel.Name = "Form_Fill_Panel"
+        Me.Form_Fill_Panel.Size = New System.Drawing.Size(762, 85)
+        Me.Form_Fill_Panel.TabIndex = 0
+        Me.Form_Fill_Panel.Controls.Add(Me.BENEFICIRANIFormUserControl1)
+        '
+        '_Form_Toolbars_Dock_Area_Left
+        '
+        Me._Form_Toolbars_Dock_Area_Left.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Form_Toolbars_Dock_Area_Left.BackColor = System.Drawing.Color.FromArgb(CType(CType(158, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(245, Byte), Integer))
+        Me._Form_Toolbars_Dock_Area_Left.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Left
+        Me._Form_Toolbars_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Form_Toolbars_Dock_Area_Left.Location = New System.Drawing.Point(0, 0)
+        Me._Form_Toolbars_Dock_Area_Left.Name = "_Form_Toolbars_Dock_Area_Left"
+        Me._Form_Toolbars_Dock_Area_Left.Size = New System.Drawing.Size(0, 85)
+        Me._Form_Toolbars_Dock_Area_Left.ToolbarsManager = Me.ultraToolbarsManager1
+        '
+        '_Form_Toolbars_Dock_Area_Right
+        '
+        Me._Form_Toolbars_Dock_Area_Right.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Form_Toolbars_Dock_Area_Right.BackColor = System.Drawing.Color.FromArgb(CType(CType(158, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(245, Byte), Integer))
+        Me._Form_Toolbars_Dock_Area_Right.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Right
+        Me._Form_Toolbars_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Form_Toolbars_Dock_Area_Right.Location = New System.Drawing.Point(762, 0)
+        Me._Form_Toolbars_Dock_Area_Right.Name = "_Form_Toolbars_Dock_Area_Right"
+        Me._Form_Toolbars_Dock_Area_Right.Size = New System.Drawing.Size(0, 85)
+        Me._Form_Toolbars_Dock_Area_Right.ToolbarsManager = Me.ultraToolbarsManager1
+        '
+        '_Form_Toolbars_Dock_Area_Top
+        '
+        Me._Form_Toolbars_Dock_Area_Top.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Form_Toolbars_Dock_Area_Top.BackColor = System.Drawing.Color.FromArgb(CType(CType(158, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(245, Byte), Integer))
+        Me._Form_Toolbars_Dock_Area_Top.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Top
+        Me._Form_Toolbars_Dock_Area_Top.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Form_Toolbars_Dock_Area_Top.Location = New System.Drawing.Point(0, 0)
+        Me._Form_Toolbars_Dock_Area_Top.Name = "_Form_Toolbars_Dock_Area_Top"
+        Me._Form_Toolbars_Dock_Area_Top.Size = New System.Drawing.Size(762, 0)
+        Me._Form_Toolbars_Dock_Area_Top.ToolbarsManager = Me.ultraToolbarsManager1
+        '
+        '_Form_Toolbars_Dock_Area_Bottom
+        '
+        Me._Form_Toolbars_Dock_Area_Bottom.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Form_Toolbars_Dock_Area_Bottom.BackColor = System.Drawing.Color.FromArgb(CType(CType(158, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(245, Byte), Integer))
+        Me._Form_Toolbars_Dock_Area_Bottom.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Bottom
+        Me._Form_Toolbars_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Form_Toolbars_Dock_Area_Bottom.Location = New System.Drawing.Point(0, 85)
+        Me._Form_Toolbars_Dock_Area_Bottom.Name = "_Form_Toolbars_Dock_Area_Bottom"
+        Me._Form_Toolbars_Dock_Area_Bottom.Size = New System.Drawing.Size(762, 0)
+        Me._Form_Toolbars_Dock_Area_Bottom.ToolbarsManager = Me.ultraToolbarsManager1
+        '
+        'BENEFICIRANIForm
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.BackColor = System.Drawing.SystemColors.ControlLight
+        Me.ClientSize = New System.Drawing.Size(762, 111)
+        Me.Controls.Add(Me.Form_Fill_Panel)
+        Me.Controls.Add(Me._Form_Toolbars_Dock_Area_Left)
+        Me.Controls.Add(Me._Form_Toolbars_Dock_Area_Right)
+        Me.Controls.Add(Me._Form_Toolbars_Dock_Area_Top)
+        Me.Controls.Add(Me._Form_Toolbars_Dock_Area_Bottom)
+        Me.Name = "BENEFICIRANIForm"
+        Me.Text = "Beneficirani radni staž"
+        AddHandler Me.KeyDown, AddressOf Me.BENEFICIRANIForm_KeyDown
+        AddHandler Me.Load, AddressOf Me.BENEFICIRANIForm_Load
+        Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point)
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.AutoScroll = True
+        Me.KeyPreview = True
+        Me.Icon = CType(resources.GetObject("$Me.Icon"), System.Drawing.Icon)
+        CType(Me.ultraToolbarsManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Form_Fill_Panel.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

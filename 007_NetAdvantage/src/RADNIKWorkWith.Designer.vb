@@ -1,0 +1,193 @@
+Partial Class RADNIKWorkWith
+    Inherits System.Windows.Forms.Form
+
+    '--------------------------------------------------------------------------------
+    Private components As System.ComponentModel.IContainer = Nothing
+
+#Region "Dispose"
+    '--------------------------------------------------------------------------------
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+            Dim ultraExplorerBarWorkWith As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar()
+            RemoveHandler ultraExplorerBarWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+            RemoveHandler ultraExplorerBarWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+            RemoveHandler ultraExplorerBarWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+#End Region
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(RADNIKWorkWith))
+        Me.userControlDataGridRADNIK = New NetAdvantage.Components.RADNIKUserDataGrid
+        Me.imageListExplorerbar = New System.Windows.Forms.ImageList(Me.components)
+        Me.ultraDockManager1 = New Infragistics.Win.UltraWinDock.UltraDockManager(Me.components)
+        Me._ItemWorkWithUnpinnedTabAreaLeft = New Infragistics.Win.UltraWinDock.UnpinnedTabArea
+        Me._ItemWorkWithUnpinnedTabAreaRight = New Infragistics.Win.UltraWinDock.UnpinnedTabArea
+        Me._ItemWorkWithUnpinnedTabAreaTop = New Infragistics.Win.UltraWinDock.UnpinnedTabArea
+        Me._ItemWorkWithUnpinnedTabAreaBottom = New Infragistics.Win.UltraWinDock.UnpinnedTabArea
+        Me._ItemWorkWithAutoHideControl = New Infragistics.Win.UltraWinDock.AutoHideControl
+        Me.Form_Fill_Panel = New System.Windows.Forms.Panel
+        CType(Me.ultraDockManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Form_Fill_Panel.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'userControlDataGridRADNIK
+        '
+        Me.userControlDataGridRADNIK.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.userControlDataGridRADNIK.DockPadding.All = 5
+        Me.userControlDataGridRADNIK.FillAtStartup = False
+        Me.userControlDataGridRADNIK.FillByIDBANKEIDBANKE = 0
+        Me.userControlDataGridRADNIK.FillByIDBENEFICIRANIIDBENEFICIRANI = Nothing
+        Me.userControlDataGridRADNIK.FillByIDBRACNOSTANJEIDBRACNOSTANJE = 0
+        Me.userControlDataGridRADNIK.FillByIDORGDIOIDORGDIO = 0
+        Me.userControlDataGridRADNIK.FillByIDRADNOMJESTOIDRADNOMJESTO = 0
+        Me.userControlDataGridRADNIK.FillByIDSTRUCNASPREMAIDSTRUCNASPREMA = 0
+        Me.userControlDataGridRADNIK.FillByIDSTRUKAIDSTRUKA = 0
+        Me.userControlDataGridRADNIK.FillByIDTITULAIDTITULA = 0
+        Me.userControlDataGridRADNIK.FillByOPCINARADAIDOPCINEOPCINARADAIDOPCINE = Nothing
+        Me.userControlDataGridRADNIK.FillByOPCINASTANOVANJAIDOPCINEOPCINASTANOVANJAIDOPCINE = Nothing
+        Me.userControlDataGridRADNIK.FillByPage = False
+        Me.userControlDataGridRADNIK.FillByPOTREBNASTRUCNASPREMAIDSTRUCNASPREMAPOTREBNASTRUCNASPREMAIDSTRUCNASPREMA = 0
+        Me.userControlDataGridRADNIK.FillByRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSARADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA = 0
+        Me.userControlDataGridRADNIK.Location = New System.Drawing.Point(0, 0)
+        Me.userControlDataGridRADNIK.Name = "userControlDataGridRADNIK"
+        Me.userControlDataGridRADNIK.Size = New System.Drawing.Size(742, 457)
+        Me.userControlDataGridRADNIK.TabIndex = 6
+        '
+        'imageListExplorerbar
+        '
+        Me.imageListExplorerbar.ImageSize = New System.Drawing.Size(16, 16)
+        Me.imageListExplorerbar.ImageStream = CType(resources.GetObject("imageListExplorerbar.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imageListExplorerbar.TransparentColor = System.Drawing.Color.Transparent
+        '
+        'ultraDockManager1
+        '
+        Me.ultraDockManager1.HostControl = Me
+        Me.ultraDockManager1.ShowCloseButton = False
+        '
+        '_ItemWorkWithUnpinnedTabAreaLeft
+        '
+        Me._ItemWorkWithUnpinnedTabAreaLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me._ItemWorkWithUnpinnedTabAreaLeft.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me._ItemWorkWithUnpinnedTabAreaLeft.Location = New System.Drawing.Point(5, 5)
+        Me._ItemWorkWithUnpinnedTabAreaLeft.Name = "_ItemWorkWithUnpinnedTabAreaLeft"
+        Me._ItemWorkWithUnpinnedTabAreaLeft.Owner = Me.ultraDockManager1
+        Me._ItemWorkWithUnpinnedTabAreaLeft.Size = New System.Drawing.Size(0, 457)
+        Me._ItemWorkWithUnpinnedTabAreaLeft.TabIndex = 7
+        '
+        '_ItemWorkWithUnpinnedTabAreaRight
+        '
+        Me._ItemWorkWithUnpinnedTabAreaRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me._ItemWorkWithUnpinnedTabAreaRight.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me._ItemWorkWithUnpinnedTabAreaRight.Location = New System.Drawing.Point(747, 5)
+        Me._ItemWorkWithUnpinnedTabAreaRight.Name = "_ItemWorkWithUnpinnedTabAreaRight"
+        Me._ItemWorkWithUnpinnedTabAreaRight.Owner = Me.ultraDockManager1
+        Me._ItemWorkWithUnpinnedTabAreaRight.Size = New System.Drawing.Size(0, 457)
+        Me._ItemWorkWithUnpinnedTabAreaRight.TabIndex = 8
+        '
+        '_ItemWorkWithUnpinnedTabAreaTop
+        '
+        Me._ItemWorkWithUnpinnedTabAreaTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me._ItemWorkWithUnpinnedTabAreaTop.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me._ItemWorkWithUnpinnedTabAreaTop.Location = New System.Drawing.Point(5, 5)
+        Me._ItemWorkWithUnpinnedTabAreaTop.Name = "_ItemWorkWithUnpinnedTabAreaTop"
+        Me._ItemWorkWithUnpinnedTabAreaTop.Owner = Me.ultraDockManager1
+        Me._ItemWorkWithUnpinnedTabAreaTop.Size = New System.Drawing.Size(742, 0)
+        Me._ItemWorkWithUnpinnedTabAreaTop.TabIndex = 9
+        '
+        '_ItemWorkWithUnpinnedTabAreaBottom
+        '
+        Me._ItemWorkWithUnpinnedTabAreaBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me._ItemWorkWithUnpinnedTabAreaBottom.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me._ItemWorkWithUnpinnedTabAreaBottom.Location = New System.Drawing.Point(5, 462)
+        Me._ItemWorkWithUnpinnedTabAreaBottom.Name = "_ItemWorkWithUnpinnedTabAreaBottom"
+        Me._ItemWorkWithUnpinnedTabAreaBottom.Owner = Me.ultraDockManager1
+        Me._ItemWorkWithUnpinnedTabAreaBottom.Size = New System.Drawing.Size(742, 0)
+        Me._ItemWorkWithUnpinnedTabAreaBottom.TabIndex = 10
+        '
+        '_ItemWorkWithAutoHideControl
+        '
+        Me._ItemWorkWithAutoHideControl.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me._ItemWorkWithAutoHideControl.Location = New System.Drawing.Point(0, 0)
+        Me._ItemWorkWithAutoHideControl.Name = "_ItemWorkWithAutoHideControl"
+        Me._ItemWorkWithAutoHideControl.Owner = Me.ultraDockManager1
+        Me._ItemWorkWithAutoHideControl.TabIndex = 11
+        '
+        'Form_Fill_Panel
+        '
+        Me.Form_Fill_Panel.Controls.Add(Me.userControlDataGridRADNIK)
+        Me.Form_Fill_Panel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Form_Fill_Panel.Location = New System.Drawing.Point(5, 5)
+        Me.Form_Fill_Panel.Name = "Form_Fill_Panel"
+        Me.Form_Fill_Panel.Size = New System.Drawing.Size(742, 457)
+        Me.Form_Fill_Panel.TabIndex = 12
+        '
+        'RADNIKWorkWith
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 14)
+        Me.BackColor = System.Drawing.SystemColors.ControlLight
+        Me.ClientSize = New System.Drawing.Size(752, 467)
+        Me.Controls.Add(Me.Form_Fill_Panel)
+        Me.Controls.Add(Me._ItemWorkWithAutoHideControl)
+        Me.Controls.Add(Me._ItemWorkWithUnpinnedTabAreaTop)
+        Me.Controls.Add(Me._ItemWorkWithUnpinnedTabAreaBottom)
+        Me.Controls.Add(Me._ItemWorkWithUnpinnedTabAreaLeft)
+        Me.Controls.Add(Me._ItemWorkWithUnpinnedTabAreaRight)
+        Me.DockPadding.All = 5
+        Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me.KeyPreview = True
+        Me.Name = "RADNIKWorkWith"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "  Radnici"
+        CType(Me.ultraDockManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Form_Fill_Panel.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+#Region " Custom code "
+
+    '-------------------------------------
+    '*DataGrid DataView Table*
+    '-------------------------------------
+    Private WithEvents userControlDataGridRADNIK As NetAdvantage.Components.RADNIKUserDataGrid
+    '-------------------------------------
+
+    '*DockManager*
+
+    Private ultraDockManager1 As Infragistics.Win.UltraWinDock.UltraDockManager
+    '-------------------------------------
+
+    '*MessagesImageList*
+    Private imageListExplorerbar As System.Windows.Forms.ImageList
+    '-------------------------------------
+
+    '*DockManager WorkWith*
+    Private _ItemWorkWithUnpinnedTabAreaLeft As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Private _ItemWorkWithUnpinnedTabAreaRight As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Private _ItemWorkWithUnpinnedTabAreaTop As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Private _ItemWorkWithUnpinnedTabAreaBottom As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Private _ItemWorkWithAutoHideControl As Infragistics.Win.UltraWinDock.AutoHideControl
+
+    '-----------------------------------------------------------------------------------------
+    '-----------------------------------------------------------------------------------------
+    '*Explorer Bar Components*
+    Private Form_Fill_Panel As System.Windows.Forms.Panel
+    '-----------------------------------------------------------------------------------------
+
+    '--------------------------------------------------------------------------------
+    '*WorkWithExplorerBar*
+    Private WithEvents ultraExplorerWorkWith As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+#End Region
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class cctlRADNIKFormUserControl
+    Inherits System.Windows.Forms.UserControl
+
+End Class

@@ -1,0 +1,6 @@
+Partial Public Class dsObrazacIP
+    Partial Class DETALJIDataTable
+
+    End Class
+
+End Class
