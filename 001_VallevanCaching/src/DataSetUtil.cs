@@ -4,7 +4,7 @@ using System.Globalization;
 using System.Text;
 
 namespace Vallevan.Caching {
-	public class DataSetUtil {
+	internal class DataSetUtil {
 		public static DataSet GetPrimaryKeyRows (DataSet completeDataSet, object[] primaryKeyValues) {
 			// Find requires the root table to have a primary key set; the values must be in
 			// primary key column order.
