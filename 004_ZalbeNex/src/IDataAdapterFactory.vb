@@ -4,6 +4,7 @@
 ''' one, so callers should not rely on either.
 ''' </summary>
 Public Interface IDataAdapterFactory
+    Inherits Vallevan.Data.IVallevanTransactionFactory
     Function GetVRSTAOBUSTAVEDataAdapter() As IVRSTAOBUSTAVEDataAdapter
     Function GetVRSTAELEMENTDataAdapter() As IVRSTAELEMENTDataAdapter
     Function GetVRSTADOPRINOSDataAdapter() As IVRSTADOPRINOSDataAdapter

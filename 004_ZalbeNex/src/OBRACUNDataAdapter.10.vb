@@ -2,11 +2,6 @@ Partial Public Class OBRACUNDataAdapter
     Inherits System.MarshalByRefObject
     Implements System.Data.IDataAdapter, IOBRACUNDataAdapter
 
-    Private RcdFound81 As Short
-    Private connOBRACUN2Select2 As Vallevan.Data.ReadOnlyConnection
-    Private cmOBRACUN2Select2 As Vallevan.Data.ReadOnlyCommand
-    Private OBRACUN2Select2 As System.Data.IDataReader
-    Private sMode81 As System.Data.StatementType
 
     Private Sub InsertObracun2()
 

@@ -3,19 +3,8 @@ Partial Public Class OBRACUNDataAdapter
     Implements IDataAdapter, IOBRACUNDataAdapter
 
 
-    Public rowOBRACUN1 As OBRACUNDataSet.OBRACUN1Row
-    Public rowOBRACUN As OBRACUNDataSet.OBRACUNRow
 
-    Private _Gxremove As Boolean
 
-    Private m__SIFRAOPCINESTANOVANJAOriginal As Object
-    Private m__OBRACUNSKIKOEFICIJENTOriginal As Object
-    Private m__PocetakPeriodaOriginal As Object
-    Private m__ZavrsetakPeriodaOriginal As Object
-    Private m__ZasticeniIznosOriginal As Object
-    Private m__ISKORISTENOOOOriginal As Object
-    Private m__OBRACUNATIPRIREZOriginal As Object
-    Private m__faktooOriginal As Object
 
     Private Sub ReadRowObracun1()
         Me.Gx_mode = Vallevan.Utils.Mode.FromRowState(Me.rowOBRACUN1.RowState)

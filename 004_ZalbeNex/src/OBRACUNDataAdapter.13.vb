@@ -8,7 +8,6 @@ Partial Public Class OBRACUNDataAdapter
 #Region "Declare Variable"
     'Public variables for access of datarows
 
-    Private sMode80 As System.Data.StatementType
 
 
 #End Region

@@ -9,34 +9,14 @@ Partial Public Class OBRACUNDataAdapter
     ''' These public row fields hold the row currently being processed at each level. They are
     ''' shared with the Read, Insert, Update and Delete methods rather than passed as arguments.
     ''' </summary>
-    Public OBRACUNSet As OBRACUNDataSet
-    Public rowOBRACUN8 As OBRACUNDataSet.OBRACUN8Row
-Public rowOBRACUN7 As OBRACUNDataSet.OBRACUN7Row
-Public rowOBRACUN6 As OBRACUNDataSet.OBRACUN6Row
-Public rowOBRACUN5 As OBRACUNDataSet.OBRACUN5Row
-Public rowOBRACUN4 As OBRACUNDataSet.OBRACUN4Row
-Public rowOBRACUN3 As OBRACUNDataSet.OBRACUN3Row
-Public rowOBRACUN2 As OBRACUNDataSet.OBRACUN2Row
-Public rowOBRACUN1 As OBRACUNDataSet.OBRACUN1Row
 
 ''' <summary>
 ''' Holds 0 or 1 and tells whether the last step left a row of the employee query available.
 ''' </summary>
-Private RcdFound80 As Int16
-Private _Gxremove273 As Boolean
-Private _Gxremove266 As Boolean
-Private _Gxremove245 As Boolean
-Private _Gxremove214 As Boolean
-Private _Gxremove199 As Boolean
-Private _Gxremove179 As Boolean
-Private _Gxremove165 As Boolean
-Private dsDefault As Vallevan.Data.DataStore
 ''' <summary>
 ''' Set to the statement type before each Insert, Update or Delete call, so the callee can tell
 ''' which operation is running.
 ''' </summary>
-Private Gx_mode As StatementType
-Private sMode80 As StatementType
 
     
     #Region " Nested Data Levels Methods "
@@ -366,9 +346,6 @@ Private sMode80 As StatementType
     ''' The connection, command and reader stay open across ScanStart, ScanNext and SkipNext. They
     ''' must be used in that order and read forward only.
     ''' </summary>
-    Private connOBRACUN1Select2 As Vallevan.Data.ReadOnlyConnection
-    Private cmOBRACUN1Select2 As Vallevan.Data.ReadOnlyCommand
-    Private OBRACUN1Select2 As IDataReader
     Private Sub ScanStartObracun1()
 
 

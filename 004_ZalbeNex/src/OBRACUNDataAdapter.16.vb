@@ -9,20 +9,14 @@ Partial Public Class OBRACUNDataAdapter
     Implements Global.System.Data.IDataAdapter, Global.ZalbeNex.IOBRACUNDataAdapter
 
     ' record exists flag
-    Private RcdFound79 As Short
-    Private RcdFound85 As Short
-    Private RcdFound80 As Short
 
     ' Data store object. We need it to initialize the connection at runtime.
 
     ' Connection object.
-    Private connOBRACUN1Select2 As Vallevan.Data.ReadOnlyConnection
 
     ' Command object.
-    Private cmOBRACUN1Select2 As Vallevan.Data.ReadOnlyCommand
 
     ' Reader object. We reassign this to the actual reader object retrieved from the command.
-    Private OBRACUN1Select2 As Global.System.Data.IDataReader
 
     ' Mode is set by all level Select functions, that is the ones who start with "ScanStart"...
     ' ...and that usually position a FOR cursor to search some rows
@@ -31,22 +25,6 @@ Partial Public Class OBRACUNDataAdapter
     ''' Values of the run as they were read from the database. For a row added in memory they equal
     ''' the current values.
     ''' </summary>
-    Private m__VRSTAOBRACUNAOriginal As Object
-    Private m__MJESECOBRACUNAOriginal As Object
-    Private m__GODINAOBRACUNAOriginal As Object
-    Private m__MJESECISPLATEOriginal As Object
-    Private m__GODINAISPLATEOriginal As Object
-    Private m__DATUMISPLATEOriginal As Object
-    Private m__tjednifondsatiobracunOriginal As Object
-    Private m__MJESECNIFONDSATIOBRACUNOriginal As Object
-    Private m__OSNOVNIOOOriginal As Object
-    Private m__OBRACUNSKAOSNOVICAOriginal As Object
-    Private m__DATUMOBRACUNASTAZAOriginal As Object
-    Private m__OBRPOSTOTNIHOriginal As Object
-    Private m__OBRFIKSNIHOriginal As Object
-    Private m__OBRKREDITNIHOriginal As Object
-    Private m__ZAKLJOriginal As Object
-    Private m__SVRHAOBRACUNAOriginal As Object
 
     Private Sub ScanLoadObracun1()
       ' A plain read, so rows filled here are treated as selected rather than changed.

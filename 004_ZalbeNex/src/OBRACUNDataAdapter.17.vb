@@ -11,7 +11,6 @@ Partial Public Class OBRACUNDataAdapter
     Inherits System.MarshalByRefObject
     Implements System.Data.IDataAdapter, IOBRACUNDataAdapter
 #Region "Member Variables"
-    Private sMode79 As StatementType
 #End Region
 #Region "Non Fetch Functions"
     ''' <summary>

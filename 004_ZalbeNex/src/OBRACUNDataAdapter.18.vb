@@ -7,7 +7,6 @@ Partial Public Class OBRACUNDataAdapter
     Inherits MarshalByRefObject
     Implements System.Data.IDataAdapter, IOBRACUNDataAdapter
 
-    Private scmdbuf As String
 
 
 #Region "Events"
@@ -397,9 +396,6 @@ Partial Public Class OBRACUNDataAdapter
     End Sub
 
 
-    Private connOBRACUNSelect4 As ReadOnlyConnection
-    Private cmOBRACUNSelect4 As ReadOnlyCommand
-    Private OBRACUNSelect4 As IDataReader
 
     Protected Sub Cleanup()
         ' Disposes the data store shared by all connections here. The adapter cannot load or save

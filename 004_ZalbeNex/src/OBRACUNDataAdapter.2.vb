@@ -9,36 +9,13 @@ Partial Public Class OBRACUNDataAdapter
   Implements IOBRACUNDataAdapter
 
   ' member variables
-  Public OBRACUNSet As OBRACUNDataSet
-
-  Public rowOBRACUN8 As OBRACUNDataSet.OBRACUN8Row
-  Public rowOBRACUN7 As OBRACUNDataSet.OBRACUN7Row
 
 
-  Private RcdFound87 As Short
-  Private RcdFound86 As Short
-  Private _Gxremove266 As Boolean
-  Private dsDefault As DataStore
-  Private resourceManager As System.Resources.ResourceManager
-  Private connDefault As ReadWriteConnection
-  Private connOBRACUN8Select2 As ReadOnlyConnection
-  Private cmOBRACUN8Select2 As ReadOnlyCommand
-  Private OBRACUN8Select2 As IDataReader
-  Private connOBRACUN7Select2 As ReadOnlyConnection
-  Private cmOBRACUN7Select2 As ReadOnlyCommand
-  Private OBRACUN7Select2 As IDataReader
-  Private Gx_mode As StatementType
-  Private sMode87 As StatementType
-  Private sMode86 As StatementType
+
   ''' <summary>
   ''' Baseline amounts set by ReadRowObracun7 and compared against stored values in
   ''' CheckOptimisticConcurrencyObracun7.
   ''' </summary>
-  Private m__PRETHODNEBRUTOOriginal As Object
-  Private m__PRETHODNEDOPRINOSIIZOriginal As Object
-  Private m__PRETHODNEPOREZIOriginal As Object
-  Private m__PRETHODNEPRIREZIOriginal As Object
-  Private m__PRETHODNEOOOriginal As Object
 
 #Region "Delete methods for Child Levels"
 

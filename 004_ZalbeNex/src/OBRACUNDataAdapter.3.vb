@@ -14,18 +14,15 @@ Partial Public Class OBRACUNDataAdapter
     Inherits System.MarshalByRefObject
     Implements IDataAdapter, IOBRACUNDataAdapter
 
-    Public rowOBRACUN6 As OBRACUNDataSet.OBRACUN6Row
     ''' <summary>
     ''' True while the current OBRACUN6 row is being deleted. rowOBRACUN6 then points at a clone of
     ''' its original values.
     ''' </summary>
-    Private _Gxremove245 As Boolean
 
     ''' <summary>
     ''' Holds the OBRACUNATAOLAKSICA value that CheckOptimisticConcurrencyObracun6 expects to find
     ''' in the table.
     ''' </summary>
-    Private m__OBRACUNATAOLAKSICAOriginal As Object
 
     Private Sub ScanEndObracun7()
         ' The reader is closed before its connection is given back.

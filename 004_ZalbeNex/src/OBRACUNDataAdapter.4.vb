@@ -4,11 +4,8 @@ Partial Class OBRACUNDataAdapter
 	Inherits MarshalByRefObject
 	Implements System.Data.IDataAdapter, IOBRACUNDataAdapter
 
-	Public rowOBRACUN5 As OBRACUNDataSet.OBRACUN5Row
 
 
-	Private _Gxremove214 As Boolean
-	Private _Condition As Boolean
 
 
 	''' <summary>
@@ -225,23 +222,6 @@ Partial Class OBRACUNDataAdapter
 	''' Values captured by ReadRowObracun5 and compared with the stored row by
 	''' CheckOptimisticConcurrencyObracun5.
 	''' </summary>
-	Private m__OBRACUNATAOBUSTAVAOriginal As Object
-	Private m__POSTOTAKOBUSTAVEOriginal As Object
-	Private m__IZNOSOBUSTAVEOriginal As Object
-	Private m__BROJRATAOBUSTAVEOriginal As Object
-	Private m__IZNOSUVALUTIOriginal As Object
-	Private m__VECOTPLACENOBROJRATAOriginal As Object
-	Private m__VECOTPLACENOUKUPNIIZNOSOriginal As Object
-	Private m__UKUPNIZNOSKREDITAOriginal As Object
-	Private m__MOOBUSTAVAUNIQUEOBROriginal As Object
-	Private m__POOBUSTAVAUNIQUEOBROriginal As Object
-	Private m__MZOBUSTAVAUNIQUEOBROriginal As Object
-	Private m__PZOBUSTAVAUNIQUEOBROriginal As Object
-	Private m__SIFRAOPISAPLACANJAUNIQUEOBROriginal As Object
-	Private m__OPISPLACANJAUNIQUEOBROriginal As Object
-	Private m__ISPLACENOKASAOriginal As Object
-	Private m__SALDOKASAOriginal As Object
-	Private m__IDVALUTAOriginal As Object
 
 
 End Class

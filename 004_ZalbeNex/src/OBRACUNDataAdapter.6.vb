@@ -7,18 +7,9 @@ Partial Public Class OBRACUNDataAdapter
 	Inherits MarshalByRefObject
 	Implements IDataAdapter, IOBRACUNDataAdapter
 
-	Public rowOBRACUN4 As OBRACUNDataSet.OBRACUN4Row
-	Private RcdFound84 As Short
-	Private _Gxremove199 As Boolean
 
-	Private connOBRACUN5Select2 As ReadOnlyConnection
-	Private cmOBRACUN5Select2 As ReadOnlyCommand
 
-	Private OBRACUN5Select2 As IDataReader
 
-	Private sMode84 As System.Data.StatementType
-	Private m__OBRACUNATIPOREZOriginal As Object
-	Private m__OSNOVICAPOREZOriginal As Object
 
 '**********************************************************************************
 '* DataAdapter for Table: OBRACUN5
@@ -111,10 +102,10 @@ Partial Public Class OBRACUNDataAdapter
 		End If
 		' Instalments so far are the count up to this payroll plus those already paid before, e.g.
 		' 3 + 2 = 5. VRSTAOBUSTAVE is the value just read from OBUSTAVA when that row was found.
-		rowOBRACUN5.BRRATADOSADA() = DALTEVIK.BrRataDoZadObr(rowOBRACUN5.IDOBRACUN, rowOBRACUN5.IDRADNIK, rowOBRACUN5.IDOBUSTAVA, rowOBRACUN5.VRSTAOBUSTAVE, Configuration.ConnectionString.ToString, rowOBRACUN5.DATUMUGOVORA)+rowOBRACUN5.VECOTPLACENOBROJRATA()
+		rowOBRACUN5.BRRATADOSADA() = VGOD.BrRataDoZadObr(rowOBRACUN5.IDOBRACUN, rowOBRACUN5.IDRADNIK, rowOBRACUN5.IDOBUSTAVA, rowOBRACUN5.VRSTAOBUSTAVE, Configuration.ConnectionString.ToString, rowOBRACUN5.DATUMUGOVORA)+rowOBRACUN5.VECOTPLACENOBROJRATA()
 		' The amount deducted so far adds three parts: the total up to this payroll, the total
 		' already paid before, and the cash balance, e.g. 400 + 100 + 25 = 525.
-		rowOBRACUN5.DOSADAOBUSTAVLJENO() = DALTEVIK.ObsDoZadObr(rowOBRACUN5.IDOBRACUN, rowOBRACUN5.IDRADNIK, rowOBRACUN5.IDOBUSTAVA, rowOBRACUN5.VRSTAOBUSTAVE, Configuration.ConnectionString.ToString, rowOBRACUN5.DATUMUGOVORA)+ rowOBRACUN5.VECOTPLACENOUKUPNIIZNOS() + rowOBRACUN5.SALDOKASA()
+		rowOBRACUN5.DOSADAOBUSTAVLJENO() = VGOD.ObsDoZadObr(rowOBRACUN5.IDOBRACUN, rowOBRACUN5.IDRADNIK, rowOBRACUN5.IDOBUSTAVA, rowOBRACUN5.VRSTAOBUSTAVE, Configuration.ConnectionString.ToString, rowOBRACUN5.DATUMUGOVORA)+ rowOBRACUN5.VECOTPLACENOUKUPNIIZNOS() + rowOBRACUN5.SALDOKASA()
 	End Sub
 
 	Private Sub EndLevelObracun5()

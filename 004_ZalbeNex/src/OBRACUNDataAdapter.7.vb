@@ -10,24 +10,15 @@ Partial Public Class OBRACUNDataAdapter
 	' One datarow that will contain the data to be updated.
 
 	' One datarow that will contain the data to be updated.
-	Public rowOBRACUN3 As OBRACUNDataSet.OBRACUN3Row
 
 	' To know if at least one row was found for the current cursor
-	Private RcdFound83 As Short
 	''' <summary>
 	''' True while the OBRACUN3 row being read is a deleted one.
 	''' </summary>
-	Private _Gxremove179 As Boolean
 
-	Private connOBRACUN4Select2 As ReadOnlyConnection
-	Private cmOBRACUN4Select2 As ReadOnlyCommand
-Private OBRACUN4Select2 As IDataReader
-Private sMode83 As System.Data.StatementType
 ''' <summary>
 ''' Contribution values as they were when the row was read. A new row uses its current values.
 ''' </summary>
-Private m__OBRACUNATIDOPRINOSOriginal As Object
-Private m__OSNOVICADOPRINOSOriginal As Object
 
 	Private Sub InsertObracun4()
 		CheckExtendedTableObracun4()

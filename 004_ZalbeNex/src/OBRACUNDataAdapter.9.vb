@@ -12,21 +12,10 @@ Partial Public Class OBRACUNDataAdapter
     Implements IDataAdapter
     Implements IOBRACUNDataAdapter
 
-    Public rowOBRACUN2 As OBRACUNDataSet.OBRACUN2Row
-    Private RcdFound82 As Short
-    Private _Gxremove165 As Boolean
-    Private connOBRACUN3Select2 As Vallevan.Data.ReadOnlyConnection
-    Private cmOBRACUN3Select2 As Vallevan.Data.ReadOnlyCommand
-    Private OBRACUN3Select2 As IDataReader
-    Private sMode82 As StatementType
     ''' <summary>
     ''' Set by ReadRowObracun2 and compared in CheckOptimisticConcurrencyObracun2, so the read must
     ''' run first for the same row.
     ''' </summary>
-    Private m__OBRSATIOriginal As Object
-    Private m__OBRSATNICAOriginal As Object
-    Private m__OBRIZNOSOriginal As Object
-    Private m__OBRPOSTOTAKOriginal As Object
 
 #Region "DeleteOBRACUN3"
 

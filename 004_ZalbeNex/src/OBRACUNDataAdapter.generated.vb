@@ -9,11 +9,7 @@ Partial Public Class OBRACUNDataAdapter
        Inherits MarshalByRefObject
 	Implements System.Data.IDataAdapter, IOBRACUNDataAdapter
 
-	Private connOBRACUN6Select2 As Vallevan.Data.ReadOnlyConnection
-	Private cmOBRACUN6Select2 As Vallevan.Data.ReadOnlyCommand
-	Private OBRACUN6Select2 As System.Data.IDataReader
 
-	Private sMode85 As System.Data.StatementType
 
        Private Sub UpdateObracun6()
 

@@ -42,24 +42,6 @@ Partial Public Class OBRACUNDataAdapter
 
 #Region " Data Adapter Events "
 
-    Public Event OBRACUN8Updated As OBRACUN8UpdateEventHandler
-    Public Event OBRACUN8Updating As OBRACUN8UpdateEventHandler
-    Public Event OBRACUN7Updated As OBRACUN7UpdateEventHandler
-    Public Event OBRACUN7Updating As OBRACUN7UpdateEventHandler
-    Public Event OBRACUN6Updated As OBRACUN6UpdateEventHandler
-    Public Event OBRACUN6Updating As OBRACUN6UpdateEventHandler
-    Public Event OBRACUN5Updated As OBRACUN5UpdateEventHandler
-    Public Event OBRACUN5Updating As OBRACUN5UpdateEventHandler
-    Public Event OBRACUN4Updated As OBRACUN4UpdateEventHandler
-    Public Event OBRACUN4Updating As OBRACUN4UpdateEventHandler
-    Public Event OBRACUN3Updated As OBRACUN3UpdateEventHandler
-    Public Event OBRACUN3Updating As OBRACUN3UpdateEventHandler
-    Public Event OBRACUN2Updated As OBRACUN2UpdateEventHandler
-    Public Event OBRACUN2Updating As OBRACUN2UpdateEventHandler
-    Public Event OBRACUN1Updated As OBRACUN1UpdateEventHandler
-    Public Event OBRACUN1Updating As OBRACUN1UpdateEventHandler
-    Public Event OBRACUNUpdated As OBRACUNUpdateEventHandler
-    Public Event OBRACUNUpdating As OBRACUNUpdateEventHandler
 
 #End Region
 
@@ -93,7 +75,7 @@ Partial Public Class OBRACUNDataAdapter
     Private _Gxremove179 As Boolean
     Private _Gxremove165 As Boolean
     Private dsDefault As DataStore
-    Dim resourceManager As ResourceManager
+    Dim resourceManager As System.Resources.ResourceManager
     'local instances of transactional DB objects
     Private connOBRACUNSelect1 As ReadOnlyConnection
     Private cmOBRACUNSelect1 As ReadOnlyCommand

@@ -18,7 +18,7 @@ Imports ZalbeNex.BusinessLogic
 Partial Public Class RADNIKDataAdapter
     Inherits System.MarshalByRefObject
     Implements System.Data.IDataAdapter
-    Implements DataEntities.IRADNIKDataAdapter
+    Implements IRADNIKDataAdapter
     
     ''' <summary>
     ''' Loads employees whose required qualification equals rowRADNIK's

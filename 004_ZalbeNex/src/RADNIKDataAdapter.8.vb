@@ -15,62 +15,15 @@ Partial Public Class RADNIKDataAdapter
     ''' <summary>
     ''' The row being saved. ReadRowRadnik may replace it when the row is marked Deleted.
     ''' </summary>
-    Public rowRADNIK As RADNIKDataSet.RADNIKRow
 
     ''' <summary>
     ''' True only when the row handed to ReadRowRadnik was in the Deleted state.
     ''' </summary>
-    Dim _Gxremove As Boolean
-    Dim Gx_mode As StatementType
 
     ''' <summary>
     ''' Each of these holds the value a field had before this save. For added rows it holds the
     ''' current value, so comparing a new row against these finds no change.
     ''' </summary>
-    Private m__AKTIVANOriginal As Object
-    Private m__PREZIMEOriginal As Object
-    Private m__IMEOriginal As Object
-    Private m__JMBGOriginal As Object
-    Private m__OIBOriginal As Object
-    Private m__DATUMRODJENJAOriginal As Object
-    Private m__SPOLOriginal As Object
-    Private m__ulicaOriginal As Object
-    Private m__mjestoOriginal As Object
-    Private m__kucnibrojOriginal As Object
-    Private m__TEKUCIOriginal As Object
-    Private m__TEKUCI2Original As Object
-    Private m__ZBIRNINETOOriginal As Object
-    Private m__SIFRAOPISAPLACANJANETOOriginal As Object
-    Private m__OPISPLACANJANETOOriginal As Object
-    Private m__TJEDNIFONDSATIOriginal As Object
-    Private m__KOEFICIJENTOriginal As Object
-    Private m__POSTOTAKOSLOBODJENJAODPOREZAOriginal As Object
-    Private m__IPIDENTIFIKATOROriginal As Object
-    Private m__UZIMAUOBZIROSNOVICEDOPRINOSAOriginal As Object
-    Private m__TJEDNIFONDSATISTAZOriginal As Object
-    Private m__DATUMZADNJEGZAPOSLENJAPROMJENEFONDASATIOriginal As Object
-    Private m__GODINESTAZAOriginal As Object
-    Private m__MJESECISTAZAOriginal As Object
-    Private m__DANISTAZAOriginal As Object
-    Private m__DATUMPRESTANKARADNOGODNOSAOriginal As Object
-    Private m__BROJMIROVINSKOGOriginal As Object
-    Private m__BROJZDRAVSTVENOGOriginal As Object
-    Private m__MBOOriginal As Object
-    Private m__BANKADDIDBANKEOriginal As Object
-    Private m__ZIROOriginal As Object
-    Private m__IDBANKEOriginal As Object
-    Private m__IDBANKE2Original As Object
-    Private m__IDBENEFICIRANIOriginal As Object
-    Private m__IDTITULAOriginal As Object
-    Private m__IDRADNOMJESTOOriginal As Object
-    Private m__IDSTRUCNASPREMAOriginal As Object
-    Private m__POTREBNASTRUCNASPREMAIDSTRUCNASPREMAOriginal As Object
-    Private m__IDSTRUKAOriginal As Object
-    Private m__IDBRACNOSTANJEOriginal As Object
-    Private m__IDORGDIOOriginal As Object
-    Private m__OPCINARADAIDOPCINEOriginal As Object
-    Private m__OPCINASTANOVANJAIDOPCINEOriginal As Object
-    Private m__RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSAOriginal As Object
 
     ''' <summary>
     ''' Takes the mode from the row state as it was handed in, before the date writes below touch

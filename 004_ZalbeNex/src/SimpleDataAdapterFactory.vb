@@ -170,7 +170,7 @@ Public Class SimpleDataAdapterFactory
     ''' </summary>
     Function GetVallevanTransaction(ByVal level As System.Data.IsolationLevel) As Vallevan.Data.IVallevanTransaction Implements Vallevan.Data.IVallevanTransactionFactory.GetVallevanTransaction
 
-        Return New Vallevan.Data.VallevanTransaction(level)
+        Return New VallevanTransaction(level)
 
     End Function
 
@@ -180,7 +180,7 @@ Public Class SimpleDataAdapterFactory
     ''' </summary>
     Function GetVallevanTransaction() As Vallevan.Data.IVallevanTransaction Implements Vallevan.Data.IVallevanTransactionFactory.GetVallevanTransaction
 
-        Return New Vallevan.Data.VallevanTransaction()
+        Return New VallevanTransaction()
 
     End Function
 

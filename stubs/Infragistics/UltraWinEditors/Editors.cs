@@ -1,0 +1,308 @@
+// Stand-in for the UI library's editors and masked edit, which no registry here serves: text
+// boxes with a bindable Value (ValueChanged), parsed by editor kind (text, number, currency,
+// date; DBNull when empty and nullable), right-hand editor buttons raising EditorButtonClick, a
+// check box with a bindable CheckedValue, and a combo over value-list items. Only the members the
+// project's code uses; appearances, masks and display styles are plain properties.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.Globalization;
+using System.Windows.Forms;
+using Infragistics.Win;
+
+namespace Infragistics.Win
+{
+    public enum SpinButtonDisplayStyle { None, OnRight, OnLeft }
+}
+
+namespace Infragistics.Win.UltraWinEditors
+{
+    public enum NumericType { Integer, Double, Decimal }
+
+    public delegate void EditorButtonEventHandler(object sender, EditorButtonEventArgs e);
+
+    public class EditorButtonEventArgs : EventArgs
+    {
+        public EditorButtonEventArgs(EditorButtonBase button, object context) { Button = button; Context = context; }
+        public EditorButtonBase Button { get; private set; }
+        public object Context { get; private set; }
+    }
+
+    public abstract class EditorButtonBase
+    {
+        public string Key { get; set; }
+        public object Tag { get; set; }
+        private Appearance appearance;
+        public Appearance Appearance { get { return appearance ?? (appearance = new Appearance()); } set { appearance = value; } }
+    }
+
+    public class EditorButton : EditorButtonBase
+    {
+        public EditorButton() { }
+        public EditorButton(string key) { Key = key; }
+        public string Text { get; set; }
+        public UIElementButtonStyle ButtonStyle { get; set; }
+    }
+
+    // The editor's right-hand buttons: each one added shows as a small button inside the editor.
+    public class EditorButtonsCollection : IEnumerable
+    {
+        private readonly List<EditorButtonBase> list = new List<EditorButtonBase>();
+        private readonly Control owner;
+        private readonly Action<EditorButtonBase> click;
+        internal EditorButtonsCollection(Control owner, Action<EditorButtonBase> click) { this.owner = owner; this.click = click; }
+
+        public int Count { get { return list.Count; } }
+        public EditorButtonBase this[int index] { get { return list[index]; } }
+
+        public EditorButtonBase Add(EditorButtonBase button)
+        {
+            list.Add(button);
+            var eb = button as EditorButton;
+            var b = new Button { Text = eb != null && !string.IsNullOrEmpty(eb.Text) ? eb.Text : "...", Dock = DockStyle.Right, Width = 22, Cursor = Cursors.Default, TabStop = false };
+            b.Click += delegate { click(button); };
+            owner.Controls.Add(b);
+            return button;
+        }
+
+        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    public abstract class TextEditorControlBase : TextBox, ISupportInitialize
+    {
+        public void BeginInit() { }
+        public void EndInit() { }
+
+        private readonly EditorButtonsCollection buttonsRight;
+        private bool settingValue;
+
+        protected TextEditorControlBase() { buttonsRight = new EditorButtonsCollection(this, OnEditorButtonClick); }
+
+        public event EventHandler ValueChanged;
+        public event EditorButtonEventHandler EditorButtonClick;
+
+        public EditorButtonsCollection ButtonsRight { get { return buttonsRight; } }
+        private Appearance appearance;
+        public Appearance Appearance { get { return appearance ?? (appearance = new Appearance()); } set { appearance = value; } }
+        public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+        public new UIElementBorderStyle BorderStyle { get; set; }
+        public DefaultableBoolean UseOsThemes { get; set; }
+        public DefaultableBoolean UseFlatMode { get; set; }
+        public bool Nullable { get; set; }
+        public bool AlwaysInEditMode { get; set; }
+        public string NullText { get; set; }
+        public string FormatString { get; set; }
+
+        public object Value
+        {
+            get
+            {
+                if (Text.Trim().Length == 0) return EmptyValue;
+                try { return Parse(Text.Trim()); }
+                catch (FormatException) { return EmptyValue; }
+                catch (OverflowException) { return EmptyValue; }
+            }
+            set
+            {
+                settingValue = true;
+                try { Text = value == null || value is DBNull ? "" : Format(value); }
+                finally { settingValue = false; }
+                OnValueChanged(EventArgs.Empty);
+            }
+        }
+
+        protected virtual object EmptyValue { get { return DBNull.Value; } }
+        protected virtual object Parse(string text) { return text; }
+        protected virtual string Format(object value) { return Convert.ToString(value, CultureInfo.CurrentCulture); }
+
+        protected override void OnTextChanged(EventArgs e)
+        {
+            base.OnTextChanged(e);
+            if (!settingValue) OnValueChanged(EventArgs.Empty);
+        }
+
+        protected virtual void OnValueChanged(EventArgs e) { if (ValueChanged != null) ValueChanged(this, e); }
+
+        private void OnEditorButtonClick(EditorButtonBase button)
+        {
+            if (EditorButtonClick != null) EditorButtonClick(this, new EditorButtonEventArgs(button, null));
+        }
+    }
+
+    public class UltraTextEditor : TextEditorControlBase
+    {
+        protected override object EmptyValue { get { return Nullable ? (object)DBNull.Value : ""; } }
+    }
+
+    public abstract class UltraWinEditorMaskedControlBase : TextEditorControlBase
+    {
+        public string MaskInput { get; set; }
+        public char PromptChar { get; set; }
+        public object MinValue { get; set; }
+        public object MaxValue { get; set; }
+        public Infragistics.Win.UltraWinMaskedEdit.MaskedEditTabNavigation TabNavigation { get; set; }
+        public SpinButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
+    }
+
+    public class UltraNumericEditor : UltraWinEditorMaskedControlBase
+    {
+        public NumericType NumericType { get; set; }
+
+        protected override object EmptyValue { get { return Nullable ? (object)DBNull.Value : Parse("0"); } }
+
+        protected override object Parse(string text)
+        {
+            decimal d = decimal.Parse(text, NumberStyles.Any, CultureInfo.CurrentCulture);
+            if (NumericType == NumericType.Double) return (double)d;
+            if (NumericType == NumericType.Decimal) return d;
+            return (int)Math.Round(d);
+        }
+
+        protected override string Format(object value)
+        {
+            var f = value as IFormattable;
+            return f != null ? f.ToString(FormatString, CultureInfo.CurrentCulture) : Convert.ToString(value, CultureInfo.CurrentCulture);
+        }
+    }
+
+    public class UltraCurrencyEditor : UltraNumericEditor
+    {
+        public UltraCurrencyEditor() { NumericType = NumericType.Decimal; }
+    }
+
+    public class UltraDateTimeEditor : UltraWinEditorMaskedControlBase
+    {
+        public DateTime DateTime { get { var v = Value; return v is DateTime ? (DateTime)v : DateTime.MinValue; } set { Value = value; } }
+
+        protected override object Parse(string text)
+        {
+            return System.DateTime.Parse(text.TrimEnd('.'), CultureInfo.CurrentCulture);
+        }
+
+        protected override string Format(object value)
+        {
+            return value is DateTime ? ((DateTime)value).ToString(FormatString ?? "d", CultureInfo.CurrentCulture) : Convert.ToString(value, CultureInfo.CurrentCulture);
+        }
+    }
+
+    public class UltraCheckEditor : CheckBox, ISupportInitialize
+    {
+        public void BeginInit() { }
+        public void EndInit() { }
+
+        public event EventHandler CheckedValueChanged;
+
+        // Bound as "CheckedValue": True/False, DBNull for the indeterminate state.
+        public object CheckedValue
+        {
+            get { return CheckState == CheckState.Indeterminate ? (object)DBNull.Value : Checked; }
+            set
+            {
+                if (value == null || value is DBNull) CheckState = CheckState.Indeterminate;
+                else Checked = Convert.ToBoolean(value);
+            }
+        }
+
+        protected override void OnCheckStateChanged(EventArgs e)
+        {
+            base.OnCheckStateChanged(e);
+            if (CheckedValueChanged != null) CheckedValueChanged(this, e);
+        }
+    }
+
+    public class UltraComboEditor : ComboBox, ISupportInitialize
+    {
+        public void BeginInit() { }
+        public void EndInit() { }
+
+        private readonly ValueListItemsCollection items;
+
+        public UltraComboEditor() { items = new ValueListItemsCollection(i => base.Items.Add(i)); }
+
+        public event EventHandler ValueChanged;
+
+        public new ValueListItemsCollection Items { get { return items; } }
+        public bool LimitToList { get; set; }
+
+        // The selected item's data value, else the typed text (Nothing when empty).
+        public object Value
+        {
+            get
+            {
+                var i = SelectedItem as ValueListItem;
+                if (i != null) return i.DataValue;
+                return Text.Length == 0 ? null : Text;
+            }
+            set
+            {
+                foreach (ValueListItem i in items)
+                    if (Equals(i.DataValue, value) || (i.DataValue != null && value != null && i.DataValue.ToString() == value.ToString()))
+                    {
+                        SelectedItem = i;
+                        return;
+                    }
+                SelectedIndex = -1;
+                Text = value == null || value is DBNull ? "" : value.ToString();
+            }
+        }
+
+        protected override void OnSelectedIndexChanged(EventArgs e)
+        {
+            base.OnSelectedIndexChanged(e);
+            if (ValueChanged != null) ValueChanged(this, e);
+        }
+    }
+
+    public class UltraPictureBox : PictureBox, ISupportInitialize
+    {
+        public void BeginInit() { }
+        public void EndInit() { }
+
+        public Color BorderShadowColor { get; set; }
+        public ScaleImage ScaleImage { get; set; }
+    }
+}
+
+namespace Infragistics.Win.UltraWinMaskedEdit
+{
+    public enum EditAsType { UseSpecifiedMask, LeaveAsIs, String, Text, AlwaysUpperCase, Integer, Number, NumericString, Double, Currency, Date, Time, DateTime }
+    public enum MaskedEditTabNavigation { NextControl, NextSection }
+    public enum SpinButtonStyle { None, Default }
+
+    public delegate void MaskChangedEventHandler(object sender, MaskChangedEventArgs e);
+
+    public class MaskChangedEventArgs : EventArgs { }
+
+    // Value follows EditAs: a number for the numeric kinds, the text otherwise; DBNull when empty.
+    public class UltraMaskedEdit : Infragistics.Win.UltraWinEditors.UltraWinEditorMaskedControlBase
+    {
+        public event MaskChangedEventHandler MaskChanged;
+
+        public EditAsType EditAs { get; set; }
+        public string InputMask { get; set; }
+        public SpinButtonStyle SpinButtonStyle { get; set; }
+
+        protected override object EmptyValue { get { return EditAs == EditAsType.String || EditAs == EditAsType.Text || EditAs == EditAsType.LeaveAsIs ? (object)"" : DBNull.Value; } }
+
+        protected override object Parse(string text)
+        {
+            switch (EditAs)
+            {
+                case EditAsType.Integer: return (int)decimal.Parse(text, NumberStyles.Any, CultureInfo.CurrentCulture);
+                case EditAsType.Double: return double.Parse(text, NumberStyles.Any, CultureInfo.CurrentCulture);
+                case EditAsType.Number:
+                case EditAsType.Currency: return decimal.Parse(text, NumberStyles.Any, CultureInfo.CurrentCulture);
+                case EditAsType.AlwaysUpperCase: return text.ToUpper(CultureInfo.CurrentCulture);
+                default: return text;
+            }
+        }
+
+        protected override void OnTextChanged(EventArgs e)
+        {
+            base.OnTextChanged(e);
+            if (MaskChanged != null) MaskChanged(this, new MaskChangedEventArgs());
+        }
+    }
+}

@@ -1,0 +1,719 @@
+// Stand-in for the UI library's grid control, which no registry here serves: a WinForms
+// DataGridView with the grid's object model on top (layout tree, rows and cells over the
+// DataGridView's rows, active row/cell, selection, scroll region, actions, events with their
+// named delegate types). Only the members the project's code uses.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.Drawing.Printing;
+using System.Runtime.CompilerServices;
+using System.Windows.Forms;
+using Infragistics.Win;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+    public delegate void DoubleClickRowEventHandler(object sender, DoubleClickRowEventArgs e);
+    public delegate void RowScrollRegionEventHandler(object sender, RowScrollRegionEventArgs e);
+    public delegate void InitializeRowEventHandler(object sender, InitializeRowEventArgs e);
+    public delegate void InitializeLayoutEventHandler(object sender, InitializeLayoutEventArgs e);
+    public delegate void BeforeRowsDeletedEventHandler(object sender, BeforeRowsDeletedEventArgs e);
+    public delegate void CellEventHandler(object sender, CellEventArgs e);
+    public delegate void RowEventHandler(object sender, RowEventArgs e);
+    public delegate void AfterSelectChangeEventHandler(object sender, AfterSelectChangeEventArgs e);
+
+    public class DoubleClickRowEventArgs : EventArgs
+    {
+        public DoubleClickRowEventArgs(UltraGridRow row) { Row = row; }
+        public UltraGridRow Row { get; private set; }
+    }
+
+    public class InitializeRowEventArgs : EventArgs
+    {
+        public InitializeRowEventArgs(UltraGridRow row, bool reInitialize) { Row = row; ReInitialize = reInitialize; }
+        public UltraGridRow Row { get; private set; }
+        public bool ReInitialize { get; private set; }
+    }
+
+    public class RowEventArgs : EventArgs
+    {
+        public RowEventArgs(UltraGridRow row) { Row = row; }
+        public UltraGridRow Row { get; private set; }
+    }
+
+    public class CellEventArgs : EventArgs
+    {
+        public CellEventArgs(UltraGridCell cell) { Cell = cell; }
+        public UltraGridCell Cell { get; private set; }
+    }
+
+    public class RowScrollRegionEventArgs : EventArgs
+    {
+        public RowScrollRegionEventArgs(RowScrollRegion region) { RowScrollRegion = region; }
+        public RowScrollRegion RowScrollRegion { get; private set; }
+    }
+
+    public class InitializeLayoutEventArgs : EventArgs
+    {
+        public InitializeLayoutEventArgs(UltraGridLayout layout) { Layout = layout; }
+        public UltraGridLayout Layout { get; private set; }
+    }
+
+    public class AfterSelectChangeEventArgs : EventArgs
+    {
+        public AfterSelectChangeEventArgs(Type type) { Type = type; }
+        public Type Type { get; private set; }
+    }
+
+    public class BeforeRowsDeletedEventArgs : CancelEventArgs
+    {
+        public BeforeRowsDeletedEventArgs(UltraGridRow[] rows, bool displayPromptMsg) { Rows = rows; DisplayPromptMsg = displayPromptMsg; }
+        public UltraGridRow[] Rows { get; private set; }
+        public bool DisplayPromptMsg { get; set; }
+    }
+
+    public class RowSelectedEventArgs : EventArgs
+    {
+        public RowSelectedEventArgs(UltraGridRow row) { Row = row; }
+        public UltraGridRow Row { get; private set; }
+    }
+
+    public class UltraGrid : DataGridView
+    {
+        private readonly UltraGridLayout layout;
+        private readonly RowsCollection rows;
+        private readonly RowScrollRegion scrollRegion;
+        private readonly Selected selected;
+        private readonly GridKeyActionMappings keyActionMappings = new GridKeyActionMappings();
+        private readonly LayoutsCollection layouts = new LayoutsCollection();
+        private readonly ConditionalWeakTable<DataGridViewRow, UltraGridRow> wrappers = new ConditionalWeakTable<DataGridViewRow, UltraGridRow>();
+        private bool layoutInitialized;
+        private int lastFirstRow = -1;
+        private int dirtyRow = -1;
+        private int updateDepth;
+        private Timer scrollWatch;
+
+        public UltraGrid()
+        {
+            layout = new UltraGridLayout(this);
+            rows = new RowsCollection(this);
+            scrollRegion = new RowScrollRegion(this);
+            selected = new Selected(this);
+            AllowUserToAddRows = false;
+            SelectionMode = DataGridViewSelectionMode.FullRowSelect;
+            VerticalScrollBar.ValueChanged += delegate { CheckScrolled(); };
+        }
+
+        public event DoubleClickRowEventHandler DoubleClickRow;
+        public event RowScrollRegionEventHandler AfterRowRegionScroll;
+        public event InitializeRowEventHandler InitializeRow;
+        public event InitializeLayoutEventHandler InitializeLayout;
+        public event BeforeRowsDeletedEventHandler BeforeRowsDeleted;
+        public event CellEventHandler AfterCellUpdate;
+        public event CellEventHandler ClickCellButton;
+        public event EventHandler AfterCellActivate;
+        public event CancelEventHandler BeforeCellDeactivate;
+        public event RowEventHandler AfterRowUpdate;
+        public event AfterSelectChangeEventHandler AfterSelectChange;
+
+        public UltraGridLayout DisplayLayout { get { return layout; } }
+        public new RowsCollection Rows { get { return rows; } }
+        public RowScrollRegion ActiveRowScrollRegion { get { return scrollRegion; } }
+        public Selected Selected { get { return selected; } }
+        public GridKeyActionMappings KeyActionMappings { get { return keyActionMappings; } }
+        public LayoutsCollection Layouts { get { return layouts; } }
+        public DefaultableBoolean UseOsThemes { get; set; }
+        public DefaultableBoolean UseFlatMode { get; set; }
+        public UpdateMode UpdateMode { get; set; }
+        public RowUpdateCancelAction RowUpdateCancelAction { get; set; }
+
+        internal UltraGridRow Wrap(DataGridViewRow row)
+        {
+            return row == null ? null : wrappers.GetValue(row, r => new UltraGridRow(this, r));
+        }
+
+        internal DataGridViewRowCollection GridRows { get { return base.Rows; } }
+
+        public UltraGridRow ActiveRow
+        {
+            get { return CurrentCell == null ? null : Wrap(base.Rows[CurrentCell.RowIndex]); }
+            set
+            {
+                if (value == null || value.GridRow == null || value.GridRow.DataGridView != this) { CurrentCell = null; return; }
+                int col = CurrentCell != null && Columns[CurrentCell.ColumnIndex].Visible ? CurrentCell.ColumnIndex : FirstVisibleColumn();
+                if (col >= 0) MoveTo(value.GridRow.Index, col);
+            }
+        }
+
+        public UltraGridCell ActiveCell
+        {
+            get { return CurrentCell == null ? null : ActiveRow.Cells[Columns[CurrentCell.ColumnIndex]]; }
+            set
+            {
+                if (value == null) { CurrentCell = null; return; }
+                DataGridViewCell c = value.GridCell;
+                if (c != null && c.Visible) CurrentCell = c;
+            }
+        }
+
+        public UltraGridRow GetRow(ChildRow child)
+        {
+            if (base.Rows.Count == 0) return null;
+            return Wrap(base.Rows[child == ChildRow.First ? 0 : base.Rows.Count - 1]);
+        }
+
+        public void BeginUpdate() { updateDepth++; }
+
+        public void EndUpdate()
+        {
+            if (updateDepth > 0 && --updateDepth == 0) Invalidate();
+        }
+
+        public void UpdateData()
+        {
+            EndEdit();
+            if (DataSource != null && BindingContext != null)
+                ((CurrencyManager)BindingContext[DataSource, DataMember]).EndCurrentEdit();
+        }
+
+        // The visible columns in display order (the WinForms grid on Mono answers GetFirstColumn with null).
+        internal List<DataGridViewColumn> VisibleColumns()
+        {
+            var cols = new List<DataGridViewColumn>();
+            foreach (DataGridViewColumn c in Columns) if (c.Visible) cols.Add(c);
+            cols.Sort((a, b) => a.DisplayIndex.CompareTo(b.DisplayIndex));
+            return cols;
+        }
+
+        private int FirstVisibleColumn()
+        {
+            List<DataGridViewColumn> cols = VisibleColumns();
+            return cols.Count == 0 ? -1 : cols[0].Index;
+        }
+
+        private bool MoveTo(int rowIndex, int columnIndex)
+        {
+            if (rowIndex < 0 || rowIndex >= base.Rows.Count || columnIndex < 0) return false;
+            CurrentCell = base.Rows[rowIndex].Cells[columnIndex];
+            // Keeps the active row in view, as the grid does (the WinForms grid on Mono does not).
+            int first = FirstDisplayedScrollingRowIndex;
+            if (IsHandleCreated && first >= 0 && (rowIndex < first || rowIndex >= first + DisplayedRowCount(false)))
+                FirstDisplayedScrollingRowIndex = rowIndex;
+            return true;
+        }
+
+        public bool PerformAction(UltraGridAction action, bool shift, bool ctrl)
+        {
+            int row = CurrentCell == null ? -1 : CurrentCell.RowIndex;
+            int col = CurrentCell == null ? FirstVisibleColumn() : CurrentCell.ColumnIndex;
+            List<DataGridViewColumn> cols = VisibleColumns();
+            int next = col < 0 ? -1 : cols.IndexOf(Columns[col]) + 1;
+            switch (action)
+            {
+                case UltraGridAction.FirstRowInGrid:
+                case UltraGridAction.FirstRowInBand:
+                    return MoveTo(0, col);
+                case UltraGridAction.LastRowInGrid:
+                    return MoveTo(base.Rows.Count - 1, col);
+                case UltraGridAction.BelowCell:
+                    return MoveTo(row + 1, col);
+                case UltraGridAction.FirstCellInRow:
+                case UltraGridAction.FirstColInGrid:
+                    return MoveTo(row, FirstVisibleColumn());
+                case UltraGridAction.LastColumn:
+                    return cols.Count > 0 && MoveTo(row, cols[cols.Count - 1].Index);
+                case UltraGridAction.NextCell:
+                case UltraGridAction.NextCellByTab:
+                    if (CurrentCell == null) return false;
+                    return next > 0 && next < cols.Count ? MoveTo(row, cols[next].Index) : MoveTo(row + 1, FirstVisibleColumn());
+                case UltraGridAction.EnterEditMode:
+                case UltraGridAction.EnterEditModeWithChar:
+                    return CurrentCell != null && BeginEdit(true);
+                case UltraGridAction.ExitEditMode:
+                    return EndEdit();
+                case UltraGridAction.ToggleEditMode:
+                    return IsCurrentCellInEditMode ? EndEdit() : CurrentCell != null && BeginEdit(true);
+                case UltraGridAction.ActivateCell:
+                    return CurrentCell != null;
+                default:
+                    return false;
+            }
+        }
+
+        // Keys the code mapped to actions beyond the Tab mappings the grid starts with.
+        protected override bool ProcessDataGridViewKey(KeyEventArgs e)
+        {
+            foreach (GridKeyActionMapping m in keyActionMappings.Added)
+                if (m.KeyCode == e.KeyCode && !e.Shift && !e.Control && !e.Alt)
+                    return PerformAction(m.ActionCode, false, false);
+            return base.ProcessDataGridViewKey(e);
+        }
+
+        public void PrintPreview()
+        {
+            using (var doc = new PrintDocument())
+            using (var dlg = new PrintPreviewDialog())
+            {
+                int next = 0;
+                doc.BeginPrint += delegate { next = 0; };
+                doc.PrintPage += (s, e) => next = PrintPage(e, next);
+                dlg.Document = doc;
+                dlg.ShowDialog(FindForm());
+            }
+        }
+
+        // Prints the visible columns' captions and formatted cells from row 'first' on; returns the next row.
+        private int PrintPage(PrintPageEventArgs e, int first)
+        {
+            List<DataGridViewColumn> cols = VisibleColumns();
+            float total = 0;
+            foreach (var c in cols) total += c.Width;
+            float scale = total > e.MarginBounds.Width ? e.MarginBounds.Width / total : 1f;
+            float lineHeight = Font.GetHeight(e.Graphics) + 4;
+            float y = e.MarginBounds.Top;
+            if (!string.IsNullOrEmpty(Text)) { e.Graphics.DrawString(Text, Font, Brushes.Black, e.MarginBounds.Left, y); y += lineHeight; }
+            using (var bold = new Font(Font, FontStyle.Bold))
+                PrintLine(e.Graphics, cols, scale, y, bold, c => c.HeaderText);
+            y += lineHeight;
+            int i = first;
+            for (; i < base.Rows.Count && y + lineHeight <= e.MarginBounds.Bottom; i++, y += lineHeight)
+            {
+                DataGridViewRow r = base.Rows[i];
+                PrintLine(e.Graphics, cols, scale, y, Font, c => Convert.ToString(r.Cells[c.Index].FormattedValue));
+            }
+            e.HasMorePages = i < base.Rows.Count;
+            return i;
+        }
+
+        private void PrintLine(Graphics g, List<DataGridViewColumn> cols, float scale, float y, Font font, Func<DataGridViewColumn, string> text)
+        {
+            float x = g.VisibleClipBounds.Left + 50;
+            foreach (var c in cols)
+            {
+                g.DrawString(text(c), font, Brushes.Black, new RectangleF(x, y, c.Width * scale, font.GetHeight(g) + 2));
+                x += c.Width * scale;
+            }
+        }
+
+        // Maps band 0's columns onto the WinForms columns and gives every bound column a band column.
+        internal void ApplyLayout()
+        {
+            UltraGridBand band = layout.Bands[0];
+            foreach (DataGridViewColumn c in Columns)
+            {
+                string key = string.IsNullOrEmpty(c.DataPropertyName) ? c.Name : c.DataPropertyName;
+                UltraGridColumn uc = band.Columns.Find(key) ?? band.Columns.Add(key);
+                uc.Apply();
+                if (uc.Style == ColumnStyle.EditButton && !(c is DataGridViewButtonColumn))
+                {
+                    var b = new DataGridViewButtonColumn { Name = c.Name, DataPropertyName = c.DataPropertyName, HeaderText = c.HeaderText, Width = c.Width, Visible = c.Visible };
+                    int index = c.Index;
+                    Columns.RemoveAt(index);
+                    Columns.Insert(index, b);
+                    ApplyLayout();
+                    return;
+                }
+            }
+            var ordered = new List<UltraGridColumn>();
+            foreach (UltraGridColumn uc in band.Columns) if (uc.GridColumn != null) ordered.Add(uc);
+            var positions = new List<UltraGridColumn>(ordered);
+            positions.Sort((a, b) =>
+            {
+                int pa = a.Header.VisiblePosition < 0 ? int.MaxValue : a.Header.VisiblePosition;
+                int pb = b.Header.VisiblePosition < 0 ? int.MaxValue : b.Header.VisiblePosition;
+                return pa != pb ? pa.CompareTo(pb) : ordered.IndexOf(a).CompareTo(ordered.IndexOf(b));
+            });
+            for (int i = 0; i < positions.Count; i++) positions[i].GridColumn.DisplayIndex = i;
+            UltraGridOverride o = layout.Override;
+            if (o.AllowUpdate == DefaultableBoolean.False) ReadOnly = true;
+            if (o.AllowDelete == DefaultableBoolean.False) AllowUserToDeleteRows = false;
+            if (o.RowSelectors == DefaultableBoolean.False) RowHeadersVisible = false;
+        }
+
+        protected override void OnDataSourceChanged(EventArgs e) { layoutInitialized = false; base.OnDataSourceChanged(e); }
+        protected override void OnDataMemberChanged(EventArgs e) { layoutInitialized = false; base.OnDataMemberChanged(e); }
+
+        protected override void OnDataBindingComplete(DataGridViewBindingCompleteEventArgs e)
+        {
+            if (!layoutInitialized)
+            {
+                layoutInitialized = true;
+                ApplyLayout();
+                if (InitializeLayout != null) InitializeLayout(this, new InitializeLayoutEventArgs(layout));
+                ApplyLayout();
+            }
+            else if (e.ListChangedType == System.ComponentModel.ListChangedType.Reset)
+                ApplyLayout();
+            base.OnDataBindingComplete(e);
+            CheckScrolled();
+        }
+
+        protected override void OnColumnWidthChanged(DataGridViewColumnEventArgs e)
+        {
+            base.OnColumnWidthChanged(e);
+            UltraGridColumn c = layout.Bands[0].Columns.Find(string.IsNullOrEmpty(e.Column.DataPropertyName) ? e.Column.Name : e.Column.DataPropertyName);
+            if (c != null) c.ReadBack(true);
+        }
+
+        protected override void OnRowsAdded(DataGridViewRowsAddedEventArgs e)
+        {
+            base.OnRowsAdded(e);
+            if (InitializeRow != null)
+                for (int i = e.RowIndex; i < e.RowIndex + e.RowCount && i < base.Rows.Count; i++)
+                    InitializeRow(this, new InitializeRowEventArgs(Wrap(base.Rows[i]), false));
+        }
+
+        protected override void OnCellDoubleClick(DataGridViewCellEventArgs e)
+        {
+            base.OnCellDoubleClick(e);
+            if (e.RowIndex >= 0 && DoubleClickRow != null) DoubleClickRow(this, new DoubleClickRowEventArgs(Wrap(base.Rows[e.RowIndex])));
+        }
+
+        protected override void OnCellContentClick(DataGridViewCellEventArgs e)
+        {
+            base.OnCellContentClick(e);
+            if (e.RowIndex >= 0 && Columns[e.ColumnIndex] is DataGridViewButtonColumn && ClickCellButton != null)
+                ClickCellButton(this, new CellEventArgs(Wrap(base.Rows[e.RowIndex]).Cells[Columns[e.ColumnIndex]]));
+        }
+
+        protected override void OnCellValueChanged(DataGridViewCellEventArgs e)
+        {
+            base.OnCellValueChanged(e);
+            if (e.RowIndex < 0) return;
+            dirtyRow = e.RowIndex;
+            if (AfterCellUpdate != null) AfterCellUpdate(this, new CellEventArgs(Wrap(base.Rows[e.RowIndex]).Cells[Columns[e.ColumnIndex]]));
+        }
+
+        protected override void OnRowValidated(DataGridViewCellEventArgs e)
+        {
+            base.OnRowValidated(e);
+            if (e.RowIndex == dirtyRow && e.RowIndex < base.Rows.Count)
+            {
+                dirtyRow = -1;
+                if (AfterRowUpdate != null) AfterRowUpdate(this, new RowEventArgs(Wrap(base.Rows[e.RowIndex])));
+            }
+        }
+
+        protected override void OnCellValidating(DataGridViewCellValidatingEventArgs e)
+        {
+            base.OnCellValidating(e);
+            if (BeforeCellDeactivate != null && !e.Cancel)
+            {
+                var c = new CancelEventArgs();
+                BeforeCellDeactivate(this, c);
+                e.Cancel = c.Cancel;
+            }
+        }
+
+        protected override void OnCurrentCellChanged(EventArgs e)
+        {
+            base.OnCurrentCellChanged(e);
+            if (CurrentCell != null && AfterCellActivate != null) AfterCellActivate(this, EventArgs.Empty);
+        }
+
+        protected override void OnSelectionChanged(EventArgs e)
+        {
+            base.OnSelectionChanged(e);
+            if (AfterSelectChange != null) AfterSelectChange(this, new AfterSelectChangeEventArgs(typeof(UltraGridRow)));
+        }
+
+        protected override void OnUserDeletingRow(DataGridViewRowCancelEventArgs e)
+        {
+            base.OnUserDeletingRow(e);
+            if (e.Cancel) return;
+            var args = new BeforeRowsDeletedEventArgs(new[] { Wrap(e.Row) }, true);
+            if (BeforeRowsDeleted != null) BeforeRowsDeleted(this, args);
+            if (!args.Cancel && args.DisplayPromptMsg)
+                args.Cancel = MessageBox.Show(this, "Delete the selected row?", "Delete Rows", MessageBoxButtons.YesNo, MessageBoxIcon.Question) != DialogResult.Yes;
+            e.Cancel = args.Cancel;
+        }
+
+        // The scroll region fires AfterRowRegionScroll whenever the first displayed row changes
+        // after the grid holds rows (scroll bar, wheel, keys, or code).
+        protected override void OnScroll(ScrollEventArgs e)
+        {
+            base.OnScroll(e);
+            CheckScrolled();
+        }
+
+        // The WinForms grid on Mono moves its rows (FirstDisplayedScrollingRowIndex) without raising
+        // Scroll or repainting, so a timer looks for the move while the grid has its window.
+        protected override void OnHandleCreated(EventArgs e)
+        {
+            base.OnHandleCreated(e);
+            if (scrollWatch == null)
+            {
+                scrollWatch = new Timer { Interval = 100 };
+                scrollWatch.Tick += delegate { CheckScrolled(); };
+            }
+            scrollWatch.Start();
+        }
+
+        protected override void OnHandleDestroyed(EventArgs e)
+        {
+            if (scrollWatch != null) scrollWatch.Stop();
+            base.OnHandleDestroyed(e);
+        }
+
+        protected override void Dispose(bool disposing)
+        {
+            if (disposing && scrollWatch != null) scrollWatch.Dispose();
+            base.Dispose(disposing);
+        }
+
+        private void CheckScrolled()
+        {
+            int first = base.Rows.Count == 0 ? -1 : FirstDisplayedScrollingRowIndex;
+            int last = lastFirstRow;
+            lastFirstRow = first;
+            if (first >= 0 && first != Math.Max(last, 0) && AfterRowRegionScroll != null)
+                AfterRowRegionScroll(this, new RowScrollRegionEventArgs(scrollRegion));
+        }
+    }
+
+    public class RowsCollection : IEnumerable
+    {
+        private readonly UltraGrid grid;
+        private UltraGridRow filterRow;
+        internal RowsCollection(UltraGrid grid) { this.grid = grid; }
+
+        public int Count { get { return grid.GridRows.Count; } }
+        public UltraGridRow this[int index] { get { return grid.Wrap(grid.GridRows[index]); } }
+        public int IndexOf(UltraGridRow row) { return row == null || row.GridRow == null ? -1 : row.GridRow.Index; }
+
+        public UltraGridRow GetRowWithListIndex(int listIndex)
+        {
+            return listIndex >= 0 && listIndex < Count ? this[listIndex] : null;
+        }
+
+        // The grid's filter row: a row of its own, outside the bound rows.
+        public UltraGridRow FilterRow { get { return filterRow ?? (filterRow = new UltraGridRow(grid, null)); } }
+
+        public IEnumerator GetEnumerator()
+        {
+            for (int i = 0; i < Count; i++) yield return this[i];
+        }
+    }
+
+    public class UltraGridRow
+    {
+        private readonly UltraGrid grid;
+        private readonly CellsCollection cells;
+
+        internal UltraGridRow(UltraGrid grid, DataGridViewRow row)
+        {
+            this.grid = grid;
+            GridRow = row;
+            cells = new CellsCollection(this);
+        }
+
+        // A row of a combo's list: no grid row behind it, only the list object.
+        internal UltraGridRow(object listObject) : this(null, null) { this.listObject = listObject; }
+
+        private readonly object listObject;
+        internal UltraGrid Grid { get { return grid; } }
+        internal DataGridViewRow GridRow { get; private set; }
+        public CellsCollection Cells { get { return cells; } }
+        public UltraGridRow ParentRow { get { return null; } }
+        public int Index { get { return GridRow == null ? -1 : GridRow.Index; } }
+        public int ListIndex { get { return GridRow == null || GridRow.DataBoundItem == null ? -1 : GridRow.Index; } }
+        public object ListObject { get { return GridRow == null ? listObject : GridRow.DataBoundItem; } }
+        public bool Selected { get { return GridRow != null && GridRow.Selected; } set { if (GridRow != null) GridRow.Selected = value; } }
+        public bool Activated { get { return grid != null && grid.ActiveRow == this; } set { if (value) Activate(); } }
+        public DefaultableBoolean FixedHeight { get; set; }
+        public int Height { get { return GridRow == null ? 0 : GridRow.Height; } set { if (GridRow != null) GridRow.Height = value; } }
+
+        public bool Activate() { grid.ActiveRow = this; return grid.ActiveRow == this; }
+
+        public void Delete()
+        {
+            if (GridRow != null && GridRow.Index >= 0) grid.GridRows.RemoveAt(GridRow.Index);
+        }
+
+        public bool Update()
+        {
+            grid.UpdateData();
+            return true;
+        }
+    }
+
+    public class UltraGridGroupByRow : UltraGridRow
+    {
+        internal UltraGridGroupByRow(UltraGrid grid) : base(grid, null) { }
+    }
+
+    public class CellsCollection
+    {
+        private readonly UltraGridRow row;
+        private readonly Dictionary<string, UltraGridCell> cells = new Dictionary<string, UltraGridCell>(StringComparer.OrdinalIgnoreCase);
+        internal CellsCollection(UltraGridRow row) { this.row = row; }
+
+        public UltraGridCell this[string key]
+        {
+            get
+            {
+                UltraGridCell c;
+                if (!cells.TryGetValue(key, out c))
+                    cells[key] = c = new UltraGridCell(row, row.Grid == null ? new UltraGridColumn(key) : row.Grid.DisplayLayout.Bands[0].Columns[key]);
+                return c;
+            }
+        }
+
+        public UltraGridCell this[int index] { get { return this[row.Grid.DisplayLayout.Bands[0].Columns[index]]; } }
+
+        public UltraGridCell this[UltraGridColumn column] { get { return this[column.Key]; } }
+
+        internal UltraGridCell this[DataGridViewColumn column]
+        {
+            get { return this[string.IsNullOrEmpty(column.DataPropertyName) ? column.Name : column.DataPropertyName]; }
+        }
+    }
+
+    public class UltraGridCell
+    {
+        private object value;
+        internal UltraGridCell(UltraGridRow row, UltraGridColumn column) { Row = row; Column = column; }
+
+        public UltraGridRow Row { get; private set; }
+        public UltraGridColumn Column { get; private set; }
+
+        internal DataGridViewCell GridCell
+        {
+            get
+            {
+                DataGridViewColumn c = Column.GridColumn;
+                return c == null || Row.GridRow == null ? null : Row.GridRow.Cells[c.Index];
+            }
+        }
+
+        // The bound list's value when the row shows one, else the value kept by the cell itself.
+        public object Value
+        {
+            get
+            {
+                DataGridViewCell c = GridCell;
+                if (c != null) return c.Value;
+                var drv = Row.ListObject as System.Data.DataRowView;
+                if (drv != null && drv.Row.Table.Columns.Contains(Column.Key)) return drv[Column.Key];
+                return value;
+            }
+            set
+            {
+                DataGridViewCell c = GridCell;
+                var drv = Row.ListObject as System.Data.DataRowView;
+                if (c != null) c.Value = value;
+                else if (drv != null && drv.Row.Table.Columns.Contains(Column.Key)) drv[Column.Key] = value ?? DBNull.Value;
+                else this.value = value;
+            }
+        }
+
+        public string Text
+        {
+            get
+            {
+                DataGridViewCell c = GridCell;
+                return c != null ? Convert.ToString(c.FormattedValue) : Convert.ToString(Value);
+            }
+        }
+    }
+
+    public class RowScrollRegion
+    {
+        private readonly UltraGrid grid;
+        internal RowScrollRegion(UltraGrid grid) { this.grid = grid; }
+
+        public UltraGridRow FirstRow
+        {
+            get
+            {
+                int i = grid.GridRows.Count == 0 ? -1 : grid.FirstDisplayedScrollingRowIndex;
+                return i < 0 ? null : grid.Rows[i];
+            }
+        }
+
+        public VisibleRowsCollection VisibleRows { get { return new VisibleRowsCollection(grid.DisplayedRowCount(true)); } }
+    }
+
+    public class VisibleRowsCollection
+    {
+        internal VisibleRowsCollection(int count) { Count = count; }
+        public int Count { get; private set; }
+    }
+
+    public class Selected
+    {
+        private readonly UltraGrid grid;
+        internal Selected(UltraGrid grid) { this.grid = grid; }
+        public SelectedRowsCollection Rows { get { return new SelectedRowsCollection(grid); } }
+    }
+
+    public class SelectedRowsCollection : IEnumerable
+    {
+        private readonly List<UltraGridRow> rows = new List<UltraGridRow>();
+        internal SelectedRowsCollection(UltraGrid grid)
+        {
+            foreach (DataGridViewRow r in grid.SelectedRows) rows.Add(grid.Wrap(r));
+            rows.Sort((a, b) => a.Index.CompareTo(b.Index));
+        }
+        public int Count { get { return rows.Count; } }
+        public UltraGridRow this[int index] { get { return rows[index]; } }
+        public IEnumerator GetEnumerator() { return rows.GetEnumerator(); }
+    }
+
+    public class GridKeyActionMapping
+    {
+        public GridKeyActionMapping(Keys keyCode, UltraGridAction actionCode, UltraGridState stateDisallowed, UltraGridState stateRequired,
+            SpecialKeys specialKeysDisallowed, SpecialKeys specialKeysRequired)
+        {
+            KeyCode = keyCode; ActionCode = actionCode; StateDisallowed = stateDisallowed; StateRequired = stateRequired;
+            SpecialKeysDisallowed = specialKeysDisallowed; SpecialKeysRequired = specialKeysRequired;
+        }
+        public Keys KeyCode { get; private set; }
+        public UltraGridAction ActionCode { get; private set; }
+        public UltraGridState StateDisallowed { get; private set; }
+        public UltraGridState StateRequired { get; private set; }
+        public SpecialKeys SpecialKeysDisallowed { get; private set; }
+        public SpecialKeys SpecialKeysRequired { get; private set; }
+    }
+
+    // Starts with the grid's own Tab mapping (next cell), which the WinForms grid already does;
+    // mappings the code adds are carried out by the grid.
+    public class GridKeyActionMappings : IEnumerable
+    {
+        private readonly List<GridKeyActionMapping> list = new List<GridKeyActionMapping>
+        {
+            new GridKeyActionMapping(Keys.Tab, UltraGridAction.NextCellByTab, UltraGridState.None, UltraGridState.Cell, SpecialKeys.All, SpecialKeys.None)
+        };
+        internal readonly List<GridKeyActionMapping> Added = new List<GridKeyActionMapping>();
+
+        public void Add(GridKeyActionMapping mapping) { list.Add(mapping); Added.Add(mapping); }
+        public GridKeyActionMappingEnumerator GetEnumerator() { return new GridKeyActionMappingEnumerator(list.ToArray()); }
+        IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
+
+        public class GridKeyActionMappingEnumerator : IEnumerator
+        {
+            private readonly GridKeyActionMapping[] items;
+            private int pos = -1;
+            internal GridKeyActionMappingEnumerator(GridKeyActionMapping[] items) { this.items = items; }
+            public GridKeyActionMapping Current { get { return items[pos]; } }
+            object IEnumerator.Current { get { return Current; } }
+            public bool MoveNext() { return ++pos < items.Length; }
+            public void Reset() { pos = -1; }
+        }
+    }
+
+    // The grid's hit test: the element under a point carries the cell there as its context.
+    public class UltraGridUIElement : UIElement
+    {
+        private readonly UltraGrid grid;
+        internal UltraGridUIElement(UltraGrid grid, object context) : base(context) { this.grid = grid; }
+
+        public UIElement ElementFromPoint(Point point)
+        {
+            DataGridView.HitTestInfo hit = grid.HitTest(point.X, point.Y);
+            if (hit.RowIndex < 0 || hit.ColumnIndex < 0) return null;
+            return new UltraGridUIElement(grid, grid.Rows[hit.RowIndex].Cells[grid.Columns[hit.ColumnIndex]]);
+        }
+    }
+}
