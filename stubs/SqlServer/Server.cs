@@ -65,6 +65,8 @@ static class Catalogs
         var c = new SqliteConnection(new SqliteConnectionStringBuilder { DataSource = file, ForeignKeys = true, Pooling = false, DefaultTimeout = 30 }.ToString());
         c.Open();
         Functions.Register(c);
+        // the rollback journal stays in memory: a file dropped and made anew under the same name never meets an old journal
+        using (var cmd = c.CreateCommand()) { cmd.CommandText = "PRAGMA journal_mode = MEMORY"; cmd.ExecuteNonQuery(); }
         return c;
     }
 

@@ -611,6 +611,7 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
         if (e.SqliteErrorCode is 5 or 6) return new SqlError(1222, 16, "Lock request time out period exceeded.");
         if (msg.Contains("no such table")) return new SqlError(208, 16, $"Invalid object name '{what}'.");
         if (msg.Contains("no such column") || msg.Contains("has no column named")) return new SqlError(207, 16, $"Invalid column name '{what.Split('.').Last()}'.");
+        if (msg.Contains("duplicate column name")) return new SqlError(2705, 16, $"Column names in each table must be unique. Column name '{what}' in table '{t?.ElementAtOrDefault(2)?.Name}' is specified more than once.");
         if (msg.Contains("ambiguous column name")) return new SqlError(209, 16, $"Ambiguous column name '{what.Split('.').Last()}'.");
         if (msg.Contains("no such function")) return new SqlError(195, 15, $"'{what}' is not a recognized built-in function name.");
         if (msg.Contains("already exists")) return new SqlError(2714, 16, $"There is already an object named '{msg.Split(' ').Reverse().Skip(2).FirstOrDefault()}' in the database.");

@@ -160,6 +160,7 @@ static class Translator
         var t = Common(stmt);
         if (t.Count > 2 && t[0].Is("CREATE") && t[1].Is("TABLE")) t = CreateTable(t);
         else if (t.Count > 2 && t[0].Is("CREATE") && t.Take(4).Any(x => x.Is("INDEX"))) t = CreateIndex(t);
+        else if (t.Count > 4 && t[0].Is("ALTER") && t[1].Is("TABLE") && t[3].Is("ADD") && !t[4].Is("CONSTRAINT") && !t[4].Is("COLUMN")) t = AlterTableAdd(t);
         if (t.Count > 1 && t[0].Is("TRUNCATE") && t[1].Is("TABLE")) t = [new Tok(K.Word, "DELETE"), new Tok(K.Word, "FROM"), .. t.Skip(2)];
         if (t.Count > 2 && t[0].Is("DROP") && t[1].Is("INDEX") && t.Count > 4 && t[3].IsOp(".")) t = [t[0], t[1], t[4]];
         if (t.Count > 1 && t[0].Is("DELETE") && !t[1].Is("FROM")) t.Insert(1, new Tok(K.Word, "FROM"));
@@ -278,7 +279,9 @@ static class Translator
                 pos = e + 1;
             }
             done.UnionWith(pluses);
-            if (operands.Any(o => IsString(o, columnType)))
+            // as in T-SQL, a number among the operands makes it an addition
+            if (operands.Any(o => IsString(o, columnType)) && !operands.Any(o => o.Count == 1 && (o[0].Kind == K.Num || (o[0].IsIdent && columnType(o[0].Name)?.IsNumeric == true))
+                || o.Count > 2 && o[^2].IsOp(".") && columnType(o[^1].Name)?.IsNumeric == true))
                 foreach (var p in pluses) t[p] = new Tok(K.Op, "||");
         }
     }
@@ -389,42 +392,64 @@ static class Translator
     static List<Tok> CreateTable(List<Tok> t)
     {
         int open = t.FindIndex(x => x.IsOp("("));
-        int close = Match(t, open);
-        var items = Args(t, open);
-        var outItems = new List<List<Tok>>();
-        foreach (var item in items)
-        {
-            var it = new List<Tok>(item);
-            it.RemoveAll(x => x.Is("CLUSTERED") || x.Is("NONCLUSTERED") || x.Is("ROWGUIDCOL"));
-            for (int i = 0; i < it.Count; i++)
-            {
-                if (it[i].Is("WITH") && i + 1 < it.Count && it[i + 1].IsOp("(")) { it.RemoveRange(i, Match(it, i + 1) - i + 1); i--; }
-                else if (it[i].Is("ON") && i + 1 < it.Count && !it[i + 1].Is("DELETE") && !it[i + 1].Is("UPDATE")) { it.RemoveRange(i, 2); i--; }
-                else if (it[i].Is("NOT") && i + 2 < it.Count && it[i + 1].Is("FOR") && it[i + 2].Is("REPLICATION")) { it.RemoveRange(i, 3); i--; }
-                else if (it[i].Is("COLLATE")) { it.RemoveRange(i, 2); i--; }
-            }
-            if (it.Count == 0) continue;
-            if (it[0].Is("CONSTRAINT") || it[0].Is("PRIMARY") || it[0].Is("FOREIGN") || it[0].Is("UNIQUE") || it[0].Is("CHECK")) { outItems.Add(it); continue; }
-            int typeEnd = it.Count > 2 && it[2].IsOp("(") ? Match(it, 2) : 1;
-            var type = SqlType.Parse(Render(it.GetRange(1, Math.Min(typeEnd, it.Count - 1))).Replace(" ", ""));
-            var declared = it.Count > 1 ? string.Concat(it.GetRange(1, Math.Min(typeEnd, it.Count - 1)).Select(x => x.Name)) : "";
-            var rest = it.Skip(typeEnd + 1).ToList();
-            int identity = rest.FindIndex(x => x.Is("IDENTITY"));
-            if (identity >= 0)
-            {
-                rest.RemoveRange(identity, identity + 1 < rest.Count && rest[identity + 1].IsOp("(") ? Match(rest, identity + 1) - identity + 1 : 1);
-                declared = "INTEGER";
-            }
-            else if (type.Name == "datetime") declared += " text";
-            var column = new List<Tok> { it[0], new(K.Word, declared) };
-            if (type.IsString && identity < 0) column.AddRange([new Tok(K.Word, "COLLATE"), new Tok(K.Word, "CI")]);
-            column.AddRange(rest);
-            outItems.Add(column);
-        }
         var result = t.GetRange(0, open + 1);
-        for (int i = 0; i < outItems.Count; i++) { if (i > 0) result.Add(new Tok(K.Op, ",")); result.AddRange(outItems[i]); }
+        foreach (var item in Args(t, open).Select(Definition).Where(x => x.Count > 0))
+        {
+            if (result.Count > open + 1) result.Add(new Tok(K.Op, ","));
+            result.AddRange(item);
+        }
         result.Add(new Tok(K.Op, ")"));
         return result;
+    }
+
+    /// <summary>ALTER TABLE t ADD col type, ...: one SQLite ALTER TABLE per column.</summary>
+    static List<Tok> AlterTableAdd(List<Tok> t)
+    {
+        var head = t.GetRange(0, 4);
+        var columns = new List<List<Tok>> { new() };
+        for (int i = 4, d = 0; i < t.Count; i++)
+        {
+            if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--;
+            if (d == 0 && t[i].IsOp(",")) columns.Add([]); else columns[^1].Add(t[i]);
+        }
+        var result = new List<Tok>();
+        foreach (var column in columns.Select(Definition))
+        {
+            if (result.Count > 0) result.Add(new Tok(K.Op, ";"));
+            result.AddRange([.. head, new Tok(K.Word, "COLUMN"), .. column]);
+        }
+        return result;
+    }
+
+    /// <summary>A column definition or table constraint of CREATE TABLE / ALTER TABLE ADD in SQLite's terms.</summary>
+    static List<Tok> Definition(List<Tok> item)
+    {
+        var it = new List<Tok>(item);
+        it.RemoveAll(x => x.Is("CLUSTERED") || x.Is("NONCLUSTERED") || x.Is("ROWGUIDCOL"));
+        for (int i = 0; i < it.Count; i++)
+        {
+            if (it[i].Is("WITH") && i + 1 < it.Count && it[i + 1].IsOp("(")) { it.RemoveRange(i, Match(it, i + 1) - i + 1); i--; }
+            else if (it[i].Is("ON") && i + 1 < it.Count && !it[i + 1].Is("DELETE") && !it[i + 1].Is("UPDATE")) { it.RemoveRange(i, 2); i--; }
+            else if (it[i].Is("NOT") && i + 2 < it.Count && it[i + 1].Is("FOR") && it[i + 2].Is("REPLICATION")) { it.RemoveRange(i, 3); i--; }
+            else if (it[i].Is("COLLATE")) { it.RemoveRange(i, 2); i--; }
+        }
+        if (it.Count < 2 || it[0].Is("CONSTRAINT") || it[0].Is("PRIMARY") || it[0].Is("FOREIGN") || it[0].Is("UNIQUE") || it[0].Is("CHECK")) return it;
+        int typeEnd = it.Count > 2 && it[2].IsOp("(") ? Match(it, 2) : 1;
+        var typeToks = it.GetRange(1, typeEnd);
+        var type = SqlType.Parse(string.Concat(typeToks.Select(x => x.Text)));
+        var declared = string.Concat(typeToks.Select(x => x.Name));
+        var rest = it.Skip(typeEnd + 1).ToList();
+        int identity = rest.FindIndex(x => x.Is("IDENTITY"));
+        if (identity >= 0)
+        {
+            rest.RemoveRange(identity, identity + 1 < rest.Count && rest[identity + 1].IsOp("(") ? Match(rest, identity + 1) - identity + 1 : 1);
+            declared = "INTEGER";
+        }
+        else if (type.Name == "datetime") declared += " text";
+        var column = new List<Tok> { it[0], new(K.Word, declared) };
+        if (type.IsString && identity < 0) column.AddRange([new Tok(K.Word, "COLLATE"), new Tok(K.Word, "CI")]);
+        column.AddRange(rest);
+        return column;
     }
 
     static List<Tok> CreateIndex(List<Tok> t)
