@@ -5,8 +5,9 @@ namespace Vallevan.Data
 {
 	/// <summary>
 	/// Opens SQL Server connections and reads typed column values; a DataStore hands it out as
-	/// Db. A NULL column gives the type's empty value (empty string, zero, false,
-	/// DateTime.MinValue); the overloads with isNull also say whether the column was NULL.
+	/// Db. The two-argument readers give DBNull for a NULL column, since their callers store the
+	/// value into a row and test it with Is...Null; the overloads with isNull give the type's empty
+	/// value (empty string, zero, false, DateTime.MinValue) and say whether the column was NULL.
 	/// </summary>
 	public class SqlServerHandler
 	{
@@ -17,10 +18,11 @@ namespace Vallevan.Data
 			return new System.Data.SqlClient.SqlConnection(connectionString);
 		}
 
-		public string GetString(IDataReader reader, int index)
+		public object GetString(IDataReader reader, int index)
 		{
 			bool isNull = false;
-			return GetString(reader, index, ref isNull);
+			string value = GetString(reader, index, ref isNull);
+			return isNull ? DBNull.Value : (object) value;
 		}
 
 		public string GetString(IDataReader reader, int index, ref bool isNull)
@@ -32,13 +34,15 @@ namespace Vallevan.Data
 		/// <summary>Like GetString: a NULL column comes back as an empty string.</summary>
 		public string GetStringNE(IDataReader reader, int index)
 		{
-			return GetString(reader, index);
+			bool isNull = false;
+			return GetString(reader, index, ref isNull);
 		}
 
-		public decimal GetDecimal(IDataReader reader, int index)
+		public object GetDecimal(IDataReader reader, int index)
 		{
 			bool isNull = false;
-			return GetDecimal(reader, index, ref isNull);
+			decimal value = GetDecimal(reader, index, ref isNull);
+			return isNull ? DBNull.Value : (object) value;
 		}
 
 		public decimal GetDecimal(IDataReader reader, int index, ref bool isNull)
@@ -47,10 +51,11 @@ namespace Vallevan.Data
 			return isNull ? 0m : Convert.ToDecimal(reader.GetValue(index));
 		}
 
-		public double GetDouble(IDataReader reader, int index)
+		public object GetDouble(IDataReader reader, int index)
 		{
 			bool isNull = false;
-			return GetDouble(reader, index, ref isNull);
+			double value = GetDouble(reader, index, ref isNull);
+			return isNull ? DBNull.Value : (object) value;
 		}
 
 		public double GetDouble(IDataReader reader, int index, ref bool isNull)
@@ -59,10 +64,11 @@ namespace Vallevan.Data
 			return isNull ? 0d : Convert.ToDouble(reader.GetValue(index));
 		}
 
-		public int GetInt32(IDataReader reader, int index)
+		public object GetInt32(IDataReader reader, int index)
 		{
 			bool isNull = false;
-			return GetInt32(reader, index, ref isNull);
+			int value = GetInt32(reader, index, ref isNull);
+			return isNull ? DBNull.Value : (object) value;
 		}
 
 		public int GetInt32(IDataReader reader, int index, ref bool isNull)
@@ -71,10 +77,11 @@ namespace Vallevan.Data
 			return isNull ? 0 : Convert.ToInt32(reader.GetValue(index));
 		}
 
-		public short GetInt16(IDataReader reader, int index)
+		public object GetInt16(IDataReader reader, int index)
 		{
 			bool isNull = false;
-			return GetInt16(reader, index, ref isNull);
+			short value = GetInt16(reader, index, ref isNull);
+			return isNull ? DBNull.Value : (object) value;
 		}
 
 		public short GetInt16(IDataReader reader, int index, ref bool isNull)
@@ -83,10 +90,11 @@ namespace Vallevan.Data
 			return isNull ? (short) 0 : Convert.ToInt16(reader.GetValue(index));
 		}
 
-		public bool GetBoolean(IDataReader reader, int index)
+		public object GetBoolean(IDataReader reader, int index)
 		{
 			bool isNull = false;
-			return GetBoolean(reader, index, ref isNull);
+			bool value = GetBoolean(reader, index, ref isNull);
+			return isNull ? DBNull.Value : (object) value;
 		}
 
 		public bool GetBoolean(IDataReader reader, int index, ref bool isNull)
@@ -95,10 +103,11 @@ namespace Vallevan.Data
 			return !isNull && Convert.ToBoolean(reader.GetValue(index));
 		}
 
-		public DateTime GetDateTime(IDataReader reader, int index)
+		public object GetDateTime(IDataReader reader, int index)
 		{
 			bool isNull = false;
-			return GetDateTime(reader, index, ref isNull);
+			DateTime value = GetDateTime(reader, index, ref isNull);
+			return isNull ? DBNull.Value : (object) value;
 		}
 
 		public DateTime GetDateTime(IDataReader reader, int index, ref bool isNull)

@@ -225,6 +225,8 @@ namespace Infragistics.Win.UltraWinEditors
 
         public new ValueListItemsCollection Items { get { return items; } }
         public bool LimitToList { get; set; }
+        public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+        public bool Nullable { get; set; }
 
         // The selected item's data value, else the typed text (Nothing when empty).
         public object Value
