@@ -52,7 +52,7 @@ namespace Vallevan.Tests
 				command.IDbCommand.Parameters.Add(new SqlParameter("@ID", SqlDbType.Int));
 			command.SetParameter(0, id);
 			IDataReader reader = command.FetchData();
-			string name = command.HasMoreRows ? store.Db.GetString(reader, 0) : null;
+			string name = command.HasMoreRows ? (string) store.Db.GetString(reader, 0) : null;
 			reader.Close();
 			return name;
 		}
