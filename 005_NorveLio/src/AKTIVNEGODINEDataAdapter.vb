@@ -251,7 +251,7 @@ Public Class AKTIVNEGODINEDataAdapter
 #End Region
 
 #Region " GetFillParameters method "
-	Public Overridable Function GetFillParameters() As IDataParameter()
+	Public Overridable Function GetFillParameters() As IDataParameter() Implements IDataAdapter.GetFillParameters
 		If fillDataParameters Is Nothing Then
 			Dim p1 As SqlParameter = New SqlParameter("AKTIVNAGODINA", SqlDbType.NVarChar)
 			fillDataParameters = New SqlParameter() {p1}

@@ -644,7 +644,7 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
 
     End Function
 
-    Public Overridable Function FillPage(ByVal dataSet As BLAGAJNADataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer
+    Public Overridable Function FillPage(ByVal dataSet As BLAGAJNADataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IBLAGAJNADataAdapter.FillPage
 
         If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPage", FillMethod.DataSetMethodPartial, New String() {}, New Object() {}, startRow, maxRows) Then
 

@@ -3,6 +3,7 @@
 ''' new Get method here must be added to every class that implements the factory.
 ''' </summary>
 Public Interface IDataAdapterFactory
+    Inherits Vallevan.Data.IDataAdapterFactory
 
 	''' <summary>
 	''' Visual Basic names are case-insensitive, so callers need not match the lower-case start

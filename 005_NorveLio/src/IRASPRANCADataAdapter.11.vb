@@ -585,13 +585,4 @@ Partial Public Class IRASPRANCADataAdapter
 	
 	#End Region
 	
-	#Region "Transaction"
-	
-	''' <summary>
-	''' May be left unset; Initialize then fills it from the thread data slot.
-	''' </summary>
-	Public Property Transaction() As IDbTransaction
-	
-	#End Region
-	
 End Class

@@ -358,7 +358,7 @@ Public Overridable Overloads Function Update(ByVal dataSet As System.Data.DataSe
             Next
 
             ' Runs before AcceptChanges, while the rows still carry their pending states.
-            EnterpriseLibrary.Instance.GetCache.Update(Me.KONTOSet)
+            EnterpriseLibrary.Instance.GetCache.Update(Me.KONTOSet, Configuration.Cache.HardlyEver)
 
             dataSet.AcceptChanges()
             connDefault.Commit()

@@ -261,7 +261,7 @@ Public Class PARTNERDataAdapter
     End Function
 
     ' TYPED interface FillPage that accepts a typed PARTNERDataSet
-    Public Overridable Function FillPage(ByVal dataSet As PARTNERDataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer
+    Public Overridable Function FillPage(ByVal dataSet As PARTNERDataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IPARTNERDataAdapter.FillPage
         If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows) Then
             Return 0
         Else
@@ -364,7 +364,7 @@ Public Class PARTNERDataAdapter
                 dataSet.AcceptChanges()
                 connDefault.Commit()
                 Return 0
-            Catch e As Exception
+            Catch e As System.Exception
                 connDefault.Rollback()
                 Throw e
             Finally
@@ -1492,7 +1492,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1518,7 +1518,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1539,7 +1539,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1560,7 +1560,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1581,7 +1581,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1602,7 +1602,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1623,7 +1623,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1644,7 +1644,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1665,7 +1665,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1686,7 +1686,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1707,7 +1707,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1728,7 +1728,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1749,7 +1749,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 
@@ -1770,7 +1770,7 @@ Public Class PARTNERDataAdapter
             MyBase.New(message)
         End Sub
 
-        Public Sub New(ByVal message As String, ByVal inner As Exception)
+        Public Sub New(ByVal message As String, ByVal inner As System.Exception)
             MyBase.New(message, inner)
         End Sub
 

@@ -41,7 +41,7 @@ Public Class POREZDataAdapter
     ''' </summary>
     Private _Gxremove As Boolean
 
-    Dim resourceManager As ResourceManager
+    Dim resourceManager As System.Resources.ResourceManager
 
     Private dsDefault As DataStore
 
@@ -340,7 +340,7 @@ Public Class POREZDataAdapter
     ''' The single IDPOREZ parameter is created once. The caller sets its value, and Fill(dataSet)
     ''' then loads just that row.
     ''' </summary>
-    Public Overridable Overloads Function GetFillParameters() As IDataParameter()
+    Public Overridable Overloads Function GetFillParameters() As IDataParameter() Implements IDataAdapter.GetFillParameters
         If fillDataParameters Is Nothing Then
 
             Dim paramIDPOREZ As New SqlClient.SqlParameter("IDPOREZ", SqlDbType.Int)

@@ -43,7 +43,7 @@ Partial Public Class RACUNDataAdapter
 	Dim m__IDPOREZIsNull As Boolean 
 	Dim _Condition As Boolean 
 	Private dsDefault As DataStore				
-	Private resourceManager As ResourceManager				
+	Private resourceManager As System.Resources.ResourceManager				
 	Dim connRACUNSelect1 As ReadOnlyConnection				
 	Dim cmRACUNSelect1 As ReadOnlyCommand				
 	Private RACUNSelect1 As IDataReader				
@@ -219,7 +219,7 @@ Partial Public Class RACUNDataAdapter
 	End Function
 		
 	Public Overridable Function FillByPARTNERRACUNIDPARTNER(ByVal dataSet As RACUNDataSet, ByVal pARTNERRACUNIDPARTNER As Integer) As Integer Implements IRACUNDataAdapter.FillByPARTNERRACUNIDPARTNER
-		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByPARTNERRACUNIDPARTNER", FillMethod.Page, New String() { "PARTNERRACUNIDPARTNER" }, New Object() { pARTNERRACUNIDPARTNER }) Then
+		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByPARTNERRACUNIDPARTNER", FillMethod.FillBy, New String() { "PARTNERRACUNIDPARTNER" }, New Object() { pARTNERRACUNIDPARTNER }) Then
 			Return 0
 		End If
 		
@@ -234,7 +234,7 @@ Partial Public Class RACUNDataAdapter
 			LoadByPARTNERRACUNIDPARTNER(0, -1)
 			dataSet.AcceptChanges()
 			' Unlike the primary-key fill, this caches the result even when no invoice matched.
-			EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByPARTNERRACUNIDPARTNER", FillMethod.Page, New String() { "PARTNERRACUNIDPARTNER" }, New Object() { pARTNERRACUNIDPARTNER }, Configuration.Cache.PrettyOften)
+			EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByPARTNERRACUNIDPARTNER", FillMethod.FillBy, New String() { "PARTNERRACUNIDPARTNER" }, New Object() { pARTNERRACUNIDPARTNER }, Configuration.Cache.PrettyOften)
 		Finally
 			Cleanup
 		End Try
@@ -298,7 +298,7 @@ Partial Public Class RACUNDataAdapter
 	End Function
 		
 	Public Overridable Function FillByIDIRASPRANCA(ByVal dataSet As RACUNDataSet, ByVal iDIRASPRANCA As Integer) As Integer Implements IRACUNDataAdapter.FillByIDIRASPRANCA
-		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDIRASPRANCA", FillMethod.Page, New String() { "IDIRASPRANCA" }, New Object() { iDIRASPRANCA }) Then
+		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDIRASPRANCA", FillMethod.FillBy, New String() { "IDIRASPRANCA" }, New Object() { iDIRASPRANCA }) Then
 			Return 0
 		End If
 		
@@ -312,7 +312,7 @@ Partial Public Class RACUNDataAdapter
 		Try
 			LoadByIDIRASPRANCA(0, -1)
 			dataSet.AcceptChanges()
-			EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDIRASPRANCA", FillMethod.Page, New String() { "IDIRASPRANCA" }, New Object() { iDIRASPRANCA }, Configuration.Cache.PrettyOften)
+			EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDIRASPRANCA", FillMethod.FillBy, New String() { "IDIRASPRANCA" }, New Object() { iDIRASPRANCA }, Configuration.Cache.PrettyOften)
 		Finally
 			Cleanup
 		End Try
@@ -371,7 +371,7 @@ Partial Public Class RACUNDataAdapter
 	End Function
 		
 	Public Overridable Function FillByIDRACUN(ByVal dataSet As RACUNDataSet, ByVal iDRACUN As Integer) As Integer Implements IRACUNDataAdapter.FillByIDRACUN
-		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDRACUN", FillMethod.Page, New String() { "IDRACUN" }, New Object() { iDRACUN }) Then
+		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDRACUN", FillMethod.FillBy, New String() { "IDRACUN" }, New Object() { iDRACUN }) Then
 			Return 0
 		End If
 		
@@ -385,7 +385,7 @@ Partial Public Class RACUNDataAdapter
 		Try
 			LoadByIDRACUN(0, -1)
 			dataSet.AcceptChanges()
-			EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDRACUN", FillMethod.Page, New String() { "IDRACUN" }, New Object() { iDRACUN }, Configuration.Cache.PrettyOften)
+			EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDRACUN", FillMethod.FillBy, New String() { "IDRACUN" }, New Object() { iDRACUN }, Configuration.Cache.PrettyOften)
 		Finally
 			Cleanup
 		End Try

@@ -296,7 +296,7 @@ Public Class TIPPROIZVODADataAdapter
             ' pending changes.
             dataSet.AcceptChanges()
             connDefault.Commit()
-         Catch ex As Exception
+         Catch ex As System.Exception
             connDefault.Rollback()
             Throw ex
          Finally
@@ -717,7 +717,7 @@ Public Class TIPPROIZVODADataAdapter
          MyBase.New(message)
       End Sub
 
-      Public Sub New(ByVal message As String, ByVal inner As Exception)
+      Public Sub New(ByVal message As String, ByVal inner As System.Exception)
          MyBase.New(message, inner)
       End Sub
 
@@ -738,7 +738,7 @@ Public Class TIPPROIZVODADataAdapter
          MyBase.New(message)
       End Sub
 
-      Public Sub New(ByVal message As String, ByVal inner As Exception)
+      Public Sub New(ByVal message As String, ByVal inner As System.Exception)
          MyBase.New(message, inner)
       End Sub
 
@@ -759,7 +759,7 @@ Public Class TIPPROIZVODADataAdapter
          MyBase.New(message)
       End Sub
 
-      Public Sub New(ByVal message As String, ByVal inner As Exception)
+      Public Sub New(ByVal message As String, ByVal inner As System.Exception)
          MyBase.New(message, inner)
       End Sub
 
@@ -780,7 +780,7 @@ Public Class TIPPROIZVODADataAdapter
          MyBase.New(message)
       End Sub
 
-      Public Sub New(ByVal message As String, ByVal inner As Exception)
+      Public Sub New(ByVal message As String, ByVal inner As System.Exception)
          MyBase.New(message, inner)
       End Sub
 
@@ -801,7 +801,7 @@ Public Class TIPPROIZVODADataAdapter
          MyBase.New(message)
       End Sub
 
-      Public Sub New(ByVal message As String, ByVal inner As Exception)
+      Public Sub New(ByVal message As String, ByVal inner As System.Exception)
          MyBase.New(message, inner)
       End Sub
 

@@ -147,13 +147,7 @@ Public Class BLAGAJNADataGrid
         m_GridLoading = True
 
         ' Loads all rows on the calling thread before the grid is resumed.
-        DataAdapter.Fill(dsBLAGAJNADataSet1)
-        Dim method As MethodInvoker = New MethodInvoker(AddressOf Me.ResumeBindingPostThread)
-        If Me.InvokeRequired Then
-            Invoke(method)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)

@@ -130,13 +130,7 @@ Public Class BLGVRSTEDOKDataGrid
         m_GridLoading = True
 
         ' All rows are read on the calling thread.
-        DataAdapter.Fill(dsBLGVRSTEDOKDataSet1)
-        Dim method As MethodInvoker = New MethodInvoker(AddressOf Me.ResumeBindingPostThread)
-        If Me.InvokeRequired Then
-            Invoke(method)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)

@@ -266,17 +266,7 @@ Public Class GKSTAVKADataGrid
         m_StartRow = 0
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        Me.DataAdapter.Fill(Me.dsGKSTAVKADataSet1)
-
-        Dim post As New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)
-
-        ' Fill can be called from outside the UI thread, and the grid must only be touched on
-        ' its own thread.
-        If Me.InvokeRequired = True Then
-            Me.Invoke(post)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)
@@ -648,15 +638,7 @@ Public Overridable ReadOnly Property GridLoading() As Boolean
         m_StartRow = 0
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        Me.DataAdapter.Fill(Me.dsINSTALACIJADataSet1)
-
-        Dim post As New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)
-
-        If Me.InvokeRequired = True Then
-            Me.Invoke(post)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)

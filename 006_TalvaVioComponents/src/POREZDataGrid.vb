@@ -129,16 +129,7 @@ Inherits VallevanDataGrid
         m_StartRow = 0
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        DataAdapter.Fill(Me.dsPOREZDataSet1)
-
-        ' Control members must run on the UI thread. Invoke is only taken when Fill is called from
-        ' another thread.
-        Dim updateAfterFillAsync As New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)
-        If Me.InvokeRequired Then
-            Me.Invoke(updateAfterFillAsync)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)

@@ -267,17 +267,7 @@ Public Overridable Sub Fill()
     m_GridLoading = True
 
     'Fill the DataSet
-    DataAdapter.Fill(dsPROIZVODDataSet1)
-
-    'Resume the databinding
-    Dim mi As New MethodInvoker(AddressOf ResumeBindingPostThread)
-    ' Fill runs the query on the calling thread. This check lets it finish on the UI thread
-    ' when it is called from another thread.
-    If Me.InvokeRequired Then
-        Me.Invoke(mi)
-    Else
-        ResumeBindingPostThread()
-    End If
+    FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
 End Sub
 

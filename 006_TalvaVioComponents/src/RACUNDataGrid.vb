@@ -284,17 +284,7 @@ Public Overridable Sub Fill()
     m_GridLoading = True
 
     'Fill the DataSet
-    DataAdapter.Fill(dsRACUNDataSet1)
-
-    'Resume the databinding
-    Dim mi As New MethodInvoker(AddressOf ResumeBindingPostThread)
-    ' The query has already run on the calling thread. Only the rebinding is sent to the UI
-    ' thread when this is called from another thread.
-    If Me.InvokeRequired Then
-        Me.Invoke(mi)
-    Else
-        ResumeBindingPostThread()
-    End If
+    FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
 End Sub
 

@@ -191,15 +191,7 @@ Public Class URADataGrid
     ' While True, scroll events request no pages and CurrentRowIndex reports -1.
     m_GridLoading = True
 
-    DataAdapter.Fill(Me.dsURADataSet1)
-    ' ResumeBindingPostThread touches the control, so it is marshalled to the UI thread when
-    ' called from another thread.
-    Dim td As System.Windows.Forms.MethodInvoker = AddressOf Me.ResumeBindingPostThread
-    If Me.InvokeRequired Then
-      Me.Invoke(td)
-    Else
-      ResumeBindingPostThread()
-		End If
+    FillDataThread(System.Threading.Thread.CurrentPrincipal)
   End Sub
 
   ''' <summary>

@@ -140,13 +140,7 @@ Public Class BENEFICIRANIDataGrid
         m_StartRow = 0
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        Me.DataAdapter.Fill(Me.dsBENEFICIRANIDataSet1)
-        Dim PostDelegate As New MethodInvoker(AddressOf ResumeBindingPostThread)
-        If Me.InvokeRequired Then
-            Me.Invoke(PostDelegate)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 

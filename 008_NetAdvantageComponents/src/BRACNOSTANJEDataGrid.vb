@@ -143,17 +143,7 @@ Public Class BRACNOSTANJEDataGrid
 
         m_GridLoading = True
         ' This path loads all rows through Fill and does not consult FillMethod or FillByPage.
-        DataAdapter.Fill(dsBRACNOSTANJEDataSet1)
-
-        ' Raise Delegate to resume binding
-        Dim args As MethodInvoker = AddressOf ResumeBindingPostThread
-        ' ResumeBindingPostThread touches the control, so it is marshalled to the UI thread when
-        ' called from another thread.
-        If Me.InvokeRequired Then
-            Invoke(args)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
     '
     ' Async Method FillDataThread

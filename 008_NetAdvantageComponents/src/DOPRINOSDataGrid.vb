@@ -166,15 +166,7 @@ Public Class DOPRINOSDataGrid
         m_GridLoading = True
 
         DataAdapter.DatumObracuna = datum
-        DataAdapter.Fill(dsDOPRINOSDataSet1)
-        Dim invoker As New MethodInvoker(AddressOf ResumeBindingPostThread)
-        ' Fill runs on the calling thread; this only marshals the resume step when that is not the
-        ' control's thread.
-        If Me.InvokeRequired Then
-            Me.Invoke(invoker)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
     
 

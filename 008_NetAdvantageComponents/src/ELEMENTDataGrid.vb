@@ -158,15 +158,7 @@ Public Class ELEMENTDataGrid
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
         
-        DataAdapter.Fill(dsELEMENTDataSet1)
-        Dim invoker As New MethodInvoker(AddressOf ResumeBindingPostThread)
-        ' The load itself runs on the calling thread; only the resume step is marshalled when
-        ' needed.
-        If Me.InvokeRequired Then
-            Me.Invoke(invoker)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
 

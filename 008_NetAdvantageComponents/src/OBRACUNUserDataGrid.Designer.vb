@@ -4,7 +4,22 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class OBRACUNUserDataGrid
     Inherits System.Windows.Forms.UserControl
 
-    Public WithEvents DataGrid As OBRACUNDataGrid
+    Private Sub InitializeComponent()
+        Me.OBRACUNDataGrid1 = New OBRACUNDataGrid
+        CType(Me.OBRACUNDataGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        Me.OBRACUNDataGrid1.Name = "OBRACUNDataGrid1"
+        Me.OBRACUNDataGrid1.Tag = "OBRACUN"
+        Me.OBRACUNDataGrid1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.OBRACUNDataGrid1.FillAtStartup = False
+        Me.OBRACUNDataGrid1.Font = New System.Drawing.Font("Tahoma", 9.0!)
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.OBRACUNDataGrid1})
+        Me.Name = "OBRACUNUserDataGrid"
+        Me.Size = New System.Drawing.Size(512, 324)
+        AddHandler Me.Load, AddressOf Me.OBRACUNUserDataGrid_Load
+        CType(Me.OBRACUNDataGrid1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+    End Sub
 
     Private Sub OBRACUNUserDataGrid_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not Me.DesignMode Then

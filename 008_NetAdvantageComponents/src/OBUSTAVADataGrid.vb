@@ -151,15 +151,7 @@ m_StartRow = 0
 m_GridLoading = True
 
   ' Loads all rows on the calling thread, whatever FillMethod and FillByPage say.
-  Me.DataAdapter.Fill(Me.dsOBUSTAVADataSet1)
-
-  ' Do sync post thread binding processing
-  Dim refreshDel As New MethodInvoker(AddressOf ResumeBindingPostThread)
-  If Me.InvokeRequired Then
-    Me.Invoke(refreshDel)
-  Else
-    ResumeBindingPostThread()
-  End If
+  FillDataThread(System.Threading.Thread.CurrentPrincipal)
 End Sub
 Private Sub FillDataThread(ByVal state As Object)
 

@@ -210,14 +210,7 @@ Public Class POREZDataGrid
 		Cursor = Cursors.WaitCursor
            m_GridLoading = True
            DataAdapter.DatumObracuna = m_datum
-		DataAdapter.Fill(dsPOREZDataSet1)
-
-		Dim updateGridMethod As New MethodInvoker(AddressOf ResumeBindingPostThread)
-           If Me.InvokeRequired Then
-               Me.Invoke(updateGridMethod)
-           Else
-               ResumeBindingPostThread()
-           End If
+		FillDataThread(System.Threading.Thread.CurrentPrincipal)
        End Sub
 
        

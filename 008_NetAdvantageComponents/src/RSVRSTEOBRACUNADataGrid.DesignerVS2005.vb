@@ -164,16 +164,7 @@ Public Class RSVRSTEOBRACUNADataGrid
         m_StartRow = 0
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        DataAdapter.Fill(dsRSVRSTEOBRACUNADataSet1)
-        ' resume binding
-        Dim [resume] As New MethodInvoker(AddressOf ResumeBindingPostThread)
-        ' ResumeBindingPostThread touches the control, so it must run on the thread that owns
-        ' it.
-        If Me.InvokeRequired Then
-            Me.Invoke([resume])
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
 
     End Sub

@@ -162,15 +162,7 @@ Public Class RSVRSTEOBVEZNIKADataGrid
         m_StartRow = 0
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        DataAdapter.Fill(dsRSVRSTEOBVEZNIKADataSet1)
-        ' resume binding
-        Dim [resume] As New MethodInvoker(AddressOf ResumeBindingPostThread)
-        ' The resume step changes the control, so it must run on its owning thread.
-        If Me.InvokeRequired Then
-            Me.Invoke([resume])
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
 
     End Sub

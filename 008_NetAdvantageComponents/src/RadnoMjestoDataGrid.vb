@@ -124,13 +124,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
         Me.m_StartRow = 0
         Me.Cursor = Cursors.WaitCursor
         Me.m_GridLoading = True
-        DataAdapter.Fill(dsRADNOMJESTODataSet1)
-        Dim mi As MethodInvoker = AddressOf Me.ResumeBindingPostThread
-        If Me.InvokeRequired Then
-            Me.Invoke(mi)
-        Else
-            Me.ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)

@@ -47,14 +47,7 @@ Partial Public Class SKUPPOREZAIDOPRINOSADataGrid
 
 		m_GridLoading = True
 
-		DataAdapter.Fill(dsSKUPPOREZAIDOPRINOSADataSet1)
-
-		Dim dataThreadDelegate As New MethodInvoker(AddressOf ResumeBindingPostThread)
-		If InvokeRequired Then
-			Me.Invoke(dataThreadDelegate)
-		Else
-			ResumeBindingPostThread()
-		End If
+		FillDataThread(System.Threading.Thread.CurrentPrincipal)
 	End Sub
 
 	Private Sub FillDataThread(ByVal state As Object)

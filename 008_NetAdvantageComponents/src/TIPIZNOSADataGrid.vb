@@ -133,12 +133,7 @@ Public Class TIPIZNOSADataGrid
         Me.Cursor = Cursors.WaitCursor
 
         m_GridLoading = True
-        DataAdapter.Fill(dsTIPIZNOSADataSet1)
-        If Me.InvokeRequired Then
-            Me.Invoke(New MethodInvoker(AddressOf ResumeBindingPostThread))
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 

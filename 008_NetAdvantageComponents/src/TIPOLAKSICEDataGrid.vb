@@ -133,12 +133,7 @@ Public Class TIPOLAKSICEDataGrid
         Me.Cursor = Cursors.WaitCursor
 
         m_GridLoading = True
-        DataAdapter.Fill(dsTIPOLAKSICEDataSet1)
-        If Me.InvokeRequired Then
-            Me.Invoke(New MethodInvoker(AddressOf ResumeBindingPostThread))
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 

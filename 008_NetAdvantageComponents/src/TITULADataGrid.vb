@@ -17,7 +17,7 @@ Imports ZalbeNex.BusinessObjectFactory
 Imports System.Globalization
 
 Public Class TITULADataGrid
-    Inherits ValleVan.ValleVanDataGrid
+    Inherits VallevanDataGrid
 
     Private dsTITULADataSet1 As ZalbeNex.TITULADataSet
     Private dv1 As DataView
@@ -117,7 +117,7 @@ Public Class TITULADataGrid
     End Property
     ' End paged datagrid
 
-    <Category("Vallevan Work With "), DefaultValueAttribute("Fill"), TypeConverter(GetType(ValleVan.ValleVanDataGrid.FillMethodsConverter))> _
+    <Category("Vallevan Work With "), DefaultValueAttribute("Fill"), TypeConverter(GetType(VallevanDataGrid.FillMethodsConverter))> _
     Overridable Public Property FillMethod() As String
         Get
             Return (Me.m_FillMethod)
@@ -156,16 +156,7 @@ Public Class TITULADataGrid
         Me.m_GridLoading = True
 
         ' Runs synchronously on the caller's thread.
-        DataAdapter.Fill(dsTITULADataSet1)
-
-        ' ResumeBindingPostThread touches control state, so it is marshalled to the UI thread when
-        ' called from a pool thread.
-        Dim mi As MethodInvoker = AddressOf Me.ResumeBindingPostThread
-        If Me.InvokeRequired = True Then
-            Me.Invoke(mi)
-        Else
-            Me.ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)

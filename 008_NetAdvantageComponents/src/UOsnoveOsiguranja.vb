@@ -141,15 +141,7 @@ Public Class OSNOVAOSIGURANJADataGrid
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
         ' Loads synchronously on the calling thread, using the adapter's plain Fill.
-        DataAdapter.Fill(dsOSNOVAOSIGURANJADataSet1)
-        Dim MI As New MethodInvoker(AddressOf ResumeBindingPostThread)
-        ' Fill may be called from a thread other than the UI thread. In that case the caption
-        ' and binding are updated through Invoke.
-        If Me.InvokeRequired Then
-            Invoke(MI)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)
@@ -419,13 +411,7 @@ Public Class OSOBNIODBITAKDataGrid
         m_StartRow = 0
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        DataAdapter.Fill(dsOSOBNIODBITAKDataSet1)
-        Dim MI As New MethodInvoker(AddressOf ResumeBindingPostThread)
-        If Me.InvokeRequired Then
-            Invoke(MI)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)

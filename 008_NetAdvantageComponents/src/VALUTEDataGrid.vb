@@ -139,15 +139,7 @@ Public Class VALUTEDataGrid
 
     m_GridLoading = True
 
-    DataAdapter.Fill(dsValuteDataSet1)
-
-    'this always goes to the main thread
-    Dim m As New MethodInvoker(AddressOf ResumeBindingPostThread)
-    If Me.InvokeRequired Then
-      Me.Invoke(m)
-    Else
-      ResumeBindingPostThread()
-    End If
+    FillDataThread(System.Threading.Thread.CurrentPrincipal)
   End Sub
 
   Private Sub FillDataThread(ByVal state As Object)

@@ -139,15 +139,7 @@ Public Class VIRMANIDataGrid
 
     m_GridLoading = True
 
-    DataAdapter.Fill(dsVirmaniDataSet1)
-
-    'this always goes to the main thread
-    Dim m As New MethodInvoker(AddressOf ResumeBindingPostThread)
-    If Me.InvokeRequired Then
-      Me.Invoke(m)
-    Else
-      ResumeBindingPostThread()
-    End If
+    FillDataThread(System.Threading.Thread.CurrentPrincipal)
   End Sub
 
   Private Sub FillDataThread(ByVal state As Object)

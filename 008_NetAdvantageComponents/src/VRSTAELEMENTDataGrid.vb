@@ -177,16 +177,7 @@ Public Class VRSTAELEMENTDataGrid
         m_GridLoading = True
 
 
-        DataAdapter.Fill(dsVRSTAELEMENTDataSet1)
-
-        ' ResumeBindingPostThread touches the control, so it has to run on the thread that owns
-        ' it.
-        Dim d As New MethodInvoker(AddressOf ResumeBindingPostThread)
-        If Me.InvokeRequired Then
-            Me.Invoke(d)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)

@@ -179,16 +179,7 @@ Public Class VRSTAOBUSTAVEDataGrid
         m_GridLoading = True
 
 
-        DataAdapter.Fill(dsVRSTAOBUSTAVEDataSet1)
-
-        ' ResumeBindingPostThread changes the control, so it must execute on the control's own
-        ' thread.
-        Dim d As New MethodInvoker(AddressOf ResumeBindingPostThread)
-        If Me.InvokeRequired Then
-            Me.Invoke(d)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)

@@ -9,7 +9,7 @@ Imports Vallevan.Data.Logic
 
 
 Public Class KORISNIKDataGrid
-    Inherits Vallevan.Components.VallevanDataGrid
+    Inherits VallevanDataGrid
 
 #Region " Designtime"
 
@@ -115,7 +115,7 @@ Public Class KORISNIKDataGrid
 #Region "--------=FillMethod ----------------------------------------------------------"
     <System.ComponentModel.Category("Vallevan Work With "), _
      System.ComponentModel.DefaultValue("Fill"), _
-     System.ComponentModel.TypeConverter(GetType(Vallevan.Components.VallevanDataGrid.FillMethodsConverter))> _
+     System.ComponentModel.TypeConverter(GetType(VallevanDataGrid.FillMethodsConverter))> _
      Public Overridable Property FillMethod() As String
         Get
             Return m_FillMethod
@@ -165,14 +165,7 @@ Public Class KORISNIKDataGrid
         m_GridLoading = True
         ' This always loads through DataAdapter.Fill on the calling thread, whatever
         ' FillByPage and FillMethod say. Paging applies only in Refill.
-        Me.DataAdapter.Fill(Me.dsKORISNIKDataSet1)
-
-        Dim pi As New MethodInvoker(AddressOf ResumeBindingPostThread)
-        If Me.InvokeRequired Then
-            Me.Invoke(pi)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 
@@ -345,7 +338,7 @@ Public Class KORISNIKDataGrid
 End Class
 
 Public Class OBRACUNDataGrid
-    Inherits Vallevan.Components.VallevanDataGrid
+    Inherits VallevanDataGrid
 
 #Region " Designtime"
 
@@ -451,7 +444,7 @@ Public Class OBRACUNDataGrid
 #Region "--------=FillMethod ----------------------------------------------------------"
     <System.ComponentModel.Category("Vallevan Work With "), _
      System.ComponentModel.DefaultValue("Fill"), _
-     System.ComponentModel.TypeConverter(GetType(Vallevan.Components.VallevanDataGrid.FillMethodsConverter))> _
+     System.ComponentModel.TypeConverter(GetType(VallevanDataGrid.FillMethodsConverter))> _
      Public Overridable Property FillMethod() As String
         Get
             Return m_FillMethod
@@ -500,14 +493,7 @@ Public Class OBRACUNDataGrid
         m_GridLoading = True
         ' This loads everything on the calling thread whatever FillByPage and FillMethod say.
         ' Paging applies only in Refill.
-        Me.DataAdapter.Fill(Me.dsOBRACUNDataSet1)
-
-        Dim pi As New MethodInvoker(AddressOf ResumeBindingPostThread)
-        If Me.InvokeRequired Then
-            Me.Invoke(pi)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 

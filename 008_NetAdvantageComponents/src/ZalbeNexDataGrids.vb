@@ -147,16 +147,7 @@ Public Class OPCINADataGrid
 
         ' Runs on the calling thread and always loads all rows, whatever FillByPage and
         ' FillMethod say.
-        Me.DataAdapter.Fill(Me.dsOPCINADataSet1)
-
-        Dim mi As New MethodInvoker(AddressOf ResumeBindingPostThread)
-
-        ' Fill can be called from a non-UI thread; the grid is then updated through Invoke.
-        If Me.InvokeRequired Then
-            Me.Invoke(mi)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 
@@ -569,15 +560,7 @@ Public Class ORGDIODataGrid
         m_GridLoading = True
 
         ' Loads all rows synchronously, whatever FillByPage and FillMethod say.
-        Me.DataAdapter.Fill(Me.dsORGDIODataSet1)
-
-        Dim mi As New MethodInvoker(AddressOf ResumeBindingPostThread)
-
-        If Me.InvokeRequired Then
-            Me.Invoke(mi)
-        Else
-            ResumeBindingPostThread()
-        End If
+        FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 

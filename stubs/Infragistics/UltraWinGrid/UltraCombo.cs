@@ -44,14 +44,15 @@ namespace Infragistics.Win.UltraWinGrid
         public new object DataSource { get { return dataSource; } set { dataSource = value; Bind(); } }
         public string DataMember { get { return dataMember; } set { dataMember = value; Bind(); } }
 
-        // A DataSet is bound through its DataMember table.
+        // A DataSet is bound through its DataMember table. The list goes through a binding source of
+        // the combo's own, so that two combos over one table keep their own selections.
         private void Bind()
         {
             var ds = dataSource as DataSet;
             object list = ds != null && !string.IsNullOrEmpty(dataMember) && ds.Tables.Contains(dataMember) ? ds.Tables[dataMember] : dataSource;
             if (ds != null && list == ds) return;
             string display = DisplayMember, value = ValueMember;
-            base.DataSource = list;
+            base.DataSource = list == null ? null : new BindingSource(list, "");
             if (!string.IsNullOrEmpty(display)) DisplayMember = display;
             if (!string.IsNullOrEmpty(value)) ValueMember = value;
             SelectedIndex = -1;
