@@ -1,0 +1,114 @@
+Imports Xunit
+
+''' <summary>
+''' The payroll data layer against the SQL stand-in: an employee and a payroll run saved through
+''' their adapters and read back, and the optimistic-concurrency check.
+''' </summary>
+Public Class AdapterTests
+
+    Private Shared ReadOnly Baza As String = PripremiBazu()
+
+    Private Shared Function PripremiBazu() As String
+        Dim cs As String = TestSupport.TestDatabase.Create("ZalbeNexTests")
+        Using cn As New SqlConnection(cs)
+            cn.Open()
+            For Each sql As String In New String() {
+                "INSERT INTO OPCINA (IDOPCINE, NAZIVOPCINE, PRIREZ, VBDIOPCINA, ZRNOPCINA) VALUES ('0001', 'Zagreb', 18, '2360000', '1234567890')",
+                "INSERT INTO SKUPPOREZAIDOPRINOSA (IDSKUPPOREZAIDOPRINOSA, NAZIVSKUPPOREZAIDOPRINOSA) VALUES (1, 'Redovni')",
+                "INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, NAZIVBANKE2, NAZIVBANKE3, VBDIBANKE, ZRNBANKE) VALUES (1, 'Banka', 'B2', 'B3', '2360000', '1100000000')",
+                "INSERT INTO OSNOVAOSIGURANJA (IDOSNOVAOSIGURANJA, NAZIVOSNOVAOSIGURANJA) VALUES ('01', 'Osnovno')",
+                "INSERT INTO ELEMENT (IDELEMENT, NAZIVELEMENT, IDVRSTAELEMENTA, IDOSNOVAOSIGURANJA) VALUES (10, 'Redovni rad', 1, '01')",
+                "INSERT INTO BENEFICIRANI (IDBENEFICIRANI, NAZIVBENEFICIRANI, BROJPRIZNATIHMJESECI) VALUES ('1', 'Bez beneficiranog', 12)",
+                "INSERT INTO OSOBNIODBITAK (IDOSOBNIODBITAK, NAZIVOSOBNIODBITAK, FAKTOROSOBNOGODBITKA) VALUES (1, 'Osnovni', 1)"}
+                Call New SqlCommand(sql, cn).ExecuteNonQuery()
+            Next
+        End Using
+        Return cs
+    End Function
+
+    Public Sub New()
+        ' As the program does at start: the library's connection string points at the catalog.
+        ZalbeNex.Configuration.ConnectionString = Baza
+    End Sub
+
+    Private Shared Function NoviRadnik(ByVal ds As ZalbeNex.RADNIKDataSet, ByVal id As Integer) As ZalbeNex.RADNIKDataSet.RADNIKRow
+        Dim r As ZalbeNex.RADNIKDataSet.RADNIKRow = ds.RADNIK.NewRADNIKRow()
+        r.IDRADNIK = id : r.AKTIVAN = True : r.PREZIME = "Horvat" : r.IME = "Ivan"
+        r.JMBG = "0101980330001" : r.OIB = "12345678903" : r.DATUMRODJENJA = #1/1/1980# : r.SPOL = "M"
+        r.ulica = "Ilica" : r.mjesto = "Zagreb" : r.kucnibroj = "1"
+        r.OPCINARADAIDOPCINE = "0001" : r.OPCINASTANOVANJAIDOPCINE = "0001"
+        r.RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA = 1 : r.IDBANKE = 1 : r.TEKUCI = "3200000000"
+        r.ZBIRNINETO = False : r.SIFRAOPISAPLACANJANETO = "10" : r.OPISPLACANJANETO = "Plaća"
+        r.TJEDNIFONDSATI = 40 : r.KOEFICIJENT = 2 : r.POSTOTAKOSLOBODJENJAODPOREZA = 0
+        r.IPIDENTIFIKATOR = "01" : r.UZIMAUOBZIROSNOVICEDOPRINOSA = True : r.TJEDNIFONDSATISTAZ = 40
+        r.DATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI = #11/30/2026# : r.GODINESTAZA = 10 : r.MJESECISTAZA = 0 : r.DANISTAZA = 0
+        ds.RADNIK.AddRADNIKRow(r)
+        Return r
+    End Function
+
+    <Fact>
+    Public Sub RadnikSDjecomSeSpremaIUcitava()
+        Dim ds As New ZalbeNex.RADNIKDataSet
+        NoviRadnik(ds, 1)
+        Dim r1 As ZalbeNex.RADNIKDataSet.RADNIK1Row = ds.RADNIK1.NewRADNIK1Row()
+        r1.IDRADNIK = 1 : r1.ELEMENTZADUZENJEIDELEMENT = 10 : r1.ZADSATI = 160 : r1.ZADSATNICA = 0 : r1.ZADPOSTOTAK = 0 : r1.ZADIZNOS = 0
+        ds.RADNIK1.AddRADNIK1Row(r1)
+        Dim r3 As ZalbeNex.RADNIKDataSet.RADNIK3Row = ds.RADNIK3.NewRADNIK3Row()
+        r3.IDRADNIK = 1 : r3.OSOBNIODBITAKZADUZENJEIDOSOBNIODBITAK = 1
+        ds.RADNIK3.AddRADNIK3Row(r3)
+        Call New ZalbeNex.RADNIKDataAdapter().Update(ds)
+
+        Dim procitano As New ZalbeNex.RADNIKDataSet
+        Assert.True(New ZalbeNex.RADNIKDataAdapter().FillByIDRADNIK(procitano, 1))
+        Assert.Equal("Horvat", procitano.RADNIK(0).PREZIME)
+        Assert.Equal("Zagreb", procitano.RADNIK(0).OPCINASTANOVANJANAZIVOPCINE)
+        Assert.Equal(1, procitano.RADNIK1.Count)
+        Assert.Equal("Redovni rad", procitano.RADNIK1(0).ELEMENTZADUZENJENAZIVELEMENT)
+        Assert.Equal(160D, procitano.RADNIK1(0).ZADSATI)
+        Assert.Equal("Osnovni", procitano.RADNIK3(0).NAZIVOSOBNIODBITAK)
+    End Sub
+
+    <Fact>
+    Public Sub ObracunSRadnicimaSeSpremaIUcitava()
+        Dim radnici As New ZalbeNex.RADNIKDataSet
+        NoviRadnik(radnici, 2).IDBENEFICIRANI = "1"
+        Call New ZalbeNex.RADNIKDataAdapter().Update(radnici)
+        Dim ds As New ZalbeNex.OBRACUNDataSet
+        Dim o As ZalbeNex.OBRACUNDataSet.OBRACUNRow = ds.OBRACUN.NewOBRACUNRow()
+        o.IDOBRACUN = "2026-12-001" : o.VRSTAOBRACUNA = "PL" : o.MJESECOBRACUNA = "11" : o.GODINAOBRACUNA = "2026"
+        o.MJESECISPLATE = "12" : o.GODINAISPLATE = "2026" : o.DATUMISPLATE = #12/10/2026#
+        o.tjednifondsatiobracun = 40 : o.MJESECNIFONDSATIOBRACUN = 168 : o.OSNOVNIOO = 560 : o.OBRACUNSKAOSNOVICA = 5000
+        o.DATUMOBRACUNASTAZA = #11/30/2026# : o.OBRPOSTOTNIH = False : o.OBRFIKSNIH = False : o.OBRKREDITNIH = False : o.ZAKLJ = False
+        ds.OBRACUN.AddOBRACUNRow(o)
+        Dim o1 As ZalbeNex.OBRACUNDataSet.OBRACUN1Row = ds.OBRACUN1.NewOBRACUN1Row()
+        o1.IDOBRACUN = "2026-12-001" : o1.IDRADNIK = 2 : o1.SIFRAOPCINESTANOVANJA = "0001" : o1.KOEFICIJENT = 2
+        o1.OBRACUNSKIKOEFICIJENT = 2 : o1.OBRACUNATIPRIREZ = 0 : o1.faktoo = 1 : o1.IPIDENTIFIKATOR = "01"
+        ds.OBRACUN1.AddOBRACUN1Row(o1)
+        Call New ZalbeNex.OBRACUNDataAdapter().Update(ds)
+
+        Dim procitano As New ZalbeNex.OBRACUNDataSet
+        Assert.True(New ZalbeNex.OBRACUNDataAdapter().FillByIDOBRACUN(procitano, "2026-12-001"))
+        Assert.Equal("PL", procitano.OBRACUN(0).VRSTAOBRACUNA)
+        Assert.Equal(1, procitano.OBRACUN1.Count)
+        Assert.Equal("Horvat", procitano.OBRACUN1(0).PREZIME)
+        ' 10 years of service at the run's seniority date, half a percent per year.
+        Assert.Equal(5D, procitano.OBRACUN1(0).POSTOTAKNASTAZ)
+    End Sub
+
+    <Fact>
+    Public Sub PromjenaIspodRuke_DataChanged()
+        Dim ds As New ZalbeNex.RADNIKDataSet
+        NoviRadnik(ds, 3)
+        Dim da As New ZalbeNex.RADNIKDataAdapter
+        da.Update(ds)
+        ds = New ZalbeNex.RADNIKDataSet
+        da.FillByIDRADNIK(ds, 3)
+        Using cn As New SqlConnection(Baza)
+            cn.Open()
+            Call New SqlCommand("UPDATE RADNIK SET PREZIME = 'Kovač' WHERE IDRADNIK = 3", cn).ExecuteNonQuery()
+        End Using
+        ds.RADNIK(0).IME = "Ana"
+        Assert.Throws(Of ZalbeNex.RADNIKDataAdapter.RADNIKDataChangedException)(Sub() da.Update(ds))
+    End Sub
+
+End Class
