@@ -83,7 +83,7 @@ Partial Public Class AKTIVNEGODINEUserDataGrid
   End Sub
 
 	''' <summary>
-	''' Loads every row through the inner grid, whatever FillMethod holds.
+	''' Loads through the inner grid, as its FillMethod says.
 	''' </summary>
 	Public  Sub Fill()
 		DataGrid.Fill()

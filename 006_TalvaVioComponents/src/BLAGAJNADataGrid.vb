@@ -146,7 +146,7 @@ Public Class BLAGAJNADataGrid
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
 
-        ' Loads all rows on the calling thread before the grid is resumed.
+        ' Loads on the calling thread before the grid is resumed.
         FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 

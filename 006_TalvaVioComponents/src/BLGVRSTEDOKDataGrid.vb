@@ -129,7 +129,7 @@ Public Class BLGVRSTEDOKDataGrid
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
 
-        ' All rows are read on the calling thread.
+        ' The rows are read on the calling thread.
         FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 

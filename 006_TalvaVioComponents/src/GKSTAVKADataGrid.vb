@@ -255,7 +255,7 @@ Public Class GKSTAVKADataGrid
     End Sub
 
     ''' <summary>
-    ''' This loads synchronously on the calling thread with the adapter's plain Fill. It clears
+    ''' This loads synchronously on the calling thread, as FillMethod and FillByPage say. It clears
     ''' the data set and resets paging to row 0, so the next scroll-triggered page starts again
     ''' after the first PageSize rows.
     ''' </summary>

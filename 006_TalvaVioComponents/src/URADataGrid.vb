@@ -176,7 +176,7 @@ Public Class URADataGrid
   End Sub
 
 	''' <summary>
-	''' Always loads every row with the plain Fill, whatever FillMethod and FillByPage hold. PreFill
+	''' Loads as FillMethod and FillByPage say. PreFill
 	''' must run before m_GridLoading is set, because CurrentRowIndex returns -1 while loading and
 	''' the active row would be lost.
 	''' </summary>

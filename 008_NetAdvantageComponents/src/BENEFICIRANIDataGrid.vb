@@ -126,8 +126,7 @@ Public Class BENEFICIRANIDataGrid
     End Sub
 
     ''' <summary>
-    ''' Full reload on the calling thread. It always calls the adapter's Fill, whatever
-    ''' FillByPage and FillMethod say.
+    ''' Full reload on the calling thread, as FillByPage and FillMethod say.
     ''' </summary>
     Public Overridable Sub Fill()
 

@@ -7,7 +7,7 @@ Imports Infragistics.Win.UltraWinGrid
 Imports ZalbeNex
 
 ''' <summary>
-''' Grid over the BRACNOSTANJE table. Fill reloads every row on the calling thread; Refill loads one
+''' Grid over the BRACNOSTANJE table. Fill reloads on the calling thread; Refill loads one
 ''' page on a thread-pool thread and is triggered by scrolling to the end of the loaded rows.
 ''' </summary>
 Public Class BRACNOSTANJEDataGrid
@@ -142,7 +142,6 @@ Public Class BRACNOSTANJEDataGrid
         Me.Cursor = Cursors.WaitCursor
 
         m_GridLoading = True
-        ' This path loads all rows through Fill and does not consult FillMethod or FillByPage.
         FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
     '

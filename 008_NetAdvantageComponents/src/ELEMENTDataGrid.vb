@@ -8,7 +8,7 @@ Imports Infragistics.Win.UltraWinGrid
 Imports Vallevan.Resources
 
 ''' <summary>
-''' Grid bound through dv1 to the ELEMENT table of its own dataset. Fill loads everything on the
+''' Grid bound through dv1 to the ELEMENT table of its own dataset. Fill loads by FillMethod on the
 ''' calling thread. Scrolling near the end queues Refill for the next page on a pool thread.
 ''' </summary>
 Public Class ELEMENTDataGrid

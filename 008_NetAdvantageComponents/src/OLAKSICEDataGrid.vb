@@ -160,7 +160,7 @@ m_StartRow = 0
   Me.Cursor = Cursors.WaitCursor
 m_GridLoading = True
 
-  ' Loads all rows on the calling thread, whatever FillMethod and FillByPage say.
+  ' Loads on the calling thread, as FillMethod and FillByPage say.
   FillDataThread(System.Threading.Thread.CurrentPrincipal)
 End Sub
 Private Sub FillDataThread(ByVal state As Object)

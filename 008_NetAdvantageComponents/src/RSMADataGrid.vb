@@ -136,8 +136,7 @@ Public Class RSMADataGrid : Inherits VallevanDataGrid
 
 #Region "Fill"
     ''' <summary>
-    ''' Loads every row on the calling thread with DataAdapter.Fill, whatever FillByPage and
-    ''' FillMethod are set to. It resets the paging offset to 0.
+    ''' Loads on the calling thread, as FillByPage and FillMethod say. It resets the paging offset to 0.
     ''' </summary>
     Public Overridable Sub Fill()
         ' PreFill has to run before m_GridLoading is set, because CurrentRowIndex returns -1

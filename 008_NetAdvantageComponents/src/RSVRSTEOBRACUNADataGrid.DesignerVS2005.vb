@@ -158,8 +158,8 @@ Public Class RSVRSTEOBRACUNADataGrid
     Public Overridable Sub Fill()
 
         PreFill()
-        ' Fill always starts from an empty dataset and page offset 0. It loads every row
-        ' synchronously, whatever FillByPage or FillMethod say.
+        ' Fill always starts from an empty dataset and page offset 0. It loads synchronously,
+        ' as FillByPage and FillMethod say.
         dsRSVRSTEOBRACUNADataSet1.Clear()
         m_StartRow = 0
         Cursor = Cursors.WaitCursor

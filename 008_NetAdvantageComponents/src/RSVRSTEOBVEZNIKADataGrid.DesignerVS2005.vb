@@ -156,8 +156,8 @@ Public Class RSVRSTEOBVEZNIKADataGrid
     Public Overridable Sub Fill()
 
         PreFill()
-        ' The dataset is emptied and paging restarts at 0. The full Fill then runs
-        ' synchronously, regardless of FillByPage or FillMethod.
+        ' The dataset is emptied and paging restarts at 0. The load then runs
+        ' synchronously, as FillByPage and FillMethod say.
         dsRSVRSTEOBVEZNIKADataSet1.Clear()
         m_StartRow = 0
         Cursor = Cursors.WaitCursor

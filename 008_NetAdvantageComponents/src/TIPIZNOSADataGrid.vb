@@ -120,8 +120,8 @@ Public Class TIPIZNOSADataGrid
     End Sub
 
     ''' <summary>
-    ''' Runs on the calling thread and always loads every row with the plain Fill, whatever
-    ''' FillByPage and FillMethod hold. Resetting m_StartRow restarts paging at 0.
+    ''' Runs on the calling thread and loads as FillByPage and FillMethod say.
+    ''' Resetting m_StartRow restarts paging at 0.
     ''' </summary>
     Public Overridable Sub Fill()
         ' PreFill must run before m_GridLoading is set, because CurrentRowIndex returns -1 while

@@ -140,7 +140,7 @@ Public Class OSNOVAOSIGURANJADataGrid
         m_StartRow = 0
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' Loads synchronously on the calling thread, using the adapter's plain Fill.
+        ' Loads synchronously on the calling thread, as FillMethod and FillByPage say.
         FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 

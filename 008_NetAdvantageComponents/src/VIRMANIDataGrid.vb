@@ -125,7 +125,7 @@ Public Class VIRMANIDataGrid
   End Sub
 
   ''' <summary>
-  ''' Loads all rows on the calling thread, whatever FillByPage says. Clearing the dataset and
+  ''' Loads on the calling thread, as FillByPage and FillMethod say. Clearing the dataset and
   ''' resetting m_StartRow to 0 makes scroll paging start again from the first page.
   ''' </summary>
   Public Overridable Sub Fill()

@@ -22,7 +22,7 @@ Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Grid bound to a view over the VRSTAELEMENT table. Fill reloads every row. Scrolling to the
+''' Grid bound to a view over the VRSTAELEMENT table. Fill reloads the grid. Scrolling to the
 ''' bottom calls Refill for the next block of PageSize rows.
 ''' </summary>
 Public Class VRSTAELEMENTDataGrid
@@ -160,8 +160,7 @@ Public Class VRSTAELEMENTDataGrid
     End Sub
 
     ''' <summary>
-    ''' Runs on the calling thread and always loads all rows through the adapter's Fill. FillByPage
-    ''' and FillMethod are read only by the thread routines.
+    ''' Runs on the calling thread and loads as FillByPage and FillMethod say.
     ''' </summary>
     Public Overridable Sub Fill()
         'Added by Vallevan .NET code generator at May 26 17:37:41 43006.0000000

@@ -23,7 +23,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 
 ''' <summary>
-''' Grid bound to a view over the VRSTEOBUSTAVA table. Fill reloads all rows. Reaching the bottom
+''' Grid bound to a view over the VRSTEOBUSTAVA table. Fill reloads the grid. Reaching the bottom
 ''' while scrolling calls Refill with the next start position.
 ''' </summary>
 Public Class VRSTAOBUSTAVEDataGrid
@@ -162,8 +162,7 @@ Public Class VRSTAOBUSTAVEDataGrid
     End Sub
 
     ''' <summary>
-    ''' Loads synchronously on the calling thread, always through the adapter's Fill. FillByPage and
-    ''' FillMethod matter only in the thread routines.
+    ''' Loads synchronously on the calling thread, as FillByPage and FillMethod say.
     ''' </summary>
     Public Overridable Sub Fill()
         'Added by Vallevan .NET code generator at May 26 17:37:41 43006.0000000

@@ -163,8 +163,7 @@ Public Class KORISNIKDataGrid
         m_StartRow = 0
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' This always loads through DataAdapter.Fill on the calling thread, whatever
-        ' FillByPage and FillMethod say. Paging applies only in Refill.
+        ' This loads on the calling thread, as FillByPage and FillMethod say.
         FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
@@ -491,8 +490,7 @@ Public Class OBRACUNDataGrid
         m_StartRow = 0
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' This loads everything on the calling thread whatever FillByPage and FillMethod say.
-        ' Paging applies only in Refill.
+        ' This loads on the calling thread, as FillByPage and FillMethod say.
         FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub

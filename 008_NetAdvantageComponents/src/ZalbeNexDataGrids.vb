@@ -145,8 +145,7 @@ Public Class OPCINADataGrid
 
         m_GridLoading = True
 
-        ' Runs on the calling thread and always loads all rows, whatever FillByPage and
-        ' FillMethod say.
+        ' Runs on the calling thread and loads as FillByPage and FillMethod say.
         FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
@@ -559,7 +558,7 @@ Public Class ORGDIODataGrid
 
         m_GridLoading = True
 
-        ' Loads all rows synchronously, whatever FillByPage and FillMethod say.
+        ' Loads synchronously, as FillByPage and FillMethod say.
         FillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub

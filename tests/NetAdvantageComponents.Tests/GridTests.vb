@@ -79,4 +79,20 @@ Public Class GridTests
         Assert.Equal(20, grid.Rows.Count)
         Assert.Equal(20, grid.DataView.Count)
     End Sub
+
+    <Fact>
+    Public Sub FillHonoursTheFillByMethodTheWorkWithSets()
+        Execute("INSERT INTO GRUPEOLAKSICA (IDGRUPEOLAKSICA, NAZIVGRUPEOLAKSICA) VALUES (1, 'A'), (2, 'B')")
+        Execute("INSERT INTO OLAKSICE (IDOLAKSICE, IDGRUPEOLAKSICA, NAZIVOLAKSICE) VALUES (1, 1, 'a'), (2, 2, 'b'), (3, 2, 'c')")
+        Dim host As New OLAKSICEUserDataGrid With {.FillAtStartup = False, .Dock = DockStyle.Fill}
+        form.Controls.Add(host)
+        form.Show()
+
+        ' As OLAKSICEWorkWith.FillData does for the reliefs of one group.
+        host.FillMethod = "FillByIDGRUPEOLAKSICA"
+        host.FillByIDGRUPEOLAKSICAIDGRUPEOLAKSICA = 2
+        host.Fill()
+
+        Assert.Equal(New Integer() {2, 3}, host.DataView.Cast(Of DataRowView).Select(Function(r) CInt(r("IDOLAKSICE"))).OrderBy(Function(i) i))
+    End Sub
 End Class
