@@ -3,7 +3,7 @@ Imports Xunit
 ''' <summary>
 ''' Report procedures of database/procedures.sql on the SQL stand-in, over a small payroll run: code
 ''' lists and employees saved through 004's adapters, the run's rows filled the way frmObracun fills
-''' them; each procedure read the way its form reads it.
+''' them and saved through OBRACUNDataAdapter; each procedure read the way its form reads it.
 ''' Two employees: Horvat (bank 2360000, Zagreb, surtax 18 %) with gross 1000, Kovač (bank 2402006,
 ''' Split, surtax 15 %) with gross 2000; pension 15 % + 5 % out of gross, health 16,5 % on top, personal
 ''' allowance 560, tax 20 % up to 500 a month and 30 % above.
@@ -28,6 +28,18 @@ Public Class ProcedureTests
             r(CStr(v(i))) = v(i + 1)
         Next
         t.Rows.Add(r)
+    End Sub
+
+    ''' <summary>Gives each code-list row the payment details (model, reference, payee, description; for
+    ''' contributions also the bank and account) that OBRACUNDataAdapter copies onto the run's rows,
+    ''' where they are required.</summary>
+    Private Shared Sub Uplata(ByVal t As DataTable, ByVal x As String)
+        For Each r As DataRow In t.Rows
+            r("MO" & x) = "68" : r("PO" & x) = "8133" : r("MZ" & x) = "68" : r("PZ" & x) = "12345678901"
+            r("PRIMATELJ" & x & "1") = "Državni proračun" : r("PRIMATELJ" & x & "2") = "Zagreb"
+            r("SIFRAOPISAPLACANJA" & x) = "20" : r("OPISPLACANJA" & x) = r("NAZIV" & x)
+            If t.Columns.Contains("VBDI" & x) Then r("VBDI" & x) = "1001005" : r("ZRN" & x) = "1863000160"
+        Next
     End Sub
 
     Private Shared Sub Radnik(ByVal ds As ZalbeNex.RADNIKDataSet, ByVal id As Integer, ByVal prezime As String, ByVal banka As Integer, ByVal opcina As String)
@@ -56,11 +68,13 @@ Public Class ProcedureTests
         Dim porezi As New ZalbeNex.POREZDataSet
         Dodaj(porezi.POREZ, Nothing, "IDPOREZ", 1, "NAZIVPOREZ", "Porez 20%", "STOPAPOREZA", 20D, "POREZMJESECNO", 500D, "VRIJEDIOD", #1/1/2020#, "VRIJEDIDO", #12/31/2099#)
         Dodaj(porezi.POREZ, Nothing, "IDPOREZ", 2, "NAZIVPOREZ", "Porez 30%", "STOPAPOREZA", 30D, "POREZMJESECNO", 99999D, "VRIJEDIOD", #1/1/2020#, "VRIJEDIDO", #12/31/2099#)
+        Uplata(porezi.POREZ, "POREZ")
         ZalbeNex.DataAdapterFactory.GetPOREZDataAdapter().Update(porezi)
         Dim doprinosi As New ZalbeNex.DOPRINOSDataSet
         Dodaj(doprinosi.DOPRINOS, Nothing, "IDDOPRINOS", 1, "NAZIVDOPRINOS", "MIO I. stup", "IDVRSTADOPRINOS", 2, "STOPA", 15D)
         Dodaj(doprinosi.DOPRINOS, Nothing, "IDDOPRINOS", 2, "NAZIVDOPRINOS", "MIO II. stup", "IDVRSTADOPRINOS", 2, "STOPA", 5D)
         Dodaj(doprinosi.DOPRINOS, Nothing, "IDDOPRINOS", 4, "NAZIVDOPRINOS", "Zdravstveno", "IDVRSTADOPRINOS", 1, "STOPA", 16.5D)
+        Uplata(doprinosi.DOPRINOS, "DOPRINOS")
         ZalbeNex.DataAdapterFactory.GetDOPRINOSDataAdapter().Update(doprinosi)
         Dim skup As New ZalbeNex.SKUPPOREZAIDOPRINOSADataSet
         Dodaj(skup.SKUPPOREZAIDOPRINOSA, Nothing, "IDSKUPPOREZAIDOPRINOSA", 1, "NAZIVSKUPPOREZAIDOPRINOSA", "Redovni")
@@ -98,35 +112,9 @@ Public Class ProcedureTests
                 Dodaj(ds.OBRACUN4, porezi.POREZ.Rows(i), "IDOBRACUN", Obracun, "IDRADNIK", id, "OSNOVICAPOREZ", porez(2 * i), "OBRACUNATIPOREZ", porez(2 * i + 1))
             Next
         Next
-        ' OBRACUNDataAdapter.Update stops on employees without a title etc. (a NULL key is read as 0
-        ' and looked up), so the run's rows are written with plain SQL.
-        Upisi(cs, ds)
+        Call New ZalbeNex.OBRACUNDataAdapter().Update(ds)
         Return cs
     End Function
-
-    ''' <summary>Inserts each row of the DataSet's tables: the columns the catalog table has and the row fills.</summary>
-    Private Shared Sub Upisi(ByVal cs As String, ByVal ds As DataSet)
-        Using cn As New SqlConnection(cs)
-            cn.Open()
-            For Each t As DataTable In ds.Tables
-                If t.Rows.Count = 0 Then Continue For
-                Dim stupci As New List(Of String)
-                Using rd As SqlDataReader = New SqlCommand("SELECT * FROM [" & t.TableName & "] WHERE 1 = 0", cn).ExecuteReader()
-                    For i As Integer = 0 To rd.FieldCount - 1
-                        stupci.Add(rd.GetName(i))
-                    Next
-                End Using
-                For Each r As DataRow In t.Rows
-                    Dim imena As List(Of String) = stupci.Where(Function(c) t.Columns.Contains(c) AndAlso Not IsDBNull(r(c))).ToList()
-                    Dim cmd As New SqlCommand("INSERT INTO [" & t.TableName & "] ([" & String.Join("], [", imena) & "]) VALUES (@" & String.Join(", @", imena) & ")", cn)
-                    For Each c As String In imena
-                        cmd.Parameters.AddWithValue("@" & c, r(c))
-                    Next
-                    cmd.ExecuteNonQuery()
-                Next
-            Next
-        End Using
-    End Sub
 
     <Fact>
     Public Sub DisketaZaBankuDajeNetoSvakogRadnikaTeBanke()
