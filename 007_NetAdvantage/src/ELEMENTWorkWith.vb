@@ -629,7 +629,7 @@ Partial Public Class ELEMENTWorkWith
         sCaption += "," + userControlDataGridELEMENT.FillByIDVRSTAELEMENTAIDVRSTAELEMENTA.ToString + " "
 
         ' ako je tekst prazan, napravi default tekst
-        If Vallevan.FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
+        If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
             If m_SelectRow Then
                 ' sCaption starts with a comma that Substring(1) strips. For example, key 7 gives
                 ' ",7 ", and the caption ends "7 ".
@@ -648,7 +648,7 @@ Partial Public Class ELEMENTWorkWith
         sCaption += "," + userControlDataGridELEMENT.FillByIDOSNOVAOSIGURANJAIDOSNOVAOSIGURANJA.ToString + " "
 
         ' ako je tekst prazan, napravi default tekst
-        If Vallevan.FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
+        If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
             If m_SelectRow Then
                 Text = m_Resources.GetString("Select") + "Elementi " + m_Resources.GetString("For") + " " + sCaption.Substring(1)
             Else

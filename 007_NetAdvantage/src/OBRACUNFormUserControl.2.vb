@@ -324,39 +324,39 @@ End Sub
         dgBandColumn.Tag = "RADNIKIDRADNIK"
         ' The edit button appears only in the active cell; pressing it raises the cell-button
         ' click that opens the picker.
-        dgBandColumn.Style = ColumnStyle.EditButton
-        dgBandColumn.ButtonDisplayStyle = ButtonDisplayStyle.OnCellActivate
+        dgBandColumn.Style = Infragistics.Win.UltraWinGrid.ColumnStyle.EditButton
+        dgBandColumn.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
 
         dgBandColumn = grdLevelOBRACUN1.DisplayLayout.Bands("OBRACUN1_OBRACUN2").Columns("IDELEMENT")
         dgBandColumn.Tag = "ELEMENTIDELEMENT"
-        dgBandColumn.Style = ColumnStyle.EditButton
-        dgBandColumn.ButtonDisplayStyle = ButtonDisplayStyle.OnCellActivate
+        dgBandColumn.Style = Infragistics.Win.UltraWinGrid.ColumnStyle.EditButton
+        dgBandColumn.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
 
         dgBandColumn = grdLevelOBRACUN1.DisplayLayout.Bands("OBRACUN1_OBRACUN3").Columns("IDDOPRINOS")
         dgBandColumn.Tag = "DOPRINOSIDDOPRINOS"
-        dgBandColumn.Style = ColumnStyle.EditButton
-        dgBandColumn.ButtonDisplayStyle = ButtonDisplayStyle.OnCellActivate
+        dgBandColumn.Style = Infragistics.Win.UltraWinGrid.ColumnStyle.EditButton
+        dgBandColumn.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
 
         dgBandColumn = grdLevelOBRACUN1.DisplayLayout.Bands("OBRACUN1_OBRACUN4").Columns("IDPOREZ")
         dgBandColumn.Tag = "POREZIDPOREZ"
-        dgBandColumn.Style = ColumnStyle.EditButton
-        dgBandColumn.ButtonDisplayStyle = ButtonDisplayStyle.OnCellActivate
+        dgBandColumn.Style = Infragistics.Win.UltraWinGrid.ColumnStyle.EditButton
+        dgBandColumn.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
 
         dgBandColumn = grdLevelOBRACUN1.DisplayLayout.Bands("OBRACUN1_OBRACUN5").Columns("IDOBUSTAVA")
         dgBandColumn.Tag = "OBUSTAVAIDOBUSTAVA"
-        dgBandColumn.Style = ColumnStyle.EditButton
-        dgBandColumn.ButtonDisplayStyle = ButtonDisplayStyle.OnCellActivate
+        dgBandColumn.Style = Infragistics.Win.UltraWinGrid.ColumnStyle.EditButton
+        dgBandColumn.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
 
         ' This band has two picker columns, IDOBUSTAVA and IDVALUTA, each with its own tag.
         dgBandColumn = grdLevelOBRACUN1.DisplayLayout.Bands("OBRACUN1_OBRACUN5").Columns("IDVALUTA")
         dgBandColumn.Tag = "VALUTEIDVALUTA"
-        dgBandColumn.Style = ColumnStyle.EditButton
-        dgBandColumn.ButtonDisplayStyle = ButtonDisplayStyle.OnCellActivate
+        dgBandColumn.Style = Infragistics.Win.UltraWinGrid.ColumnStyle.EditButton
+        dgBandColumn.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
 
         dgBandColumn = grdLevelOBRACUN1.DisplayLayout.Bands("OBRACUN1_OBRACUN6").Columns("IDOLAKSICE")
         dgBandColumn.Tag = "OLAKSICEIDOLAKSICE"
-        dgBandColumn.Style = ColumnStyle.EditButton
-        dgBandColumn.ButtonDisplayStyle = ButtonDisplayStyle.OnCellActivate
+        dgBandColumn.Style = Infragistics.Win.UltraWinGrid.ColumnStyle.EditButton
+        dgBandColumn.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
 
     End Sub
 

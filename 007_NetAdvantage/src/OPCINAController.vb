@@ -41,7 +41,7 @@ Public Partial Class OPCINAController
 
         Dim f As New RADNIKForm
         f.RADNIKController = New RADNIKController
-        f.RADNIKController.Mode = ValleVan.Win.VallevanMode.Insert
+        f.RADNIKController.Mode = Vallevan.VallevanMode.Insert
         f.RADNIKController.ForeignKeys = dataRow
         ' Each AddColumnName value names the dataRow column that feeds this RADNIK column. The
         ' "AddColumnName" key is case-sensitive in ExtendedProperties, and it must be set before
@@ -66,7 +66,7 @@ Public Partial Class OPCINAController
 
         Dim f As New RADNIKForm
         f.RADNIKController = New RADNIKController
-        f.RADNIKController.Mode = ValleVan.Win.VallevanMode.Insert
+        f.RADNIKController.Mode = Vallevan.VallevanMode.Insert
         f.RADNIKController.ForeignKeys = dataRow
         f.RADNIKController.RADNIKDataSet.RADNIK.OPCINARADAIDOPCINEColumn.ExtendedProperties("AddColumnName") = "IDOPCINE"
         f.RADNIKController.RADNIKDataSet.RADNIK.OPCINARADANAZIVOPCINEColumn.ExtendedProperties("AddColumnName") = "NAZIVOPCINE"

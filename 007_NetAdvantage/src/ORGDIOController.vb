@@ -41,7 +41,7 @@ Public Partial Class ORGDIOController
 
         Dim f As New RADNIKForm
         f.RADNIKController = New RADNIKController
-        f.RADNIKController.Mode = ValleVan.Win.VallevanMode.Insert
+        f.RADNIKController.Mode = Vallevan.VallevanMode.Insert
         f.RADNIKController.ForeignKeys = dataRow
         ' Maps RADNIK columns to the dataRow columns they copy from. These must be set before
         ' ShowDialog.

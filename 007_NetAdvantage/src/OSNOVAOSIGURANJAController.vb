@@ -42,7 +42,7 @@ Public Partial Class OSNOVAOSIGURANJAController
 
         Dim f As New ELEMENTForm
         f.ELEMENTController = New ELEMENTController
-        f.ELEMENTController.Mode = ValleVan.Win.VallevanMode.Insert
+        f.ELEMENTController.Mode = Vallevan.VallevanMode.Insert
         f.ELEMENTController.ForeignKeys = dataRow
         ' Three dataRow columns are mapped, including RAZDOBLJESESMIJEPREKLAPATI. Any column added
         ' here needs a matching column in OSNOVAOSIGURANJARow.

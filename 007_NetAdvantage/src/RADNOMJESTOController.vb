@@ -41,7 +41,7 @@ Public Partial Class RADNOMJESTOController
 
         Dim f As New RADNIKForm
         f.RADNIKController = New RADNIKController
-        f.RADNIKController.Mode = ValleVan.Win.VallevanMode.Insert
+        f.RADNIKController.Mode = Vallevan.VallevanMode.Insert
         f.RADNIKController.ForeignKeys = dataRow
         ' Each AddColumnName value must name a column of RADNOMJESTORow. It is set before
         ' ShowDialog, which blocks until the form closes.

@@ -43,7 +43,7 @@ Public Class RSMAForm
 #Region "Funkcije"
 
     Private Sub RSMAForm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        Me.Text = " RSMA " + VallevanHlp.FormHelperClass.GetDescription(Me.RSMAController.ForeignKeys)
+        Me.Text = " RSMA " + FormHelperClass.GetDescription(Me.RSMAController.ForeignKeys)
         ' This is set before Fill so that a load error shown by ShowMessage has a window title.
         m_FrameworkDescription = "RSMA"
         'dodavanje i podešavanje tool-ova
@@ -121,7 +121,7 @@ Public Class RSMAForm
             RSMAController.Mode = VallevanMode.Insert
             ' The new record keeps the same foreign keys, so it is entered under the same parent.
             RSMAController.ForeignKeys = Me.RSMAController.ForeignKeys
-            VallevanHlp.FormHelperClass.CopyAddColumnExtendedProperty(Me.RSMAController.DataSet, RSMAController.DataSet)
+            FormHelperClass.CopyAddColumnExtendedProperty(Me.RSMAController.DataSet, RSMAController.DataSet)
             ' The form property is replaced before the user control so that both refer to the new
             ' controller.
             Me.RSMAController = RSMAController

@@ -81,8 +81,8 @@ Public Class SplashForm
 	Protected Overrides Sub OnClosing(ByVal e As System.ComponentModel.CancelEventArgs)
 		MyBase.OnClosing(e)
 
-		' Every close not made through AsyncClose is cancelled, including Alt+F4 and any Me.Close
-		' call inside this form, so the button is the only way out.
+		' Every close not made through AsyncClose is cancelled, including Alt+F4, so the button (or
+		' a missing news file) is the only way out.
 		e.Cancel = Not m_CloseByCode
 	End Sub
 	Private Class AnimationControl
@@ -157,7 +157,7 @@ Public Class SplashForm
 
 		Else
 
-			Me.Close()
+			Me.AsyncClose()
 
 		End If
 

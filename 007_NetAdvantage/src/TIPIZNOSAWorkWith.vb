@@ -265,7 +265,7 @@ Public Class TIPIZNOSAWorkWith
     Private Sub Insert_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim TIPIZNOSAForm As TIPIZNOSAForm = New TIPIZNOSAForm
         TIPIZNOSAForm.TIPIZNOSAController = New TIPIZNOSAController
-        TIPIZNOSAForm.TIPIZNOSAController.Mode = VallevanLibrary.VallevanMode.Insert
+        TIPIZNOSAForm.TIPIZNOSAController.Mode = Vallevan.VallevanMode.Insert
         TIPIZNOSAForm.TIPIZNOSAController.ForeignKeys = m_FillByRow
         TIPIZNOSAForm.ShowDialog()
         TIPIZNOSAForm.Dispose()
@@ -280,7 +280,7 @@ Public Class TIPIZNOSAWorkWith
         If GetSelectedRow() Then
             Dim TIPIZNOSAForm As TIPIZNOSAForm = New TIPIZNOSAForm
             TIPIZNOSAForm.TIPIZNOSAController = New TIPIZNOSAController
-            TIPIZNOSAForm.TIPIZNOSAController.Mode = VallevanLibrary.VallevanMode.Insert
+            TIPIZNOSAForm.TIPIZNOSAController.Mode = Vallevan.VallevanMode.Insert
             TIPIZNOSAForm.TIPIZNOSAController.ForeignKeys = m_FillByRow
             TIPIZNOSAForm.TIPIZNOSAController.CopyRows = True
             TIPIZNOSAForm.TIPIZNOSAController.KeysRow = m_KeysRow
@@ -298,7 +298,7 @@ Public Class TIPIZNOSAWorkWith
         If GetSelectedRow() Then
             Dim TIPIZNOSAForm As TIPIZNOSAForm = New TIPIZNOSAForm
             TIPIZNOSAForm.TIPIZNOSAController = New TIPIZNOSAController
-            TIPIZNOSAForm.TIPIZNOSAController.Mode = VallevanLibrary.VallevanMode.Update
+            TIPIZNOSAForm.TIPIZNOSAController.Mode = Vallevan.VallevanMode.Update
             TIPIZNOSAForm.TIPIZNOSAController.KeysRow = m_KeysRow
             TIPIZNOSAForm.ShowDialog()
             TIPIZNOSAForm.Dispose()
@@ -314,7 +314,7 @@ Public Class TIPIZNOSAWorkWith
         If GetSelectedRow() Then
             Dim TIPIZNOSAForm As TIPIZNOSAForm = New TIPIZNOSAForm
             TIPIZNOSAForm.TIPIZNOSAController = New TIPIZNOSAController
-            TIPIZNOSAForm.TIPIZNOSAController.Mode = VallevanLibrary.VallevanMode.Delete
+            TIPIZNOSAForm.TIPIZNOSAController.Mode = Vallevan.VallevanMode.Delete
             TIPIZNOSAForm.TIPIZNOSAController.KeysRow = m_KeysRow
             TIPIZNOSAForm.ShowDialog()
             TIPIZNOSAForm.Dispose()

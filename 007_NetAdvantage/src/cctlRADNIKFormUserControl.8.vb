@@ -26,7 +26,7 @@ Partial Public Class cctlRADNIKFormUserControl
         frm.STRUKAController = New STRUKAController
         'change the mode of the controller (normally the mode is 'Add'
         'which tells to the controller that a new record is being added)
-        frm.STRUKAController.Mode = Global.ValleVan.Framework.VallevanMode.Update
+        frm.STRUKAController.Mode = Global.Vallevan.VallevanMode.Update
 
         'open the details form as a modal dialog in 'Update' mode
         Dim selectedRow As DataRow = Nothing
@@ -135,7 +135,7 @@ Partial Public Class cctlRADNIKFormUserControl
         frm.BRACNOSTANJEController = New BRACNOSTANJEController
         'change the mode of the controller (normally the mode is 'Add'
         'which tells to the controller that a new record is being added)
-        frm.BRACNOSTANJEController.Mode = Global.ValleVan.Framework.VallevanMode.Update
+        frm.BRACNOSTANJEController.Mode = Global.Vallevan.VallevanMode.Update
 
         'open the details form as a modal dialog in 'Update' mode
         Dim selectedRow As DataRow = Nothing

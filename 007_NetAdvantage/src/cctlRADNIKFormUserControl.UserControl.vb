@@ -316,7 +316,7 @@ Partial Public Class cctlRADNIKFormUserControl
         Dim RADNIKDataSet As New RADNIKDataSet()
         ' The record is reloaded by its key. CInt throws if the key column holds DBNull.
         DataAdapterFactory.GetRADNIKDataAdapter.Fill(RADNIKDataSet, CInt(RADNIKController.KeysRow("IDRADNIK")))
-        CopyRows(RADNIKDataSet, RADNIKController.RADNIKDataSet, "RADNIK")
+        FormHelperClass.CopyRows(RADNIKDataSet, RADNIKController.RADNIKDataSet, "RADNIK")
     End Sub
 #End Region
 

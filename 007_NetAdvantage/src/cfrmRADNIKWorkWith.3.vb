@@ -4,10 +4,6 @@ Imports ValleVan.Resources
 Partial Public Class cfrmRADNIKWorkWith
     Inherits Form
 
-    Public Property WorkWithController As WorkWithController
-
-    Private Property m_cm As CurrencyManager
-
 #Region " Generated code for FillBy entity OPCINA "
     Private Sub FillFillByOPCINARADAIDOPCINE()
         Dim CaptionAddon As String = ""

@@ -1,4 +1,4 @@
-Public Class frmDisketaHYPO
+Partial Public Class frmDisketaHYPO
     Inherits System.Windows.Forms.Form
 
 #Region " Windows Form Designer generated code "

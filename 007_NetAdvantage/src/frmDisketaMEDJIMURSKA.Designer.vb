@@ -1,4 +1,4 @@
-Public Class frmDisketaMEDJIMURSKA
+Partial Public Class frmDisketaMEDJIMURSKA
     Inherits System.Windows.Forms.Form
 
 #Region " Windows Form Designer generated code "

@@ -172,7 +172,7 @@ Public Class frmDisketaMEDJIMURSKA
             Dim objKartice As StreamWriter
             ' False overwrites an existing PLACA.TXT. With ASCII encoding, characters such as č or
             ' š in the description are written as '?'.
-            objKartice = New StreamWriter(sDatoteka, False, Text.Encoding.ASCII)
+            objKartice = New StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
 
             ' Each employee gets one CRLF-terminated line of thirteen fields, each ending in '*',
             ' including empty ones.

@@ -29,6 +29,10 @@ Public Class frmImportDos
         OleDbConnection1.ConnectionString = ""
     End Sub
 
+    Private Sub frmImportDos_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        CType(Me.MdiParent, frmMain).m_bPrikazanoDosImport = False
+    End Sub
+
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim statusForm As New frmStatus

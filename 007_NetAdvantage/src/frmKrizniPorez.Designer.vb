@@ -40,7 +40,7 @@ Partial Class frmKrizniPorez
     Friend WithEvents UltraTextEditor4 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraTextEditor5 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents dvKrizniPorez As System.Data.DataView
-    Friend WithEvents dsKrizniPorez As Norrovik.ZalbeNex.Faktura.KrizniPorezDS
+    Friend WithEvents dsKrizniPorez As KrizniPorezDS
     Friend WithEvents daKrizniPorez As System.Data.SqlClient.SqlDataAdapter
     Friend WithEvents SqlConn As System.Data.SqlClient.SqlConnection
     Friend WithEvents UltraTextEditor6 As Infragistics.Win.UltraWinEditors.UltraTextEditor
@@ -80,7 +80,7 @@ Partial Class frmKrizniPorez
         Dim Appearance21 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Dim Appearance22 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Me.UltraGrid2 = New Infragistics.Win.UltraWinGrid.UltraGrid
-        Me.dsKrizniPorez = New Norrovik.ZalbeNex.Faktura.KrizniPorezDS
+        Me.dsKrizniPorez = New KrizniPorezDS
         Me.UltraCheckEditor1 = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
         Me.dvKrizniPorez = New System.Data.DataView
         Me.Label1 = New System.Windows.Forms.Label

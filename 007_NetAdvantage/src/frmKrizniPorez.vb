@@ -16,7 +16,7 @@ Public Class frmKrizniPorez
     End Sub
 
     Private Sub frmKrizniPorez_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        SqlConn.ConnectionString = Configuration.ConnectionString
+        SqlConn.ConnectionString = ZalbeNex.Configuration.ConnectionString
         daKrizniPorez.Fill(dsKrizniPorez.KrizniPorez)
     End Sub
 

@@ -355,7 +355,7 @@ Partial Public Class frmMain
         Override1.NodeAppearance = Appearance2
         UltraTreeNode3.Override = Override1
         UltraTreeNode3.Text = "Matični podaci"
-        UltraTreeNode30.Key = "Obracun"
+        UltraTreeNode30.Key = "ObracunPlace"
         UltraTreeNode30.Text = "Obračun plaće"
         UltraTreeNode31.Key = "RSm Obrazac"
         UltraTreeNode31.Text = "Obrazac RSm"

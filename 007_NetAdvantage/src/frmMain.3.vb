@@ -120,7 +120,7 @@ Partial Public Class frmMain
             Case "KrajRada", "GumbKrajRada"
                 KrajRada()
             Case "VirmaniNEW"
-                PrikaziChildFormu(m_bPrikazanoVirmaniNEWCONCEPT, m_frmVirmaniNEWCONCEPT, New frmVirmaniNEWCONCEPTNEWCONCEPT)
+                PrikaziChildFormu(m_bPrikazanoVirmani, m_frmVirmaniNEWCONCEPT, New frmVirmaniNEWCONCEPTNEWCONCEPT)
             Case "ObracunNEW"
                 PrikaziChildFormu(m_bPrikazanoObracunNEWCONCEPT, m_frmObracunNEWCONCEPT, New frmObracunNEW)
             Case "KorekcijaIznosa"

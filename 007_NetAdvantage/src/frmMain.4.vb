@@ -195,8 +195,7 @@ Partial Public Class frmMain
         ElseIf nodeKey = "RSm Obrazac" Then
             PrikaziChildFormu(m_bPrikazanoRSMObrazac, m_frmRSMObrazac, New frmRSMObrazac)
         ElseIf nodeKey = "Virmani" Then
-            ' Stores into the same field as "VirmaniNEW", but uses its own flag,
-            ' m_bPrikazanoVirmani.
+            ' Shares its field and its flag, m_bPrikazanoVirmani, with "VirmaniNEW".
             PrikaziChildFormu(m_bPrikazanoVirmani, m_frmVirmaniNEWCONCEPT, New frmVirmaniNEWCONCEPTNEWCONCEPT)
         ElseIf nodeKey = "DosImport" Then
             PrikaziChildFormu(m_bPrikazanoDosImport, m_frmDOSImport, New frmImportDos)
@@ -243,7 +242,7 @@ Partial Public Class frmMain
             KrajRada()
 
         ElseIf nodeKey = "VirmaniNEW" Then
-            PrikaziChildFormu(m_bPrikazanoVirmaniNEWCONCEPT, m_frmVirmaniNEWCONCEPT, New frmVirmaniNEWCONCEPTNEWCONCEPT)
+            PrikaziChildFormu(m_bPrikazanoVirmani, m_frmVirmaniNEWCONCEPT, New frmVirmaniNEWCONCEPTNEWCONCEPT)
         ElseIf nodeKey = "ObracunNEW" Then
             PrikaziChildFormu(m_bPrikazanoObracunNEWCONCEPT, m_frmObracunNEWCONCEPT, New frmObracunNEW)
         ElseIf nodeKey = "KorekcijaIznosa" Then

@@ -61,7 +61,7 @@ Partial Public Class frmObracun
         If gActive Is Nothing Then Exit Sub
         Select Case gActive.Name
             Case "ugrdBruto", "ugrdNeto"
-                Dim frmOEU As New frmObracunElementUnos("PL")
+                Dim frmOEU As New ZalbeNex.frmObracunElementUnos("PL")
                 frmOEU._CallerForm = Me
                 If gActive.Name = "ugrdBruto" Then
                     frmOEU.Text = "Unesi bruto element na trenutnom radniku (" & AktivniRadnik() & " - " & AktivniRadnikPunoIme() & ")"
@@ -142,7 +142,7 @@ Partial Public Class frmObracun
 
                 End If
 
-                Dim frmOEU As New frmObracunElementUnos("PL")
+                Dim frmOEU As New ZalbeNex.frmObracunElementUnos("PL")
                 frmOEU._CallerForm = Me
 
 

@@ -6,15 +6,16 @@ Imports ZalbeNex
 Partial Public Class frmObracunDD
     Inherits System.Windows.Forms.Form
 
-    Private dsObracun As OBRACUNDataSet
+    ''' <summary>
+    ''' Unlike its neighbours this field has no New, so it stays Nothing until it is assigned. Any
+    ''' use before that throws a NullReferenceException.
+    ''' </summary>
     Private dsradnik As RADNIKDataSet
-    Private dsGrupeOlaksica As GRUPEOLAKSICADataSet
-    Private daGrupeOlaksica As GRUPEOLAKSICADataAdapter
-    Private dakorisnik As KORISNIKDataAdapter
-    Private dskorisnik As KORISNIKDataSet
-    Private dsSkupPorIdop As SKUPPOREZAIDOPRINOSADataSet
+    ''' <summary>
+    ''' Because it is WithEvents, assigning a new CurrencyManager detaches the handlers from the old
+    ''' one and attaches them to the new one.
+    ''' </summary>
     Private WithEvents m_cm As CurrencyManager
-    Private dsNACIN As DRUGIDOHODAKDataSet
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' Only key-down messages (WM_KEYDOWN 0x100 and WM_SYSKEYDOWN 0x104) are checked here. Only

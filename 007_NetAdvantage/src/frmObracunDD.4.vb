@@ -94,7 +94,7 @@ Partial Public Class frmObracunDD
             ' AktivniGrid returns only ugrdBruto or ugrdObustave. For ugrdObustave no case matches
             ' and nothing happens.
             Case "ugrdBruto", "ugrdNeto"
-                Dim _fOE As frmObracunElementUnos = New frmObracunElementUnos("DD")
+                Dim _fOE As ZalbeNex.frmObracunElementUnos = New ZalbeNex.frmObracunElementUnos("DD")
                 If _fOE.m_vrstaobracuna = "DD" Then _fOE._CallerFormDD = Me
                 If _ActGrid.Name = "ugrdBruto" Then
                     _fOE.Text = "Unesi bruto element na trenutnom radniku (" & AktivniRadnik() & " - " & AktivniRadnikPunoIme() & ")"
@@ -160,7 +160,7 @@ Partial Public Class frmObracunDD
                     If BindingContext(dvNeto).Position < 0 Then Exit Sub
                 End If
 
-                Dim _fOE As frmObracunElementUnos = New frmObracunElementUnos("DD")
+                Dim _fOE As ZalbeNex.frmObracunElementUnos = New ZalbeNex.frmObracunElementUnos("DD")
                 If _fOE.m_vrstaobracuna = "DD" Then _fOE._CallerFormDD = Me
 
 

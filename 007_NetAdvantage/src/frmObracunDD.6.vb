@@ -12,8 +12,6 @@ Imports ZalbeNex
 Partial Public Class frmObracunDD
     Inherits System.Windows.Forms.Form
 
-    Dim daObracun As OBRACUNDataAdapter
-    Dim daradnik As RADNIKDataAdapter
     Dim suspend_checkbox2 As Boolean
     Dim suspend_checkbox3 As Boolean
 
@@ -231,7 +229,7 @@ Partial Public Class frmObracunDD
         Report.Database.Tables("OBRACUN8").SetDataSource(ObracunDataSet1.OBRACUN8)
         Dim cc As CrystalDecisions.CrystalReports.Engine.ReportDocument
         cc = Report.OpenSubreport("rptOstaleIsplate.rpt")
-        cc.Database.Tables("PRETHODNEISPLATE").SetDataSource(Prethodneisplate1.c)
+        cc.Database.Tables("PRETHODNEISPLATE").SetDataSource(Prethodneisplate1.PRETHODNEISPLATE)
 
         ' Restricts the report to this calculation and the selected employee. Both values are
         ' written straight into the formula text.

@@ -539,6 +539,10 @@ Partial Public Class frmObracunNEW
     ugrdRadSRadnicima.Height = nHeight - 20
   End Sub
 
+  Private Sub frmObracunNEW_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    CType(Me.MdiParent, frmMain).m_bPrikazanoObracunNEWCONCEPT = False
+  End Sub
+
   Private Sub frmObracunNEW_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
     ' Every resize recomputes the heights, so expanding or collapsing groups only takes effect
     ' here or on load.

@@ -87,7 +87,7 @@ Partial Public Class frmObrazacID
         Me.lblGodina = New System.Windows.Forms.Label
         Me.lblMjesec = New System.Windows.Forms.Label
         Me.utxtIdentifikator = New Infragistics.Win.UltraWinEditors.UltraTextEditor
-        Me.DsIDObrazac1 = New VGHelper.dsIDObrazac
+        Me.DsIDObrazac1 = New dsIDObrazac
         Me.utxtMaticniBroj = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.utxtAdresa = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.utxtNazivFirme = New Infragistics.Win.UltraWinEditors.UltraTextEditor

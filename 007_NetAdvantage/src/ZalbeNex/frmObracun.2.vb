@@ -1,39 +1,12 @@
 Imports NetAdvantage
 Imports System.Data.SqlClient
 
-Namespace Global.ZalbeNex
 Partial Public Class frmObracun
     Inherits System.Windows.Forms.Form
 
-    Private WithEvents m_cm As System.Windows.Forms.CurrencyManager
-    Friend WithEvents mjesecobracuna As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
-    Friend WithEvents godinaobracuna As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
-    Friend WithEvents mjesecisplate As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
-    Friend WithEvents godinaisplate As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
-    Friend WithEvents tjednifondsati As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
-    Friend WithEvents mjesecnifondsati As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
-    Protected WithEvents osnovnioo As Infragistics.Win.UltraWinEditors.UltraNumericEditor
-    Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents UltraGrid3 As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents utabRadnikZaduzenja As Infragistics.Win.UltraWinTabControl.UltraTabControl
-    Protected WithEvents OBRACUNSKAOSNOVICA As Infragistics.Win.UltraWinEditors.UltraNumericEditor
-    Friend WithEvents DATUMOBRACUNASTAZA As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
-    Friend WithEvents ObracunDataSet1 As ZalbeNex.OBRACUNDataSet
-    Friend WithEvents UltraGrid2 As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
-    Friend WithEvents uebRadniciUObracunu As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-    Friend WithEvents sifraobracuna As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents imlIzbornik As System.Windows.Forms.ImageList
-    Friend WithEvents ubtnZapocniObracun As Infragistics.Win.Misc.UltraButton
 
 #Region " SKLAD OBRAČUNA SE OBLIKUJE OVISNO O OLAKŠICAMA I OBUSTAVAMA "
 
-    Dim obracunavaolaksice As Boolean
-    Dim obracunavaobustave As Boolean
-    Dim moguceispravke As Boolean
-    Dim suspend_checkbox2 As Boolean
-    Dim suspend_checkbox3 As Boolean
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         ' The insurance check applies only to pay dates from July 2010 on. For example, 2010/6
         ' skips it while 2010/7 and 2011/1 run it. Val turns non-numeric text into 0, so an empty
@@ -42,7 +15,7 @@ Partial Public Class frmObracun
             Dim cmdSQLiyDBA As New SqlCommand
             Dim cnnSQLiyDBA As New SqlConnection
 
-            cnnSQLiyDBA.ConnectionString = Configuration.ConnectionString
+            cnnSQLiyDBA.ConnectionString = ZalbeNex.Configuration.ConnectionString
 
             ' DISTINCT counts an employee once even with several matching reliefs. Because WHERE
             ' filters on t, rows without a relief type drop out, so the LEFT JOINs behave as inner
@@ -159,7 +132,6 @@ Partial Public Class frmObracun
 #End Region 'SKLAD OBRAČUNA SE OBLIKUJE OVISNO O OLAKŠICAMA I OBUSTAVAMA
 
 #Region " IZVODI OBRAČUN ZA SVE OBRAČUNA"
-    Dim MoguciIzlaz As Boolean
     ''' <summary>
     ''' Recalculates every OBRACUN1 row by moving the shared binding position, so the position is
     ''' left on the last row. It then saves once and builds the recap for m_cm.Current.
@@ -194,7 +166,6 @@ Partial Public Class frmObracun
 
 #Region " OBRAČUN GODIŠNJEG POREZA MOGUĆ TEK AKO JE OBRAČUN ZATVOREN - NON User Editable"
 
-    Private GodisnjiObracunPorezaValue As Boolean
     ''' <summary>
     ''' The annual tax group is shown only for a closed run paid in December. If no Obracun row
     ''' matches, ExecuteScalar returns Nothing, which converts to False and hides the group.
@@ -524,4 +495,3 @@ Partial Public Class frmObracun
     End Sub
 
 End Class
-End Namespace

@@ -13,7 +13,6 @@ Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinChart
 Imports Vallevan.Data
 
-Namespace Global.ZalbeNex
     Partial Public Class frmObracun
         Inherits System.Windows.Forms.Form
 
@@ -27,7 +26,7 @@ Namespace Global.ZalbeNex
         ''' </summary>
         Private Sub ZapocniObracun()
 
-            Dim brojobracuna As Integer = 0, i As Integer, pomrow As OBRACUNDataSet.OBRACUN2Row
+            Dim brojobracuna As Integer = 0, i As Integer, pomrow As ZalbeNex.OBRACUNDataSet.OBRACUN2Row
             Dim obrbruto2 As Object, obripren As Object, obrkoefpov As Object, obrsta As Object
 
             ' This is a counting pass only. Nothing is added until the parameters are checked too.
@@ -107,7 +106,7 @@ Namespace Global.ZalbeNex
             ' The header is committed before any employee rows are added.
             Me.BindingContext(Me.ObracunDataSet1.OBRACUN).EndCurrentEdit()
 
-            Dim newrow1 As OBRACUNDataSet.OBRACUN1Row
+            Dim newrow1 As ZalbeNex.OBRACUNDataSet.OBRACUN1Row
 
             ' This uses the same tick test as the counting pass, so the number of rows added here
             ' equals brojobracuna.
@@ -115,7 +114,7 @@ Namespace Global.ZalbeNex
 
                 If UltraGrid1.Rows(i).Cells("oznacen").Value = True Then
 
-                    newrow1 = CType(Me.ObracunDataSet1.OBRACUN1.NewRow, OBRACUNDataSet.OBRACUN1Row)
+                    newrow1 = CType(Me.ObracunDataSet1.OBRACUN1.NewRow, ZalbeNex.OBRACUNDataSet.OBRACUN1Row)
                     newrow1("idradnik") = Me.UltraGrid1.Rows(i).Cells("idradnik").Value
                     newrow1("idobracun") = Me.sifraobracuna.Value
                     newrow1("OBRACUNATIPRIREZ") = 0
@@ -588,7 +587,7 @@ Namespace Global.ZalbeNex
                         ' are added.
                         If (CheckBox1.Checked = True And (pomdv.Item(i)("ELEMENTZADUZENJEIDVRSTAELEMENTA")) = 2) Or (chkNapuniNetoElemente.Checked = True And (pomdv.Item(i)("ELEMENTZADUZENJEIDVRSTAELEMENTA")) = 1) Then
 
-                            pomrow = CType(Me.ObracunDataSet1.OBRACUN2.NewRow, OBRACUNDataSet.OBRACUN2Row)
+                            pomrow = CType(Me.ObracunDataSet1.OBRACUN2.NewRow, ZalbeNex.OBRACUNDataSet.OBRACUN2Row)
                             pomrow("idelement") = pomdv.Item(i)("elementzaduzenjeidelement")
                             ' The item period starts on the first day of the run month and year.
                             pomrow("elementrazdobljeod") = DateSerial(Integer.Parse(Me.godinaobracuna.Value), Integer.Parse(Me.mjesecobracuna.Value), 1)
@@ -785,4 +784,3 @@ Namespace Global.ZalbeNex
 #End Region
 
     End Class
-End Namespace

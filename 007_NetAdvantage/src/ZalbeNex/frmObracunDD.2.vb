@@ -4,7 +4,6 @@ Imports System.Data.SqlClient
 Imports System.Globalization
 Imports Vallevan.Data
 
-Namespace Global.ZalbeNex
 Partial Public Class frmObracunDD
     Inherits System.Windows.Forms.Form
 
@@ -14,7 +13,7 @@ Partial Public Class frmObracunDD
     ''' top of the gross, taxes, surtax and VAT. It adds rows to OBRACUN8, OBRACUN3 and OBRACUN4,
     ''' writes surtax and VAT back to drv, and shows the total.
     ''' </summary>
-    Private Sub novi_obracun(ByVal obrac As OBRACUNDataSet, ByVal drv As DataRowView)
+    Private Sub novi_obracun(ByVal obrac As ZalbeNex.OBRACUNDataSet, ByVal drv As DataRowView)
 
 
 
@@ -24,9 +23,9 @@ Partial Public Class frmObracunDD
         ' Runs before any new row for this worker is added.
         PocistiObracunatoNaRadniku(sifraobracuna.Text, drv("idradnik"))
         Dim index As Integer
-        Dim rw2 As OBRACUNDataSet.OBRACUN3Row
-        Dim rw3 As OBRACUNDataSet.OBRACUN4Row
-        Dim rw4 As OBRACUNDataSet.OBRACUN8Row
+        Dim rw2 As ZalbeNex.OBRACUNDataSet.OBRACUN3Row
+        Dim rw3 As ZalbeNex.OBRACUNDataSet.OBRACUN4Row
+        Dim rw4 As ZalbeNex.OBRACUNDataSet.OBRACUN8Row
         Dim UkupniBrutoRadnika As Decimal = UkupniBruto(drv("idradnik"))
         Dim UkupanPorez As Decimal
         Dim osnovicaOporezivi As Decimal
@@ -105,7 +104,7 @@ Partial Public Class frmObracunDD
 
             ' Each lookup opens its own DataStore and connection and closes them once the single
             ' row is read.
-            dsOdbitak = New DataStore(New SqlServerHandler(), Configuration.ConnectionString)
+            dsOdbitak = New DataStore(New SqlServerHandler(), ZalbeNex.Configuration.ConnectionString)
             connOdbitak = dsOdbitak.GetReadOnlyConnection()
             cmdOdbitak = connOdbitak.GetCommand("SELECT [NAZIVDRUGIDOHODAKODBITAK], [STOPADRUGIDOHODAKODBITAK] FROM [DRUGIDOHODAKODBITAK] (NOLOCK) WHERE [IDDRUGIDOHODAKODBITAK] = @IDDRUGIDOHODAKODBITAK ", False)
             ' The parameter is added only when the command has none, so a command that already
@@ -182,7 +181,7 @@ Partial Public Class frmObracunDD
 
                 rw2("idradnik") = drv("idradnik")
 
-                dsDoprinosIz = New DataStore(New SqlServerHandler(), Configuration.ConnectionString)
+                dsDoprinosIz = New DataStore(New SqlServerHandler(), ZalbeNex.Configuration.ConnectionString)
                 connDoprinosIz = dsDoprinosIz.GetReadOnlyConnection()
                 cmdDoprinosIz = connDoprinosIz.GetCommand("SELECT [VBDIDOPRINOS], [ZRNDOPRINOS], [NAZIVDOPRINOS], [IDVRSTADOPRINOS], [STOPA], [MODOPRINOS], [PODOPRINOS], [MZDOPRINOS], [PZDOPRINOS], [PRIMATELJDOPRINOS1], [PRIMATELJDOPRINOS2], [SIFRAOPISAPLACANJADOPRINOS], [OPISPLACANJADOPRINOS], [MINDOPRINOS], [MAXDOPRINOS] FROM [DOPRINOS] (NOLOCK) WHERE [IDDOPRINOS] = @IDDOPRINOS ", False)
                 If cmdDoprinosIz.IDbCommand.Parameters.Count = 0 Then
@@ -279,7 +278,7 @@ Partial Public Class frmObracunDD
             rw2("osnovicadoprinos") = osnovicaBezDoprinosa
             rw2("idradnik") = drv("idradnik")
 
-            dsDoprinosNa = New DataStore(New SqlServerHandler(), Configuration.ConnectionString)
+            dsDoprinosNa = New DataStore(New SqlServerHandler(), ZalbeNex.Configuration.ConnectionString)
             connDoprinosNa = dsDoprinosNa.GetReadOnlyConnection()
             cmdDoprinosNa = connDoprinosNa.GetCommand("SELECT [VBDIDOPRINOS], [ZRNDOPRINOS], [NAZIVDOPRINOS], [IDVRSTADOPRINOS], [STOPA], [MODOPRINOS], [PODOPRINOS], [MZDOPRINOS], [PZDOPRINOS], [PRIMATELJDOPRINOS1], [PRIMATELJDOPRINOS2], [SIFRAOPISAPLACANJADOPRINOS], [OPISPLACANJADOPRINOS], [MINDOPRINOS], [MAXDOPRINOS] FROM [DOPRINOS] (NOLOCK) WHERE [IDDOPRINOS] = @IDDOPRINOS ", False)
             If cmdDoprinosNa.IDbCommand.Parameters.Count = 0 Then
@@ -380,7 +379,7 @@ Partial Public Class frmObracunDD
             rw3("osnovicaporez") = isleDoprinosi
             rw3("idradnik") = drv("idradnik")
 
-            dsPorez = New DataStore(New SqlServerHandler(), Configuration.ConnectionString)
+            dsPorez = New DataStore(New SqlServerHandler(), ZalbeNex.Configuration.ConnectionString)
             connPorez = dsPorez.GetReadOnlyConnection()
             cmdPorez = connPorez.GetCommand("SELECT [NAZIVPOREZ], [STOPAPOREZA], [POREZMJESECNO], [MOPOREZ], [POPOREZ], [MZPOREZ], [PZPOREZ], [PRIMATELJPOREZ1], [PRIMATELJPOREZ2], [SIFRAOPISAPLACANJAPOREZ], [OPISPLACANJAPOREZ] FROM [POREZ] (NOLOCK) WHERE [IDPOREZ] = @IDPOREZ ", False)
             If cmdPorez.IDbCommand.Parameters.Count = 0 Then
@@ -467,4 +466,3 @@ Partial Public Class frmObracunDD
 
 
 End Class
-End Namespace

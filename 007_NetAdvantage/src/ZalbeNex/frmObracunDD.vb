@@ -18,20 +18,9 @@ Imports VGHelper
 Imports Microsoft.ApplicationBlocks.Data
 
 
-Namespace Global.ZalbeNex
 Partial Public Class frmObracunDD
     Inherits System.Windows.Forms.Form
 
-    Private dskorisnik As ZalbeNex.KORISNIKDataSet
-    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
-    Friend WithEvents dvBruto As System.Data.DataView
-    Friend WithEvents dvOlaksice As System.Data.DataView
-    Friend WithEvents dvNeto As System.Data.DataView
-    Friend WithEvents dvObustave As System.Data.DataView
-    Friend WithEvents ObracunDataSet1 As ZalbeNex.OBRACUNDataSet
-    Friend WithEvents UltraGrid2 As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents Prethodneisplate1 As PRETHODNEISPLATE
-    Friend WithEvents sifraobracuna As Infragistics.Win.UltraWinEditors.UltraTextEditor
 
 #Region "Procedire za ponistavanje obracuna, obustava, boniteta itd.."
 
@@ -374,4 +363,3 @@ Partial Public Class frmObracunDD
 #End Region
 
 End Class
-End Namespace

@@ -7,14 +7,9 @@ Imports System.Drawing.Printing
 Imports Microsoft.Win32
 Imports System.Configuration
 Imports Infragistics.Win.UltraWinGrid
-Namespace Global.ZalbeNex
 Partial Public Class frmVirmani
     Inherits System.Windows.Forms.Form
 
-    Dim davirmani As ZalbeNex.VIRMANIDataAdapter
-    Friend WithEvents VirmaniDataSet1 As ZalbeNex.VIRMANIDataSet
-    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
-    Friend WithEvents izvordokumenta As Infragistics.Win.UltraWinEditors.UltraComboEditor
 
     ''' <summary>
     ''' Prints the marked orders in the single slip layout. It writes them to virmani.txt in the
@@ -312,4 +307,3 @@ Partial Public Class frmVirmani
     End Sub
 
 End Class
-End Namespace

@@ -13,7 +13,6 @@ Imports ValleVan.Setup
 Imports VGHelper.GlobalUnit
 
 
-Namespace Global.ZalbeNex.BusinessViews
 Partial Public Class frmObracunDD
     Inherits System.Windows.Forms.Form
 
@@ -55,41 +54,23 @@ Partial Public Class frmObracunDD
     ''' The controls are declared WithEvents so that Handles clauses elsewhere in the partial class
     ''' can bind to them. Renaming a control breaks those clauses at compile time.
     ''' </summary>
-    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
     Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
     Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
     Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents mjesecisplate As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
-    Friend WithEvents godinaisplate As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents RadnikDataSet1 As ZalbeNex.RADNIKDataSet
-    Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
     Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
-    Friend WithEvents DataView1 As System.Data.DataView
     Friend WithEvents ucboBrutoElementi As Infragistics.Win.UltraWinGrid.UltraCombo
     Friend WithEvents ucboNetoElementi As Infragistics.Win.UltraWinGrid.UltraCombo
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
     Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
     Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents ugrdBruto As Infragistics.Win.UltraWinGrid.UltraGrid
     Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents ugrdObustave As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents dvBruto As System.Data.DataView
-    Friend WithEvents BrutoElementDataSet1 As ZalbeNex.ELEMENTDataSet
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents dvOlaksice As System.Data.DataView
     Friend WithEvents dvSumiraniPorez As System.Data.DataView
-    Friend WithEvents UltraGrid3 As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents DsRekapitulacija1 As dsRekapitulacija
     Friend WithEvents ElementDataSet1 As ZalbeNex.ELEMENTDataSet
     Friend WithEvents ElementDataSet2 As ZalbeNex.ELEMENTDataSet
-    Friend WithEvents NetoElementDataSet1 As ZalbeNex.ELEMENTDataSet
-    Friend WithEvents dvNeto As System.Data.DataView
-    Friend WithEvents ObustavaDataSet1 As ZalbeNex.OBUSTAVADataSet
-    Friend WithEvents dvObustave As System.Data.DataView
-    Friend WithEvents OlaksiceDataSet1 As ZalbeNex.OLAKSICEDataSet
     Friend WithEvents utabRadnikZaduzenja As Infragistics.Win.UltraWinTabControl.UltraTabControl
     Friend WithEvents DATUMOBRACUNASTAZA As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
     Friend WithEvents SqlSelectCommand1 As System.Data.SqlClient.SqlCommand
@@ -150,14 +131,9 @@ Partial Public Class frmObracunDD
     ''' These instances are created before InitializeComponent and exist for the whole life of the
     ''' form.
     ''' </summary>
-    Dim dsObracun As New OBRACUNDataSet
-    Dim daObracun As New OBRACUNDataAdapter
-    ''' <summary>
-    ''' Unlike its neighbours this field has no New, so it stays Nothing until it is assigned. Any
-    ''' use before that throws a NullReferenceException.
-    ''' </summary>
-    Dim dsradnik As RADNIKDataSet
-    Dim daradnik As New RADNIKDataAdapter
+    Dim dsObracun As New ZalbeNex.OBRACUNDataSet
+    Dim daObracun As New ZalbeNex.OBRACUNDataAdapter
+    Dim daradnik As New ZalbeNex.RADNIKDataAdapter
     ''' <summary>
     ''' These views are created without a table and expose no rows until their Table is set.
     ''' </summary>
@@ -167,38 +143,26 @@ Partial Public Class frmObracunDD
     Dim dvOdbici As New DataView
     Dim dvKOJISTUP As New DataView
     ''' <summary>
-    ''' Because it is WithEvents, assigning a new CurrencyManager detaches the handlers from the old
-    ''' one and attaches them to the new one.
-    ''' </summary>
-    Friend WithEvents m_cm As CurrencyManager
-    ''' <summary>
     ''' These flags start False. The ones without an initializer also default to False.
     ''' </summary>
-    Dim obracunavaolaksice As Boolean = False
-    Dim obracunavaobustave As Boolean = False
-    Dim m_bDisablePosCHange As Boolean
-    Dim moguceispravke As Boolean = False
     Dim ispravljamobracun As Boolean = False
-    Dim dsGrupeOlaksica As New GRUPEOLAKSICADataSet
-    Dim daGrupeOlaksica As New GRUPEOLAKSICADataAdapter
-    Dim suspend_checkbox2 As Boolean = False
-    Dim suspend_checkbox3 As Boolean = False
-    Dim dskorisnik As New KORISNIKDataSet
-    Dim dakorisnik As New KORISNIKDataAdapter
+    Dim dsGrupeOlaksica As New ZalbeNex.GRUPEOLAKSICADataSet
+    Dim daGrupeOlaksica As New ZalbeNex.GRUPEOLAKSICADataAdapter
+    Dim dskorisnik As New ZalbeNex.KORISNIKDataSet
+    Dim dakorisnik As New ZalbeNex.KORISNIKDataAdapter
     Dim m_ClosingForm As Boolean
-    Dim dsSkupPorIdop As New SKUPPOREZAIDOPRINOSADataSet
+    Dim dsSkupPorIdop As New ZalbeNex.SKUPPOREZAIDOPRINOSADataSet
 
     ''' <summary>
     ''' This is a separate adapter instance from daObracun. It is Public, so code outside the form
     ''' can reach or replace it.
     ''' </summary>
-    Public m_da As New OBRACUNDataAdapter
+    Public m_da As New ZalbeNex.OBRACUNDataAdapter
     Dim m_bEnableRefreshObracuna As Boolean
 
     ''' <summary>
     ''' This field is not WithEvents, so no Handles clause can attach to its events, unlike m_cm.
     ''' </summary>
     Private cm As CurrencyManager
-    Private dsNACIN As New DRUGIDOHODAKDataSet
+    Private dsNACIN As New ZalbeNex.DRUGIDOHODAKDataSet
 End Class
-End Namespace

@@ -1,0 +1,231 @@
+Imports ZalbeNex
+Imports System.Windows.Forms
+Imports VGHelper
+
+Public Class BANKEFormUserControl
+
+    Private m_BaseMethods As GenericFormClass
+    Private m_Controller As BANKEController
+    Private m_FrameworkDescription As String
+    Private m_KeysRow As DataRow
+    Private m_ForeignKeys As DataRow
+    Private m_Mode As VallevanMode
+    Private m_DataGrids As New ArrayList
+    Private m_FirstLevelName As String
+    Friend WithEvents erpGreska As System.Windows.Forms.ErrorProvider
+    Private m_AutoNumber As Boolean = False
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        ' A new control starts in insert mode until the caller sets the controller's mode.
+        m_Controller = New BANKEController
+        m_Controller.Mode = VallevanMode.Insert
+        ' erpGreska carries the required-field marks, apart from errorProvider1, which is bound to the dataset.
+        erpGreska = New ErrorProvider
+        erpGreska.ContainerControl = Me
+    End Sub
+
+    <System.ComponentModel.Browsable(False)> _
+    Public Property BANKEController() As BANKEController
+        Get
+            Return m_Controller
+        End Get
+        Set(ByVal Value As BANKEController)
+            m_Controller = Value
+        End Set
+    End Property
+
+    Public Property KeysRow() As DataRow
+        Get
+            Return m_KeysRow
+        End Get
+        Set(ByVal Value As DataRow)
+            m_KeysRow = Value
+        End Set
+    End Property
+
+    Private Sub BANKEFormUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = " Banke"
+        errorProvider1.ContainerControl = Me
+
+        m_FrameworkDescription = "Banke"
+        m_FirstLevelName = "BANKE"
+
+        ' Enter moves focus on like Tab.
+        AddHandler Me.textIDBANKE.KeyDown, AddressOf PretvoriEnterUTab
+        AddHandler Me.textNAZIVBANKE1.KeyDown, AddressOf PretvoriEnterUTab
+        AddHandler Me.textNAZIVBANKE2.KeyDown, AddressOf PretvoriEnterUTab
+        AddHandler Me.textNAZIVBANKE3.KeyDown, AddressOf PretvoriEnterUTab
+        AddHandler Me.textVBDIBANKE.KeyDown, AddressOf PretvoriEnterUTab
+        AddHandler Me.textZRNBANKE.KeyDown, AddressOf PretvoriEnterUTab
+        AddHandler Me.textMOBANKA.KeyDown, AddressOf PretvoriEnterUTab
+        AddHandler Me.textPOBANKA.KeyDown, AddressOf PretvoriEnterUTab
+        AddHandler Me.textSIFRAOPISPLACANJABANKE.KeyDown, AddressOf PretvoriEnterUTab
+        AddHandler Me.textOPISPLACANJABANKE.KeyDown, AddressOf PretvoriEnterUTab
+    End Sub
+
+    ' Pregled obveznih polja
+    Public Function ProvjeraObveznihPolja() As Boolean
+        Dim msgString As String = ""
+        Dim titleString As String
+
+        If Me.textIDBANKE.Text.Trim = "" Then
+            titleString = "Šifra banke - obvezno za unos"
+            erpGreska.SetError(Me.textIDBANKE, titleString)
+            If msgString <> "" Then
+                msgString = msgString & vbNewLine
+            End If
+            msgString = msgString & "• " & titleString
+        Else
+            erpGreska.SetError(Me.textIDBANKE, "")
+        End If
+        If Me.textNAZIVBANKE1.Text.Trim = "" Then
+            titleString = "Naziv banke - obvezno za unos"
+            erpGreska.SetError(Me.textNAZIVBANKE1, titleString)
+            If msgString <> "" Then
+                msgString = msgString & vbNewLine
+            End If
+            msgString = msgString & "• " & titleString
+        Else
+            erpGreska.SetError(Me.textNAZIVBANKE1, "")
+        End If
+
+        If msgString <> "" Then
+            MessageBox.Show("Prije spremanja ispravite podatke prema sljedećim uputama:" & vbNewLine & _
+            msgString, "Spremi", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return False
+        End If
+
+        Return True
+    End Function
+
+    Private Sub PretvoriEnterUTab(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then
+            SendKeys.Send("{TAB}")
+        End If
+    End Sub
+
+    Public Sub LoadComponent()
+        m_Mode = m_Controller.Mode
+        m_KeysRow = m_Controller.KeysRow
+        m_ForeignKeys = m_Controller.ForeignKeys
+        ' ChangeBinding finds its binding manager through dsBANKEDataSet1, so it runs while that field still
+        ' refers to the dataset the designer bound the controls to.
+        ChangeBinding()
+        dsBANKEDataSet1 = m_Controller.BANKEDataSet
+
+        m_BaseMethods = New GenericFormClass(m_FrameworkDescription, m_FirstLevelName, "BANKE", m_Mode, m_Controller.BANKEDataSet, _
+            m_Controller.BANKEDataSet.Tables("BANKE").Columns, Me.Form_Fill_Panel.Controls, m_DataGrids, m_AutoNumber, 0)
+
+        FormHelperClass.ChangeTablesDefaults(m_Controller.BANKEDataSet.Tables("BANKE"))
+        m_BaseMethods.FormLoadStyle()
+
+        If m_BaseMethods.IsUpdate() OrElse m_BaseMethods.IsDelete() Then
+            m_BaseMethods.DataGridKeys(m_Controller.BANKEDataSet)
+        End If
+
+        If m_BaseMethods.IsInsert() Then
+            m_BaseMethods.CreateNewRow(m_Controller.BANKEDataSet, m_ForeignKeys)
+            ' Copy mode starts the new record from the one named by KeysRow.
+            If m_Controller.CopyRows Then
+                CopyRowsFromKeys()
+            Else
+                ' The new code is the highest stored code plus one.
+                FormHelperClass.SetValue(Me.textIDBANKE, CStr(DBFunkcije.MaxID("IDBANKE", "BANKE", "") + 1), GetType(Int32))
+            End If
+            m_BaseMethods.DataGridKeys(m_Controller.BANKEDataSet)
+        End If
+
+        Me.textIDBANKE.Focus()
+    End Sub
+
+    Public Sub ChangeBinding()
+        Dim oBindingManagerBase As BindingManagerBase = BindingContext.Item(dsBANKEDataSet1, "BANKE")
+
+        'called when data set source has changed as after copy rows - new data
+        FormHelperClass.ChangeBinding(oBindingManagerBase, m_Controller.BANKEDataSet)
+        errorProvider1.DataSource = m_Controller.BANKEDataSet
+
+    End Sub
+
+    Private Sub CopyRowsFromKeys()
+        Dim copyDataSet As New BANKEDataSet
+        DataAdapterFactory.GetBANKEDataAdapter.Fill(copyDataSet, CInt(m_Controller.KeysRow.Item("IDBANKE")))
+        FormHelperClass.CopyRows(copyDataSet, m_Controller.BANKEDataSet, "BANKE")
+    End Sub
+
+    Private Sub DeleteMethod()
+        ' Every first-level row is marked deleted; the caller writes the change.
+        For Each oRow As DataRow In m_Controller.BANKEDataSet.Tables("BANKE").Rows
+            oRow.Delete()
+        Next
+    End Sub
+
+    Private Sub FirstLevelEndEdit()
+        ' Each column binding is ended first, then the table binding, so pending edits reach the row.
+        For Each columnName As String In New AttributeEnabledEnumeratorCollection(m_Controller.BANKEDataSet.Tables("BANKE").Columns)
+            Me.BindingContext(m_Controller.BANKEDataSet, "BANKE." & columnName).EndCurrentEdit()
+        Next
+        Me.BindingContext(m_Controller.BANKEDataSet, "BANKE").EndCurrentEdit()
+    End Sub
+
+    Public Function Confirm() As Boolean
+        ' Moving focus off the active editor lets it validate and commit its value.
+        Form_Fill_Panel.Focus()
+        ' Delete skips the validator check, because the rows are only marked deleted.
+        If m_BaseMethods.IsDelete Then
+            DeleteMethod()
+            Return True
+        End If
+
+        If errorProviderValidator1.HasErrors Then
+            Return False
+        End If
+
+        FirstLevelEndEdit()
+        Return True
+    End Function
+
+    Public Sub ResumeBindingPostUpdate()
+        ' After an insert is saved the control goes on in update mode with the saved row.
+        If m_Controller.BANKEDataSet.Tables("BANKE").Rows.Count > 0 AndAlso m_BaseMethods.IsInsert Then
+            m_Mode = VallevanMode.Update
+            m_BaseMethods.Mode = m_Mode
+            m_KeysRow = m_Controller.BANKEDataSet.Tables("BANKE").Rows(0)
+            m_BaseMethods.FormLoadStyle()
+            m_BaseMethods.SetDefaultValues(m_Controller.BANKEDataSet)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs only in insert mode, when the key is still being chosen.
+    ''' </summary>
+    Private Sub KeyValidated(ByVal sender As Object, ByVal e As System.EventArgs) Handles textIDBANKE.Validated
+        If m_BaseMethods.IsInsert Then
+            m_BaseMethods.KeyValidatedBase(Me.BANKEController.BANKEDataSet)
+        End If
+    End Sub
+
+    Private Sub SetNullItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetNullItem.Click
+        m_BaseMethods.SetNullItemClickBase(Me.BANKEController.BANKEDataSet, sender)
+    End Sub
+
+    Private Sub contextMenu1_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles contextMenu1.Popup
+        m_BaseMethods.ContextMenu1PopupBase(Me.contextMenu1, Me.BANKEController.BANKEDataSet)
+    End Sub
+
+    Private Sub mouseEnter_Text(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Handles textIDBANKE.MouseEnter, textNAZIVBANKE1.MouseEnter, textNAZIVBANKE2.MouseEnter, textNAZIVBANKE3.MouseEnter, textVBDIBANKE.MouseEnter, textZRNBANKE.MouseEnter, textMOBANKA.MouseEnter, textPOBANKA.MouseEnter, textSIFRAOPISPLACANJABANKE.MouseEnter, textOPISPLACANJABANKE.MouseEnter
+        m_BaseMethods.MouseEnterTextBase(Me.toolTip1, Me.BANKEController.BANKEDataSet, sender)
+    End Sub
+
+    Private Sub numericEditor_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles textIDBANKE.Enter
+        ' select numeric field content
+        CType(sender, Infragistics.Win.UltraWinEditors.UltraNumericEditor).SelectAll()
+    End Sub
+
+End Class
