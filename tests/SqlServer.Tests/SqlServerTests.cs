@@ -8,7 +8,7 @@ namespace SqlServer.Tests
     /// <summary>Mono's SqlClient against the SQL Server stand-in (stubs/SqlServer), which must be running.</summary>
     public class SqlServerTests : IDisposable
     {
-        static string DataSource => Environment.GetEnvironmentVariable("SQLSERVER_DATASOURCE") ?? "127.0.0.1,14330";
+        static string DataSource => Environment.GetEnvironmentVariable("SQLSERVER_DATASOURCE") ?? "localhost";
         static string Cs(string catalog) => $"Data Source={DataSource};Initial Catalog={catalog};User ID=sa;Password=korisnik;Encrypt=false";
         const string Catalog = "SqlServerTests";
 

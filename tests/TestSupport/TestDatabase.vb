@@ -7,7 +7,7 @@ Public Module TestDatabase
     Public ReadOnly Property DataSource As String
         Get
             Dim value = Environment.GetEnvironmentVariable("SQLSERVER_DATASOURCE")
-            Return If(String.IsNullOrEmpty(value), "127.0.0.1,14330", value)
+            Return If(String.IsNullOrEmpty(value), "localhost", value)
         End Get
     End Property
 
