@@ -72,28 +72,15 @@ Partial Class BANKEFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDBANKE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVBANKE1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVBANKE2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVBANKE3, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textVBDIBANKE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textZRNBANKE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMOBANKA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPOBANKA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textSIFRAOPISPLACANJABANKE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textOPISPLACANJABANKE, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDBANKE
+        'label1IDBANKE, textIDBANKE
         '
         Me.label1IDBANKE.Location = New System.Drawing.Point(3, 4)
         Me.label1IDBANKE.Name = "label1IDBANKE"
         Me.label1IDBANKE.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDBANKE.Tag = "labelIDBANKE"
         Me.label1IDBANKE.Text = "Šifra banke:"
-        '
-        'textIDBANKE
-        '
         Me.textIDBANKE.ContextMenu = Me.contextMenu1
         Me.textIDBANKE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBANKEDataSet1, "BANKE.IDBANKE"))
         Me.textIDBANKE.Location = New System.Drawing.Point(240, 4)
@@ -104,16 +91,12 @@ Partial Class BANKEFormUserControl
         Me.textIDBANKE.TabIndex = 0
         Me.textIDBANKE.Tag = "IDBANKE"
         '
-        'label1NAZIVBANKE1
+        'label1NAZIVBANKE1, textNAZIVBANKE1
         '
         Me.label1NAZIVBANKE1.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVBANKE1.Name = "label1NAZIVBANKE1"
         Me.label1NAZIVBANKE1.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVBANKE1.Tag = "labelNAZIVBANKE1"
         Me.label1NAZIVBANKE1.Text = "Naziv banke:"
-        '
-        'textNAZIVBANKE1
-        '
         Me.textNAZIVBANKE1.ContextMenu = Me.contextMenu1
         Me.textNAZIVBANKE1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBANKEDataSet1, "BANKE.NAZIVBANKE1"))
         Me.textNAZIVBANKE1.Location = New System.Drawing.Point(240, 30)
@@ -123,16 +106,12 @@ Partial Class BANKEFormUserControl
         Me.textNAZIVBANKE1.TabIndex = 1
         Me.textNAZIVBANKE1.Tag = "NAZIVBANKE1"
         '
-        'label1NAZIVBANKE2
+        'label1NAZIVBANKE2, textNAZIVBANKE2
         '
         Me.label1NAZIVBANKE2.Location = New System.Drawing.Point(3, 56)
         Me.label1NAZIVBANKE2.Name = "label1NAZIVBANKE2"
         Me.label1NAZIVBANKE2.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVBANKE2.Tag = "labelNAZIVBANKE2"
         Me.label1NAZIVBANKE2.Text = "Naziv banke (2):"
-        '
-        'textNAZIVBANKE2
-        '
         Me.textNAZIVBANKE2.ContextMenu = Me.contextMenu1
         Me.textNAZIVBANKE2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBANKEDataSet1, "BANKE.NAZIVBANKE2"))
         Me.textNAZIVBANKE2.Location = New System.Drawing.Point(240, 56)
@@ -142,16 +121,12 @@ Partial Class BANKEFormUserControl
         Me.textNAZIVBANKE2.TabIndex = 2
         Me.textNAZIVBANKE2.Tag = "NAZIVBANKE2"
         '
-        'label1NAZIVBANKE3
+        'label1NAZIVBANKE3, textNAZIVBANKE3
         '
         Me.label1NAZIVBANKE3.Location = New System.Drawing.Point(3, 82)
         Me.label1NAZIVBANKE3.Name = "label1NAZIVBANKE3"
         Me.label1NAZIVBANKE3.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVBANKE3.Tag = "labelNAZIVBANKE3"
         Me.label1NAZIVBANKE3.Text = "Naziv banke (3):"
-        '
-        'textNAZIVBANKE3
-        '
         Me.textNAZIVBANKE3.ContextMenu = Me.contextMenu1
         Me.textNAZIVBANKE3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBANKEDataSet1, "BANKE.NAZIVBANKE3"))
         Me.textNAZIVBANKE3.Location = New System.Drawing.Point(240, 82)
@@ -161,16 +136,12 @@ Partial Class BANKEFormUserControl
         Me.textNAZIVBANKE3.TabIndex = 3
         Me.textNAZIVBANKE3.Tag = "NAZIVBANKE3"
         '
-        'label1VBDIBANKE
+        'label1VBDIBANKE, textVBDIBANKE
         '
         Me.label1VBDIBANKE.Location = New System.Drawing.Point(3, 108)
         Me.label1VBDIBANKE.Name = "label1VBDIBANKE"
         Me.label1VBDIBANKE.Size = New System.Drawing.Size(230, 20)
-        Me.label1VBDIBANKE.Tag = "labelVBDIBANKE"
         Me.label1VBDIBANKE.Text = "VBDI:"
-        '
-        'textVBDIBANKE
-        '
         Me.textVBDIBANKE.ContextMenu = Me.contextMenu1
         Me.textVBDIBANKE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBANKEDataSet1, "BANKE.VBDIBANKE"))
         Me.textVBDIBANKE.Location = New System.Drawing.Point(240, 108)
@@ -180,16 +151,12 @@ Partial Class BANKEFormUserControl
         Me.textVBDIBANKE.TabIndex = 4
         Me.textVBDIBANKE.Tag = "VBDIBANKE"
         '
-        'label1ZRNBANKE
+        'label1ZRNBANKE, textZRNBANKE
         '
         Me.label1ZRNBANKE.Location = New System.Drawing.Point(3, 134)
         Me.label1ZRNBANKE.Name = "label1ZRNBANKE"
         Me.label1ZRNBANKE.Size = New System.Drawing.Size(230, 20)
-        Me.label1ZRNBANKE.Tag = "labelZRNBANKE"
         Me.label1ZRNBANKE.Text = "Žiro račun:"
-        '
-        'textZRNBANKE
-        '
         Me.textZRNBANKE.ContextMenu = Me.contextMenu1
         Me.textZRNBANKE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBANKEDataSet1, "BANKE.ZRNBANKE"))
         Me.textZRNBANKE.Location = New System.Drawing.Point(240, 134)
@@ -199,16 +166,12 @@ Partial Class BANKEFormUserControl
         Me.textZRNBANKE.TabIndex = 5
         Me.textZRNBANKE.Tag = "ZRNBANKE"
         '
-        'label1MOBANKA
+        'label1MOBANKA, textMOBANKA
         '
         Me.label1MOBANKA.Location = New System.Drawing.Point(3, 160)
         Me.label1MOBANKA.Name = "label1MOBANKA"
         Me.label1MOBANKA.Size = New System.Drawing.Size(230, 20)
-        Me.label1MOBANKA.Tag = "labelMOBANKA"
         Me.label1MOBANKA.Text = "Model odobrenja:"
-        '
-        'textMOBANKA
-        '
         Me.textMOBANKA.ContextMenu = Me.contextMenu1
         Me.textMOBANKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBANKEDataSet1, "BANKE.MOBANKA"))
         Me.textMOBANKA.Location = New System.Drawing.Point(240, 160)
@@ -218,16 +181,12 @@ Partial Class BANKEFormUserControl
         Me.textMOBANKA.TabIndex = 6
         Me.textMOBANKA.Tag = "MOBANKA"
         '
-        'label1POBANKA
+        'label1POBANKA, textPOBANKA
         '
         Me.label1POBANKA.Location = New System.Drawing.Point(3, 186)
         Me.label1POBANKA.Name = "label1POBANKA"
         Me.label1POBANKA.Size = New System.Drawing.Size(230, 20)
-        Me.label1POBANKA.Tag = "labelPOBANKA"
         Me.label1POBANKA.Text = "Poziv na broj odobrenja:"
-        '
-        'textPOBANKA
-        '
         Me.textPOBANKA.ContextMenu = Me.contextMenu1
         Me.textPOBANKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBANKEDataSet1, "BANKE.POBANKA"))
         Me.textPOBANKA.Location = New System.Drawing.Point(240, 186)
@@ -237,16 +196,12 @@ Partial Class BANKEFormUserControl
         Me.textPOBANKA.TabIndex = 7
         Me.textPOBANKA.Tag = "POBANKA"
         '
-        'label1SIFRAOPISPLACANJABANKE
+        'label1SIFRAOPISPLACANJABANKE, textSIFRAOPISPLACANJABANKE
         '
         Me.label1SIFRAOPISPLACANJABANKE.Location = New System.Drawing.Point(3, 212)
         Me.label1SIFRAOPISPLACANJABANKE.Name = "label1SIFRAOPISPLACANJABANKE"
         Me.label1SIFRAOPISPLACANJABANKE.Size = New System.Drawing.Size(230, 20)
-        Me.label1SIFRAOPISPLACANJABANKE.Tag = "labelSIFRAOPISPLACANJABANKE"
         Me.label1SIFRAOPISPLACANJABANKE.Text = "Šifra opisa plaćanja:"
-        '
-        'textSIFRAOPISPLACANJABANKE
-        '
         Me.textSIFRAOPISPLACANJABANKE.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISPLACANJABANKE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBANKEDataSet1, "BANKE.SIFRAOPISPLACANJABANKE"))
         Me.textSIFRAOPISPLACANJABANKE.Location = New System.Drawing.Point(240, 212)
@@ -256,16 +211,12 @@ Partial Class BANKEFormUserControl
         Me.textSIFRAOPISPLACANJABANKE.TabIndex = 8
         Me.textSIFRAOPISPLACANJABANKE.Tag = "SIFRAOPISPLACANJABANKE"
         '
-        'label1OPISPLACANJABANKE
+        'label1OPISPLACANJABANKE, textOPISPLACANJABANKE
         '
         Me.label1OPISPLACANJABANKE.Location = New System.Drawing.Point(3, 238)
         Me.label1OPISPLACANJABANKE.Name = "label1OPISPLACANJABANKE"
         Me.label1OPISPLACANJABANKE.Size = New System.Drawing.Size(230, 20)
-        Me.label1OPISPLACANJABANKE.Tag = "labelOPISPLACANJABANKE"
         Me.label1OPISPLACANJABANKE.Text = "Opis plaćanja:"
-        '
-        'textOPISPLACANJABANKE
-        '
         Me.textOPISPLACANJABANKE.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJABANKE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBANKEDataSet1, "BANKE.OPISPLACANJABANKE"))
         Me.textOPISPLACANJABANKE.Location = New System.Drawing.Point(240, 238)
@@ -331,16 +282,7 @@ Partial Class BANKEFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "BANKEFormUserControl"
         Me.Size = New System.Drawing.Size(700, 272)
-        CType(Me.textIDBANKE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVBANKE1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVBANKE2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVBANKE3, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textVBDIBANKE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textZRNBANKE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMOBANKA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPOBANKA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textSIFRAOPISPLACANJABANKE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textOPISPLACANJABANKE, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -44,21 +44,15 @@ Partial Class BENEFICIRANIFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDBENEFICIRANI, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVBENEFICIRANI, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textBROJPRIZNATIHMJESECI, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDBENEFICIRANI
+        'label1IDBENEFICIRANI, textIDBENEFICIRANI
         '
         Me.label1IDBENEFICIRANI.Location = New System.Drawing.Point(3, 4)
         Me.label1IDBENEFICIRANI.Name = "label1IDBENEFICIRANI"
         Me.label1IDBENEFICIRANI.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDBENEFICIRANI.Tag = "labelIDBENEFICIRANI"
         Me.label1IDBENEFICIRANI.Text = "Šifra beneficiranog staža:"
-        '
-        'textIDBENEFICIRANI
-        '
         Me.textIDBENEFICIRANI.ContextMenu = Me.contextMenu1
         Me.textIDBENEFICIRANI.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBENEFICIRANIDataSet1, "BENEFICIRANI.IDBENEFICIRANI"))
         Me.textIDBENEFICIRANI.Location = New System.Drawing.Point(240, 4)
@@ -68,16 +62,12 @@ Partial Class BENEFICIRANIFormUserControl
         Me.textIDBENEFICIRANI.TabIndex = 0
         Me.textIDBENEFICIRANI.Tag = "IDBENEFICIRANI"
         '
-        'label1NAZIVBENEFICIRANI
+        'label1NAZIVBENEFICIRANI, textNAZIVBENEFICIRANI
         '
         Me.label1NAZIVBENEFICIRANI.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVBENEFICIRANI.Name = "label1NAZIVBENEFICIRANI"
         Me.label1NAZIVBENEFICIRANI.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVBENEFICIRANI.Tag = "labelNAZIVBENEFICIRANI"
         Me.label1NAZIVBENEFICIRANI.Text = "Naziv beneficiranog staža:"
-        '
-        'textNAZIVBENEFICIRANI
-        '
         Me.textNAZIVBENEFICIRANI.ContextMenu = Me.contextMenu1
         Me.textNAZIVBENEFICIRANI.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBENEFICIRANIDataSet1, "BENEFICIRANI.NAZIVBENEFICIRANI"))
         Me.textNAZIVBENEFICIRANI.Location = New System.Drawing.Point(240, 30)
@@ -87,16 +77,12 @@ Partial Class BENEFICIRANIFormUserControl
         Me.textNAZIVBENEFICIRANI.TabIndex = 1
         Me.textNAZIVBENEFICIRANI.Tag = "NAZIVBENEFICIRANI"
         '
-        'label1BROJPRIZNATIHMJESECI
+        'label1BROJPRIZNATIHMJESECI, textBROJPRIZNATIHMJESECI
         '
         Me.label1BROJPRIZNATIHMJESECI.Location = New System.Drawing.Point(3, 56)
         Me.label1BROJPRIZNATIHMJESECI.Name = "label1BROJPRIZNATIHMJESECI"
         Me.label1BROJPRIZNATIHMJESECI.Size = New System.Drawing.Size(230, 20)
-        Me.label1BROJPRIZNATIHMJESECI.Tag = "labelBROJPRIZNATIHMJESECI"
         Me.label1BROJPRIZNATIHMJESECI.Text = "Broj priznatih mjeseci:"
-        '
-        'textBROJPRIZNATIHMJESECI
-        '
         Me.textBROJPRIZNATIHMJESECI.ContextMenu = Me.contextMenu1
         Me.textBROJPRIZNATIHMJESECI.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBENEFICIRANIDataSet1, "BENEFICIRANI.BROJPRIZNATIHMJESECI"))
         Me.textBROJPRIZNATIHMJESECI.Location = New System.Drawing.Point(240, 56)
@@ -150,9 +136,7 @@ Partial Class BENEFICIRANIFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "BENEFICIRANIFormUserControl"
         Me.Size = New System.Drawing.Size(700, 90)
-        CType(Me.textIDBENEFICIRANI, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVBENEFICIRANI, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textBROJPRIZNATIHMJESECI, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -40,20 +40,15 @@ Partial Class BRACNOSTANJEFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDBRACNOSTANJE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVBRACNOSTANJE, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDBRACNOSTANJE
+        'label1IDBRACNOSTANJE, textIDBRACNOSTANJE
         '
         Me.label1IDBRACNOSTANJE.Location = New System.Drawing.Point(3, 4)
         Me.label1IDBRACNOSTANJE.Name = "label1IDBRACNOSTANJE"
         Me.label1IDBRACNOSTANJE.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDBRACNOSTANJE.Tag = "labelIDBRACNOSTANJE"
         Me.label1IDBRACNOSTANJE.Text = "Šifra bračnog stanja:"
-        '
-        'textIDBRACNOSTANJE
-        '
         Me.textIDBRACNOSTANJE.ContextMenu = Me.contextMenu1
         Me.textIDBRACNOSTANJE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBRACNOSTANJEDataSet1, "BRACNOSTANJE.IDBRACNOSTANJE"))
         Me.textIDBRACNOSTANJE.Location = New System.Drawing.Point(240, 4)
@@ -64,16 +59,12 @@ Partial Class BRACNOSTANJEFormUserControl
         Me.textIDBRACNOSTANJE.TabIndex = 0
         Me.textIDBRACNOSTANJE.Tag = "IDBRACNOSTANJE"
         '
-        'label1NAZIVBRACNOSTANJE
+        'label1NAZIVBRACNOSTANJE, textNAZIVBRACNOSTANJE
         '
         Me.label1NAZIVBRACNOSTANJE.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVBRACNOSTANJE.Name = "label1NAZIVBRACNOSTANJE"
         Me.label1NAZIVBRACNOSTANJE.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVBRACNOSTANJE.Tag = "labelNAZIVBRACNOSTANJE"
         Me.label1NAZIVBRACNOSTANJE.Text = "Naziv bračnog stanja:"
-        '
-        'textNAZIVBRACNOSTANJE
-        '
         Me.textNAZIVBRACNOSTANJE.ContextMenu = Me.contextMenu1
         Me.textNAZIVBRACNOSTANJE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBRACNOSTANJEDataSet1, "BRACNOSTANJE.NAZIVBRACNOSTANJE"))
         Me.textNAZIVBRACNOSTANJE.Location = New System.Drawing.Point(240, 30)
@@ -123,8 +114,7 @@ Partial Class BRACNOSTANJEFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "BRACNOSTANJEFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textIDBRACNOSTANJE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVBRACNOSTANJE, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -106,36 +106,15 @@ Partial Class DOPRINOSFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDDOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVDOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIDVRSTADOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textSTOPA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMODOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPODOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMZDOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPZDOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRIMATELJDOPRINOS1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRIMATELJDOPRINOS2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textSIFRAOPISAPLACANJADOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textOPISPLACANJADOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textVBDIDOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textZRNDOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMINDOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMAXDOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.datePickerVRIJEDIOD, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.datePickerVRIJEDIDO, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDDOPRINOS
+        'label1IDDOPRINOS, textIDDOPRINOS
         '
         Me.label1IDDOPRINOS.Location = New System.Drawing.Point(3, 4)
         Me.label1IDDOPRINOS.Name = "label1IDDOPRINOS"
         Me.label1IDDOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDDOPRINOS.Tag = "labelIDDOPRINOS"
         Me.label1IDDOPRINOS.Text = "Šifra doprinosa:"
-        '
-        'textIDDOPRINOS
-        '
         Me.textIDDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textIDDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.IDDOPRINOS"))
         Me.textIDDOPRINOS.Location = New System.Drawing.Point(240, 4)
@@ -146,16 +125,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textIDDOPRINOS.TabIndex = 0
         Me.textIDDOPRINOS.Tag = "IDDOPRINOS"
         '
-        'label1NAZIVDOPRINOS
+        'label1NAZIVDOPRINOS, textNAZIVDOPRINOS
         '
         Me.label1NAZIVDOPRINOS.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVDOPRINOS.Name = "label1NAZIVDOPRINOS"
         Me.label1NAZIVDOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVDOPRINOS.Tag = "labelNAZIVDOPRINOS"
         Me.label1NAZIVDOPRINOS.Text = "Naziv doprinosa:"
-        '
-        'textNAZIVDOPRINOS
-        '
         Me.textNAZIVDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textNAZIVDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.NAZIVDOPRINOS"))
         Me.textNAZIVDOPRINOS.Location = New System.Drawing.Point(240, 30)
@@ -165,16 +140,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textNAZIVDOPRINOS.TabIndex = 1
         Me.textNAZIVDOPRINOS.Tag = "NAZIVDOPRINOS"
         '
-        'label1IDVRSTADOPRINOS
+        'label1IDVRSTADOPRINOS, textIDVRSTADOPRINOS
         '
         Me.label1IDVRSTADOPRINOS.Location = New System.Drawing.Point(3, 56)
         Me.label1IDVRSTADOPRINOS.Name = "label1IDVRSTADOPRINOS"
         Me.label1IDVRSTADOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDVRSTADOPRINOS.Tag = "labelIDVRSTADOPRINOS"
         Me.label1IDVRSTADOPRINOS.Text = "Šifra vrste doprinosa:"
-        '
-        'textIDVRSTADOPRINOS
-        '
         Me.textIDVRSTADOPRINOS.ContextMenu = Me.contextMenu1
         Me.textIDVRSTADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.IDVRSTADOPRINOS"))
         Me.textIDVRSTADOPRINOS.Location = New System.Drawing.Point(240, 56)
@@ -196,16 +167,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textNAZIVVRSTADOPRINOS.Size = New System.Drawing.Size(300, 21)
         Me.textNAZIVVRSTADOPRINOS.TabStop = False
         '
-        'label1STOPA
+        'label1STOPA, textSTOPA
         '
         Me.label1STOPA.Location = New System.Drawing.Point(3, 82)
         Me.label1STOPA.Name = "label1STOPA"
         Me.label1STOPA.Size = New System.Drawing.Size(230, 20)
-        Me.label1STOPA.Tag = "labelSTOPA"
         Me.label1STOPA.Text = "Stopa doprinosa:"
-        '
-        'textSTOPA
-        '
         Me.textSTOPA.ContextMenu = Me.contextMenu1
         Me.textSTOPA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.STOPA"))
         Me.textSTOPA.Location = New System.Drawing.Point(240, 82)
@@ -218,16 +185,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textSTOPA.TabIndex = 3
         Me.textSTOPA.Tag = "STOPA"
         '
-        'label1MODOPRINOS
+        'label1MODOPRINOS, textMODOPRINOS
         '
         Me.label1MODOPRINOS.Location = New System.Drawing.Point(3, 108)
         Me.label1MODOPRINOS.Name = "label1MODOPRINOS"
         Me.label1MODOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1MODOPRINOS.Tag = "labelMODOPRINOS"
         Me.label1MODOPRINOS.Text = "Model odobrenja doprinosa:"
-        '
-        'textMODOPRINOS
-        '
         Me.textMODOPRINOS.ContextMenu = Me.contextMenu1
         Me.textMODOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.MODOPRINOS"))
         Me.textMODOPRINOS.Location = New System.Drawing.Point(240, 108)
@@ -237,16 +200,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textMODOPRINOS.TabIndex = 4
         Me.textMODOPRINOS.Tag = "MODOPRINOS"
         '
-        'label1PODOPRINOS
+        'label1PODOPRINOS, textPODOPRINOS
         '
         Me.label1PODOPRINOS.Location = New System.Drawing.Point(3, 134)
         Me.label1PODOPRINOS.Name = "label1PODOPRINOS"
         Me.label1PODOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1PODOPRINOS.Tag = "labelPODOPRINOS"
         Me.label1PODOPRINOS.Text = "Poziv odobrenja doprinosa:"
-        '
-        'textPODOPRINOS
-        '
         Me.textPODOPRINOS.ContextMenu = Me.contextMenu1
         Me.textPODOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.PODOPRINOS"))
         Me.textPODOPRINOS.Location = New System.Drawing.Point(240, 134)
@@ -256,16 +215,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textPODOPRINOS.TabIndex = 5
         Me.textPODOPRINOS.Tag = "PODOPRINOS"
         '
-        'label1MZDOPRINOS
+        'label1MZDOPRINOS, textMZDOPRINOS
         '
         Me.label1MZDOPRINOS.Location = New System.Drawing.Point(3, 160)
         Me.label1MZDOPRINOS.Name = "label1MZDOPRINOS"
         Me.label1MZDOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1MZDOPRINOS.Tag = "labelMZDOPRINOS"
         Me.label1MZDOPRINOS.Text = "Model zaduženja doprinosa:"
-        '
-        'textMZDOPRINOS
-        '
         Me.textMZDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textMZDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.MZDOPRINOS"))
         Me.textMZDOPRINOS.Location = New System.Drawing.Point(240, 160)
@@ -275,16 +230,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textMZDOPRINOS.TabIndex = 6
         Me.textMZDOPRINOS.Tag = "MZDOPRINOS"
         '
-        'label1PZDOPRINOS
+        'label1PZDOPRINOS, textPZDOPRINOS
         '
         Me.label1PZDOPRINOS.Location = New System.Drawing.Point(3, 186)
         Me.label1PZDOPRINOS.Name = "label1PZDOPRINOS"
         Me.label1PZDOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1PZDOPRINOS.Tag = "labelPZDOPRINOS"
         Me.label1PZDOPRINOS.Text = "Poziv zaduženja doprinosa:"
-        '
-        'textPZDOPRINOS
-        '
         Me.textPZDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textPZDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.PZDOPRINOS"))
         Me.textPZDOPRINOS.Location = New System.Drawing.Point(240, 186)
@@ -294,16 +245,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textPZDOPRINOS.TabIndex = 7
         Me.textPZDOPRINOS.Tag = "PZDOPRINOS"
         '
-        'label1PRIMATELJDOPRINOS1
+        'label1PRIMATELJDOPRINOS1, textPRIMATELJDOPRINOS1
         '
         Me.label1PRIMATELJDOPRINOS1.Location = New System.Drawing.Point(3, 212)
         Me.label1PRIMATELJDOPRINOS1.Name = "label1PRIMATELJDOPRINOS1"
         Me.label1PRIMATELJDOPRINOS1.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRIMATELJDOPRINOS1.Tag = "labelPRIMATELJDOPRINOS1"
         Me.label1PRIMATELJDOPRINOS1.Text = "Primatelj doprinosa:"
-        '
-        'textPRIMATELJDOPRINOS1
-        '
         Me.textPRIMATELJDOPRINOS1.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJDOPRINOS1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.PRIMATELJDOPRINOS1"))
         Me.textPRIMATELJDOPRINOS1.Location = New System.Drawing.Point(240, 212)
@@ -313,16 +260,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textPRIMATELJDOPRINOS1.TabIndex = 8
         Me.textPRIMATELJDOPRINOS1.Tag = "PRIMATELJDOPRINOS1"
         '
-        'label1PRIMATELJDOPRINOS2
+        'label1PRIMATELJDOPRINOS2, textPRIMATELJDOPRINOS2
         '
         Me.label1PRIMATELJDOPRINOS2.Location = New System.Drawing.Point(3, 238)
         Me.label1PRIMATELJDOPRINOS2.Name = "label1PRIMATELJDOPRINOS2"
         Me.label1PRIMATELJDOPRINOS2.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRIMATELJDOPRINOS2.Tag = "labelPRIMATELJDOPRINOS2"
         Me.label1PRIMATELJDOPRINOS2.Text = "Primatelj doprinosa (2):"
-        '
-        'textPRIMATELJDOPRINOS2
-        '
         Me.textPRIMATELJDOPRINOS2.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJDOPRINOS2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.PRIMATELJDOPRINOS2"))
         Me.textPRIMATELJDOPRINOS2.Location = New System.Drawing.Point(240, 238)
@@ -332,16 +275,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textPRIMATELJDOPRINOS2.TabIndex = 9
         Me.textPRIMATELJDOPRINOS2.Tag = "PRIMATELJDOPRINOS2"
         '
-        'label1SIFRAOPISAPLACANJADOPRINOS
+        'label1SIFRAOPISAPLACANJADOPRINOS, textSIFRAOPISAPLACANJADOPRINOS
         '
         Me.label1SIFRAOPISAPLACANJADOPRINOS.Location = New System.Drawing.Point(3, 264)
         Me.label1SIFRAOPISAPLACANJADOPRINOS.Name = "label1SIFRAOPISAPLACANJADOPRINOS"
         Me.label1SIFRAOPISAPLACANJADOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1SIFRAOPISAPLACANJADOPRINOS.Tag = "labelSIFRAOPISAPLACANJADOPRINOS"
         Me.label1SIFRAOPISAPLACANJADOPRINOS.Text = "Šifra opisa plaćanja doprinosa:"
-        '
-        'textSIFRAOPISAPLACANJADOPRINOS
-        '
         Me.textSIFRAOPISAPLACANJADOPRINOS.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISAPLACANJADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.SIFRAOPISAPLACANJADOPRINOS"))
         Me.textSIFRAOPISAPLACANJADOPRINOS.Location = New System.Drawing.Point(240, 264)
@@ -351,16 +290,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textSIFRAOPISAPLACANJADOPRINOS.TabIndex = 10
         Me.textSIFRAOPISAPLACANJADOPRINOS.Tag = "SIFRAOPISAPLACANJADOPRINOS"
         '
-        'label1OPISPLACANJADOPRINOS
+        'label1OPISPLACANJADOPRINOS, textOPISPLACANJADOPRINOS
         '
         Me.label1OPISPLACANJADOPRINOS.Location = New System.Drawing.Point(3, 290)
         Me.label1OPISPLACANJADOPRINOS.Name = "label1OPISPLACANJADOPRINOS"
         Me.label1OPISPLACANJADOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1OPISPLACANJADOPRINOS.Tag = "labelOPISPLACANJADOPRINOS"
         Me.label1OPISPLACANJADOPRINOS.Text = "Opis plaćanja doprinosa:"
-        '
-        'textOPISPLACANJADOPRINOS
-        '
         Me.textOPISPLACANJADOPRINOS.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.OPISPLACANJADOPRINOS"))
         Me.textOPISPLACANJADOPRINOS.Location = New System.Drawing.Point(240, 290)
@@ -370,16 +305,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textOPISPLACANJADOPRINOS.TabIndex = 11
         Me.textOPISPLACANJADOPRINOS.Tag = "OPISPLACANJADOPRINOS"
         '
-        'label1VBDIDOPRINOS
+        'label1VBDIDOPRINOS, textVBDIDOPRINOS
         '
         Me.label1VBDIDOPRINOS.Location = New System.Drawing.Point(3, 316)
         Me.label1VBDIDOPRINOS.Name = "label1VBDIDOPRINOS"
         Me.label1VBDIDOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1VBDIDOPRINOS.Tag = "labelVBDIDOPRINOS"
         Me.label1VBDIDOPRINOS.Text = "VBDI za doprinos:"
-        '
-        'textVBDIDOPRINOS
-        '
         Me.textVBDIDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textVBDIDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.VBDIDOPRINOS"))
         Me.textVBDIDOPRINOS.Location = New System.Drawing.Point(240, 316)
@@ -389,16 +320,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textVBDIDOPRINOS.TabIndex = 12
         Me.textVBDIDOPRINOS.Tag = "VBDIDOPRINOS"
         '
-        'label1ZRNDOPRINOS
+        'label1ZRNDOPRINOS, textZRNDOPRINOS
         '
         Me.label1ZRNDOPRINOS.Location = New System.Drawing.Point(3, 342)
         Me.label1ZRNDOPRINOS.Name = "label1ZRNDOPRINOS"
         Me.label1ZRNDOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1ZRNDOPRINOS.Tag = "labelZRNDOPRINOS"
         Me.label1ZRNDOPRINOS.Text = "Žiro račun za doprinos:"
-        '
-        'textZRNDOPRINOS
-        '
         Me.textZRNDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textZRNDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.ZRNDOPRINOS"))
         Me.textZRNDOPRINOS.Location = New System.Drawing.Point(240, 342)
@@ -408,16 +335,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textZRNDOPRINOS.TabIndex = 13
         Me.textZRNDOPRINOS.Tag = "ZRNDOPRINOS"
         '
-        'label1MINDOPRINOS
+        'label1MINDOPRINOS, textMINDOPRINOS
         '
         Me.label1MINDOPRINOS.Location = New System.Drawing.Point(3, 368)
         Me.label1MINDOPRINOS.Name = "label1MINDOPRINOS"
         Me.label1MINDOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1MINDOPRINOS.Tag = "labelMINDOPRINOS"
         Me.label1MINDOPRINOS.Text = "Minimalna osnovica za obračun doprinosa:"
-        '
-        'textMINDOPRINOS
-        '
         Me.textMINDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textMINDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.MINDOPRINOS"))
         Me.textMINDOPRINOS.Location = New System.Drawing.Point(240, 368)
@@ -430,16 +353,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textMINDOPRINOS.TabIndex = 14
         Me.textMINDOPRINOS.Tag = "MINDOPRINOS"
         '
-        'label1MAXDOPRINOS
+        'label1MAXDOPRINOS, textMAXDOPRINOS
         '
         Me.label1MAXDOPRINOS.Location = New System.Drawing.Point(3, 394)
         Me.label1MAXDOPRINOS.Name = "label1MAXDOPRINOS"
         Me.label1MAXDOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1MAXDOPRINOS.Tag = "labelMAXDOPRINOS"
         Me.label1MAXDOPRINOS.Text = "Maksimalna osnovica za obračun doprinosa:"
-        '
-        'textMAXDOPRINOS
-        '
         Me.textMAXDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textMAXDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.MAXDOPRINOS"))
         Me.textMAXDOPRINOS.Location = New System.Drawing.Point(240, 394)
@@ -452,16 +371,12 @@ Partial Class DOPRINOSFormUserControl
         Me.textMAXDOPRINOS.TabIndex = 15
         Me.textMAXDOPRINOS.Tag = "MAXDOPRINOS"
         '
-        'label1VRIJEDIOD
+        'label1VRIJEDIOD, datePickerVRIJEDIOD
         '
         Me.label1VRIJEDIOD.Location = New System.Drawing.Point(3, 420)
         Me.label1VRIJEDIOD.Name = "label1VRIJEDIOD"
         Me.label1VRIJEDIOD.Size = New System.Drawing.Size(230, 20)
-        Me.label1VRIJEDIOD.Tag = "labelVRIJEDIOD"
         Me.label1VRIJEDIOD.Text = "Vrijedi od:"
-        '
-        'datePickerVRIJEDIOD
-        '
         Me.datePickerVRIJEDIOD.ContextMenu = Me.contextMenu1
         Me.datePickerVRIJEDIOD.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.VRIJEDIOD"))
         Me.datePickerVRIJEDIOD.Location = New System.Drawing.Point(240, 420)
@@ -471,16 +386,12 @@ Partial Class DOPRINOSFormUserControl
         Me.datePickerVRIJEDIOD.TabIndex = 16
         Me.datePickerVRIJEDIOD.Tag = "VRIJEDIOD"
         '
-        'label1VRIJEDIDO
+        'label1VRIJEDIDO, datePickerVRIJEDIDO
         '
         Me.label1VRIJEDIDO.Location = New System.Drawing.Point(3, 446)
         Me.label1VRIJEDIDO.Name = "label1VRIJEDIDO"
         Me.label1VRIJEDIDO.Size = New System.Drawing.Size(230, 20)
-        Me.label1VRIJEDIDO.Tag = "labelVRIJEDIDO"
         Me.label1VRIJEDIDO.Text = "Vrijedi do:"
-        '
-        'datePickerVRIJEDIDO
-        '
         Me.datePickerVRIJEDIDO.ContextMenu = Me.contextMenu1
         Me.datePickerVRIJEDIDO.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.VRIJEDIDO"))
         Me.datePickerVRIJEDIDO.Location = New System.Drawing.Point(240, 446)
@@ -563,24 +474,7 @@ Partial Class DOPRINOSFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "DOPRINOSFormUserControl"
         Me.Size = New System.Drawing.Size(760, 480)
-        CType(Me.textIDDOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVDOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIDVRSTADOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textSTOPA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMODOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPODOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMZDOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPZDOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRIMATELJDOPRINOS1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRIMATELJDOPRINOS2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textSIFRAOPISAPLACANJADOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textOPISPLACANJADOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textVBDIDOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textZRNDOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMINDOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMAXDOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.datePickerVRIJEDIOD, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.datePickerVRIJEDIDO, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

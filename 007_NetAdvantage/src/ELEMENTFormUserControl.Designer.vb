@@ -88,31 +88,15 @@ Partial Class ELEMENTFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDELEMENT, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVELEMENT, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIDVRSTAELEMENTA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIDOSNOVAOSIGURANJA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPOSTOTAK, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMOELEMENT, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPOELEMENT, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMZELEMENT, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPZELEMENT, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textSIFRAOPISAPLACANJAELEMENT, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textOPISPLACANJAELEMENT, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.checkPOSTAVLJAMZPZSVIMVIRMANIMA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.checkZBRAJASATEUFONDSATI, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDELEMENT
+        'label1IDELEMENT, textIDELEMENT
         '
         Me.label1IDELEMENT.Location = New System.Drawing.Point(3, 4)
         Me.label1IDELEMENT.Name = "label1IDELEMENT"
         Me.label1IDELEMENT.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDELEMENT.Tag = "labelIDELEMENT"
         Me.label1IDELEMENT.Text = "Šifra elementa:"
-        '
-        'textIDELEMENT
-        '
         Me.textIDELEMENT.ContextMenu = Me.contextMenu1
         Me.textIDELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.IDELEMENT"))
         Me.textIDELEMENT.Location = New System.Drawing.Point(240, 4)
@@ -123,16 +107,12 @@ Partial Class ELEMENTFormUserControl
         Me.textIDELEMENT.TabIndex = 0
         Me.textIDELEMENT.Tag = "IDELEMENT"
         '
-        'label1NAZIVELEMENT
+        'label1NAZIVELEMENT, textNAZIVELEMENT
         '
         Me.label1NAZIVELEMENT.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVELEMENT.Name = "label1NAZIVELEMENT"
         Me.label1NAZIVELEMENT.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVELEMENT.Tag = "labelNAZIVELEMENT"
         Me.label1NAZIVELEMENT.Text = "Naziv elementa:"
-        '
-        'textNAZIVELEMENT
-        '
         Me.textNAZIVELEMENT.ContextMenu = Me.contextMenu1
         Me.textNAZIVELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.NAZIVELEMENT"))
         Me.textNAZIVELEMENT.Location = New System.Drawing.Point(240, 30)
@@ -142,16 +122,12 @@ Partial Class ELEMENTFormUserControl
         Me.textNAZIVELEMENT.TabIndex = 1
         Me.textNAZIVELEMENT.Tag = "NAZIVELEMENT"
         '
-        'label1IDVRSTAELEMENTA
+        'label1IDVRSTAELEMENTA, textIDVRSTAELEMENTA
         '
         Me.label1IDVRSTAELEMENTA.Location = New System.Drawing.Point(3, 56)
         Me.label1IDVRSTAELEMENTA.Name = "label1IDVRSTAELEMENTA"
         Me.label1IDVRSTAELEMENTA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDVRSTAELEMENTA.Tag = "labelIDVRSTAELEMENTA"
         Me.label1IDVRSTAELEMENTA.Text = "Vrsta elementa:"
-        '
-        'textIDVRSTAELEMENTA
-        '
         Me.textIDVRSTAELEMENTA.ContextMenu = Me.contextMenu1
         Me.textIDVRSTAELEMENTA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.IDVRSTAELEMENTA"))
         Me.textIDVRSTAELEMENTA.Location = New System.Drawing.Point(240, 56)
@@ -173,16 +149,12 @@ Partial Class ELEMENTFormUserControl
         Me.textNAZIVVRSTAELEMENT.Size = New System.Drawing.Size(300, 21)
         Me.textNAZIVVRSTAELEMENT.TabStop = False
         '
-        'label1IDOSNOVAOSIGURANJA
+        'label1IDOSNOVAOSIGURANJA, textIDOSNOVAOSIGURANJA
         '
         Me.label1IDOSNOVAOSIGURANJA.Location = New System.Drawing.Point(3, 82)
         Me.label1IDOSNOVAOSIGURANJA.Name = "label1IDOSNOVAOSIGURANJA"
         Me.label1IDOSNOVAOSIGURANJA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDOSNOVAOSIGURANJA.Tag = "labelIDOSNOVAOSIGURANJA"
         Me.label1IDOSNOVAOSIGURANJA.Text = "Osnova osiguranja:"
-        '
-        'textIDOSNOVAOSIGURANJA
-        '
         Me.textIDOSNOVAOSIGURANJA.ContextMenu = Me.contextMenu1
         Me.textIDOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.IDOSNOVAOSIGURANJA"))
         Me.textIDOSNOVAOSIGURANJA.Location = New System.Drawing.Point(240, 82)
@@ -202,16 +174,12 @@ Partial Class ELEMENTFormUserControl
         Me.textNAZIVOSNOVAOSIGURANJA.Size = New System.Drawing.Size(300, 21)
         Me.textNAZIVOSNOVAOSIGURANJA.TabStop = False
         '
-        'label1POSTOTAK
+        'label1POSTOTAK, textPOSTOTAK
         '
         Me.label1POSTOTAK.Location = New System.Drawing.Point(3, 108)
         Me.label1POSTOTAK.Name = "label1POSTOTAK"
         Me.label1POSTOTAK.Size = New System.Drawing.Size(230, 20)
-        Me.label1POSTOTAK.Tag = "labelPOSTOTAK"
         Me.label1POSTOTAK.Text = "Postotak:"
-        '
-        'textPOSTOTAK
-        '
         Me.textPOSTOTAK.ContextMenu = Me.contextMenu1
         Me.textPOSTOTAK.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.POSTOTAK"))
         Me.textPOSTOTAK.Location = New System.Drawing.Point(240, 108)
@@ -224,16 +192,12 @@ Partial Class ELEMENTFormUserControl
         Me.textPOSTOTAK.TabIndex = 4
         Me.textPOSTOTAK.Tag = "POSTOTAK"
         '
-        'label1MOELEMENT
+        'label1MOELEMENT, textMOELEMENT
         '
         Me.label1MOELEMENT.Location = New System.Drawing.Point(3, 134)
         Me.label1MOELEMENT.Name = "label1MOELEMENT"
         Me.label1MOELEMENT.Size = New System.Drawing.Size(230, 20)
-        Me.label1MOELEMENT.Tag = "labelMOELEMENT"
         Me.label1MOELEMENT.Text = "Model odobrenja:"
-        '
-        'textMOELEMENT
-        '
         Me.textMOELEMENT.ContextMenu = Me.contextMenu1
         Me.textMOELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.MOELEMENT"))
         Me.textMOELEMENT.Location = New System.Drawing.Point(240, 134)
@@ -243,16 +207,12 @@ Partial Class ELEMENTFormUserControl
         Me.textMOELEMENT.TabIndex = 5
         Me.textMOELEMENT.Tag = "MOELEMENT"
         '
-        'label1POELEMENT
+        'label1POELEMENT, textPOELEMENT
         '
         Me.label1POELEMENT.Location = New System.Drawing.Point(3, 160)
         Me.label1POELEMENT.Name = "label1POELEMENT"
         Me.label1POELEMENT.Size = New System.Drawing.Size(230, 20)
-        Me.label1POELEMENT.Tag = "labelPOELEMENT"
         Me.label1POELEMENT.Text = "Poziv na broj odobrenja:"
-        '
-        'textPOELEMENT
-        '
         Me.textPOELEMENT.ContextMenu = Me.contextMenu1
         Me.textPOELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.POELEMENT"))
         Me.textPOELEMENT.Location = New System.Drawing.Point(240, 160)
@@ -262,16 +222,12 @@ Partial Class ELEMENTFormUserControl
         Me.textPOELEMENT.TabIndex = 6
         Me.textPOELEMENT.Tag = "POELEMENT"
         '
-        'label1MZELEMENT
+        'label1MZELEMENT, textMZELEMENT
         '
         Me.label1MZELEMENT.Location = New System.Drawing.Point(3, 186)
         Me.label1MZELEMENT.Name = "label1MZELEMENT"
         Me.label1MZELEMENT.Size = New System.Drawing.Size(230, 20)
-        Me.label1MZELEMENT.Tag = "labelMZELEMENT"
         Me.label1MZELEMENT.Text = "Model zaduženja:"
-        '
-        'textMZELEMENT
-        '
         Me.textMZELEMENT.ContextMenu = Me.contextMenu1
         Me.textMZELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.MZELEMENT"))
         Me.textMZELEMENT.Location = New System.Drawing.Point(240, 186)
@@ -281,16 +237,12 @@ Partial Class ELEMENTFormUserControl
         Me.textMZELEMENT.TabIndex = 7
         Me.textMZELEMENT.Tag = "MZELEMENT"
         '
-        'label1PZELEMENT
+        'label1PZELEMENT, textPZELEMENT
         '
         Me.label1PZELEMENT.Location = New System.Drawing.Point(3, 212)
         Me.label1PZELEMENT.Name = "label1PZELEMENT"
         Me.label1PZELEMENT.Size = New System.Drawing.Size(230, 20)
-        Me.label1PZELEMENT.Tag = "labelPZELEMENT"
         Me.label1PZELEMENT.Text = "Poziv na broj zaduženja:"
-        '
-        'textPZELEMENT
-        '
         Me.textPZELEMENT.ContextMenu = Me.contextMenu1
         Me.textPZELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.PZELEMENT"))
         Me.textPZELEMENT.Location = New System.Drawing.Point(240, 212)
@@ -300,16 +252,12 @@ Partial Class ELEMENTFormUserControl
         Me.textPZELEMENT.TabIndex = 8
         Me.textPZELEMENT.Tag = "PZELEMENT"
         '
-        'label1SIFRAOPISAPLACANJAELEMENT
+        'label1SIFRAOPISAPLACANJAELEMENT, textSIFRAOPISAPLACANJAELEMENT
         '
         Me.label1SIFRAOPISAPLACANJAELEMENT.Location = New System.Drawing.Point(3, 238)
         Me.label1SIFRAOPISAPLACANJAELEMENT.Name = "label1SIFRAOPISAPLACANJAELEMENT"
         Me.label1SIFRAOPISAPLACANJAELEMENT.Size = New System.Drawing.Size(230, 20)
-        Me.label1SIFRAOPISAPLACANJAELEMENT.Tag = "labelSIFRAOPISAPLACANJAELEMENT"
         Me.label1SIFRAOPISAPLACANJAELEMENT.Text = "Šifra opisa plaćanja:"
-        '
-        'textSIFRAOPISAPLACANJAELEMENT
-        '
         Me.textSIFRAOPISAPLACANJAELEMENT.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISAPLACANJAELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.SIFRAOPISAPLACANJAELEMENT"))
         Me.textSIFRAOPISAPLACANJAELEMENT.Location = New System.Drawing.Point(240, 238)
@@ -319,16 +267,12 @@ Partial Class ELEMENTFormUserControl
         Me.textSIFRAOPISAPLACANJAELEMENT.TabIndex = 9
         Me.textSIFRAOPISAPLACANJAELEMENT.Tag = "SIFRAOPISAPLACANJAELEMENT"
         '
-        'label1OPISPLACANJAELEMENT
+        'label1OPISPLACANJAELEMENT, textOPISPLACANJAELEMENT
         '
         Me.label1OPISPLACANJAELEMENT.Location = New System.Drawing.Point(3, 264)
         Me.label1OPISPLACANJAELEMENT.Name = "label1OPISPLACANJAELEMENT"
         Me.label1OPISPLACANJAELEMENT.Size = New System.Drawing.Size(230, 20)
-        Me.label1OPISPLACANJAELEMENT.Tag = "labelOPISPLACANJAELEMENT"
         Me.label1OPISPLACANJAELEMENT.Text = "Opis plaćanja:"
-        '
-        'textOPISPLACANJAELEMENT
-        '
         Me.textOPISPLACANJAELEMENT.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJAELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.OPISPLACANJAELEMENT"))
         Me.textOPISPLACANJAELEMENT.Location = New System.Drawing.Point(240, 264)
@@ -338,16 +282,12 @@ Partial Class ELEMENTFormUserControl
         Me.textOPISPLACANJAELEMENT.TabIndex = 10
         Me.textOPISPLACANJAELEMENT.Tag = "OPISPLACANJAELEMENT"
         '
-        'label1POSTAVLJAMZPZSVIMVIRMANIMA
+        'label1POSTAVLJAMZPZSVIMVIRMANIMA, checkPOSTAVLJAMZPZSVIMVIRMANIMA
         '
         Me.label1POSTAVLJAMZPZSVIMVIRMANIMA.Location = New System.Drawing.Point(3, 290)
         Me.label1POSTAVLJAMZPZSVIMVIRMANIMA.Name = "label1POSTAVLJAMZPZSVIMVIRMANIMA"
         Me.label1POSTAVLJAMZPZSVIMVIRMANIMA.Size = New System.Drawing.Size(230, 20)
-        Me.label1POSTAVLJAMZPZSVIMVIRMANIMA.Tag = "labelPOSTAVLJAMZPZSVIMVIRMANIMA"
         Me.label1POSTAVLJAMZPZSVIMVIRMANIMA.Text = "Model i poziv zaduženja na sve virmane:"
-        '
-        'checkPOSTAVLJAMZPZSVIMVIRMANIMA
-        '
         Me.checkPOSTAVLJAMZPZSVIMVIRMANIMA.ContextMenu = Me.contextMenu1
         Me.checkPOSTAVLJAMZPZSVIMVIRMANIMA.DataBindings.Add(New System.Windows.Forms.Binding("CheckedValue", Me.dsELEMENTDataSet1, "ELEMENT.POSTAVLJAMZPZSVIMVIRMANIMA"))
         Me.checkPOSTAVLJAMZPZSVIMVIRMANIMA.Location = New System.Drawing.Point(240, 290)
@@ -356,16 +296,12 @@ Partial Class ELEMENTFormUserControl
         Me.checkPOSTAVLJAMZPZSVIMVIRMANIMA.TabIndex = 11
         Me.checkPOSTAVLJAMZPZSVIMVIRMANIMA.Tag = "POSTAVLJAMZPZSVIMVIRMANIMA"
         '
-        'label1ZBRAJASATEUFONDSATI
+        'label1ZBRAJASATEUFONDSATI, checkZBRAJASATEUFONDSATI
         '
         Me.label1ZBRAJASATEUFONDSATI.Location = New System.Drawing.Point(3, 316)
         Me.label1ZBRAJASATEUFONDSATI.Name = "label1ZBRAJASATEUFONDSATI"
         Me.label1ZBRAJASATEUFONDSATI.Size = New System.Drawing.Size(230, 20)
-        Me.label1ZBRAJASATEUFONDSATI.Tag = "labelZBRAJASATEUFONDSATI"
         Me.label1ZBRAJASATEUFONDSATI.Text = "Zbraja sate u fond sati:"
-        '
-        'checkZBRAJASATEUFONDSATI
-        '
         Me.checkZBRAJASATEUFONDSATI.ContextMenu = Me.contextMenu1
         Me.checkZBRAJASATEUFONDSATI.DataBindings.Add(New System.Windows.Forms.Binding("CheckedValue", Me.dsELEMENTDataSet1, "ELEMENT.ZBRAJASATEUFONDSATI"))
         Me.checkZBRAJASATEUFONDSATI.Location = New System.Drawing.Point(240, 316)
@@ -438,19 +374,7 @@ Partial Class ELEMENTFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "ELEMENTFormUserControl"
         Me.Size = New System.Drawing.Size(760, 350)
-        CType(Me.textIDELEMENT, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVELEMENT, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIDVRSTAELEMENTA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIDOSNOVAOSIGURANJA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPOSTOTAK, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMOELEMENT, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPOELEMENT, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMZELEMENT, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPZELEMENT, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textSIFRAOPISAPLACANJAELEMENT, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textOPISPLACANJAELEMENT, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.checkPOSTAVLJAMZPZSVIMVIRMANIMA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.checkZBRAJASATEUFONDSATI, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -44,21 +44,15 @@ Partial Class GRUPEOLAKSICAFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDGRUPEOLAKSICA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVGRUPEOLAKSICA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMAXIMALNIIZNOSGRUPE, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDGRUPEOLAKSICA
+        'label1IDGRUPEOLAKSICA, textIDGRUPEOLAKSICA
         '
         Me.label1IDGRUPEOLAKSICA.Location = New System.Drawing.Point(3, 4)
         Me.label1IDGRUPEOLAKSICA.Name = "label1IDGRUPEOLAKSICA"
         Me.label1IDGRUPEOLAKSICA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDGRUPEOLAKSICA.Tag = "labelIDGRUPEOLAKSICA"
         Me.label1IDGRUPEOLAKSICA.Text = "Šifra grupe olakšica:"
-        '
-        'textIDGRUPEOLAKSICA
-        '
         Me.textIDGRUPEOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textIDGRUPEOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsGRUPEOLAKSICADataSet1, "GRUPEOLAKSICA.IDGRUPEOLAKSICA"))
         Me.textIDGRUPEOLAKSICA.Location = New System.Drawing.Point(240, 4)
@@ -69,16 +63,12 @@ Partial Class GRUPEOLAKSICAFormUserControl
         Me.textIDGRUPEOLAKSICA.TabIndex = 0
         Me.textIDGRUPEOLAKSICA.Tag = "IDGRUPEOLAKSICA"
         '
-        'label1NAZIVGRUPEOLAKSICA
+        'label1NAZIVGRUPEOLAKSICA, textNAZIVGRUPEOLAKSICA
         '
         Me.label1NAZIVGRUPEOLAKSICA.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVGRUPEOLAKSICA.Name = "label1NAZIVGRUPEOLAKSICA"
         Me.label1NAZIVGRUPEOLAKSICA.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVGRUPEOLAKSICA.Tag = "labelNAZIVGRUPEOLAKSICA"
         Me.label1NAZIVGRUPEOLAKSICA.Text = "Naziv grupe olakšica:"
-        '
-        'textNAZIVGRUPEOLAKSICA
-        '
         Me.textNAZIVGRUPEOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textNAZIVGRUPEOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsGRUPEOLAKSICADataSet1, "GRUPEOLAKSICA.NAZIVGRUPEOLAKSICA"))
         Me.textNAZIVGRUPEOLAKSICA.Location = New System.Drawing.Point(240, 30)
@@ -88,16 +78,12 @@ Partial Class GRUPEOLAKSICAFormUserControl
         Me.textNAZIVGRUPEOLAKSICA.TabIndex = 1
         Me.textNAZIVGRUPEOLAKSICA.Tag = "NAZIVGRUPEOLAKSICA"
         '
-        'label1MAXIMALNIIZNOSGRUPE
+        'label1MAXIMALNIIZNOSGRUPE, textMAXIMALNIIZNOSGRUPE
         '
         Me.label1MAXIMALNIIZNOSGRUPE.Location = New System.Drawing.Point(3, 56)
         Me.label1MAXIMALNIIZNOSGRUPE.Name = "label1MAXIMALNIIZNOSGRUPE"
         Me.label1MAXIMALNIIZNOSGRUPE.Size = New System.Drawing.Size(230, 20)
-        Me.label1MAXIMALNIIZNOSGRUPE.Tag = "labelMAXIMALNIIZNOSGRUPE"
         Me.label1MAXIMALNIIZNOSGRUPE.Text = "Maksimalni iznos grupe:"
-        '
-        'textMAXIMALNIIZNOSGRUPE
-        '
         Me.textMAXIMALNIIZNOSGRUPE.ContextMenu = Me.contextMenu1
         Me.textMAXIMALNIIZNOSGRUPE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsGRUPEOLAKSICADataSet1, "GRUPEOLAKSICA.MAXIMALNIIZNOSGRUPE"))
         Me.textMAXIMALNIIZNOSGRUPE.Location = New System.Drawing.Point(240, 56)
@@ -152,9 +138,7 @@ Partial Class GRUPEOLAKSICAFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "GRUPEOLAKSICAFormUserControl"
         Me.Size = New System.Drawing.Size(700, 90)
-        CType(Me.textIDGRUPEOLAKSICA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVGRUPEOLAKSICA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMAXIMALNIIZNOSGRUPE, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -113,8 +113,15 @@ Public Class GenericFormClass
         Next
     End Sub
 
-    ''' <summary>Sets a column of the row being edited; an empty text sets it to empty (DBNull).</summary>
+    ''' <summary>
+    ''' Sets a column of the row being edited (an empty text sets it to empty, DBNull) and shows the
+    ''' value in the editors and labels of that column.
+    ''' </summary>
     Public Sub SetValue(ByVal columnName As String, ByVal vrijednost As String)
+        For Each c As Control In SveKontrole(m_Controls)
+            Dim col As DataColumn = StupacKontrole(c)
+            If col IsNot Nothing AndAlso String.Equals(col.ColumnName, columnName, StringComparison.OrdinalIgnoreCase) Then c.Text = vrijednost
+        Next
         Dim red As DataRow = TekuciRed()
         If red Is Nothing Then Exit Sub
         If vrijednost = "" AndAlso Tablica.Columns(columnName).DataType IsNot GetType(String) Then

@@ -120,40 +120,15 @@ Partial Class KORISNIKFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDKORISNIK, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKORISNIK1NAZIV, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKORISNIK1ADRESA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKORISNIK1MJESTO, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKORISNIK1VBDI, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKORISNIK1ZIRO, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKORISNIK2NAZIV, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKORISNIK2ADRESA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKORISNIK2MJESTO, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKORISNIK2VBDI, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKORISNIK2ZIRO, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMBKORISNIK, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMBKORISNIKJEDINICA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textJMBGKORISNIK, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textOIBKORISNIK, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKONTAKTOSOBA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKONTAKTTELEFON, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textKONTAKTFAX, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textEMAIL, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNADLEZNAPU, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.checkSTAZUKOEFICIJENTU, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textRKP, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDKORISNIK
+        'label1IDKORISNIK, textIDKORISNIK
         '
         Me.label1IDKORISNIK.Location = New System.Drawing.Point(3, 4)
         Me.label1IDKORISNIK.Name = "label1IDKORISNIK"
         Me.label1IDKORISNIK.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDKORISNIK.Tag = "labelIDKORISNIK"
         Me.label1IDKORISNIK.Text = "Šifra korisnika:"
-        '
-        'textIDKORISNIK
-        '
         Me.textIDKORISNIK.ContextMenu = Me.contextMenu1
         Me.textIDKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.IDKORISNIK"))
         Me.textIDKORISNIK.Location = New System.Drawing.Point(240, 4)
@@ -164,16 +139,12 @@ Partial Class KORISNIKFormUserControl
         Me.textIDKORISNIK.TabIndex = 0
         Me.textIDKORISNIK.Tag = "IDKORISNIK"
         '
-        'label1KORISNIK1NAZIV
+        'label1KORISNIK1NAZIV, textKORISNIK1NAZIV
         '
         Me.label1KORISNIK1NAZIV.Location = New System.Drawing.Point(3, 30)
         Me.label1KORISNIK1NAZIV.Name = "label1KORISNIK1NAZIV"
         Me.label1KORISNIK1NAZIV.Size = New System.Drawing.Size(230, 20)
-        Me.label1KORISNIK1NAZIV.Tag = "labelKORISNIK1NAZIV"
         Me.label1KORISNIK1NAZIV.Text = "Naziv (korisnik):"
-        '
-        'textKORISNIK1NAZIV
-        '
         Me.textKORISNIK1NAZIV.ContextMenu = Me.contextMenu1
         Me.textKORISNIK1NAZIV.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1NAZIV"))
         Me.textKORISNIK1NAZIV.Location = New System.Drawing.Point(240, 30)
@@ -183,16 +154,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKORISNIK1NAZIV.TabIndex = 1
         Me.textKORISNIK1NAZIV.Tag = "KORISNIK1NAZIV"
         '
-        'label1KORISNIK1ADRESA
+        'label1KORISNIK1ADRESA, textKORISNIK1ADRESA
         '
         Me.label1KORISNIK1ADRESA.Location = New System.Drawing.Point(3, 56)
         Me.label1KORISNIK1ADRESA.Name = "label1KORISNIK1ADRESA"
         Me.label1KORISNIK1ADRESA.Size = New System.Drawing.Size(230, 20)
-        Me.label1KORISNIK1ADRESA.Tag = "labelKORISNIK1ADRESA"
         Me.label1KORISNIK1ADRESA.Text = "Ulica i broj (korisnik):"
-        '
-        'textKORISNIK1ADRESA
-        '
         Me.textKORISNIK1ADRESA.ContextMenu = Me.contextMenu1
         Me.textKORISNIK1ADRESA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1ADRESA"))
         Me.textKORISNIK1ADRESA.Location = New System.Drawing.Point(240, 56)
@@ -202,16 +169,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKORISNIK1ADRESA.TabIndex = 2
         Me.textKORISNIK1ADRESA.Tag = "KORISNIK1ADRESA"
         '
-        'label1KORISNIK1MJESTO
+        'label1KORISNIK1MJESTO, textKORISNIK1MJESTO
         '
         Me.label1KORISNIK1MJESTO.Location = New System.Drawing.Point(3, 82)
         Me.label1KORISNIK1MJESTO.Name = "label1KORISNIK1MJESTO"
         Me.label1KORISNIK1MJESTO.Size = New System.Drawing.Size(230, 20)
-        Me.label1KORISNIK1MJESTO.Tag = "labelKORISNIK1MJESTO"
         Me.label1KORISNIK1MJESTO.Text = "Mjesto (korisnik):"
-        '
-        'textKORISNIK1MJESTO
-        '
         Me.textKORISNIK1MJESTO.ContextMenu = Me.contextMenu1
         Me.textKORISNIK1MJESTO.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1MJESTO"))
         Me.textKORISNIK1MJESTO.Location = New System.Drawing.Point(240, 82)
@@ -221,16 +184,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKORISNIK1MJESTO.TabIndex = 3
         Me.textKORISNIK1MJESTO.Tag = "KORISNIK1MJESTO"
         '
-        'label1KORISNIK1VBDI
+        'label1KORISNIK1VBDI, textKORISNIK1VBDI
         '
         Me.label1KORISNIK1VBDI.Location = New System.Drawing.Point(3, 108)
         Me.label1KORISNIK1VBDI.Name = "label1KORISNIK1VBDI"
         Me.label1KORISNIK1VBDI.Size = New System.Drawing.Size(230, 20)
-        Me.label1KORISNIK1VBDI.Tag = "labelKORISNIK1VBDI"
         Me.label1KORISNIK1VBDI.Text = "VBDI žiro računa korisnika:"
-        '
-        'textKORISNIK1VBDI
-        '
         Me.textKORISNIK1VBDI.ContextMenu = Me.contextMenu1
         Me.textKORISNIK1VBDI.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1VBDI"))
         Me.textKORISNIK1VBDI.Location = New System.Drawing.Point(240, 108)
@@ -240,16 +199,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKORISNIK1VBDI.TabIndex = 4
         Me.textKORISNIK1VBDI.Tag = "KORISNIK1VBDI"
         '
-        'label1KORISNIK1ZIRO
+        'label1KORISNIK1ZIRO, textKORISNIK1ZIRO
         '
         Me.label1KORISNIK1ZIRO.Location = New System.Drawing.Point(3, 134)
         Me.label1KORISNIK1ZIRO.Name = "label1KORISNIK1ZIRO"
         Me.label1KORISNIK1ZIRO.Size = New System.Drawing.Size(230, 20)
-        Me.label1KORISNIK1ZIRO.Tag = "labelKORISNIK1ZIRO"
         Me.label1KORISNIK1ZIRO.Text = "Broj žiro računa korisnika:"
-        '
-        'textKORISNIK1ZIRO
-        '
         Me.textKORISNIK1ZIRO.ContextMenu = Me.contextMenu1
         Me.textKORISNIK1ZIRO.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1ZIRO"))
         Me.textKORISNIK1ZIRO.Location = New System.Drawing.Point(240, 134)
@@ -259,16 +214,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKORISNIK1ZIRO.TabIndex = 5
         Me.textKORISNIK1ZIRO.Tag = "KORISNIK1ZIRO"
         '
-        'label1KORISNIK2NAZIV
+        'label1KORISNIK2NAZIV, textKORISNIK2NAZIV
         '
         Me.label1KORISNIK2NAZIV.Location = New System.Drawing.Point(3, 160)
         Me.label1KORISNIK2NAZIV.Name = "label1KORISNIK2NAZIV"
         Me.label1KORISNIK2NAZIV.Size = New System.Drawing.Size(230, 20)
-        Me.label1KORISNIK2NAZIV.Tag = "labelKORISNIK2NAZIV"
         Me.label1KORISNIK2NAZIV.Text = "Naziv (riznica):"
-        '
-        'textKORISNIK2NAZIV
-        '
         Me.textKORISNIK2NAZIV.ContextMenu = Me.contextMenu1
         Me.textKORISNIK2NAZIV.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2NAZIV"))
         Me.textKORISNIK2NAZIV.Location = New System.Drawing.Point(240, 160)
@@ -278,16 +229,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKORISNIK2NAZIV.TabIndex = 6
         Me.textKORISNIK2NAZIV.Tag = "KORISNIK2NAZIV"
         '
-        'label1KORISNIK2ADRESA
+        'label1KORISNIK2ADRESA, textKORISNIK2ADRESA
         '
         Me.label1KORISNIK2ADRESA.Location = New System.Drawing.Point(3, 186)
         Me.label1KORISNIK2ADRESA.Name = "label1KORISNIK2ADRESA"
         Me.label1KORISNIK2ADRESA.Size = New System.Drawing.Size(230, 20)
-        Me.label1KORISNIK2ADRESA.Tag = "labelKORISNIK2ADRESA"
         Me.label1KORISNIK2ADRESA.Text = "Ulica i broj (riznica):"
-        '
-        'textKORISNIK2ADRESA
-        '
         Me.textKORISNIK2ADRESA.ContextMenu = Me.contextMenu1
         Me.textKORISNIK2ADRESA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2ADRESA"))
         Me.textKORISNIK2ADRESA.Location = New System.Drawing.Point(240, 186)
@@ -297,16 +244,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKORISNIK2ADRESA.TabIndex = 7
         Me.textKORISNIK2ADRESA.Tag = "KORISNIK2ADRESA"
         '
-        'label1KORISNIK2MJESTO
+        'label1KORISNIK2MJESTO, textKORISNIK2MJESTO
         '
         Me.label1KORISNIK2MJESTO.Location = New System.Drawing.Point(3, 212)
         Me.label1KORISNIK2MJESTO.Name = "label1KORISNIK2MJESTO"
         Me.label1KORISNIK2MJESTO.Size = New System.Drawing.Size(230, 20)
-        Me.label1KORISNIK2MJESTO.Tag = "labelKORISNIK2MJESTO"
         Me.label1KORISNIK2MJESTO.Text = "Mjesto (riznica):"
-        '
-        'textKORISNIK2MJESTO
-        '
         Me.textKORISNIK2MJESTO.ContextMenu = Me.contextMenu1
         Me.textKORISNIK2MJESTO.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2MJESTO"))
         Me.textKORISNIK2MJESTO.Location = New System.Drawing.Point(240, 212)
@@ -316,16 +259,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKORISNIK2MJESTO.TabIndex = 8
         Me.textKORISNIK2MJESTO.Tag = "KORISNIK2MJESTO"
         '
-        'label1KORISNIK2VBDI
+        'label1KORISNIK2VBDI, textKORISNIK2VBDI
         '
         Me.label1KORISNIK2VBDI.Location = New System.Drawing.Point(3, 238)
         Me.label1KORISNIK2VBDI.Name = "label1KORISNIK2VBDI"
         Me.label1KORISNIK2VBDI.Size = New System.Drawing.Size(230, 20)
-        Me.label1KORISNIK2VBDI.Tag = "labelKORISNIK2VBDI"
         Me.label1KORISNIK2VBDI.Text = "VBDI žiro računa riznice:"
-        '
-        'textKORISNIK2VBDI
-        '
         Me.textKORISNIK2VBDI.ContextMenu = Me.contextMenu1
         Me.textKORISNIK2VBDI.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2VBDI"))
         Me.textKORISNIK2VBDI.Location = New System.Drawing.Point(240, 238)
@@ -335,16 +274,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKORISNIK2VBDI.TabIndex = 9
         Me.textKORISNIK2VBDI.Tag = "KORISNIK2VBDI"
         '
-        'label1KORISNIK2ZIRO
+        'label1KORISNIK2ZIRO, textKORISNIK2ZIRO
         '
         Me.label1KORISNIK2ZIRO.Location = New System.Drawing.Point(3, 264)
         Me.label1KORISNIK2ZIRO.Name = "label1KORISNIK2ZIRO"
         Me.label1KORISNIK2ZIRO.Size = New System.Drawing.Size(230, 20)
-        Me.label1KORISNIK2ZIRO.Tag = "labelKORISNIK2ZIRO"
         Me.label1KORISNIK2ZIRO.Text = "Broj žiro računa riznice:"
-        '
-        'textKORISNIK2ZIRO
-        '
         Me.textKORISNIK2ZIRO.ContextMenu = Me.contextMenu1
         Me.textKORISNIK2ZIRO.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2ZIRO"))
         Me.textKORISNIK2ZIRO.Location = New System.Drawing.Point(240, 264)
@@ -354,16 +289,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKORISNIK2ZIRO.TabIndex = 10
         Me.textKORISNIK2ZIRO.Tag = "KORISNIK2ZIRO"
         '
-        'label1MBKORISNIK
+        'label1MBKORISNIK, textMBKORISNIK
         '
         Me.label1MBKORISNIK.Location = New System.Drawing.Point(3, 290)
         Me.label1MBKORISNIK.Name = "label1MBKORISNIK"
         Me.label1MBKORISNIK.Size = New System.Drawing.Size(230, 20)
-        Me.label1MBKORISNIK.Tag = "labelMBKORISNIK"
         Me.label1MBKORISNIK.Text = "Matični broj korisnika:"
-        '
-        'textMBKORISNIK
-        '
         Me.textMBKORISNIK.ContextMenu = Me.contextMenu1
         Me.textMBKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.MBKORISNIK"))
         Me.textMBKORISNIK.Location = New System.Drawing.Point(240, 290)
@@ -373,16 +304,12 @@ Partial Class KORISNIKFormUserControl
         Me.textMBKORISNIK.TabIndex = 11
         Me.textMBKORISNIK.Tag = "MBKORISNIK"
         '
-        'label1MBKORISNIKJEDINICA
+        'label1MBKORISNIKJEDINICA, textMBKORISNIKJEDINICA
         '
         Me.label1MBKORISNIKJEDINICA.Location = New System.Drawing.Point(3, 316)
         Me.label1MBKORISNIKJEDINICA.Name = "label1MBKORISNIKJEDINICA"
         Me.label1MBKORISNIKJEDINICA.Size = New System.Drawing.Size(230, 20)
-        Me.label1MBKORISNIKJEDINICA.Tag = "labelMBKORISNIKJEDINICA"
         Me.label1MBKORISNIKJEDINICA.Text = "Jedinica korisnika:"
-        '
-        'textMBKORISNIKJEDINICA
-        '
         Me.textMBKORISNIKJEDINICA.ContextMenu = Me.contextMenu1
         Me.textMBKORISNIKJEDINICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.MBKORISNIKJEDINICA"))
         Me.textMBKORISNIKJEDINICA.Location = New System.Drawing.Point(240, 316)
@@ -392,16 +319,12 @@ Partial Class KORISNIKFormUserControl
         Me.textMBKORISNIKJEDINICA.TabIndex = 12
         Me.textMBKORISNIKJEDINICA.Tag = "MBKORISNIKJEDINICA"
         '
-        'label1JMBGKORISNIK
+        'label1JMBGKORISNIK, textJMBGKORISNIK
         '
         Me.label1JMBGKORISNIK.Location = New System.Drawing.Point(3, 342)
         Me.label1JMBGKORISNIK.Name = "label1JMBGKORISNIK"
         Me.label1JMBGKORISNIK.Size = New System.Drawing.Size(230, 20)
-        Me.label1JMBGKORISNIK.Tag = "labelJMBGKORISNIK"
         Me.label1JMBGKORISNIK.Text = "JMBG korisnika:"
-        '
-        'textJMBGKORISNIK
-        '
         Me.textJMBGKORISNIK.ContextMenu = Me.contextMenu1
         Me.textJMBGKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.JMBGKORISNIK"))
         Me.textJMBGKORISNIK.Location = New System.Drawing.Point(240, 342)
@@ -411,16 +334,12 @@ Partial Class KORISNIKFormUserControl
         Me.textJMBGKORISNIK.TabIndex = 13
         Me.textJMBGKORISNIK.Tag = "JMBGKORISNIK"
         '
-        'label1OIBKORISNIK
+        'label1OIBKORISNIK, textOIBKORISNIK
         '
         Me.label1OIBKORISNIK.Location = New System.Drawing.Point(3, 368)
         Me.label1OIBKORISNIK.Name = "label1OIBKORISNIK"
         Me.label1OIBKORISNIK.Size = New System.Drawing.Size(230, 20)
-        Me.label1OIBKORISNIK.Tag = "labelOIBKORISNIK"
         Me.label1OIBKORISNIK.Text = "OIB korisnika:"
-        '
-        'textOIBKORISNIK
-        '
         Me.textOIBKORISNIK.ContextMenu = Me.contextMenu1
         Me.textOIBKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.OIBKORISNIK"))
         Me.textOIBKORISNIK.Location = New System.Drawing.Point(240, 368)
@@ -430,16 +349,12 @@ Partial Class KORISNIKFormUserControl
         Me.textOIBKORISNIK.TabIndex = 14
         Me.textOIBKORISNIK.Tag = "OIBKORISNIK"
         '
-        'label1KONTAKTOSOBA
+        'label1KONTAKTOSOBA, textKONTAKTOSOBA
         '
         Me.label1KONTAKTOSOBA.Location = New System.Drawing.Point(3, 394)
         Me.label1KONTAKTOSOBA.Name = "label1KONTAKTOSOBA"
         Me.label1KONTAKTOSOBA.Size = New System.Drawing.Size(230, 20)
-        Me.label1KONTAKTOSOBA.Tag = "labelKONTAKTOSOBA"
         Me.label1KONTAKTOSOBA.Text = "Kontakt osoba:"
-        '
-        'textKONTAKTOSOBA
-        '
         Me.textKONTAKTOSOBA.ContextMenu = Me.contextMenu1
         Me.textKONTAKTOSOBA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KONTAKTOSOBA"))
         Me.textKONTAKTOSOBA.Location = New System.Drawing.Point(240, 394)
@@ -449,16 +364,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKONTAKTOSOBA.TabIndex = 15
         Me.textKONTAKTOSOBA.Tag = "KONTAKTOSOBA"
         '
-        'label1KONTAKTTELEFON
+        'label1KONTAKTTELEFON, textKONTAKTTELEFON
         '
         Me.label1KONTAKTTELEFON.Location = New System.Drawing.Point(3, 420)
         Me.label1KONTAKTTELEFON.Name = "label1KONTAKTTELEFON"
         Me.label1KONTAKTTELEFON.Size = New System.Drawing.Size(230, 20)
-        Me.label1KONTAKTTELEFON.Tag = "labelKONTAKTTELEFON"
         Me.label1KONTAKTTELEFON.Text = "Kontakt telefon:"
-        '
-        'textKONTAKTTELEFON
-        '
         Me.textKONTAKTTELEFON.ContextMenu = Me.contextMenu1
         Me.textKONTAKTTELEFON.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KONTAKTTELEFON"))
         Me.textKONTAKTTELEFON.Location = New System.Drawing.Point(240, 420)
@@ -468,16 +379,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKONTAKTTELEFON.TabIndex = 16
         Me.textKONTAKTTELEFON.Tag = "KONTAKTTELEFON"
         '
-        'label1KONTAKTFAX
+        'label1KONTAKTFAX, textKONTAKTFAX
         '
         Me.label1KONTAKTFAX.Location = New System.Drawing.Point(3, 446)
         Me.label1KONTAKTFAX.Name = "label1KONTAKTFAX"
         Me.label1KONTAKTFAX.Size = New System.Drawing.Size(230, 20)
-        Me.label1KONTAKTFAX.Tag = "labelKONTAKTFAX"
         Me.label1KONTAKTFAX.Text = "Kontakt fax:"
-        '
-        'textKONTAKTFAX
-        '
         Me.textKONTAKTFAX.ContextMenu = Me.contextMenu1
         Me.textKONTAKTFAX.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KONTAKTFAX"))
         Me.textKONTAKTFAX.Location = New System.Drawing.Point(240, 446)
@@ -487,16 +394,12 @@ Partial Class KORISNIKFormUserControl
         Me.textKONTAKTFAX.TabIndex = 17
         Me.textKONTAKTFAX.Tag = "KONTAKTFAX"
         '
-        'label1EMAIL
+        'label1EMAIL, textEMAIL
         '
         Me.label1EMAIL.Location = New System.Drawing.Point(3, 472)
         Me.label1EMAIL.Name = "label1EMAIL"
         Me.label1EMAIL.Size = New System.Drawing.Size(230, 20)
-        Me.label1EMAIL.Tag = "labelEMAIL"
         Me.label1EMAIL.Text = "E-mail:"
-        '
-        'textEMAIL
-        '
         Me.textEMAIL.ContextMenu = Me.contextMenu1
         Me.textEMAIL.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.EMAIL"))
         Me.textEMAIL.Location = New System.Drawing.Point(240, 472)
@@ -506,16 +409,12 @@ Partial Class KORISNIKFormUserControl
         Me.textEMAIL.TabIndex = 18
         Me.textEMAIL.Tag = "EMAIL"
         '
-        'label1NADLEZNAPU
+        'label1NADLEZNAPU, textNADLEZNAPU
         '
         Me.label1NADLEZNAPU.Location = New System.Drawing.Point(3, 498)
         Me.label1NADLEZNAPU.Name = "label1NADLEZNAPU"
         Me.label1NADLEZNAPU.Size = New System.Drawing.Size(230, 20)
-        Me.label1NADLEZNAPU.Tag = "labelNADLEZNAPU"
         Me.label1NADLEZNAPU.Text = "Nadležna ispostava porezne uprave:"
-        '
-        'textNADLEZNAPU
-        '
         Me.textNADLEZNAPU.ContextMenu = Me.contextMenu1
         Me.textNADLEZNAPU.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.NADLEZNAPU"))
         Me.textNADLEZNAPU.Location = New System.Drawing.Point(240, 498)
@@ -525,16 +424,12 @@ Partial Class KORISNIKFormUserControl
         Me.textNADLEZNAPU.TabIndex = 19
         Me.textNADLEZNAPU.Tag = "NADLEZNAPU"
         '
-        'label1STAZUKOEFICIJENTU
+        'label1STAZUKOEFICIJENTU, checkSTAZUKOEFICIJENTU
         '
         Me.label1STAZUKOEFICIJENTU.Location = New System.Drawing.Point(3, 524)
         Me.label1STAZUKOEFICIJENTU.Name = "label1STAZUKOEFICIJENTU"
         Me.label1STAZUKOEFICIJENTU.Size = New System.Drawing.Size(230, 20)
-        Me.label1STAZUKOEFICIJENTU.Tag = "labelSTAZUKOEFICIJENTU"
         Me.label1STAZUKOEFICIJENTU.Text = "Staž sadržan u koeficijentu:"
-        '
-        'checkSTAZUKOEFICIJENTU
-        '
         Me.checkSTAZUKOEFICIJENTU.ContextMenu = Me.contextMenu1
         Me.checkSTAZUKOEFICIJENTU.DataBindings.Add(New System.Windows.Forms.Binding("CheckedValue", Me.dsKORISNIKDataSet1, "KORISNIK.STAZUKOEFICIJENTU"))
         Me.checkSTAZUKOEFICIJENTU.Location = New System.Drawing.Point(240, 524)
@@ -543,16 +438,12 @@ Partial Class KORISNIKFormUserControl
         Me.checkSTAZUKOEFICIJENTU.TabIndex = 20
         Me.checkSTAZUKOEFICIJENTU.Tag = "STAZUKOEFICIJENTU"
         '
-        'label1RKP
+        'label1RKP, textRKP
         '
         Me.label1RKP.Location = New System.Drawing.Point(3, 550)
         Me.label1RKP.Name = "label1RKP"
         Me.label1RKP.Size = New System.Drawing.Size(230, 20)
-        Me.label1RKP.Tag = "labelRKP"
         Me.label1RKP.Text = "RKP:"
-        '
-        'textRKP
-        '
         Me.textRKP.ContextMenu = Me.contextMenu1
         Me.textRKP.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.RKP"))
         Me.textRKP.Location = New System.Drawing.Point(240, 550)
@@ -644,28 +535,7 @@ Partial Class KORISNIKFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "KORISNIKFormUserControl"
         Me.Size = New System.Drawing.Size(700, 584)
-        CType(Me.textIDKORISNIK, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKORISNIK1NAZIV, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKORISNIK1ADRESA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKORISNIK1MJESTO, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKORISNIK1VBDI, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKORISNIK1ZIRO, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKORISNIK2NAZIV, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKORISNIK2ADRESA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKORISNIK2MJESTO, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKORISNIK2VBDI, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKORISNIK2ZIRO, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMBKORISNIK, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMBKORISNIKJEDINICA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textJMBGKORISNIK, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textOIBKORISNIK, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKONTAKTOSOBA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKONTAKTTELEFON, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textKONTAKTFAX, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textEMAIL, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNADLEZNAPU, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.checkSTAZUKOEFICIJENTU, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textRKP, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -92,32 +92,15 @@ Partial Class OBUSTAVAFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDOBUSTAVA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVOBUSTAVA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textVRSTAOBUSTAVE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMOOBUSTAVA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPOOBUSTAVA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMZOBUSTAVA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPZOBUSTAVA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textVBDIOBUSTAVA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textZRNOBUSTAVA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRIMATELJOBUSTAVA1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRIMATELJOBUSTAVA2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRIMATELJOBUSTAVA3, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textSIFRAOPISAPLACANJAOBUSTAVA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textOPISPLACANJAOBUSTAVA, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDOBUSTAVA
+        'label1IDOBUSTAVA, textIDOBUSTAVA
         '
         Me.label1IDOBUSTAVA.Location = New System.Drawing.Point(3, 4)
         Me.label1IDOBUSTAVA.Name = "label1IDOBUSTAVA"
         Me.label1IDOBUSTAVA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDOBUSTAVA.Tag = "labelIDOBUSTAVA"
         Me.label1IDOBUSTAVA.Text = "Šifra obustave:"
-        '
-        'textIDOBUSTAVA
-        '
         Me.textIDOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textIDOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.IDOBUSTAVA"))
         Me.textIDOBUSTAVA.Location = New System.Drawing.Point(240, 4)
@@ -128,16 +111,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textIDOBUSTAVA.TabIndex = 0
         Me.textIDOBUSTAVA.Tag = "IDOBUSTAVA"
         '
-        'label1NAZIVOBUSTAVA
+        'label1NAZIVOBUSTAVA, textNAZIVOBUSTAVA
         '
         Me.label1NAZIVOBUSTAVA.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVOBUSTAVA.Name = "label1NAZIVOBUSTAVA"
         Me.label1NAZIVOBUSTAVA.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVOBUSTAVA.Tag = "labelNAZIVOBUSTAVA"
         Me.label1NAZIVOBUSTAVA.Text = "Naziv obustave:"
-        '
-        'textNAZIVOBUSTAVA
-        '
         Me.textNAZIVOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textNAZIVOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOBUSTAVADataSet1, "OBUSTAVA.NAZIVOBUSTAVA"))
         Me.textNAZIVOBUSTAVA.Location = New System.Drawing.Point(240, 30)
@@ -147,16 +126,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textNAZIVOBUSTAVA.TabIndex = 1
         Me.textNAZIVOBUSTAVA.Tag = "NAZIVOBUSTAVA"
         '
-        'label1VRSTAOBUSTAVE
+        'label1VRSTAOBUSTAVE, textVRSTAOBUSTAVE
         '
         Me.label1VRSTAOBUSTAVE.Location = New System.Drawing.Point(3, 56)
         Me.label1VRSTAOBUSTAVE.Name = "label1VRSTAOBUSTAVE"
         Me.label1VRSTAOBUSTAVE.Size = New System.Drawing.Size(230, 20)
-        Me.label1VRSTAOBUSTAVE.Tag = "labelVRSTAOBUSTAVE"
         Me.label1VRSTAOBUSTAVE.Text = "Vrsta obustave:"
-        '
-        'textVRSTAOBUSTAVE
-        '
         Me.textVRSTAOBUSTAVE.ContextMenu = Me.contextMenu1
         Me.textVRSTAOBUSTAVE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.VRSTAOBUSTAVE"))
         Me.textVRSTAOBUSTAVE.Location = New System.Drawing.Point(240, 56)
@@ -178,16 +153,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textNAZIVVRSTAOBUSTAVE.Size = New System.Drawing.Size(300, 21)
         Me.textNAZIVVRSTAOBUSTAVE.TabStop = False
         '
-        'label1MOOBUSTAVA
+        'label1MOOBUSTAVA, textMOOBUSTAVA
         '
         Me.label1MOOBUSTAVA.Location = New System.Drawing.Point(3, 82)
         Me.label1MOOBUSTAVA.Name = "label1MOOBUSTAVA"
         Me.label1MOOBUSTAVA.Size = New System.Drawing.Size(230, 20)
-        Me.label1MOOBUSTAVA.Tag = "labelMOOBUSTAVA"
         Me.label1MOOBUSTAVA.Text = "Model odobrenja:"
-        '
-        'textMOOBUSTAVA
-        '
         Me.textMOOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textMOOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOBUSTAVADataSet1, "OBUSTAVA.MOOBUSTAVA"))
         Me.textMOOBUSTAVA.Location = New System.Drawing.Point(240, 82)
@@ -197,16 +168,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textMOOBUSTAVA.TabIndex = 3
         Me.textMOOBUSTAVA.Tag = "MOOBUSTAVA"
         '
-        'label1POOBUSTAVA
+        'label1POOBUSTAVA, textPOOBUSTAVA
         '
         Me.label1POOBUSTAVA.Location = New System.Drawing.Point(3, 108)
         Me.label1POOBUSTAVA.Name = "label1POOBUSTAVA"
         Me.label1POOBUSTAVA.Size = New System.Drawing.Size(230, 20)
-        Me.label1POOBUSTAVA.Tag = "labelPOOBUSTAVA"
         Me.label1POOBUSTAVA.Text = "Poziv na broj odobrenja obustave:"
-        '
-        'textPOOBUSTAVA
-        '
         Me.textPOOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textPOOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOBUSTAVADataSet1, "OBUSTAVA.POOBUSTAVA"))
         Me.textPOOBUSTAVA.Location = New System.Drawing.Point(240, 108)
@@ -216,16 +183,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textPOOBUSTAVA.TabIndex = 4
         Me.textPOOBUSTAVA.Tag = "POOBUSTAVA"
         '
-        'label1MZOBUSTAVA
+        'label1MZOBUSTAVA, textMZOBUSTAVA
         '
         Me.label1MZOBUSTAVA.Location = New System.Drawing.Point(3, 134)
         Me.label1MZOBUSTAVA.Name = "label1MZOBUSTAVA"
         Me.label1MZOBUSTAVA.Size = New System.Drawing.Size(230, 20)
-        Me.label1MZOBUSTAVA.Tag = "labelMZOBUSTAVA"
         Me.label1MZOBUSTAVA.Text = "Model zaduženja obustave:"
-        '
-        'textMZOBUSTAVA
-        '
         Me.textMZOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textMZOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOBUSTAVADataSet1, "OBUSTAVA.MZOBUSTAVA"))
         Me.textMZOBUSTAVA.Location = New System.Drawing.Point(240, 134)
@@ -235,16 +198,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textMZOBUSTAVA.TabIndex = 5
         Me.textMZOBUSTAVA.Tag = "MZOBUSTAVA"
         '
-        'label1PZOBUSTAVA
+        'label1PZOBUSTAVA, textPZOBUSTAVA
         '
         Me.label1PZOBUSTAVA.Location = New System.Drawing.Point(3, 160)
         Me.label1PZOBUSTAVA.Name = "label1PZOBUSTAVA"
         Me.label1PZOBUSTAVA.Size = New System.Drawing.Size(230, 20)
-        Me.label1PZOBUSTAVA.Tag = "labelPZOBUSTAVA"
         Me.label1PZOBUSTAVA.Text = "Poziv na broj zaduženja obustave:"
-        '
-        'textPZOBUSTAVA
-        '
         Me.textPZOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textPZOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOBUSTAVADataSet1, "OBUSTAVA.PZOBUSTAVA"))
         Me.textPZOBUSTAVA.Location = New System.Drawing.Point(240, 160)
@@ -254,16 +213,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textPZOBUSTAVA.TabIndex = 6
         Me.textPZOBUSTAVA.Tag = "PZOBUSTAVA"
         '
-        'label1VBDIOBUSTAVA
+        'label1VBDIOBUSTAVA, textVBDIOBUSTAVA
         '
         Me.label1VBDIOBUSTAVA.Location = New System.Drawing.Point(3, 186)
         Me.label1VBDIOBUSTAVA.Name = "label1VBDIOBUSTAVA"
         Me.label1VBDIOBUSTAVA.Size = New System.Drawing.Size(230, 20)
-        Me.label1VBDIOBUSTAVA.Tag = "labelVBDIOBUSTAVA"
         Me.label1VBDIOBUSTAVA.Text = "VBDI žiro računa obustave:"
-        '
-        'textVBDIOBUSTAVA
-        '
         Me.textVBDIOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textVBDIOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOBUSTAVADataSet1, "OBUSTAVA.VBDIOBUSTAVA"))
         Me.textVBDIOBUSTAVA.Location = New System.Drawing.Point(240, 186)
@@ -273,16 +228,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textVBDIOBUSTAVA.TabIndex = 7
         Me.textVBDIOBUSTAVA.Tag = "VBDIOBUSTAVA"
         '
-        'label1ZRNOBUSTAVA
+        'label1ZRNOBUSTAVA, textZRNOBUSTAVA
         '
         Me.label1ZRNOBUSTAVA.Location = New System.Drawing.Point(3, 212)
         Me.label1ZRNOBUSTAVA.Name = "label1ZRNOBUSTAVA"
         Me.label1ZRNOBUSTAVA.Size = New System.Drawing.Size(230, 20)
-        Me.label1ZRNOBUSTAVA.Tag = "labelZRNOBUSTAVA"
         Me.label1ZRNOBUSTAVA.Text = "Broj žiro računa obustave:"
-        '
-        'textZRNOBUSTAVA
-        '
         Me.textZRNOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textZRNOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOBUSTAVADataSet1, "OBUSTAVA.ZRNOBUSTAVA"))
         Me.textZRNOBUSTAVA.Location = New System.Drawing.Point(240, 212)
@@ -292,16 +243,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textZRNOBUSTAVA.TabIndex = 8
         Me.textZRNOBUSTAVA.Tag = "ZRNOBUSTAVA"
         '
-        'label1PRIMATELJOBUSTAVA1
+        'label1PRIMATELJOBUSTAVA1, textPRIMATELJOBUSTAVA1
         '
         Me.label1PRIMATELJOBUSTAVA1.Location = New System.Drawing.Point(3, 238)
         Me.label1PRIMATELJOBUSTAVA1.Name = "label1PRIMATELJOBUSTAVA1"
         Me.label1PRIMATELJOBUSTAVA1.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRIMATELJOBUSTAVA1.Tag = "labelPRIMATELJOBUSTAVA1"
         Me.label1PRIMATELJOBUSTAVA1.Text = "Primatelj (1):"
-        '
-        'textPRIMATELJOBUSTAVA1
-        '
         Me.textPRIMATELJOBUSTAVA1.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJOBUSTAVA1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOBUSTAVADataSet1, "OBUSTAVA.PRIMATELJOBUSTAVA1"))
         Me.textPRIMATELJOBUSTAVA1.Location = New System.Drawing.Point(240, 238)
@@ -311,16 +258,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textPRIMATELJOBUSTAVA1.TabIndex = 9
         Me.textPRIMATELJOBUSTAVA1.Tag = "PRIMATELJOBUSTAVA1"
         '
-        'label1PRIMATELJOBUSTAVA2
+        'label1PRIMATELJOBUSTAVA2, textPRIMATELJOBUSTAVA2
         '
         Me.label1PRIMATELJOBUSTAVA2.Location = New System.Drawing.Point(3, 264)
         Me.label1PRIMATELJOBUSTAVA2.Name = "label1PRIMATELJOBUSTAVA2"
         Me.label1PRIMATELJOBUSTAVA2.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRIMATELJOBUSTAVA2.Tag = "labelPRIMATELJOBUSTAVA2"
         Me.label1PRIMATELJOBUSTAVA2.Text = "Primatelj (2):"
-        '
-        'textPRIMATELJOBUSTAVA2
-        '
         Me.textPRIMATELJOBUSTAVA2.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJOBUSTAVA2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOBUSTAVADataSet1, "OBUSTAVA.PRIMATELJOBUSTAVA2"))
         Me.textPRIMATELJOBUSTAVA2.Location = New System.Drawing.Point(240, 264)
@@ -330,16 +273,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textPRIMATELJOBUSTAVA2.TabIndex = 10
         Me.textPRIMATELJOBUSTAVA2.Tag = "PRIMATELJOBUSTAVA2"
         '
-        'label1PRIMATELJOBUSTAVA3
+        'label1PRIMATELJOBUSTAVA3, textPRIMATELJOBUSTAVA3
         '
         Me.label1PRIMATELJOBUSTAVA3.Location = New System.Drawing.Point(3, 290)
         Me.label1PRIMATELJOBUSTAVA3.Name = "label1PRIMATELJOBUSTAVA3"
         Me.label1PRIMATELJOBUSTAVA3.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRIMATELJOBUSTAVA3.Tag = "labelPRIMATELJOBUSTAVA3"
         Me.label1PRIMATELJOBUSTAVA3.Text = "Primatelj (3):"
-        '
-        'textPRIMATELJOBUSTAVA3
-        '
         Me.textPRIMATELJOBUSTAVA3.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJOBUSTAVA3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOBUSTAVADataSet1, "OBUSTAVA.PRIMATELJOBUSTAVA3"))
         Me.textPRIMATELJOBUSTAVA3.Location = New System.Drawing.Point(240, 290)
@@ -349,16 +288,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textPRIMATELJOBUSTAVA3.TabIndex = 11
         Me.textPRIMATELJOBUSTAVA3.Tag = "PRIMATELJOBUSTAVA3"
         '
-        'label1SIFRAOPISAPLACANJAOBUSTAVA
+        'label1SIFRAOPISAPLACANJAOBUSTAVA, textSIFRAOPISAPLACANJAOBUSTAVA
         '
         Me.label1SIFRAOPISAPLACANJAOBUSTAVA.Location = New System.Drawing.Point(3, 316)
         Me.label1SIFRAOPISAPLACANJAOBUSTAVA.Name = "label1SIFRAOPISAPLACANJAOBUSTAVA"
         Me.label1SIFRAOPISAPLACANJAOBUSTAVA.Size = New System.Drawing.Size(230, 20)
-        Me.label1SIFRAOPISAPLACANJAOBUSTAVA.Tag = "labelSIFRAOPISAPLACANJAOBUSTAVA"
         Me.label1SIFRAOPISAPLACANJAOBUSTAVA.Text = "Šifra opisa plaćanja:"
-        '
-        'textSIFRAOPISAPLACANJAOBUSTAVA
-        '
         Me.textSIFRAOPISAPLACANJAOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISAPLACANJAOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOBUSTAVADataSet1, "OBUSTAVA.SIFRAOPISAPLACANJAOBUSTAVA"))
         Me.textSIFRAOPISAPLACANJAOBUSTAVA.Location = New System.Drawing.Point(240, 316)
@@ -368,16 +303,12 @@ Partial Class OBUSTAVAFormUserControl
         Me.textSIFRAOPISAPLACANJAOBUSTAVA.TabIndex = 12
         Me.textSIFRAOPISAPLACANJAOBUSTAVA.Tag = "SIFRAOPISAPLACANJAOBUSTAVA"
         '
-        'label1OPISPLACANJAOBUSTAVA
+        'label1OPISPLACANJAOBUSTAVA, textOPISPLACANJAOBUSTAVA
         '
         Me.label1OPISPLACANJAOBUSTAVA.Location = New System.Drawing.Point(3, 342)
         Me.label1OPISPLACANJAOBUSTAVA.Name = "label1OPISPLACANJAOBUSTAVA"
         Me.label1OPISPLACANJAOBUSTAVA.Size = New System.Drawing.Size(230, 20)
-        Me.label1OPISPLACANJAOBUSTAVA.Tag = "labelOPISPLACANJAOBUSTAVA"
         Me.label1OPISPLACANJAOBUSTAVA.Text = "Opis plaćanja:"
-        '
-        'textOPISPLACANJAOBUSTAVA
-        '
         Me.textOPISPLACANJAOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJAOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOBUSTAVADataSet1, "OBUSTAVA.OPISPLACANJAOBUSTAVA"))
         Me.textOPISPLACANJAOBUSTAVA.Location = New System.Drawing.Point(240, 342)
@@ -452,20 +383,7 @@ Partial Class OBUSTAVAFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "OBUSTAVAFormUserControl"
         Me.Size = New System.Drawing.Size(760, 376)
-        CType(Me.textIDOBUSTAVA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVOBUSTAVA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textVRSTAOBUSTAVE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMOOBUSTAVA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPOOBUSTAVA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMZOBUSTAVA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPZOBUSTAVA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textVBDIOBUSTAVA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textZRNOBUSTAVA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRIMATELJOBUSTAVA1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRIMATELJOBUSTAVA2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRIMATELJOBUSTAVA3, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textSIFRAOPISAPLACANJAOBUSTAVA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textOPISPLACANJAOBUSTAVA, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -100,34 +100,15 @@ Partial Class OLAKSICEFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDOLAKSICE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVOLAKSICE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIDGRUPEOLAKSICA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIDTIPOLAKSICE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIZNOSOLAKSICE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMOOLAKSICA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPOOLAKSICA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMZOLAKSICA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPZOLAKSICA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textVBDIOLAKSICA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textRZRNOLAKSICA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRIMATELJOLAKSICA1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRIMATELJOLAKSICA2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRIMATELJOLAKSICA3, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textSIFRAOPISAPLACANJAOLAKSICA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textOPISPLACANJAOLAKSICA, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDOLAKSICE
+        'label1IDOLAKSICE, textIDOLAKSICE
         '
         Me.label1IDOLAKSICE.Location = New System.Drawing.Point(3, 4)
         Me.label1IDOLAKSICE.Name = "label1IDOLAKSICE"
         Me.label1IDOLAKSICE.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDOLAKSICE.Tag = "labelIDOLAKSICE"
         Me.label1IDOLAKSICE.Text = "Šifra olakšice:"
-        '
-        'textIDOLAKSICE
-        '
         Me.textIDOLAKSICE.ContextMenu = Me.contextMenu1
         Me.textIDOLAKSICE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.IDOLAKSICE"))
         Me.textIDOLAKSICE.Location = New System.Drawing.Point(240, 4)
@@ -138,16 +119,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textIDOLAKSICE.TabIndex = 0
         Me.textIDOLAKSICE.Tag = "IDOLAKSICE"
         '
-        'label1NAZIVOLAKSICE
+        'label1NAZIVOLAKSICE, textNAZIVOLAKSICE
         '
         Me.label1NAZIVOLAKSICE.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVOLAKSICE.Name = "label1NAZIVOLAKSICE"
         Me.label1NAZIVOLAKSICE.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVOLAKSICE.Tag = "labelNAZIVOLAKSICE"
         Me.label1NAZIVOLAKSICE.Text = "Naziv olakšice:"
-        '
-        'textNAZIVOLAKSICE
-        '
         Me.textNAZIVOLAKSICE.ContextMenu = Me.contextMenu1
         Me.textNAZIVOLAKSICE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.NAZIVOLAKSICE"))
         Me.textNAZIVOLAKSICE.Location = New System.Drawing.Point(240, 30)
@@ -157,16 +134,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textNAZIVOLAKSICE.TabIndex = 1
         Me.textNAZIVOLAKSICE.Tag = "NAZIVOLAKSICE"
         '
-        'label1IDGRUPEOLAKSICA
+        'label1IDGRUPEOLAKSICA, textIDGRUPEOLAKSICA
         '
         Me.label1IDGRUPEOLAKSICA.Location = New System.Drawing.Point(3, 56)
         Me.label1IDGRUPEOLAKSICA.Name = "label1IDGRUPEOLAKSICA"
         Me.label1IDGRUPEOLAKSICA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDGRUPEOLAKSICA.Tag = "labelIDGRUPEOLAKSICA"
         Me.label1IDGRUPEOLAKSICA.Text = "Šifra grupe olakšica:"
-        '
-        'textIDGRUPEOLAKSICA
-        '
         Me.textIDGRUPEOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textIDGRUPEOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.IDGRUPEOLAKSICA"))
         Me.textIDGRUPEOLAKSICA.Location = New System.Drawing.Point(240, 56)
@@ -188,16 +161,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textNAZIVGRUPEOLAKSICA.Size = New System.Drawing.Size(300, 21)
         Me.textNAZIVGRUPEOLAKSICA.TabStop = False
         '
-        'label1IDTIPOLAKSICE
+        'label1IDTIPOLAKSICE, textIDTIPOLAKSICE
         '
         Me.label1IDTIPOLAKSICE.Location = New System.Drawing.Point(3, 82)
         Me.label1IDTIPOLAKSICE.Name = "label1IDTIPOLAKSICE"
         Me.label1IDTIPOLAKSICE.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDTIPOLAKSICE.Tag = "labelIDTIPOLAKSICE"
         Me.label1IDTIPOLAKSICE.Text = "Tip olakšice:"
-        '
-        'textIDTIPOLAKSICE
-        '
         Me.textIDTIPOLAKSICE.ContextMenu = Me.contextMenu1
         Me.textIDTIPOLAKSICE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.IDTIPOLAKSICE"))
         Me.textIDTIPOLAKSICE.Location = New System.Drawing.Point(240, 82)
@@ -219,16 +188,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textNAZIVTIPOLAKSICE.Size = New System.Drawing.Size(300, 21)
         Me.textNAZIVTIPOLAKSICE.TabStop = False
         '
-        'label1IZNOSOLAKSICE
+        'label1IZNOSOLAKSICE, textIZNOSOLAKSICE
         '
         Me.label1IZNOSOLAKSICE.Location = New System.Drawing.Point(3, 108)
         Me.label1IZNOSOLAKSICE.Name = "label1IZNOSOLAKSICE"
         Me.label1IZNOSOLAKSICE.Size = New System.Drawing.Size(230, 20)
-        Me.label1IZNOSOLAKSICE.Tag = "labelIZNOSOLAKSICE"
         Me.label1IZNOSOLAKSICE.Text = "Iznos olakšice:"
-        '
-        'textIZNOSOLAKSICE
-        '
         Me.textIZNOSOLAKSICE.ContextMenu = Me.contextMenu1
         Me.textIZNOSOLAKSICE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.IZNOSOLAKSICE"))
         Me.textIZNOSOLAKSICE.Location = New System.Drawing.Point(240, 108)
@@ -241,16 +206,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textIZNOSOLAKSICE.TabIndex = 4
         Me.textIZNOSOLAKSICE.Tag = "IZNOSOLAKSICE"
         '
-        'label1MOOLAKSICA
+        'label1MOOLAKSICA, textMOOLAKSICA
         '
         Me.label1MOOLAKSICA.Location = New System.Drawing.Point(3, 134)
         Me.label1MOOLAKSICA.Name = "label1MOOLAKSICA"
         Me.label1MOOLAKSICA.Size = New System.Drawing.Size(230, 20)
-        Me.label1MOOLAKSICA.Tag = "labelMOOLAKSICA"
         Me.label1MOOLAKSICA.Text = "Model odobrenja olakšice:"
-        '
-        'textMOOLAKSICA
-        '
         Me.textMOOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textMOOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.MOOLAKSICA"))
         Me.textMOOLAKSICA.Location = New System.Drawing.Point(240, 134)
@@ -260,16 +221,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textMOOLAKSICA.TabIndex = 5
         Me.textMOOLAKSICA.Tag = "MOOLAKSICA"
         '
-        'label1POOLAKSICA
+        'label1POOLAKSICA, textPOOLAKSICA
         '
         Me.label1POOLAKSICA.Location = New System.Drawing.Point(3, 160)
         Me.label1POOLAKSICA.Name = "label1POOLAKSICA"
         Me.label1POOLAKSICA.Size = New System.Drawing.Size(230, 20)
-        Me.label1POOLAKSICA.Tag = "labelPOOLAKSICA"
         Me.label1POOLAKSICA.Text = "Poziv na broj odobrenja olakšice:"
-        '
-        'textPOOLAKSICA
-        '
         Me.textPOOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textPOOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.POOLAKSICA"))
         Me.textPOOLAKSICA.Location = New System.Drawing.Point(240, 160)
@@ -279,16 +236,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textPOOLAKSICA.TabIndex = 6
         Me.textPOOLAKSICA.Tag = "POOLAKSICA"
         '
-        'label1MZOLAKSICA
+        'label1MZOLAKSICA, textMZOLAKSICA
         '
         Me.label1MZOLAKSICA.Location = New System.Drawing.Point(3, 186)
         Me.label1MZOLAKSICA.Name = "label1MZOLAKSICA"
         Me.label1MZOLAKSICA.Size = New System.Drawing.Size(230, 20)
-        Me.label1MZOLAKSICA.Tag = "labelMZOLAKSICA"
         Me.label1MZOLAKSICA.Text = "Model zaduženja:"
-        '
-        'textMZOLAKSICA
-        '
         Me.textMZOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textMZOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.MZOLAKSICA"))
         Me.textMZOLAKSICA.Location = New System.Drawing.Point(240, 186)
@@ -298,16 +251,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textMZOLAKSICA.TabIndex = 7
         Me.textMZOLAKSICA.Tag = "MZOLAKSICA"
         '
-        'label1PZOLAKSICA
+        'label1PZOLAKSICA, textPZOLAKSICA
         '
         Me.label1PZOLAKSICA.Location = New System.Drawing.Point(3, 212)
         Me.label1PZOLAKSICA.Name = "label1PZOLAKSICA"
         Me.label1PZOLAKSICA.Size = New System.Drawing.Size(230, 20)
-        Me.label1PZOLAKSICA.Tag = "labelPZOLAKSICA"
         Me.label1PZOLAKSICA.Text = "Poziv na broj zaduženja:"
-        '
-        'textPZOLAKSICA
-        '
         Me.textPZOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textPZOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.PZOLAKSICA"))
         Me.textPZOLAKSICA.Location = New System.Drawing.Point(240, 212)
@@ -317,16 +266,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textPZOLAKSICA.TabIndex = 8
         Me.textPZOLAKSICA.Tag = "PZOLAKSICA"
         '
-        'label1VBDIOLAKSICA
+        'label1VBDIOLAKSICA, textVBDIOLAKSICA
         '
         Me.label1VBDIOLAKSICA.Location = New System.Drawing.Point(3, 238)
         Me.label1VBDIOLAKSICA.Name = "label1VBDIOLAKSICA"
         Me.label1VBDIOLAKSICA.Size = New System.Drawing.Size(230, 20)
-        Me.label1VBDIOLAKSICA.Tag = "labelVBDIOLAKSICA"
         Me.label1VBDIOLAKSICA.Text = "VBDI žiro računa olakšice:"
-        '
-        'textVBDIOLAKSICA
-        '
         Me.textVBDIOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textVBDIOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.VBDIOLAKSICA"))
         Me.textVBDIOLAKSICA.Location = New System.Drawing.Point(240, 238)
@@ -336,16 +281,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textVBDIOLAKSICA.TabIndex = 9
         Me.textVBDIOLAKSICA.Tag = "VBDIOLAKSICA"
         '
-        'label1RZRNOLAKSICA
+        'label1RZRNOLAKSICA, textRZRNOLAKSICA
         '
         Me.label1RZRNOLAKSICA.Location = New System.Drawing.Point(3, 264)
         Me.label1RZRNOLAKSICA.Name = "label1RZRNOLAKSICA"
         Me.label1RZRNOLAKSICA.Size = New System.Drawing.Size(230, 20)
-        Me.label1RZRNOLAKSICA.Tag = "labelRZRNOLAKSICA"
         Me.label1RZRNOLAKSICA.Text = "Broj žiro računa olakšice:"
-        '
-        'textRZRNOLAKSICA
-        '
         Me.textRZRNOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textRZRNOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.RZRNOLAKSICA"))
         Me.textRZRNOLAKSICA.Location = New System.Drawing.Point(240, 264)
@@ -355,16 +296,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textRZRNOLAKSICA.TabIndex = 10
         Me.textRZRNOLAKSICA.Tag = "RZRNOLAKSICA"
         '
-        'label1PRIMATELJOLAKSICA1
+        'label1PRIMATELJOLAKSICA1, textPRIMATELJOLAKSICA1
         '
         Me.label1PRIMATELJOLAKSICA1.Location = New System.Drawing.Point(3, 290)
         Me.label1PRIMATELJOLAKSICA1.Name = "label1PRIMATELJOLAKSICA1"
         Me.label1PRIMATELJOLAKSICA1.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRIMATELJOLAKSICA1.Tag = "labelPRIMATELJOLAKSICA1"
         Me.label1PRIMATELJOLAKSICA1.Text = "Primatelj olakšice (1):"
-        '
-        'textPRIMATELJOLAKSICA1
-        '
         Me.textPRIMATELJOLAKSICA1.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJOLAKSICA1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.PRIMATELJOLAKSICA1"))
         Me.textPRIMATELJOLAKSICA1.Location = New System.Drawing.Point(240, 290)
@@ -374,16 +311,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textPRIMATELJOLAKSICA1.TabIndex = 11
         Me.textPRIMATELJOLAKSICA1.Tag = "PRIMATELJOLAKSICA1"
         '
-        'label1PRIMATELJOLAKSICA2
+        'label1PRIMATELJOLAKSICA2, textPRIMATELJOLAKSICA2
         '
         Me.label1PRIMATELJOLAKSICA2.Location = New System.Drawing.Point(3, 316)
         Me.label1PRIMATELJOLAKSICA2.Name = "label1PRIMATELJOLAKSICA2"
         Me.label1PRIMATELJOLAKSICA2.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRIMATELJOLAKSICA2.Tag = "labelPRIMATELJOLAKSICA2"
         Me.label1PRIMATELJOLAKSICA2.Text = "Primatelj olakšice (2):"
-        '
-        'textPRIMATELJOLAKSICA2
-        '
         Me.textPRIMATELJOLAKSICA2.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJOLAKSICA2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.PRIMATELJOLAKSICA2"))
         Me.textPRIMATELJOLAKSICA2.Location = New System.Drawing.Point(240, 316)
@@ -393,16 +326,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textPRIMATELJOLAKSICA2.TabIndex = 12
         Me.textPRIMATELJOLAKSICA2.Tag = "PRIMATELJOLAKSICA2"
         '
-        'label1PRIMATELJOLAKSICA3
+        'label1PRIMATELJOLAKSICA3, textPRIMATELJOLAKSICA3
         '
         Me.label1PRIMATELJOLAKSICA3.Location = New System.Drawing.Point(3, 342)
         Me.label1PRIMATELJOLAKSICA3.Name = "label1PRIMATELJOLAKSICA3"
         Me.label1PRIMATELJOLAKSICA3.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRIMATELJOLAKSICA3.Tag = "labelPRIMATELJOLAKSICA3"
         Me.label1PRIMATELJOLAKSICA3.Text = "Primatelj olakšice (3):"
-        '
-        'textPRIMATELJOLAKSICA3
-        '
         Me.textPRIMATELJOLAKSICA3.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJOLAKSICA3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.PRIMATELJOLAKSICA3"))
         Me.textPRIMATELJOLAKSICA3.Location = New System.Drawing.Point(240, 342)
@@ -412,16 +341,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textPRIMATELJOLAKSICA3.TabIndex = 13
         Me.textPRIMATELJOLAKSICA3.Tag = "PRIMATELJOLAKSICA3"
         '
-        'label1SIFRAOPISAPLACANJAOLAKSICA
+        'label1SIFRAOPISAPLACANJAOLAKSICA, textSIFRAOPISAPLACANJAOLAKSICA
         '
         Me.label1SIFRAOPISAPLACANJAOLAKSICA.Location = New System.Drawing.Point(3, 368)
         Me.label1SIFRAOPISAPLACANJAOLAKSICA.Name = "label1SIFRAOPISAPLACANJAOLAKSICA"
         Me.label1SIFRAOPISAPLACANJAOLAKSICA.Size = New System.Drawing.Size(230, 20)
-        Me.label1SIFRAOPISAPLACANJAOLAKSICA.Tag = "labelSIFRAOPISAPLACANJAOLAKSICA"
         Me.label1SIFRAOPISAPLACANJAOLAKSICA.Text = "Šifra opisa plaćanja olakšice:"
-        '
-        'textSIFRAOPISAPLACANJAOLAKSICA
-        '
         Me.textSIFRAOPISAPLACANJAOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISAPLACANJAOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.SIFRAOPISAPLACANJAOLAKSICA"))
         Me.textSIFRAOPISAPLACANJAOLAKSICA.Location = New System.Drawing.Point(240, 368)
@@ -431,16 +356,12 @@ Partial Class OLAKSICEFormUserControl
         Me.textSIFRAOPISAPLACANJAOLAKSICA.TabIndex = 14
         Me.textSIFRAOPISAPLACANJAOLAKSICA.Tag = "SIFRAOPISAPLACANJAOLAKSICA"
         '
-        'label1OPISPLACANJAOLAKSICA
+        'label1OPISPLACANJAOLAKSICA, textOPISPLACANJAOLAKSICA
         '
         Me.label1OPISPLACANJAOLAKSICA.Location = New System.Drawing.Point(3, 394)
         Me.label1OPISPLACANJAOLAKSICA.Name = "label1OPISPLACANJAOLAKSICA"
         Me.label1OPISPLACANJAOLAKSICA.Size = New System.Drawing.Size(230, 20)
-        Me.label1OPISPLACANJAOLAKSICA.Tag = "labelOPISPLACANJAOLAKSICA"
         Me.label1OPISPLACANJAOLAKSICA.Text = "Opis plaćanja olakšice:"
-        '
-        'textOPISPLACANJAOLAKSICA
-        '
         Me.textOPISPLACANJAOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJAOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.OPISPLACANJAOLAKSICA"))
         Me.textOPISPLACANJAOLAKSICA.Location = New System.Drawing.Point(240, 394)
@@ -520,22 +441,7 @@ Partial Class OLAKSICEFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "OLAKSICEFormUserControl"
         Me.Size = New System.Drawing.Size(760, 428)
-        CType(Me.textIDOLAKSICE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVOLAKSICE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIDGRUPEOLAKSICA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIDTIPOLAKSICE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIZNOSOLAKSICE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMOOLAKSICA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPOOLAKSICA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMZOLAKSICA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPZOLAKSICA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textVBDIOLAKSICA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textRZRNOLAKSICA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRIMATELJOLAKSICA1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRIMATELJOLAKSICA2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRIMATELJOLAKSICA3, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textSIFRAOPISAPLACANJAOLAKSICA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textOPISPLACANJAOLAKSICA, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -52,23 +52,15 @@ Partial Class OPCINAFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDOPCINE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVOPCINE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRIREZ, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textVBDIOPCINA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textZRNOPCINA, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDOPCINE
+        'label1IDOPCINE, textIDOPCINE
         '
         Me.label1IDOPCINE.Location = New System.Drawing.Point(3, 4)
         Me.label1IDOPCINE.Name = "label1IDOPCINE"
         Me.label1IDOPCINE.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDOPCINE.Tag = "labelIDOPCINE"
         Me.label1IDOPCINE.Text = "Šifra općine:"
-        '
-        'textIDOPCINE
-        '
         Me.textIDOPCINE.ContextMenu = Me.contextMenu1
         Me.textIDOPCINE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOPCINADataSet1, "OPCINA.IDOPCINE"))
         Me.textIDOPCINE.Location = New System.Drawing.Point(240, 4)
@@ -78,16 +70,12 @@ Partial Class OPCINAFormUserControl
         Me.textIDOPCINE.TabIndex = 0
         Me.textIDOPCINE.Tag = "IDOPCINE"
         '
-        'label1NAZIVOPCINE
+        'label1NAZIVOPCINE, textNAZIVOPCINE
         '
         Me.label1NAZIVOPCINE.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVOPCINE.Name = "label1NAZIVOPCINE"
         Me.label1NAZIVOPCINE.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVOPCINE.Tag = "labelNAZIVOPCINE"
         Me.label1NAZIVOPCINE.Text = "Naziv općine:"
-        '
-        'textNAZIVOPCINE
-        '
         Me.textNAZIVOPCINE.ContextMenu = Me.contextMenu1
         Me.textNAZIVOPCINE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOPCINADataSet1, "OPCINA.NAZIVOPCINE"))
         Me.textNAZIVOPCINE.Location = New System.Drawing.Point(240, 30)
@@ -97,16 +85,12 @@ Partial Class OPCINAFormUserControl
         Me.textNAZIVOPCINE.TabIndex = 1
         Me.textNAZIVOPCINE.Tag = "NAZIVOPCINE"
         '
-        'label1PRIREZ
+        'label1PRIREZ, textPRIREZ
         '
         Me.label1PRIREZ.Location = New System.Drawing.Point(3, 56)
         Me.label1PRIREZ.Name = "label1PRIREZ"
         Me.label1PRIREZ.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRIREZ.Tag = "labelPRIREZ"
         Me.label1PRIREZ.Text = "Prirez:"
-        '
-        'textPRIREZ
-        '
         Me.textPRIREZ.ContextMenu = Me.contextMenu1
         Me.textPRIREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOPCINADataSet1, "OPCINA.PRIREZ"))
         Me.textPRIREZ.Location = New System.Drawing.Point(240, 56)
@@ -119,16 +103,12 @@ Partial Class OPCINAFormUserControl
         Me.textPRIREZ.TabIndex = 2
         Me.textPRIREZ.Tag = "PRIREZ"
         '
-        'label1VBDIOPCINA
+        'label1VBDIOPCINA, textVBDIOPCINA
         '
         Me.label1VBDIOPCINA.Location = New System.Drawing.Point(3, 82)
         Me.label1VBDIOPCINA.Name = "label1VBDIOPCINA"
         Me.label1VBDIOPCINA.Size = New System.Drawing.Size(230, 20)
-        Me.label1VBDIOPCINA.Tag = "labelVBDIOPCINA"
         Me.label1VBDIOPCINA.Text = "VBDI:"
-        '
-        'textVBDIOPCINA
-        '
         Me.textVBDIOPCINA.ContextMenu = Me.contextMenu1
         Me.textVBDIOPCINA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOPCINADataSet1, "OPCINA.VBDIOPCINA"))
         Me.textVBDIOPCINA.Location = New System.Drawing.Point(240, 82)
@@ -138,16 +118,12 @@ Partial Class OPCINAFormUserControl
         Me.textVBDIOPCINA.TabIndex = 3
         Me.textVBDIOPCINA.Tag = "VBDIOPCINA"
         '
-        'label1ZRNOPCINA
+        'label1ZRNOPCINA, textZRNOPCINA
         '
         Me.label1ZRNOPCINA.Location = New System.Drawing.Point(3, 108)
         Me.label1ZRNOPCINA.Name = "label1ZRNOPCINA"
         Me.label1ZRNOPCINA.Size = New System.Drawing.Size(230, 20)
-        Me.label1ZRNOPCINA.Tag = "labelZRNOPCINA"
         Me.label1ZRNOPCINA.Text = "Žiro račun:"
-        '
-        'textZRNOPCINA
-        '
         Me.textZRNOPCINA.ContextMenu = Me.contextMenu1
         Me.textZRNOPCINA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOPCINADataSet1, "OPCINA.ZRNOPCINA"))
         Me.textZRNOPCINA.Location = New System.Drawing.Point(240, 108)
@@ -203,11 +179,7 @@ Partial Class OPCINAFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "OPCINAFormUserControl"
         Me.Size = New System.Drawing.Size(700, 142)
-        CType(Me.textIDOPCINE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVOPCINE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRIREZ, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textVBDIOPCINA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textZRNOPCINA, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -40,20 +40,15 @@ Partial Class ORGDIOFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDORGDIO, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textORGANIZACIJSKIDIO, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDORGDIO
+        'label1IDORGDIO, textIDORGDIO
         '
         Me.label1IDORGDIO.Location = New System.Drawing.Point(3, 4)
         Me.label1IDORGDIO.Name = "label1IDORGDIO"
         Me.label1IDORGDIO.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDORGDIO.Tag = "labelIDORGDIO"
         Me.label1IDORGDIO.Text = "Šifra organizacijske jedinice:"
-        '
-        'textIDORGDIO
-        '
         Me.textIDORGDIO.ContextMenu = Me.contextMenu1
         Me.textIDORGDIO.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsORGDIODataSet1, "ORGDIO.IDORGDIO"))
         Me.textIDORGDIO.Location = New System.Drawing.Point(240, 4)
@@ -64,16 +59,12 @@ Partial Class ORGDIOFormUserControl
         Me.textIDORGDIO.TabIndex = 0
         Me.textIDORGDIO.Tag = "IDORGDIO"
         '
-        'label1ORGANIZACIJSKIDIO
+        'label1ORGANIZACIJSKIDIO, textORGANIZACIJSKIDIO
         '
         Me.label1ORGANIZACIJSKIDIO.Location = New System.Drawing.Point(3, 30)
         Me.label1ORGANIZACIJSKIDIO.Name = "label1ORGANIZACIJSKIDIO"
         Me.label1ORGANIZACIJSKIDIO.Size = New System.Drawing.Size(230, 20)
-        Me.label1ORGANIZACIJSKIDIO.Tag = "labelORGANIZACIJSKIDIO"
         Me.label1ORGANIZACIJSKIDIO.Text = "Organizacijska jedinica:"
-        '
-        'textORGANIZACIJSKIDIO
-        '
         Me.textORGANIZACIJSKIDIO.ContextMenu = Me.contextMenu1
         Me.textORGANIZACIJSKIDIO.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsORGDIODataSet1, "ORGDIO.ORGANIZACIJSKIDIO"))
         Me.textORGANIZACIJSKIDIO.Location = New System.Drawing.Point(240, 30)
@@ -123,8 +114,7 @@ Partial Class ORGDIOFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "ORGDIOFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textIDORGDIO, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textORGANIZACIJSKIDIO, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -48,22 +48,15 @@ Partial Class OSNOVAOSIGURANJAFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDOSNOVAOSIGURANJA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVOSNOVAOSIGURANJA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.checkRAZDOBLJESESMIJEPREKLAPATI, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textZAMOOIDOSNOVAOSIGURANJA, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDOSNOVAOSIGURANJA
+        'label1IDOSNOVAOSIGURANJA, textIDOSNOVAOSIGURANJA
         '
         Me.label1IDOSNOVAOSIGURANJA.Location = New System.Drawing.Point(3, 4)
         Me.label1IDOSNOVAOSIGURANJA.Name = "label1IDOSNOVAOSIGURANJA"
         Me.label1IDOSNOVAOSIGURANJA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDOSNOVAOSIGURANJA.Tag = "labelIDOSNOVAOSIGURANJA"
         Me.label1IDOSNOVAOSIGURANJA.Text = "Šifra osnove osiguranja:"
-        '
-        'textIDOSNOVAOSIGURANJA
-        '
         Me.textIDOSNOVAOSIGURANJA.ContextMenu = Me.contextMenu1
         Me.textIDOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOSNOVAOSIGURANJADataSet1, "OSNOVAOSIGURANJA.IDOSNOVAOSIGURANJA"))
         Me.textIDOSNOVAOSIGURANJA.Location = New System.Drawing.Point(240, 4)
@@ -73,16 +66,12 @@ Partial Class OSNOVAOSIGURANJAFormUserControl
         Me.textIDOSNOVAOSIGURANJA.TabIndex = 0
         Me.textIDOSNOVAOSIGURANJA.Tag = "IDOSNOVAOSIGURANJA"
         '
-        'label1NAZIVOSNOVAOSIGURANJA
+        'label1NAZIVOSNOVAOSIGURANJA, textNAZIVOSNOVAOSIGURANJA
         '
         Me.label1NAZIVOSNOVAOSIGURANJA.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVOSNOVAOSIGURANJA.Name = "label1NAZIVOSNOVAOSIGURANJA"
         Me.label1NAZIVOSNOVAOSIGURANJA.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVOSNOVAOSIGURANJA.Tag = "labelNAZIVOSNOVAOSIGURANJA"
         Me.label1NAZIVOSNOVAOSIGURANJA.Text = "Naziv osnove osiguranja:"
-        '
-        'textNAZIVOSNOVAOSIGURANJA
-        '
         Me.textNAZIVOSNOVAOSIGURANJA.ContextMenu = Me.contextMenu1
         Me.textNAZIVOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOSNOVAOSIGURANJADataSet1, "OSNOVAOSIGURANJA.NAZIVOSNOVAOSIGURANJA"))
         Me.textNAZIVOSNOVAOSIGURANJA.Location = New System.Drawing.Point(240, 30)
@@ -92,16 +81,12 @@ Partial Class OSNOVAOSIGURANJAFormUserControl
         Me.textNAZIVOSNOVAOSIGURANJA.TabIndex = 1
         Me.textNAZIVOSNOVAOSIGURANJA.Tag = "NAZIVOSNOVAOSIGURANJA"
         '
-        'label1RAZDOBLJESESMIJEPREKLAPATI
+        'label1RAZDOBLJESESMIJEPREKLAPATI, checkRAZDOBLJESESMIJEPREKLAPATI
         '
         Me.label1RAZDOBLJESESMIJEPREKLAPATI.Location = New System.Drawing.Point(3, 56)
         Me.label1RAZDOBLJESESMIJEPREKLAPATI.Name = "label1RAZDOBLJESESMIJEPREKLAPATI"
         Me.label1RAZDOBLJESESMIJEPREKLAPATI.Size = New System.Drawing.Size(230, 20)
-        Me.label1RAZDOBLJESESMIJEPREKLAPATI.Tag = "labelRAZDOBLJESESMIJEPREKLAPATI"
         Me.label1RAZDOBLJESESMIJEPREKLAPATI.Text = "Razdoblja se smiju preklapati:"
-        '
-        'checkRAZDOBLJESESMIJEPREKLAPATI
-        '
         Me.checkRAZDOBLJESESMIJEPREKLAPATI.ContextMenu = Me.contextMenu1
         Me.checkRAZDOBLJESESMIJEPREKLAPATI.DataBindings.Add(New System.Windows.Forms.Binding("CheckedValue", Me.dsOSNOVAOSIGURANJADataSet1, "OSNOVAOSIGURANJA.RAZDOBLJESESMIJEPREKLAPATI"))
         Me.checkRAZDOBLJESESMIJEPREKLAPATI.Location = New System.Drawing.Point(240, 56)
@@ -110,16 +95,12 @@ Partial Class OSNOVAOSIGURANJAFormUserControl
         Me.checkRAZDOBLJESESMIJEPREKLAPATI.TabIndex = 2
         Me.checkRAZDOBLJESESMIJEPREKLAPATI.Tag = "RAZDOBLJESESMIJEPREKLAPATI"
         '
-        'label1ZAMOOIDOSNOVAOSIGURANJA
+        'label1ZAMOOIDOSNOVAOSIGURANJA, textZAMOOIDOSNOVAOSIGURANJA
         '
         Me.label1ZAMOOIDOSNOVAOSIGURANJA.Location = New System.Drawing.Point(3, 82)
         Me.label1ZAMOOIDOSNOVAOSIGURANJA.Name = "label1ZAMOOIDOSNOVAOSIGURANJA"
         Me.label1ZAMOOIDOSNOVAOSIGURANJA.Size = New System.Drawing.Size(230, 20)
-        Me.label1ZAMOOIDOSNOVAOSIGURANJA.Tag = "labelZAMOOIDOSNOVAOSIGURANJA"
         Me.label1ZAMOOIDOSNOVAOSIGURANJA.Text = "Osnova osiguranja za MO:"
-        '
-        'textZAMOOIDOSNOVAOSIGURANJA
-        '
         Me.textZAMOOIDOSNOVAOSIGURANJA.ContextMenu = Me.contextMenu1
         Me.textZAMOOIDOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOSNOVAOSIGURANJADataSet1, "OSNOVAOSIGURANJA.ZAMOOIDOSNOVAOSIGURANJA"))
         Me.textZAMOOIDOSNOVAOSIGURANJA.Location = New System.Drawing.Point(240, 82)
@@ -174,10 +155,7 @@ Partial Class OSNOVAOSIGURANJAFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "OSNOVAOSIGURANJAFormUserControl"
         Me.Size = New System.Drawing.Size(760, 116)
-        CType(Me.textIDOSNOVAOSIGURANJA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVOSNOVAOSIGURANJA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.checkRAZDOBLJESESMIJEPREKLAPATI, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textZAMOOIDOSNOVAOSIGURANJA, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -44,21 +44,15 @@ Partial Class OSOBNIODBITAKFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDOSOBNIODBITAK, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVOSOBNIODBITAK, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textFAKTOROSOBNOGODBITKA, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDOSOBNIODBITAK
+        'label1IDOSOBNIODBITAK, textIDOSOBNIODBITAK
         '
         Me.label1IDOSOBNIODBITAK.Location = New System.Drawing.Point(3, 4)
         Me.label1IDOSOBNIODBITAK.Name = "label1IDOSOBNIODBITAK"
         Me.label1IDOSOBNIODBITAK.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDOSOBNIODBITAK.Tag = "labelIDOSOBNIODBITAK"
         Me.label1IDOSOBNIODBITAK.Text = "Šifra osobnog odbitka:"
-        '
-        'textIDOSOBNIODBITAK
-        '
         Me.textIDOSOBNIODBITAK.ContextMenu = Me.contextMenu1
         Me.textIDOSOBNIODBITAK.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOSOBNIODBITAKDataSet1, "OSOBNIODBITAK.IDOSOBNIODBITAK"))
         Me.textIDOSOBNIODBITAK.Location = New System.Drawing.Point(240, 4)
@@ -69,16 +63,12 @@ Partial Class OSOBNIODBITAKFormUserControl
         Me.textIDOSOBNIODBITAK.TabIndex = 0
         Me.textIDOSOBNIODBITAK.Tag = "IDOSOBNIODBITAK"
         '
-        'label1NAZIVOSOBNIODBITAK
+        'label1NAZIVOSOBNIODBITAK, textNAZIVOSOBNIODBITAK
         '
         Me.label1NAZIVOSOBNIODBITAK.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVOSOBNIODBITAK.Name = "label1NAZIVOSOBNIODBITAK"
         Me.label1NAZIVOSOBNIODBITAK.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVOSOBNIODBITAK.Tag = "labelNAZIVOSOBNIODBITAK"
         Me.label1NAZIVOSOBNIODBITAK.Text = "Naziv osobnog odbitka:"
-        '
-        'textNAZIVOSOBNIODBITAK
-        '
         Me.textNAZIVOSOBNIODBITAK.ContextMenu = Me.contextMenu1
         Me.textNAZIVOSOBNIODBITAK.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOSOBNIODBITAKDataSet1, "OSOBNIODBITAK.NAZIVOSOBNIODBITAK"))
         Me.textNAZIVOSOBNIODBITAK.Location = New System.Drawing.Point(240, 30)
@@ -88,16 +78,12 @@ Partial Class OSOBNIODBITAKFormUserControl
         Me.textNAZIVOSOBNIODBITAK.TabIndex = 1
         Me.textNAZIVOSOBNIODBITAK.Tag = "NAZIVOSOBNIODBITAK"
         '
-        'label1FAKTOROSOBNOGODBITKA
+        'label1FAKTOROSOBNOGODBITKA, textFAKTOROSOBNOGODBITKA
         '
         Me.label1FAKTOROSOBNOGODBITKA.Location = New System.Drawing.Point(3, 56)
         Me.label1FAKTOROSOBNOGODBITKA.Name = "label1FAKTOROSOBNOGODBITKA"
         Me.label1FAKTOROSOBNOGODBITKA.Size = New System.Drawing.Size(230, 20)
-        Me.label1FAKTOROSOBNOGODBITKA.Tag = "labelFAKTOROSOBNOGODBITKA"
         Me.label1FAKTOROSOBNOGODBITKA.Text = "Faktor osobnog odbitka:"
-        '
-        'textFAKTOROSOBNOGODBITKA
-        '
         Me.textFAKTOROSOBNOGODBITKA.ContextMenu = Me.contextMenu1
         Me.textFAKTOROSOBNOGODBITKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOSOBNIODBITAKDataSet1, "OSOBNIODBITAK.FAKTOROSOBNOGODBITKA"))
         Me.textFAKTOROSOBNOGODBITKA.Location = New System.Drawing.Point(240, 56)
@@ -152,9 +138,7 @@ Partial Class OSOBNIODBITAKFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "OSOBNIODBITAKFormUserControl"
         Me.Size = New System.Drawing.Size(700, 90)
-        CType(Me.textIDOSOBNIODBITAK, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVOSOBNIODBITAK, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textFAKTOROSOBNOGODBITKA, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -88,32 +88,15 @@ Partial Class POREZFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDPOREZ, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVPOREZ, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textSTOPAPOREZA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPOREZMJESECNO, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMOPOREZ, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPOPOREZ, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMZPOREZ, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPZPOREZ, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRIMATELJPOREZ1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRIMATELJPOREZ2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textSIFRAOPISAPLACANJAPOREZ, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textOPISPLACANJAPOREZ, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.datePickerVRIJEDIOD, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.datePickerVRIJEDIDO, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDPOREZ
+        'label1IDPOREZ, textIDPOREZ
         '
         Me.label1IDPOREZ.Location = New System.Drawing.Point(3, 4)
         Me.label1IDPOREZ.Name = "label1IDPOREZ"
         Me.label1IDPOREZ.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDPOREZ.Tag = "labelIDPOREZ"
         Me.label1IDPOREZ.Text = "Šifra poreza:"
-        '
-        'textIDPOREZ
-        '
         Me.textIDPOREZ.ContextMenu = Me.contextMenu1
         Me.textIDPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.IDPOREZ"))
         Me.textIDPOREZ.Location = New System.Drawing.Point(240, 4)
@@ -124,16 +107,12 @@ Partial Class POREZFormUserControl
         Me.textIDPOREZ.TabIndex = 0
         Me.textIDPOREZ.Tag = "IDPOREZ"
         '
-        'label1NAZIVPOREZ
+        'label1NAZIVPOREZ, textNAZIVPOREZ
         '
         Me.label1NAZIVPOREZ.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVPOREZ.Name = "label1NAZIVPOREZ"
         Me.label1NAZIVPOREZ.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVPOREZ.Tag = "labelNAZIVPOREZ"
         Me.label1NAZIVPOREZ.Text = "Naziv poreza:"
-        '
-        'textNAZIVPOREZ
-        '
         Me.textNAZIVPOREZ.ContextMenu = Me.contextMenu1
         Me.textNAZIVPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.NAZIVPOREZ"))
         Me.textNAZIVPOREZ.Location = New System.Drawing.Point(240, 30)
@@ -143,16 +122,12 @@ Partial Class POREZFormUserControl
         Me.textNAZIVPOREZ.TabIndex = 1
         Me.textNAZIVPOREZ.Tag = "NAZIVPOREZ"
         '
-        'label1STOPAPOREZA
+        'label1STOPAPOREZA, textSTOPAPOREZA
         '
         Me.label1STOPAPOREZA.Location = New System.Drawing.Point(3, 56)
         Me.label1STOPAPOREZA.Name = "label1STOPAPOREZA"
         Me.label1STOPAPOREZA.Size = New System.Drawing.Size(230, 20)
-        Me.label1STOPAPOREZA.Tag = "labelSTOPAPOREZA"
         Me.label1STOPAPOREZA.Text = "Stopa poreza:"
-        '
-        'textSTOPAPOREZA
-        '
         Me.textSTOPAPOREZA.ContextMenu = Me.contextMenu1
         Me.textSTOPAPOREZA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.STOPAPOREZA"))
         Me.textSTOPAPOREZA.Location = New System.Drawing.Point(240, 56)
@@ -165,16 +140,12 @@ Partial Class POREZFormUserControl
         Me.textSTOPAPOREZA.TabIndex = 2
         Me.textSTOPAPOREZA.Tag = "STOPAPOREZA"
         '
-        'label1POREZMJESECNO
+        'label1POREZMJESECNO, textPOREZMJESECNO
         '
         Me.label1POREZMJESECNO.Location = New System.Drawing.Point(3, 82)
         Me.label1POREZMJESECNO.Name = "label1POREZMJESECNO"
         Me.label1POREZMJESECNO.Size = New System.Drawing.Size(230, 20)
-        Me.label1POREZMJESECNO.Tag = "labelPOREZMJESECNO"
         Me.label1POREZMJESECNO.Text = "Mjesečna osnovica:"
-        '
-        'textPOREZMJESECNO
-        '
         Me.textPOREZMJESECNO.ContextMenu = Me.contextMenu1
         Me.textPOREZMJESECNO.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.POREZMJESECNO"))
         Me.textPOREZMJESECNO.Location = New System.Drawing.Point(240, 82)
@@ -187,16 +158,12 @@ Partial Class POREZFormUserControl
         Me.textPOREZMJESECNO.TabIndex = 3
         Me.textPOREZMJESECNO.Tag = "POREZMJESECNO"
         '
-        'label1MOPOREZ
+        'label1MOPOREZ, textMOPOREZ
         '
         Me.label1MOPOREZ.Location = New System.Drawing.Point(3, 108)
         Me.label1MOPOREZ.Name = "label1MOPOREZ"
         Me.label1MOPOREZ.Size = New System.Drawing.Size(230, 20)
-        Me.label1MOPOREZ.Tag = "labelMOPOREZ"
         Me.label1MOPOREZ.Text = "Model odobrenja:"
-        '
-        'textMOPOREZ
-        '
         Me.textMOPOREZ.ContextMenu = Me.contextMenu1
         Me.textMOPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.MOPOREZ"))
         Me.textMOPOREZ.Location = New System.Drawing.Point(240, 108)
@@ -206,16 +173,12 @@ Partial Class POREZFormUserControl
         Me.textMOPOREZ.TabIndex = 4
         Me.textMOPOREZ.Tag = "MOPOREZ"
         '
-        'label1POPOREZ
+        'label1POPOREZ, textPOPOREZ
         '
         Me.label1POPOREZ.Location = New System.Drawing.Point(3, 134)
         Me.label1POPOREZ.Name = "label1POPOREZ"
         Me.label1POPOREZ.Size = New System.Drawing.Size(230, 20)
-        Me.label1POPOREZ.Tag = "labelPOPOREZ"
         Me.label1POPOREZ.Text = "Poziv na broj odobrenja:"
-        '
-        'textPOPOREZ
-        '
         Me.textPOPOREZ.ContextMenu = Me.contextMenu1
         Me.textPOPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.POPOREZ"))
         Me.textPOPOREZ.Location = New System.Drawing.Point(240, 134)
@@ -225,16 +188,12 @@ Partial Class POREZFormUserControl
         Me.textPOPOREZ.TabIndex = 5
         Me.textPOPOREZ.Tag = "POPOREZ"
         '
-        'label1MZPOREZ
+        'label1MZPOREZ, textMZPOREZ
         '
         Me.label1MZPOREZ.Location = New System.Drawing.Point(3, 160)
         Me.label1MZPOREZ.Name = "label1MZPOREZ"
         Me.label1MZPOREZ.Size = New System.Drawing.Size(230, 20)
-        Me.label1MZPOREZ.Tag = "labelMZPOREZ"
         Me.label1MZPOREZ.Text = "Model zaduženja:"
-        '
-        'textMZPOREZ
-        '
         Me.textMZPOREZ.ContextMenu = Me.contextMenu1
         Me.textMZPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.MZPOREZ"))
         Me.textMZPOREZ.Location = New System.Drawing.Point(240, 160)
@@ -244,16 +203,12 @@ Partial Class POREZFormUserControl
         Me.textMZPOREZ.TabIndex = 6
         Me.textMZPOREZ.Tag = "MZPOREZ"
         '
-        'label1PZPOREZ
+        'label1PZPOREZ, textPZPOREZ
         '
         Me.label1PZPOREZ.Location = New System.Drawing.Point(3, 186)
         Me.label1PZPOREZ.Name = "label1PZPOREZ"
         Me.label1PZPOREZ.Size = New System.Drawing.Size(230, 20)
-        Me.label1PZPOREZ.Tag = "labelPZPOREZ"
         Me.label1PZPOREZ.Text = "Poziv na broj zaduženja:"
-        '
-        'textPZPOREZ
-        '
         Me.textPZPOREZ.ContextMenu = Me.contextMenu1
         Me.textPZPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.PZPOREZ"))
         Me.textPZPOREZ.Location = New System.Drawing.Point(240, 186)
@@ -263,16 +218,12 @@ Partial Class POREZFormUserControl
         Me.textPZPOREZ.TabIndex = 7
         Me.textPZPOREZ.Tag = "PZPOREZ"
         '
-        'label1PRIMATELJPOREZ1
+        'label1PRIMATELJPOREZ1, textPRIMATELJPOREZ1
         '
         Me.label1PRIMATELJPOREZ1.Location = New System.Drawing.Point(3, 212)
         Me.label1PRIMATELJPOREZ1.Name = "label1PRIMATELJPOREZ1"
         Me.label1PRIMATELJPOREZ1.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRIMATELJPOREZ1.Tag = "labelPRIMATELJPOREZ1"
         Me.label1PRIMATELJPOREZ1.Text = "Primatelj:"
-        '
-        'textPRIMATELJPOREZ1
-        '
         Me.textPRIMATELJPOREZ1.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJPOREZ1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.PRIMATELJPOREZ1"))
         Me.textPRIMATELJPOREZ1.Location = New System.Drawing.Point(240, 212)
@@ -282,16 +233,12 @@ Partial Class POREZFormUserControl
         Me.textPRIMATELJPOREZ1.TabIndex = 8
         Me.textPRIMATELJPOREZ1.Tag = "PRIMATELJPOREZ1"
         '
-        'label1PRIMATELJPOREZ2
+        'label1PRIMATELJPOREZ2, textPRIMATELJPOREZ2
         '
         Me.label1PRIMATELJPOREZ2.Location = New System.Drawing.Point(3, 238)
         Me.label1PRIMATELJPOREZ2.Name = "label1PRIMATELJPOREZ2"
         Me.label1PRIMATELJPOREZ2.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRIMATELJPOREZ2.Tag = "labelPRIMATELJPOREZ2"
         Me.label1PRIMATELJPOREZ2.Text = "Primatelj (2):"
-        '
-        'textPRIMATELJPOREZ2
-        '
         Me.textPRIMATELJPOREZ2.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJPOREZ2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.PRIMATELJPOREZ2"))
         Me.textPRIMATELJPOREZ2.Location = New System.Drawing.Point(240, 238)
@@ -301,16 +248,12 @@ Partial Class POREZFormUserControl
         Me.textPRIMATELJPOREZ2.TabIndex = 9
         Me.textPRIMATELJPOREZ2.Tag = "PRIMATELJPOREZ2"
         '
-        'label1SIFRAOPISAPLACANJAPOREZ
+        'label1SIFRAOPISAPLACANJAPOREZ, textSIFRAOPISAPLACANJAPOREZ
         '
         Me.label1SIFRAOPISAPLACANJAPOREZ.Location = New System.Drawing.Point(3, 264)
         Me.label1SIFRAOPISAPLACANJAPOREZ.Name = "label1SIFRAOPISAPLACANJAPOREZ"
         Me.label1SIFRAOPISAPLACANJAPOREZ.Size = New System.Drawing.Size(230, 20)
-        Me.label1SIFRAOPISAPLACANJAPOREZ.Tag = "labelSIFRAOPISAPLACANJAPOREZ"
         Me.label1SIFRAOPISAPLACANJAPOREZ.Text = "Šifra opisa plaćanja:"
-        '
-        'textSIFRAOPISAPLACANJAPOREZ
-        '
         Me.textSIFRAOPISAPLACANJAPOREZ.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISAPLACANJAPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.SIFRAOPISAPLACANJAPOREZ"))
         Me.textSIFRAOPISAPLACANJAPOREZ.Location = New System.Drawing.Point(240, 264)
@@ -320,16 +263,12 @@ Partial Class POREZFormUserControl
         Me.textSIFRAOPISAPLACANJAPOREZ.TabIndex = 10
         Me.textSIFRAOPISAPLACANJAPOREZ.Tag = "SIFRAOPISAPLACANJAPOREZ"
         '
-        'label1OPISPLACANJAPOREZ
+        'label1OPISPLACANJAPOREZ, textOPISPLACANJAPOREZ
         '
         Me.label1OPISPLACANJAPOREZ.Location = New System.Drawing.Point(3, 290)
         Me.label1OPISPLACANJAPOREZ.Name = "label1OPISPLACANJAPOREZ"
         Me.label1OPISPLACANJAPOREZ.Size = New System.Drawing.Size(230, 20)
-        Me.label1OPISPLACANJAPOREZ.Tag = "labelOPISPLACANJAPOREZ"
         Me.label1OPISPLACANJAPOREZ.Text = "Opis plaćanja:"
-        '
-        'textOPISPLACANJAPOREZ
-        '
         Me.textOPISPLACANJAPOREZ.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJAPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.OPISPLACANJAPOREZ"))
         Me.textOPISPLACANJAPOREZ.Location = New System.Drawing.Point(240, 290)
@@ -339,16 +278,12 @@ Partial Class POREZFormUserControl
         Me.textOPISPLACANJAPOREZ.TabIndex = 11
         Me.textOPISPLACANJAPOREZ.Tag = "OPISPLACANJAPOREZ"
         '
-        'label1VRIJEDIOD
+        'label1VRIJEDIOD, datePickerVRIJEDIOD
         '
         Me.label1VRIJEDIOD.Location = New System.Drawing.Point(3, 316)
         Me.label1VRIJEDIOD.Name = "label1VRIJEDIOD"
         Me.label1VRIJEDIOD.Size = New System.Drawing.Size(230, 20)
-        Me.label1VRIJEDIOD.Tag = "labelVRIJEDIOD"
         Me.label1VRIJEDIOD.Text = "Vrijedi od:"
-        '
-        'datePickerVRIJEDIOD
-        '
         Me.datePickerVRIJEDIOD.ContextMenu = Me.contextMenu1
         Me.datePickerVRIJEDIOD.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.VRIJEDIOD"))
         Me.datePickerVRIJEDIOD.Location = New System.Drawing.Point(240, 316)
@@ -358,16 +293,12 @@ Partial Class POREZFormUserControl
         Me.datePickerVRIJEDIOD.TabIndex = 12
         Me.datePickerVRIJEDIOD.Tag = "VRIJEDIOD"
         '
-        'label1VRIJEDIDO
+        'label1VRIJEDIDO, datePickerVRIJEDIDO
         '
         Me.label1VRIJEDIDO.Location = New System.Drawing.Point(3, 342)
         Me.label1VRIJEDIDO.Name = "label1VRIJEDIDO"
         Me.label1VRIJEDIDO.Size = New System.Drawing.Size(230, 20)
-        Me.label1VRIJEDIDO.Tag = "labelVRIJEDIDO"
         Me.label1VRIJEDIDO.Text = "Vrijedi do:"
-        '
-        'datePickerVRIJEDIDO
-        '
         Me.datePickerVRIJEDIDO.ContextMenu = Me.contextMenu1
         Me.datePickerVRIJEDIDO.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.VRIJEDIDO"))
         Me.datePickerVRIJEDIDO.Location = New System.Drawing.Point(240, 342)
@@ -441,20 +372,7 @@ Partial Class POREZFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "POREZFormUserControl"
         Me.Size = New System.Drawing.Size(700, 376)
-        CType(Me.textIDPOREZ, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVPOREZ, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textSTOPAPOREZA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPOREZMJESECNO, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMOPOREZ, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPOPOREZ, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMZPOREZ, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPZPOREZ, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRIMATELJPOREZ1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRIMATELJPOREZ2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textSIFRAOPISAPLACANJAPOREZ, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textOPISPLACANJAPOREZ, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.datePickerVRIJEDIOD, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.datePickerVRIJEDIDO, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

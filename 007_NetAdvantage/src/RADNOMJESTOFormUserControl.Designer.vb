@@ -40,20 +40,15 @@ Partial Class RADNOMJESTOFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDRADNOMJESTO, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVRADNOMJESTO, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDRADNOMJESTO
+        'label1IDRADNOMJESTO, textIDRADNOMJESTO
         '
         Me.label1IDRADNOMJESTO.Location = New System.Drawing.Point(3, 4)
         Me.label1IDRADNOMJESTO.Name = "label1IDRADNOMJESTO"
         Me.label1IDRADNOMJESTO.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDRADNOMJESTO.Tag = "labelIDRADNOMJESTO"
         Me.label1IDRADNOMJESTO.Text = "Šifra radnog mjesta:"
-        '
-        'textIDRADNOMJESTO
-        '
         Me.textIDRADNOMJESTO.ContextMenu = Me.contextMenu1
         Me.textIDRADNOMJESTO.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRADNOMJESTODataSet1, "RADNOMJESTO.IDRADNOMJESTO"))
         Me.textIDRADNOMJESTO.Location = New System.Drawing.Point(240, 4)
@@ -64,16 +59,12 @@ Partial Class RADNOMJESTOFormUserControl
         Me.textIDRADNOMJESTO.TabIndex = 0
         Me.textIDRADNOMJESTO.Tag = "IDRADNOMJESTO"
         '
-        'label1NAZIVRADNOMJESTO
+        'label1NAZIVRADNOMJESTO, textNAZIVRADNOMJESTO
         '
         Me.label1NAZIVRADNOMJESTO.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVRADNOMJESTO.Name = "label1NAZIVRADNOMJESTO"
         Me.label1NAZIVRADNOMJESTO.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVRADNOMJESTO.Tag = "labelNAZIVRADNOMJESTO"
         Me.label1NAZIVRADNOMJESTO.Text = "Naziv radnog mjesta:"
-        '
-        'textNAZIVRADNOMJESTO
-        '
         Me.textNAZIVRADNOMJESTO.ContextMenu = Me.contextMenu1
         Me.textNAZIVRADNOMJESTO.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRADNOMJESTODataSet1, "RADNOMJESTO.NAZIVRADNOMJESTO"))
         Me.textNAZIVRADNOMJESTO.Location = New System.Drawing.Point(240, 30)
@@ -123,8 +114,7 @@ Partial Class RADNOMJESTOFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "RADNOMJESTOFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textIDRADNOMJESTO, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVRADNOMJESTO, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

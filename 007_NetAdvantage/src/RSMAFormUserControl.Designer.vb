@@ -110,37 +110,15 @@ Partial Class RSMAFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDENTIFIKATOROBRASCA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textSIFRAOBRACUNARSM, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIDRSVRSTEOBRACUNA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIDRSVRSTEOBVEZNIKA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMBOBVEZNIKA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMBGOBVEZNIKA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVOBVEZNIKA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textADRESA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMJESECOBRACUNARSM, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textGODINAOBRACUNARSM, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textBROJOSIGURANIKA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMJESECISPLATERSM, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textGODINAISPLATERSM, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIZNOSOBRACUNANEPLACE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIZNOSOSNOVICEZADOPRINOSE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMIO1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMIO2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIZNOSISPLACENEPLACE, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.grdLevelRSMA1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'label1IDENTIFIKATOROBRASCA
+        'label1IDENTIFIKATOROBRASCA, textIDENTIFIKATOROBRASCA
         '
         Me.label1IDENTIFIKATOROBRASCA.Location = New System.Drawing.Point(3, 4)
         Me.label1IDENTIFIKATOROBRASCA.Name = "label1IDENTIFIKATOROBRASCA"
         Me.label1IDENTIFIKATOROBRASCA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDENTIFIKATOROBRASCA.Tag = "labelIDENTIFIKATOROBRASCA"
         Me.label1IDENTIFIKATOROBRASCA.Text = "Identifikator obrasca:"
-        '
-        'textIDENTIFIKATOROBRASCA
-        '
         Me.textIDENTIFIKATOROBRASCA.ContextMenu = Me.contextMenu1
         Me.textIDENTIFIKATOROBRASCA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.IDENTIFIKATOROBRASCA"))
         Me.textIDENTIFIKATOROBRASCA.Location = New System.Drawing.Point(240, 4)
@@ -150,16 +128,12 @@ Partial Class RSMAFormUserControl
         Me.textIDENTIFIKATOROBRASCA.TabIndex = 0
         Me.textIDENTIFIKATOROBRASCA.Tag = "IDENTIFIKATOROBRASCA"
         '
-        'label1SIFRAOBRACUNARSM
+        'label1SIFRAOBRACUNARSM, textSIFRAOBRACUNARSM
         '
         Me.label1SIFRAOBRACUNARSM.Location = New System.Drawing.Point(3, 30)
         Me.label1SIFRAOBRACUNARSM.Name = "label1SIFRAOBRACUNARSM"
         Me.label1SIFRAOBRACUNARSM.Size = New System.Drawing.Size(230, 20)
-        Me.label1SIFRAOBRACUNARSM.Tag = "labelSIFRAOBRACUNARSM"
         Me.label1SIFRAOBRACUNARSM.Text = "Šifra obračuna:"
-        '
-        'textSIFRAOBRACUNARSM
-        '
         Me.textSIFRAOBRACUNARSM.ContextMenu = Me.contextMenu1
         Me.textSIFRAOBRACUNARSM.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.SIFRAOBRACUNARSM"))
         Me.textSIFRAOBRACUNARSM.Location = New System.Drawing.Point(240, 30)
@@ -169,16 +143,12 @@ Partial Class RSMAFormUserControl
         Me.textSIFRAOBRACUNARSM.TabIndex = 1
         Me.textSIFRAOBRACUNARSM.Tag = "SIFRAOBRACUNARSM"
         '
-        'label1IDRSVRSTEOBRACUNA
+        'label1IDRSVRSTEOBRACUNA, textIDRSVRSTEOBRACUNA
         '
         Me.label1IDRSVRSTEOBRACUNA.Location = New System.Drawing.Point(3, 56)
         Me.label1IDRSVRSTEOBRACUNA.Name = "label1IDRSVRSTEOBRACUNA"
         Me.label1IDRSVRSTEOBRACUNA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDRSVRSTEOBRACUNA.Tag = "labelIDRSVRSTEOBRACUNA"
         Me.label1IDRSVRSTEOBRACUNA.Text = "Vrsta obračuna:"
-        '
-        'textIDRSVRSTEOBRACUNA
-        '
         Me.textIDRSVRSTEOBRACUNA.ContextMenu = Me.contextMenu1
         Me.textIDRSVRSTEOBRACUNA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.IDRSVRSTEOBRACUNA"))
         Me.textIDRSVRSTEOBRACUNA.Location = New System.Drawing.Point(240, 56)
@@ -198,16 +168,12 @@ Partial Class RSMAFormUserControl
         Me.textNAZIVRSVRSTEOBRACUNA.Size = New System.Drawing.Size(300, 21)
         Me.textNAZIVRSVRSTEOBRACUNA.TabStop = False
         '
-        'label1IDRSVRSTEOBVEZNIKA
+        'label1IDRSVRSTEOBVEZNIKA, textIDRSVRSTEOBVEZNIKA
         '
         Me.label1IDRSVRSTEOBVEZNIKA.Location = New System.Drawing.Point(3, 82)
         Me.label1IDRSVRSTEOBVEZNIKA.Name = "label1IDRSVRSTEOBVEZNIKA"
         Me.label1IDRSVRSTEOBVEZNIKA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDRSVRSTEOBVEZNIKA.Tag = "labelIDRSVRSTEOBVEZNIKA"
         Me.label1IDRSVRSTEOBVEZNIKA.Text = "Vrsta obveznika:"
-        '
-        'textIDRSVRSTEOBVEZNIKA
-        '
         Me.textIDRSVRSTEOBVEZNIKA.ContextMenu = Me.contextMenu1
         Me.textIDRSVRSTEOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.IDRSVRSTEOBVEZNIKA"))
         Me.textIDRSVRSTEOBVEZNIKA.Location = New System.Drawing.Point(240, 82)
@@ -227,16 +193,12 @@ Partial Class RSMAFormUserControl
         Me.textNAZIVRSVRSTEOBVEZNIKA.Size = New System.Drawing.Size(300, 21)
         Me.textNAZIVRSVRSTEOBVEZNIKA.TabStop = False
         '
-        'label1MBOBVEZNIKA
+        'label1MBOBVEZNIKA, textMBOBVEZNIKA
         '
         Me.label1MBOBVEZNIKA.Location = New System.Drawing.Point(3, 108)
         Me.label1MBOBVEZNIKA.Name = "label1MBOBVEZNIKA"
         Me.label1MBOBVEZNIKA.Size = New System.Drawing.Size(230, 20)
-        Me.label1MBOBVEZNIKA.Tag = "labelMBOBVEZNIKA"
         Me.label1MBOBVEZNIKA.Text = "Matični broj obveznika:"
-        '
-        'textMBOBVEZNIKA
-        '
         Me.textMBOBVEZNIKA.ContextMenu = Me.contextMenu1
         Me.textMBOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.MBOBVEZNIKA"))
         Me.textMBOBVEZNIKA.Location = New System.Drawing.Point(240, 108)
@@ -246,16 +208,12 @@ Partial Class RSMAFormUserControl
         Me.textMBOBVEZNIKA.TabIndex = 4
         Me.textMBOBVEZNIKA.Tag = "MBOBVEZNIKA"
         '
-        'label1MBGOBVEZNIKA
+        'label1MBGOBVEZNIKA, textMBGOBVEZNIKA
         '
         Me.label1MBGOBVEZNIKA.Location = New System.Drawing.Point(3, 134)
         Me.label1MBGOBVEZNIKA.Name = "label1MBGOBVEZNIKA"
         Me.label1MBGOBVEZNIKA.Size = New System.Drawing.Size(230, 20)
-        Me.label1MBGOBVEZNIKA.Tag = "labelMBGOBVEZNIKA"
         Me.label1MBGOBVEZNIKA.Text = "MBG obveznika:"
-        '
-        'textMBGOBVEZNIKA
-        '
         Me.textMBGOBVEZNIKA.ContextMenu = Me.contextMenu1
         Me.textMBGOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.MBGOBVEZNIKA"))
         Me.textMBGOBVEZNIKA.Location = New System.Drawing.Point(240, 134)
@@ -265,16 +223,12 @@ Partial Class RSMAFormUserControl
         Me.textMBGOBVEZNIKA.TabIndex = 5
         Me.textMBGOBVEZNIKA.Tag = "MBGOBVEZNIKA"
         '
-        'label1NAZIVOBVEZNIKA
+        'label1NAZIVOBVEZNIKA, textNAZIVOBVEZNIKA
         '
         Me.label1NAZIVOBVEZNIKA.Location = New System.Drawing.Point(3, 160)
         Me.label1NAZIVOBVEZNIKA.Name = "label1NAZIVOBVEZNIKA"
         Me.label1NAZIVOBVEZNIKA.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVOBVEZNIKA.Tag = "labelNAZIVOBVEZNIKA"
         Me.label1NAZIVOBVEZNIKA.Text = "Naziv obveznika:"
-        '
-        'textNAZIVOBVEZNIKA
-        '
         Me.textNAZIVOBVEZNIKA.ContextMenu = Me.contextMenu1
         Me.textNAZIVOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.NAZIVOBVEZNIKA"))
         Me.textNAZIVOBVEZNIKA.Location = New System.Drawing.Point(240, 160)
@@ -284,16 +238,12 @@ Partial Class RSMAFormUserControl
         Me.textNAZIVOBVEZNIKA.TabIndex = 6
         Me.textNAZIVOBVEZNIKA.Tag = "NAZIVOBVEZNIKA"
         '
-        'label1ADRESA
+        'label1ADRESA, textADRESA
         '
         Me.label1ADRESA.Location = New System.Drawing.Point(3, 186)
         Me.label1ADRESA.Name = "label1ADRESA"
         Me.label1ADRESA.Size = New System.Drawing.Size(230, 20)
-        Me.label1ADRESA.Tag = "labelADRESA"
         Me.label1ADRESA.Text = "Adresa obveznika:"
-        '
-        'textADRESA
-        '
         Me.textADRESA.ContextMenu = Me.contextMenu1
         Me.textADRESA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.ADRESA"))
         Me.textADRESA.Location = New System.Drawing.Point(240, 186)
@@ -303,16 +253,12 @@ Partial Class RSMAFormUserControl
         Me.textADRESA.TabIndex = 7
         Me.textADRESA.Tag = "ADRESA"
         '
-        'label1MJESECOBRACUNARSM
+        'label1MJESECOBRACUNARSM, textMJESECOBRACUNARSM
         '
         Me.label1MJESECOBRACUNARSM.Location = New System.Drawing.Point(3, 212)
         Me.label1MJESECOBRACUNARSM.Name = "label1MJESECOBRACUNARSM"
         Me.label1MJESECOBRACUNARSM.Size = New System.Drawing.Size(230, 20)
-        Me.label1MJESECOBRACUNARSM.Tag = "labelMJESECOBRACUNARSM"
         Me.label1MJESECOBRACUNARSM.Text = "Mjesec obračuna:"
-        '
-        'textMJESECOBRACUNARSM
-        '
         Me.textMJESECOBRACUNARSM.ContextMenu = Me.contextMenu1
         Me.textMJESECOBRACUNARSM.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.MJESECOBRACUNARSM"))
         Me.textMJESECOBRACUNARSM.Location = New System.Drawing.Point(240, 212)
@@ -322,16 +268,12 @@ Partial Class RSMAFormUserControl
         Me.textMJESECOBRACUNARSM.TabIndex = 8
         Me.textMJESECOBRACUNARSM.Tag = "MJESECOBRACUNARSM"
         '
-        'label1GODINAOBRACUNARSM
+        'label1GODINAOBRACUNARSM, textGODINAOBRACUNARSM
         '
         Me.label1GODINAOBRACUNARSM.Location = New System.Drawing.Point(3, 238)
         Me.label1GODINAOBRACUNARSM.Name = "label1GODINAOBRACUNARSM"
         Me.label1GODINAOBRACUNARSM.Size = New System.Drawing.Size(230, 20)
-        Me.label1GODINAOBRACUNARSM.Tag = "labelGODINAOBRACUNARSM"
         Me.label1GODINAOBRACUNARSM.Text = "Godina obračuna:"
-        '
-        'textGODINAOBRACUNARSM
-        '
         Me.textGODINAOBRACUNARSM.ContextMenu = Me.contextMenu1
         Me.textGODINAOBRACUNARSM.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.GODINAOBRACUNARSM"))
         Me.textGODINAOBRACUNARSM.Location = New System.Drawing.Point(240, 238)
@@ -341,16 +283,12 @@ Partial Class RSMAFormUserControl
         Me.textGODINAOBRACUNARSM.TabIndex = 9
         Me.textGODINAOBRACUNARSM.Tag = "GODINAOBRACUNARSM"
         '
-        'label1BROJOSIGURANIKA
+        'label1BROJOSIGURANIKA, textBROJOSIGURANIKA
         '
         Me.label1BROJOSIGURANIKA.Location = New System.Drawing.Point(3, 264)
         Me.label1BROJOSIGURANIKA.Name = "label1BROJOSIGURANIKA"
         Me.label1BROJOSIGURANIKA.Size = New System.Drawing.Size(230, 20)
-        Me.label1BROJOSIGURANIKA.Tag = "labelBROJOSIGURANIKA"
         Me.label1BROJOSIGURANIKA.Text = "Broj osiguranika:"
-        '
-        'textBROJOSIGURANIKA
-        '
         Me.textBROJOSIGURANIKA.ContextMenu = Me.contextMenu1
         Me.textBROJOSIGURANIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.BROJOSIGURANIKA"))
         Me.textBROJOSIGURANIKA.Location = New System.Drawing.Point(240, 264)
@@ -360,16 +298,12 @@ Partial Class RSMAFormUserControl
         Me.textBROJOSIGURANIKA.TabIndex = 10
         Me.textBROJOSIGURANIKA.Tag = "BROJOSIGURANIKA"
         '
-        'label1MJESECISPLATERSM
+        'label1MJESECISPLATERSM, textMJESECISPLATERSM
         '
         Me.label1MJESECISPLATERSM.Location = New System.Drawing.Point(3, 290)
         Me.label1MJESECISPLATERSM.Name = "label1MJESECISPLATERSM"
         Me.label1MJESECISPLATERSM.Size = New System.Drawing.Size(230, 20)
-        Me.label1MJESECISPLATERSM.Tag = "labelMJESECISPLATERSM"
         Me.label1MJESECISPLATERSM.Text = "Mjesec isplate:"
-        '
-        'textMJESECISPLATERSM
-        '
         Me.textMJESECISPLATERSM.ContextMenu = Me.contextMenu1
         Me.textMJESECISPLATERSM.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.MJESECISPLATERSM"))
         Me.textMJESECISPLATERSM.Location = New System.Drawing.Point(240, 290)
@@ -379,16 +313,12 @@ Partial Class RSMAFormUserControl
         Me.textMJESECISPLATERSM.TabIndex = 11
         Me.textMJESECISPLATERSM.Tag = "MJESECISPLATERSM"
         '
-        'label1GODINAISPLATERSM
+        'label1GODINAISPLATERSM, textGODINAISPLATERSM
         '
         Me.label1GODINAISPLATERSM.Location = New System.Drawing.Point(3, 316)
         Me.label1GODINAISPLATERSM.Name = "label1GODINAISPLATERSM"
         Me.label1GODINAISPLATERSM.Size = New System.Drawing.Size(230, 20)
-        Me.label1GODINAISPLATERSM.Tag = "labelGODINAISPLATERSM"
         Me.label1GODINAISPLATERSM.Text = "Godina isplate:"
-        '
-        'textGODINAISPLATERSM
-        '
         Me.textGODINAISPLATERSM.ContextMenu = Me.contextMenu1
         Me.textGODINAISPLATERSM.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.GODINAISPLATERSM"))
         Me.textGODINAISPLATERSM.Location = New System.Drawing.Point(240, 316)
@@ -398,16 +328,12 @@ Partial Class RSMAFormUserControl
         Me.textGODINAISPLATERSM.TabIndex = 12
         Me.textGODINAISPLATERSM.Tag = "GODINAISPLATERSM"
         '
-        'label1IZNOSOBRACUNANEPLACE
+        'label1IZNOSOBRACUNANEPLACE, textIZNOSOBRACUNANEPLACE
         '
         Me.label1IZNOSOBRACUNANEPLACE.Location = New System.Drawing.Point(3, 342)
         Me.label1IZNOSOBRACUNANEPLACE.Name = "label1IZNOSOBRACUNANEPLACE"
         Me.label1IZNOSOBRACUNANEPLACE.Size = New System.Drawing.Size(230, 20)
-        Me.label1IZNOSOBRACUNANEPLACE.Tag = "labelIZNOSOBRACUNANEPLACE"
         Me.label1IZNOSOBRACUNANEPLACE.Text = "Iznos obračunane plaće:"
-        '
-        'textIZNOSOBRACUNANEPLACE
-        '
         Me.textIZNOSOBRACUNANEPLACE.ContextMenu = Me.contextMenu1
         Me.textIZNOSOBRACUNANEPLACE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.IZNOSOBRACUNANEPLACE"))
         Me.textIZNOSOBRACUNANEPLACE.Location = New System.Drawing.Point(240, 342)
@@ -420,16 +346,12 @@ Partial Class RSMAFormUserControl
         Me.textIZNOSOBRACUNANEPLACE.TabIndex = 13
         Me.textIZNOSOBRACUNANEPLACE.Tag = "IZNOSOBRACUNANEPLACE"
         '
-        'label1IZNOSOSNOVICEZADOPRINOSE
+        'label1IZNOSOSNOVICEZADOPRINOSE, textIZNOSOSNOVICEZADOPRINOSE
         '
         Me.label1IZNOSOSNOVICEZADOPRINOSE.Location = New System.Drawing.Point(3, 368)
         Me.label1IZNOSOSNOVICEZADOPRINOSE.Name = "label1IZNOSOSNOVICEZADOPRINOSE"
         Me.label1IZNOSOSNOVICEZADOPRINOSE.Size = New System.Drawing.Size(230, 20)
-        Me.label1IZNOSOSNOVICEZADOPRINOSE.Tag = "labelIZNOSOSNOVICEZADOPRINOSE"
         Me.label1IZNOSOSNOVICEZADOPRINOSE.Text = "Osnovica za doprinose:"
-        '
-        'textIZNOSOSNOVICEZADOPRINOSE
-        '
         Me.textIZNOSOSNOVICEZADOPRINOSE.ContextMenu = Me.contextMenu1
         Me.textIZNOSOSNOVICEZADOPRINOSE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.IZNOSOSNOVICEZADOPRINOSE"))
         Me.textIZNOSOSNOVICEZADOPRINOSE.Location = New System.Drawing.Point(240, 368)
@@ -442,16 +364,12 @@ Partial Class RSMAFormUserControl
         Me.textIZNOSOSNOVICEZADOPRINOSE.TabIndex = 14
         Me.textIZNOSOSNOVICEZADOPRINOSE.Tag = "IZNOSOSNOVICEZADOPRINOSE"
         '
-        'label1MIO1
+        'label1MIO1, textMIO1
         '
         Me.label1MIO1.Location = New System.Drawing.Point(3, 394)
         Me.label1MIO1.Name = "label1MIO1"
         Me.label1MIO1.Size = New System.Drawing.Size(230, 20)
-        Me.label1MIO1.Tag = "labelMIO1"
         Me.label1MIO1.Text = "MIO I. stup:"
-        '
-        'textMIO1
-        '
         Me.textMIO1.ContextMenu = Me.contextMenu1
         Me.textMIO1.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.MIO1"))
         Me.textMIO1.Location = New System.Drawing.Point(240, 394)
@@ -464,16 +382,12 @@ Partial Class RSMAFormUserControl
         Me.textMIO1.TabIndex = 15
         Me.textMIO1.Tag = "MIO1"
         '
-        'label1MIO2
+        'label1MIO2, textMIO2
         '
         Me.label1MIO2.Location = New System.Drawing.Point(3, 420)
         Me.label1MIO2.Name = "label1MIO2"
         Me.label1MIO2.Size = New System.Drawing.Size(230, 20)
-        Me.label1MIO2.Tag = "labelMIO2"
         Me.label1MIO2.Text = "MIO II. stup:"
-        '
-        'textMIO2
-        '
         Me.textMIO2.ContextMenu = Me.contextMenu1
         Me.textMIO2.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.MIO2"))
         Me.textMIO2.Location = New System.Drawing.Point(240, 420)
@@ -486,16 +400,12 @@ Partial Class RSMAFormUserControl
         Me.textMIO2.TabIndex = 16
         Me.textMIO2.Tag = "MIO2"
         '
-        'label1IZNOSISPLACENEPLACE
+        'label1IZNOSISPLACENEPLACE, textIZNOSISPLACENEPLACE
         '
         Me.label1IZNOSISPLACENEPLACE.Location = New System.Drawing.Point(3, 446)
         Me.label1IZNOSISPLACENEPLACE.Name = "label1IZNOSISPLACENEPLACE"
         Me.label1IZNOSISPLACENEPLACE.Size = New System.Drawing.Size(230, 20)
-        Me.label1IZNOSISPLACENEPLACE.Tag = "labelIZNOSISPLACENEPLACE"
         Me.label1IZNOSISPLACENEPLACE.Text = "Iznos isplaćene plaće:"
-        '
-        'textIZNOSISPLACENEPLACE
-        '
         Me.textIZNOSISPLACENEPLACE.ContextMenu = Me.contextMenu1
         Me.textIZNOSISPLACENEPLACE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.IZNOSISPLACENEPLACE"))
         Me.textIZNOSISPLACENEPLACE.Location = New System.Drawing.Point(240, 446)
@@ -593,24 +503,6 @@ Partial Class RSMAFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "RSMAFormUserControl"
         Me.Size = New System.Drawing.Size(760, 716)
-        CType(Me.textIDENTIFIKATOROBRASCA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textSIFRAOBRACUNARSM, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIDRSVRSTEOBRACUNA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIDRSVRSTEOBVEZNIKA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMBOBVEZNIKA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMBGOBVEZNIKA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVOBVEZNIKA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textADRESA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMJESECOBRACUNARSM, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textGODINAOBRACUNARSM, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textBROJOSIGURANIKA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMJESECISPLATERSM, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textGODINAISPLATERSM, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIZNOSOBRACUNANEPLACE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIZNOSOSNOVICEZADOPRINOSE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMIO1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMIO2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIZNOSISPLACENEPLACE, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.grdLevelRSMA1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -40,20 +40,15 @@ Partial Class RSVRSTEOBRACUNAFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDRSVRSTEOBRACUNA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVRSVRSTEOBRACUNA, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDRSVRSTEOBRACUNA
+        'label1IDRSVRSTEOBRACUNA, textIDRSVRSTEOBRACUNA
         '
         Me.label1IDRSVRSTEOBRACUNA.Location = New System.Drawing.Point(3, 4)
         Me.label1IDRSVRSTEOBRACUNA.Name = "label1IDRSVRSTEOBRACUNA"
         Me.label1IDRSVRSTEOBRACUNA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDRSVRSTEOBRACUNA.Tag = "labelIDRSVRSTEOBRACUNA"
         Me.label1IDRSVRSTEOBRACUNA.Text = "Šifra vrste obračuna:"
-        '
-        'textIDRSVRSTEOBRACUNA
-        '
         Me.textIDRSVRSTEOBRACUNA.ContextMenu = Me.contextMenu1
         Me.textIDRSVRSTEOBRACUNA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSVRSTEOBRACUNADataSet1, "RSVRSTEOBRACUNA.IDRSVRSTEOBRACUNA"))
         Me.textIDRSVRSTEOBRACUNA.Location = New System.Drawing.Point(240, 4)
@@ -63,16 +58,12 @@ Partial Class RSVRSTEOBRACUNAFormUserControl
         Me.textIDRSVRSTEOBRACUNA.TabIndex = 0
         Me.textIDRSVRSTEOBRACUNA.Tag = "IDRSVRSTEOBRACUNA"
         '
-        'label1NAZIVRSVRSTEOBRACUNA
+        'label1NAZIVRSVRSTEOBRACUNA, textNAZIVRSVRSTEOBRACUNA
         '
         Me.label1NAZIVRSVRSTEOBRACUNA.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVRSVRSTEOBRACUNA.Name = "label1NAZIVRSVRSTEOBRACUNA"
         Me.label1NAZIVRSVRSTEOBRACUNA.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVRSVRSTEOBRACUNA.Tag = "labelNAZIVRSVRSTEOBRACUNA"
         Me.label1NAZIVRSVRSTEOBRACUNA.Text = "Naziv vrste obračuna:"
-        '
-        'textNAZIVRSVRSTEOBRACUNA
-        '
         Me.textNAZIVRSVRSTEOBRACUNA.ContextMenu = Me.contextMenu1
         Me.textNAZIVRSVRSTEOBRACUNA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSVRSTEOBRACUNADataSet1, "RSVRSTEOBRACUNA.NAZIVRSVRSTEOBRACUNA"))
         Me.textNAZIVRSVRSTEOBRACUNA.Location = New System.Drawing.Point(240, 30)
@@ -122,8 +113,7 @@ Partial Class RSVRSTEOBRACUNAFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "RSVRSTEOBRACUNAFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textIDRSVRSTEOBRACUNA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVRSVRSTEOBRACUNA, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

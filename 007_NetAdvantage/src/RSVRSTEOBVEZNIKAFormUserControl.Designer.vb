@@ -40,20 +40,15 @@ Partial Class RSVRSTEOBVEZNIKAFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDRSVRSTEOBVEZNIKA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVRSVRSTEOBVEZNIKA, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDRSVRSTEOBVEZNIKA
+        'label1IDRSVRSTEOBVEZNIKA, textIDRSVRSTEOBVEZNIKA
         '
         Me.label1IDRSVRSTEOBVEZNIKA.Location = New System.Drawing.Point(3, 4)
         Me.label1IDRSVRSTEOBVEZNIKA.Name = "label1IDRSVRSTEOBVEZNIKA"
         Me.label1IDRSVRSTEOBVEZNIKA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDRSVRSTEOBVEZNIKA.Tag = "labelIDRSVRSTEOBVEZNIKA"
         Me.label1IDRSVRSTEOBVEZNIKA.Text = "Šifra vrste obveznika:"
-        '
-        'textIDRSVRSTEOBVEZNIKA
-        '
         Me.textIDRSVRSTEOBVEZNIKA.ContextMenu = Me.contextMenu1
         Me.textIDRSVRSTEOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSVRSTEOBVEZNIKADataSet1, "RSVRSTEOBVEZNIKA.IDRSVRSTEOBVEZNIKA"))
         Me.textIDRSVRSTEOBVEZNIKA.Location = New System.Drawing.Point(240, 4)
@@ -63,16 +58,12 @@ Partial Class RSVRSTEOBVEZNIKAFormUserControl
         Me.textIDRSVRSTEOBVEZNIKA.TabIndex = 0
         Me.textIDRSVRSTEOBVEZNIKA.Tag = "IDRSVRSTEOBVEZNIKA"
         '
-        'label1NAZIVRSVRSTEOBVEZNIKA
+        'label1NAZIVRSVRSTEOBVEZNIKA, textNAZIVRSVRSTEOBVEZNIKA
         '
         Me.label1NAZIVRSVRSTEOBVEZNIKA.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVRSVRSTEOBVEZNIKA.Name = "label1NAZIVRSVRSTEOBVEZNIKA"
         Me.label1NAZIVRSVRSTEOBVEZNIKA.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVRSVRSTEOBVEZNIKA.Tag = "labelNAZIVRSVRSTEOBVEZNIKA"
         Me.label1NAZIVRSVRSTEOBVEZNIKA.Text = "Naziv vrste obveznika:"
-        '
-        'textNAZIVRSVRSTEOBVEZNIKA
-        '
         Me.textNAZIVRSVRSTEOBVEZNIKA.ContextMenu = Me.contextMenu1
         Me.textNAZIVRSVRSTEOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSVRSTEOBVEZNIKADataSet1, "RSVRSTEOBVEZNIKA.NAZIVRSVRSTEOBVEZNIKA"))
         Me.textNAZIVRSVRSTEOBVEZNIKA.Location = New System.Drawing.Point(240, 30)
@@ -122,8 +113,7 @@ Partial Class RSVRSTEOBVEZNIKAFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "RSVRSTEOBVEZNIKAFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textIDRSVRSTEOBVEZNIKA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVRSVRSTEOBVEZNIKA, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -40,20 +40,15 @@ Partial Class STRUCNASPREMAFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDSTRUCNASPREMA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVSTRUCNASPREMA, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDSTRUCNASPREMA
+        'label1IDSTRUCNASPREMA, textIDSTRUCNASPREMA
         '
         Me.label1IDSTRUCNASPREMA.Location = New System.Drawing.Point(3, 4)
         Me.label1IDSTRUCNASPREMA.Name = "label1IDSTRUCNASPREMA"
         Me.label1IDSTRUCNASPREMA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDSTRUCNASPREMA.Tag = "labelIDSTRUCNASPREMA"
         Me.label1IDSTRUCNASPREMA.Text = "Šifra stručne spreme:"
-        '
-        'textIDSTRUCNASPREMA
-        '
         Me.textIDSTRUCNASPREMA.ContextMenu = Me.contextMenu1
         Me.textIDSTRUCNASPREMA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsSTRUCNASPREMADataSet1, "STRUCNASPREMA.IDSTRUCNASPREMA"))
         Me.textIDSTRUCNASPREMA.Location = New System.Drawing.Point(240, 4)
@@ -64,16 +59,12 @@ Partial Class STRUCNASPREMAFormUserControl
         Me.textIDSTRUCNASPREMA.TabIndex = 0
         Me.textIDSTRUCNASPREMA.Tag = "IDSTRUCNASPREMA"
         '
-        'label1NAZIVSTRUCNASPREMA
+        'label1NAZIVSTRUCNASPREMA, textNAZIVSTRUCNASPREMA
         '
         Me.label1NAZIVSTRUCNASPREMA.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVSTRUCNASPREMA.Name = "label1NAZIVSTRUCNASPREMA"
         Me.label1NAZIVSTRUCNASPREMA.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVSTRUCNASPREMA.Tag = "labelNAZIVSTRUCNASPREMA"
         Me.label1NAZIVSTRUCNASPREMA.Text = "Naziv stručne spreme:"
-        '
-        'textNAZIVSTRUCNASPREMA
-        '
         Me.textNAZIVSTRUCNASPREMA.ContextMenu = Me.contextMenu1
         Me.textNAZIVSTRUCNASPREMA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsSTRUCNASPREMADataSet1, "STRUCNASPREMA.NAZIVSTRUCNASPREMA"))
         Me.textNAZIVSTRUCNASPREMA.Location = New System.Drawing.Point(240, 30)
@@ -123,8 +114,7 @@ Partial Class STRUCNASPREMAFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "STRUCNASPREMAFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textIDSTRUCNASPREMA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVSTRUCNASPREMA, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -40,20 +40,15 @@ Partial Class STRUKAFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDSTRUKA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVSTRUKA, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDSTRUKA
+        'label1IDSTRUKA, textIDSTRUKA
         '
         Me.label1IDSTRUKA.Location = New System.Drawing.Point(3, 4)
         Me.label1IDSTRUKA.Name = "label1IDSTRUKA"
         Me.label1IDSTRUKA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDSTRUKA.Tag = "labelIDSTRUKA"
         Me.label1IDSTRUKA.Text = "Šifra struke:"
-        '
-        'textIDSTRUKA
-        '
         Me.textIDSTRUKA.ContextMenu = Me.contextMenu1
         Me.textIDSTRUKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsSTRUKADataSet1, "STRUKA.IDSTRUKA"))
         Me.textIDSTRUKA.Location = New System.Drawing.Point(240, 4)
@@ -64,16 +59,12 @@ Partial Class STRUKAFormUserControl
         Me.textIDSTRUKA.TabIndex = 0
         Me.textIDSTRUKA.Tag = "IDSTRUKA"
         '
-        'label1NAZIVSTRUKA
+        'label1NAZIVSTRUKA, textNAZIVSTRUKA
         '
         Me.label1NAZIVSTRUKA.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVSTRUKA.Name = "label1NAZIVSTRUKA"
         Me.label1NAZIVSTRUKA.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVSTRUKA.Tag = "labelNAZIVSTRUKA"
         Me.label1NAZIVSTRUKA.Text = "Naziv struke:"
-        '
-        'textNAZIVSTRUKA
-        '
         Me.textNAZIVSTRUKA.ContextMenu = Me.contextMenu1
         Me.textNAZIVSTRUKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsSTRUKADataSet1, "STRUKA.NAZIVSTRUKA"))
         Me.textNAZIVSTRUKA.Location = New System.Drawing.Point(240, 30)
@@ -123,8 +114,7 @@ Partial Class STRUKAFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "STRUKAFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textIDSTRUKA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVSTRUKA, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -143,7 +143,7 @@ Public Class SplashForm
 		If Dir(g_sAppPath + "osql.exe") <> "" Then
 			putanja = ""
 		Else
-			putanja = "..\"
+			putanja = ".." & System.IO.Path.DirectorySeparatorChar
 		End If
 
 		fileName = putanja + "novosti.txt"

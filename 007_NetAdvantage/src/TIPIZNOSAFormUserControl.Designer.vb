@@ -40,20 +40,15 @@ Partial Class TIPIZNOSAFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDTIPAIZNOSA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVTIPAIZNOSA, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDTIPAIZNOSA
+        'label1IDTIPAIZNOSA, textIDTIPAIZNOSA
         '
         Me.label1IDTIPAIZNOSA.Location = New System.Drawing.Point(3, 4)
         Me.label1IDTIPAIZNOSA.Name = "label1IDTIPAIZNOSA"
         Me.label1IDTIPAIZNOSA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDTIPAIZNOSA.Tag = "labelIDTIPAIZNOSA"
         Me.label1IDTIPAIZNOSA.Text = "Šifra tipa iznosa:"
-        '
-        'textIDTIPAIZNOSA
-        '
         Me.textIDTIPAIZNOSA.ContextMenu = Me.contextMenu1
         Me.textIDTIPAIZNOSA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsTIPIZNOSADataSet1, "TIPIZNOSA.IDTIPAIZNOSA"))
         Me.textIDTIPAIZNOSA.Location = New System.Drawing.Point(240, 4)
@@ -64,16 +59,12 @@ Partial Class TIPIZNOSAFormUserControl
         Me.textIDTIPAIZNOSA.TabIndex = 0
         Me.textIDTIPAIZNOSA.Tag = "IDTIPAIZNOSA"
         '
-        'label1NAZIVTIPAIZNOSA
+        'label1NAZIVTIPAIZNOSA, textNAZIVTIPAIZNOSA
         '
         Me.label1NAZIVTIPAIZNOSA.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVTIPAIZNOSA.Name = "label1NAZIVTIPAIZNOSA"
         Me.label1NAZIVTIPAIZNOSA.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVTIPAIZNOSA.Tag = "labelNAZIVTIPAIZNOSA"
         Me.label1NAZIVTIPAIZNOSA.Text = "Naziv tipa iznosa:"
-        '
-        'textNAZIVTIPAIZNOSA
-        '
         Me.textNAZIVTIPAIZNOSA.ContextMenu = Me.contextMenu1
         Me.textNAZIVTIPAIZNOSA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsTIPIZNOSADataSet1, "TIPIZNOSA.NAZIVTIPAIZNOSA"))
         Me.textNAZIVTIPAIZNOSA.Location = New System.Drawing.Point(240, 30)
@@ -123,8 +114,7 @@ Partial Class TIPIZNOSAFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "TIPIZNOSAFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textIDTIPAIZNOSA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVTIPAIZNOSA, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -174,6 +174,9 @@ Public Class TIPIZNOSAFormUserControl
             Return True
         End If
 
+        ' The panel takes no focus, so every editor is validated here and writes its value through
+        ' its binding before the rows are ended.
+        Me.ValidateChildren()
         If errorProviderValidator1.HasErrors Then
             Return False
         End If

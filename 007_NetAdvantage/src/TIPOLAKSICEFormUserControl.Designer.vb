@@ -40,20 +40,15 @@ Partial Class TIPOLAKSICEFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDTIPOLAKSICE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVTIPOLAKSICE, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDTIPOLAKSICE
+        'label1IDTIPOLAKSICE, textIDTIPOLAKSICE
         '
         Me.label1IDTIPOLAKSICE.Location = New System.Drawing.Point(3, 4)
         Me.label1IDTIPOLAKSICE.Name = "label1IDTIPOLAKSICE"
         Me.label1IDTIPOLAKSICE.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDTIPOLAKSICE.Tag = "labelIDTIPOLAKSICE"
         Me.label1IDTIPOLAKSICE.Text = "Šifra tipa olakšice:"
-        '
-        'textIDTIPOLAKSICE
-        '
         Me.textIDTIPOLAKSICE.ContextMenu = Me.contextMenu1
         Me.textIDTIPOLAKSICE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsTIPOLAKSICEDataSet1, "TIPOLAKSICE.IDTIPOLAKSICE"))
         Me.textIDTIPOLAKSICE.Location = New System.Drawing.Point(240, 4)
@@ -64,16 +59,12 @@ Partial Class TIPOLAKSICEFormUserControl
         Me.textIDTIPOLAKSICE.TabIndex = 0
         Me.textIDTIPOLAKSICE.Tag = "IDTIPOLAKSICE"
         '
-        'label1NAZIVTIPOLAKSICE
+        'label1NAZIVTIPOLAKSICE, textNAZIVTIPOLAKSICE
         '
         Me.label1NAZIVTIPOLAKSICE.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVTIPOLAKSICE.Name = "label1NAZIVTIPOLAKSICE"
         Me.label1NAZIVTIPOLAKSICE.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVTIPOLAKSICE.Tag = "labelNAZIVTIPOLAKSICE"
         Me.label1NAZIVTIPOLAKSICE.Text = "Naziv tipa olakšice:"
-        '
-        'textNAZIVTIPOLAKSICE
-        '
         Me.textNAZIVTIPOLAKSICE.ContextMenu = Me.contextMenu1
         Me.textNAZIVTIPOLAKSICE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsTIPOLAKSICEDataSet1, "TIPOLAKSICE.NAZIVTIPOLAKSICE"))
         Me.textNAZIVTIPOLAKSICE.Location = New System.Drawing.Point(240, 30)
@@ -123,8 +114,7 @@ Partial Class TIPOLAKSICEFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "TIPOLAKSICEFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textIDTIPOLAKSICE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVTIPOLAKSICE, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -40,20 +40,15 @@ Partial Class TITULAFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDTITULA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVTITULA, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDTITULA
+        'label1IDTITULA, textIDTITULA
         '
         Me.label1IDTITULA.Location = New System.Drawing.Point(3, 4)
         Me.label1IDTITULA.Name = "label1IDTITULA"
         Me.label1IDTITULA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDTITULA.Tag = "labelIDTITULA"
         Me.label1IDTITULA.Text = "Šifra titule:"
-        '
-        'textIDTITULA
-        '
         Me.textIDTITULA.ContextMenu = Me.contextMenu1
         Me.textIDTITULA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsTITULADataSet1, "TITULA.IDTITULA"))
         Me.textIDTITULA.Location = New System.Drawing.Point(240, 4)
@@ -64,16 +59,12 @@ Partial Class TITULAFormUserControl
         Me.textIDTITULA.TabIndex = 0
         Me.textIDTITULA.Tag = "IDTITULA"
         '
-        'label1NAZIVTITULA
+        'label1NAZIVTITULA, textNAZIVTITULA
         '
         Me.label1NAZIVTITULA.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVTITULA.Name = "label1NAZIVTITULA"
         Me.label1NAZIVTITULA.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVTITULA.Tag = "labelNAZIVTITULA"
         Me.label1NAZIVTITULA.Text = "Naziv titule:"
-        '
-        'textNAZIVTITULA
-        '
         Me.textNAZIVTITULA.ContextMenu = Me.contextMenu1
         Me.textNAZIVTITULA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsTITULADataSet1, "TITULA.NAZIVTITULA"))
         Me.textNAZIVTITULA.Location = New System.Drawing.Point(240, 30)
@@ -123,8 +114,7 @@ Partial Class TITULAFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "TITULAFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textIDTITULA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVTITULA, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

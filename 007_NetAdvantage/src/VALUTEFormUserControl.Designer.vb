@@ -44,21 +44,15 @@ Partial Class VALUTEFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDVALUTA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVVALUTA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textTECAJ, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDVALUTA
+        'label1IDVALUTA, textIDVALUTA
         '
         Me.label1IDVALUTA.Location = New System.Drawing.Point(3, 4)
         Me.label1IDVALUTA.Name = "label1IDVALUTA"
         Me.label1IDVALUTA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDVALUTA.Tag = "labelIDVALUTA"
         Me.label1IDVALUTA.Text = "Šifra valute:"
-        '
-        'textIDVALUTA
-        '
         Me.textIDVALUTA.ContextMenu = Me.contextMenu1
         Me.textIDVALUTA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVALUTEDataSet1, "VALUTE.IDVALUTA"))
         Me.textIDVALUTA.Location = New System.Drawing.Point(240, 4)
@@ -69,16 +63,12 @@ Partial Class VALUTEFormUserControl
         Me.textIDVALUTA.TabIndex = 0
         Me.textIDVALUTA.Tag = "IDVALUTA"
         '
-        'label1NAZIVVALUTA
+        'label1NAZIVVALUTA, textNAZIVVALUTA
         '
         Me.label1NAZIVVALUTA.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVVALUTA.Name = "label1NAZIVVALUTA"
         Me.label1NAZIVVALUTA.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVVALUTA.Tag = "labelNAZIVVALUTA"
         Me.label1NAZIVVALUTA.Text = "Naziv valute:"
-        '
-        'textNAZIVVALUTA
-        '
         Me.textNAZIVVALUTA.ContextMenu = Me.contextMenu1
         Me.textNAZIVVALUTA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVALUTEDataSet1, "VALUTE.NAZIVVALUTA"))
         Me.textNAZIVVALUTA.Location = New System.Drawing.Point(240, 30)
@@ -88,16 +78,12 @@ Partial Class VALUTEFormUserControl
         Me.textNAZIVVALUTA.TabIndex = 1
         Me.textNAZIVVALUTA.Tag = "NAZIVVALUTA"
         '
-        'label1TECAJ
+        'label1TECAJ, textTECAJ
         '
         Me.label1TECAJ.Location = New System.Drawing.Point(3, 56)
         Me.label1TECAJ.Name = "label1TECAJ"
         Me.label1TECAJ.Size = New System.Drawing.Size(230, 20)
-        Me.label1TECAJ.Tag = "labelTECAJ"
         Me.label1TECAJ.Text = "Tečaj:"
-        '
-        'textTECAJ
-        '
         Me.textTECAJ.ContextMenu = Me.contextMenu1
         Me.textTECAJ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVALUTEDataSet1, "VALUTE.TECAJ"))
         Me.textTECAJ.Location = New System.Drawing.Point(240, 56)
@@ -152,9 +138,7 @@ Partial Class VALUTEFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "VALUTEFormUserControl"
         Me.Size = New System.Drawing.Size(700, 90)
-        CType(Me.textIDVALUTA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVVALUTA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textTECAJ, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -128,42 +128,15 @@ Partial Class VIRMANIFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textSIFRAOBRACUNAVIRMAN, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPLA1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPLA2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPLA3, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textBROJRACUNAPLA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMODELZADUZENJA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPOZIVZADUZENJA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRI1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRI2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPRI3, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textBROJRACUNAPRI, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textMODELODOBRENJA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textPOZIVODOBRENJA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textSIFRAOPISAPLACANJAVIRMAN, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textOPISPLACANJAVIRMAN, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.datePickerDATUMVALUTE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.datePickerDATUMPODNOSENJA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIZVORDOKUMENTA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.checkOZNACEN, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textIZNOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAMJENA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textHUB3_SIFRANAMJENE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.checkHUB3_HITNO, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textSIFRAVRSTEOSOBNOGPRIMANJA, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1SIFRAOBRACUNAVIRMAN
+        'label1SIFRAOBRACUNAVIRMAN, textSIFRAOBRACUNAVIRMAN
         '
         Me.label1SIFRAOBRACUNAVIRMAN.Location = New System.Drawing.Point(3, 4)
         Me.label1SIFRAOBRACUNAVIRMAN.Name = "label1SIFRAOBRACUNAVIRMAN"
         Me.label1SIFRAOBRACUNAVIRMAN.Size = New System.Drawing.Size(230, 20)
-        Me.label1SIFRAOBRACUNAVIRMAN.Tag = "labelSIFRAOBRACUNAVIRMAN"
         Me.label1SIFRAOBRACUNAVIRMAN.Text = "Šifra obračuna:"
-        '
-        'textSIFRAOBRACUNAVIRMAN
-        '
         Me.textSIFRAOBRACUNAVIRMAN.ContextMenu = Me.contextMenu1
         Me.textSIFRAOBRACUNAVIRMAN.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.SIFRAOBRACUNAVIRMAN"))
         Me.textSIFRAOBRACUNAVIRMAN.Location = New System.Drawing.Point(240, 4)
@@ -173,16 +146,12 @@ Partial Class VIRMANIFormUserControl
         Me.textSIFRAOBRACUNAVIRMAN.TabIndex = 0
         Me.textSIFRAOBRACUNAVIRMAN.Tag = "SIFRAOBRACUNAVIRMAN"
         '
-        'label1PLA1
+        'label1PLA1, textPLA1
         '
         Me.label1PLA1.Location = New System.Drawing.Point(3, 30)
         Me.label1PLA1.Name = "label1PLA1"
         Me.label1PLA1.Size = New System.Drawing.Size(230, 20)
-        Me.label1PLA1.Tag = "labelPLA1"
         Me.label1PLA1.Text = "Platitelj:"
-        '
-        'textPLA1
-        '
         Me.textPLA1.ContextMenu = Me.contextMenu1
         Me.textPLA1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.PLA1"))
         Me.textPLA1.Location = New System.Drawing.Point(240, 30)
@@ -192,16 +161,12 @@ Partial Class VIRMANIFormUserControl
         Me.textPLA1.TabIndex = 1
         Me.textPLA1.Tag = "PLA1"
         '
-        'label1PLA2
+        'label1PLA2, textPLA2
         '
         Me.label1PLA2.Location = New System.Drawing.Point(3, 56)
         Me.label1PLA2.Name = "label1PLA2"
         Me.label1PLA2.Size = New System.Drawing.Size(230, 20)
-        Me.label1PLA2.Tag = "labelPLA2"
         Me.label1PLA2.Text = "Platitelj (2):"
-        '
-        'textPLA2
-        '
         Me.textPLA2.ContextMenu = Me.contextMenu1
         Me.textPLA2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.PLA2"))
         Me.textPLA2.Location = New System.Drawing.Point(240, 56)
@@ -211,16 +176,12 @@ Partial Class VIRMANIFormUserControl
         Me.textPLA2.TabIndex = 2
         Me.textPLA2.Tag = "PLA2"
         '
-        'label1PLA3
+        'label1PLA3, textPLA3
         '
         Me.label1PLA3.Location = New System.Drawing.Point(3, 82)
         Me.label1PLA3.Name = "label1PLA3"
         Me.label1PLA3.Size = New System.Drawing.Size(230, 20)
-        Me.label1PLA3.Tag = "labelPLA3"
         Me.label1PLA3.Text = "Platitelj (3):"
-        '
-        'textPLA3
-        '
         Me.textPLA3.ContextMenu = Me.contextMenu1
         Me.textPLA3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.PLA3"))
         Me.textPLA3.Location = New System.Drawing.Point(240, 82)
@@ -230,16 +191,12 @@ Partial Class VIRMANIFormUserControl
         Me.textPLA3.TabIndex = 3
         Me.textPLA3.Tag = "PLA3"
         '
-        'label1BROJRACUNAPLA
+        'label1BROJRACUNAPLA, textBROJRACUNAPLA
         '
         Me.label1BROJRACUNAPLA.Location = New System.Drawing.Point(3, 108)
         Me.label1BROJRACUNAPLA.Name = "label1BROJRACUNAPLA"
         Me.label1BROJRACUNAPLA.Size = New System.Drawing.Size(230, 20)
-        Me.label1BROJRACUNAPLA.Tag = "labelBROJRACUNAPLA"
         Me.label1BROJRACUNAPLA.Text = "Račun platitelja:"
-        '
-        'textBROJRACUNAPLA
-        '
         Me.textBROJRACUNAPLA.ContextMenu = Me.contextMenu1
         Me.textBROJRACUNAPLA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.BROJRACUNAPLA"))
         Me.textBROJRACUNAPLA.Location = New System.Drawing.Point(240, 108)
@@ -249,16 +206,12 @@ Partial Class VIRMANIFormUserControl
         Me.textBROJRACUNAPLA.TabIndex = 4
         Me.textBROJRACUNAPLA.Tag = "BROJRACUNAPLA"
         '
-        'label1MODELZADUZENJA
+        'label1MODELZADUZENJA, textMODELZADUZENJA
         '
         Me.label1MODELZADUZENJA.Location = New System.Drawing.Point(3, 134)
         Me.label1MODELZADUZENJA.Name = "label1MODELZADUZENJA"
         Me.label1MODELZADUZENJA.Size = New System.Drawing.Size(230, 20)
-        Me.label1MODELZADUZENJA.Tag = "labelMODELZADUZENJA"
         Me.label1MODELZADUZENJA.Text = "Model zaduženja:"
-        '
-        'textMODELZADUZENJA
-        '
         Me.textMODELZADUZENJA.ContextMenu = Me.contextMenu1
         Me.textMODELZADUZENJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.MODELZADUZENJA"))
         Me.textMODELZADUZENJA.Location = New System.Drawing.Point(240, 134)
@@ -268,16 +221,12 @@ Partial Class VIRMANIFormUserControl
         Me.textMODELZADUZENJA.TabIndex = 5
         Me.textMODELZADUZENJA.Tag = "MODELZADUZENJA"
         '
-        'label1POZIVZADUZENJA
+        'label1POZIVZADUZENJA, textPOZIVZADUZENJA
         '
         Me.label1POZIVZADUZENJA.Location = New System.Drawing.Point(3, 160)
         Me.label1POZIVZADUZENJA.Name = "label1POZIVZADUZENJA"
         Me.label1POZIVZADUZENJA.Size = New System.Drawing.Size(230, 20)
-        Me.label1POZIVZADUZENJA.Tag = "labelPOZIVZADUZENJA"
         Me.label1POZIVZADUZENJA.Text = "Poziv na broj zaduženja:"
-        '
-        'textPOZIVZADUZENJA
-        '
         Me.textPOZIVZADUZENJA.ContextMenu = Me.contextMenu1
         Me.textPOZIVZADUZENJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.POZIVZADUZENJA"))
         Me.textPOZIVZADUZENJA.Location = New System.Drawing.Point(240, 160)
@@ -287,16 +236,12 @@ Partial Class VIRMANIFormUserControl
         Me.textPOZIVZADUZENJA.TabIndex = 6
         Me.textPOZIVZADUZENJA.Tag = "POZIVZADUZENJA"
         '
-        'label1PRI1
+        'label1PRI1, textPRI1
         '
         Me.label1PRI1.Location = New System.Drawing.Point(3, 186)
         Me.label1PRI1.Name = "label1PRI1"
         Me.label1PRI1.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRI1.Tag = "labelPRI1"
         Me.label1PRI1.Text = "Primatelj:"
-        '
-        'textPRI1
-        '
         Me.textPRI1.ContextMenu = Me.contextMenu1
         Me.textPRI1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.PRI1"))
         Me.textPRI1.Location = New System.Drawing.Point(240, 186)
@@ -306,16 +251,12 @@ Partial Class VIRMANIFormUserControl
         Me.textPRI1.TabIndex = 7
         Me.textPRI1.Tag = "PRI1"
         '
-        'label1PRI2
+        'label1PRI2, textPRI2
         '
         Me.label1PRI2.Location = New System.Drawing.Point(3, 212)
         Me.label1PRI2.Name = "label1PRI2"
         Me.label1PRI2.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRI2.Tag = "labelPRI2"
         Me.label1PRI2.Text = "Primatelj (2):"
-        '
-        'textPRI2
-        '
         Me.textPRI2.ContextMenu = Me.contextMenu1
         Me.textPRI2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.PRI2"))
         Me.textPRI2.Location = New System.Drawing.Point(240, 212)
@@ -325,16 +266,12 @@ Partial Class VIRMANIFormUserControl
         Me.textPRI2.TabIndex = 8
         Me.textPRI2.Tag = "PRI2"
         '
-        'label1PRI3
+        'label1PRI3, textPRI3
         '
         Me.label1PRI3.Location = New System.Drawing.Point(3, 238)
         Me.label1PRI3.Name = "label1PRI3"
         Me.label1PRI3.Size = New System.Drawing.Size(230, 20)
-        Me.label1PRI3.Tag = "labelPRI3"
         Me.label1PRI3.Text = "Primatelj (3):"
-        '
-        'textPRI3
-        '
         Me.textPRI3.ContextMenu = Me.contextMenu1
         Me.textPRI3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.PRI3"))
         Me.textPRI3.Location = New System.Drawing.Point(240, 238)
@@ -344,16 +281,12 @@ Partial Class VIRMANIFormUserControl
         Me.textPRI3.TabIndex = 9
         Me.textPRI3.Tag = "PRI3"
         '
-        'label1BROJRACUNAPRI
+        'label1BROJRACUNAPRI, textBROJRACUNAPRI
         '
         Me.label1BROJRACUNAPRI.Location = New System.Drawing.Point(3, 264)
         Me.label1BROJRACUNAPRI.Name = "label1BROJRACUNAPRI"
         Me.label1BROJRACUNAPRI.Size = New System.Drawing.Size(230, 20)
-        Me.label1BROJRACUNAPRI.Tag = "labelBROJRACUNAPRI"
         Me.label1BROJRACUNAPRI.Text = "Račun primatelja:"
-        '
-        'textBROJRACUNAPRI
-        '
         Me.textBROJRACUNAPRI.ContextMenu = Me.contextMenu1
         Me.textBROJRACUNAPRI.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.BROJRACUNAPRI"))
         Me.textBROJRACUNAPRI.Location = New System.Drawing.Point(240, 264)
@@ -363,16 +296,12 @@ Partial Class VIRMANIFormUserControl
         Me.textBROJRACUNAPRI.TabIndex = 10
         Me.textBROJRACUNAPRI.Tag = "BROJRACUNAPRI"
         '
-        'label1MODELODOBRENJA
+        'label1MODELODOBRENJA, textMODELODOBRENJA
         '
         Me.label1MODELODOBRENJA.Location = New System.Drawing.Point(3, 290)
         Me.label1MODELODOBRENJA.Name = "label1MODELODOBRENJA"
         Me.label1MODELODOBRENJA.Size = New System.Drawing.Size(230, 20)
-        Me.label1MODELODOBRENJA.Tag = "labelMODELODOBRENJA"
         Me.label1MODELODOBRENJA.Text = "Model odobrenja:"
-        '
-        'textMODELODOBRENJA
-        '
         Me.textMODELODOBRENJA.ContextMenu = Me.contextMenu1
         Me.textMODELODOBRENJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.MODELODOBRENJA"))
         Me.textMODELODOBRENJA.Location = New System.Drawing.Point(240, 290)
@@ -382,16 +311,12 @@ Partial Class VIRMANIFormUserControl
         Me.textMODELODOBRENJA.TabIndex = 11
         Me.textMODELODOBRENJA.Tag = "MODELODOBRENJA"
         '
-        'label1POZIVODOBRENJA
+        'label1POZIVODOBRENJA, textPOZIVODOBRENJA
         '
         Me.label1POZIVODOBRENJA.Location = New System.Drawing.Point(3, 316)
         Me.label1POZIVODOBRENJA.Name = "label1POZIVODOBRENJA"
         Me.label1POZIVODOBRENJA.Size = New System.Drawing.Size(230, 20)
-        Me.label1POZIVODOBRENJA.Tag = "labelPOZIVODOBRENJA"
         Me.label1POZIVODOBRENJA.Text = "Poziv na broj odobrenja:"
-        '
-        'textPOZIVODOBRENJA
-        '
         Me.textPOZIVODOBRENJA.ContextMenu = Me.contextMenu1
         Me.textPOZIVODOBRENJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.POZIVODOBRENJA"))
         Me.textPOZIVODOBRENJA.Location = New System.Drawing.Point(240, 316)
@@ -401,16 +326,12 @@ Partial Class VIRMANIFormUserControl
         Me.textPOZIVODOBRENJA.TabIndex = 12
         Me.textPOZIVODOBRENJA.Tag = "POZIVODOBRENJA"
         '
-        'label1SIFRAOPISAPLACANJAVIRMAN
+        'label1SIFRAOPISAPLACANJAVIRMAN, textSIFRAOPISAPLACANJAVIRMAN
         '
         Me.label1SIFRAOPISAPLACANJAVIRMAN.Location = New System.Drawing.Point(3, 342)
         Me.label1SIFRAOPISAPLACANJAVIRMAN.Name = "label1SIFRAOPISAPLACANJAVIRMAN"
         Me.label1SIFRAOPISAPLACANJAVIRMAN.Size = New System.Drawing.Size(230, 20)
-        Me.label1SIFRAOPISAPLACANJAVIRMAN.Tag = "labelSIFRAOPISAPLACANJAVIRMAN"
         Me.label1SIFRAOPISAPLACANJAVIRMAN.Text = "Šifra opisa plaćanja:"
-        '
-        'textSIFRAOPISAPLACANJAVIRMAN
-        '
         Me.textSIFRAOPISAPLACANJAVIRMAN.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISAPLACANJAVIRMAN.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.SIFRAOPISAPLACANJAVIRMAN"))
         Me.textSIFRAOPISAPLACANJAVIRMAN.Location = New System.Drawing.Point(240, 342)
@@ -420,16 +341,12 @@ Partial Class VIRMANIFormUserControl
         Me.textSIFRAOPISAPLACANJAVIRMAN.TabIndex = 13
         Me.textSIFRAOPISAPLACANJAVIRMAN.Tag = "SIFRAOPISAPLACANJAVIRMAN"
         '
-        'label1OPISPLACANJAVIRMAN
+        'label1OPISPLACANJAVIRMAN, textOPISPLACANJAVIRMAN
         '
         Me.label1OPISPLACANJAVIRMAN.Location = New System.Drawing.Point(3, 368)
         Me.label1OPISPLACANJAVIRMAN.Name = "label1OPISPLACANJAVIRMAN"
         Me.label1OPISPLACANJAVIRMAN.Size = New System.Drawing.Size(230, 20)
-        Me.label1OPISPLACANJAVIRMAN.Tag = "labelOPISPLACANJAVIRMAN"
         Me.label1OPISPLACANJAVIRMAN.Text = "Opis plaćanja:"
-        '
-        'textOPISPLACANJAVIRMAN
-        '
         Me.textOPISPLACANJAVIRMAN.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJAVIRMAN.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.OPISPLACANJAVIRMAN"))
         Me.textOPISPLACANJAVIRMAN.Location = New System.Drawing.Point(240, 368)
@@ -439,16 +356,12 @@ Partial Class VIRMANIFormUserControl
         Me.textOPISPLACANJAVIRMAN.TabIndex = 14
         Me.textOPISPLACANJAVIRMAN.Tag = "OPISPLACANJAVIRMAN"
         '
-        'label1DATUMVALUTE
+        'label1DATUMVALUTE, datePickerDATUMVALUTE
         '
         Me.label1DATUMVALUTE.Location = New System.Drawing.Point(3, 394)
         Me.label1DATUMVALUTE.Name = "label1DATUMVALUTE"
         Me.label1DATUMVALUTE.Size = New System.Drawing.Size(230, 20)
-        Me.label1DATUMVALUTE.Tag = "labelDATUMVALUTE"
         Me.label1DATUMVALUTE.Text = "Datum valute:"
-        '
-        'datePickerDATUMVALUTE
-        '
         Me.datePickerDATUMVALUTE.ContextMenu = Me.contextMenu1
         Me.datePickerDATUMVALUTE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.DATUMVALUTE"))
         Me.datePickerDATUMVALUTE.Location = New System.Drawing.Point(240, 394)
@@ -458,16 +371,12 @@ Partial Class VIRMANIFormUserControl
         Me.datePickerDATUMVALUTE.TabIndex = 15
         Me.datePickerDATUMVALUTE.Tag = "DATUMVALUTE"
         '
-        'label1DATUMPODNOSENJA
+        'label1DATUMPODNOSENJA, datePickerDATUMPODNOSENJA
         '
         Me.label1DATUMPODNOSENJA.Location = New System.Drawing.Point(3, 420)
         Me.label1DATUMPODNOSENJA.Name = "label1DATUMPODNOSENJA"
         Me.label1DATUMPODNOSENJA.Size = New System.Drawing.Size(230, 20)
-        Me.label1DATUMPODNOSENJA.Tag = "labelDATUMPODNOSENJA"
         Me.label1DATUMPODNOSENJA.Text = "Datum podnošenja:"
-        '
-        'datePickerDATUMPODNOSENJA
-        '
         Me.datePickerDATUMPODNOSENJA.ContextMenu = Me.contextMenu1
         Me.datePickerDATUMPODNOSENJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.DATUMPODNOSENJA"))
         Me.datePickerDATUMPODNOSENJA.Location = New System.Drawing.Point(240, 420)
@@ -477,16 +386,12 @@ Partial Class VIRMANIFormUserControl
         Me.datePickerDATUMPODNOSENJA.TabIndex = 16
         Me.datePickerDATUMPODNOSENJA.Tag = "DATUMPODNOSENJA"
         '
-        'label1IZVORDOKUMENTA
+        'label1IZVORDOKUMENTA, textIZVORDOKUMENTA
         '
         Me.label1IZVORDOKUMENTA.Location = New System.Drawing.Point(3, 446)
         Me.label1IZVORDOKUMENTA.Name = "label1IZVORDOKUMENTA"
         Me.label1IZVORDOKUMENTA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IZVORDOKUMENTA.Tag = "labelIZVORDOKUMENTA"
         Me.label1IZVORDOKUMENTA.Text = "Izvor dokumenta:"
-        '
-        'textIZVORDOKUMENTA
-        '
         Me.textIZVORDOKUMENTA.ContextMenu = Me.contextMenu1
         Me.textIZVORDOKUMENTA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.IZVORDOKUMENTA"))
         Me.textIZVORDOKUMENTA.Location = New System.Drawing.Point(240, 446)
@@ -496,16 +401,12 @@ Partial Class VIRMANIFormUserControl
         Me.textIZVORDOKUMENTA.TabIndex = 17
         Me.textIZVORDOKUMENTA.Tag = "IZVORDOKUMENTA"
         '
-        'label1OZNACEN
+        'label1OZNACEN, checkOZNACEN
         '
         Me.label1OZNACEN.Location = New System.Drawing.Point(3, 472)
         Me.label1OZNACEN.Name = "label1OZNACEN"
         Me.label1OZNACEN.Size = New System.Drawing.Size(230, 20)
-        Me.label1OZNACEN.Tag = "labelOZNACEN"
         Me.label1OZNACEN.Text = "Označen:"
-        '
-        'checkOZNACEN
-        '
         Me.checkOZNACEN.ContextMenu = Me.contextMenu1
         Me.checkOZNACEN.DataBindings.Add(New System.Windows.Forms.Binding("CheckedValue", Me.dsVIRMANIDataSet1, "VIRMANI.OZNACEN"))
         Me.checkOZNACEN.Location = New System.Drawing.Point(240, 472)
@@ -514,16 +415,12 @@ Partial Class VIRMANIFormUserControl
         Me.checkOZNACEN.TabIndex = 18
         Me.checkOZNACEN.Tag = "OZNACEN"
         '
-        'label1IZNOS
+        'label1IZNOS, textIZNOS
         '
         Me.label1IZNOS.Location = New System.Drawing.Point(3, 498)
         Me.label1IZNOS.Name = "label1IZNOS"
         Me.label1IZNOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1IZNOS.Tag = "labelIZNOS"
         Me.label1IZNOS.Text = "Iznos:"
-        '
-        'textIZNOS
-        '
         Me.textIZNOS.ContextMenu = Me.contextMenu1
         Me.textIZNOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.IZNOS"))
         Me.textIZNOS.Location = New System.Drawing.Point(240, 498)
@@ -536,16 +433,12 @@ Partial Class VIRMANIFormUserControl
         Me.textIZNOS.TabIndex = 19
         Me.textIZNOS.Tag = "IZNOS"
         '
-        'label1NAMJENA
+        'label1NAMJENA, textNAMJENA
         '
         Me.label1NAMJENA.Location = New System.Drawing.Point(3, 524)
         Me.label1NAMJENA.Name = "label1NAMJENA"
         Me.label1NAMJENA.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAMJENA.Tag = "labelNAMJENA"
         Me.label1NAMJENA.Text = "Namjena:"
-        '
-        'textNAMJENA
-        '
         Me.textNAMJENA.ContextMenu = Me.contextMenu1
         Me.textNAMJENA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.NAMJENA"))
         Me.textNAMJENA.Location = New System.Drawing.Point(240, 524)
@@ -555,16 +448,12 @@ Partial Class VIRMANIFormUserControl
         Me.textNAMJENA.TabIndex = 20
         Me.textNAMJENA.Tag = "NAMJENA"
         '
-        'label1HUB3_SIFRANAMJENE
+        'label1HUB3_SIFRANAMJENE, textHUB3_SIFRANAMJENE
         '
         Me.label1HUB3_SIFRANAMJENE.Location = New System.Drawing.Point(3, 550)
         Me.label1HUB3_SIFRANAMJENE.Name = "label1HUB3_SIFRANAMJENE"
         Me.label1HUB3_SIFRANAMJENE.Size = New System.Drawing.Size(230, 20)
-        Me.label1HUB3_SIFRANAMJENE.Tag = "labelHUB3_SIFRANAMJENE"
         Me.label1HUB3_SIFRANAMJENE.Text = "Šifra namjene:"
-        '
-        'textHUB3_SIFRANAMJENE
-        '
         Me.textHUB3_SIFRANAMJENE.ContextMenu = Me.contextMenu1
         Me.textHUB3_SIFRANAMJENE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.HUB3_SIFRANAMJENE"))
         Me.textHUB3_SIFRANAMJENE.Location = New System.Drawing.Point(240, 550)
@@ -574,16 +463,12 @@ Partial Class VIRMANIFormUserControl
         Me.textHUB3_SIFRANAMJENE.TabIndex = 21
         Me.textHUB3_SIFRANAMJENE.Tag = "HUB3_SIFRANAMJENE"
         '
-        'label1HUB3_HITNO
+        'label1HUB3_HITNO, checkHUB3_HITNO
         '
         Me.label1HUB3_HITNO.Location = New System.Drawing.Point(3, 576)
         Me.label1HUB3_HITNO.Name = "label1HUB3_HITNO"
         Me.label1HUB3_HITNO.Size = New System.Drawing.Size(230, 20)
-        Me.label1HUB3_HITNO.Tag = "labelHUB3_HITNO"
         Me.label1HUB3_HITNO.Text = "Hitno:"
-        '
-        'checkHUB3_HITNO
-        '
         Me.checkHUB3_HITNO.ContextMenu = Me.contextMenu1
         Me.checkHUB3_HITNO.DataBindings.Add(New System.Windows.Forms.Binding("CheckedValue", Me.dsVIRMANIDataSet1, "VIRMANI.HUB3_HITNO"))
         Me.checkHUB3_HITNO.Location = New System.Drawing.Point(240, 576)
@@ -592,16 +477,12 @@ Partial Class VIRMANIFormUserControl
         Me.checkHUB3_HITNO.TabIndex = 22
         Me.checkHUB3_HITNO.Tag = "HUB3_HITNO"
         '
-        'label1SIFRAVRSTEOSOBNOGPRIMANJA
+        'label1SIFRAVRSTEOSOBNOGPRIMANJA, textSIFRAVRSTEOSOBNOGPRIMANJA
         '
         Me.label1SIFRAVRSTEOSOBNOGPRIMANJA.Location = New System.Drawing.Point(3, 602)
         Me.label1SIFRAVRSTEOSOBNOGPRIMANJA.Name = "label1SIFRAVRSTEOSOBNOGPRIMANJA"
         Me.label1SIFRAVRSTEOSOBNOGPRIMANJA.Size = New System.Drawing.Size(230, 20)
-        Me.label1SIFRAVRSTEOSOBNOGPRIMANJA.Tag = "labelSIFRAVRSTEOSOBNOGPRIMANJA"
         Me.label1SIFRAVRSTEOSOBNOGPRIMANJA.Text = "Šifra vrste osobnog primanja:"
-        '
-        'textSIFRAVRSTEOSOBNOGPRIMANJA
-        '
         Me.textSIFRAVRSTEOSOBNOGPRIMANJA.ContextMenu = Me.contextMenu1
         Me.textSIFRAVRSTEOSOBNOGPRIMANJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVIRMANIDataSet1, "VIRMANI.SIFRAVRSTEOSOBNOGPRIMANJA"))
         Me.textSIFRAVRSTEOSOBNOGPRIMANJA.Location = New System.Drawing.Point(240, 602)
@@ -695,30 +576,7 @@ Partial Class VIRMANIFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "VIRMANIFormUserControl"
         Me.Size = New System.Drawing.Size(700, 636)
-        CType(Me.textSIFRAOBRACUNAVIRMAN, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPLA1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPLA2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPLA3, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textBROJRACUNAPLA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMODELZADUZENJA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPOZIVZADUZENJA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRI1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRI2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPRI3, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textBROJRACUNAPRI, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textMODELODOBRENJA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textPOZIVODOBRENJA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textSIFRAOPISAPLACANJAVIRMAN, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textOPISPLACANJAVIRMAN, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.datePickerDATUMVALUTE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.datePickerDATUMPODNOSENJA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIZVORDOKUMENTA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.checkOZNACEN, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textIZNOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAMJENA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textHUB3_SIFRANAMJENE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.checkHUB3_HITNO, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textSIFRAVRSTEOSOBNOGPRIMANJA, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

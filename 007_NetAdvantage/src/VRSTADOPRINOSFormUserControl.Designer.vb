@@ -40,20 +40,15 @@ Partial Class VRSTADOPRINOSFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDVRSTADOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVVRSTADOPRINOS, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDVRSTADOPRINOS
+        'label1IDVRSTADOPRINOS, textIDVRSTADOPRINOS
         '
         Me.label1IDVRSTADOPRINOS.Location = New System.Drawing.Point(3, 4)
         Me.label1IDVRSTADOPRINOS.Name = "label1IDVRSTADOPRINOS"
         Me.label1IDVRSTADOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDVRSTADOPRINOS.Tag = "labelIDVRSTADOPRINOS"
         Me.label1IDVRSTADOPRINOS.Text = "Šifra vrste doprinosa:"
-        '
-        'textIDVRSTADOPRINOS
-        '
         Me.textIDVRSTADOPRINOS.ContextMenu = Me.contextMenu1
         Me.textIDVRSTADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVRSTADOPRINOSDataSet1, "VRSTADOPRINOS.IDVRSTADOPRINOS"))
         Me.textIDVRSTADOPRINOS.Location = New System.Drawing.Point(240, 4)
@@ -64,16 +59,12 @@ Partial Class VRSTADOPRINOSFormUserControl
         Me.textIDVRSTADOPRINOS.TabIndex = 0
         Me.textIDVRSTADOPRINOS.Tag = "IDVRSTADOPRINOS"
         '
-        'label1NAZIVVRSTADOPRINOS
+        'label1NAZIVVRSTADOPRINOS, textNAZIVVRSTADOPRINOS
         '
         Me.label1NAZIVVRSTADOPRINOS.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVVRSTADOPRINOS.Name = "label1NAZIVVRSTADOPRINOS"
         Me.label1NAZIVVRSTADOPRINOS.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVVRSTADOPRINOS.Tag = "labelNAZIVVRSTADOPRINOS"
         Me.label1NAZIVVRSTADOPRINOS.Text = "Naziv vrste doprinosa:"
-        '
-        'textNAZIVVRSTADOPRINOS
-        '
         Me.textNAZIVVRSTADOPRINOS.ContextMenu = Me.contextMenu1
         Me.textNAZIVVRSTADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVRSTADOPRINOSDataSet1, "VRSTADOPRINOS.NAZIVVRSTADOPRINOS"))
         Me.textNAZIVVRSTADOPRINOS.Location = New System.Drawing.Point(240, 30)
@@ -123,8 +114,7 @@ Partial Class VRSTADOPRINOSFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "VRSTADOPRINOSFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textIDVRSTADOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVVRSTADOPRINOS, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

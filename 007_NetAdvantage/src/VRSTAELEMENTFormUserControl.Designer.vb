@@ -40,20 +40,15 @@ Partial Class VRSTAELEMENTFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textIDVRSTAELEMENTA, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVVRSTAELEMENT, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1IDVRSTAELEMENTA
+        'label1IDVRSTAELEMENTA, textIDVRSTAELEMENTA
         '
         Me.label1IDVRSTAELEMENTA.Location = New System.Drawing.Point(3, 4)
         Me.label1IDVRSTAELEMENTA.Name = "label1IDVRSTAELEMENTA"
         Me.label1IDVRSTAELEMENTA.Size = New System.Drawing.Size(230, 20)
-        Me.label1IDVRSTAELEMENTA.Tag = "labelIDVRSTAELEMENTA"
         Me.label1IDVRSTAELEMENTA.Text = "Šifra vrste elementa:"
-        '
-        'textIDVRSTAELEMENTA
-        '
         Me.textIDVRSTAELEMENTA.ContextMenu = Me.contextMenu1
         Me.textIDVRSTAELEMENTA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVRSTAELEMENTDataSet1, "VRSTAELEMENT.IDVRSTAELEMENTA"))
         Me.textIDVRSTAELEMENTA.Location = New System.Drawing.Point(240, 4)
@@ -64,16 +59,12 @@ Partial Class VRSTAELEMENTFormUserControl
         Me.textIDVRSTAELEMENTA.TabIndex = 0
         Me.textIDVRSTAELEMENTA.Tag = "IDVRSTAELEMENTA"
         '
-        'label1NAZIVVRSTAELEMENT
+        'label1NAZIVVRSTAELEMENT, textNAZIVVRSTAELEMENT
         '
         Me.label1NAZIVVRSTAELEMENT.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVVRSTAELEMENT.Name = "label1NAZIVVRSTAELEMENT"
         Me.label1NAZIVVRSTAELEMENT.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVVRSTAELEMENT.Tag = "labelNAZIVVRSTAELEMENT"
         Me.label1NAZIVVRSTAELEMENT.Text = "Naziv vrste elementa:"
-        '
-        'textNAZIVVRSTAELEMENT
-        '
         Me.textNAZIVVRSTAELEMENT.ContextMenu = Me.contextMenu1
         Me.textNAZIVVRSTAELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVRSTAELEMENTDataSet1, "VRSTAELEMENT.NAZIVVRSTAELEMENT"))
         Me.textNAZIVVRSTAELEMENT.Location = New System.Drawing.Point(240, 30)
@@ -123,8 +114,7 @@ Partial Class VRSTAELEMENTFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "VRSTAELEMENTFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textIDVRSTAELEMENTA, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVVRSTAELEMENT, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

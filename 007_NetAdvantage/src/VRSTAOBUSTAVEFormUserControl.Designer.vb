@@ -40,20 +40,15 @@ Partial Class VRSTAOBUSTAVEFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Vallevan.Win.ErrorProviderValidator(Me.components)
         Me.Form_Fill_Panel.SuspendLayout()
-        CType(Me.textVRSTAOBUSTAVE, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.textNAZIVVRSTAOBUSTAVE, System.ComponentModel.ISupportInitialize).BeginInit()
+
         Me.SuspendLayout()
         '
-        'label1VRSTAOBUSTAVE
+        'label1VRSTAOBUSTAVE, textVRSTAOBUSTAVE
         '
         Me.label1VRSTAOBUSTAVE.Location = New System.Drawing.Point(3, 4)
         Me.label1VRSTAOBUSTAVE.Name = "label1VRSTAOBUSTAVE"
         Me.label1VRSTAOBUSTAVE.Size = New System.Drawing.Size(230, 20)
-        Me.label1VRSTAOBUSTAVE.Tag = "labelVRSTAOBUSTAVE"
         Me.label1VRSTAOBUSTAVE.Text = "Šifra vrste obustave:"
-        '
-        'textVRSTAOBUSTAVE
-        '
         Me.textVRSTAOBUSTAVE.ContextMenu = Me.contextMenu1
         Me.textVRSTAOBUSTAVE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVRSTAOBUSTAVEDataSet1, "VRSTEOBUSTAVA.VRSTAOBUSTAVE"))
         Me.textVRSTAOBUSTAVE.Location = New System.Drawing.Point(240, 4)
@@ -64,16 +59,12 @@ Partial Class VRSTAOBUSTAVEFormUserControl
         Me.textVRSTAOBUSTAVE.TabIndex = 0
         Me.textVRSTAOBUSTAVE.Tag = "VRSTAOBUSTAVE"
         '
-        'label1NAZIVVRSTAOBUSTAVE
+        'label1NAZIVVRSTAOBUSTAVE, textNAZIVVRSTAOBUSTAVE
         '
         Me.label1NAZIVVRSTAOBUSTAVE.Location = New System.Drawing.Point(3, 30)
         Me.label1NAZIVVRSTAOBUSTAVE.Name = "label1NAZIVVRSTAOBUSTAVE"
         Me.label1NAZIVVRSTAOBUSTAVE.Size = New System.Drawing.Size(230, 20)
-        Me.label1NAZIVVRSTAOBUSTAVE.Tag = "labelNAZIVVRSTAOBUSTAVE"
         Me.label1NAZIVVRSTAOBUSTAVE.Text = "Naziv vrste obustave:"
-        '
-        'textNAZIVVRSTAOBUSTAVE
-        '
         Me.textNAZIVVRSTAOBUSTAVE.ContextMenu = Me.contextMenu1
         Me.textNAZIVVRSTAOBUSTAVE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVRSTAOBUSTAVEDataSet1, "VRSTEOBUSTAVA.NAZIVVRSTAOBUSTAVE"))
         Me.textNAZIVVRSTAOBUSTAVE.Location = New System.Drawing.Point(240, 30)
@@ -123,8 +114,7 @@ Partial Class VRSTAOBUSTAVEFormUserControl
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.Name = "VRSTAOBUSTAVEFormUserControl"
         Me.Size = New System.Drawing.Size(700, 64)
-        CType(Me.textVRSTAOBUSTAVE, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.textNAZIVVRSTAOBUSTAVE, System.ComponentModel.ISupportInitialize).EndInit()
+
         Me.Form_Fill_Panel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -119,6 +119,7 @@ Partial Public Class cctlRADNIKFormUserControl
         Me.errorProviderValidator1.SetRequiredMessage(Me.checkZBIRNINETO, "")
         Me.checkZBIRNINETO.Size = New System.Drawing.Size(13, 13)
         Me.checkZBIRNINETO.TabIndex = 21
+        Me.checkZBIRNINETO.DataBindings.Add(New System.Windows.Forms.Binding("CheckedValue", Me.dsRADNIKDataSet1, "RADNIK.ZBIRNINETO"))
         Me.checkZBIRNINETO.Tag = "ZBIRNINETO"
         Appearance5.ForeColor = System.Drawing.Color.Black
         Appearance5.TextVAlignAsString = "Middle"

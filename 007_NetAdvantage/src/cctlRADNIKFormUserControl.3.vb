@@ -157,6 +157,7 @@ Partial Public Class cctlRADNIKFormUserControl
         Me.errorProviderValidator1.SetRequiredMessage(Me.datePickerDATUMPRESTANKARADNOGODNOSA, "")
         Me.datePickerDATUMPRESTANKARADNOGODNOSA.Size = New System.Drawing.Size(100, 21)
         Me.datePickerDATUMPRESTANKARADNOGODNOSA.TabIndex = 41
+        Me.datePickerDATUMPRESTANKARADNOGODNOSA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRADNIKDataSet1, "RADNIK.DATUMPRESTANKARADNOGODNOSA"))
         Me.datePickerDATUMPRESTANKARADNOGODNOSA.Tag = "DATUMPRESTANKARADNOGODNOSA"
         Me.contextMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.SetNullItem})
         Me.SetNullItem.Index = 0
@@ -230,6 +231,7 @@ Partial Public Class cctlRADNIKFormUserControl
         Me.errorProviderValidator1.SetRequiredMessage(Me.datePickerDATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI, "")
         Me.datePickerDATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI.Size = New System.Drawing.Size(100, 21)
         Me.datePickerDATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI.TabIndex = 35
+        Me.datePickerDATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRADNIKDataSet1, "RADNIK.DATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI"))
         Me.datePickerDATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI.Tag = "DATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI"
         appearance10.ForeColor = System.Drawing.Color.Black
         appearance10.TextVAlignAsString = "Middle"

@@ -480,6 +480,7 @@ Partial Class cctlRADNIKFormUserControl
         Me.errorProviderValidator1.SetRequiredMessage(Me.checkUZIMAUOBZIROSNOVICEDOPRINOSA, "")
         Me.checkUZIMAUOBZIROSNOVICEDOPRINOSA.Size = New System.Drawing.Size(13, 13)
         Me.checkUZIMAUOBZIROSNOVICEDOPRINOSA.TabIndex = 27
+        Me.checkUZIMAUOBZIROSNOVICEDOPRINOSA.DataBindings.Add(New System.Windows.Forms.Binding("CheckedValue", Me.dsRADNIKDataSet1, "RADNIK.UZIMAUOBZIROSNOVICEDOPRINOSA"))
         Me.checkUZIMAUOBZIROSNOVICEDOPRINOSA.Tag = "UZIMAUOBZIROSNOVICEDOPRINOSA"
         '
         'LabelWithDivider7

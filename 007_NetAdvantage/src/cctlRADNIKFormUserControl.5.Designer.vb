@@ -240,6 +240,7 @@ Partial Public Class cctlRADNIKFormUserControl
 		Me.errorProviderValidator1.SetRequiredMessage(Me.checkAKTIVAN, "")
 		Me.checkAKTIVAN.Size = New System.Drawing.Size(13, 13)
 		Me.checkAKTIVAN.TabIndex = 1
+		Me.checkAKTIVAN.DataBindings.Add(New System.Windows.Forms.Binding("CheckedValue", Me.dsRADNIKDataSet1, "RADNIK.AKTIVAN"))
 		Me.checkAKTIVAN.Tag = "AKTIVAN"
 		'
 		'label1PREZIME
@@ -412,6 +413,7 @@ Partial Public Class cctlRADNIKFormUserControl
 		Me.errorProviderValidator1.SetRequiredMessage(Me.datePickerDATUMRODJENJA, "")
 		Me.datePickerDATUMRODJENJA.Size = New System.Drawing.Size(100, 21)
 		Me.datePickerDATUMRODJENJA.TabIndex = 6
+		Me.datePickerDATUMRODJENJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRADNIKDataSet1, "RADNIK.DATUMRODJENJA"))
 		Me.datePickerDATUMRODJENJA.Tag = "DATUMRODJENJA"
 		'
 		'label1SPOL

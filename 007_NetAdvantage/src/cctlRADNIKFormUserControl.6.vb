@@ -122,7 +122,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 m_BaseMethods.SetValue("OPCINASTANOVANJAVBDIOPCINA", "")
                 RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("OPCINASTANOVANJAZRNOPCINA") = ""
                 m_BaseMethods.SetValue("OPCINASTANOVANJAZRNOPCINA", "")
-            Catch ex As Exception
+            Catch ex As System.Exception
                 'Do nothing
             End Try
             RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
@@ -208,7 +208,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 m_BaseMethods.SetValue("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA", "")
                 RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA") = ""
                 m_BaseMethods.SetValue("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA", "")
-            Catch ex As Exception
+            Catch ex As System.Exception
                 'Do nothing
             End Try
             RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
@@ -369,7 +369,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 m_BaseMethods.SetValue("VBDIBANKE", "")
                 RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("ZRNBANKE") = ""
                 m_BaseMethods.SetValue("ZRNBANKE", "")
-            Catch ex As Exception
+            Catch ex As System.Exception
                 'Do nothing
             End Try
             RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
@@ -407,7 +407,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 m_BaseMethods.SetValue("VBDIBANKE2", "")
                 RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("ZRNBANKE2") = ""
                 m_BaseMethods.SetValue("ZRNBANKE2", "")
-            Catch ex As Exception
+            Catch ex As System.Exception
                 'Do nothing
             End Try
             RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()

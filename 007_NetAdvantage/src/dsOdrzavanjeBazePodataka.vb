@@ -6,6 +6,11 @@ Public Class dsOdrzavanjeBazePodataka
     Public Sub New()
         MyBase.New()
         Me.DataSetName = "dsOdrzavanjeBazePodataka"
+        With Me.Tables.Add("POSLOVNEGODINE").Columns
+            .Add("NAME", GetType(String))
+            .Add("CRDATE", GetType(Date))
+            .Add("FILENAME", GetType(String))
+        End With
     End Sub
 
 End Class

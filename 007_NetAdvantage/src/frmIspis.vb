@@ -32,11 +32,15 @@ Public Class frmIspis
   ''' Every way out ends here. The form is disposed, so it cannot be shown again.
   ''' </summary>
   Private Sub Izlaz()
+        ' A modal preview is closed instead: Mono leaves the other windows disabled when a form
+        ' disposes itself inside its ShowDialog.
+        If Modal Then Close() : Return
         Dispose()
     End Sub
 
     Private Sub frmIspis_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' Closing is cancelled and replaced by Dispose, so the window button behaves like Esc.
+        If Modal Then Return
         e.Cancel = True
         Izlaz()
     End Sub

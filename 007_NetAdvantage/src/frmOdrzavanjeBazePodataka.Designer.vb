@@ -66,7 +66,7 @@ Partial Class frmOdrzavanjeBazePodataka
         '
         'UltraGrid1
         '
-        Me.UltraGrid1.DataMember = "POSLOVNEGODINE"
+        Me.UltraGrid1.DataMember = "poslovnegodine"
         Me.UltraGrid1.DataSource = Me.DataSet11
         Appearance1.BackColor = System.Drawing.SystemColors.Window
         Appearance1.BorderColor = System.Drawing.SystemColors.InactiveCaption

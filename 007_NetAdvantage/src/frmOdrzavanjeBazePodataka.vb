@@ -247,7 +247,7 @@ Partial Public Class frmOdrzavanjeBazePodataka
             Dim bazanaziv As String
             Dim separator As Int16
 
-            separator = InStrRev(FullPathToFile, "\")
+            separator = InStrRev(FullPathToFile, Path.DirectorySeparatorChar)
             Dim daoread As New Configuration.AppSettingsReader
 
             Dim zastitadir, bazadir, osnovnidir As String

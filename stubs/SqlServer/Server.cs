@@ -113,15 +113,26 @@ static class Catalogs
         Bump(name);
     }
 
-    /// <summary>A backup path as the program names it (C:\..., \\server\C$\..., relative) inside the data folder.</summary>
+    /// <summary>A backup path as the program names it: a path of this machine (/...) as it stands, the others
+    /// (C:\..., \\server\C$\..., relative) inside the data folder; found regardless of case, as on Windows.</summary>
     public static string MapPath(string path)
     {
-        if (path.StartsWith('/')) return path;
-        var p = path.Replace('\\', '/').TrimStart('/');
-        if (p.Length > 1 && p[1] == ':') p = p[0] + p[2..];
-        var full = Path.Combine(Dir, "disk", p.Replace("$", ""));
-        Directory.CreateDirectory(Path.GetDirectoryName(full));
-        return full;
+        var full = path;
+        if (!path.StartsWith('/'))
+        {
+            var p = path.Replace('\\', '/').TrimStart('/');
+            if (p.Length > 1 && p[1] == ':') p = p[0] + p[2..];
+            full = Path.Combine(Dir, "disk", p.Replace("$", ""));
+        }
+        var found = "/";
+        foreach (var part in full.Split('/', StringSplitOptions.RemoveEmptyEntries))
+        {
+            var exact = Path.Combine(found, part);
+            found = Path.Exists(exact) || !Directory.Exists(found) ? exact
+                  : Directory.EnumerateFileSystemEntries(found).FirstOrDefault(e => Path.GetFileName(e).Equals(part, StringComparison.OrdinalIgnoreCase)) ?? exact;
+        }
+        Directory.CreateDirectory(Path.GetDirectoryName(found));
+        return found;
     }
 }
 

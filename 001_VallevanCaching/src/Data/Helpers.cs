@@ -4,11 +4,22 @@ namespace Vallevan.Data
 {
 	public class Helpers
 	{
-		/// <summary>True for a row that is added, changed or deleted and so must be written.</summary>
+		/// <summary>True for a row that is added, changed or deleted, or that has such a row below it, and so
+		/// must be written: the adapters write a level's child rows only with a parent row it names changed.</summary>
 		public static bool IsRowChanged(DataRow row)
 		{
-			return row.RowState == DataRowState.Added || row.RowState == DataRowState.Modified
-				|| row.RowState == DataRowState.Deleted;
+			if (row.RowState == DataRowState.Added || row.RowState == DataRowState.Modified
+				|| row.RowState == DataRowState.Deleted)
+				return true;
+			if (row.RowState == DataRowState.Detached) return false;
+			foreach (DataRelation relation in row.Table.ChildRelations)
+			{
+				foreach (DataRow child in row.GetChildRows(relation))
+					if (IsRowChanged(child)) return true;
+				foreach (DataRow child in row.GetChildRows(relation, DataRowVersion.Original))
+					if (child.RowState == DataRowState.Deleted) return true;
+			}
+			return false;
 		}
 	}
 

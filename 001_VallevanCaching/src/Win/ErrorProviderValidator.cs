@@ -21,6 +21,7 @@ namespace Vallevan.Win
 		}
 
 		private readonly Dictionary<Control, Rule> m_Rules = new Dictionary<Control, Rule>();
+		private readonly HashSet<Control> m_Shown = new HashSet<Control>();
 
 		public ErrorProviderValidator(IContainer container)
 		{
@@ -72,8 +73,13 @@ namespace Vallevan.Win
 				error = rule.RequiredMessage.Length > 0 ? rule.RequiredMessage : rule.DisplayName + ": obavezan podatak.";
 			else if (rule.RegularExpression.Length > 0 && text.Length > 0 && !Regex.IsMatch(text, "^(?:" + rule.RegularExpression + ")$"))
 				error = rule.RegularExpressionMessage.Length > 0 ? rule.RegularExpressionMessage : rule.DisplayName + ": neispravan unos.";
-			if (ErrorProvider != null)
+			// The provider is only touched for controls that have or had an error: on Mono it puts its
+			// error window into the control's parent, which a tab control (parent of the pages) refuses.
+			if (ErrorProvider != null && (error.Length > 0 || m_Shown.Remove(control))) {
+				if (error.Length > 0)
+					m_Shown.Add(control);
 				ErrorProvider.SetError(control, error);
+			}
 			return error;
 		}
 	}

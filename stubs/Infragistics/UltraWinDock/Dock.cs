@@ -113,6 +113,16 @@ namespace Infragistics.Win.UltraWinDock
                 if (area.Panel != null) continue;
                 var panes = new List<DockableControlPane>();
                 area.CollectControls(panes);
+                // An area the form's designer laid out (its pane's control in a DockableWindow of a
+                // WindowDockingArea of this manager) is shown where it stands, filled by the control.
+                var window = panes.Count == 1 && panes[0].Control != null ? panes[0].Control.Parent as DockableWindow : null;
+                if (window != null && window.Parent is WindowDockingArea && ((WindowDockingArea)window.Parent).Owner == this)
+                {
+                    window.Dock = DockStyle.Fill;
+                    panes[0].Control.Dock = DockStyle.Fill;
+                    area.Panel = (Panel)window.Parent;
+                    continue;
+                }
                 var panel = new Panel { Width = area.Size.Width > 0 ? area.Size.Width : 200, Height = area.Size.Height > 0 ? area.Size.Height : 200 };
                 panel.Dock = area.DockedLocation == DockedLocation.DockedRight ? DockStyle.Right : area.DockedLocation == DockedLocation.DockedTop ? DockStyle.Top
                            : area.DockedLocation == DockedLocation.DockedBottom ? DockStyle.Bottom : DockStyle.Left;

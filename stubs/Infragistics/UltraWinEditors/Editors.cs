@@ -277,7 +277,8 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 
     public class MaskChangedEventArgs : EventArgs { }
 
-    // Value follows EditAs: a number for the numeric kinds, the text otherwise; DBNull when empty.
+    // Value follows EditAs: a number for Double/Number/Currency, the text otherwise (Integer masks keep
+    // their typed digits, e.g. "01", as the callers join them into run codes); DBNull when empty.
     public class UltraMaskedEdit : Infragistics.Win.UltraWinEditors.UltraWinEditorMaskedControlBase
     {
         public event MaskChangedEventHandler MaskChanged;
@@ -292,7 +293,6 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         {
             switch (EditAs)
             {
-                case EditAsType.Integer: return (int)decimal.Parse(text, NumberStyles.Any, CultureInfo.CurrentCulture);
                 case EditAsType.Double: return double.Parse(text, NumberStyles.Any, CultureInfo.CurrentCulture);
                 case EditAsType.Number:
                 case EditAsType.Currency: return decimal.Parse(text, NumberStyles.Any, CultureInfo.CurrentCulture);

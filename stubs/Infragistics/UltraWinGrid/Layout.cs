@@ -252,7 +252,9 @@ namespace Infragistics.Win.UltraWinGrid
         private Activation cellActivation;
 
         public UltraGridColumn(string key) { Key = key; header.Column = this; }
-        public UltraGridColumn(string key, int index) : this(key) { }
+        // The designer makes a column of its own (not of the bound list) with its position.
+        public UltraGridColumn(string key, int index) : this(key) { Unbound = true; }
+        internal bool Unbound { get; private set; }
         public UltraGridColumn(string key, int index, object valueList, int sortIndex, SortIndicator sortIndicator, bool hidden) : this(key)
         {
             SortIndicator = sortIndicator; this.hidden = hidden;

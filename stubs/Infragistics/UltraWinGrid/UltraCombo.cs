@@ -52,11 +52,19 @@ namespace Infragistics.Win.UltraWinGrid
             object list = ds != null && !string.IsNullOrEmpty(dataMember) && ds.Tables.Contains(dataMember) ? ds.Tables[dataMember] : dataSource;
             if (ds != null && list == ds) return;
             string display = DisplayMember, value = ValueMember;
-            base.DataSource = list == null ? null : new BindingSource(list, "");
+            // Rows coming into the list (a Fill) select nothing: the list's own change is seen
+            // first, the selection that the binding then makes is undone silently.
+            var inner = list is IListSource ? ((IListSource)list).GetList() as IBindingList : list as IBindingList;
+            if (inner != null) inner.ListChanged += delegate { if (filling == 0) before = SelectedIndex; filling = 1; };
+            var bs = list == null ? null : new BindingSource(list, "");
+            base.DataSource = bs;
+            if (bs != null) bs.ListChanged += delegate { if (filling > 0 && before < 0 && SelectedIndex >= 0) SelectedIndex = -1; filling = 0; };
             if (!string.IsNullOrEmpty(display)) DisplayMember = display;
             if (!string.IsNullOrEmpty(value)) ValueMember = value;
             SelectedIndex = -1;
         }
+
+        private int filling, before = -1;
 
         // The selected row's ValueMember value (or the typed text when no row matches); Nothing when empty.
         public object Value
@@ -88,6 +96,7 @@ namespace Infragistics.Win.UltraWinGrid
         protected override void OnSelectedIndexChanged(EventArgs e)
         {
             base.OnSelectedIndexChanged(e);
+            if (filling > 0) return;
             if (RowSelected != null) RowSelected(this, new RowSelectedEventArgs(SelectedRow));
             OnValueChanged(e);
         }

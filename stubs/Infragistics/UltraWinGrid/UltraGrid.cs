@@ -173,8 +173,62 @@ namespace Infragistics.Win.UltraWinGrid
         public void UpdateData()
         {
             EndEdit();
-            if (DataSource != null && BindingContext != null)
-                ((CurrencyManager)BindingContext[DataSource, DataMember]).EndCurrentEdit();
+            if (base.DataSource != null && BindingContext != null)
+                ((CurrencyManager)BindingContext[base.DataSource, base.DataMember]).EndCurrentEdit();
+        }
+
+        // A DataMember through a relation ("OBRACUN1.OBRACUN1_OBRACUN3") is followed by the grid itself: it shows
+        // the child rows of the parent list's current row, and none while the parent list is empty (there the
+        // WinForms binding on Mono reads the parent's current row and fails with "list position").
+        private object dataSource;
+        private string dataMember = "";
+        private CurrencyManager parentList;
+        private object shownParent;
+        private bool followsRelation;
+
+        public new object DataSource { get { return dataSource; } set { dataSource = value; Bind(); } }
+        public new string DataMember { get { return dataMember; } set { dataMember = value ?? ""; Bind(); } }
+
+        private void Bind()
+        {
+            if (parentList != null) { parentList.PositionChanged -= ParentMoved; parentList.ItemChanged -= ParentMoved; parentList = null; }
+            int dot = dataMember.LastIndexOf('.');
+            if (dot < 0 || dataSource == null)
+            {
+                if (followsRelation) base.DataSource = null;
+                followsRelation = false;
+                base.DataMember = dataMember;
+                base.DataSource = dataSource;
+                return;
+            }
+            if (BindingContext == null) return;
+            parentList = (CurrencyManager)BindingContext[dataSource, dataMember.Substring(0, dot)];
+            parentList.PositionChanged += ParentMoved;
+            parentList.ItemChanged += ParentMoved;
+            followsRelation = true;
+            shownParent = null;
+            ShowChildren();
+        }
+
+        private void ParentMoved(object sender, EventArgs e) { ShowChildren(); }
+
+        private void ShowChildren()
+        {
+            object row = parentList.Position >= 0 && parentList.Position < parentList.Count ? parentList.Current : null;
+            if (row != null && row == shownParent) return;
+            shownParent = row;
+            string relation = dataMember.Substring(dataMember.LastIndexOf('.') + 1);
+            PropertyDescriptor children = parentList.GetItemProperties().Find(relation, true);
+            System.Data.DataRelation r = dataSource is System.Data.DataSet ? ((System.Data.DataSet)dataSource).Relations[relation] : null;
+            base.DataMember = "";
+            base.DataSource = row != null && children != null ? children.GetValue(row)
+                            : r != null ? new System.Data.DataView(r.ChildTable, "1 = 0", null, System.Data.DataViewRowState.CurrentRows) : null;
+        }
+
+        protected override void OnBindingContextChanged(EventArgs e)
+        {
+            base.OnBindingContextChanged(e);
+            if (dataMember.IndexOf('.') >= 0) Bind();
         }
 
         // The visible columns in display order (the WinForms grid on Mono answers GetFirstColumn with null).
@@ -244,10 +298,15 @@ namespace Infragistics.Win.UltraWinGrid
         // Keys the code mapped to actions beyond the Tab mappings the grid starts with.
         protected override bool ProcessDataGridViewKey(KeyEventArgs e)
         {
-            foreach (GridKeyActionMapping m in keyActionMappings.Added)
-                if (m.KeyCode == e.KeyCode && !e.Shift && !e.Control && !e.Alt)
-                    return PerformAction(m.ActionCode, false, false);
-            return base.ProcessDataGridViewKey(e);
+            selecting++;
+            try
+            {
+                foreach (GridKeyActionMapping m in keyActionMappings.Added)
+                    if (m.KeyCode == e.KeyCode && !e.Shift && !e.Control && !e.Alt)
+                        return PerformAction(m.ActionCode, false, false);
+                return base.ProcessDataGridViewKey(e);
+            }
+            finally { selecting--; }
         }
 
         public void PrintPreview()
@@ -315,6 +374,14 @@ namespace Infragistics.Win.UltraWinGrid
                     return;
                 }
             }
+            // The designer's own columns that the bound list lacks show as unbound columns.
+            if (base.DataSource != null && Columns.Count > 0)
+                foreach (UltraGridColumn uc in band.Columns)
+                    if (uc.Unbound && uc.GridColumn == null)
+                    {
+                        Columns.Add(uc.Style == ColumnStyle.CheckBox ? (DataGridViewColumn)new DataGridViewCheckBoxColumn { Name = uc.Key } : new DataGridViewTextBoxColumn { Name = uc.Key });
+                        uc.Apply();
+                    }
             var ordered = new List<UltraGridColumn>();
             foreach (UltraGridColumn uc in band.Columns) if (uc.GridColumn != null) ordered.Add(uc);
             var positions = new List<UltraGridColumn>(ordered);
@@ -345,6 +412,13 @@ namespace Infragistics.Win.UltraWinGrid
             }
             else if (e.ListChangedType == System.ComponentModel.ListChangedType.Reset)
                 ApplyLayout();
+            foreach (DataGridViewRow r in base.Rows)
+            {
+                Dictionary<string, object> kept = UnboundValues(r);
+                if (kept != null)
+                    foreach (KeyValuePair<string, object> v in new List<KeyValuePair<string, object>>(kept))
+                        if (Columns.Contains(v.Key) && !Equals(r.Cells[v.Key].Value, v.Value)) r.Cells[v.Key].Value = v.Value;
+            }
             base.OnDataBindingComplete(e);
             CheckScrolled();
         }
@@ -377,8 +451,24 @@ namespace Infragistics.Win.UltraWinGrid
                 ClickCellButton(this, new CellEventArgs(Wrap(base.Rows[e.RowIndex]).Cells[Columns[e.ColumnIndex]]));
         }
 
+        // The values of the designer's own (unbound) columns, kept per data row: the WinForms grid on Mono makes
+        // its rows anew when its list is reset (e.g. by AcceptChanges while saving), which would lose them.
+        private readonly ConditionalWeakTable<object, Dictionary<string, object>> unboundValues = new ConditionalWeakTable<object, Dictionary<string, object>>();
+
+        internal Dictionary<string, object> UnboundValues(DataGridViewRow row)
+        {
+            var view = row.DataBoundItem as System.Data.DataRowView;
+            object item = view != null ? view.Row : row.DataBoundItem;
+            return item == null ? null : unboundValues.GetValue(item, k => new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase));
+        }
+
         protected override void OnCellValueChanged(DataGridViewCellEventArgs e)
         {
+            if (e.RowIndex >= 0 && e.ColumnIndex >= 0 && string.IsNullOrEmpty(Columns[e.ColumnIndex].DataPropertyName))
+            {
+                Dictionary<string, object> kept = UnboundValues(base.Rows[e.RowIndex]);
+                if (kept != null) kept[Columns[e.ColumnIndex].Name] = base.Rows[e.RowIndex].Cells[e.ColumnIndex].Value;
+            }
             base.OnCellValueChanged(e);
             if (e.RowIndex < 0) return;
             dirtyRow = e.RowIndex;
@@ -412,10 +502,27 @@ namespace Infragistics.Win.UltraWinGrid
             if (CurrentCell != null && AfterCellActivate != null) AfterCellActivate(this, EventArgs.Empty);
         }
 
+        // AfterSelectChange tells of rows the user (mouse, keys) or the code (row.Selected) selected;
+        // the grid following its list's position, or selecting again after its list was reset (e.g.
+        // by AcceptChanges while saving), only moves the active row.
+        private int selecting;
+
+        internal void Select(DataGridViewRow row, bool value)
+        {
+            selecting++;
+            try { row.Selected = value; } finally { selecting--; }
+        }
+
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            selecting++;
+            try { base.OnMouseDown(e); } finally { selecting--; }
+        }
+
         protected override void OnSelectionChanged(EventArgs e)
         {
             base.OnSelectionChanged(e);
-            if (AfterSelectChange != null) AfterSelectChange(this, new AfterSelectChangeEventArgs(typeof(UltraGridRow)));
+            if (selecting > 0 && AfterSelectChange != null) AfterSelectChange(this, new AfterSelectChangeEventArgs(typeof(UltraGridRow)));
         }
 
         protected override void OnUserDeletingRow(DataGridViewRowCancelEventArgs e)
@@ -519,7 +626,7 @@ namespace Infragistics.Win.UltraWinGrid
         public int Index { get { return GridRow == null ? -1 : GridRow.Index; } }
         public int ListIndex { get { return GridRow == null || GridRow.DataBoundItem == null ? -1 : GridRow.Index; } }
         public object ListObject { get { return GridRow == null ? listObject : GridRow.DataBoundItem; } }
-        public bool Selected { get { return GridRow != null && GridRow.Selected; } set { if (GridRow != null) GridRow.Selected = value; } }
+        public bool Selected { get { return GridRow != null && GridRow.Selected; } set { if (GridRow != null) grid.Select(GridRow, value); } }
         public bool Activated { get { return grid != null && grid.ActiveRow == this; } set { if (value) Activate(); } }
         public DefaultableBoolean FixedHeight { get; set; }
         public int Height { get { return GridRow == null ? 0 : GridRow.Height; } set { if (GridRow != null) GridRow.Height = value; } }
@@ -587,12 +694,20 @@ namespace Infragistics.Win.UltraWinGrid
             }
         }
 
+        // The values kept for the data row of a cell of an unbound column, or null.
+        private Dictionary<string, object> Unbound(DataGridViewCell c)
+        {
+            return string.IsNullOrEmpty(c.OwningColumn.DataPropertyName) && Row.Grid != null ? Row.Grid.UnboundValues(Row.GridRow) : null;
+        }
+
         // The bound list's value when the row shows one, else the value kept by the cell itself.
         public object Value
         {
             get
             {
                 DataGridViewCell c = GridCell;
+                object kept;
+                if (c != null && Unbound(c) != null && Unbound(c).TryGetValue(c.OwningColumn.Name, out kept)) return kept;
                 if (c != null) return c.Value;
                 var drv = Row.ListObject as System.Data.DataRowView;
                 if (drv != null && drv.Row.Table.Columns.Contains(Column.Key)) return drv[Column.Key];
@@ -602,6 +717,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 DataGridViewCell c = GridCell;
                 var drv = Row.ListObject as System.Data.DataRowView;
+                if (c != null && Unbound(c) != null) Unbound(c)[c.OwningColumn.Name] = value;
                 if (c != null) c.Value = value;
                 else if (drv != null && drv.Row.Table.Columns.Contains(Column.Key)) drv[Column.Key] = value ?? DBNull.Value;
                 else this.value = value;

@@ -129,9 +129,22 @@ namespace Infragistics.Win.UltraWinTabControl
             set { if (value != null && value.TabPage != null && value.Visible) base.SelectedTab = value.TabPage; }
         }
 
-        private bool initializing;
+        private bool initializing, fontPending;
         public void BeginInit() { initializing = true; }
-        public void EndInit() { initializing = false; Arrange(); previous = SelectedTab; }
+        public void EndInit()
+        {
+            initializing = false;
+            if (fontPending) { fontPending = false; base.OnFontChanged(EventArgs.Empty); }
+            Arrange(); previous = SelectedTab;
+        }
+
+        // A font set while the designer builds the control would lay the pages out at once at the
+        // control's size of that moment, moving their anchored children; it is applied at EndInit.
+        protected override void OnFontChanged(EventArgs e)
+        {
+            if (initializing) { fontPending = true; return; }
+            base.OnFontChanged(e);
+        }
 
         // Puts the visible tabs' pages in the tabs' order.
         internal void Arrange()
