@@ -138,6 +138,15 @@ namespace Infragistics.Win.UltraWinTabControl
             Arrange(); previous = SelectedTab;
         }
 
+        // Scaling (a form's AutoScaleBaseSize) resizes the pages before their children are scaled;
+        // with the pages' layout held until then, anchored children are not moved twice.
+        protected override void ScaleCore(float dx, float dy)
+        {
+            foreach (TabPage p in TabPages) p.SuspendLayout();
+            try { base.ScaleCore(dx, dy); }
+            finally { foreach (TabPage p in TabPages) p.ResumeLayout(); }
+        }
+
         // A font set while the designer builds the control would lay the pages out at once at the
         // control's size of that moment, moving their anchored children; it is applied at EndInit.
         protected override void OnFontChanged(EventArgs e)

@@ -1,0 +1,38 @@
+Imports NetAdvantage
+
+''' <summary>Obrazac IP: the year's tax cards on the screen, printed, and written as the XML file.</summary>
+<Collection("UI")>
+Public Class ObrazacIPTests
+
+    <Fact>
+    Public Sub ObrazacIPZaGodinuIdeUIspisIUXmlDatoteku()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmObrazacIP
+            f.Show()
+            CType(f.Controls.Find("ucboGodina", True)(0), Object).Value = "2026"
+            Application.DoEvents()
+            Dijalozi.Klikni(f, "Ispiši")
+            Assert.Empty(d.Poruke)
+            Dim r = Assert.IsType(Of rptObrazacIP2011)(d.Izvjestaji.Single())
+            Dim zaglavlja = r.Database.Tables("ZAGLAVLJE").DataSource
+            Assert.Equal({"Horvat", "Kovač"}, zaglavlja.Rows.Cast(Of DataRow)().Select(Function(x) CStr(x("PREZIME"))))
+            Assert.Equal({743.36D, 1298.7D}, r.Database.Tables("DETALJI").DataSource.Rows.Cast(Of DataRow)().Select(Function(x) CDec(x("NETOISPLATA"))))
+            Assert.Equal("98765432106", r.ParameterValues.First(Function(p) p.Key = "firmamb").Value)
+
+            ' The XML file, into the folder picked (after a yes to "is the disk in?"), then its cover sheet.
+            d.Odgovor = DialogResult.Yes
+            d.Putanja = IO.Path.Combine(IO.Path.GetTempPath(), "ReportsIP")
+            IO.Directory.CreateDirectory(d.Putanja)
+            Dijalozi.Klikni(f, "Izradi XML datoteku")
+            Dim datoteka = System.Xml.Linq.XDocument.Load(IO.Path.Combine(d.Putanja, "IP_98765432106_01.xml"))
+            Assert.Equal("12345678902", datoteka.Descendants().Where(Function(x) x.Name.LocalName = "Radnik").Last().Attribute("oib").Value)
+            Assert.Equal("1298.70", datoteka.Descendants().Where(Function(x) x.Name.LocalName = "NetoIspl").Last().Value)
+            Assert.IsType(Of rptIPPopratni)(d.Izvjestaji.Last())
+            ' The archive: the loaded forms as IP.xml in the current folder.
+            IO.File.Delete("IP.xml")
+            Dijalozi.Klikni(f, "Spremi u arhivu")
+            Assert.Contains("Kovač", IO.File.ReadAllText("IP.xml"))
+        End Using
+    End Sub
+
+End Class

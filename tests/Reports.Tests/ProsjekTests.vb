@@ -1,0 +1,24 @@
+Imports NetAdvantage
+
+''' <summary>Prosjek elemenata: average gross per employee on the screen, exported to Excel.</summary>
+<Collection("UI")>
+Public Class ProsjekTests
+
+    <Fact>
+    Public Sub ProsjekElemenataUcitavaIIzvoziUExcel()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmProsjek
+            f.Show()
+            Dijalozi.Klikni(f, "Učitaj")
+            Dim grid = Dijalozi.Svi(f).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().Single()
+            Assert.Equal({1000D, 2000D}, grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Select(Function(x) CDec(x.Cells("iznos").Value)))
+            Assert.Equal(11.49D, CDec(grid.Rows(1).Cells("PROSJECNASATNICA").Value))
+            d.Putanja = IO.Path.Combine(IO.Path.GetTempPath(), "Prosjek_elemenata_Mjeseci_1.xls")
+            IO.File.Delete(d.Putanja)
+            Dijalozi.Klikni(f, "Izvoz u Excel")
+            Assert.Empty(d.Poruke)
+            Assert.True(New IO.FileInfo(d.Putanja).Length > 0)
+        End Using
+    End Sub
+
+End Class

@@ -1,0 +1,50 @@
+Imports NetAdvantage
+
+''' <summary>Obrazac R-Sm: built from the chosen run and saved, pages A and B printed, REGOS.RM0 written and hashed.</summary>
+<Collection("UI")>
+Public Class RSmTests
+
+    <Fact>
+    Public Sub RSmIzObracunaIdeNaStraniceIUDatotekuSHashom()
+        Dim baza = Obracun.Baza()
+        Using cn As New SqlConnection(baza)
+            cn.Open()
+            Dim cmd As New SqlCommand("INSERT INTO RSVRSTEOBRACUNA VALUES ('01', @obracun); INSERT INTO RSVRSTEOBVEZNIKA VALUES ('01', @obveznik)", cn)
+            cmd.Parameters.AddWithValue("@obracun", "Plaća")
+            cmd.Parameters.AddWithValue("@obveznik", "Poslodavac")
+            cmd.ExecuteNonQuery()
+        End Using
+        Using d As New Dijalozi, f As New frmRSMObrazac
+            f.Show()
+            ' The run, then the identifier the form proposes (last digit of the pay year, then 001).
+            Dijalozi.Klikni(f.Controls.Find("sifraobracuna", True)(0), "Odaberi")
+            Using cn As New SqlConnection(baza)
+                cn.Open()
+                Assert.Equal(2, CInt(New SqlCommand("SELECT COUNT(*) FROM RSMA1 WHERE IDENTIFIKATOROBRASCA = '6001'", cn).ExecuteScalar()))
+            End Using
+            Dijalozi.Klikni(f, "Ispiši stranicu A")
+            Dijalozi.Klikni(f, "Ispiši stranicu B")
+            Assert.EndsWith(": 6001", Assert.Single(d.Poruke))
+            d.Poruke.Clear()
+            Dim a = Assert.IsType(Of stranicaAnova)(d.Izvjestaji(0))
+            Assert.Equal("00002", a.Database.Tables("RSMA").DataSource.Rows(0)("BROJOSIGURANIKA"))
+            Dim b = Assert.IsType(Of stranicabnova)(d.Izvjestaji(1))
+            Assert.Equal({"12345678901", "12345678902"}, b.Database.Tables("RSMA1").DataSource.Rows.Cast(Of DataRow)().Select(Function(x) CStr(x("OIBOSIGURANIKA"))))
+
+            d.Odgovor = DialogResult.Yes
+            d.Putanja = IO.Path.Combine(IO.Path.GetTempPath(), "ReportsRSm")
+            IO.Directory.CreateDirectory(d.Putanja)
+            Dijalozi.Klikni(f, "Snimi datoteku i ispiši stranicu A (hash)")
+            Assert.Contains(d.Poruke, Function(p) p.EndsWith("Disketa uspješno  kreirana! "))
+            Dim datoteka = IO.File.ReadAllBytes(IO.Path.Combine(d.Putanja, "REGOS.RM0"))
+            Dim hash = String.Concat(Security.Cryptography.SHA1.Create().ComputeHash(datoteka).Select(Function(x) x.ToString("X2")))
+            Dim stranicaA = Application.OpenForms.OfType(Of frmPregledIzvjestaja)().Single()
+            Dim s = CType(Dijalozi.Svi(stranicaA).OfType(Of CrystalDecisions.Windows.Forms.CrystalReportViewer)().Single().ReportSource, stranicaAnova)
+            stranicaA.Close()
+            Assert.Equal(hash.Substring(0, 10), s.ParameterValues.First(Function(p) p.Key = "hash1").Value)
+            Dim redovi = Text.Encoding.Default.GetString(datoteka).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+            Assert.Equal({"0", "3", "5", "5", "7", "9"}, redovi.Select(Function(r) r.Substring(r.Length - 1)))
+        End Using
+    End Sub
+
+End Class
