@@ -54,7 +54,7 @@ Partial Class BENEFICIRANIFormUserControl
         Me.label1IDBENEFICIRANI.Size = New System.Drawing.Size(230, 20)
         Me.label1IDBENEFICIRANI.Text = "Šifra beneficiranog staža:"
         Me.textIDBENEFICIRANI.ContextMenu = Me.contextMenu1
-        Me.textIDBENEFICIRANI.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBENEFICIRANIDataSet1, "BENEFICIRANI.IDBENEFICIRANI"))
+        Me.textIDBENEFICIRANI.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBENEFICIRANIDataSet1, "BENEFICIRANI.IDBENEFICIRANI"))
         Me.textIDBENEFICIRANI.Location = New System.Drawing.Point(240, 4)
         Me.textIDBENEFICIRANI.MaxLength = 1
         Me.textIDBENEFICIRANI.Name = "textIDBENEFICIRANI"
@@ -69,8 +69,9 @@ Partial Class BENEFICIRANIFormUserControl
         Me.label1NAZIVBENEFICIRANI.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVBENEFICIRANI.Text = "Naziv beneficiranog staža:"
         Me.textNAZIVBENEFICIRANI.ContextMenu = Me.contextMenu1
-        Me.textNAZIVBENEFICIRANI.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsBENEFICIRANIDataSet1, "BENEFICIRANI.NAZIVBENEFICIRANI"))
+        Me.textNAZIVBENEFICIRANI.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBENEFICIRANIDataSet1, "BENEFICIRANI.NAZIVBENEFICIRANI"))
         Me.textNAZIVBENEFICIRANI.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVBENEFICIRANI.Nullable = True
         Me.textNAZIVBENEFICIRANI.MaxLength = 50
         Me.textNAZIVBENEFICIRANI.Name = "textNAZIVBENEFICIRANI"
         Me.textNAZIVBENEFICIRANI.Size = New System.Drawing.Size(412, 21)

@@ -132,8 +132,9 @@ Partial Class DOPRINOSFormUserControl
         Me.label1NAZIVDOPRINOS.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVDOPRINOS.Text = "Naziv doprinosa:"
         Me.textNAZIVDOPRINOS.ContextMenu = Me.contextMenu1
-        Me.textNAZIVDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.NAZIVDOPRINOS"))
+        Me.textNAZIVDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.NAZIVDOPRINOS"))
         Me.textNAZIVDOPRINOS.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVDOPRINOS.Nullable = True
         Me.textNAZIVDOPRINOS.MaxLength = 50
         Me.textNAZIVDOPRINOS.Name = "textNAZIVDOPRINOS"
         Me.textNAZIVDOPRINOS.Size = New System.Drawing.Size(412, 21)
@@ -192,8 +193,9 @@ Partial Class DOPRINOSFormUserControl
         Me.label1MODOPRINOS.Size = New System.Drawing.Size(230, 20)
         Me.label1MODOPRINOS.Text = "Model odobrenja doprinosa:"
         Me.textMODOPRINOS.ContextMenu = Me.contextMenu1
-        Me.textMODOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.MODOPRINOS"))
+        Me.textMODOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.MODOPRINOS"))
         Me.textMODOPRINOS.Location = New System.Drawing.Point(240, 108)
+        Me.textMODOPRINOS.Nullable = True
         Me.textMODOPRINOS.MaxLength = 2
         Me.textMODOPRINOS.Name = "textMODOPRINOS"
         Me.textMODOPRINOS.Size = New System.Drawing.Size(40, 21)
@@ -207,8 +209,9 @@ Partial Class DOPRINOSFormUserControl
         Me.label1PODOPRINOS.Size = New System.Drawing.Size(230, 20)
         Me.label1PODOPRINOS.Text = "Poziv odobrenja doprinosa:"
         Me.textPODOPRINOS.ContextMenu = Me.contextMenu1
-        Me.textPODOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.PODOPRINOS"))
+        Me.textPODOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.PODOPRINOS"))
         Me.textPODOPRINOS.Location = New System.Drawing.Point(240, 134)
+        Me.textPODOPRINOS.Nullable = True
         Me.textPODOPRINOS.MaxLength = 22
         Me.textPODOPRINOS.Name = "textPODOPRINOS"
         Me.textPODOPRINOS.Size = New System.Drawing.Size(188, 21)
@@ -222,8 +225,9 @@ Partial Class DOPRINOSFormUserControl
         Me.label1MZDOPRINOS.Size = New System.Drawing.Size(230, 20)
         Me.label1MZDOPRINOS.Text = "Model zaduženja doprinosa:"
         Me.textMZDOPRINOS.ContextMenu = Me.contextMenu1
-        Me.textMZDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.MZDOPRINOS"))
+        Me.textMZDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.MZDOPRINOS"))
         Me.textMZDOPRINOS.Location = New System.Drawing.Point(240, 160)
+        Me.textMZDOPRINOS.Nullable = True
         Me.textMZDOPRINOS.MaxLength = 2
         Me.textMZDOPRINOS.Name = "textMZDOPRINOS"
         Me.textMZDOPRINOS.Size = New System.Drawing.Size(40, 21)
@@ -237,8 +241,9 @@ Partial Class DOPRINOSFormUserControl
         Me.label1PZDOPRINOS.Size = New System.Drawing.Size(230, 20)
         Me.label1PZDOPRINOS.Text = "Poziv zaduženja doprinosa:"
         Me.textPZDOPRINOS.ContextMenu = Me.contextMenu1
-        Me.textPZDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.PZDOPRINOS"))
+        Me.textPZDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.PZDOPRINOS"))
         Me.textPZDOPRINOS.Location = New System.Drawing.Point(240, 186)
+        Me.textPZDOPRINOS.Nullable = True
         Me.textPZDOPRINOS.MaxLength = 22
         Me.textPZDOPRINOS.Name = "textPZDOPRINOS"
         Me.textPZDOPRINOS.Size = New System.Drawing.Size(188, 21)
@@ -252,8 +257,9 @@ Partial Class DOPRINOSFormUserControl
         Me.label1PRIMATELJDOPRINOS1.Size = New System.Drawing.Size(230, 20)
         Me.label1PRIMATELJDOPRINOS1.Text = "Primatelj doprinosa:"
         Me.textPRIMATELJDOPRINOS1.ContextMenu = Me.contextMenu1
-        Me.textPRIMATELJDOPRINOS1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.PRIMATELJDOPRINOS1"))
+        Me.textPRIMATELJDOPRINOS1.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.PRIMATELJDOPRINOS1"))
         Me.textPRIMATELJDOPRINOS1.Location = New System.Drawing.Point(240, 212)
+        Me.textPRIMATELJDOPRINOS1.Nullable = True
         Me.textPRIMATELJDOPRINOS1.MaxLength = 20
         Me.textPRIMATELJDOPRINOS1.Name = "textPRIMATELJDOPRINOS1"
         Me.textPRIMATELJDOPRINOS1.Size = New System.Drawing.Size(172, 21)
@@ -267,8 +273,9 @@ Partial Class DOPRINOSFormUserControl
         Me.label1PRIMATELJDOPRINOS2.Size = New System.Drawing.Size(230, 20)
         Me.label1PRIMATELJDOPRINOS2.Text = "Primatelj doprinosa (2):"
         Me.textPRIMATELJDOPRINOS2.ContextMenu = Me.contextMenu1
-        Me.textPRIMATELJDOPRINOS2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.PRIMATELJDOPRINOS2"))
+        Me.textPRIMATELJDOPRINOS2.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.PRIMATELJDOPRINOS2"))
         Me.textPRIMATELJDOPRINOS2.Location = New System.Drawing.Point(240, 238)
+        Me.textPRIMATELJDOPRINOS2.Nullable = True
         Me.textPRIMATELJDOPRINOS2.MaxLength = 20
         Me.textPRIMATELJDOPRINOS2.Name = "textPRIMATELJDOPRINOS2"
         Me.textPRIMATELJDOPRINOS2.Size = New System.Drawing.Size(172, 21)
@@ -282,8 +289,9 @@ Partial Class DOPRINOSFormUserControl
         Me.label1SIFRAOPISAPLACANJADOPRINOS.Size = New System.Drawing.Size(230, 20)
         Me.label1SIFRAOPISAPLACANJADOPRINOS.Text = "Šifra opisa plaćanja doprinosa:"
         Me.textSIFRAOPISAPLACANJADOPRINOS.ContextMenu = Me.contextMenu1
-        Me.textSIFRAOPISAPLACANJADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.SIFRAOPISAPLACANJADOPRINOS"))
+        Me.textSIFRAOPISAPLACANJADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.SIFRAOPISAPLACANJADOPRINOS"))
         Me.textSIFRAOPISAPLACANJADOPRINOS.Location = New System.Drawing.Point(240, 264)
+        Me.textSIFRAOPISAPLACANJADOPRINOS.Nullable = True
         Me.textSIFRAOPISAPLACANJADOPRINOS.MaxLength = 2
         Me.textSIFRAOPISAPLACANJADOPRINOS.Name = "textSIFRAOPISAPLACANJADOPRINOS"
         Me.textSIFRAOPISAPLACANJADOPRINOS.Size = New System.Drawing.Size(40, 21)
@@ -297,8 +305,9 @@ Partial Class DOPRINOSFormUserControl
         Me.label1OPISPLACANJADOPRINOS.Size = New System.Drawing.Size(230, 20)
         Me.label1OPISPLACANJADOPRINOS.Text = "Opis plaćanja doprinosa:"
         Me.textOPISPLACANJADOPRINOS.ContextMenu = Me.contextMenu1
-        Me.textOPISPLACANJADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.OPISPLACANJADOPRINOS"))
+        Me.textOPISPLACANJADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.OPISPLACANJADOPRINOS"))
         Me.textOPISPLACANJADOPRINOS.Location = New System.Drawing.Point(240, 290)
+        Me.textOPISPLACANJADOPRINOS.Nullable = True
         Me.textOPISPLACANJADOPRINOS.MaxLength = 36
         Me.textOPISPLACANJADOPRINOS.Name = "textOPISPLACANJADOPRINOS"
         Me.textOPISPLACANJADOPRINOS.Size = New System.Drawing.Size(300, 21)
@@ -312,8 +321,9 @@ Partial Class DOPRINOSFormUserControl
         Me.label1VBDIDOPRINOS.Size = New System.Drawing.Size(230, 20)
         Me.label1VBDIDOPRINOS.Text = "VBDI za doprinos:"
         Me.textVBDIDOPRINOS.ContextMenu = Me.contextMenu1
-        Me.textVBDIDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.VBDIDOPRINOS"))
+        Me.textVBDIDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.VBDIDOPRINOS"))
         Me.textVBDIDOPRINOS.Location = New System.Drawing.Point(240, 316)
+        Me.textVBDIDOPRINOS.Nullable = True
         Me.textVBDIDOPRINOS.MaxLength = 7
         Me.textVBDIDOPRINOS.Name = "textVBDIDOPRINOS"
         Me.textVBDIDOPRINOS.Size = New System.Drawing.Size(68, 21)
@@ -327,8 +337,9 @@ Partial Class DOPRINOSFormUserControl
         Me.label1ZRNDOPRINOS.Size = New System.Drawing.Size(230, 20)
         Me.label1ZRNDOPRINOS.Text = "Žiro račun za doprinos:"
         Me.textZRNDOPRINOS.ContextMenu = Me.contextMenu1
-        Me.textZRNDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsDOPRINOSDataSet1, "DOPRINOS.ZRNDOPRINOS"))
+        Me.textZRNDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.ZRNDOPRINOS"))
         Me.textZRNDOPRINOS.Location = New System.Drawing.Point(240, 342)
+        Me.textZRNDOPRINOS.Nullable = True
         Me.textZRNDOPRINOS.MaxLength = 10
         Me.textZRNDOPRINOS.Name = "textZRNDOPRINOS"
         Me.textZRNDOPRINOS.Size = New System.Drawing.Size(92, 21)

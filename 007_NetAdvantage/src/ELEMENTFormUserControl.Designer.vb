@@ -114,8 +114,9 @@ Partial Class ELEMENTFormUserControl
         Me.label1NAZIVELEMENT.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVELEMENT.Text = "Naziv elementa:"
         Me.textNAZIVELEMENT.ContextMenu = Me.contextMenu1
-        Me.textNAZIVELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.NAZIVELEMENT"))
+        Me.textNAZIVELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.NAZIVELEMENT"))
         Me.textNAZIVELEMENT.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVELEMENT.Nullable = True
         Me.textNAZIVELEMENT.MaxLength = 50
         Me.textNAZIVELEMENT.Name = "textNAZIVELEMENT"
         Me.textNAZIVELEMENT.Size = New System.Drawing.Size(412, 21)
@@ -156,8 +157,9 @@ Partial Class ELEMENTFormUserControl
         Me.label1IDOSNOVAOSIGURANJA.Size = New System.Drawing.Size(230, 20)
         Me.label1IDOSNOVAOSIGURANJA.Text = "Osnova osiguranja:"
         Me.textIDOSNOVAOSIGURANJA.ContextMenu = Me.contextMenu1
-        Me.textIDOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.IDOSNOVAOSIGURANJA"))
+        Me.textIDOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.IDOSNOVAOSIGURANJA"))
         Me.textIDOSNOVAOSIGURANJA.Location = New System.Drawing.Point(240, 82)
+        Me.textIDOSNOVAOSIGURANJA.Nullable = True
         Me.textIDOSNOVAOSIGURANJA.MaxLength = 2
         Me.textIDOSNOVAOSIGURANJA.Name = "textIDOSNOVAOSIGURANJA"
         Me.textIDOSNOVAOSIGURANJA.Size = New System.Drawing.Size(90, 21)
@@ -199,8 +201,9 @@ Partial Class ELEMENTFormUserControl
         Me.label1MOELEMENT.Size = New System.Drawing.Size(230, 20)
         Me.label1MOELEMENT.Text = "Model odobrenja:"
         Me.textMOELEMENT.ContextMenu = Me.contextMenu1
-        Me.textMOELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.MOELEMENT"))
+        Me.textMOELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.MOELEMENT"))
         Me.textMOELEMENT.Location = New System.Drawing.Point(240, 134)
+        Me.textMOELEMENT.Nullable = True
         Me.textMOELEMENT.MaxLength = 2
         Me.textMOELEMENT.Name = "textMOELEMENT"
         Me.textMOELEMENT.Size = New System.Drawing.Size(40, 21)
@@ -214,8 +217,9 @@ Partial Class ELEMENTFormUserControl
         Me.label1POELEMENT.Size = New System.Drawing.Size(230, 20)
         Me.label1POELEMENT.Text = "Poziv na broj odobrenja:"
         Me.textPOELEMENT.ContextMenu = Me.contextMenu1
-        Me.textPOELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.POELEMENT"))
+        Me.textPOELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.POELEMENT"))
         Me.textPOELEMENT.Location = New System.Drawing.Point(240, 160)
+        Me.textPOELEMENT.Nullable = True
         Me.textPOELEMENT.MaxLength = 22
         Me.textPOELEMENT.Name = "textPOELEMENT"
         Me.textPOELEMENT.Size = New System.Drawing.Size(188, 21)
@@ -229,8 +233,9 @@ Partial Class ELEMENTFormUserControl
         Me.label1MZELEMENT.Size = New System.Drawing.Size(230, 20)
         Me.label1MZELEMENT.Text = "Model zaduženja:"
         Me.textMZELEMENT.ContextMenu = Me.contextMenu1
-        Me.textMZELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.MZELEMENT"))
+        Me.textMZELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.MZELEMENT"))
         Me.textMZELEMENT.Location = New System.Drawing.Point(240, 186)
+        Me.textMZELEMENT.Nullable = True
         Me.textMZELEMENT.MaxLength = 2
         Me.textMZELEMENT.Name = "textMZELEMENT"
         Me.textMZELEMENT.Size = New System.Drawing.Size(40, 21)
@@ -244,8 +249,9 @@ Partial Class ELEMENTFormUserControl
         Me.label1PZELEMENT.Size = New System.Drawing.Size(230, 20)
         Me.label1PZELEMENT.Text = "Poziv na broj zaduženja:"
         Me.textPZELEMENT.ContextMenu = Me.contextMenu1
-        Me.textPZELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.PZELEMENT"))
+        Me.textPZELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.PZELEMENT"))
         Me.textPZELEMENT.Location = New System.Drawing.Point(240, 212)
+        Me.textPZELEMENT.Nullable = True
         Me.textPZELEMENT.MaxLength = 22
         Me.textPZELEMENT.Name = "textPZELEMENT"
         Me.textPZELEMENT.Size = New System.Drawing.Size(188, 21)
@@ -259,8 +265,9 @@ Partial Class ELEMENTFormUserControl
         Me.label1SIFRAOPISAPLACANJAELEMENT.Size = New System.Drawing.Size(230, 20)
         Me.label1SIFRAOPISAPLACANJAELEMENT.Text = "Šifra opisa plaćanja:"
         Me.textSIFRAOPISAPLACANJAELEMENT.ContextMenu = Me.contextMenu1
-        Me.textSIFRAOPISAPLACANJAELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.SIFRAOPISAPLACANJAELEMENT"))
+        Me.textSIFRAOPISAPLACANJAELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.SIFRAOPISAPLACANJAELEMENT"))
         Me.textSIFRAOPISAPLACANJAELEMENT.Location = New System.Drawing.Point(240, 238)
+        Me.textSIFRAOPISAPLACANJAELEMENT.Nullable = True
         Me.textSIFRAOPISAPLACANJAELEMENT.MaxLength = 2
         Me.textSIFRAOPISAPLACANJAELEMENT.Name = "textSIFRAOPISAPLACANJAELEMENT"
         Me.textSIFRAOPISAPLACANJAELEMENT.Size = New System.Drawing.Size(40, 21)
@@ -274,8 +281,9 @@ Partial Class ELEMENTFormUserControl
         Me.label1OPISPLACANJAELEMENT.Size = New System.Drawing.Size(230, 20)
         Me.label1OPISPLACANJAELEMENT.Text = "Opis plaćanja:"
         Me.textOPISPLACANJAELEMENT.ContextMenu = Me.contextMenu1
-        Me.textOPISPLACANJAELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsELEMENTDataSet1, "ELEMENT.OPISPLACANJAELEMENT"))
+        Me.textOPISPLACANJAELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.OPISPLACANJAELEMENT"))
         Me.textOPISPLACANJAELEMENT.Location = New System.Drawing.Point(240, 264)
+        Me.textOPISPLACANJAELEMENT.Nullable = True
         Me.textOPISPLACANJAELEMENT.MaxLength = 36
         Me.textOPISPLACANJAELEMENT.Name = "textOPISPLACANJAELEMENT"
         Me.textOPISPLACANJAELEMENT.Size = New System.Drawing.Size(300, 21)

@@ -70,8 +70,9 @@ Partial Class GRUPEOLAKSICAFormUserControl
         Me.label1NAZIVGRUPEOLAKSICA.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVGRUPEOLAKSICA.Text = "Naziv grupe olakšica:"
         Me.textNAZIVGRUPEOLAKSICA.ContextMenu = Me.contextMenu1
-        Me.textNAZIVGRUPEOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsGRUPEOLAKSICADataSet1, "GRUPEOLAKSICA.NAZIVGRUPEOLAKSICA"))
+        Me.textNAZIVGRUPEOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsGRUPEOLAKSICADataSet1, "GRUPEOLAKSICA.NAZIVGRUPEOLAKSICA"))
         Me.textNAZIVGRUPEOLAKSICA.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVGRUPEOLAKSICA.Nullable = True
         Me.textNAZIVGRUPEOLAKSICA.MaxLength = 100
         Me.textNAZIVGRUPEOLAKSICA.Name = "textNAZIVGRUPEOLAKSICA"
         Me.textNAZIVGRUPEOLAKSICA.Size = New System.Drawing.Size(420, 21)

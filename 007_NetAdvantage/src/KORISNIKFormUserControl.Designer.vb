@@ -146,7 +146,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KORISNIK1NAZIV.Size = New System.Drawing.Size(230, 20)
         Me.label1KORISNIK1NAZIV.Text = "Naziv (korisnik):"
         Me.textKORISNIK1NAZIV.ContextMenu = Me.contextMenu1
-        Me.textKORISNIK1NAZIV.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1NAZIV"))
+        Me.textKORISNIK1NAZIV.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1NAZIV"))
         Me.textKORISNIK1NAZIV.Location = New System.Drawing.Point(240, 30)
         Me.textKORISNIK1NAZIV.MaxLength = 50
         Me.textKORISNIK1NAZIV.Name = "textKORISNIK1NAZIV"
@@ -161,7 +161,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KORISNIK1ADRESA.Size = New System.Drawing.Size(230, 20)
         Me.label1KORISNIK1ADRESA.Text = "Ulica i broj (korisnik):"
         Me.textKORISNIK1ADRESA.ContextMenu = Me.contextMenu1
-        Me.textKORISNIK1ADRESA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1ADRESA"))
+        Me.textKORISNIK1ADRESA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1ADRESA"))
         Me.textKORISNIK1ADRESA.Location = New System.Drawing.Point(240, 56)
         Me.textKORISNIK1ADRESA.MaxLength = 50
         Me.textKORISNIK1ADRESA.Name = "textKORISNIK1ADRESA"
@@ -176,7 +176,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KORISNIK1MJESTO.Size = New System.Drawing.Size(230, 20)
         Me.label1KORISNIK1MJESTO.Text = "Mjesto (korisnik):"
         Me.textKORISNIK1MJESTO.ContextMenu = Me.contextMenu1
-        Me.textKORISNIK1MJESTO.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1MJESTO"))
+        Me.textKORISNIK1MJESTO.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1MJESTO"))
         Me.textKORISNIK1MJESTO.Location = New System.Drawing.Point(240, 82)
         Me.textKORISNIK1MJESTO.MaxLength = 50
         Me.textKORISNIK1MJESTO.Name = "textKORISNIK1MJESTO"
@@ -191,7 +191,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KORISNIK1VBDI.Size = New System.Drawing.Size(230, 20)
         Me.label1KORISNIK1VBDI.Text = "VBDI žiro računa korisnika:"
         Me.textKORISNIK1VBDI.ContextMenu = Me.contextMenu1
-        Me.textKORISNIK1VBDI.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1VBDI"))
+        Me.textKORISNIK1VBDI.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1VBDI"))
         Me.textKORISNIK1VBDI.Location = New System.Drawing.Point(240, 108)
         Me.textKORISNIK1VBDI.MaxLength = 7
         Me.textKORISNIK1VBDI.Name = "textKORISNIK1VBDI"
@@ -206,7 +206,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KORISNIK1ZIRO.Size = New System.Drawing.Size(230, 20)
         Me.label1KORISNIK1ZIRO.Text = "Broj žiro računa korisnika:"
         Me.textKORISNIK1ZIRO.ContextMenu = Me.contextMenu1
-        Me.textKORISNIK1ZIRO.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1ZIRO"))
+        Me.textKORISNIK1ZIRO.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK1ZIRO"))
         Me.textKORISNIK1ZIRO.Location = New System.Drawing.Point(240, 134)
         Me.textKORISNIK1ZIRO.MaxLength = 10
         Me.textKORISNIK1ZIRO.Name = "textKORISNIK1ZIRO"
@@ -221,7 +221,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KORISNIK2NAZIV.Size = New System.Drawing.Size(230, 20)
         Me.label1KORISNIK2NAZIV.Text = "Naziv (riznica):"
         Me.textKORISNIK2NAZIV.ContextMenu = Me.contextMenu1
-        Me.textKORISNIK2NAZIV.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2NAZIV"))
+        Me.textKORISNIK2NAZIV.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2NAZIV"))
         Me.textKORISNIK2NAZIV.Location = New System.Drawing.Point(240, 160)
         Me.textKORISNIK2NAZIV.MaxLength = 50
         Me.textKORISNIK2NAZIV.Name = "textKORISNIK2NAZIV"
@@ -236,7 +236,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KORISNIK2ADRESA.Size = New System.Drawing.Size(230, 20)
         Me.label1KORISNIK2ADRESA.Text = "Ulica i broj (riznica):"
         Me.textKORISNIK2ADRESA.ContextMenu = Me.contextMenu1
-        Me.textKORISNIK2ADRESA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2ADRESA"))
+        Me.textKORISNIK2ADRESA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2ADRESA"))
         Me.textKORISNIK2ADRESA.Location = New System.Drawing.Point(240, 186)
         Me.textKORISNIK2ADRESA.MaxLength = 50
         Me.textKORISNIK2ADRESA.Name = "textKORISNIK2ADRESA"
@@ -251,7 +251,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KORISNIK2MJESTO.Size = New System.Drawing.Size(230, 20)
         Me.label1KORISNIK2MJESTO.Text = "Mjesto (riznica):"
         Me.textKORISNIK2MJESTO.ContextMenu = Me.contextMenu1
-        Me.textKORISNIK2MJESTO.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2MJESTO"))
+        Me.textKORISNIK2MJESTO.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2MJESTO"))
         Me.textKORISNIK2MJESTO.Location = New System.Drawing.Point(240, 212)
         Me.textKORISNIK2MJESTO.MaxLength = 50
         Me.textKORISNIK2MJESTO.Name = "textKORISNIK2MJESTO"
@@ -266,7 +266,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KORISNIK2VBDI.Size = New System.Drawing.Size(230, 20)
         Me.label1KORISNIK2VBDI.Text = "VBDI žiro računa riznice:"
         Me.textKORISNIK2VBDI.ContextMenu = Me.contextMenu1
-        Me.textKORISNIK2VBDI.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2VBDI"))
+        Me.textKORISNIK2VBDI.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2VBDI"))
         Me.textKORISNIK2VBDI.Location = New System.Drawing.Point(240, 238)
         Me.textKORISNIK2VBDI.MaxLength = 7
         Me.textKORISNIK2VBDI.Name = "textKORISNIK2VBDI"
@@ -281,7 +281,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KORISNIK2ZIRO.Size = New System.Drawing.Size(230, 20)
         Me.label1KORISNIK2ZIRO.Text = "Broj žiro računa riznice:"
         Me.textKORISNIK2ZIRO.ContextMenu = Me.contextMenu1
-        Me.textKORISNIK2ZIRO.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2ZIRO"))
+        Me.textKORISNIK2ZIRO.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KORISNIK2ZIRO"))
         Me.textKORISNIK2ZIRO.Location = New System.Drawing.Point(240, 264)
         Me.textKORISNIK2ZIRO.MaxLength = 10
         Me.textKORISNIK2ZIRO.Name = "textKORISNIK2ZIRO"
@@ -296,8 +296,9 @@ Partial Class KORISNIKFormUserControl
         Me.label1MBKORISNIK.Size = New System.Drawing.Size(230, 20)
         Me.label1MBKORISNIK.Text = "Matični broj korisnika:"
         Me.textMBKORISNIK.ContextMenu = Me.contextMenu1
-        Me.textMBKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.MBKORISNIK"))
+        Me.textMBKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.MBKORISNIK"))
         Me.textMBKORISNIK.Location = New System.Drawing.Point(240, 290)
+        Me.textMBKORISNIK.Nullable = True
         Me.textMBKORISNIK.MaxLength = 8
         Me.textMBKORISNIK.Name = "textMBKORISNIK"
         Me.textMBKORISNIK.Size = New System.Drawing.Size(76, 21)
@@ -311,8 +312,9 @@ Partial Class KORISNIKFormUserControl
         Me.label1MBKORISNIKJEDINICA.Size = New System.Drawing.Size(230, 20)
         Me.label1MBKORISNIKJEDINICA.Text = "Jedinica korisnika:"
         Me.textMBKORISNIKJEDINICA.ContextMenu = Me.contextMenu1
-        Me.textMBKORISNIKJEDINICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.MBKORISNIKJEDINICA"))
+        Me.textMBKORISNIKJEDINICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.MBKORISNIKJEDINICA"))
         Me.textMBKORISNIKJEDINICA.Location = New System.Drawing.Point(240, 316)
+        Me.textMBKORISNIKJEDINICA.Nullable = True
         Me.textMBKORISNIKJEDINICA.MaxLength = 4
         Me.textMBKORISNIKJEDINICA.Name = "textMBKORISNIKJEDINICA"
         Me.textMBKORISNIKJEDINICA.Size = New System.Drawing.Size(44, 21)
@@ -326,8 +328,9 @@ Partial Class KORISNIKFormUserControl
         Me.label1JMBGKORISNIK.Size = New System.Drawing.Size(230, 20)
         Me.label1JMBGKORISNIK.Text = "JMBG korisnika:"
         Me.textJMBGKORISNIK.ContextMenu = Me.contextMenu1
-        Me.textJMBGKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.JMBGKORISNIK"))
+        Me.textJMBGKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.JMBGKORISNIK"))
         Me.textJMBGKORISNIK.Location = New System.Drawing.Point(240, 342)
+        Me.textJMBGKORISNIK.Nullable = True
         Me.textJMBGKORISNIK.MaxLength = 13
         Me.textJMBGKORISNIK.Name = "textJMBGKORISNIK"
         Me.textJMBGKORISNIK.Size = New System.Drawing.Size(116, 21)
@@ -341,8 +344,9 @@ Partial Class KORISNIKFormUserControl
         Me.label1OIBKORISNIK.Size = New System.Drawing.Size(230, 20)
         Me.label1OIBKORISNIK.Text = "OIB korisnika:"
         Me.textOIBKORISNIK.ContextMenu = Me.contextMenu1
-        Me.textOIBKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.OIBKORISNIK"))
+        Me.textOIBKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.OIBKORISNIK"))
         Me.textOIBKORISNIK.Location = New System.Drawing.Point(240, 368)
+        Me.textOIBKORISNIK.Nullable = True
         Me.textOIBKORISNIK.MaxLength = 11
         Me.textOIBKORISNIK.Name = "textOIBKORISNIK"
         Me.textOIBKORISNIK.Size = New System.Drawing.Size(100, 21)
@@ -356,7 +360,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KONTAKTOSOBA.Size = New System.Drawing.Size(230, 20)
         Me.label1KONTAKTOSOBA.Text = "Kontakt osoba:"
         Me.textKONTAKTOSOBA.ContextMenu = Me.contextMenu1
-        Me.textKONTAKTOSOBA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KONTAKTOSOBA"))
+        Me.textKONTAKTOSOBA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KONTAKTOSOBA"))
         Me.textKONTAKTOSOBA.Location = New System.Drawing.Point(240, 394)
         Me.textKONTAKTOSOBA.MaxLength = 50
         Me.textKONTAKTOSOBA.Name = "textKONTAKTOSOBA"
@@ -371,7 +375,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KONTAKTTELEFON.Size = New System.Drawing.Size(230, 20)
         Me.label1KONTAKTTELEFON.Text = "Kontakt telefon:"
         Me.textKONTAKTTELEFON.ContextMenu = Me.contextMenu1
-        Me.textKONTAKTTELEFON.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KONTAKTTELEFON"))
+        Me.textKONTAKTTELEFON.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KONTAKTTELEFON"))
         Me.textKONTAKTTELEFON.Location = New System.Drawing.Point(240, 420)
         Me.textKONTAKTTELEFON.MaxLength = 30
         Me.textKONTAKTTELEFON.Name = "textKONTAKTTELEFON"
@@ -386,7 +390,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1KONTAKTFAX.Size = New System.Drawing.Size(230, 20)
         Me.label1KONTAKTFAX.Text = "Kontakt fax:"
         Me.textKONTAKTFAX.ContextMenu = Me.contextMenu1
-        Me.textKONTAKTFAX.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.KONTAKTFAX"))
+        Me.textKONTAKTFAX.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.KONTAKTFAX"))
         Me.textKONTAKTFAX.Location = New System.Drawing.Point(240, 446)
         Me.textKONTAKTFAX.MaxLength = 30
         Me.textKONTAKTFAX.Name = "textKONTAKTFAX"
@@ -401,7 +405,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1EMAIL.Size = New System.Drawing.Size(230, 20)
         Me.label1EMAIL.Text = "E-mail:"
         Me.textEMAIL.ContextMenu = Me.contextMenu1
-        Me.textEMAIL.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.EMAIL"))
+        Me.textEMAIL.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.EMAIL"))
         Me.textEMAIL.Location = New System.Drawing.Point(240, 472)
         Me.textEMAIL.MaxLength = 100
         Me.textEMAIL.Name = "textEMAIL"
@@ -416,7 +420,7 @@ Partial Class KORISNIKFormUserControl
         Me.label1NADLEZNAPU.Size = New System.Drawing.Size(230, 20)
         Me.label1NADLEZNAPU.Text = "Nadležna ispostava porezne uprave:"
         Me.textNADLEZNAPU.ContextMenu = Me.contextMenu1
-        Me.textNADLEZNAPU.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsKORISNIKDataSet1, "KORISNIK.NADLEZNAPU"))
+        Me.textNADLEZNAPU.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.NADLEZNAPU"))
         Me.textNADLEZNAPU.Location = New System.Drawing.Point(240, 498)
         Me.textNADLEZNAPU.MaxLength = 50
         Me.textNADLEZNAPU.Name = "textNADLEZNAPU"

@@ -126,8 +126,9 @@ Partial Class OLAKSICEFormUserControl
         Me.label1NAZIVOLAKSICE.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVOLAKSICE.Text = "Naziv olakšice:"
         Me.textNAZIVOLAKSICE.ContextMenu = Me.contextMenu1
-        Me.textNAZIVOLAKSICE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.NAZIVOLAKSICE"))
+        Me.textNAZIVOLAKSICE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.NAZIVOLAKSICE"))
         Me.textNAZIVOLAKSICE.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVOLAKSICE.Nullable = True
         Me.textNAZIVOLAKSICE.MaxLength = 100
         Me.textNAZIVOLAKSICE.Name = "textNAZIVOLAKSICE"
         Me.textNAZIVOLAKSICE.Size = New System.Drawing.Size(420, 21)
@@ -213,8 +214,9 @@ Partial Class OLAKSICEFormUserControl
         Me.label1MOOLAKSICA.Size = New System.Drawing.Size(230, 20)
         Me.label1MOOLAKSICA.Text = "Model odobrenja olakšice:"
         Me.textMOOLAKSICA.ContextMenu = Me.contextMenu1
-        Me.textMOOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.MOOLAKSICA"))
+        Me.textMOOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.MOOLAKSICA"))
         Me.textMOOLAKSICA.Location = New System.Drawing.Point(240, 134)
+        Me.textMOOLAKSICA.Nullable = True
         Me.textMOOLAKSICA.MaxLength = 2
         Me.textMOOLAKSICA.Name = "textMOOLAKSICA"
         Me.textMOOLAKSICA.Size = New System.Drawing.Size(40, 21)
@@ -228,8 +230,9 @@ Partial Class OLAKSICEFormUserControl
         Me.label1POOLAKSICA.Size = New System.Drawing.Size(230, 20)
         Me.label1POOLAKSICA.Text = "Poziv na broj odobrenja olakšice:"
         Me.textPOOLAKSICA.ContextMenu = Me.contextMenu1
-        Me.textPOOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.POOLAKSICA"))
+        Me.textPOOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.POOLAKSICA"))
         Me.textPOOLAKSICA.Location = New System.Drawing.Point(240, 160)
+        Me.textPOOLAKSICA.Nullable = True
         Me.textPOOLAKSICA.MaxLength = 22
         Me.textPOOLAKSICA.Name = "textPOOLAKSICA"
         Me.textPOOLAKSICA.Size = New System.Drawing.Size(188, 21)
@@ -243,8 +246,9 @@ Partial Class OLAKSICEFormUserControl
         Me.label1MZOLAKSICA.Size = New System.Drawing.Size(230, 20)
         Me.label1MZOLAKSICA.Text = "Model zaduženja:"
         Me.textMZOLAKSICA.ContextMenu = Me.contextMenu1
-        Me.textMZOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.MZOLAKSICA"))
+        Me.textMZOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.MZOLAKSICA"))
         Me.textMZOLAKSICA.Location = New System.Drawing.Point(240, 186)
+        Me.textMZOLAKSICA.Nullable = True
         Me.textMZOLAKSICA.MaxLength = 2
         Me.textMZOLAKSICA.Name = "textMZOLAKSICA"
         Me.textMZOLAKSICA.Size = New System.Drawing.Size(40, 21)
@@ -258,8 +262,9 @@ Partial Class OLAKSICEFormUserControl
         Me.label1PZOLAKSICA.Size = New System.Drawing.Size(230, 20)
         Me.label1PZOLAKSICA.Text = "Poziv na broj zaduženja:"
         Me.textPZOLAKSICA.ContextMenu = Me.contextMenu1
-        Me.textPZOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.PZOLAKSICA"))
+        Me.textPZOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.PZOLAKSICA"))
         Me.textPZOLAKSICA.Location = New System.Drawing.Point(240, 212)
+        Me.textPZOLAKSICA.Nullable = True
         Me.textPZOLAKSICA.MaxLength = 22
         Me.textPZOLAKSICA.Name = "textPZOLAKSICA"
         Me.textPZOLAKSICA.Size = New System.Drawing.Size(188, 21)
@@ -273,8 +278,9 @@ Partial Class OLAKSICEFormUserControl
         Me.label1VBDIOLAKSICA.Size = New System.Drawing.Size(230, 20)
         Me.label1VBDIOLAKSICA.Text = "VBDI žiro računa olakšice:"
         Me.textVBDIOLAKSICA.ContextMenu = Me.contextMenu1
-        Me.textVBDIOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.VBDIOLAKSICA"))
+        Me.textVBDIOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.VBDIOLAKSICA"))
         Me.textVBDIOLAKSICA.Location = New System.Drawing.Point(240, 238)
+        Me.textVBDIOLAKSICA.Nullable = True
         Me.textVBDIOLAKSICA.MaxLength = 7
         Me.textVBDIOLAKSICA.Name = "textVBDIOLAKSICA"
         Me.textVBDIOLAKSICA.Size = New System.Drawing.Size(68, 21)
@@ -288,8 +294,9 @@ Partial Class OLAKSICEFormUserControl
         Me.label1RZRNOLAKSICA.Size = New System.Drawing.Size(230, 20)
         Me.label1RZRNOLAKSICA.Text = "Broj žiro računa olakšice:"
         Me.textRZRNOLAKSICA.ContextMenu = Me.contextMenu1
-        Me.textRZRNOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.RZRNOLAKSICA"))
+        Me.textRZRNOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.RZRNOLAKSICA"))
         Me.textRZRNOLAKSICA.Location = New System.Drawing.Point(240, 264)
+        Me.textRZRNOLAKSICA.Nullable = True
         Me.textRZRNOLAKSICA.MaxLength = 10
         Me.textRZRNOLAKSICA.Name = "textRZRNOLAKSICA"
         Me.textRZRNOLAKSICA.Size = New System.Drawing.Size(92, 21)
@@ -303,8 +310,9 @@ Partial Class OLAKSICEFormUserControl
         Me.label1PRIMATELJOLAKSICA1.Size = New System.Drawing.Size(230, 20)
         Me.label1PRIMATELJOLAKSICA1.Text = "Primatelj olakšice (1):"
         Me.textPRIMATELJOLAKSICA1.ContextMenu = Me.contextMenu1
-        Me.textPRIMATELJOLAKSICA1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.PRIMATELJOLAKSICA1"))
+        Me.textPRIMATELJOLAKSICA1.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.PRIMATELJOLAKSICA1"))
         Me.textPRIMATELJOLAKSICA1.Location = New System.Drawing.Point(240, 290)
+        Me.textPRIMATELJOLAKSICA1.Nullable = True
         Me.textPRIMATELJOLAKSICA1.MaxLength = 20
         Me.textPRIMATELJOLAKSICA1.Name = "textPRIMATELJOLAKSICA1"
         Me.textPRIMATELJOLAKSICA1.Size = New System.Drawing.Size(172, 21)
@@ -318,8 +326,9 @@ Partial Class OLAKSICEFormUserControl
         Me.label1PRIMATELJOLAKSICA2.Size = New System.Drawing.Size(230, 20)
         Me.label1PRIMATELJOLAKSICA2.Text = "Primatelj olakšice (2):"
         Me.textPRIMATELJOLAKSICA2.ContextMenu = Me.contextMenu1
-        Me.textPRIMATELJOLAKSICA2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.PRIMATELJOLAKSICA2"))
+        Me.textPRIMATELJOLAKSICA2.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.PRIMATELJOLAKSICA2"))
         Me.textPRIMATELJOLAKSICA2.Location = New System.Drawing.Point(240, 316)
+        Me.textPRIMATELJOLAKSICA2.Nullable = True
         Me.textPRIMATELJOLAKSICA2.MaxLength = 20
         Me.textPRIMATELJOLAKSICA2.Name = "textPRIMATELJOLAKSICA2"
         Me.textPRIMATELJOLAKSICA2.Size = New System.Drawing.Size(172, 21)
@@ -333,8 +342,9 @@ Partial Class OLAKSICEFormUserControl
         Me.label1PRIMATELJOLAKSICA3.Size = New System.Drawing.Size(230, 20)
         Me.label1PRIMATELJOLAKSICA3.Text = "Primatelj olakšice (3):"
         Me.textPRIMATELJOLAKSICA3.ContextMenu = Me.contextMenu1
-        Me.textPRIMATELJOLAKSICA3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.PRIMATELJOLAKSICA3"))
+        Me.textPRIMATELJOLAKSICA3.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.PRIMATELJOLAKSICA3"))
         Me.textPRIMATELJOLAKSICA3.Location = New System.Drawing.Point(240, 342)
+        Me.textPRIMATELJOLAKSICA3.Nullable = True
         Me.textPRIMATELJOLAKSICA3.MaxLength = 20
         Me.textPRIMATELJOLAKSICA3.Name = "textPRIMATELJOLAKSICA3"
         Me.textPRIMATELJOLAKSICA3.Size = New System.Drawing.Size(172, 21)
@@ -348,8 +358,9 @@ Partial Class OLAKSICEFormUserControl
         Me.label1SIFRAOPISAPLACANJAOLAKSICA.Size = New System.Drawing.Size(230, 20)
         Me.label1SIFRAOPISAPLACANJAOLAKSICA.Text = "Šifra opisa plaćanja olakšice:"
         Me.textSIFRAOPISAPLACANJAOLAKSICA.ContextMenu = Me.contextMenu1
-        Me.textSIFRAOPISAPLACANJAOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.SIFRAOPISAPLACANJAOLAKSICA"))
+        Me.textSIFRAOPISAPLACANJAOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.SIFRAOPISAPLACANJAOLAKSICA"))
         Me.textSIFRAOPISAPLACANJAOLAKSICA.Location = New System.Drawing.Point(240, 368)
+        Me.textSIFRAOPISAPLACANJAOLAKSICA.Nullable = True
         Me.textSIFRAOPISAPLACANJAOLAKSICA.MaxLength = 2
         Me.textSIFRAOPISAPLACANJAOLAKSICA.Name = "textSIFRAOPISAPLACANJAOLAKSICA"
         Me.textSIFRAOPISAPLACANJAOLAKSICA.Size = New System.Drawing.Size(40, 21)
@@ -363,8 +374,9 @@ Partial Class OLAKSICEFormUserControl
         Me.label1OPISPLACANJAOLAKSICA.Size = New System.Drawing.Size(230, 20)
         Me.label1OPISPLACANJAOLAKSICA.Text = "Opis plaćanja olakšice:"
         Me.textOPISPLACANJAOLAKSICA.ContextMenu = Me.contextMenu1
-        Me.textOPISPLACANJAOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOLAKSICEDataSet1, "OLAKSICE.OPISPLACANJAOLAKSICA"))
+        Me.textOPISPLACANJAOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.OPISPLACANJAOLAKSICA"))
         Me.textOPISPLACANJAOLAKSICA.Location = New System.Drawing.Point(240, 394)
+        Me.textOPISPLACANJAOLAKSICA.Nullable = True
         Me.textOPISPLACANJAOLAKSICA.MaxLength = 36
         Me.textOPISPLACANJAOLAKSICA.Name = "textOPISPLACANJAOLAKSICA"
         Me.textOPISPLACANJAOLAKSICA.Size = New System.Drawing.Size(300, 21)

@@ -62,7 +62,7 @@ Partial Class OPCINAFormUserControl
         Me.label1IDOPCINE.Size = New System.Drawing.Size(230, 20)
         Me.label1IDOPCINE.Text = "Šifra općine:"
         Me.textIDOPCINE.ContextMenu = Me.contextMenu1
-        Me.textIDOPCINE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOPCINADataSet1, "OPCINA.IDOPCINE"))
+        Me.textIDOPCINE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOPCINADataSet1, "OPCINA.IDOPCINE"))
         Me.textIDOPCINE.Location = New System.Drawing.Point(240, 4)
         Me.textIDOPCINE.MaxLength = 4
         Me.textIDOPCINE.Name = "textIDOPCINE"
@@ -77,8 +77,9 @@ Partial Class OPCINAFormUserControl
         Me.label1NAZIVOPCINE.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVOPCINE.Text = "Naziv općine:"
         Me.textNAZIVOPCINE.ContextMenu = Me.contextMenu1
-        Me.textNAZIVOPCINE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOPCINADataSet1, "OPCINA.NAZIVOPCINE"))
+        Me.textNAZIVOPCINE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOPCINADataSet1, "OPCINA.NAZIVOPCINE"))
         Me.textNAZIVOPCINE.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVOPCINE.Nullable = True
         Me.textNAZIVOPCINE.MaxLength = 50
         Me.textNAZIVOPCINE.Name = "textNAZIVOPCINE"
         Me.textNAZIVOPCINE.Size = New System.Drawing.Size(412, 21)
@@ -110,8 +111,9 @@ Partial Class OPCINAFormUserControl
         Me.label1VBDIOPCINA.Size = New System.Drawing.Size(230, 20)
         Me.label1VBDIOPCINA.Text = "VBDI:"
         Me.textVBDIOPCINA.ContextMenu = Me.contextMenu1
-        Me.textVBDIOPCINA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOPCINADataSet1, "OPCINA.VBDIOPCINA"))
+        Me.textVBDIOPCINA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOPCINADataSet1, "OPCINA.VBDIOPCINA"))
         Me.textVBDIOPCINA.Location = New System.Drawing.Point(240, 82)
+        Me.textVBDIOPCINA.Nullable = True
         Me.textVBDIOPCINA.MaxLength = 7
         Me.textVBDIOPCINA.Name = "textVBDIOPCINA"
         Me.textVBDIOPCINA.Size = New System.Drawing.Size(68, 21)
@@ -125,8 +127,9 @@ Partial Class OPCINAFormUserControl
         Me.label1ZRNOPCINA.Size = New System.Drawing.Size(230, 20)
         Me.label1ZRNOPCINA.Text = "Žiro račun:"
         Me.textZRNOPCINA.ContextMenu = Me.contextMenu1
-        Me.textZRNOPCINA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOPCINADataSet1, "OPCINA.ZRNOPCINA"))
+        Me.textZRNOPCINA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOPCINADataSet1, "OPCINA.ZRNOPCINA"))
         Me.textZRNOPCINA.Location = New System.Drawing.Point(240, 108)
+        Me.textZRNOPCINA.Nullable = True
         Me.textZRNOPCINA.MaxLength = 10
         Me.textZRNOPCINA.Name = "textZRNOPCINA"
         Me.textZRNOPCINA.Size = New System.Drawing.Size(92, 21)

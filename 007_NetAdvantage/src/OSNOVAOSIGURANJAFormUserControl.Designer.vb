@@ -58,7 +58,7 @@ Partial Class OSNOVAOSIGURANJAFormUserControl
         Me.label1IDOSNOVAOSIGURANJA.Size = New System.Drawing.Size(230, 20)
         Me.label1IDOSNOVAOSIGURANJA.Text = "Šifra osnove osiguranja:"
         Me.textIDOSNOVAOSIGURANJA.ContextMenu = Me.contextMenu1
-        Me.textIDOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOSNOVAOSIGURANJADataSet1, "OSNOVAOSIGURANJA.IDOSNOVAOSIGURANJA"))
+        Me.textIDOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOSNOVAOSIGURANJADataSet1, "OSNOVAOSIGURANJA.IDOSNOVAOSIGURANJA"))
         Me.textIDOSNOVAOSIGURANJA.Location = New System.Drawing.Point(240, 4)
         Me.textIDOSNOVAOSIGURANJA.MaxLength = 2
         Me.textIDOSNOVAOSIGURANJA.Name = "textIDOSNOVAOSIGURANJA"
@@ -73,8 +73,9 @@ Partial Class OSNOVAOSIGURANJAFormUserControl
         Me.label1NAZIVOSNOVAOSIGURANJA.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVOSNOVAOSIGURANJA.Text = "Naziv osnove osiguranja:"
         Me.textNAZIVOSNOVAOSIGURANJA.ContextMenu = Me.contextMenu1
-        Me.textNAZIVOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOSNOVAOSIGURANJADataSet1, "OSNOVAOSIGURANJA.NAZIVOSNOVAOSIGURANJA"))
+        Me.textNAZIVOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOSNOVAOSIGURANJADataSet1, "OSNOVAOSIGURANJA.NAZIVOSNOVAOSIGURANJA"))
         Me.textNAZIVOSNOVAOSIGURANJA.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVOSNOVAOSIGURANJA.Nullable = True
         Me.textNAZIVOSNOVAOSIGURANJA.MaxLength = 100
         Me.textNAZIVOSNOVAOSIGURANJA.Name = "textNAZIVOSNOVAOSIGURANJA"
         Me.textNAZIVOSNOVAOSIGURANJA.Size = New System.Drawing.Size(420, 21)
@@ -102,8 +103,9 @@ Partial Class OSNOVAOSIGURANJAFormUserControl
         Me.label1ZAMOOIDOSNOVAOSIGURANJA.Size = New System.Drawing.Size(230, 20)
         Me.label1ZAMOOIDOSNOVAOSIGURANJA.Text = "Osnova osiguranja za MO:"
         Me.textZAMOOIDOSNOVAOSIGURANJA.ContextMenu = Me.contextMenu1
-        Me.textZAMOOIDOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOSNOVAOSIGURANJADataSet1, "OSNOVAOSIGURANJA.ZAMOOIDOSNOVAOSIGURANJA"))
+        Me.textZAMOOIDOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOSNOVAOSIGURANJADataSet1, "OSNOVAOSIGURANJA.ZAMOOIDOSNOVAOSIGURANJA"))
         Me.textZAMOOIDOSNOVAOSIGURANJA.Location = New System.Drawing.Point(240, 82)
+        Me.textZAMOOIDOSNOVAOSIGURANJA.Nullable = True
         Me.textZAMOOIDOSNOVAOSIGURANJA.MaxLength = 2
         Me.textZAMOOIDOSNOVAOSIGURANJA.Name = "textZAMOOIDOSNOVAOSIGURANJA"
         Me.textZAMOOIDOSNOVAOSIGURANJA.Size = New System.Drawing.Size(90, 21)

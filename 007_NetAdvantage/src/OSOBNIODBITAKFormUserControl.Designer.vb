@@ -70,8 +70,9 @@ Partial Class OSOBNIODBITAKFormUserControl
         Me.label1NAZIVOSOBNIODBITAK.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVOSOBNIODBITAK.Text = "Naziv osobnog odbitka:"
         Me.textNAZIVOSOBNIODBITAK.ContextMenu = Me.contextMenu1
-        Me.textNAZIVOSOBNIODBITAK.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsOSOBNIODBITAKDataSet1, "OSOBNIODBITAK.NAZIVOSOBNIODBITAK"))
+        Me.textNAZIVOSOBNIODBITAK.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOSOBNIODBITAKDataSet1, "OSOBNIODBITAK.NAZIVOSOBNIODBITAK"))
         Me.textNAZIVOSOBNIODBITAK.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVOSOBNIODBITAK.Nullable = True
         Me.textNAZIVOSOBNIODBITAK.MaxLength = 100
         Me.textNAZIVOSOBNIODBITAK.Name = "textNAZIVOSOBNIODBITAK"
         Me.textNAZIVOSOBNIODBITAK.Size = New System.Drawing.Size(420, 21)

@@ -114,8 +114,9 @@ Partial Class POREZFormUserControl
         Me.label1NAZIVPOREZ.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVPOREZ.Text = "Naziv poreza:"
         Me.textNAZIVPOREZ.ContextMenu = Me.contextMenu1
-        Me.textNAZIVPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.NAZIVPOREZ"))
+        Me.textNAZIVPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.NAZIVPOREZ"))
         Me.textNAZIVPOREZ.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVPOREZ.Nullable = True
         Me.textNAZIVPOREZ.MaxLength = 50
         Me.textNAZIVPOREZ.Name = "textNAZIVPOREZ"
         Me.textNAZIVPOREZ.Size = New System.Drawing.Size(412, 21)
@@ -165,8 +166,9 @@ Partial Class POREZFormUserControl
         Me.label1MOPOREZ.Size = New System.Drawing.Size(230, 20)
         Me.label1MOPOREZ.Text = "Model odobrenja:"
         Me.textMOPOREZ.ContextMenu = Me.contextMenu1
-        Me.textMOPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.MOPOREZ"))
+        Me.textMOPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.MOPOREZ"))
         Me.textMOPOREZ.Location = New System.Drawing.Point(240, 108)
+        Me.textMOPOREZ.Nullable = True
         Me.textMOPOREZ.MaxLength = 2
         Me.textMOPOREZ.Name = "textMOPOREZ"
         Me.textMOPOREZ.Size = New System.Drawing.Size(40, 21)
@@ -180,8 +182,9 @@ Partial Class POREZFormUserControl
         Me.label1POPOREZ.Size = New System.Drawing.Size(230, 20)
         Me.label1POPOREZ.Text = "Poziv na broj odobrenja:"
         Me.textPOPOREZ.ContextMenu = Me.contextMenu1
-        Me.textPOPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.POPOREZ"))
+        Me.textPOPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.POPOREZ"))
         Me.textPOPOREZ.Location = New System.Drawing.Point(240, 134)
+        Me.textPOPOREZ.Nullable = True
         Me.textPOPOREZ.MaxLength = 22
         Me.textPOPOREZ.Name = "textPOPOREZ"
         Me.textPOPOREZ.Size = New System.Drawing.Size(188, 21)
@@ -195,8 +198,9 @@ Partial Class POREZFormUserControl
         Me.label1MZPOREZ.Size = New System.Drawing.Size(230, 20)
         Me.label1MZPOREZ.Text = "Model zaduženja:"
         Me.textMZPOREZ.ContextMenu = Me.contextMenu1
-        Me.textMZPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.MZPOREZ"))
+        Me.textMZPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.MZPOREZ"))
         Me.textMZPOREZ.Location = New System.Drawing.Point(240, 160)
+        Me.textMZPOREZ.Nullable = True
         Me.textMZPOREZ.MaxLength = 2
         Me.textMZPOREZ.Name = "textMZPOREZ"
         Me.textMZPOREZ.Size = New System.Drawing.Size(40, 21)
@@ -210,8 +214,9 @@ Partial Class POREZFormUserControl
         Me.label1PZPOREZ.Size = New System.Drawing.Size(230, 20)
         Me.label1PZPOREZ.Text = "Poziv na broj zaduženja:"
         Me.textPZPOREZ.ContextMenu = Me.contextMenu1
-        Me.textPZPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.PZPOREZ"))
+        Me.textPZPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.PZPOREZ"))
         Me.textPZPOREZ.Location = New System.Drawing.Point(240, 186)
+        Me.textPZPOREZ.Nullable = True
         Me.textPZPOREZ.MaxLength = 22
         Me.textPZPOREZ.Name = "textPZPOREZ"
         Me.textPZPOREZ.Size = New System.Drawing.Size(188, 21)
@@ -225,8 +230,9 @@ Partial Class POREZFormUserControl
         Me.label1PRIMATELJPOREZ1.Size = New System.Drawing.Size(230, 20)
         Me.label1PRIMATELJPOREZ1.Text = "Primatelj:"
         Me.textPRIMATELJPOREZ1.ContextMenu = Me.contextMenu1
-        Me.textPRIMATELJPOREZ1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.PRIMATELJPOREZ1"))
+        Me.textPRIMATELJPOREZ1.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.PRIMATELJPOREZ1"))
         Me.textPRIMATELJPOREZ1.Location = New System.Drawing.Point(240, 212)
+        Me.textPRIMATELJPOREZ1.Nullable = True
         Me.textPRIMATELJPOREZ1.MaxLength = 20
         Me.textPRIMATELJPOREZ1.Name = "textPRIMATELJPOREZ1"
         Me.textPRIMATELJPOREZ1.Size = New System.Drawing.Size(172, 21)
@@ -240,8 +246,9 @@ Partial Class POREZFormUserControl
         Me.label1PRIMATELJPOREZ2.Size = New System.Drawing.Size(230, 20)
         Me.label1PRIMATELJPOREZ2.Text = "Primatelj (2):"
         Me.textPRIMATELJPOREZ2.ContextMenu = Me.contextMenu1
-        Me.textPRIMATELJPOREZ2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.PRIMATELJPOREZ2"))
+        Me.textPRIMATELJPOREZ2.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.PRIMATELJPOREZ2"))
         Me.textPRIMATELJPOREZ2.Location = New System.Drawing.Point(240, 238)
+        Me.textPRIMATELJPOREZ2.Nullable = True
         Me.textPRIMATELJPOREZ2.MaxLength = 20
         Me.textPRIMATELJPOREZ2.Name = "textPRIMATELJPOREZ2"
         Me.textPRIMATELJPOREZ2.Size = New System.Drawing.Size(172, 21)
@@ -255,8 +262,9 @@ Partial Class POREZFormUserControl
         Me.label1SIFRAOPISAPLACANJAPOREZ.Size = New System.Drawing.Size(230, 20)
         Me.label1SIFRAOPISAPLACANJAPOREZ.Text = "Šifra opisa plaćanja:"
         Me.textSIFRAOPISAPLACANJAPOREZ.ContextMenu = Me.contextMenu1
-        Me.textSIFRAOPISAPLACANJAPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.SIFRAOPISAPLACANJAPOREZ"))
+        Me.textSIFRAOPISAPLACANJAPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.SIFRAOPISAPLACANJAPOREZ"))
         Me.textSIFRAOPISAPLACANJAPOREZ.Location = New System.Drawing.Point(240, 264)
+        Me.textSIFRAOPISAPLACANJAPOREZ.Nullable = True
         Me.textSIFRAOPISAPLACANJAPOREZ.MaxLength = 2
         Me.textSIFRAOPISAPLACANJAPOREZ.Name = "textSIFRAOPISAPLACANJAPOREZ"
         Me.textSIFRAOPISAPLACANJAPOREZ.Size = New System.Drawing.Size(40, 21)
@@ -270,8 +278,9 @@ Partial Class POREZFormUserControl
         Me.label1OPISPLACANJAPOREZ.Size = New System.Drawing.Size(230, 20)
         Me.label1OPISPLACANJAPOREZ.Text = "Opis plaćanja:"
         Me.textOPISPLACANJAPOREZ.ContextMenu = Me.contextMenu1
-        Me.textOPISPLACANJAPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsPOREZDataSet1, "POREZ.OPISPLACANJAPOREZ"))
+        Me.textOPISPLACANJAPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.OPISPLACANJAPOREZ"))
         Me.textOPISPLACANJAPOREZ.Location = New System.Drawing.Point(240, 290)
+        Me.textOPISPLACANJAPOREZ.Nullable = True
         Me.textOPISPLACANJAPOREZ.MaxLength = 36
         Me.textOPISPLACANJAPOREZ.Name = "textOPISPLACANJAPOREZ"
         Me.textOPISPLACANJAPOREZ.Size = New System.Drawing.Size(300, 21)

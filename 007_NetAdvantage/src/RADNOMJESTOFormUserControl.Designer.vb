@@ -66,8 +66,9 @@ Partial Class RADNOMJESTOFormUserControl
         Me.label1NAZIVRADNOMJESTO.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVRADNOMJESTO.Text = "Naziv radnog mjesta:"
         Me.textNAZIVRADNOMJESTO.ContextMenu = Me.contextMenu1
-        Me.textNAZIVRADNOMJESTO.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRADNOMJESTODataSet1, "RADNOMJESTO.NAZIVRADNOMJESTO"))
+        Me.textNAZIVRADNOMJESTO.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRADNOMJESTODataSet1, "RADNOMJESTO.NAZIVRADNOMJESTO"))
         Me.textNAZIVRADNOMJESTO.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVRADNOMJESTO.Nullable = True
         Me.textNAZIVRADNOMJESTO.MaxLength = 50
         Me.textNAZIVRADNOMJESTO.Name = "textNAZIVRADNOMJESTO"
         Me.textNAZIVRADNOMJESTO.Size = New System.Drawing.Size(412, 21)

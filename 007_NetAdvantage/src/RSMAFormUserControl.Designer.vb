@@ -120,7 +120,7 @@ Partial Class RSMAFormUserControl
         Me.label1IDENTIFIKATOROBRASCA.Size = New System.Drawing.Size(230, 20)
         Me.label1IDENTIFIKATOROBRASCA.Text = "Identifikator obrasca:"
         Me.textIDENTIFIKATOROBRASCA.ContextMenu = Me.contextMenu1
-        Me.textIDENTIFIKATOROBRASCA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.IDENTIFIKATOROBRASCA"))
+        Me.textIDENTIFIKATOROBRASCA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.IDENTIFIKATOROBRASCA"))
         Me.textIDENTIFIKATOROBRASCA.Location = New System.Drawing.Point(240, 4)
         Me.textIDENTIFIKATOROBRASCA.MaxLength = 4
         Me.textIDENTIFIKATOROBRASCA.Name = "textIDENTIFIKATOROBRASCA"
@@ -135,8 +135,9 @@ Partial Class RSMAFormUserControl
         Me.label1SIFRAOBRACUNARSM.Size = New System.Drawing.Size(230, 20)
         Me.label1SIFRAOBRACUNARSM.Text = "Šifra obračuna:"
         Me.textSIFRAOBRACUNARSM.ContextMenu = Me.contextMenu1
-        Me.textSIFRAOBRACUNARSM.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.SIFRAOBRACUNARSM"))
+        Me.textSIFRAOBRACUNARSM.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.SIFRAOBRACUNARSM"))
         Me.textSIFRAOBRACUNARSM.Location = New System.Drawing.Point(240, 30)
+        Me.textSIFRAOBRACUNARSM.Nullable = True
         Me.textSIFRAOBRACUNARSM.MaxLength = 11
         Me.textSIFRAOBRACUNARSM.Name = "textSIFRAOBRACUNARSM"
         Me.textSIFRAOBRACUNARSM.Size = New System.Drawing.Size(100, 21)
@@ -150,8 +151,9 @@ Partial Class RSMAFormUserControl
         Me.label1IDRSVRSTEOBRACUNA.Size = New System.Drawing.Size(230, 20)
         Me.label1IDRSVRSTEOBRACUNA.Text = "Vrsta obračuna:"
         Me.textIDRSVRSTEOBRACUNA.ContextMenu = Me.contextMenu1
-        Me.textIDRSVRSTEOBRACUNA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.IDRSVRSTEOBRACUNA"))
+        Me.textIDRSVRSTEOBRACUNA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.IDRSVRSTEOBRACUNA"))
         Me.textIDRSVRSTEOBRACUNA.Location = New System.Drawing.Point(240, 56)
+        Me.textIDRSVRSTEOBRACUNA.Nullable = True
         Me.textIDRSVRSTEOBRACUNA.MaxLength = 2
         Me.textIDRSVRSTEOBRACUNA.Name = "textIDRSVRSTEOBRACUNA"
         Me.textIDRSVRSTEOBRACUNA.Size = New System.Drawing.Size(90, 21)
@@ -175,8 +177,9 @@ Partial Class RSMAFormUserControl
         Me.label1IDRSVRSTEOBVEZNIKA.Size = New System.Drawing.Size(230, 20)
         Me.label1IDRSVRSTEOBVEZNIKA.Text = "Vrsta obveznika:"
         Me.textIDRSVRSTEOBVEZNIKA.ContextMenu = Me.contextMenu1
-        Me.textIDRSVRSTEOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.IDRSVRSTEOBVEZNIKA"))
+        Me.textIDRSVRSTEOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.IDRSVRSTEOBVEZNIKA"))
         Me.textIDRSVRSTEOBVEZNIKA.Location = New System.Drawing.Point(240, 82)
+        Me.textIDRSVRSTEOBVEZNIKA.Nullable = True
         Me.textIDRSVRSTEOBVEZNIKA.MaxLength = 2
         Me.textIDRSVRSTEOBVEZNIKA.Name = "textIDRSVRSTEOBVEZNIKA"
         Me.textIDRSVRSTEOBVEZNIKA.Size = New System.Drawing.Size(90, 21)
@@ -200,8 +203,9 @@ Partial Class RSMAFormUserControl
         Me.label1MBOBVEZNIKA.Size = New System.Drawing.Size(230, 20)
         Me.label1MBOBVEZNIKA.Text = "Matični broj obveznika:"
         Me.textMBOBVEZNIKA.ContextMenu = Me.contextMenu1
-        Me.textMBOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.MBOBVEZNIKA"))
+        Me.textMBOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.MBOBVEZNIKA"))
         Me.textMBOBVEZNIKA.Location = New System.Drawing.Point(240, 108)
+        Me.textMBOBVEZNIKA.Nullable = True
         Me.textMBOBVEZNIKA.MaxLength = 11
         Me.textMBOBVEZNIKA.Name = "textMBOBVEZNIKA"
         Me.textMBOBVEZNIKA.Size = New System.Drawing.Size(100, 21)
@@ -215,8 +219,9 @@ Partial Class RSMAFormUserControl
         Me.label1MBGOBVEZNIKA.Size = New System.Drawing.Size(230, 20)
         Me.label1MBGOBVEZNIKA.Text = "MBG obveznika:"
         Me.textMBGOBVEZNIKA.ContextMenu = Me.contextMenu1
-        Me.textMBGOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.MBGOBVEZNIKA"))
+        Me.textMBGOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.MBGOBVEZNIKA"))
         Me.textMBGOBVEZNIKA.Location = New System.Drawing.Point(240, 134)
+        Me.textMBGOBVEZNIKA.Nullable = True
         Me.textMBGOBVEZNIKA.MaxLength = 13
         Me.textMBGOBVEZNIKA.Name = "textMBGOBVEZNIKA"
         Me.textMBGOBVEZNIKA.Size = New System.Drawing.Size(116, 21)
@@ -230,8 +235,9 @@ Partial Class RSMAFormUserControl
         Me.label1NAZIVOBVEZNIKA.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVOBVEZNIKA.Text = "Naziv obveznika:"
         Me.textNAZIVOBVEZNIKA.ContextMenu = Me.contextMenu1
-        Me.textNAZIVOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.NAZIVOBVEZNIKA"))
+        Me.textNAZIVOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.NAZIVOBVEZNIKA"))
         Me.textNAZIVOBVEZNIKA.Location = New System.Drawing.Point(240, 160)
+        Me.textNAZIVOBVEZNIKA.Nullable = True
         Me.textNAZIVOBVEZNIKA.MaxLength = 50
         Me.textNAZIVOBVEZNIKA.Name = "textNAZIVOBVEZNIKA"
         Me.textNAZIVOBVEZNIKA.Size = New System.Drawing.Size(412, 21)
@@ -245,8 +251,9 @@ Partial Class RSMAFormUserControl
         Me.label1ADRESA.Size = New System.Drawing.Size(230, 20)
         Me.label1ADRESA.Text = "Adresa obveznika:"
         Me.textADRESA.ContextMenu = Me.contextMenu1
-        Me.textADRESA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.ADRESA"))
+        Me.textADRESA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.ADRESA"))
         Me.textADRESA.Location = New System.Drawing.Point(240, 186)
+        Me.textADRESA.Nullable = True
         Me.textADRESA.MaxLength = 64
         Me.textADRESA.Name = "textADRESA"
         Me.textADRESA.Size = New System.Drawing.Size(420, 21)
@@ -260,8 +267,9 @@ Partial Class RSMAFormUserControl
         Me.label1MJESECOBRACUNARSM.Size = New System.Drawing.Size(230, 20)
         Me.label1MJESECOBRACUNARSM.Text = "Mjesec obračuna:"
         Me.textMJESECOBRACUNARSM.ContextMenu = Me.contextMenu1
-        Me.textMJESECOBRACUNARSM.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.MJESECOBRACUNARSM"))
+        Me.textMJESECOBRACUNARSM.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.MJESECOBRACUNARSM"))
         Me.textMJESECOBRACUNARSM.Location = New System.Drawing.Point(240, 212)
+        Me.textMJESECOBRACUNARSM.Nullable = True
         Me.textMJESECOBRACUNARSM.MaxLength = 2
         Me.textMJESECOBRACUNARSM.Name = "textMJESECOBRACUNARSM"
         Me.textMJESECOBRACUNARSM.Size = New System.Drawing.Size(40, 21)
@@ -275,8 +283,9 @@ Partial Class RSMAFormUserControl
         Me.label1GODINAOBRACUNARSM.Size = New System.Drawing.Size(230, 20)
         Me.label1GODINAOBRACUNARSM.Text = "Godina obračuna:"
         Me.textGODINAOBRACUNARSM.ContextMenu = Me.contextMenu1
-        Me.textGODINAOBRACUNARSM.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.GODINAOBRACUNARSM"))
+        Me.textGODINAOBRACUNARSM.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.GODINAOBRACUNARSM"))
         Me.textGODINAOBRACUNARSM.Location = New System.Drawing.Point(240, 238)
+        Me.textGODINAOBRACUNARSM.Nullable = True
         Me.textGODINAOBRACUNARSM.MaxLength = 4
         Me.textGODINAOBRACUNARSM.Name = "textGODINAOBRACUNARSM"
         Me.textGODINAOBRACUNARSM.Size = New System.Drawing.Size(44, 21)
@@ -290,8 +299,9 @@ Partial Class RSMAFormUserControl
         Me.label1BROJOSIGURANIKA.Size = New System.Drawing.Size(230, 20)
         Me.label1BROJOSIGURANIKA.Text = "Broj osiguranika:"
         Me.textBROJOSIGURANIKA.ContextMenu = Me.contextMenu1
-        Me.textBROJOSIGURANIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.BROJOSIGURANIKA"))
+        Me.textBROJOSIGURANIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.BROJOSIGURANIKA"))
         Me.textBROJOSIGURANIKA.Location = New System.Drawing.Point(240, 264)
+        Me.textBROJOSIGURANIKA.Nullable = True
         Me.textBROJOSIGURANIKA.MaxLength = 5
         Me.textBROJOSIGURANIKA.Name = "textBROJOSIGURANIKA"
         Me.textBROJOSIGURANIKA.Size = New System.Drawing.Size(52, 21)
@@ -305,8 +315,9 @@ Partial Class RSMAFormUserControl
         Me.label1MJESECISPLATERSM.Size = New System.Drawing.Size(230, 20)
         Me.label1MJESECISPLATERSM.Text = "Mjesec isplate:"
         Me.textMJESECISPLATERSM.ContextMenu = Me.contextMenu1
-        Me.textMJESECISPLATERSM.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.MJESECISPLATERSM"))
+        Me.textMJESECISPLATERSM.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.MJESECISPLATERSM"))
         Me.textMJESECISPLATERSM.Location = New System.Drawing.Point(240, 290)
+        Me.textMJESECISPLATERSM.Nullable = True
         Me.textMJESECISPLATERSM.MaxLength = 2
         Me.textMJESECISPLATERSM.Name = "textMJESECISPLATERSM"
         Me.textMJESECISPLATERSM.Size = New System.Drawing.Size(40, 21)
@@ -320,8 +331,9 @@ Partial Class RSMAFormUserControl
         Me.label1GODINAISPLATERSM.Size = New System.Drawing.Size(230, 20)
         Me.label1GODINAISPLATERSM.Text = "Godina isplate:"
         Me.textGODINAISPLATERSM.ContextMenu = Me.contextMenu1
-        Me.textGODINAISPLATERSM.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSMADataSet1, "RSMA.GODINAISPLATERSM"))
+        Me.textGODINAISPLATERSM.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.GODINAISPLATERSM"))
         Me.textGODINAISPLATERSM.Location = New System.Drawing.Point(240, 316)
+        Me.textGODINAISPLATERSM.Nullable = True
         Me.textGODINAISPLATERSM.MaxLength = 4
         Me.textGODINAISPLATERSM.Name = "textGODINAISPLATERSM"
         Me.textGODINAISPLATERSM.Size = New System.Drawing.Size(44, 21)

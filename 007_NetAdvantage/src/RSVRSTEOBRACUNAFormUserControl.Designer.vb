@@ -50,7 +50,7 @@ Partial Class RSVRSTEOBRACUNAFormUserControl
         Me.label1IDRSVRSTEOBRACUNA.Size = New System.Drawing.Size(230, 20)
         Me.label1IDRSVRSTEOBRACUNA.Text = "Šifra vrste obračuna:"
         Me.textIDRSVRSTEOBRACUNA.ContextMenu = Me.contextMenu1
-        Me.textIDRSVRSTEOBRACUNA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSVRSTEOBRACUNADataSet1, "RSVRSTEOBRACUNA.IDRSVRSTEOBRACUNA"))
+        Me.textIDRSVRSTEOBRACUNA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSVRSTEOBRACUNADataSet1, "RSVRSTEOBRACUNA.IDRSVRSTEOBRACUNA"))
         Me.textIDRSVRSTEOBRACUNA.Location = New System.Drawing.Point(240, 4)
         Me.textIDRSVRSTEOBRACUNA.MaxLength = 2
         Me.textIDRSVRSTEOBRACUNA.Name = "textIDRSVRSTEOBRACUNA"
@@ -65,8 +65,9 @@ Partial Class RSVRSTEOBRACUNAFormUserControl
         Me.label1NAZIVRSVRSTEOBRACUNA.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVRSVRSTEOBRACUNA.Text = "Naziv vrste obračuna:"
         Me.textNAZIVRSVRSTEOBRACUNA.ContextMenu = Me.contextMenu1
-        Me.textNAZIVRSVRSTEOBRACUNA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSVRSTEOBRACUNADataSet1, "RSVRSTEOBRACUNA.NAZIVRSVRSTEOBRACUNA"))
+        Me.textNAZIVRSVRSTEOBRACUNA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSVRSTEOBRACUNADataSet1, "RSVRSTEOBRACUNA.NAZIVRSVRSTEOBRACUNA"))
         Me.textNAZIVRSVRSTEOBRACUNA.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVRSVRSTEOBRACUNA.Nullable = True
         Me.textNAZIVRSVRSTEOBRACUNA.MaxLength = 100
         Me.textNAZIVRSVRSTEOBRACUNA.Name = "textNAZIVRSVRSTEOBRACUNA"
         Me.textNAZIVRSVRSTEOBRACUNA.Size = New System.Drawing.Size(420, 21)

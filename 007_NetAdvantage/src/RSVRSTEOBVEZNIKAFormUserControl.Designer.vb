@@ -50,7 +50,7 @@ Partial Class RSVRSTEOBVEZNIKAFormUserControl
         Me.label1IDRSVRSTEOBVEZNIKA.Size = New System.Drawing.Size(230, 20)
         Me.label1IDRSVRSTEOBVEZNIKA.Text = "Šifra vrste obveznika:"
         Me.textIDRSVRSTEOBVEZNIKA.ContextMenu = Me.contextMenu1
-        Me.textIDRSVRSTEOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSVRSTEOBVEZNIKADataSet1, "RSVRSTEOBVEZNIKA.IDRSVRSTEOBVEZNIKA"))
+        Me.textIDRSVRSTEOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSVRSTEOBVEZNIKADataSet1, "RSVRSTEOBVEZNIKA.IDRSVRSTEOBVEZNIKA"))
         Me.textIDRSVRSTEOBVEZNIKA.Location = New System.Drawing.Point(240, 4)
         Me.textIDRSVRSTEOBVEZNIKA.MaxLength = 2
         Me.textIDRSVRSTEOBVEZNIKA.Name = "textIDRSVRSTEOBVEZNIKA"
@@ -65,8 +65,9 @@ Partial Class RSVRSTEOBVEZNIKAFormUserControl
         Me.label1NAZIVRSVRSTEOBVEZNIKA.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVRSVRSTEOBVEZNIKA.Text = "Naziv vrste obveznika:"
         Me.textNAZIVRSVRSTEOBVEZNIKA.ContextMenu = Me.contextMenu1
-        Me.textNAZIVRSVRSTEOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRSVRSTEOBVEZNIKADataSet1, "RSVRSTEOBVEZNIKA.NAZIVRSVRSTEOBVEZNIKA"))
+        Me.textNAZIVRSVRSTEOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSVRSTEOBVEZNIKADataSet1, "RSVRSTEOBVEZNIKA.NAZIVRSVRSTEOBVEZNIKA"))
         Me.textNAZIVRSVRSTEOBVEZNIKA.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVRSVRSTEOBVEZNIKA.Nullable = True
         Me.textNAZIVRSVRSTEOBVEZNIKA.MaxLength = 100
         Me.textNAZIVRSVRSTEOBVEZNIKA.Name = "textNAZIVRSVRSTEOBVEZNIKA"
         Me.textNAZIVRSVRSTEOBVEZNIKA.Size = New System.Drawing.Size(420, 21)

@@ -66,8 +66,9 @@ Partial Class TIPOLAKSICEFormUserControl
         Me.label1NAZIVTIPOLAKSICE.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVTIPOLAKSICE.Text = "Naziv tipa olakšice:"
         Me.textNAZIVTIPOLAKSICE.ContextMenu = Me.contextMenu1
-        Me.textNAZIVTIPOLAKSICE.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsTIPOLAKSICEDataSet1, "TIPOLAKSICE.NAZIVTIPOLAKSICE"))
+        Me.textNAZIVTIPOLAKSICE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsTIPOLAKSICEDataSet1, "TIPOLAKSICE.NAZIVTIPOLAKSICE"))
         Me.textNAZIVTIPOLAKSICE.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVTIPOLAKSICE.Nullable = True
         Me.textNAZIVTIPOLAKSICE.MaxLength = 50
         Me.textNAZIVTIPOLAKSICE.Name = "textNAZIVTIPOLAKSICE"
         Me.textNAZIVTIPOLAKSICE.Size = New System.Drawing.Size(412, 21)

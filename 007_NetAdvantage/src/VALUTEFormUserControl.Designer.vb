@@ -70,8 +70,9 @@ Partial Class VALUTEFormUserControl
         Me.label1NAZIVVALUTA.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVVALUTA.Text = "Naziv valute:"
         Me.textNAZIVVALUTA.ContextMenu = Me.contextMenu1
-        Me.textNAZIVVALUTA.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVALUTEDataSet1, "VALUTE.NAZIVVALUTA"))
+        Me.textNAZIVVALUTA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVALUTEDataSet1, "VALUTE.NAZIVVALUTA"))
         Me.textNAZIVVALUTA.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVVALUTA.Nullable = True
         Me.textNAZIVVALUTA.MaxLength = 50
         Me.textNAZIVVALUTA.Name = "textNAZIVVALUTA"
         Me.textNAZIVVALUTA.Size = New System.Drawing.Size(412, 21)

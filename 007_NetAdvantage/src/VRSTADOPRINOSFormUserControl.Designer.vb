@@ -66,8 +66,9 @@ Partial Class VRSTADOPRINOSFormUserControl
         Me.label1NAZIVVRSTADOPRINOS.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVVRSTADOPRINOS.Text = "Naziv vrste doprinosa:"
         Me.textNAZIVVRSTADOPRINOS.ContextMenu = Me.contextMenu1
-        Me.textNAZIVVRSTADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVRSTADOPRINOSDataSet1, "VRSTADOPRINOS.NAZIVVRSTADOPRINOS"))
+        Me.textNAZIVVRSTADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVRSTADOPRINOSDataSet1, "VRSTADOPRINOS.NAZIVVRSTADOPRINOS"))
         Me.textNAZIVVRSTADOPRINOS.Location = New System.Drawing.Point(240, 30)
+        Me.textNAZIVVRSTADOPRINOS.Nullable = True
         Me.textNAZIVVRSTADOPRINOS.MaxLength = 50
         Me.textNAZIVVRSTADOPRINOS.Name = "textNAZIVVRSTADOPRINOS"
         Me.textNAZIVVRSTADOPRINOS.Size = New System.Drawing.Size(412, 21)

@@ -66,7 +66,7 @@ Partial Class VRSTAELEMENTFormUserControl
         Me.label1NAZIVVRSTAELEMENT.Size = New System.Drawing.Size(230, 20)
         Me.label1NAZIVVRSTAELEMENT.Text = "Naziv vrste elementa:"
         Me.textNAZIVVRSTAELEMENT.ContextMenu = Me.contextMenu1
-        Me.textNAZIVVRSTAELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsVRSTAELEMENTDataSet1, "VRSTAELEMENT.NAZIVVRSTAELEMENT"))
+        Me.textNAZIVVRSTAELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVRSTAELEMENTDataSet1, "VRSTAELEMENT.NAZIVVRSTAELEMENT"))
         Me.textNAZIVVRSTAELEMENT.Location = New System.Drawing.Point(240, 30)
         Me.textNAZIVVRSTAELEMENT.MaxLength = 50
         Me.textNAZIVVRSTAELEMENT.Name = "textNAZIVVRSTAELEMENT"
