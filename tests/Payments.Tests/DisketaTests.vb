@@ -1,0 +1,118 @@
+Imports NetAdvantage
+
+''' <summary>"Snimi disketu za banku": the bank chooser and the bank's file form, over the run of <see cref="Obracun"/>.</summary>
+<Collection("UI")>
+Public Class DisketaTests
+
+    Public Sub New()
+        Obracun.Baza()
+    End Sub
+
+    ''' <summary>Chooses the bank by its VBDI in the chooser, generates its file into a new folder and returns that folder.</summary>
+    Friend Shared Function Disketa(ekran As Ekran, vbdi As String, gumb As String) As String
+        Dim mapa = Path.Combine(Path.GetTempPath(), "Payments.Tests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(mapa)
+        ekran.Odgovor = Function(f)
+                            If TypeOf f Is frmDisketaOdaberiBanku Then
+                                Dim grid = Ekran.Potomci(f).First(Function(c) c.Name = "UltraGrid1")
+                                Dim cm = CType(f.BindingContext(CType(grid, Infragistics.Win.UltraWinGrid.UltraGrid).DataSource, "BANKE"), CurrencyManager)
+                                cm.Position = Enumerable.Range(0, cm.Count).First(Function(i) CStr(CType(cm.List(i), DataRowView)("VBDIBANKE")) = vbdi)
+                                Ekran.Klikni(f, "btnOdaberi")
+                            ElseIf f.GetType().Name.StartsWith("frmDisketa") Then
+                                Ekran.Klikni(f, gumb)
+                            ElseIf Ekran.Tekst(f).Contains("Jeste li ubacili disketu") Then
+                                f.DialogResult = DialogResult.Yes
+                            Else
+                                Return Ekran.OdaberiMapu(f, mapa)
+                            End If
+                            Return True
+                        End Function
+        ekran.Klik("Snimi disketu za banku")
+        Return mapa
+    End Function
+
+    <Fact>
+    Public Sub DisketaZaZABUImaZaglavljeSaZbrojemIStavkuZaNetoRadnika()
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            Dim mapa = Disketa(ekran, "2360000", "btnGeneriraj")
+            Dim datum = Date.Today.ToString("ddMMyy")
+            Dim slogovi = File.ReadAllLines(Path.Combine(mapa, "PL" & datum & ".TXT"))
+            Assert.Equal({"030" & "0000000" & "3234495" & datum & "0000000000000" & "00000074336" & "0001" & "01234567" & "000" & "000000" & "000000" & "*   ",
+                          "031" & "0000000" & "000000" & datum & "01" & "50" & "000074336" & "3200000001" & "000000" & "01234567" & "000" & "000000000000" & "*   "}, slogovi)
+            Assert.Contains(ekran.Poruke, Function(p) p.Contains("uspješno generirana"))
+        End Using
+    End Sub
+
+    ''' <summary>Other banks' forms, each given the bank of Kovač in turn: Erste (a form of its own), HPB (its
+    ''' designer had no constructor, so it opened empty and its Load failed) and Karlovačka.</summary>
+    <Fact>
+    Public Sub DisketeDrugihBanakaNoseNetoRadnikaTeBanke()
+        Using cn As New SqlConnection(Obracun.Baza())
+            cn.Open()
+            Call New SqlCommand("DELETE FROM BANKE WHERE IDBANKE > 2; INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, VBDIBANKE, ZRNBANKE) VALUES (3, 'HPB', '2390001', '1000000003'); " &
+                                "INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, VBDIBANKE, ZRNBANKE) VALUES (4, 'Karlovačka', '2400008', '1000000004')", cn).ExecuteNonQuery()
+        End Using
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            For Each b As String() In {New String() {"2", "2402006", "F9 - &Generiraj", "PLACA.TXT", "32000000020000000129870"},
+                                       New String() {"3", "2390001", "btnGeneriraj", "PLACA.TXT", "03200000002000129870"},
+                                       New String() {"4", "2400008", "btnGeneriraj", "TEKUCI.DBF", "320000000200129870"}}
+                Using cn As New SqlConnection(Obracun.Baza())
+                    cn.Open()
+                    Dim cmd As New SqlCommand("UPDATE RADNIK SET IDBANKE = @b WHERE IDRADNIK = 2", cn)
+                    cmd.Parameters.AddWithValue("@b", CInt(b(0)))
+                    cmd.ExecuteNonQuery()
+                End Using
+                Dim mapa = Disketa(ekran, b(1), b(2))
+                Assert.Contains(b(4), File.ReadAllText(Path.Combine(mapa, b(3))))
+            Next
+            Assert.Equal(3, ekran.Poruke.Where(Function(p) p.Contains("uspješno generirana")).Count())
+        End Using
+        Izvrsi("UPDATE RADNIK SET IDBANKE = 2 WHERE IDRADNIK = 2")
+    End Sub
+
+    ''' <summary>The HZZO file: the run's fixed deductions of the code typed in, a header with their total and a line per employee.</summary>
+    <Fact>
+    Public Sub DisketaZaHZZONosiObustaveUpisaneSifre()
+        Izvrsi("INSERT INTO OBUSTAVA (IDOBUSTAVA, NAZIVOBUSTAVA, VRSTAOBUSTAVE) VALUES (5, 'HZZO dopunsko', 1); " &
+               "INSERT INTO OBRACUN5 (IDOBRACUN, IDRADNIK, IDOBUSTAVA, DATUMUGOVORA, BROJRATAOBUSTAVE, ISPLACENOKASA, IZNOSOBUSTAVE, IZNOSUVALUTI, " &
+               "NAZIVOBUSTAVA, OBRACUNATAOBUSTAVA, OPISPLACANJAUNIQUEOBR, SALDOKASA, SIFRAOPISAPLACANJAUNIQUEOBR, TECAJ, UKUPNIZNOSKREDITA, VBDIOBUSTAVA, " &
+               "VECOTPLACENOUKUPNIIZNOS, VRSTAOBUSTAVE, ZRNOBUSTAVA) VALUES (@s, 1, 5, '2026-01-15', 0, 0, 80, 0, 'HZZO dopunsko', 80, 'Dopunsko', 0, '00', 1, 0, '1001005', 0, 1, '1863000160')")
+        Dim mapa = Path.Combine(Path.GetTempPath(), "Payments.Tests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(mapa)
+        Try
+            Using ekran As New Ekran
+                ekran.OdaberiObracun()
+                ekran.Odgovor = Function(f)
+                                    If TypeOf f Is frmDisketaHZZO Then
+                                        Ekran.Potomci(f).First(Function(c) c.Name = "utxtModelZaPNBZaduzenja").Text = "5"
+                                        Ekran.Klikni(f, "btnGeneriraj")
+                                        f.Close()   ' the HZZO form stays open after writing its file
+                                    ElseIf Ekran.Tekst(f).Contains("Jeste li ubacili disketu") Then
+                                        f.DialogResult = DialogResult.Yes
+                                    Else
+                                        Return Ekran.OdaberiMapu(f, mapa)
+                                    End If
+                                    Return True
+                                End Function
+                ekran.Klik("Snimi disketu za HZZO")
+                Dim datum = Date.Today.ToString("dd.MM.yyyy")
+                Assert.Equal({"0:5924-00000-908:Firma d.o.o.  :" & datum & ":  80.00:1:", "1:5924--:Horvat Ivan:" & datum & ":  80.00:1:"},
+                             File.ReadAllLines(Directory.GetFiles(mapa).Single()))
+            End Using
+        Finally
+            Izvrsi("DELETE FROM OBRACUN5; DELETE FROM OBUSTAVA")
+        End Try
+    End Sub
+
+    Private Shared Sub Izvrsi(sql As String)
+        Using cn As New SqlConnection(Obracun.Baza())
+            cn.Open()
+            Dim cmd As New SqlCommand(sql, cn)
+            cmd.Parameters.AddWithValue("@s", Obracun.Sifra)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+End Class

@@ -1,0 +1,77 @@
+''' <summary>The payment-order screen ("Virmani i zbrojni nalog") over the run of <see cref="Obracun"/>.</summary>
+<Collection("UI")>
+Public Class VirmaniTests
+
+    Public Sub New()
+        Obracun.Baza()
+    End Sub
+
+    <Fact>
+    Public Sub OdabirObracunaStvaraVirmaneZaDoprinosePorezePrirezeINeto()
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            Assert.Empty(ekran.Poruke)
+            Dim v = ekran.Virmani
+            Dim iznos = Function(namjena As String) v.Select("NAMJENA = '" & namjena & "'").Select(Function(r) CDec(r("IZNOS"))).OrderBy(Function(x) x).ToArray()
+            Assert.Equal({150D, 450D, 495D}, iznos("Doprinosi"))
+            Assert.Equal({56.64D, 301.3D}, iznos("Porez i prirez"))
+            Assert.Equal({743.36D, 1298.7D}, iznos("Neto plaća"))
+            Dim neto = v.Select("NAMJENA = 'Neto plaća'").OrderBy(Function(r) CDec(r("IZNOS"))).First()
+            Assert.Equal("Horvat Ivan", neto("PRI1"))
+            Assert.Equal("2360000-3200000001", neto("BROJRACUNAPRI"))
+            Assert.Equal("Firma d.o.o.", neto("PLA1"))
+            Assert.Equal("2484008-1100000001", neto("BROJRACUNAPLA"))
+            ' The orders are saved for the run.
+            Using cn As New SqlConnection(Obracun.Baza())
+                cn.Open()
+                Dim cmd As New SqlCommand("SELECT COUNT(*) FROM VIRMANI WHERE SIFRAOBRACUNAVIRMAN = @s", cn)
+                cmd.Parameters.AddWithValue("@s", Obracun.Sifra)
+                Assert.Equal(v.Rows.Count, CInt(cmd.ExecuteScalar()))
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>Runs an action of the screen in a fresh working folder (where the program writes its files).</summary>
+    Private Shared Function UMapi(ekran As Ekran, akcija As String) As String
+        Dim mapa = Path.Combine(Path.GetTempPath(), "Payments.Tests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(mapa)
+        Dim stara = Environment.CurrentDirectory
+        Environment.CurrentDirectory = mapa
+        Try
+            ekran.Klik(akcija)
+        Finally
+            Environment.CurrentDirectory = stara
+        End Try
+        Return mapa
+    End Function
+
+    <Fact>
+    Public Sub DatotekaZbrojnogNalogaNosiIBANPlatiteljaZbrojIStavkuPoVirmanu()
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            Dim mapa = UMapi(ekran, "Snimi datoteku zbrojnog naloga")
+            Dim slogovi = File.ReadAllLines(Path.Combine(mapa, "ZN" & Date.Today.ToString("yyyyMMdd") & ".txt"), Text.Encoding.GetEncoding(1250))
+            Assert.Equal({"300", "301", "309", "309", "309", "309", "309", "309", "309", "399"}, slogovi.Select(Function(s) s.Substring(997)))
+            Assert.StartsWith("HR8324840081100000001HRK", slogovi(1))
+            Assert.Contains("00007" & "00000000000000349500" & Date.Today.ToString("yyyyMMdd"), slogovi(1))
+            Dim horvat = slogovi.Single(Function(s) s.Contains("Horvat Ivan"))
+            Assert.StartsWith("HR2223600003200000001", horvat)
+            Assert.Contains("000000000074336", horvat)
+            Assert.Contains(ekran.Poruke, Function(p) p.Contains("ZN"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MatricniHUB3PiseVirmaneUDatoteku()
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            Dim mapa = UMapi(ekran, "Matrični pisač - HUB-3")
+            Dim tekst = File.ReadAllText(Path.Combine(mapa, "virmani.txt"), Text.Encoding.GetEncoding(852))
+            Assert.Equal(7, tekst.Split(ChrW(27)).Length - 1)
+            Assert.Contains("=743,36", tekst)
+            Assert.Contains("2223 6000 0320 0000 001", tekst)
+            Assert.Contains("Kovač Ivan", tekst)
+        End Using
+    End Sub
+
+End Class
