@@ -188,6 +188,14 @@ Partial Public Class cfrmRADNIKForm
         End Select
     End Sub
 
+    ''' <summary>
+    ''' Closing runs Validate (the active editor, as on .NET); Mono's close would check every editor and so
+    ''' run the lookups' checks on a record just deleted.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return Me.Validate()
+    End Function
+
     Private Sub ShowMessage(ByVal msg As String)
         MessageBox.Show(msg, m_FrameworkDescription, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub

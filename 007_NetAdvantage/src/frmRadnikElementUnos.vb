@@ -209,6 +209,11 @@ Public Class frmRadnikElementUnos
             Me.BindingContext(_drv).Current("ELEMENTZADUZENJENAZIVELEMENT") = ""
             Me.BindingContext(_drv).Current("ZADPOSTOTAK") = 0
         End If
+        ' Mono's bindings to the row view miss changes made on the row itself: show them (the
+        ' code being validated keeps its typed text).
+        For Each b As Binding In Me.BindingContext(_drv).Bindings
+            If b.Control IsNot sender Then b.ReadValue()
+        Next
     End Sub
 
     'pozovi unos elementa

@@ -362,5 +362,10 @@ Partial Public Class frmRadnikObustaveUnos
         End If
         'ostatak
         PrepoznavanjeVrsteObustave()
+        ' Mono's bindings to the row view miss changes made on the row itself: show them (the
+        ' code being validated keeps its typed text).
+        For Each b As Binding In Me.BindingContext(_drv).Bindings
+            If b.Control IsNot sender Then b.ReadValue()
+        Next
     End Sub
 End Class

@@ -151,7 +151,9 @@ namespace Infragistics.Win.UltraWinDock
 
     // The manager's side areas and windows: plain panels.
     public class UnpinnedTabArea : Panel { public UltraDockManager Owner { get; set; } }
-    public class AutoHideControl : Panel { public UltraDockManager Owner { get; set; } }
+    // Shows only while an unpinned pane slides out; this stand-in unpins none, so it stays hidden
+    // (shown, it lay over the top of the docked task pane and took its clicks).
+    public class AutoHideControl : Panel { public AutoHideControl() { Visible = false; } public UltraDockManager Owner { get; set; } }
     public class WindowDockingArea : Panel { public UltraDockManager Owner { get; set; } }
     public class DockableWindow : Panel { public UltraDockManager Owner { get; set; } }
 }

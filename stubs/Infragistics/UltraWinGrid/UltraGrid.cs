@@ -374,14 +374,21 @@ namespace Infragistics.Win.UltraWinGrid
                     return;
                 }
             }
-            // The designer's own columns that the bound list lacks show as unbound columns.
-            if (base.DataSource != null && Columns.Count > 0)
-                foreach (UltraGridColumn uc in band.Columns)
-                    if (uc.Unbound && uc.GridColumn == null)
-                    {
-                        Columns.Add(uc.Style == ColumnStyle.CheckBox ? (DataGridViewColumn)new DataGridViewCheckBoxColumn { Name = uc.Key } : new DataGridViewTextBoxColumn { Name = uc.Key });
-                        uc.Apply();
-                    }
+            // The designer's own columns that the bound list lacks show as unbound columns, until the list has them.
+            foreach (UltraGridColumn uc in band.Columns)
+            {
+                if (!uc.Unbound) continue;
+                DataGridViewColumn own = null, bound = null;
+                foreach (DataGridViewColumn c in Columns)
+                    if (string.IsNullOrEmpty(c.DataPropertyName) && string.Equals(c.Name, uc.Key, StringComparison.OrdinalIgnoreCase)) own = c;
+                    else if (string.Equals(c.DataPropertyName, uc.Key, StringComparison.OrdinalIgnoreCase)) bound = c;
+                if (own != null && bound != null) Columns.Remove(own);
+                else if (own == null && bound == null && base.DataSource != null && Columns.Count > 0)
+                {
+                    Columns.Add(uc.Style == ColumnStyle.CheckBox ? (DataGridViewColumn)new DataGridViewCheckBoxColumn { Name = uc.Key } : new DataGridViewTextBoxColumn { Name = uc.Key });
+                    uc.Apply();
+                }
+            }
             var ordered = new List<UltraGridColumn>();
             foreach (UltraGridColumn uc in band.Columns) if (uc.GridColumn != null) ordered.Add(uc);
             var positions = new List<UltraGridColumn>(ordered);
@@ -529,11 +536,17 @@ namespace Infragistics.Win.UltraWinGrid
         {
             base.OnUserDeletingRow(e);
             if (e.Cancel) return;
-            var args = new BeforeRowsDeletedEventArgs(new[] { Wrap(e.Row) }, true);
+            e.Cancel = !ConfirmDelete(Wrap(e.Row));
+        }
+
+        // BeforeRowsDeleted, then the grid's own prompt unless the handler turned it off.
+        internal bool ConfirmDelete(UltraGridRow row)
+        {
+            var args = new BeforeRowsDeletedEventArgs(new[] { row }, true);
             if (BeforeRowsDeleted != null) BeforeRowsDeleted(this, args);
             if (!args.Cancel && args.DisplayPromptMsg)
                 args.Cancel = MessageBox.Show(this, "Delete the selected row?", "Delete Rows", MessageBoxButtons.YesNo, MessageBoxIcon.Question) != DialogResult.Yes;
-            e.Cancel = args.Cancel;
+            return !args.Cancel;
         }
 
         // The scroll region fires AfterRowRegionScroll whenever the first displayed row changes
@@ -635,7 +648,11 @@ namespace Infragistics.Win.UltraWinGrid
 
         public void Delete()
         {
-            if (GridRow != null && GridRow.Index >= 0) grid.GridRows.RemoveAt(GridRow.Index);
+            if (GridRow == null || GridRow.Index < 0 || !grid.ConfirmDelete(this)) return;
+            // A bound row goes from the list it shows (the grid alone would only drop the line).
+            var list = GridRow.DataBoundItem != null ? ListBindingHelper.GetList(grid.DataSource, grid.DataMember) as IList : null;
+            if (list != null) list.Remove(GridRow.DataBoundItem);
+            else grid.GridRows.RemoveAt(GridRow.Index);
         }
 
         public bool Update()

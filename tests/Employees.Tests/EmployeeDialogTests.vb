@@ -1,0 +1,94 @@
+Imports NetAdvantage
+
+''' <summary>
+''' The employee screen (cfrmRADNIKWorkWith) and its edit dialog (cfrmRADNIKForm with
+''' cctlRADNIKFormUserControl) on the SQL Server stand-in.
+''' </summary>
+<Collection("UI")>
+Public Class EmployeeDialogTests
+
+    Private ReadOnly connection As String = CreateCatalog()
+
+    Private Function Stored(column As String) As Object
+        Return Scalar(connection, "SELECT " & column & " FROM RADNIK WHERE IDRADNIK = 7")
+    End Function
+
+    <Fact>
+    Public Sub EmployeeIsInsertedChangedAndDeletedThroughTheDialog()
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+
+            ' Insert: the required fields and the lookups (municipality, tax group, bank,
+            ' beneficiary service) typed in; the lookups fill in their names; F3 saves.
+            Dim municipality As String = Nothing
+            WhileDialogIsOpen(Sub(d As cfrmRADNIKForm)
+                                  Editor(d, "checkAKTIVAN").Focus()
+                                  CType(Editor(d, "checkAKTIVAN"), CheckBox).Checked = True
+                                  For Each field In {"textIDRADNIK=7", "textPREZIME=Kovač", "textIME=Ana", "textJMBG=0105980330001",
+                                                     "textOIB=12345678903", "datePickerDATUMRODJENJA=01.05.1980", "textSPOL=Ž", "textulica=Glavna",
+                                                     "textkucnibroj=1", "textmjesto=Čakovec", "textOPCINASTANOVANJAIDOPCINE=0140",
+                                                     "textOPCINARADAIDOPCINE=0140", "textRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA=2",
+                                                     "textIDBANKE=5", "textTEKUCI=1234567890", "textSIFRAOPISAPLACANJANETO=00",
+                                                     "textOPISPLACANJANETO=Plaća", "textTJEDNIFONDSATI=40", "textKOEFICIJENT=1,5",
+                                                     "textIPIDENTIFIKATOR=0", "tab=1", "textTJEDNIFONDSATISTAZ=40",
+                                                     "datePickerDATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI=01.02.2020", "textIDBENEFICIRANI=0"}
+                                      If field = "tab=1" Then CType(Editor(d, "UltraTabControl1"), TabControl).SelectedIndex = 1 : Continue For
+                                      Dim c = Editor(d, field.Split("="c)(0))
+                                      c.Focus()
+                                      c.Text = field.Split("="c)(1)
+                                  Next
+                                  Editor(d, "textIDRADNIK").Focus()
+                                  municipality = Editor(d, "labelOPCINASTANOVANJANAZIVOPCINE").Text
+                                  d.Confirm(True)
+                              End Sub, Sub() Task(screen, "INS"))
+            Assert.Equal("Čakovec", municipality)
+            Assert.Equal("Kovač", Stored("PREZIME"))
+            Assert.Equal(New Date(1980, 5, 1), Stored("DATUMRODJENJA"))
+            Assert.Equal(New Date(2020, 2, 1), Stored("DATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI"))
+            Assert.Equal(True, Stored("AKTIVAN"))
+            Assert.Equal(1.5D, CDec(Stored("KOEFICIJENT")))
+
+            ' Update shows the stored employee; the changed surname is saved.
+            Dim shownBirth As String = Nothing
+            Dim grid = Descendants(screen).OfType(Of Components.RADNIKUserDataGrid)().First().DataGrid
+            Assert.Equal(1, grid.Rows.Count)
+            grid.ActiveRow = grid.Rows(0)
+            WhileDialogIsOpen(Sub(d As cfrmRADNIKForm)
+                                  shownBirth = Editor(d, "datePickerDATUMRODJENJA").Text
+                                  Editor(d, "textPREZIME").Focus()
+                                  Editor(d, "textPREZIME").Text = "Horvat"
+                                  d.Confirm(True)
+                              End Sub, Sub() Task(screen, "UPD"))
+            Assert.Equal("1.5.1980.", shownBirth)
+            Assert.Equal("Horvat", Stored("PREZIME"))
+
+            ' Delete shows the employee read-only and removes it.
+            Dim editable As Boolean = True
+            WhileDialogIsOpen(Sub(d As cfrmRADNIKForm)
+                                  editable = Editor(d, "textPREZIME").Enabled
+                                  d.Confirm(True, True)
+                              End Sub, Sub() Task(screen, "DEL"))
+            Assert.False(editable)
+            Assert.Null(Stored("PREZIME"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CopyStartsTheNewEmployeeFromTheSelectedOne()
+        AddEmployee(connection, 7)
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Dim grid = Descendants(screen).OfType(Of Components.RADNIKUserDataGrid)().First().DataGrid
+            grid.ActiveRow = grid.Rows(0)
+            WhileDialogIsOpen(Sub(d As cfrmRADNIKForm)
+                                  Editor(d, "textIDRADNIK").Focus()
+                                  Editor(d, "textIDRADNIK").Text = "8"
+                                  d.Confirm(True)
+                              End Sub, Sub() Task(screen, "ICO"))
+        End Using
+        Assert.Equal("Horvat|0140", Scalar(connection, "SELECT PREZIME || '|' || OPCINARADAIDOPCINE FROM RADNIK WHERE IDRADNIK = 8"))
+    End Sub
+
+End Class

@@ -1,0 +1,86 @@
+Imports NetAdvantage
+
+''' <summary>The employee screen's helper jobs, the deductions code list and the company record.</summary>
+<Collection("UI")>
+Public Class OtherJobsTests
+
+    Private ReadOnly connection As String = CreateCatalog()
+
+    <Fact>
+    Public Sub NetToGrossGrossesUpANetBelowThePersonalAllowance()
+        AddEmployee(connection, 7)
+        Dim gross As String = Nothing
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            WhileDialogIsOpen(Sub(d As frmNetoUBruto)
+                                  Editor(d, "ooUIzracunu").Text = "1600"
+                                  Editor(d, "trazenineto").Text = "1000"
+                                  CType(Editor(d, "btnPrikaziPoreznuKarticu"), Button).PerformClick()
+                                  gross = Editor(d, "izracunatibruto").Text
+                                  d.Close()
+                              End Sub, Sub() Task(screen, "NUB"))
+        End Using
+        ' Untaxed net only carries the 20 % contributions: 1000 / 0,8.
+        Assert.Equal("1250", gross)
+    End Sub
+
+    <Fact>
+    Public Sub DeductionIsInsertedThroughItsScreen()
+        Using screen As New OBUSTAVAWorkWith
+            screen.Show()
+            Application.DoEvents()
+            WhileDialogIsOpen(Sub(d As OBUSTAVAForm)
+                                  For Each field In {"textIDOBUSTAVA=5", "textNAZIVOBUSTAVA=Sindikat", "textVRSTAOBUSTAVE=1"}
+                                      Dim c = Editor(d, field.Split("="c)(0))
+                                      c.Focus()
+                                      c.Text = field.Split("="c)(1)
+                                  Next
+                                  Editor(d, "textIDOBUSTAVA").Focus()
+                                  d.Confirm(True)
+                              End Sub, Sub() Task(screen, "INS"))
+        End Using
+        Assert.Equal("Sindikat|1", Scalar(connection, "SELECT NAZIVOBUSTAVA || '|' || VRSTAOBUSTAVE FROM OBUSTAVA WHERE IDOBUSTAVA = 5"))
+    End Sub
+
+    <Fact>
+    Public Sub CrisisTaxPaymentDetailsAreSaved()
+        Execute(connection, "INSERT INTO KrizniPorez (KrizniPorezID, KrizniPorezIznos, KrizniPorezNaRazliku, KrizniPorezStopa) VALUES (1, 6000, 0, 2)")
+        Using form As New frmKrizniPorez, timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       timer.Stop()
+                                       Editor(form, "UltraTextEditor3").Focus()
+                                       Editor(form, "UltraTextEditor3").Text = "Državni proračun"
+                                       Editor(form, "UltraButton1").Focus()
+                                       CType(Editor(form, "UltraButton1"), Button).PerformClick()
+                                   End Sub
+            timer.Start()
+            form.ShowDialog()
+        End Using
+        Assert.Equal("Državni proračun", Scalar(connection, "SELECT KrizniPorezPrimatelj1 FROM KrizniPorez WHERE KrizniPorezID = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub CompanyRecordOpensFromTheMenuAndIsSaved()
+        Execute(connection, "INSERT INTO KORISNIK (IDKORISNIK, EMAIL, KONTAKTFAX, KONTAKTOSOBA, KONTAKTTELEFON, KORISNIK1ADRESA, KORISNIK1MJESTO, KORISNIK1NAZIV, " &
+                "KORISNIK1VBDI, KORISNIK1ZIRO, KORISNIK2ADRESA, KORISNIK2MJESTO, KORISNIK2NAZIV, KORISNIK2VBDI, KORISNIK2ZIRO, NADLEZNAPU, STAZUKOEFICIJENTU, OIBKORISNIK, MBKORISNIK) " &
+                "VALUES (1, 'ured@firma.hr', '040 311 112', 'Ana', '040 311 111', 'Glavna 1', 'Čakovec', 'Firma d.o.o.', '2340009', '1100000001', 'Trg 2', 'Čakovec', 'Riznica', '1001005', '1863000160', 'Čakovec', 0, '12345678903', '01234567')")
+        Dim shown As String = Nothing
+        ' The menu command as frmMain's toolbar raises it (the main window itself is not shown).
+        Using main As New frmMain
+            Dim menu = CType(GetType(frmMain).GetProperty("ultraToolbarsManager1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(main),
+                             Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+            WhileDialogIsOpen(Sub(d As KORISNIKForm)
+                                  shown = Editor(d, "textKORISNIK1NAZIV").Text
+                                  Editor(d, "textKORISNIK1NAZIV").Focus()
+                                  Editor(d, "textKORISNIK1NAZIV").Text = "Nova firma d.o.o."
+                                  d.Confirm(True)
+                              End Sub, Sub() menu.GetType().GetMethod("OnToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                                  Invoke(menu, {New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(menu.Tools("KorisnikAplikacije"))}))
+        End Using
+        Assert.Equal("Firma d.o.o.", shown)
+        Assert.Equal("Nova firma d.o.o.", Scalar(connection, "SELECT KORISNIK1NAZIV FROM KORISNIK WHERE IDKORISNIK = 1"))
+    End Sub
+
+
+End Class

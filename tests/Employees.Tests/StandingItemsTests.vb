@@ -1,0 +1,87 @@
+Imports NetAdvantage
+
+''' <summary>
+''' An employee's standing items, entered from the lower grids of the employee screen through their
+''' entry forms and saved with the employee's adapter.
+''' </summary>
+<Collection("UI")>
+Public Class StandingItemsTests
+
+    Private ReadOnly connection As String = CreateCatalog()
+
+    ''' <summary>Opens the screen on employee 7 with the given lower tab, runs fill on the entry form INS opens, and saves it with its F3 tool.</summary>
+    Private Sub Enter(Of T As Form)(tab As String, fill As Action(Of T))
+        AddEmployee(connection, 7)
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Dim tabs = CType(Editor(screen, "UltraTabControl1"), Infragistics.Win.UltraWinTabControl.UltraTabControl)
+            tabs.SelectedTab = tabs.Tabs(tab)
+            Dim shown As New List(Of String)
+            WhileDialogIsOpen(Sub(d As T)
+                                  fill(d)
+                                  Descendants(d).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).
+                                      First(Function(i) i.Text = "F3 - Spremi").PerformClick()
+                              End Sub, Sub() Task(screen, "INS", "UltraExplorerBar2"), shown)
+            Assert.Empty(shown)
+        End Using
+    End Sub
+
+    Private Shared Sub Type(form As Control, name As String, text As String)
+        Dim c = Editor(form, name)
+        c.Focus()
+        c.Text = text
+    End Sub
+
+    <Fact>
+    Public Sub GrossElementIsAddedToTheEmployee()
+        Enter(Of frmRadnikElementUnos)("bruto", Sub(d)
+                                                   Type(d, "ucboSifra", "1")
+                                                   Type(d, "unueBrojSati", "160")
+                                                   Type(d, "unueSatnica", "10")
+                                               End Sub)
+        ' The amount is hours x rate x the element's percentage.
+        Assert.Equal(1600D, CDec(Scalar(connection, "SELECT ZADIZNOS FROM RADNIK1 WHERE IDRADNIK = 7 AND ELEMENTZADUZENJEIDELEMENT = 1 AND ZADSATI = 160 AND ZADPOSTOTAK = 100")))
+    End Sub
+
+    <Fact>
+    Public Sub PercentageDeductionIsAddedWithTheDeductionsPaymentDetails()
+        Execute(connection, "INSERT INTO OBUSTAVA (IDOBUSTAVA, NAZIVOBUSTAVA, VRSTAOBUSTAVE, VBDIOBUSTAVA, ZRNOBUSTAVA, OPISPLACANJAOBUSTAVA, SIFRAOPISAPLACANJAOBUSTAVA) " &
+                "VALUES (2, 'Sindikat', 0, '2402006', '1234567891', 'Članarina', '99')")
+        Enter(Of frmRadnikObustaveUnos)("obustave", Sub(d)
+                                                        Type(d, "ucboSifra", "2")
+                                                        Type(d, "textPOSTOTAKOBUSTAVE", "1")
+                                                    End Sub)
+        ' The payment description and code come from the deduction.
+        Assert.Equal("Članarina|99", Scalar(connection, "SELECT OPISPLACANJAUNIQUE || '|' || SIFRAOPISAPLACANJAUNIQUE FROM RADNIK2 WHERE IDRADNIK = 7 AND ZADOBUSTAVAIDOBUSTAVA = 2 AND ZADPOSTOTAKOBUSTAVE = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub InsuranceReliefIsAddedToTheEmployee()
+        Enter(Of frmRadnikOlaksiceUnos)("olaksice", Sub(d) Type(d, "ucboSifra", "1"))
+        Assert.Equal(1, CInt(Scalar(connection, "SELECT COUNT(*) FROM RADNIK4 WHERE IDRADNIK = 7 AND ZADOLAKSICEIDOLAKSICE = 1")))
+    End Sub
+
+    <Fact>
+    Public Sub PersonalAllowanceIsAddedToTheEmployee()
+        Enter(Of frmRadnikOsobniOdbitakUnos)("osobniodbitak", Sub(d) Type(d, "ucboSifra", "1"))
+        Assert.Equal(1, CInt(Scalar(connection, "SELECT COUNT(*) FROM RADNIK3 WHERE IDRADNIK = 7 AND OSOBNIODBITAKZADUZENJEIDOSOBNIODBITAK = 1")))
+    End Sub
+
+    <Fact>
+    Public Sub StandingItemIsDeletedFromTheEmployee()
+        AddEmployee(connection, 7)
+        Execute(connection, "INSERT INTO RADNIK1 (IDRADNIK, ELEMENTZADUZENJEIDELEMENT, ZADIZNOS, ZADPOSTOTAK, ZADSATI, ZADSATNICA) VALUES (7, 1, 1600, 100, 160, 10)")
+        Dim asked As List(Of String)
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Dim grid = CType(Editor(screen, "ugrdBruto"), Infragistics.Win.UltraWinGrid.UltraGrid)
+            grid.ActiveRow = grid.Rows(0)
+            asked = Messages(Sub() Task(screen, "DEL", "UltraExplorerBar2"))
+        End Using
+        Assert.Single(asked)
+        Assert.Equal(0, CInt(Scalar(connection, "SELECT COUNT(*) FROM RADNIK1 WHERE IDRADNIK = 7")))
+    End Sub
+
+End Class
