@@ -26,10 +26,14 @@ Public Class FormHelperClass
         Next
     End Sub
 
-    ''' <summary>Replaces the rows of the table in target with those of source.</summary>
+    ''' <summary>Replaces the empty new row of the table in target with the rows of source (all levels), as new rows to insert.</summary>
     Public Shared Sub CopyRows(ByVal source As DataSet, ByVal target As DataSet, ByVal tableName As String)
         target.Tables(tableName).Clear()
-        target.Merge(source.Tables(tableName))
+        For Each t As DataTable In source.Tables
+            For Each red As DataRow In t.Rows
+                target.Tables(t.TableName).Rows.Add(red.ItemArray)
+            Next
+        Next
     End Sub
 
     ''' <summary>Copies the extended properties (captions, descriptions) of every column to the same column in target.</summary>

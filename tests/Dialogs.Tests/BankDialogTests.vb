@@ -96,7 +96,7 @@ Public Class BankDialogTests
     ''' Starts the screen's action, which shows the dialog modally; once the dialog is up, act runs on
     ''' it. Message boxes it raises meanwhile are noted in messages and closed.
     ''' </summary>
-    Private Shared Sub WhileDialogIsOpen(Of T As Form)(act As Action(Of T), start As Action, Optional messages As List(Of String) = Nothing)
+    Friend Shared Sub WhileDialogIsOpen(Of T As Form)(act As Action(Of T), start As Action, Optional messages As List(Of String) = Nothing)
         Dim done As Boolean
         Dim errors As New List(Of Exception)
         Dim onError As Threading.ThreadExceptionEventHandler = Sub(s, e) errors.Add(e.Exception)
@@ -138,7 +138,7 @@ Public Class BankDialogTests
     End Sub
 
     ''' <summary>A task of the screen's explorer bar, clicked with the left button.</summary>
-    Private Shared Sub Task(screen As Form, tag As String)
+    Friend Shared Sub Task(screen As Form, tag As String)
         Dim bar = Descendants(screen).OfType(Of UltraExplorerBar)().First(Function(b) b.Groups.Count > 0)
         Dim item = bar.Groups.Cast(Of UltraExplorerBarGroup)().SelectMany(Function(g) g.Items.Cast(Of UltraExplorerBarItem)()).First(Function(i) CStr(i.Tag) = tag)
         Raise(bar, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
@@ -156,11 +156,11 @@ Public Class BankDialogTests
         Return box.Text & " " & String.Join(" ", texts)
     End Function
 
-    Private Shared Function Editor(dialog As Form, name As String) As Control
+    Friend Shared Function Editor(dialog As Form, name As String) As Control
         Return dialog.Controls.Find(name, True).Single()
     End Function
 
-    Private Shared Function Descendants(c As Control) As IEnumerable(Of Control)
+    Friend Shared Function Descendants(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Descendants(x)))
     End Function
 

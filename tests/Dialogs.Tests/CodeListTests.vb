@@ -1,0 +1,98 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinExplorerBar
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>Code lists through their screens: the copy task and the side task panel clicked with the mouse.</summary>
+<Collection("UI")>
+Public Class CodeListTests
+
+    Private connection As String
+
+    Public Sub New()
+        connection = TestSupport.TestDatabase.Create("CodeLists")
+        ZalbeNex.Configuration.ConnectionString = connection
+        ZalbeNex.DataAdapterFactory.Provider = New ZalbeNex.SimpleDataAdapterFactory
+        VGHelper.Config.Save_Config_Parameter("ConnectionString", connection)
+        System.Configuration.ConfigurationManager.RefreshSection("appSettings")
+    End Sub
+
+    <Fact>
+    Public Sub CopyInsertsTheSelectedGroupWithItsTaxesUnderTheNewCode()
+        Sql("INSERT INTO POREZ (IDPOREZ, NAZIVPOREZ) VALUES (@p0, @p1)", 5, "Porez na dohodak")
+        Sql("INSERT INTO SKUPPOREZAIDOPRINOSA (IDSKUPPOREZAIDOPRINOSA, NAZIVSKUPPOREZAIDOPRINOSA) VALUES (@p0, @p1)", 1, "Grupa A")
+        Sql("INSERT INTO SKUPPOREZAIDOPRINOSA1 (IDSKUPPOREZAIDOPRINOSA, IDPOREZ) VALUES (@p0, @p1)", 1, 5)
+        Using screen As New NetAdvantage.SKUPPOREZAIDOPRINOSAWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
+            grid.ActiveRow = grid.GetRow(ChildRow.First)
+
+            ' The copy starts from the selected group; the user gives it a new code and saves.
+            Dim shown As String = Nothing
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.SKUPPOREZAIDOPRINOSAForm)
+                                                  shown = BankDialogTests.Editor(d, "textNAZIVSKUPPOREZAIDOPRINOSA").Text
+                                                  BankDialogTests.Editor(d, "textIDSKUPPOREZAIDOPRINOSA").Text = "2"
+                                                  d.Confirm(True)
+                                              End Sub, Sub() BankDialogTests.Task(screen, "ICO"))
+            Assert.Equal("Grupa A", shown)
+        End Using
+        Assert.Equal("Grupa A", Scalar("SELECT NAZIVSKUPPOREZAIDOPRINOSA FROM SKUPPOREZAIDOPRINOSA WHERE IDSKUPPOREZAIDOPRINOSA = 2"))
+        Assert.Equal(5, CInt(Scalar("SELECT IDPOREZ FROM SKUPPOREZAIDOPRINOSA1 WHERE IDSKUPPOREZAIDOPRINOSA = 2")))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM SKUPPOREZAIDOPRINOSA1 WHERE IDSKUPPOREZAIDOPRINOSA = 1")))
+    End Sub
+
+    <Fact>
+    Public Sub ClickOnTheSidePanelTaskOpensTheDialog()
+        Using screen As New NetAdvantage.BANKEWorkWith
+            screen.Show()
+            Application.DoEvents()
+            ' The panel's task, pressed and released with the left button where it shows, as the user does:
+            ' the messages go to the topmost control at that point.
+            Dim bar = BankDialogTests.Descendants(screen).OfType(Of UltraExplorerBar)().First(Function(b) b.Groups.Count > 0)
+            Dim task = BankDialogTests.Descendants(bar).OfType(Of Button)().First(Function(b) b.Text.StartsWith("Insert"))
+            Dim point = task.PointToScreen(New Drawing.Point(5, 5))
+            Dim button As Control = screen
+            Do
+                Dim child = button.GetChildAtPoint(button.PointToClient(point), GetChildAtPointSkip.Invisible)
+                If child Is Nothing Then Exit Do
+                button = child
+            Loop
+            Dim opened As Boolean
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.BANKEForm)
+                                                  opened = True
+                                                  d.Close()
+                                              End Sub, Sub()
+                                                           Message(button, point, &H201, 1) ' WM_LBUTTONDOWN
+                                                           Message(button, point, &H202, 0) ' WM_LBUTTONUP
+                                                       End Sub)
+            Assert.True(opened)
+        End Using
+    End Sub
+
+    ''' <summary>A mouse message at the screen point handed to the control's window procedure.</summary>
+    Private Shared Sub Message(c As Control, point As Drawing.Point, msg As Integer, buttons As Integer)
+        Dim p = c.PointToClient(point)
+        Dim m = Windows.Forms.Message.Create(c.Handle, msg, New IntPtr(buttons), New IntPtr(p.Y << 16 Or p.X))
+        Dim args As Object() = {m}
+        GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, args)
+    End Sub
+
+    Private Sub Sql(text As String, ParamArray values As Object())
+        Using cn As New SqlConnection(connection)
+            cn.Open()
+            Dim cmd As New SqlCommand(text, cn)
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Function Scalar(text As String) As Object
+        Using cn As New SqlConnection(connection)
+            cn.Open()
+            Return New SqlCommand(text, cn).ExecuteScalar()
+        End Using
+    End Function
+
+End Class
