@@ -90,6 +90,8 @@ Partial Public Class OBRACUNDataAdapter
         rowOBRACUN1("IDRADNIK") = dsDefault.Db.GetInt32(OBRACUN1Select2, 53)
         rowOBRACUN1("IDBANKE") = dsDefault.Db.GetInt32(OBRACUN1Select2, 54)
         rowOBRACUN1("IDBENEFICIRANI") = dsDefault.Db.GetString(OBRACUN1Select2, 55)
+        ' Without a benefit category the recognised months are 0, as the other loaders set them.
+        If rowOBRACUN1.IsIDBENEFICIRANINull Then rowOBRACUN1("BROJPRIZNATIHMJESECI") = 0
         rowOBRACUN1("IDTITULA") = dsDefault.Db.GetInt32(OBRACUN1Select2, 56)
         rowOBRACUN1("IDRADNOMJESTO") = dsDefault.Db.GetInt32(OBRACUN1Select2, 57)
         rowOBRACUN1("IDSTRUCNASPREMA") = dsDefault.Db.GetInt32(OBRACUN1Select2, 58)

@@ -1,0 +1,40 @@
+''' <summary>
+''' The payroll run (menu "Obračun plaće", frmObracun) on the SQL Server stand-in. Expected amounts are
+''' worked out by hand from the screen's own rules (novi_obracun, Rekapitulacija) and the code lists of
+''' <see cref="PayrollScreen.CreateCatalog"/>.
+''' </summary>
+<Collection("UI")>
+Public Class PayrollRunTests
+
+    ''' <summary>
+    ''' Horvat: gross 10000 - 15 % - 5 % = 8000; allowance 1 × 2200 leaves 5800 taxable: 4200 × 20 % = 840
+    ''' and 1600 × 30 % = 480; surtax 10 % of 1320 = 132; paid 8000 - 1320 - 132 = 6548.
+    ''' Kovač: 6000 - 1200 = 4800; allowance 1.7 × 2200 = 3740 leaves 1060 × 20 % = 212; surtax 21.20;
+    ''' paid 4800 - 212 - 21.20 = 4566.80.
+    ''' </summary>
+    <Fact>
+    Public Sub RunForTwoEmployeesPaysTheNetOfTheRules()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollRun")
+        Using screen As New PayrollScreen(connection)
+            screen.StartRun()
+            Assert.Empty(screen.Dialogs)
+
+            screen.SelectEmployee(0)
+            Assert.Equal("Horvat", CStr(screen.Field(Of CurrencyManager)("m_cm").Current("PREZIME")))
+            Assert.Equal("6.548,00", screen.Recap("ZA ISPLATU"))
+            screen.SelectEmployee(1)
+            Assert.Equal("4.566,80", screen.Recap("ZA ISPLATU"))
+
+            ' The run is in the catalog: header, both employees, taxes and contributions.
+            Using cn As New SqlConnection(connection)
+                cn.Open()
+                Assert.Equal(Today.ToString("yyyy-MM") & "-001", CStr(New SqlCommand("SELECT IDOBRACUN FROM OBRACUN", cn).ExecuteScalar()))
+                Assert.Equal(2, CInt(New SqlCommand("SELECT COUNT(*) FROM OBRACUN1", cn).ExecuteScalar()))
+                Assert.Equal(1532D, CDec(New SqlCommand("SELECT SUM(OBRACUNATIPOREZ) FROM OBRACUN4", cn).ExecuteScalar()))
+                Assert.Equal(153.2D, CDec(New SqlCommand("SELECT SUM(OBRACUNATIPRIREZ) FROM OBRACUN1", cn).ExecuteScalar()))
+                Assert.Equal(3200D + 2640D, CDec(New SqlCommand("SELECT SUM(OBRACUNATIDOPRINOS) FROM OBRACUN3", cn).ExecuteScalar()))
+            End Using
+        End Using
+    End Sub
+
+End Class

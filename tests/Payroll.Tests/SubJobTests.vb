@@ -1,0 +1,152 @@
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Windows.Forms
+
+''' <summary>
+''' The jobs of a started run (the task bar beside its employees and its keys), on the run of
+''' <see cref="PayrollRunTests"/>: Horvat is paid 6548.00, Kovač 4566.80.
+''' </summary>
+<Collection("UI")>
+Public Class SubJobTests
+
+    Private Shared Function StartedRun(<Runtime.CompilerServices.CallerMemberName> Optional test As String = "") As PayrollScreen
+        Dim screen As New PayrollScreen(PayrollScreen.CreateCatalog("Payroll" & test.Substring(0, 12)))
+        screen.StartRun()
+        Return screen
+    End Function
+
+    Private Shared Function Scalar(screen As PayrollScreen, sql As String) As Object
+        Using cn As New SqlConnection(ZalbeNex.Configuration.ConnectionString)
+            cn.Open()
+            Return New SqlCommand(sql, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Sub TickEmployees(screen As PayrollScreen, ParamArray positions As Integer())
+        Dim grid = screen.Field(Of Infragistics.Win.UltraWinGrid.UltraGrid)("UltraGrid2")
+        For i = 0 To grid.Rows.Count - 1
+            grid.Rows(i).Cells("oznacen").Value = positions.Contains(i)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub OpeningTheSavedRunShowsItsEmployeesAndPay()
+        Dim connection As String
+        Using screen = StartedRun()
+            connection = ZalbeNex.Configuration.ConnectionString
+        End Using
+        Using screen As New PayrollScreen(connection, Today.ToString("yyyy-MM") & "-001")
+            Assert.Equal(2, screen.Field(Of CurrencyManager)("m_cm").Count)
+            screen.SelectEmployee(0)
+            Assert.Equal("6.548,00", screen.Recap("ZA ISPLATU"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NetElementEnteredForTheCurrentEmployeeIsPaidOnTop()
+        Using screen = StartedRun()
+            screen.SelectEmployee(1)
+            screen.OnDialog = Function(f)
+                                  If f.GetType().Name <> "frmObracunElementUnos" Then Return False
+                                  PayrollScreen.Member(Of Control)(f, "ucboSifra").Text = "2"
+                                  PayrollScreen.Member(Of Infragistics.Win.UltraWinEditors.UltraNumericEditor)(f, "unueIznos").Value = 300D
+                                  PayrollScreen.Invoke(f, "Spremi")
+                                  Return True
+                              End Function
+            screen.ClickItem("unesineto")
+            Assert.Empty(screen.Dialogs)
+            Assert.Equal("4.866,80", screen.Recap("ZA ISPLATU"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RemovingATickedEmployeeLeavesTheOtherInTheRun()
+        Using screen = StartedRun()
+            TickEmployees(screen, 0)
+            screen.OnDialog = Function(f)
+                                  f.DialogResult = DialogResult.Yes
+                                  Return True
+                              End Function
+            screen.ClickItem("brisiradnike")
+            Assert.Equal(1, CInt(Scalar(screen, "SELECT COUNT(*) FROM OBRACUN1")))
+            Assert.Equal(2, CInt(Scalar(screen, "SELECT IDRADNIK FROM OBRACUN1")))
+            Assert.Equal(0, CInt(Scalar(screen, "SELECT COUNT(*) FROM OBRACUN4 WHERE IDRADNIK = 1")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ShortRecapTotalsTheRun()
+        Using screen = StartedRun()
+            Dim lines As New List(Of String)
+            screen.OnDialog = Function(f)
+                                  If TypeOf f IsNot NetAdvantage.frmKratkaSumarnaRekap Then Return False
+                                  Dim recap = PayrollScreen.Member(Of DataSet)(f, "DsRekapitulacija1")
+                                  lines.AddRange(recap.Tables(0).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("opis")) & "=" & CStr(r("iznos"))))
+                                  f.Close()
+                                  Return True
+                              End Function
+            screen.ClickItem("rekapitulacija")
+            Assert.Empty(screen.Dialogs)
+            Assert.Contains("Ukupni bruto=16000,00", lines)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PaySlipsOfTheTickedEmployeesGoToThePreview()
+        Using screen = StartedRun()
+            TickEmployees(screen, 0, 1)
+            Dim shown As ReportDocument = Nothing
+            screen.OnDialog = Function(f)
+                                  If TypeOf f Is NetAdvantage.frmPregledIzvjestaja Then
+                                      shown = CType(f.Controls.OfType(Of CrystalReportViewer)().Single().ReportSource, ReportDocument)
+                                      f.Close()
+                                      Return True
+                                  End If
+                                  If TypeOf f Is NetAdvantage.frmIspisPlatnihListiPoOrgJed Then
+                                      PayrollScreen.Invoke(f, "btnIspis_Click", Nothing, EventArgs.Empty)
+                                      f.Close()
+                                      Return True
+                                  End If
+                                  Return False
+                              End Function
+            screen.ClickItem("ispisiplatne")
+            Assert.Empty(screen.Dialogs)
+            Assert.IsType(Of NetAdvantage.rptPlatnaListaBezKP)(shown)   ' no crisis tax after 2010
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SignatureListGoesToThePreview()
+        Using screen = StartedRun()
+            TickEmployees(screen, 0, 1)
+            Dim shown As ReportDocument = Nothing
+            screen.OnDialog = Function(f)
+                                  If TypeOf f Is NetAdvantage.frmIspisPlatnihListiPoOrgJed Then
+                                      PayrollScreen.Invoke(f, "btnIspis_Click", Nothing, EventArgs.Empty)
+                                      f.Close()
+                                      Return True
+                                  End If
+                                  If TypeOf f IsNot NetAdvantage.frmPregledIzvjestaja Then Return False
+                                  shown = CType(f.Controls.OfType(Of CrystalReportViewer)().Single().ReportSource, ReportDocument)
+                                  f.Close()
+                                  Return True
+                              End Function
+            screen.ClickItem("potpisnaLista")
+            Assert.Empty(screen.Dialogs)
+            Assert.IsType(Of NetAdvantage.rptPotpisnaLista)(shown)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LeavingTheRunStartsOver()
+        Using screen = StartedRun()
+            screen.OnDialog = Function(f)
+                                  f.DialogResult = DialogResult.Yes
+                                  Return True
+                              End Function
+            screen.ClickItem("izlazizobracuna")
+            Assert.False(screen.Field(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)("UltraTabControl1").Tabs(1).Enabled)
+            Assert.Equal("", CStr(screen.Field(Of Control)("ubtnZapocniObracun").Tag))
+        End Using
+    End Sub
+
+End Class
