@@ -299,7 +299,33 @@ static class Translator
             Tok[] open = [new(K.Word, "CAST"), new(K.Op, "(")], close = [new(K.Word, "AS"), new(K.Word, "REAL"), new(K.Op, ")")];
             if (leftText && t[i + 1].Kind == K.Num && re == i + 1) { t.InsertRange(i, close); t.InsertRange(ls, open); i += 5; }
             else if (rightText && t[i - 1].Kind == K.Num && ls == i - 1) { t.InsertRange(re + 1, close); t.InsertRange(i + 1, open); }
+            // and a text value or parameter compared with a number expression (int outranks nvarchar)
+            else if (!assignment && !(ls > 0 && t[ls - 1].Is("SELECT")) && Single(t, ls, i - 1) && IsNumber(t, i + 1, re, columnType))
+            {
+                t.InsertRange(i, [new Tok(K.Word, "AS"), new Tok(K.Word, "NUMERIC"), new Tok(K.Op, ")")]); t.InsertRange(ls, open); i += 5;
+            }
+            else if (Single(t, i + 1, re) && IsNumber(t, ls, i - 1, columnType))
+                { t.InsertRange(re + 1, [new Tok(K.Word, "AS"), new Tok(K.Word, "NUMERIC"), new Tok(K.Op, ")")]); t.InsertRange(i + 1, open); }
         }
+    }
+
+    static readonly HashSet<string> NumberFunctions = new(StringComparer.OrdinalIgnoreCase) { "year", "month", "day", "len", "count", "datepart" };
+    static readonly string[] Arithmetic = ["+", "-", "*", "/", "%"];
+
+    /// <summary>A lone text literal or parameter from s to e, not part of an arithmetic expression.</summary>
+    static bool Single(List<Tok> t, int s, int e) =>
+        s == e && (t[s].Kind == K.Str || t[s].Kind == K.Param && !t[s].Text.StartsWith("@@"))
+        && !(s > 0 && Arithmetic.Any(t[s - 1].IsOp)) && !(e + 1 < t.Count && Arithmetic.Any(t[e + 1].IsOp));
+
+    /// <summary>Whether the term from s to e, with the terms joined to it by arithmetic, is a number expression: a number,
+    /// a function giving an int, or arithmetic over a numeric column. (A lone numeric column converts the value by itself.)</summary>
+    static bool IsNumber(List<Tok> t, int s, int e, Func<string, SqlType> columnType)
+    {
+        var terms = new List<(int s, int e)> { (s, e) };
+        for (int a = s; a >= 2 && Arithmetic.Any(t[a - 1].IsOp) && IsOperandEnd(t[a - 2]); ) { a = LeftStart(t, a - 2); terms.Add((a, terms[^1].s - 2)); }
+        for (int b = e; b + 2 < t.Count && Arithmetic.Any(t[b + 1].IsOp); ) { int from = b + 2; b = RightEnd(t, from); terms.Add((from, b)); }
+        return terms.Any(x => x.s == x.e && t[x.s].Kind == K.Num || x.e > x.s && t[x.s].Kind == K.Word && t[x.s + 1].IsOp("(") && NumberFunctions.Contains(t[x.s].Text)
+            || terms.Count > 1 && t[x.e].IsIdent && columnType(t[x.e].Name)?.IsNumeric == true);
     }
 
     static bool IsOperandEnd(Tok x) => x.Kind is K.Str or K.Num or K.Param or K.Quoted || x.IsOp(")") || (x.Kind == K.Word && !Keywords.Contains(x.Text));

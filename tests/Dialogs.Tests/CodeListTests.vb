@@ -9,7 +9,7 @@ Public Class CodeListTests
     Private connection As String
 
     Public Sub New()
-        connection = TestSupport.TestDatabase.Create("CodeLists")
+        connection = TestSupport.TestDatabase.Create("Dialogs")
         ZalbeNex.Configuration.ConnectionString = connection
         ZalbeNex.DataAdapterFactory.Provider = New ZalbeNex.SimpleDataAdapterFactory
         VGHelper.Config.Save_Config_Parameter("ConnectionString", connection)

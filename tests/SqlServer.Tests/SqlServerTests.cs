@@ -105,6 +105,14 @@ namespace SqlServer.Tests
         }
 
         [Fact]
+        public void TextParameterComparedWithIntExpressionComparesAsNumber()
+        {
+            Run("CREATE TABLE ISPLATE (JMBG varchar(13), DATUMISPLATE datetime); INSERT INTO ISPLATE VALUES ('0105980330001', '2026-10-05')");
+            Assert.Equal(1, Scalar("SELECT COUNT(*) FROM ISPLATE WHERE MONTH(DATUMISPLATE) = @M AND JMBG = @J",
+                new SqlParameter("@M", "10"), new SqlParameter("@J", "0105980330001")));
+        }
+
+        [Fact]
         public void DuplicateKeyRaisesError2627()
         {
             var e = Assert.Throws<SqlException>(() => Run("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (1, 'Dupla')"));

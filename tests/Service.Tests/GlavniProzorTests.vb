@@ -1,0 +1,55 @@
+Imports Infragistics.Win.UltraWinDock
+Imports Infragistics.Win.UltraWinExplorerBar
+Imports NetAdvantage
+
+''' <summary>
+''' The main window: its explorer bar in the left docking area with the MDI area beside it, and the
+''' daily backup it offers at the start, made where it looks for it.
+''' </summary>
+<Collection("UI")>
+Public Class GlavniProzorTests
+
+    Private Shared Sub Baza()
+        Konfiguracija.Zapisi()
+        TestSupport.TestDatabase.Create("VGOD_SERVIS", "payroll.sql")
+        If IO.Directory.Exists("/tmp/ServiceTests") Then IO.Directory.Delete("/tmp/ServiceTests", True)
+    End Sub
+
+    <Fact>
+    Public Sub TheExplorerBarFillsTheLeftDockingAreaAndTheMdiAreaStartsBesideIt()
+        Baza()
+        Using ekran As New Ekran With {.Odgovor = DialogResult.No}, main As New frmMain
+            main.Show()
+            Dim bar = Ekran.Svi(main).OfType(Of UltraExplorerBar)().Single()
+            Dim area = Ekran.Svi(main).OfType(Of WindowDockingArea)().Single(Function(a) a.Contains(bar))
+            Dim mdi = main.Controls.OfType(Of MdiClient)().Single()
+            Assert.Equal(DockStyle.Left, area.Dock)
+            Assert.InRange(mdi.Left - area.Right, 0, 2)
+            Assert.Equal(area.ClientSize.Width, bar.Width)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheDailyBackupIsMadeWhereTheNextStartFindsIt()
+        Baza()
+        ' the backup folder, as the installation makes it
+        IO.Directory.CreateDirectory("/tmp/ServiceTests/zastita")
+        Using ekran As New Ekran, main As New frmMain
+            main.Show()
+            Assert.Equal(2, ekran.Poruke.Count)
+            Assert.EndsWith("Zaštita uspješno izvršena!", ekran.Poruke(1))
+        End Using
+        Assert.True(IO.File.Exists("/tmp/ServiceTests/zastita/VGOD_SERVIS" & frmMainVerzija() & ".bak"))
+        Using ekran As New Ekran, main As New frmMain
+            main.Show()
+            Assert.Empty(ekran.Poruke)
+        End Using
+    End Sub
+
+    Private Shared Function frmMainVerzija() As String
+        Using main As New frmMain
+            Return main.VerzijaBaze()
+        End Using
+    End Function
+
+End Class
