@@ -533,14 +533,11 @@ Partial Public Class frmObrazacIP
         ' Make sure the UTF-8 characters are preserved.
         Dim readD As New XmlTextReader(nazivdat)
         readD.Normalization = True
-        ' With no resolver, external references in the file are not fetched.
-        readD.XmlResolver = Nothing
 
         Dim reader As New XmlValidatingReader(readD)
 
         reader.Schemas.Add(schemas)
         reader.ValidationType = ValidationType.Schema
-        reader.XmlResolver = Nothing
 
         ' Reset before each run so errors from an earlier file do not carry into this report.
         success = True

@@ -35,4 +35,29 @@ Public Class ObrazacIPTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub XmlDatotekaProlaziProvjeruAIzmijenjenaNe()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmObrazacIP
+            f.Show()
+            CType(f.Controls.Find("ucboGodina", True)(0), Object).Value = "2026"
+            Application.DoEvents()
+            d.Odgovor = DialogResult.Yes
+            d.Putanja = IO.Path.Combine(IO.Path.GetTempPath(), "ReportsIPProvjera")
+            IO.Directory.CreateDirectory(d.Putanja)
+            Dijalozi.Klikni(f, "Izradi XML datoteku")
+            d.Putanja = IO.Path.Combine(d.Putanja, "IP_98765432106_01.xml")
+            d.Poruke.Clear()
+            Dijalozi.Klikni(f, "Provjeri XML datoteku")
+            Assert.EndsWith(": Validacija dokumenta: uspješna", d.Poruke.Single())
+
+            ' Without the year of payment the file fails, and its errors go to the report viewer.
+            IO.File.WriteAllText(d.Putanja, Text.RegularExpressions.Regex.Replace(IO.File.ReadAllText(d.Putanja), "<ip:IsplataUGodini>.*</ip:IsplataUGodini>", ""))
+            d.Poruke.Clear()
+            Dijalozi.Klikni(f, "Provjeri XML datoteku")
+            Assert.Contains("Validacija dokumenta: neuspješna", d.Poruke.Last())
+            Assert.IsType(Of rptIPGreske)(d.Izvjestaji.Last())
+        End Using
+    End Sub
+
 End Class
