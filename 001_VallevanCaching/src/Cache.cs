@@ -60,7 +60,7 @@ namespace Vallevan.Caching
 								// Accepting changes here makes deleted rows actually leave the
 								// cached copy before it is stored again.
 								cacheDataSet.AcceptChanges ();
-								UpdateCache (key.Key, cacheDataSet, time);
+								UpdateCache (key, cacheDataSet, time);
 							}
 						}
 					}
@@ -68,12 +68,14 @@ namespace Vallevan.Caching
 			}
 		}
 		
-		private void UpdateCache (string key, DataSet data, long time) {
+		private void UpdateCache (CacheKey key, DataSet data, long time) {
 			// Removing first replaces the entry and restarts its expiry; the refresh action fires
-			// on the removal and drops the key from the collection.
-			m_CacheManager.Remove(key);
-			m_CacheManager.Add(key, FromDataSetToCache(data), GetCacheItemPriority(data), m_CacheKeyCollection, 
+			// on the removal and drops the key from the collection, so the key is registered again,
+			// without evicting the data set's other entries.
+			m_CacheManager.Remove(key.Key);
+			m_CacheManager.Add(key.Key, FromDataSetToCache(data), GetCacheItemPriority(data), m_CacheKeyCollection, 
 				new AbsoluteTime(DateTime.Now.AddMinutes(time))); 
+			m_CacheKeyCollection.AddCacheKey(key, key.DataSetName, key.FillMethod, key.FillMethodType, key.ParameterNames, false);
 		}
 	
 		private bool MergeChanges (DataSet changedDataSet, DataSet resultDataSet)

@@ -31,7 +31,7 @@ namespace Vallevan.Caching {
 		}
 		
 		internal void AddCacheKey(CacheKey key, string dataSetName, string fillMethod, 
-			FillMethod fillMethodType, string[] parameterNames) 
+			FillMethod fillMethodType, string[] parameterNames, bool evictLowerScope = true) 
 		{
 			lock(m_DataSetKeys.SyncRoot) {
 				Hashtable currentList = (Hashtable) m_DataSetKeys[dataSetName];
@@ -46,7 +46,7 @@ namespace Vallevan.Caching {
 					// A new Fill entry evicts every other entry for the data set, and a new FillBy
 					// evicts the FillPageBy entries with the same parameter names, since the wider
 					// result now answers them.
-					RemoveLowerScopeEntries(currentList, fillMethodType, parameterNames);
+					if (evictLowerScope) RemoveLowerScopeEntries(currentList, fillMethodType, parameterNames);
 					currentList.Add(key.Key, key);
 				}
 			}

@@ -38,6 +38,17 @@ public class CacheTests
         cache.Retrieve(merged, "Fill", FillMethod.Fill, new string[0], new object[0]);
         Assert.Equal(2, merged.Tables[0].Rows.Count);
         Assert.Equal("Prva d.d.", merged.Tables[0].Rows.Find(1)["NAZIVBANKE1"]);
+
+        ds.AcceptChanges();
+        ds.Tables[0].Rows.Find(2).Delete();
+        cache.Update(ds, 10);
+        ds.AcceptChanges();
+        var again = NewDataSet();
+        cache.Retrieve(again, "Fill", FillMethod.Fill, new string[0], new object[0]);
+        Assert.Single(again.Tables[0].Rows);
+
+        cache.Invalidate(ds);
+        Assert.False(cache.Retrieve(NewDataSet(), "Fill", FillMethod.Fill, new string[0], new object[0]));
     }
 
     [Fact]
