@@ -922,3 +922,14 @@ INSERT INTO VRSTAOBUSTAVE (VRSTAOBUSTAVE, NAZIVVRSTAOBUSTAVE) VALUES (1, N'Fiksn
 GO
 INSERT INTO VRSTAOBUSTAVE (VRSTAOBUSTAVE, NAZIVVRSTAOBUSTAVE) VALUES (2, N'Kreditne')
 GO
+-- The company record: "Podaci o korisniku" edits the first row and can't add one; the run recap and
+-- the report headers read it. Empty, filled in through that screen.
+INSERT INTO KORISNIK (IDKORISNIK, EMAIL, JMBGKORISNIK, KONTAKTFAX, KONTAKTOSOBA, KONTAKTTELEFON, KORISNIK1ADRESA, KORISNIK1MJESTO, KORISNIK1NAZIV, KORISNIK1VBDI, KORISNIK1ZIRO, KORISNIK2ADRESA, KORISNIK2MJESTO, KORISNIK2NAZIV, KORISNIK2VBDI, KORISNIK2ZIRO, MBKORISNIK, MBKORISNIKJEDINICA, NADLEZNAPU, OIBKORISNIK, STAZUKOEFICIJENTU, ZIRO)
+VALUES (1, N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', 0, N'')
+GO
+-- Crisis tax bands (frmKrizniPorez edits them, the run screen picks the highest band the net pay
+-- exceeds, valid on the payout month): 2 % above 3,000 and 4 % above 6,000, while the tax was in force.
+INSERT INTO KrizniPorez (KrizniPorezID, KrizniPorezStopa, KrizniPorezIznos, KrizniPorezNaRazliku, VrijediOd, VrijediDo) VALUES (1, 2, 3000, 0, '20090801', '20100630')
+GO
+INSERT INTO KrizniPorez (KrizniPorezID, KrizniPorezStopa, KrizniPorezIznos, KrizniPorezNaRazliku, VrijediOd, VrijediDo) VALUES (2, 4, 6000, 0, '20090801', '20101031')
+GO

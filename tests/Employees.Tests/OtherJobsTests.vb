@@ -45,7 +45,6 @@ Public Class OtherJobsTests
 
     <Fact>
     Public Sub CrisisTaxPaymentDetailsAreSaved()
-        Execute(connection, "INSERT INTO KrizniPorez (KrizniPorezID, KrizniPorezIznos, KrizniPorezNaRazliku, KrizniPorezStopa) VALUES (1, 6000, 0, 2)")
         Using form As New frmKrizniPorez, timer As New Timer With {.Interval = 100}
             AddHandler timer.Tick, Sub()
                                        timer.Stop()
@@ -62,7 +61,7 @@ Public Class OtherJobsTests
 
     <Fact>
     Public Sub CompanyRecordOpensFromTheMenuAndIsSaved()
-        Execute(connection, "INSERT INTO KORISNIK (IDKORISNIK, EMAIL, KONTAKTFAX, KONTAKTOSOBA, KONTAKTTELEFON, KORISNIK1ADRESA, KORISNIK1MJESTO, KORISNIK1NAZIV, " &
+        Execute(connection, "DELETE FROM KORISNIK", "INSERT INTO KORISNIK (IDKORISNIK, EMAIL, KONTAKTFAX, KONTAKTOSOBA, KONTAKTTELEFON, KORISNIK1ADRESA, KORISNIK1MJESTO, KORISNIK1NAZIV, " &
                 "KORISNIK1VBDI, KORISNIK1ZIRO, KORISNIK2ADRESA, KORISNIK2MJESTO, KORISNIK2NAZIV, KORISNIK2VBDI, KORISNIK2ZIRO, NADLEZNAPU, STAZUKOEFICIJENTU, OIBKORISNIK, MBKORISNIK) " &
                 "VALUES (1, 'ured@firma.hr', '040 311 112', 'Ana', '040 311 111', 'Glavna 1', 'Čakovec', 'Firma d.o.o.', '2340009', '1100000001', 'Trg 2', 'Čakovec', 'Riznica', '1001005', '1863000160', 'Čakovec', 0, '12345678903', '01234567')")
         Dim shown As String = Nothing
@@ -80,6 +79,34 @@ Public Class OtherJobsTests
         End Using
         Assert.Equal("Firma d.o.o.", shown)
         Assert.Equal("Nova firma d.o.o.", Scalar(connection, "SELECT KORISNIK1NAZIV FROM KORISNIK WHERE IDKORISNIK = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub AFreshCatalogHasTheCompanyRecordAndBothCrisisTaxBands()
+        Dim company As String = Nothing
+        Using main As New frmMain
+            Dim menu = CType(GetType(frmMain).GetProperty("ultraToolbarsManager1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(main),
+                             Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+            WhileDialogIsOpen(Sub(d As KORISNIKForm)
+                                  company = Editor(d, "textIDKORISNIK").Text
+                                  d.Close()
+                              End Sub, Sub() menu.GetType().GetMethod("OnToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                                  Invoke(menu, {New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(menu.Tools("KorisnikAplikacije"))}))
+        End Using
+        Dim bands As New List(Of String)
+        Using form As New frmKrizniPorez, timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       timer.Stop()
+                                       For Each row In CType(Editor(form, "UltraGrid2"), Infragistics.Win.UltraWinGrid.UltraGrid).Rows
+                                           bands.Add(row.Cells("KrizniPorezStopa").Value & " % > " & row.Cells("KrizniPorezIznos").Value)
+                                       Next
+                                       form.Close()
+                                   End Sub
+            timer.Start()
+            form.ShowDialog()
+        End Using
+        Assert.Equal("1", company)
+        Assert.Equal({"2 % > 3000", "4 % > 6000"}, bands)
     End Sub
 
 

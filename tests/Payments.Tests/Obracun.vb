@@ -55,7 +55,7 @@ Friend Module Obracun
 
         Using cn As New SqlConnection(cs)
             cn.Open()
-            Dim k As New SqlCommand("INSERT INTO KORISNIK (IDKORISNIK, EMAIL, KONTAKTFAX, KONTAKTOSOBA, KONTAKTTELEFON, KORISNIK1ADRESA, KORISNIK1MJESTO, " &
+            Dim k As New SqlCommand("DELETE FROM KORISNIK; INSERT INTO KORISNIK (IDKORISNIK, EMAIL, KONTAKTFAX, KONTAKTOSOBA, KONTAKTTELEFON, KORISNIK1ADRESA, KORISNIK1MJESTO, " &
                 "KORISNIK1NAZIV, KORISNIK1VBDI, KORISNIK1ZIRO, KORISNIK2ADRESA, KORISNIK2MJESTO, KORISNIK2NAZIV, KORISNIK2VBDI, KORISNIK2ZIRO, MBKORISNIK, " &
                 "MBKORISNIKJEDINICA, NADLEZNAPU, OIBKORISNIK, RKP, STAZUKOEFICIJENTU) VALUES (1, @e, '', @o, '', @a, @m, @n, @v, @z, '', '', '', '', '', " &
                 "@mb, @mbj, @m, @oib, 12345, 0)", cn)
@@ -66,7 +66,7 @@ Friend Module Obracun
                 k.Parameters.AddWithValue(CStr(p(0)), p(1))
             Next
             k.ExecuteNonQuery()
-            Dim kp As New SqlCommand("INSERT INTO KrizniPorez (KrizniPorezID, KrizniPorezIznos, KrizniPorezModelOdobrenja, KrizniPorezModelZaduzenja, " &
+            Dim kp As New SqlCommand("DELETE FROM KrizniPorez; INSERT INTO KrizniPorez (KrizniPorezID, KrizniPorezIznos, KrizniPorezModelOdobrenja, KrizniPorezModelZaduzenja, " &
                 "KrizniPorezNaRazliku, KrizniPorezOpisPlacanja, KrizniPorezPozivOdobrenja, KrizniPorezPozivZaduzenja, KrizniPorezPrimatelj1, " &
                 "KrizniPorezPrimatelj2, KrizniPorezPrimateljRacun, KrizniPorezPrimateljVBDI, KrizniPorezSifraOpisaPlacanja, KrizniPorezStopa) " &
                 "VALUES (1, 3000, 68, 68, 0, @opis, @poziv, '', @pri1, @pri2, '1863000160', '1001005', 20, 2)", cn)
