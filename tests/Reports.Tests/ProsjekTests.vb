@@ -21,4 +21,19 @@ Public Class ProsjekTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ProsjekPlaceObuhvacaCijeliZadnjiMjesec()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmProsjekPlace(1)
+            f.Show()
+            ' One month before 15.1.2027 is December, whose run is paid on 10.12.2026.
+            CType(f.Controls.Find("tekucidatum", True)(0), Object).Value = #1/15/2027#
+            CType(f.Controls.Find("prosjekza", True)(0), Object).Value = 1
+            f.Ispis()
+            Assert.Empty(d.Poruke)
+            Dim r = Assert.IsType(Of rptProsjekPlace)(d.Izvjestaji.Single())
+            Assert.Equal({#12/10/2026#}, r.Database.Tables("PROSJEKPLACE").DataSource.Rows.Cast(Of DataRow)().Select(Function(x) CDate(x("DATUM"))))
+        End Using
+    End Sub
+
 End Class
