@@ -224,8 +224,8 @@ Partial Public Class cfrmRADNIKWorkWith
     End Sub
 
     ''' <summary>
-    ''' Opens the card for the current employee and current obustava. It does nothing when either
-    ''' list is empty.
+    ''' Opens the deduction card of the current employee alone. It does nothing when either list
+    ''' is empty.
     ''' </summary>
     Private Sub KarticaObustava()
         Dim mgr As CurrencyManager = CType(BindingContext(userControlDataGridRADNIK.DataGrid.DataSource), CurrencyManager)
@@ -234,8 +234,7 @@ Partial Public Class cfrmRADNIKWorkWith
             Dim mgr2 As CurrencyManager
             mgr2 = CType(BindingContext(dvObustave), CurrencyManager)
             If mgr2.Count > 0 Then
-                Dim drv2 As DataRowView = CType(mgr2.Current, DataRowView)
-                Dim frm As New frmKarticeObustava(CInt(drv("idradnik")), CInt(drv2("ZADOBUSTAVAIDOBUSTAVA")))
+                Dim frm As New frmKarticeObustava(CInt(drv("idradnik")))
                 frm.ShowDialog()
             End If
 

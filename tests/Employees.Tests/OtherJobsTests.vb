@@ -82,5 +82,22 @@ Public Class OtherJobsTests
         Assert.Equal("Nova firma d.o.o.", Scalar(connection, "SELECT KORISNIK1NAZIV FROM KORISNIK WHERE IDKORISNIK = 1"))
     End Sub
 
+    <Fact>
+    Public Sub DeductionCardIsTheCurrentEmployeesAlone()
+        AddEmployee(connection, 7)
+        Execute(connection, "INSERT INTO RADNIK2 (IDRADNIK, ZADOBUSTAVAIDOBUSTAVA, DATUMUGOVORA, OPISPLACANJAUNIQUE, SIFRAOPISAPLACANJAUNIQUE, ZADBROJRATAOBUSTAVE, ZADISPLACENOKASA, " &
+                "ZADIZNOSOBUSTAVE, ZADIZNOSUVALUTI, ZADPOSTOTAKOBUSTAVE, ZADSALDOKASA, ZADUKUPNIZNOSKREDITA, ZADVECOTPLACENOBROJRATA, ZADVECOTPLACENOUKUPNIIZNOS) " &
+                "VALUES (7, 1, '2026-01-15', 'Kredit', '00', 12, 0, 50, 0, 0, 0, 600, 0, 0)")
+        Dim range As Integer() = Nothing
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            WhileDialogIsOpen(Sub(d As frmKarticeObustava)
+                                  range = {CInt(CType(Editor(d, "ucboOdRadnika"), Object).Value), CInt(CType(Editor(d, "ucboDoRadnika"), Object).Value)}
+                                  d.Close()
+                              End Sub, Sub() Task(screen, "KOB"))
+        End Using
+        Assert.Equal({7, 7}, range)
+    End Sub
 
 End Class
