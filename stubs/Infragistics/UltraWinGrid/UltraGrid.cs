@@ -522,6 +522,8 @@ namespace Infragistics.Win.UltraWinGrid
 
         protected override void OnMouseDown(MouseEventArgs e)
         {
+            // A click takes the focus, as the grid does; on Mono the window keeps none after a modal dialog closed.
+            Focus();
             selecting++;
             try { base.OnMouseDown(e); } finally { selecting--; }
         }
