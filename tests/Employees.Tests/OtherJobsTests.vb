@@ -109,5 +109,22 @@ Public Class OtherJobsTests
         Assert.Equal({"2 % > 3000", "4 % > 6000"}, bands)
     End Sub
 
+    <Fact>
+    Public Sub DeductionCardIsTheCurrentEmployeesAlone()
+        AddEmployee(connection, 7)
+        Execute(connection, "INSERT INTO RADNIK2 (IDRADNIK, ZADOBUSTAVAIDOBUSTAVA, DATUMUGOVORA, OPISPLACANJAUNIQUE, SIFRAOPISAPLACANJAUNIQUE, ZADBROJRATAOBUSTAVE, ZADISPLACENOKASA, " &
+                "ZADIZNOSOBUSTAVE, ZADIZNOSUVALUTI, ZADPOSTOTAKOBUSTAVE, ZADSALDOKASA, ZADUKUPNIZNOSKREDITA, ZADVECOTPLACENOBROJRATA, ZADVECOTPLACENOUKUPNIIZNOS) " &
+                "VALUES (7, 1, '2026-01-15', 'Kredit', '00', 12, 0, 50, 0, 0, 0, 600, 0, 0)")
+        Dim range As Integer() = Nothing
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            WhileDialogIsOpen(Sub(d As frmKarticeObustava)
+                                  range = {CInt(CType(Editor(d, "ucboOdRadnika"), Object).Value), CInt(CType(Editor(d, "ucboDoRadnika"), Object).Value)}
+                                  d.Close()
+                              End Sub, Sub() Task(screen, "KOB"))
+        End Using
+        Assert.Equal({7, 7}, range)
+    End Sub
 
 End Class
