@@ -49,7 +49,6 @@ Public Class SplashForm
 	' The call to Application.Run() should not return until we are ready to get rid of the
 	' Splash Screen and get on with showing the app main form
 	Private Sub ThreadMain()
-		tmr.Enabled = True
 		System.Windows.Forms.Application.Run(Me)
 	End Sub
 	' public entry point called by app code when app main form is ready to paint
@@ -137,6 +136,9 @@ Public Class SplashForm
 		Dim fileName As String
 		Dim putanja As String
 
+		' Started here, where this thread has its message queue: started before Application.Run,
+		' Mono keeps the timer aside and later hands it to the main thread, whose loop then spins.
+		tmr.Enabled = True
 
 		' Dir returns "" when osql.exe is absent. The file is then taken from the parent of the
 		' current directory, e.g. "..\novosti.txt" instead of "novosti.txt".

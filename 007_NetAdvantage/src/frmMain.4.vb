@@ -100,8 +100,10 @@ Partial Public Class frmMain
             mdiChildForm.Close()
         Next
         Application.DoEvents()
+        ' Mono's Application.Exit raises Closing again on this form; unhooked, it runs once. No
+        ' DoEvents after it: that would take the quit message that Exit posts to the message loop.
+        RemoveHandler Me.Closing, AddressOf frmMain_Closing
         Application.Exit()
-        Application.DoEvents()
     End Sub
 
     Private Sub UltraTree2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles UltraTree2.MouseDown
