@@ -271,8 +271,8 @@ Public Class GKSTAVKADataGrid
 
     Private Sub FillDataThread(ByVal state As Object)
 
-        ' This runs on a pool thread, so the principal passed by the caller is set before any
-        ' data access.
+        ' This runs on the thread that calls Fill; the principal passed by the caller is set
+        ' before any data access.
         System.Threading.Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
 
         Try

@@ -272,11 +272,11 @@ Public Overridable Sub Fill()
 End Sub
 
 ''' <summary>
-''' Loads on a pool thread with the current FillMethod and FillByPage, always starting from row
-''' 0.
+''' Loads on the thread that calls Fill, with the current FillMethod and FillByPage, always
+''' starting from row 0.
 ''' </summary>
 Private Sub FillDataThread(ByVal state As Object)
-    ' The worker takes the principal passed by the thread that queued it, so data access runs
+    ' The principal passed by the calling thread is installed, so data access runs
     ' under the same identity.
     Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
     Try
@@ -306,7 +306,7 @@ Private Sub FillDataThread(ByVal state As Object)
         'Resume the databinding
         Dim mi As New MethodInvoker(AddressOf ResumeBindingPostThread)
         ' ResumeBindingPostThread changes the cursor, text and binding, so it is marshalled to
-        ' the UI thread when this runs on a pool thread.
+        ' the UI thread when this runs on another thread.
         If Me.InvokeRequired Then
             Me.Invoke(mi)
         Else

@@ -289,10 +289,10 @@ Public Overridable Sub Fill()
 End Sub
 
 ''' <summary>
-''' Loads on a pool thread using FillMethod and FillByPage, always starting at row 0.
+''' Loads on the thread that calls Fill, using FillMethod and FillByPage, always starting at row 0.
 ''' </summary>
 Private Sub FillDataThread(ByVal state As Object)
-    ' The principal queued with the work item becomes the worker's principal, so the adapter
+    ' The principal passed by Fill is installed on this thread, so the adapter
     ' runs under the caller's identity.
     Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
     Try
@@ -322,7 +322,7 @@ Private Sub FillDataThread(ByVal state As Object)
         'Resume the databinding
         Dim mi As New MethodInvoker(AddressOf ResumeBindingPostThread)
         ' Cursor, caption and binding belong to the UI thread, so the call is marshalled there
-        ' from a pool thread.
+        ' from another thread.
         If Me.InvokeRequired Then
             Me.Invoke(mi)
         Else

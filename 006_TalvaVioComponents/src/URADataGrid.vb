@@ -195,7 +195,7 @@ Public Class URADataGrid
   End Sub
 
   ''' <summary>
-  ''' The queuing thread's principal comes in as state and is set here so the data adapter runs
+  ''' The calling thread's principal comes in as state and is set here so the data adapter runs
   ''' under the same identity.
   ''' </summary>
   Private Sub FillDataThread(ByVal state As Object)

@@ -145,8 +145,8 @@ Public Class BRACNOSTANJEDataGrid
         FillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
     '
-    ' Async Method FillDataThread
-    ' This procedure is called in a separate thread to fill the data set
+    ' Method FillDataThread
+    ' Fill calls this procedure on its own thread to fill the data set
     '
     Private Sub FillDataThread(ByVal state As Object)
         'Current principal credential

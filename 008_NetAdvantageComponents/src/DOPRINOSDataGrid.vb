@@ -172,7 +172,7 @@ Public Class DOPRINOSDataGrid
 
 
     Private Sub FillDataThread(ByVal state As Object)
-        ' The pool thread takes the caller's principal, passed as state, so data access runs under
+        ' This thread takes the caller's principal, passed as state, so data access runs under
         ' the same identity.
         Thread.CurrentPrincipal = state
         Try

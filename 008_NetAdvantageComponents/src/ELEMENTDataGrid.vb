@@ -165,7 +165,7 @@ Public Class ELEMENTDataGrid
   
 
     Private Sub FillDataThread(ByVal state As Object)
-        ' Carries the caller's principal onto the pool thread.
+        ' Installs the caller's principal, passed as state, on the calling thread.
         Thread.CurrentPrincipal = state
         Try
             If Me.FillByPage Then

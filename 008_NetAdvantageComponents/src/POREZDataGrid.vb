@@ -216,7 +216,7 @@ Public Class POREZDataGrid
        
 	''' <exclude/>
 	''' <summary>
-	''' 	Uses a ThreadPool thread to fill the data in the grid
+	''' 	Fills the data in the grid on the thread that calls Fill
 	''' </summary>
 	''' <param name="state"></param>
 	Private Sub FillDataThread(ByVal state As Object)

@@ -169,7 +169,7 @@ Public Class RSVRSTEOBRACUNADataGrid
 
     End Sub
     Private Sub FillDataThread(ByVal state As Object)
-        ' The pool thread adopts the caller's principal, passed as queue state, so the adapter
+        ' This thread adopts the caller's principal, passed as state, so the adapter
         ' runs under the same identity.
         Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
         Try

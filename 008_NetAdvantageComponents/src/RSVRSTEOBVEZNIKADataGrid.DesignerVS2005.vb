@@ -167,7 +167,7 @@ Public Class RSVRSTEOBVEZNIKADataGrid
 
     End Sub
     Private Sub FillDataThread(ByVal state As Object)
-        ' The worker adopts the caller's principal, passed as queue state, so the adapter sees
+        ' This thread adopts the caller's principal, passed as state, so the adapter sees
         ' the same identity.
         Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
         Try

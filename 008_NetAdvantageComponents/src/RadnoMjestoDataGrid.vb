@@ -151,7 +151,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
 
 
             ' Binding and layout are resumed on the UI thread, so the call goes through Invoke
-            ' when running on a pool thread.
+            ' when running on another thread.
             Dim mi1 As MethodInvoker = AddressOf Me.ResumeBindingPostThread
             If Me.InvokeRequired Then
                 Me.Invoke(mi1)

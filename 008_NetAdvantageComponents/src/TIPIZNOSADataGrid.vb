@@ -138,7 +138,7 @@ Public Class TIPIZNOSADataGrid
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)
-        ' The worker runs under the principal captured on the UI thread when the work was queued.
+        ' Runs under the principal that Fill captured on its own thread and passed as state.
         Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
 
         Try
@@ -161,8 +161,8 @@ Public Class TIPIZNOSADataGrid
 
                 End If
             End If
-            ' ResumeBindingPostThread touches the control, so from a worker it is marshalled to
-            ' the UI thread, and Invoke waits for it.
+            ' ResumeBindingPostThread touches the control, so from another thread it is marshalled
+            ' to the UI thread, and Invoke waits for it.
             If Me.InvokeRequired Then
                 Me.Invoke(New MethodInvoker(AddressOf ResumeBindingPostThread))
             Else

@@ -180,7 +180,7 @@ Public Class VRSTAELEMENTDataGrid
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)
-        ' Installs the principal of the queuing thread on this pool thread, so data-layer calls
+        ' Installs the principal passed by Fill on the calling thread, so data-layer calls
         ' run under the same identity.
         Thread.CurrentPrincipal = CType(state, IPrincipal)
 

@@ -182,7 +182,7 @@ Public Class VRSTAOBUSTAVEDataGrid
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)
-        ' Runs on a pool thread. The principal passed in by the queuing thread is installed so
+        ' Runs on the thread that calls Fill. The principal passed in by Fill is installed so
         ' data-layer calls use the same identity.
         Thread.CurrentPrincipal = CType(state, IPrincipal)
 

@@ -152,7 +152,7 @@ Public Class OPCINADataGrid
 
     Private Sub FillDataThread(ByVal state As Object)
 
-        ' The thread-pool worker takes the principal passed as state so data access runs under
+        ' This thread takes the principal passed as state so data access runs under
         ' the caller's identity.
         System.Threading.Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
 
