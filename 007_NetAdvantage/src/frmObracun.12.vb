@@ -266,11 +266,16 @@ Partial Public Class frmObracun
         End If
         ' Commits any pending bound edit so that Update sees it.
         Me.BindingContext(ObracunDataSet1.OBRACUN1).EndCurrentEdit()
+        ' Mono raises PositionChanged on the reset that AcceptChanges fires inside Update; the
+        ' recalculation it would start writes while the save's transaction is open.
+        Dim bDisablePosChange As Boolean = m_bDisablePosCHange
+        m_bDisablePosCHange = True
         Try
             daObracun.Update(ObracunDataSet1)
         Catch ex As Exception
 
         End Try
+        m_bDisablePosCHange = bDisablePosChange
     End Sub
 
     ' PREGLED OBRACUNA
