@@ -288,6 +288,7 @@ Partial Class frmObracun
         Me.SqlCommand3 = New System.Data.SqlClient.SqlCommand()
         Me.SqlCommand4 = New System.Data.SqlClient.SqlCommand()
         Me.dsKrizniPorez = New KrizniPorezDS()
+        Me.Prethodneisplate1 = New PRETHODNEISPLATE()
         Me.UltraButton1 = New Infragistics.Win.Misc.UltraButton()
         Me.UltraExplorerBarContainerControl1.SuspendLayout()
         CType(Me.UltraGrid3, System.ComponentModel.ISupportInitialize).BeginInit()

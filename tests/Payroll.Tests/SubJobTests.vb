@@ -149,4 +149,47 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TickingDeductionsAndReliefsComputesThemIntoTheRun()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollDeductRelief")
+        Using cn As New SqlConnection(connection)
+            cn.Open()
+            For Each statement In {
+                "INSERT INTO OBUSTAVA (IDOBUSTAVA, NAZIVOBUSTAVA, VRSTAOBUSTAVE, VBDIOBUSTAVA, ZRNOBUSTAVA, PRIMATELJOBUSTAVA1, PRIMATELJOBUSTAVA2, PRIMATELJOBUSTAVA3) VALUES (1, 'Sindikat', 1, '2402006', '1234567891', 'Sindikat', '', '')",
+                "INSERT INTO RADNIK2 (IDRADNIK, ZADOBUSTAVAIDOBUSTAVA, DATUMUGOVORA, OPISPLACANJAUNIQUE, SIFRAOPISAPLACANJAUNIQUE, MOOBUSTAVAUNIQUE, POOBUSTAVAUNIQUE, MZOBUSTAVAUNIQUE, PZOBUSTAVAUNIQUE, ZADBROJRATAOBUSTAVE, ZADISPLACENOKASA, ZADIZNOSOBUSTAVE, ZADIZNOSUVALUTI, ZADPOSTOTAKOBUSTAVE, ZADSALDOKASA, ZADUKUPNIZNOSKREDITA, ZADVECOTPLACENOBROJRATA, ZADVECOTPLACENOUKUPNIIZNOS) VALUES (1, 1, '2020-01-01', 'Članarina', '99', '', '', '', '', 0, 0, 100, 0, 0, 0, 0, 0, 0)",
+                "INSERT INTO GRUPEOLAKSICA (IDGRUPEOLAKSICA, NAZIVGRUPEOLAKSICA, MAXIMALNIIZNOSGRUPE) VALUES (1, 'Dobrovoljno', 1000)",
+                "INSERT INTO TIPOLAKSICE (IDTIPOLAKSICE, NAZIVTIPOLAKSICE) VALUES (1, 'Dobrovoljno mirovinsko')",
+                "INSERT INTO OLAKSICE (IDOLAKSICE, IDGRUPEOLAKSICA, IDTIPOLAKSICE, NAZIVOLAKSICE, IZNOSOLAKSICE, MOOLAKSICA, POOLAKSICA, MZOLAKSICA, PZOLAKSICA, VBDIOLAKSICA, RZRNOLAKSICA, PRIMATELJOLAKSICA1, PRIMATELJOLAKSICA2, PRIMATELJOLAKSICA3, SIFRAOPISAPLACANJAOLAKSICA, OPISPLACANJAOLAKSICA) VALUES (1, 1, 1, 'Mirovinski fond', 50, '', '', '', '', '2402006', '1234567892', 'Fond', '', '', '99', 'Uplata')",
+                "INSERT INTO RADNIK4 (IDRADNIK, ZADOLAKSICEIDOLAKSICE) VALUES (2, 1)"}
+                Call New SqlCommand(statement, cn).ExecuteNonQuery()
+            Next
+        End Using
+        Using screen As New PayrollScreen(connection)
+            screen.StartRun()
+            screen.ClickItem("obracunajobustave")
+            screen.ClickItem("obracunajolaksice")
+            Assert.Empty(screen.Dialogs)
+            Assert.Equal(100D, CDec(Scalar(screen, "SELECT OBRACUNATAOBUSTAVA FROM OBRACUN5 WHERE IDRADNIK = 1")))
+            Assert.Equal(50D, CDec(Scalar(screen, "SELECT OBRACUNATAOLAKSICA FROM OBRACUN6 WHERE IDRADNIK = 2")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SeverancePayOfTheTickedEmployeeGoesToThePreview()
+        Using screen = StartedRun()
+            TickEmployees(screen, 0)
+            Dim shown As ReportDocument = Nothing
+            screen.OnDialog = Function(f)
+                                  If TypeOf f IsNot NetAdvantage.frmPregledIzvjestaja Then Return False
+                                  shown = CType(f.Controls.OfType(Of CrystalReportViewer)().Single().ReportSource, ReportDocument)
+                                  f.Close()
+                                  Return True
+                              End Function
+            screen.ClickItem("otpremnina")
+            Assert.IsType(Of NetAdvantage.rptOtpremnina)(shown)
+            Assert.EndsWith("({OBRACUN1.IDRADNIK} = 1)", shown.RecordSelectionFormula)
+            Assert.NotNull(shown.OpenSubreport("rptOstaleIsplate.rpt").Database.Tables("PRETHODNEISPLATE").DataSource)
+        End Using
+    End Sub
+
 End Class
