@@ -42,6 +42,47 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
+    Public Sub TaxGivenInTheGroupsAddRowIsSaved()
+        Sql("INSERT INTO POREZ (IDPOREZ, NAZIVPOREZ) VALUES (@p0, @p1)", 5, "Porez na dohodak")
+        Using screen As New NetAdvantage.SKUPPOREZAIDOPRINOSAWorkWith
+            screen.Show()
+            Application.DoEvents()
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.SKUPPOREZAIDOPRINOSAForm)
+                                                  BankDialogTests.Editor(d, "textNAZIVSKUPPOREZAIDOPRINOSA").Text = "Grupa B"
+                                                  ' The user clicks into the taxes' add row, which then takes the tax.
+                                                  Dim grid = CType(BankDialogTests.Editor(d, "grdLevelSKUPPOREZAIDOPRINOSA1"), UltraGrid)
+                                                  Dim cell = grid.GetCellDisplayRectangle(grid.Columns("NAZIVPOREZ").Index, grid.NewRowIndex, True)
+                                                  Dim point = grid.PointToScreen(New Drawing.Point(cell.X + 5, cell.Y + 5))
+                                                  Message(grid, point, &H201, 1) ' WM_LBUTTONDOWN
+                                                  Message(grid, point, &H202, 0) ' WM_LBUTTONUP
+                                                  grid.ActiveRow.Cells("IDPOREZ").Value = 5
+                                                  d.Confirm(True)
+                                              End Sub, Sub() BankDialogTests.Task(screen, "INS"))
+        End Using
+        Assert.Equal(5, CInt(Scalar("SELECT IDPOREZ FROM SKUPPOREZAIDOPRINOSA1 WHERE IDSKUPPOREZAIDOPRINOSA = 1")))
+    End Sub
+
+    <Fact>
+    Public Sub GroupWithATaxOpensShowingIt()
+        Sql("INSERT INTO POREZ (IDPOREZ, NAZIVPOREZ, VRIJEDIOD, VRIJEDIDO) VALUES (@p0, @p1, @p2, @p3)", 5, "Porez na dohodak", #1/1/2000#, #12/31/2099#)
+        Sql("INSERT INTO SKUPPOREZAIDOPRINOSA (IDSKUPPOREZAIDOPRINOSA, NAZIVSKUPPOREZAIDOPRINOSA) VALUES (@p0, @p1)", 1, "Grupa A")
+        Sql("INSERT INTO SKUPPOREZAIDOPRINOSA1 (IDSKUPPOREZAIDOPRINOSA, IDPOREZ) VALUES (@p0, @p1)", 1, 5)
+        Using screen As New NetAdvantage.SKUPPOREZAIDOPRINOSAWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
+            grid.ActiveRow = grid.GetRow(ChildRow.First)
+            ' The dialog binds its grids while it loads, before its form is ready for cell events.
+            Dim shown As String = Nothing
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.SKUPPOREZAIDOPRINOSAForm)
+                                                  shown = CType(BankDialogTests.Editor(d, "grdLevelSKUPPOREZAIDOPRINOSA1"), UltraGrid).Rows(0).Cells("NAZIVPOREZ").Text
+                                                  d.Close()
+                                              End Sub, Sub() BankDialogTests.Task(screen, "UPD"))
+            Assert.Equal("Porez na dohodak", shown)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ClickOnTheSidePanelTaskOpensTheDialog()
         Using screen As New NetAdvantage.BANKEWorkWith
             screen.Show()

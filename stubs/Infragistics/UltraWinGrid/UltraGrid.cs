@@ -159,8 +159,8 @@ namespace Infragistics.Win.UltraWinGrid
 
         public UltraGridRow GetRow(ChildRow child)
         {
-            if (base.Rows.Count == 0) return null;
-            return Wrap(base.Rows[child == ChildRow.First ? 0 : base.Rows.Count - 1]);
+            if (rows.Count == 0) return null;
+            return Wrap(base.Rows[child == ChildRow.First ? 0 : rows.Count - 1]);
         }
 
         public void BeginUpdate() { updateDepth++; }
@@ -189,7 +189,17 @@ namespace Infragistics.Win.UltraWinGrid
         public new object DataSource { get { return dataSource; } set { dataSource = value; Bind(); } }
         public new string DataMember { get { return dataMember; } set { dataMember = value ?? ""; Bind(); } }
 
+        // The grid raises AfterCellActivate for cells the user or the code activates, not for the
+        // current cell that the WinForms grid sets while its data source is being set.
+        private int binding;
+
         private void Bind()
+        {
+            binding++;
+            try { BindList(); } finally { binding--; }
+        }
+
+        private void BindList()
         {
             if (parentList != null) { parentList.PositionChanged -= ParentMoved; parentList.ItemChanged -= ParentMoved; parentList = null; }
             int dot = dataMember.LastIndexOf('.');
@@ -199,6 +209,8 @@ namespace Infragistics.Win.UltraWinGrid
                 followsRelation = false;
                 base.DataMember = dataMember;
                 base.DataSource = dataSource;
+                // The WinForms grid on Mono drops its DataMember when a new source is set after its window exists.
+                base.DataMember = dataMember;
                 return;
             }
             if (BindingContext == null) return;
@@ -403,6 +415,8 @@ namespace Infragistics.Win.UltraWinGrid
             if (o.AllowUpdate == DefaultableBoolean.False) ReadOnly = true;
             if (o.AllowDelete == DefaultableBoolean.False) AllowUserToDeleteRows = false;
             if (o.RowSelectors == DefaultableBoolean.False) RowHeadersVisible = false;
+            // An add row (the WinForms grid's new row, at the bottom) where the layout allows adding and cells can be edited.
+            AllowUserToAddRows = o.AllowAddNew != AllowAddNew.Default && o.AllowAddNew != AllowAddNew.No && !ReadOnly;
         }
 
         protected override void OnDataSourceChanged(EventArgs e) { layoutInitialized = false; base.OnDataSourceChanged(e); }
@@ -503,10 +517,50 @@ namespace Infragistics.Win.UltraWinGrid
             }
         }
 
+        // The add row: entering it adds one item to the bound list (the WinForms grid on Mono adds two). Leaving the
+        // row keeps the item when it was given values and drops it otherwise; leaving the grid keeps a changed one.
+        protected override void OnUserAddedRow(DataGridViewRowEventArgs e)
+        {
+            if (!ending && BindingContext != null && base.DataSource != null) ((CurrencyManager)BindingContext[base.DataSource, base.DataMember]).AddNew();
+        }
+
+        protected override void OnRowLeave(DataGridViewCellEventArgs e)
+        {
+            EndAddRow(e.RowIndex, true);
+            base.OnRowLeave(e);
+        }
+
+        protected override void OnLeave(EventArgs e)
+        {
+            if (CurrentCell != null && NewRowIndex >= 0 && EndEdit()) EndAddRow(CurrentCell.RowIndex, false);
+            if (CurrentCell != null && CurrentCell.RowIndex == NewRowIndex) MoveTo(rows.Count - 1, CurrentCell.ColumnIndex);
+            base.OnLeave(e);
+        }
+
+        // A list item is kept by adding its values to the table anew: committing the new item itself makes the
+        // list report it added a second time, and the WinForms grid on Mono then shows it twice.
+        private bool ending;
+
+        private void EndAddRow(int index, bool dropUnchanged)
+        {
+            var item = NewRowIndex >= 0 && index >= 0 && index < base.Rows.Count ? base.Rows[index].DataBoundItem as System.Data.DataRowView : null;
+            if (item == null || !item.IsNew) return;
+            bool changed = false;
+            foreach (System.Data.DataColumn c in item.Row.Table.Columns) changed |= !Equals(item.Row[c], c.DefaultValue);
+            if (!changed && !dropUnchanged) return;
+            ending = true;
+            try
+            {
+                if (changed) item.Row.Table.Rows.Add(item.Row.ItemArray);
+                item.CancelEdit();
+            }
+            finally { ending = false; }
+        }
+
         protected override void OnCurrentCellChanged(EventArgs e)
         {
             base.OnCurrentCellChanged(e);
-            if (CurrentCell != null && AfterCellActivate != null) AfterCellActivate(this, EventArgs.Empty);
+            if (CurrentCell != null && binding == 0 && AfterCellActivate != null) AfterCellActivate(this, EventArgs.Empty);
         }
 
         // AfterSelectChange tells of rows the user (mouse, keys) or the code (row.Selected) selected;
@@ -598,7 +652,8 @@ namespace Infragistics.Win.UltraWinGrid
         private UltraGridRow filterRow;
         internal RowsCollection(UltraGrid grid) { this.grid = grid; }
 
-        public int Count { get { return grid.GridRows.Count; } }
+        // The add row is not one of the grid's rows.
+        public int Count { get { return grid.GridRows.Count - (grid.NewRowIndex < 0 ? 0 : 1); } }
         public UltraGridRow this[int index] { get { return grid.Wrap(grid.GridRows[index]); } }
         public int IndexOf(UltraGridRow row) { return row == null || row.GridRow == null ? -1 : row.GridRow.Index; }
 
