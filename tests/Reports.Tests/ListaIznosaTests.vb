@@ -24,4 +24,14 @@ Public Class ListaIznosaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub IspisBezObracunaTraziObracun()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmListaIznosaRadnika
+            f.Show()
+            Dijalozi.Klikni(f, "F4 - &Ispis")
+            Assert.Contains("Odaberite broj obračuna", Assert.Single(d.Poruke))
+        End Using
+    End Sub
+
 End Class

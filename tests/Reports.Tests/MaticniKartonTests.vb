@@ -22,4 +22,16 @@ Public Class MaticniKartonTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ZbirniZaCijeluUstanovuZbrajaSveRadnike()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmMaticniKarton
+            f.Show()
+            CType(f.Controls.Find("chkZbirniZaCijeluUstanovu", True)(0), Object).Checked = True
+            Dijalozi.Klikni(f, "F4 - &Ispis")
+            Dim karton = d.Izvjestaji.Single().Database.Tables("MATICNIKARTON").DataSource
+            Assert.Equal(3000D, CDec(karton.Select("TIP = 1")(0)("UKUPNO")))
+        End Using
+    End Sub
+
 End Class

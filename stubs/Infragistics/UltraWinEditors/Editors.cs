@@ -278,7 +278,8 @@ namespace Infragistics.Win.UltraWinMaskedEdit
     public class MaskChangedEventArgs : EventArgs { }
 
     // Value follows EditAs: a number for Double/Number/Currency, the text otherwise (Integer masks keep
-    // their typed digits, e.g. "01", as the callers join them into run codes); DBNull when empty.
+    // their typed digits, e.g. "01", as the callers join them into run codes); when empty "" in the text
+    // modes, DBNull in the others.
     public class UltraMaskedEdit : Infragistics.Win.UltraWinEditors.UltraWinEditorMaskedControlBase
     {
         public event MaskChangedEventHandler MaskChanged;
@@ -287,7 +288,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         public string InputMask { get; set; }
         public SpinButtonStyle SpinButtonStyle { get; set; }
 
-        protected override object EmptyValue { get { return EditAs == EditAsType.String || EditAs == EditAsType.Text || EditAs == EditAsType.LeaveAsIs ? (object)"" : DBNull.Value; } }
+        protected override object EmptyValue { get { return EditAs == EditAsType.String || EditAs == EditAsType.Text || EditAs == EditAsType.LeaveAsIs || EditAs == EditAsType.AlwaysUpperCase ? (object)"" : DBNull.Value; } }
 
         protected override object Parse(string text)
         {

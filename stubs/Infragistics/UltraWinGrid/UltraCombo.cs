@@ -53,18 +53,19 @@ namespace Infragistics.Win.UltraWinGrid
             if (ds != null && list == ds) return;
             string display = DisplayMember, value = ValueMember;
             // Rows coming into the list (a Fill) select nothing: the list's own change is seen
-            // first, the selection that the binding then makes is undone silently.
+            // first, the selection and text that the binding then makes are undone silently.
             var inner = list is IListSource ? ((IListSource)list).GetList() as IBindingList : list as IBindingList;
-            if (inner != null) inner.ListChanged += delegate { if (filling == 0) before = SelectedIndex; filling = 1; };
+            if (inner != null) inner.ListChanged += delegate { if (filling == 0) { before = SelectedIndex; beforeText = Text; } filling = 1; };
             var bs = list == null ? null : new BindingSource(list, "");
             base.DataSource = bs;
-            if (bs != null) bs.ListChanged += delegate { if (filling > 0 && before < 0 && SelectedIndex >= 0) SelectedIndex = -1; filling = 0; };
+            if (bs != null) bs.ListChanged += delegate { if (filling > 0 && before < 0 && (SelectedIndex >= 0 || Text != beforeText)) { SelectedIndex = -1; Text = beforeText; } filling = 0; };
             if (!string.IsNullOrEmpty(display)) DisplayMember = display;
             if (!string.IsNullOrEmpty(value)) ValueMember = value;
             SelectedIndex = -1;
         }
 
         private int filling, before = -1;
+        private string beforeText;
 
         // The selected row's ValueMember value (or the typed text when no row matches); Nothing when empty.
         public object Value
