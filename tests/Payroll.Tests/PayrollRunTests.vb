@@ -37,4 +37,36 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' "Prekovremeni rad" 1000 for both ticked employees, saved while the run's save is open on another
+    ''' connection: Horvat gross 11000, contributions 36.5 % = 4015, tax 4200 × 20 % + 2400 × 30 % = 1560;
+    ''' Kovač gross 7000, contributions 2555, tax (5600 - 3740) × 20 % = 372.
+    ''' </summary>
+    <Fact>
+    Public Sub GrossElementForTwoTickedEmployeesKeepsTheirTaxesAndContributions()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollGroupGross")
+        Using screen As New PayrollScreen(connection)
+            screen.StartRun()
+            For Each row In screen.Field(Of Infragistics.Win.UltraWinGrid.UltraGrid)("UltraGrid2").Rows
+                row.Cells("oznacen").Value = True
+            Next
+            screen.OnDialog = Function(f)
+                                  If f.GetType().Name <> "frmObracunElementUnosZaSve" Then Return False
+                                  PayrollScreen.Member(Of ComboBox)(f, "cboElement").SelectedValue = 3
+                                  PayrollScreen.Member(Of NumericUpDown)(f, "nudIznos").Value = 1000D
+                                  PayrollScreen.Member(Of Button)(f, "btnSpremi").PerformClick()
+                                  Return True
+                              End Function
+            screen.ClickItem("unesibruto")
+            Assert.Empty(screen.Dialogs)
+
+            Using cn As New SqlConnection(connection)
+                cn.Open()
+                Assert.Equal(2, CInt(New SqlCommand("SELECT COUNT(*) FROM OBRACUN2 WHERE IDELEMENT = 3", cn).ExecuteScalar()))
+                Assert.Equal(4015D + 2555D, CDec(New SqlCommand("SELECT SUM(OBRACUNATIDOPRINOS) FROM OBRACUN3", cn).ExecuteScalar()))
+                Assert.Equal(1560D + 372D, CDec(New SqlCommand("SELECT SUM(OBRACUNATIPOREZ) FROM OBRACUN4", cn).ExecuteScalar()))
+            End Using
+        End Using
+    End Sub
+
 End Class
