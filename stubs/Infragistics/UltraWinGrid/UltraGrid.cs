@@ -318,7 +318,7 @@ namespace Infragistics.Win.UltraWinGrid
                         return PerformAction(m.ActionCode, false, false);
                 return base.ProcessDataGridViewKey(e);
             }
-            finally { selecting--; }
+            finally { EndSelecting(); }
         }
 
         public void PrintPreview()
@@ -565,13 +565,22 @@ namespace Infragistics.Win.UltraWinGrid
 
         // AfterSelectChange tells of rows the user (mouse, keys) or the code (row.Selected) selected;
         // the grid following its list's position, or selecting again after its list was reset (e.g.
-        // by AcceptChanges while saving), only moves the active row.
+        // by AcceptChanges while saving), only moves the active row. It is raised once the click, key
+        // or selection is done with, so a save it sets off doesn't reset the list under the WinForms grid.
         private int selecting;
+        private bool selectionChanged;
+
+        private void EndSelecting()
+        {
+            if (--selecting > 0 || !selectionChanged) return;
+            selectionChanged = false;
+            if (AfterSelectChange != null) AfterSelectChange(this, new AfterSelectChangeEventArgs(typeof(UltraGridRow)));
+        }
 
         internal void Select(DataGridViewRow row, bool value)
         {
             selecting++;
-            try { row.Selected = value; } finally { selecting--; }
+            try { row.Selected = value; } finally { EndSelecting(); }
         }
 
         protected override void OnMouseDown(MouseEventArgs e)
@@ -579,13 +588,13 @@ namespace Infragistics.Win.UltraWinGrid
             // A click takes the focus, as the grid does; on Mono the window keeps none after a modal dialog closed.
             Focus();
             selecting++;
-            try { base.OnMouseDown(e); } finally { selecting--; }
+            try { base.OnMouseDown(e); } finally { EndSelecting(); }
         }
 
         protected override void OnSelectionChanged(EventArgs e)
         {
             base.OnSelectionChanged(e);
-            if (selecting > 0 && AfterSelectChange != null) AfterSelectChange(this, new AfterSelectChangeEventArgs(typeof(UltraGridRow)));
+            if (selecting > 0) selectionChanged = true;
         }
 
         protected override void OnUserDeletingRow(DataGridViewRowCancelEventArgs e)
