@@ -36,7 +36,8 @@ Namespace VGHelper
         ''' <summary>
         ''' Writes a number into a field of the given width with leading zeros. With bZarez False the
         ''' decimals are implied (123.45 with 2 decimals in 8 places gives "00012345"); with True
-        ''' sZarez stands between the whole part and the decimals ("00123.45").
+        ''' sZarez stands between the whole part and the decimals ("00123.45"). Width 0 gives the
+        ''' number as long as it needs to be ("123.45"), for a field that a delimiter ends.
         ''' </summary>
         Public Function BrojVodeceNule(ByVal broj As Object, ByVal iDuzina As Integer, Optional ByVal iDecimala As Integer = 0, Optional ByVal bZarez As Boolean = False, Optional ByVal sZarez As String = "") As String
             Return FormatirajBroj(broj, iDuzina, iDecimala, bZarez, sZarez, "0"c)
@@ -56,11 +57,11 @@ Namespace VGHelper
             End If
             Dim s As String
             If iDecimala > 0 AndAlso bZarez Then
-                s = cijeli.PadLeft(iDuzina - iDecimala - sZarez.Length, cPuni) & sZarez & decimale
+                s = cijeli.PadLeft(Math.Max(iDuzina - iDecimala - sZarez.Length, 0), cPuni) & sZarez & decimale
             Else
                 s = (cijeli & decimale).PadLeft(iDuzina, cPuni)
             End If
-            If s.Length > iDuzina Then s = s.Substring(s.Length - iDuzina)
+            If iDuzina > 0 AndAlso s.Length > iDuzina Then s = s.Substring(s.Length - iDuzina)
             Return s
         End Function
 

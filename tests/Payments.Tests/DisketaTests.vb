@@ -20,6 +20,7 @@ Public Class DisketaTests
                                 Ekran.Klikni(f, "btnOdaberi")
                             ElseIf f.GetType().Name.StartsWith("frmDisketa") Then
                                 Ekran.Klikni(f, gumb)
+                                f.Close()   ' a form that could not write its file stays open
                             ElseIf Ekran.Tekst(f).Contains("Jeste li ubacili disketu") Then
                                 f.DialogResult = DialogResult.Yes
                             Else
@@ -70,6 +71,24 @@ Public Class DisketaTests
             Assert.Equal(3, ekran.Poruke.Where(Function(p) p.Contains("uspješno generirana")).Count())
         End Using
         Izvrsi("UPDATE RADNIK SET IDBANKE = 2 WHERE IDRADNIK = 2")
+    End Sub
+
+    ''' <summary>Međimurska banka, with the employer's account there: the amount, a field that '*' ends, is the net as long as it is.</summary>
+    <Fact>
+    Public Sub DisketaZaMedjimurskuNosiNetoBezVodecihNula()
+        Izvrsi("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, VBDIBANKE, ZRNBANKE, OPISPLACANJABANKE) VALUES (5, 'Međimurska', '2392007', '1000000005', 'Placa'); " &
+               "UPDATE RADNIK SET IDBANKE = 5 WHERE IDRADNIK = 2; UPDATE KORISNIK SET KORISNIK1VBDI = '2392007'")
+        Try
+            Using ekran As New Ekran
+                ekran.OdaberiObracun()
+                Dim mapa = Disketa(ekran, "2392007", "btnGeneriraj")
+                Dim datum = Date.Today.ToString("dd.MM.yyyy.")
+                Assert.Equal({"330*11*3200000002*" & datum & "*" & datum & "*1298.70*SPISAK*8071*170*000*1100000001**Placa " & Obracun.Sifra & "*"},
+                             File.ReadAllLines(Path.Combine(mapa, "PLACA.TXT")))
+            End Using
+        Finally
+            Izvrsi("UPDATE KORISNIK SET KORISNIK1VBDI = '2484008'; UPDATE RADNIK SET IDBANKE = 2 WHERE IDRADNIK = 2; DELETE FROM BANKE WHERE IDBANKE = 5")
+        End Try
     End Sub
 
     ''' <summary>The HZZO file: the run's fixed deductions of the code typed in, a header with their total and a line per employee.</summary>
