@@ -36,12 +36,30 @@ Public Class RSMADataSet
 		Tables.Add(tableRSMA1)
 		Me.Relations.Add("RSMA_RSMA1", New DataColumn() {tableRSMA.Columns("IDENTIFIKATOROBRASCA")}, New DataColumn() {tableRSMA1.Columns("IDENTIFIKATOROBRASCA")})
 		Me.Relations("RSMA_RSMA1").Nested = True
+		AddHandler tableRSMA1.RowChanged, AddressOf RSMA1RowChanged
 		ExtendedProperties.Add("DataAdapterName", "RSMADataAdapter")
 		ExtendedProperties.Add("DataSetName", "RSMADataSet")
 		ExtendedProperties.Add("DataAdapterInterfaceName", "IRSMADataAdapter")
 		ExtendedProperties.Add("ObjectName", "RSMA")
 		ExtendedProperties.Add("ObjectDescription", "R-Sm obrazac")
 		ExtendedProperties.Add("NameSpace", "ZalbeNex")
+	End Sub
+
+	''' <summary>
+	''' Page A's totals (section III) are the sums of page B's rows of the same form: each RSMA amount
+	''' is the sum of the RSMA1 column of the same name ending in RSMB.
+	''' </summary>
+	Private Sub RSMA1RowChanged(ByVal sender As Object, ByVal e As DataRowChangeEventArgs)
+		If e.Action <> DataRowAction.Add AndAlso e.Action <> DataRowAction.Change Then Return
+		Dim rowRSMA As DataRow = e.Row.GetParentRow("RSMA_RSMA1")
+		If rowRSMA Is Nothing Then Return
+		For Each stupac As String In New String() {"IZNOSOBRACUNANEPLACE", "IZNOSOSNOVICEZADOPRINOSE", "MIO1", "MIO2", "IZNOSISPLACENEPLACE"}
+			Dim zbroj As Decimal = 0
+			For Each rowRSMA1 As DataRow In rowRSMA.GetChildRows("RSMA_RSMA1")
+				If Not rowRSMA1.IsNull(stupac & "RSMB") Then zbroj += CDec(rowRSMA1(stupac & "RSMB"))
+			Next
+			If Not zbroj.Equals(rowRSMA(stupac)) Then rowRSMA(stupac) = zbroj
+		Next
 	End Sub
 
 	''' <summary>

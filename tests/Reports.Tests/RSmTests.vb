@@ -4,16 +4,22 @@ Imports NetAdvantage
 <Collection("UI")>
 Public Class RSmTests
 
-    <Fact>
-    Public Sub RSmIzObracunaIdeNaStraniceIUDatotekuSHashom()
-        Dim baza = Obracun.Baza()
+    Private ReadOnly baza As String = Obracun.Baza()
+
+    ''' <summary>Each test builds the run's form anew: no R-Sm form yet, and the two code rows it names.</summary>
+    Public Sub New()
         Using cn As New SqlConnection(baza)
             cn.Open()
-            Dim cmd As New SqlCommand("INSERT INTO RSVRSTEOBRACUNA VALUES ('01', @obracun); INSERT INTO RSVRSTEOBVEZNIKA VALUES ('01', @obveznik)", cn)
+            Dim cmd As New SqlCommand("DELETE FROM RSMA1; DELETE FROM RSMA; DELETE FROM RSVRSTEOBRACUNA; DELETE FROM RSVRSTEOBVEZNIKA; " &
+                                      "INSERT INTO RSVRSTEOBRACUNA VALUES ('01', @obracun); INSERT INTO RSVRSTEOBVEZNIKA VALUES ('01', @obveznik)", cn)
             cmd.Parameters.AddWithValue("@obracun", "Plaća")
             cmd.Parameters.AddWithValue("@obveznik", "Poslodavac")
             cmd.ExecuteNonQuery()
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub RSmIzObracunaIdeNaStraniceIUDatotekuSHashom()
         Using d As New Dijalozi, f As New frmRSMObrazac
             f.Show()
             ' The run, then the identifier the form proposes (last digit of the pay year, then 001).
@@ -44,6 +50,31 @@ Public Class RSmTests
             Assert.Equal(hash.Substring(0, 10), s.ParameterValues.First(Function(p) p.Key = "hash1").Value)
             Dim redovi = Text.Encoding.Default.GetString(datoteka).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
             Assert.Equal({"0", "3", "5", "5", "7", "9"}, redovi.Select(Function(r) r.Substring(r.Length - 1)))
+        End Using
+    End Sub
+
+    ''' <summary>Page A's totals (section III) are the sums of page B's rows: on screen, in RSMA and in the file's A record.</summary>
+    <Fact>
+    Public Sub StranicaANosiZbrojeveRedovaStraniceB()
+        Using d As New Dijalozi, f As New frmRSMObrazac
+            f.Show()
+            Dijalozi.Klikni(f.Controls.Find("sifraobracuna", True)(0), "Odaberi")
+            Dim stupci = {"IZNOSOBRACUNANEPLACE", "IZNOSOSNOVICEZADOPRINOSE", "MIO1", "MIO2", "IZNOSISPLACENEPLACE"}
+            Dim zbrojevi = {3000D, 3000D, 450D, 150D, 2042.06D}
+            Assert.Equal(zbrojevi, stupci.Select(Function(n) CDec(CType(f.Controls.Find(n.ToLower(), True)(0), Object).Value)))
+            Using cn As New SqlConnection(baza)
+                cn.Open()
+                Dim r = New SqlCommand("SELECT " & String.Join(", ", stupci) & " FROM RSMA", cn).ExecuteReader()
+                r.Read()
+                Assert.Equal(zbrojevi, stupci.Select(Function(n) CDec(r(n))))
+            End Using
+            d.Odgovor = DialogResult.Yes
+            d.Putanja = IO.Path.Combine(IO.Path.GetTempPath(), "ReportsRSmA")
+            IO.Directory.CreateDirectory(d.Putanja)
+            Dijalozi.Klikni(f, "Snimi datoteku i ispiši stranicu A (hash)")
+            Application.OpenForms.OfType(Of frmPregledIzvjestaja)().Single().Close()
+            Dim slogA = IO.File.ReadAllLines(IO.Path.Combine(d.Putanja, "REGOS.RM0"))(1)
+            Assert.Contains("000000000300000" & "000000000300000" & "000000000045000" & "000000000015000" & "000000000204206", slogA)
         End Using
     End Sub
 

@@ -91,6 +91,7 @@ namespace Infragistics.Win.UltraWinGrid
         private bool layoutInitialized;
         private int lastFirstRow = -1;
         private int dirtyRow = -1;
+        private bool updatingCell;
         private int updateDepth;
         private Timer scrollWatch;
 
@@ -479,7 +480,12 @@ namespace Infragistics.Win.UltraWinGrid
             base.OnCellValueChanged(e);
             if (e.RowIndex < 0) return;
             dirtyRow = e.RowIndex;
-            if (AfterCellUpdate != null) AfterCellUpdate(this, new CellEventArgs(Wrap(base.Rows[e.RowIndex]).Cells[Columns[e.ColumnIndex]]));
+            // A cell's new value raises one AfterCellUpdate: when its handler makes the list reset
+            // (a save that accepts the changes), the DataGridView commits the still open edit again.
+            if (AfterCellUpdate == null || updatingCell) return;
+            updatingCell = true;
+            try { AfterCellUpdate(this, new CellEventArgs(Wrap(base.Rows[e.RowIndex]).Cells[Columns[e.ColumnIndex]])); }
+            finally { updatingCell = false; }
         }
 
         protected override void OnRowValidated(DataGridViewCellEventArgs e)
