@@ -40,7 +40,12 @@ Namespace VGHelper
         Public Shared Function SendFileToPrinter(ByVal printerName As String, ByVal fileName As String) As Boolean
             Dim bytes() As Byte = IO.File.ReadAllBytes(fileName)
             If Environment.OSVersion.Platform <> PlatformID.Win32NT Then
-                Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo("lpr", "-o raw -P """ & printerName & """ """ & IO.Path.GetFullPath(fileName) & """") With {.UseShellExecute = False})
+                Dim p As System.Diagnostics.Process
+                Try
+                    p = System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo("lpr", "-o raw -P """ & printerName & """ """ & IO.Path.GetFullPath(fileName) & """") With {.UseShellExecute = False})
+                Catch ex As System.ComponentModel.Win32Exception
+                    Return False
+                End Try
                 p.WaitForExit()
                 Return p.ExitCode = 0
             End If
