@@ -69,9 +69,13 @@ Partial Public Class frmObracun
         UltraGrid2.Selected.Rows(0).Cells("PocetakPerioda").Value = PocetakPeriodaDateTimePicker.Value
         CType(ObracunDataSet1.OBRACUN1, DataTable).Select("IdRadnik = " & idRadnika.ToString)(0).EndEdit()
 
-        ' Update sends every pending change in the dataset to the database, not only this field. As in
-        ' SnimiObracunNaBazu, the flag keeps Mono's PositionChanged on AcceptChanges' reset from
-        ' recalculating while the save's transaction is open.
+        ' Update sends every pending change in the dataset to the database, not only this field.
+        SpremiObracunBezPreracuna()
+    End Sub
+
+    ' As in SnimiObracunNaBazu, the flag keeps Mono's PositionChanged on AcceptChanges' reset from
+    ' recalculating while the save's transaction is open.
+    Private Sub SpremiObracunBezPreracuna()
         Dim bDisablePosChange As Boolean = m_bDisablePosCHange
         m_bDisablePosCHange = True
         Try
@@ -89,13 +93,7 @@ Partial Public Class frmObracun
         UltraGrid2.Selected.Rows(0).Cells("ZavrsetakPerioda").Value = ZavrsetakPeriodaDateTimePicker.Value
         CType(ObracunDataSet1.OBRACUN1, DataTable).Select("IdRadnik = " & idRadnika.ToString)(0).EndEdit()
 
-        Dim bDisablePosChange As Boolean = m_bDisablePosCHange
-        m_bDisablePosCHange = True
-        Try
-            Me.daObracun.Update(ObracunDataSet1)
-        Finally
-            m_bDisablePosCHange = bDisablePosChange
-        End Try
+        SpremiObracunBezPreracuna()
     End Sub
 
     Private Sub zasticeniIznosText_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles zasticeniIznosText.TextChanged
@@ -107,13 +105,7 @@ Partial Public Class frmObracun
         UltraGrid2.Selected.Rows(0).Cells("ZasticeniIznos").Value = zasticeniIznosText.Text
         CType(ObracunDataSet1.OBRACUN1, DataTable).Select("IdRadnik = " & idRadnika.ToString)(0).EndEdit()
 
-        Dim bDisablePosChange As Boolean = m_bDisablePosCHange
-        m_bDisablePosCHange = True
-        Try
-            Me.daObracun.Update(ObracunDataSet1)
-        Finally
-            m_bDisablePosCHange = bDisablePosChange
-        End Try
+        SpremiObracunBezPreracuna()
     End Sub
 
 #Region "GodisnjiObracunPrerez"
