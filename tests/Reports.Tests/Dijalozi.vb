@@ -17,6 +17,9 @@ Friend Class Dijalozi
     Private ReadOnly m_oTimer As New Timer With {.Interval = 100}
 
     Public Sub New()
+        ' Mono's file dialog starts in the desktop folder when the program's (Windows) folder is missing
+        ' and takes no name while the folder it shows does not exist, as on a fresh machine.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         AddHandler m_oTimer.Tick, AddressOf Tick
         AddHandler Application.ThreadException, AddressOf Greska
         m_oTimer.Start()
