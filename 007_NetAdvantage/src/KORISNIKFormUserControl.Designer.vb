@@ -298,7 +298,6 @@ Partial Class KORISNIKFormUserControl
         Me.textMBKORISNIK.ContextMenu = Me.contextMenu1
         Me.textMBKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.MBKORISNIK"))
         Me.textMBKORISNIK.Location = New System.Drawing.Point(240, 290)
-        Me.textMBKORISNIK.Nullable = True
         Me.textMBKORISNIK.MaxLength = 8
         Me.textMBKORISNIK.Name = "textMBKORISNIK"
         Me.textMBKORISNIK.Size = New System.Drawing.Size(76, 21)
@@ -314,7 +313,6 @@ Partial Class KORISNIKFormUserControl
         Me.textMBKORISNIKJEDINICA.ContextMenu = Me.contextMenu1
         Me.textMBKORISNIKJEDINICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.MBKORISNIKJEDINICA"))
         Me.textMBKORISNIKJEDINICA.Location = New System.Drawing.Point(240, 316)
-        Me.textMBKORISNIKJEDINICA.Nullable = True
         Me.textMBKORISNIKJEDINICA.MaxLength = 4
         Me.textMBKORISNIKJEDINICA.Name = "textMBKORISNIKJEDINICA"
         Me.textMBKORISNIKJEDINICA.Size = New System.Drawing.Size(44, 21)
@@ -330,7 +328,6 @@ Partial Class KORISNIKFormUserControl
         Me.textJMBGKORISNIK.ContextMenu = Me.contextMenu1
         Me.textJMBGKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.JMBGKORISNIK"))
         Me.textJMBGKORISNIK.Location = New System.Drawing.Point(240, 342)
-        Me.textJMBGKORISNIK.Nullable = True
         Me.textJMBGKORISNIK.MaxLength = 13
         Me.textJMBGKORISNIK.Name = "textJMBGKORISNIK"
         Me.textJMBGKORISNIK.Size = New System.Drawing.Size(116, 21)
@@ -346,7 +343,6 @@ Partial Class KORISNIKFormUserControl
         Me.textOIBKORISNIK.ContextMenu = Me.contextMenu1
         Me.textOIBKORISNIK.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsKORISNIKDataSet1, "KORISNIK.OIBKORISNIK"))
         Me.textOIBKORISNIK.Location = New System.Drawing.Point(240, 368)
-        Me.textOIBKORISNIK.Nullable = True
         Me.textOIBKORISNIK.MaxLength = 11
         Me.textOIBKORISNIK.Name = "textOIBKORISNIK"
         Me.textOIBKORISNIK.Size = New System.Drawing.Size(100, 21)

@@ -82,6 +82,27 @@ Public Class OtherJobsTests
     End Sub
 
     <Fact>
+    Public Sub CompanySavedWithoutMaticniBrojLeavesItEmptyAndTheRunRecapOpens()
+        Execute(connection, "UPDATE KORISNIK SET EMAIL = 'ured@firma.hr', KONTAKTFAX = '040 311 112', KONTAKTOSOBA = 'Ana', KONTAKTTELEFON = '040 311 111', KORISNIK1ADRESA = 'Glavna 1', " &
+                "KORISNIK1MJESTO = 'Čakovec', KORISNIK1VBDI = '2340009', KORISNIK1ZIRO = '1100000001', KORISNIK2ADRESA = 'Trg 2', KORISNIK2MJESTO = 'Čakovec', KORISNIK2NAZIV = 'Riznica', " &
+                "KORISNIK2VBDI = '1001005', KORISNIK2ZIRO = '1863000160', NADLEZNAPU = 'Čakovec'")
+        Using main As New frmMain
+            Dim menu = CType(GetType(frmMain).GetProperty("ultraToolbarsManager1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(main),
+                             Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+            WhileDialogIsOpen(Sub(d As KORISNIKForm)
+                                  Editor(d, "textKORISNIK1NAZIV").Focus()
+                                  Editor(d, "textKORISNIK1NAZIV").Text = "Nova firma d.o.o."
+                                  d.Confirm(True)
+                              End Sub, Sub() menu.GetType().GetMethod("OnToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                                  Invoke(menu, {New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(menu.Tools("KorisnikAplikacije"))}))
+        End Using
+        Assert.Equal("", Scalar(connection, "SELECT MBKORISNIK FROM KORISNIK WHERE IDKORISNIK = 1"))
+        Using recap As New frmRekapitulacije
+            recap.Show()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AFreshCatalogHasTheCompanyRecordAndBothCrisisTaxBands()
         Dim company As String = Nothing
         Using main As New frmMain
