@@ -78,4 +78,27 @@ Public Class RSmTests
         End Using
     End Sub
 
+    ''' <summary>A page-B cell edited and left with Enter, then one with Tab: page A's totals follow, on screen and in RSMA.</summary>
+    <Fact>
+    Public Sub IzmjenaRedaStraniceBIdeUZbrojeveStraniceA()
+        Using d As New Dijalozi, f As New frmRSMObrazac
+            f.Show()
+            Dijalozi.Klikni(f.Controls.Find("sifraobracuna", True)(0), "Odaberi")
+            Dim grid = CType(f.Controls.Find("UltraGrid1", True)(0), DataGridView)
+            For Each unos In {New Object() {"IZNOSOBRACUNANEPLACERSMB", "1500", Keys.Enter}, New Object() {"MIO1RSMB", "200", Keys.Tab}}
+                grid.CurrentCell = grid.Rows(0).Cells(CStr(unos(0)))
+                grid.BeginEdit(True)
+                grid.EditingControl.Text = CStr(unos(1))
+                grid.EditingControl.PreProcessMessage(Message.Create(grid.EditingControl.Handle, &H100, New IntPtr(CInt(unos(2))), IntPtr.Zero))
+            Next
+            Assert.Equal({3500D, 500D}, {"iznosobracunaneplace", "mio1"}.Select(Function(n) CDec(CType(f.Controls.Find(n, True)(0), Object).Value)))
+            Using cn As New SqlConnection(baza)
+                cn.Open()
+                Dim r = New SqlCommand("SELECT IZNOSOBRACUNANEPLACE, MIO1 FROM RSMA", cn).ExecuteReader()
+                r.Read()
+                Assert.Equal({3500D, 500D}, {CDec(r(0)), CDec(r(1))})
+            End Using
+        End Using
+    End Sub
+
 End Class

@@ -502,6 +502,14 @@ namespace Infragistics.Win.UltraWinGrid
             finally { updatingCell = false; }
         }
 
+        // Moving to another cell (Enter, Tab, a click) commits the open edit before the new cell is taken: the WinForms
+        // grid on Mono takes the new cell first and keeps it after the commit, whose AfterCellUpdate may reset the list.
+        protected override bool SetCurrentCellAddressCore(int columnIndex, int rowIndex, bool setAnchorCellAddress, bool validateCurrentCell, bool throughMouseClick)
+        {
+            if (IsCurrentCellInEditMode && (columnIndex != CurrentCellAddress.X || rowIndex != CurrentCellAddress.Y) && !EndEdit()) return false;
+            return base.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick);
+        }
+
         protected override void OnRowValidated(DataGridViewCellEventArgs e)
         {
             base.OnRowValidated(e);
