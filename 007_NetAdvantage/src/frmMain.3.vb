@@ -114,7 +114,7 @@ Partial Public Class frmMain
                 frm.ShowDialog()
             Case "OdrzavanjeBaze"
                 Dim f As New frmOdrzavanjeBazePodataka
-                f.ShowDialog()
+                If f.ShowDialog() = DialogResult.Abort Then Application.Exit()
             Case "PregledUplatnihRacunaDoprinosa"
                 PrikaziChildFormu(m_bPrikazanoTIPIZNOSA, m_frmTIPIZNOSA, New TIPIZNOSAWorkWith)
             Case "KrajRada", "GumbKrajRada"

@@ -237,7 +237,7 @@ Partial Public Class frmMain
             KORISNIKForm.ShowDialog()
         ElseIf nodeKey = "OdrzavanjeBaze" Then
             Dim frm As New frmOdrzavanjeBazePodataka
-            frm.ShowDialog()
+            If frm.ShowDialog() = DialogResult.Abort Then Application.Exit()
         ElseIf nodeKey = "PregledUplatnihRacunaDoprinosa" Then
             PrikaziChildFormu(m_bPrikazanoTIPIZNOSA, m_frmTIPIZNOSA, New TIPIZNOSAWorkWith)
         ElseIf nodeKey = "KrajRada" OrElse nodeKey = "GumbKrajRada" Then

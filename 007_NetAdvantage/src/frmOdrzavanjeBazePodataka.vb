@@ -377,7 +377,9 @@ Partial Public Class frmOdrzavanjeBazePodataka
             ' because this process keeps running on the database it started with until then.
             VGHelper.Config.Save_Config_Parameter("ConnectionString", connectionString)
             MessageBox.Show("Aktivna baza promijenjena..." & vbCrLf & "Za nastavak rada ponovno pokrenite aplikaciju!", "Promjena aktivne baze", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Application.Exit()
+            ' The window closes with Abort and the main window, back in its own loop, ends the program:
+            ' under Mono an exit from inside this modal window's loop leaves the main window's loop running.
+            DialogResult = DialogResult.Abort
         End If
 
     End Sub

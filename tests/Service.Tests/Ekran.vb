@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Answers the modal windows a Servis screen opens, from a timer: picks the newest run in the run
 ''' picker, types Datoteka into the file dialog, Pojam into the prompt, and closes any other window
-''' (a message) with Odgovor, keeping its caption.
+''' (a message) with Odgovor, keeping its caption; windows of type Ostavi, which a test drives itself, it leaves.
 ''' </summary>
 Friend Class Ekran
     Implements IDisposable
@@ -10,6 +10,7 @@ Friend Class Ekran
     Public Odgovor As DialogResult = DialogResult.Yes
     Public Datoteka As String
     Public Pojam As String
+    Public Ostavi As Type
     Private ReadOnly m_oTimer As New Timer With {.Interval = 100}
 
     Public Sub New()
@@ -22,7 +23,7 @@ Friend Class Ekran
     End Sub
 
     Private Sub Tick(sender As Object, e As EventArgs)
-        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible AndAlso x.GetType() IsNot Ostavi).ToList()
             If TypeOf f Is NetAdvantage.frmPregledObracuna Then
                 Klikni(f, "&Odaberi")
             ElseIf TypeOf f Is NetAdvantage.frmUnosPojma Then

@@ -134,21 +134,34 @@ Public Class OdrzavanjeBazeTests
     <Fact>
     Public Sub SwitchingTheActiveCatalogWritesItIntoTheConfigAndEndsTheProgram()
         Baze()
-        ' a window that refuses the program's exit, so the test process goes on
-        Dim izlaz As Boolean
-        Using straza As New Form
+        ' a window that refuses the program's exit, so the test process goes on; it notes whether the
+        ' maintenance window still ran its modal loop (under Mono an exit from inside that loop leaves
+        ' the main window's loop running), and closes it then
+        Dim izlaz, modalni As Boolean
+        Dim f As frmOdrzavanjeBazePodataka = Nothing
+        Using straza As New Form, main As New frmMain, ekran As New Ekran With {.Ostavi = GetType(frmOdrzavanjeBazePodataka)}, klik As New Timer With {.Interval = 100}
             AddHandler straza.FormClosing, Sub(s, e)
                                                izlaz = e.CloseReason = CloseReason.ApplicationExitCall
+                                               modalni = f.Modal
                                                e.Cancel = izlaz
+                                               If modalni Then f.Close()
                                            End Sub
             straza.Show()
-            Using f As New frmOdrzavanjeBazePodataka, ekran As New Ekran
-                f.Show()
-                Oznaci(Ekran.Svi(f).OfType(Of UltraGrid)().Single(), "VGOD_SERVIS2")
-                Ekran.Klikni(f, "Promjena aktivne baze")
-            End Using
+            AddHandler klik.Tick, Sub()
+                                      klik.Stop()
+                                      f = Application.OpenForms.OfType(Of frmOdrzavanjeBazePodataka)().Single()
+                                      Oznaci(Ekran.Svi(f).OfType(Of UltraGrid)().Single(), "VGOD_SERVIS2")
+                                      Ekran.Klikni(f, "Promjena aktivne baze")
+                                  End Sub
+            klik.Start()
+            ' Servis / Održavanje baze podataka, as the main window's menu opens it
+            Dim menu = CType(GetType(frmMain).GetProperty("ultraToolbarsManager1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(main),
+                             Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+            menu.GetType().GetMethod("OnToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                Invoke(menu, {New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(menu.Tools("OdrzavanjeBaze"))})
         End Using
         Assert.True(izlaz)
+        Assert.False(modalni)
         Dim config As New Xml.XmlDocument
         config.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
         Assert.EndsWith("initial catalog=VGOD_SERVIS2;", config.SelectSingleNode("//add[@key='ConnectionString']/@value").Value)
