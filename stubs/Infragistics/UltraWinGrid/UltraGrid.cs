@@ -398,7 +398,7 @@ namespace Infragistics.Win.UltraWinGrid
                 if (own != null && bound != null) Columns.Remove(own);
                 else if (own == null && bound == null && base.DataSource != null && Columns.Count > 0)
                 {
-                    Columns.Add(uc.Style == ColumnStyle.CheckBox ? (DataGridViewColumn)new DataGridViewCheckBoxColumn { Name = uc.Key } : new DataGridViewTextBoxColumn { Name = uc.Key });
+                    Columns.Add(uc.Style == ColumnStyle.CheckBox || uc.DataType == typeof(bool) ? (DataGridViewColumn)new DataGridViewCheckBoxColumn { Name = uc.Key } : new DataGridViewTextBoxColumn { Name = uc.Key });
                     uc.Apply();
                 }
             }
