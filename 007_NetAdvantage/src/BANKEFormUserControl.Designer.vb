@@ -100,7 +100,6 @@ Partial Class BANKEFormUserControl
         Me.textNAZIVBANKE1.ContextMenu = Me.contextMenu1
         Me.textNAZIVBANKE1.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBANKEDataSet1, "BANKE.NAZIVBANKE1"))
         Me.textNAZIVBANKE1.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVBANKE1.Nullable = True
         Me.textNAZIVBANKE1.MaxLength = 20
         Me.textNAZIVBANKE1.Name = "textNAZIVBANKE1"
         Me.textNAZIVBANKE1.Size = New System.Drawing.Size(172, 21)
@@ -116,7 +115,6 @@ Partial Class BANKEFormUserControl
         Me.textNAZIVBANKE2.ContextMenu = Me.contextMenu1
         Me.textNAZIVBANKE2.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBANKEDataSet1, "BANKE.NAZIVBANKE2"))
         Me.textNAZIVBANKE2.Location = New System.Drawing.Point(240, 56)
-        Me.textNAZIVBANKE2.Nullable = True
         Me.textNAZIVBANKE2.MaxLength = 20
         Me.textNAZIVBANKE2.Name = "textNAZIVBANKE2"
         Me.textNAZIVBANKE2.Size = New System.Drawing.Size(172, 21)
@@ -132,7 +130,6 @@ Partial Class BANKEFormUserControl
         Me.textNAZIVBANKE3.ContextMenu = Me.contextMenu1
         Me.textNAZIVBANKE3.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBANKEDataSet1, "BANKE.NAZIVBANKE3"))
         Me.textNAZIVBANKE3.Location = New System.Drawing.Point(240, 82)
-        Me.textNAZIVBANKE3.Nullable = True
         Me.textNAZIVBANKE3.MaxLength = 20
         Me.textNAZIVBANKE3.Name = "textNAZIVBANKE3"
         Me.textNAZIVBANKE3.Size = New System.Drawing.Size(172, 21)
@@ -148,7 +145,6 @@ Partial Class BANKEFormUserControl
         Me.textVBDIBANKE.ContextMenu = Me.contextMenu1
         Me.textVBDIBANKE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBANKEDataSet1, "BANKE.VBDIBANKE"))
         Me.textVBDIBANKE.Location = New System.Drawing.Point(240, 108)
-        Me.textVBDIBANKE.Nullable = True
         Me.textVBDIBANKE.MaxLength = 7
         Me.textVBDIBANKE.Name = "textVBDIBANKE"
         Me.textVBDIBANKE.Size = New System.Drawing.Size(68, 21)
@@ -164,7 +160,6 @@ Partial Class BANKEFormUserControl
         Me.textZRNBANKE.ContextMenu = Me.contextMenu1
         Me.textZRNBANKE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBANKEDataSet1, "BANKE.ZRNBANKE"))
         Me.textZRNBANKE.Location = New System.Drawing.Point(240, 134)
-        Me.textZRNBANKE.Nullable = True
         Me.textZRNBANKE.MaxLength = 10
         Me.textZRNBANKE.Name = "textZRNBANKE"
         Me.textZRNBANKE.Size = New System.Drawing.Size(92, 21)
@@ -180,7 +175,6 @@ Partial Class BANKEFormUserControl
         Me.textMOBANKA.ContextMenu = Me.contextMenu1
         Me.textMOBANKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBANKEDataSet1, "BANKE.MOBANKA"))
         Me.textMOBANKA.Location = New System.Drawing.Point(240, 160)
-        Me.textMOBANKA.Nullable = True
         Me.textMOBANKA.MaxLength = 2
         Me.textMOBANKA.Name = "textMOBANKA"
         Me.textMOBANKA.Size = New System.Drawing.Size(40, 21)
@@ -196,7 +190,6 @@ Partial Class BANKEFormUserControl
         Me.textPOBANKA.ContextMenu = Me.contextMenu1
         Me.textPOBANKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBANKEDataSet1, "BANKE.POBANKA"))
         Me.textPOBANKA.Location = New System.Drawing.Point(240, 186)
-        Me.textPOBANKA.Nullable = True
         Me.textPOBANKA.MaxLength = 22
         Me.textPOBANKA.Name = "textPOBANKA"
         Me.textPOBANKA.Size = New System.Drawing.Size(188, 21)
@@ -212,7 +205,6 @@ Partial Class BANKEFormUserControl
         Me.textSIFRAOPISPLACANJABANKE.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISPLACANJABANKE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBANKEDataSet1, "BANKE.SIFRAOPISPLACANJABANKE"))
         Me.textSIFRAOPISPLACANJABANKE.Location = New System.Drawing.Point(240, 212)
-        Me.textSIFRAOPISPLACANJABANKE.Nullable = True
         Me.textSIFRAOPISPLACANJABANKE.MaxLength = 2
         Me.textSIFRAOPISPLACANJABANKE.Name = "textSIFRAOPISPLACANJABANKE"
         Me.textSIFRAOPISPLACANJABANKE.Size = New System.Drawing.Size(40, 21)
@@ -228,7 +220,6 @@ Partial Class BANKEFormUserControl
         Me.textOPISPLACANJABANKE.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJABANKE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBANKEDataSet1, "BANKE.OPISPLACANJABANKE"))
         Me.textOPISPLACANJABANKE.Location = New System.Drawing.Point(240, 238)
-        Me.textOPISPLACANJABANKE.Nullable = True
         Me.textOPISPLACANJABANKE.MaxLength = 36
         Me.textOPISPLACANJABANKE.Name = "textOPISPLACANJABANKE"
         Me.textOPISPLACANJABANKE.Size = New System.Drawing.Size(300, 21)

@@ -71,7 +71,6 @@ Partial Class BENEFICIRANIFormUserControl
         Me.textNAZIVBENEFICIRANI.ContextMenu = Me.contextMenu1
         Me.textNAZIVBENEFICIRANI.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBENEFICIRANIDataSet1, "BENEFICIRANI.NAZIVBENEFICIRANI"))
         Me.textNAZIVBENEFICIRANI.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVBENEFICIRANI.Nullable = True
         Me.textNAZIVBENEFICIRANI.MaxLength = 50
         Me.textNAZIVBENEFICIRANI.Name = "textNAZIVBENEFICIRANI"
         Me.textNAZIVBENEFICIRANI.Size = New System.Drawing.Size(412, 21)

@@ -68,7 +68,6 @@ Partial Class BRACNOSTANJEFormUserControl
         Me.textNAZIVBRACNOSTANJE.ContextMenu = Me.contextMenu1
         Me.textNAZIVBRACNOSTANJE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsBRACNOSTANJEDataSet1, "BRACNOSTANJE.NAZIVBRACNOSTANJE"))
         Me.textNAZIVBRACNOSTANJE.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVBRACNOSTANJE.Nullable = True
         Me.textNAZIVBRACNOSTANJE.MaxLength = 50
         Me.textNAZIVBRACNOSTANJE.Name = "textNAZIVBRACNOSTANJE"
         Me.textNAZIVBRACNOSTANJE.Size = New System.Drawing.Size(412, 21)

@@ -134,7 +134,6 @@ Partial Class DOPRINOSFormUserControl
         Me.textNAZIVDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textNAZIVDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.NAZIVDOPRINOS"))
         Me.textNAZIVDOPRINOS.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVDOPRINOS.Nullable = True
         Me.textNAZIVDOPRINOS.MaxLength = 50
         Me.textNAZIVDOPRINOS.Name = "textNAZIVDOPRINOS"
         Me.textNAZIVDOPRINOS.Size = New System.Drawing.Size(412, 21)
@@ -195,7 +194,6 @@ Partial Class DOPRINOSFormUserControl
         Me.textMODOPRINOS.ContextMenu = Me.contextMenu1
         Me.textMODOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.MODOPRINOS"))
         Me.textMODOPRINOS.Location = New System.Drawing.Point(240, 108)
-        Me.textMODOPRINOS.Nullable = True
         Me.textMODOPRINOS.MaxLength = 2
         Me.textMODOPRINOS.Name = "textMODOPRINOS"
         Me.textMODOPRINOS.Size = New System.Drawing.Size(40, 21)
@@ -211,7 +209,6 @@ Partial Class DOPRINOSFormUserControl
         Me.textPODOPRINOS.ContextMenu = Me.contextMenu1
         Me.textPODOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.PODOPRINOS"))
         Me.textPODOPRINOS.Location = New System.Drawing.Point(240, 134)
-        Me.textPODOPRINOS.Nullable = True
         Me.textPODOPRINOS.MaxLength = 22
         Me.textPODOPRINOS.Name = "textPODOPRINOS"
         Me.textPODOPRINOS.Size = New System.Drawing.Size(188, 21)
@@ -227,7 +224,6 @@ Partial Class DOPRINOSFormUserControl
         Me.textMZDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textMZDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.MZDOPRINOS"))
         Me.textMZDOPRINOS.Location = New System.Drawing.Point(240, 160)
-        Me.textMZDOPRINOS.Nullable = True
         Me.textMZDOPRINOS.MaxLength = 2
         Me.textMZDOPRINOS.Name = "textMZDOPRINOS"
         Me.textMZDOPRINOS.Size = New System.Drawing.Size(40, 21)
@@ -243,7 +239,6 @@ Partial Class DOPRINOSFormUserControl
         Me.textPZDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textPZDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.PZDOPRINOS"))
         Me.textPZDOPRINOS.Location = New System.Drawing.Point(240, 186)
-        Me.textPZDOPRINOS.Nullable = True
         Me.textPZDOPRINOS.MaxLength = 22
         Me.textPZDOPRINOS.Name = "textPZDOPRINOS"
         Me.textPZDOPRINOS.Size = New System.Drawing.Size(188, 21)
@@ -259,7 +254,6 @@ Partial Class DOPRINOSFormUserControl
         Me.textPRIMATELJDOPRINOS1.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJDOPRINOS1.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.PRIMATELJDOPRINOS1"))
         Me.textPRIMATELJDOPRINOS1.Location = New System.Drawing.Point(240, 212)
-        Me.textPRIMATELJDOPRINOS1.Nullable = True
         Me.textPRIMATELJDOPRINOS1.MaxLength = 20
         Me.textPRIMATELJDOPRINOS1.Name = "textPRIMATELJDOPRINOS1"
         Me.textPRIMATELJDOPRINOS1.Size = New System.Drawing.Size(172, 21)
@@ -275,7 +269,6 @@ Partial Class DOPRINOSFormUserControl
         Me.textPRIMATELJDOPRINOS2.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJDOPRINOS2.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.PRIMATELJDOPRINOS2"))
         Me.textPRIMATELJDOPRINOS2.Location = New System.Drawing.Point(240, 238)
-        Me.textPRIMATELJDOPRINOS2.Nullable = True
         Me.textPRIMATELJDOPRINOS2.MaxLength = 20
         Me.textPRIMATELJDOPRINOS2.Name = "textPRIMATELJDOPRINOS2"
         Me.textPRIMATELJDOPRINOS2.Size = New System.Drawing.Size(172, 21)
@@ -291,7 +284,6 @@ Partial Class DOPRINOSFormUserControl
         Me.textSIFRAOPISAPLACANJADOPRINOS.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISAPLACANJADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.SIFRAOPISAPLACANJADOPRINOS"))
         Me.textSIFRAOPISAPLACANJADOPRINOS.Location = New System.Drawing.Point(240, 264)
-        Me.textSIFRAOPISAPLACANJADOPRINOS.Nullable = True
         Me.textSIFRAOPISAPLACANJADOPRINOS.MaxLength = 2
         Me.textSIFRAOPISAPLACANJADOPRINOS.Name = "textSIFRAOPISAPLACANJADOPRINOS"
         Me.textSIFRAOPISAPLACANJADOPRINOS.Size = New System.Drawing.Size(40, 21)
@@ -307,7 +299,6 @@ Partial Class DOPRINOSFormUserControl
         Me.textOPISPLACANJADOPRINOS.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.OPISPLACANJADOPRINOS"))
         Me.textOPISPLACANJADOPRINOS.Location = New System.Drawing.Point(240, 290)
-        Me.textOPISPLACANJADOPRINOS.Nullable = True
         Me.textOPISPLACANJADOPRINOS.MaxLength = 36
         Me.textOPISPLACANJADOPRINOS.Name = "textOPISPLACANJADOPRINOS"
         Me.textOPISPLACANJADOPRINOS.Size = New System.Drawing.Size(300, 21)
@@ -323,7 +314,6 @@ Partial Class DOPRINOSFormUserControl
         Me.textVBDIDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textVBDIDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.VBDIDOPRINOS"))
         Me.textVBDIDOPRINOS.Location = New System.Drawing.Point(240, 316)
-        Me.textVBDIDOPRINOS.Nullable = True
         Me.textVBDIDOPRINOS.MaxLength = 7
         Me.textVBDIDOPRINOS.Name = "textVBDIDOPRINOS"
         Me.textVBDIDOPRINOS.Size = New System.Drawing.Size(68, 21)
@@ -339,7 +329,6 @@ Partial Class DOPRINOSFormUserControl
         Me.textZRNDOPRINOS.ContextMenu = Me.contextMenu1
         Me.textZRNDOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsDOPRINOSDataSet1, "DOPRINOS.ZRNDOPRINOS"))
         Me.textZRNDOPRINOS.Location = New System.Drawing.Point(240, 342)
-        Me.textZRNDOPRINOS.Nullable = True
         Me.textZRNDOPRINOS.MaxLength = 10
         Me.textZRNDOPRINOS.Name = "textZRNDOPRINOS"
         Me.textZRNDOPRINOS.Size = New System.Drawing.Size(92, 21)

@@ -116,7 +116,6 @@ Partial Class ELEMENTFormUserControl
         Me.textNAZIVELEMENT.ContextMenu = Me.contextMenu1
         Me.textNAZIVELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.NAZIVELEMENT"))
         Me.textNAZIVELEMENT.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVELEMENT.Nullable = True
         Me.textNAZIVELEMENT.MaxLength = 50
         Me.textNAZIVELEMENT.Name = "textNAZIVELEMENT"
         Me.textNAZIVELEMENT.Size = New System.Drawing.Size(412, 21)
@@ -203,7 +202,6 @@ Partial Class ELEMENTFormUserControl
         Me.textMOELEMENT.ContextMenu = Me.contextMenu1
         Me.textMOELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.MOELEMENT"))
         Me.textMOELEMENT.Location = New System.Drawing.Point(240, 134)
-        Me.textMOELEMENT.Nullable = True
         Me.textMOELEMENT.MaxLength = 2
         Me.textMOELEMENT.Name = "textMOELEMENT"
         Me.textMOELEMENT.Size = New System.Drawing.Size(40, 21)
@@ -219,7 +217,6 @@ Partial Class ELEMENTFormUserControl
         Me.textPOELEMENT.ContextMenu = Me.contextMenu1
         Me.textPOELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.POELEMENT"))
         Me.textPOELEMENT.Location = New System.Drawing.Point(240, 160)
-        Me.textPOELEMENT.Nullable = True
         Me.textPOELEMENT.MaxLength = 22
         Me.textPOELEMENT.Name = "textPOELEMENT"
         Me.textPOELEMENT.Size = New System.Drawing.Size(188, 21)
@@ -235,7 +232,6 @@ Partial Class ELEMENTFormUserControl
         Me.textMZELEMENT.ContextMenu = Me.contextMenu1
         Me.textMZELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.MZELEMENT"))
         Me.textMZELEMENT.Location = New System.Drawing.Point(240, 186)
-        Me.textMZELEMENT.Nullable = True
         Me.textMZELEMENT.MaxLength = 2
         Me.textMZELEMENT.Name = "textMZELEMENT"
         Me.textMZELEMENT.Size = New System.Drawing.Size(40, 21)
@@ -251,7 +247,6 @@ Partial Class ELEMENTFormUserControl
         Me.textPZELEMENT.ContextMenu = Me.contextMenu1
         Me.textPZELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.PZELEMENT"))
         Me.textPZELEMENT.Location = New System.Drawing.Point(240, 212)
-        Me.textPZELEMENT.Nullable = True
         Me.textPZELEMENT.MaxLength = 22
         Me.textPZELEMENT.Name = "textPZELEMENT"
         Me.textPZELEMENT.Size = New System.Drawing.Size(188, 21)
@@ -267,7 +262,6 @@ Partial Class ELEMENTFormUserControl
         Me.textSIFRAOPISAPLACANJAELEMENT.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISAPLACANJAELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.SIFRAOPISAPLACANJAELEMENT"))
         Me.textSIFRAOPISAPLACANJAELEMENT.Location = New System.Drawing.Point(240, 238)
-        Me.textSIFRAOPISAPLACANJAELEMENT.Nullable = True
         Me.textSIFRAOPISAPLACANJAELEMENT.MaxLength = 2
         Me.textSIFRAOPISAPLACANJAELEMENT.Name = "textSIFRAOPISAPLACANJAELEMENT"
         Me.textSIFRAOPISAPLACANJAELEMENT.Size = New System.Drawing.Size(40, 21)
@@ -283,7 +277,6 @@ Partial Class ELEMENTFormUserControl
         Me.textOPISPLACANJAELEMENT.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJAELEMENT.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsELEMENTDataSet1, "ELEMENT.OPISPLACANJAELEMENT"))
         Me.textOPISPLACANJAELEMENT.Location = New System.Drawing.Point(240, 264)
-        Me.textOPISPLACANJAELEMENT.Nullable = True
         Me.textOPISPLACANJAELEMENT.MaxLength = 36
         Me.textOPISPLACANJAELEMENT.Name = "textOPISPLACANJAELEMENT"
         Me.textOPISPLACANJAELEMENT.Size = New System.Drawing.Size(300, 21)

@@ -72,7 +72,6 @@ Partial Class GRUPEOLAKSICAFormUserControl
         Me.textNAZIVGRUPEOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textNAZIVGRUPEOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsGRUPEOLAKSICADataSet1, "GRUPEOLAKSICA.NAZIVGRUPEOLAKSICA"))
         Me.textNAZIVGRUPEOLAKSICA.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVGRUPEOLAKSICA.Nullable = True
         Me.textNAZIVGRUPEOLAKSICA.MaxLength = 100
         Me.textNAZIVGRUPEOLAKSICA.Name = "textNAZIVGRUPEOLAKSICA"
         Me.textNAZIVGRUPEOLAKSICA.Size = New System.Drawing.Size(420, 21)

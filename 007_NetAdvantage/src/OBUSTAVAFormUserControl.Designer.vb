@@ -120,7 +120,6 @@ Partial Class OBUSTAVAFormUserControl
         Me.textNAZIVOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textNAZIVOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.NAZIVOBUSTAVA"))
         Me.textNAZIVOBUSTAVA.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVOBUSTAVA.Nullable = True
         Me.textNAZIVOBUSTAVA.MaxLength = 100
         Me.textNAZIVOBUSTAVA.Name = "textNAZIVOBUSTAVA"
         Me.textNAZIVOBUSTAVA.Size = New System.Drawing.Size(420, 21)
@@ -163,7 +162,6 @@ Partial Class OBUSTAVAFormUserControl
         Me.textMOOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textMOOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.MOOBUSTAVA"))
         Me.textMOOBUSTAVA.Location = New System.Drawing.Point(240, 82)
-        Me.textMOOBUSTAVA.Nullable = True
         Me.textMOOBUSTAVA.MaxLength = 2
         Me.textMOOBUSTAVA.Name = "textMOOBUSTAVA"
         Me.textMOOBUSTAVA.Size = New System.Drawing.Size(40, 21)
@@ -179,7 +177,6 @@ Partial Class OBUSTAVAFormUserControl
         Me.textPOOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textPOOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.POOBUSTAVA"))
         Me.textPOOBUSTAVA.Location = New System.Drawing.Point(240, 108)
-        Me.textPOOBUSTAVA.Nullable = True
         Me.textPOOBUSTAVA.MaxLength = 22
         Me.textPOOBUSTAVA.Name = "textPOOBUSTAVA"
         Me.textPOOBUSTAVA.Size = New System.Drawing.Size(188, 21)
@@ -195,7 +192,6 @@ Partial Class OBUSTAVAFormUserControl
         Me.textMZOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textMZOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.MZOBUSTAVA"))
         Me.textMZOBUSTAVA.Location = New System.Drawing.Point(240, 134)
-        Me.textMZOBUSTAVA.Nullable = True
         Me.textMZOBUSTAVA.MaxLength = 2
         Me.textMZOBUSTAVA.Name = "textMZOBUSTAVA"
         Me.textMZOBUSTAVA.Size = New System.Drawing.Size(40, 21)
@@ -211,7 +207,6 @@ Partial Class OBUSTAVAFormUserControl
         Me.textPZOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textPZOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.PZOBUSTAVA"))
         Me.textPZOBUSTAVA.Location = New System.Drawing.Point(240, 160)
-        Me.textPZOBUSTAVA.Nullable = True
         Me.textPZOBUSTAVA.MaxLength = 22
         Me.textPZOBUSTAVA.Name = "textPZOBUSTAVA"
         Me.textPZOBUSTAVA.Size = New System.Drawing.Size(188, 21)
@@ -227,7 +222,6 @@ Partial Class OBUSTAVAFormUserControl
         Me.textVBDIOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textVBDIOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.VBDIOBUSTAVA"))
         Me.textVBDIOBUSTAVA.Location = New System.Drawing.Point(240, 186)
-        Me.textVBDIOBUSTAVA.Nullable = True
         Me.textVBDIOBUSTAVA.MaxLength = 7
         Me.textVBDIOBUSTAVA.Name = "textVBDIOBUSTAVA"
         Me.textVBDIOBUSTAVA.Size = New System.Drawing.Size(68, 21)
@@ -243,7 +237,6 @@ Partial Class OBUSTAVAFormUserControl
         Me.textZRNOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textZRNOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.ZRNOBUSTAVA"))
         Me.textZRNOBUSTAVA.Location = New System.Drawing.Point(240, 212)
-        Me.textZRNOBUSTAVA.Nullable = True
         Me.textZRNOBUSTAVA.MaxLength = 10
         Me.textZRNOBUSTAVA.Name = "textZRNOBUSTAVA"
         Me.textZRNOBUSTAVA.Size = New System.Drawing.Size(92, 21)
@@ -259,7 +252,6 @@ Partial Class OBUSTAVAFormUserControl
         Me.textPRIMATELJOBUSTAVA1.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJOBUSTAVA1.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.PRIMATELJOBUSTAVA1"))
         Me.textPRIMATELJOBUSTAVA1.Location = New System.Drawing.Point(240, 238)
-        Me.textPRIMATELJOBUSTAVA1.Nullable = True
         Me.textPRIMATELJOBUSTAVA1.MaxLength = 20
         Me.textPRIMATELJOBUSTAVA1.Name = "textPRIMATELJOBUSTAVA1"
         Me.textPRIMATELJOBUSTAVA1.Size = New System.Drawing.Size(172, 21)
@@ -275,7 +267,6 @@ Partial Class OBUSTAVAFormUserControl
         Me.textPRIMATELJOBUSTAVA2.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJOBUSTAVA2.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.PRIMATELJOBUSTAVA2"))
         Me.textPRIMATELJOBUSTAVA2.Location = New System.Drawing.Point(240, 264)
-        Me.textPRIMATELJOBUSTAVA2.Nullable = True
         Me.textPRIMATELJOBUSTAVA2.MaxLength = 20
         Me.textPRIMATELJOBUSTAVA2.Name = "textPRIMATELJOBUSTAVA2"
         Me.textPRIMATELJOBUSTAVA2.Size = New System.Drawing.Size(172, 21)
@@ -291,7 +282,6 @@ Partial Class OBUSTAVAFormUserControl
         Me.textPRIMATELJOBUSTAVA3.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJOBUSTAVA3.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.PRIMATELJOBUSTAVA3"))
         Me.textPRIMATELJOBUSTAVA3.Location = New System.Drawing.Point(240, 290)
-        Me.textPRIMATELJOBUSTAVA3.Nullable = True
         Me.textPRIMATELJOBUSTAVA3.MaxLength = 20
         Me.textPRIMATELJOBUSTAVA3.Name = "textPRIMATELJOBUSTAVA3"
         Me.textPRIMATELJOBUSTAVA3.Size = New System.Drawing.Size(172, 21)
@@ -307,7 +297,6 @@ Partial Class OBUSTAVAFormUserControl
         Me.textSIFRAOPISAPLACANJAOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISAPLACANJAOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.SIFRAOPISAPLACANJAOBUSTAVA"))
         Me.textSIFRAOPISAPLACANJAOBUSTAVA.Location = New System.Drawing.Point(240, 316)
-        Me.textSIFRAOPISAPLACANJAOBUSTAVA.Nullable = True
         Me.textSIFRAOPISAPLACANJAOBUSTAVA.MaxLength = 2
         Me.textSIFRAOPISAPLACANJAOBUSTAVA.Name = "textSIFRAOPISAPLACANJAOBUSTAVA"
         Me.textSIFRAOPISAPLACANJAOBUSTAVA.Size = New System.Drawing.Size(40, 21)
@@ -323,7 +312,6 @@ Partial Class OBUSTAVAFormUserControl
         Me.textOPISPLACANJAOBUSTAVA.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJAOBUSTAVA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOBUSTAVADataSet1, "OBUSTAVA.OPISPLACANJAOBUSTAVA"))
         Me.textOPISPLACANJAOBUSTAVA.Location = New System.Drawing.Point(240, 342)
-        Me.textOPISPLACANJAOBUSTAVA.Nullable = True
         Me.textOPISPLACANJAOBUSTAVA.MaxLength = 36
         Me.textOPISPLACANJAOBUSTAVA.Name = "textOPISPLACANJAOBUSTAVA"
         Me.textOPISPLACANJAOBUSTAVA.Size = New System.Drawing.Size(300, 21)

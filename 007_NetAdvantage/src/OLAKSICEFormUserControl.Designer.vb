@@ -128,7 +128,6 @@ Partial Class OLAKSICEFormUserControl
         Me.textNAZIVOLAKSICE.ContextMenu = Me.contextMenu1
         Me.textNAZIVOLAKSICE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.NAZIVOLAKSICE"))
         Me.textNAZIVOLAKSICE.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVOLAKSICE.Nullable = True
         Me.textNAZIVOLAKSICE.MaxLength = 100
         Me.textNAZIVOLAKSICE.Name = "textNAZIVOLAKSICE"
         Me.textNAZIVOLAKSICE.Size = New System.Drawing.Size(420, 21)
@@ -216,7 +215,6 @@ Partial Class OLAKSICEFormUserControl
         Me.textMOOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textMOOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.MOOLAKSICA"))
         Me.textMOOLAKSICA.Location = New System.Drawing.Point(240, 134)
-        Me.textMOOLAKSICA.Nullable = True
         Me.textMOOLAKSICA.MaxLength = 2
         Me.textMOOLAKSICA.Name = "textMOOLAKSICA"
         Me.textMOOLAKSICA.Size = New System.Drawing.Size(40, 21)
@@ -232,7 +230,6 @@ Partial Class OLAKSICEFormUserControl
         Me.textPOOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textPOOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.POOLAKSICA"))
         Me.textPOOLAKSICA.Location = New System.Drawing.Point(240, 160)
-        Me.textPOOLAKSICA.Nullable = True
         Me.textPOOLAKSICA.MaxLength = 22
         Me.textPOOLAKSICA.Name = "textPOOLAKSICA"
         Me.textPOOLAKSICA.Size = New System.Drawing.Size(188, 21)
@@ -248,7 +245,6 @@ Partial Class OLAKSICEFormUserControl
         Me.textMZOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textMZOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.MZOLAKSICA"))
         Me.textMZOLAKSICA.Location = New System.Drawing.Point(240, 186)
-        Me.textMZOLAKSICA.Nullable = True
         Me.textMZOLAKSICA.MaxLength = 2
         Me.textMZOLAKSICA.Name = "textMZOLAKSICA"
         Me.textMZOLAKSICA.Size = New System.Drawing.Size(40, 21)
@@ -264,7 +260,6 @@ Partial Class OLAKSICEFormUserControl
         Me.textPZOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textPZOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.PZOLAKSICA"))
         Me.textPZOLAKSICA.Location = New System.Drawing.Point(240, 212)
-        Me.textPZOLAKSICA.Nullable = True
         Me.textPZOLAKSICA.MaxLength = 22
         Me.textPZOLAKSICA.Name = "textPZOLAKSICA"
         Me.textPZOLAKSICA.Size = New System.Drawing.Size(188, 21)
@@ -280,7 +275,6 @@ Partial Class OLAKSICEFormUserControl
         Me.textVBDIOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textVBDIOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.VBDIOLAKSICA"))
         Me.textVBDIOLAKSICA.Location = New System.Drawing.Point(240, 238)
-        Me.textVBDIOLAKSICA.Nullable = True
         Me.textVBDIOLAKSICA.MaxLength = 7
         Me.textVBDIOLAKSICA.Name = "textVBDIOLAKSICA"
         Me.textVBDIOLAKSICA.Size = New System.Drawing.Size(68, 21)
@@ -296,7 +290,6 @@ Partial Class OLAKSICEFormUserControl
         Me.textRZRNOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textRZRNOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.RZRNOLAKSICA"))
         Me.textRZRNOLAKSICA.Location = New System.Drawing.Point(240, 264)
-        Me.textRZRNOLAKSICA.Nullable = True
         Me.textRZRNOLAKSICA.MaxLength = 10
         Me.textRZRNOLAKSICA.Name = "textRZRNOLAKSICA"
         Me.textRZRNOLAKSICA.Size = New System.Drawing.Size(92, 21)
@@ -312,7 +305,6 @@ Partial Class OLAKSICEFormUserControl
         Me.textPRIMATELJOLAKSICA1.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJOLAKSICA1.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.PRIMATELJOLAKSICA1"))
         Me.textPRIMATELJOLAKSICA1.Location = New System.Drawing.Point(240, 290)
-        Me.textPRIMATELJOLAKSICA1.Nullable = True
         Me.textPRIMATELJOLAKSICA1.MaxLength = 20
         Me.textPRIMATELJOLAKSICA1.Name = "textPRIMATELJOLAKSICA1"
         Me.textPRIMATELJOLAKSICA1.Size = New System.Drawing.Size(172, 21)
@@ -328,7 +320,6 @@ Partial Class OLAKSICEFormUserControl
         Me.textPRIMATELJOLAKSICA2.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJOLAKSICA2.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.PRIMATELJOLAKSICA2"))
         Me.textPRIMATELJOLAKSICA2.Location = New System.Drawing.Point(240, 316)
-        Me.textPRIMATELJOLAKSICA2.Nullable = True
         Me.textPRIMATELJOLAKSICA2.MaxLength = 20
         Me.textPRIMATELJOLAKSICA2.Name = "textPRIMATELJOLAKSICA2"
         Me.textPRIMATELJOLAKSICA2.Size = New System.Drawing.Size(172, 21)
@@ -344,7 +335,6 @@ Partial Class OLAKSICEFormUserControl
         Me.textPRIMATELJOLAKSICA3.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJOLAKSICA3.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.PRIMATELJOLAKSICA3"))
         Me.textPRIMATELJOLAKSICA3.Location = New System.Drawing.Point(240, 342)
-        Me.textPRIMATELJOLAKSICA3.Nullable = True
         Me.textPRIMATELJOLAKSICA3.MaxLength = 20
         Me.textPRIMATELJOLAKSICA3.Name = "textPRIMATELJOLAKSICA3"
         Me.textPRIMATELJOLAKSICA3.Size = New System.Drawing.Size(172, 21)
@@ -360,7 +350,6 @@ Partial Class OLAKSICEFormUserControl
         Me.textSIFRAOPISAPLACANJAOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISAPLACANJAOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.SIFRAOPISAPLACANJAOLAKSICA"))
         Me.textSIFRAOPISAPLACANJAOLAKSICA.Location = New System.Drawing.Point(240, 368)
-        Me.textSIFRAOPISAPLACANJAOLAKSICA.Nullable = True
         Me.textSIFRAOPISAPLACANJAOLAKSICA.MaxLength = 2
         Me.textSIFRAOPISAPLACANJAOLAKSICA.Name = "textSIFRAOPISAPLACANJAOLAKSICA"
         Me.textSIFRAOPISAPLACANJAOLAKSICA.Size = New System.Drawing.Size(40, 21)
@@ -376,7 +365,6 @@ Partial Class OLAKSICEFormUserControl
         Me.textOPISPLACANJAOLAKSICA.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJAOLAKSICA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOLAKSICEDataSet1, "OLAKSICE.OPISPLACANJAOLAKSICA"))
         Me.textOPISPLACANJAOLAKSICA.Location = New System.Drawing.Point(240, 394)
-        Me.textOPISPLACANJAOLAKSICA.Nullable = True
         Me.textOPISPLACANJAOLAKSICA.MaxLength = 36
         Me.textOPISPLACANJAOLAKSICA.Name = "textOPISPLACANJAOLAKSICA"
         Me.textOPISPLACANJAOLAKSICA.Size = New System.Drawing.Size(300, 21)

@@ -79,7 +79,6 @@ Partial Class OPCINAFormUserControl
         Me.textNAZIVOPCINE.ContextMenu = Me.contextMenu1
         Me.textNAZIVOPCINE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOPCINADataSet1, "OPCINA.NAZIVOPCINE"))
         Me.textNAZIVOPCINE.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVOPCINE.Nullable = True
         Me.textNAZIVOPCINE.MaxLength = 50
         Me.textNAZIVOPCINE.Name = "textNAZIVOPCINE"
         Me.textNAZIVOPCINE.Size = New System.Drawing.Size(412, 21)
@@ -113,7 +112,6 @@ Partial Class OPCINAFormUserControl
         Me.textVBDIOPCINA.ContextMenu = Me.contextMenu1
         Me.textVBDIOPCINA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOPCINADataSet1, "OPCINA.VBDIOPCINA"))
         Me.textVBDIOPCINA.Location = New System.Drawing.Point(240, 82)
-        Me.textVBDIOPCINA.Nullable = True
         Me.textVBDIOPCINA.MaxLength = 7
         Me.textVBDIOPCINA.Name = "textVBDIOPCINA"
         Me.textVBDIOPCINA.Size = New System.Drawing.Size(68, 21)
@@ -129,7 +127,6 @@ Partial Class OPCINAFormUserControl
         Me.textZRNOPCINA.ContextMenu = Me.contextMenu1
         Me.textZRNOPCINA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOPCINADataSet1, "OPCINA.ZRNOPCINA"))
         Me.textZRNOPCINA.Location = New System.Drawing.Point(240, 108)
-        Me.textZRNOPCINA.Nullable = True
         Me.textZRNOPCINA.MaxLength = 10
         Me.textZRNOPCINA.Name = "textZRNOPCINA"
         Me.textZRNOPCINA.Size = New System.Drawing.Size(92, 21)

@@ -68,7 +68,6 @@ Partial Class ORGDIOFormUserControl
         Me.textORGANIZACIJSKIDIO.ContextMenu = Me.contextMenu1
         Me.textORGANIZACIJSKIDIO.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsORGDIODataSet1, "ORGDIO.ORGANIZACIJSKIDIO"))
         Me.textORGANIZACIJSKIDIO.Location = New System.Drawing.Point(240, 30)
-        Me.textORGANIZACIJSKIDIO.Nullable = True
         Me.textORGANIZACIJSKIDIO.MaxLength = 50
         Me.textORGANIZACIJSKIDIO.Name = "textORGANIZACIJSKIDIO"
         Me.textORGANIZACIJSKIDIO.Size = New System.Drawing.Size(412, 21)

@@ -75,7 +75,6 @@ Partial Class OSNOVAOSIGURANJAFormUserControl
         Me.textNAZIVOSNOVAOSIGURANJA.ContextMenu = Me.contextMenu1
         Me.textNAZIVOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOSNOVAOSIGURANJADataSet1, "OSNOVAOSIGURANJA.NAZIVOSNOVAOSIGURANJA"))
         Me.textNAZIVOSNOVAOSIGURANJA.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVOSNOVAOSIGURANJA.Nullable = True
         Me.textNAZIVOSNOVAOSIGURANJA.MaxLength = 100
         Me.textNAZIVOSNOVAOSIGURANJA.Name = "textNAZIVOSNOVAOSIGURANJA"
         Me.textNAZIVOSNOVAOSIGURANJA.Size = New System.Drawing.Size(420, 21)
@@ -105,7 +104,6 @@ Partial Class OSNOVAOSIGURANJAFormUserControl
         Me.textZAMOOIDOSNOVAOSIGURANJA.ContextMenu = Me.contextMenu1
         Me.textZAMOOIDOSNOVAOSIGURANJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOSNOVAOSIGURANJADataSet1, "OSNOVAOSIGURANJA.ZAMOOIDOSNOVAOSIGURANJA"))
         Me.textZAMOOIDOSNOVAOSIGURANJA.Location = New System.Drawing.Point(240, 82)
-        Me.textZAMOOIDOSNOVAOSIGURANJA.Nullable = True
         Me.textZAMOOIDOSNOVAOSIGURANJA.MaxLength = 2
         Me.textZAMOOIDOSNOVAOSIGURANJA.Name = "textZAMOOIDOSNOVAOSIGURANJA"
         Me.textZAMOOIDOSNOVAOSIGURANJA.Size = New System.Drawing.Size(90, 21)

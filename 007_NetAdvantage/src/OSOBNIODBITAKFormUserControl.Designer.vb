@@ -72,7 +72,6 @@ Partial Class OSOBNIODBITAKFormUserControl
         Me.textNAZIVOSOBNIODBITAK.ContextMenu = Me.contextMenu1
         Me.textNAZIVOSOBNIODBITAK.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsOSOBNIODBITAKDataSet1, "OSOBNIODBITAK.NAZIVOSOBNIODBITAK"))
         Me.textNAZIVOSOBNIODBITAK.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVOSOBNIODBITAK.Nullable = True
         Me.textNAZIVOSOBNIODBITAK.MaxLength = 100
         Me.textNAZIVOSOBNIODBITAK.Name = "textNAZIVOSOBNIODBITAK"
         Me.textNAZIVOSOBNIODBITAK.Size = New System.Drawing.Size(420, 21)

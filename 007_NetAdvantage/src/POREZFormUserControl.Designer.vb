@@ -116,7 +116,6 @@ Partial Class POREZFormUserControl
         Me.textNAZIVPOREZ.ContextMenu = Me.contextMenu1
         Me.textNAZIVPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.NAZIVPOREZ"))
         Me.textNAZIVPOREZ.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVPOREZ.Nullable = True
         Me.textNAZIVPOREZ.MaxLength = 50
         Me.textNAZIVPOREZ.Name = "textNAZIVPOREZ"
         Me.textNAZIVPOREZ.Size = New System.Drawing.Size(412, 21)
@@ -168,7 +167,6 @@ Partial Class POREZFormUserControl
         Me.textMOPOREZ.ContextMenu = Me.contextMenu1
         Me.textMOPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.MOPOREZ"))
         Me.textMOPOREZ.Location = New System.Drawing.Point(240, 108)
-        Me.textMOPOREZ.Nullable = True
         Me.textMOPOREZ.MaxLength = 2
         Me.textMOPOREZ.Name = "textMOPOREZ"
         Me.textMOPOREZ.Size = New System.Drawing.Size(40, 21)
@@ -184,7 +182,6 @@ Partial Class POREZFormUserControl
         Me.textPOPOREZ.ContextMenu = Me.contextMenu1
         Me.textPOPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.POPOREZ"))
         Me.textPOPOREZ.Location = New System.Drawing.Point(240, 134)
-        Me.textPOPOREZ.Nullable = True
         Me.textPOPOREZ.MaxLength = 22
         Me.textPOPOREZ.Name = "textPOPOREZ"
         Me.textPOPOREZ.Size = New System.Drawing.Size(188, 21)
@@ -200,7 +197,6 @@ Partial Class POREZFormUserControl
         Me.textMZPOREZ.ContextMenu = Me.contextMenu1
         Me.textMZPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.MZPOREZ"))
         Me.textMZPOREZ.Location = New System.Drawing.Point(240, 160)
-        Me.textMZPOREZ.Nullable = True
         Me.textMZPOREZ.MaxLength = 2
         Me.textMZPOREZ.Name = "textMZPOREZ"
         Me.textMZPOREZ.Size = New System.Drawing.Size(40, 21)
@@ -216,7 +212,6 @@ Partial Class POREZFormUserControl
         Me.textPZPOREZ.ContextMenu = Me.contextMenu1
         Me.textPZPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.PZPOREZ"))
         Me.textPZPOREZ.Location = New System.Drawing.Point(240, 186)
-        Me.textPZPOREZ.Nullable = True
         Me.textPZPOREZ.MaxLength = 22
         Me.textPZPOREZ.Name = "textPZPOREZ"
         Me.textPZPOREZ.Size = New System.Drawing.Size(188, 21)
@@ -232,7 +227,6 @@ Partial Class POREZFormUserControl
         Me.textPRIMATELJPOREZ1.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJPOREZ1.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.PRIMATELJPOREZ1"))
         Me.textPRIMATELJPOREZ1.Location = New System.Drawing.Point(240, 212)
-        Me.textPRIMATELJPOREZ1.Nullable = True
         Me.textPRIMATELJPOREZ1.MaxLength = 20
         Me.textPRIMATELJPOREZ1.Name = "textPRIMATELJPOREZ1"
         Me.textPRIMATELJPOREZ1.Size = New System.Drawing.Size(172, 21)
@@ -248,7 +242,6 @@ Partial Class POREZFormUserControl
         Me.textPRIMATELJPOREZ2.ContextMenu = Me.contextMenu1
         Me.textPRIMATELJPOREZ2.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.PRIMATELJPOREZ2"))
         Me.textPRIMATELJPOREZ2.Location = New System.Drawing.Point(240, 238)
-        Me.textPRIMATELJPOREZ2.Nullable = True
         Me.textPRIMATELJPOREZ2.MaxLength = 20
         Me.textPRIMATELJPOREZ2.Name = "textPRIMATELJPOREZ2"
         Me.textPRIMATELJPOREZ2.Size = New System.Drawing.Size(172, 21)
@@ -264,7 +257,6 @@ Partial Class POREZFormUserControl
         Me.textSIFRAOPISAPLACANJAPOREZ.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISAPLACANJAPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.SIFRAOPISAPLACANJAPOREZ"))
         Me.textSIFRAOPISAPLACANJAPOREZ.Location = New System.Drawing.Point(240, 264)
-        Me.textSIFRAOPISAPLACANJAPOREZ.Nullable = True
         Me.textSIFRAOPISAPLACANJAPOREZ.MaxLength = 2
         Me.textSIFRAOPISAPLACANJAPOREZ.Name = "textSIFRAOPISAPLACANJAPOREZ"
         Me.textSIFRAOPISAPLACANJAPOREZ.Size = New System.Drawing.Size(40, 21)
@@ -280,7 +272,6 @@ Partial Class POREZFormUserControl
         Me.textOPISPLACANJAPOREZ.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJAPOREZ.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsPOREZDataSet1, "POREZ.OPISPLACANJAPOREZ"))
         Me.textOPISPLACANJAPOREZ.Location = New System.Drawing.Point(240, 290)
-        Me.textOPISPLACANJAPOREZ.Nullable = True
         Me.textOPISPLACANJAPOREZ.MaxLength = 36
         Me.textOPISPLACANJAPOREZ.Name = "textOPISPLACANJAPOREZ"
         Me.textOPISPLACANJAPOREZ.Size = New System.Drawing.Size(300, 21)

@@ -68,7 +68,6 @@ Partial Class RADNOMJESTOFormUserControl
         Me.textNAZIVRADNOMJESTO.ContextMenu = Me.contextMenu1
         Me.textNAZIVRADNOMJESTO.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRADNOMJESTODataSet1, "RADNOMJESTO.NAZIVRADNOMJESTO"))
         Me.textNAZIVRADNOMJESTO.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVRADNOMJESTO.Nullable = True
         Me.textNAZIVRADNOMJESTO.MaxLength = 50
         Me.textNAZIVRADNOMJESTO.Name = "textNAZIVRADNOMJESTO"
         Me.textNAZIVRADNOMJESTO.Size = New System.Drawing.Size(412, 21)

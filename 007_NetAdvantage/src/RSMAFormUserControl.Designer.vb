@@ -137,7 +137,6 @@ Partial Class RSMAFormUserControl
         Me.textSIFRAOBRACUNARSM.ContextMenu = Me.contextMenu1
         Me.textSIFRAOBRACUNARSM.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.SIFRAOBRACUNARSM"))
         Me.textSIFRAOBRACUNARSM.Location = New System.Drawing.Point(240, 30)
-        Me.textSIFRAOBRACUNARSM.Nullable = True
         Me.textSIFRAOBRACUNARSM.MaxLength = 11
         Me.textSIFRAOBRACUNARSM.Name = "textSIFRAOBRACUNARSM"
         Me.textSIFRAOBRACUNARSM.Size = New System.Drawing.Size(100, 21)
@@ -153,7 +152,6 @@ Partial Class RSMAFormUserControl
         Me.textIDRSVRSTEOBRACUNA.ContextMenu = Me.contextMenu1
         Me.textIDRSVRSTEOBRACUNA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.IDRSVRSTEOBRACUNA"))
         Me.textIDRSVRSTEOBRACUNA.Location = New System.Drawing.Point(240, 56)
-        Me.textIDRSVRSTEOBRACUNA.Nullable = True
         Me.textIDRSVRSTEOBRACUNA.MaxLength = 2
         Me.textIDRSVRSTEOBRACUNA.Name = "textIDRSVRSTEOBRACUNA"
         Me.textIDRSVRSTEOBRACUNA.Size = New System.Drawing.Size(90, 21)
@@ -179,7 +177,6 @@ Partial Class RSMAFormUserControl
         Me.textIDRSVRSTEOBVEZNIKA.ContextMenu = Me.contextMenu1
         Me.textIDRSVRSTEOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.IDRSVRSTEOBVEZNIKA"))
         Me.textIDRSVRSTEOBVEZNIKA.Location = New System.Drawing.Point(240, 82)
-        Me.textIDRSVRSTEOBVEZNIKA.Nullable = True
         Me.textIDRSVRSTEOBVEZNIKA.MaxLength = 2
         Me.textIDRSVRSTEOBVEZNIKA.Name = "textIDRSVRSTEOBVEZNIKA"
         Me.textIDRSVRSTEOBVEZNIKA.Size = New System.Drawing.Size(90, 21)
@@ -205,7 +202,6 @@ Partial Class RSMAFormUserControl
         Me.textMBOBVEZNIKA.ContextMenu = Me.contextMenu1
         Me.textMBOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.MBOBVEZNIKA"))
         Me.textMBOBVEZNIKA.Location = New System.Drawing.Point(240, 108)
-        Me.textMBOBVEZNIKA.Nullable = True
         Me.textMBOBVEZNIKA.MaxLength = 11
         Me.textMBOBVEZNIKA.Name = "textMBOBVEZNIKA"
         Me.textMBOBVEZNIKA.Size = New System.Drawing.Size(100, 21)
@@ -221,7 +217,6 @@ Partial Class RSMAFormUserControl
         Me.textMBGOBVEZNIKA.ContextMenu = Me.contextMenu1
         Me.textMBGOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.MBGOBVEZNIKA"))
         Me.textMBGOBVEZNIKA.Location = New System.Drawing.Point(240, 134)
-        Me.textMBGOBVEZNIKA.Nullable = True
         Me.textMBGOBVEZNIKA.MaxLength = 13
         Me.textMBGOBVEZNIKA.Name = "textMBGOBVEZNIKA"
         Me.textMBGOBVEZNIKA.Size = New System.Drawing.Size(116, 21)
@@ -237,7 +232,6 @@ Partial Class RSMAFormUserControl
         Me.textNAZIVOBVEZNIKA.ContextMenu = Me.contextMenu1
         Me.textNAZIVOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.NAZIVOBVEZNIKA"))
         Me.textNAZIVOBVEZNIKA.Location = New System.Drawing.Point(240, 160)
-        Me.textNAZIVOBVEZNIKA.Nullable = True
         Me.textNAZIVOBVEZNIKA.MaxLength = 50
         Me.textNAZIVOBVEZNIKA.Name = "textNAZIVOBVEZNIKA"
         Me.textNAZIVOBVEZNIKA.Size = New System.Drawing.Size(412, 21)
@@ -253,7 +247,6 @@ Partial Class RSMAFormUserControl
         Me.textADRESA.ContextMenu = Me.contextMenu1
         Me.textADRESA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.ADRESA"))
         Me.textADRESA.Location = New System.Drawing.Point(240, 186)
-        Me.textADRESA.Nullable = True
         Me.textADRESA.MaxLength = 64
         Me.textADRESA.Name = "textADRESA"
         Me.textADRESA.Size = New System.Drawing.Size(420, 21)
@@ -269,7 +262,6 @@ Partial Class RSMAFormUserControl
         Me.textMJESECOBRACUNARSM.ContextMenu = Me.contextMenu1
         Me.textMJESECOBRACUNARSM.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.MJESECOBRACUNARSM"))
         Me.textMJESECOBRACUNARSM.Location = New System.Drawing.Point(240, 212)
-        Me.textMJESECOBRACUNARSM.Nullable = True
         Me.textMJESECOBRACUNARSM.MaxLength = 2
         Me.textMJESECOBRACUNARSM.Name = "textMJESECOBRACUNARSM"
         Me.textMJESECOBRACUNARSM.Size = New System.Drawing.Size(40, 21)
@@ -285,7 +277,6 @@ Partial Class RSMAFormUserControl
         Me.textGODINAOBRACUNARSM.ContextMenu = Me.contextMenu1
         Me.textGODINAOBRACUNARSM.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.GODINAOBRACUNARSM"))
         Me.textGODINAOBRACUNARSM.Location = New System.Drawing.Point(240, 238)
-        Me.textGODINAOBRACUNARSM.Nullable = True
         Me.textGODINAOBRACUNARSM.MaxLength = 4
         Me.textGODINAOBRACUNARSM.Name = "textGODINAOBRACUNARSM"
         Me.textGODINAOBRACUNARSM.Size = New System.Drawing.Size(44, 21)
@@ -301,7 +292,6 @@ Partial Class RSMAFormUserControl
         Me.textBROJOSIGURANIKA.ContextMenu = Me.contextMenu1
         Me.textBROJOSIGURANIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.BROJOSIGURANIKA"))
         Me.textBROJOSIGURANIKA.Location = New System.Drawing.Point(240, 264)
-        Me.textBROJOSIGURANIKA.Nullable = True
         Me.textBROJOSIGURANIKA.MaxLength = 5
         Me.textBROJOSIGURANIKA.Name = "textBROJOSIGURANIKA"
         Me.textBROJOSIGURANIKA.Size = New System.Drawing.Size(52, 21)
@@ -317,7 +307,6 @@ Partial Class RSMAFormUserControl
         Me.textMJESECISPLATERSM.ContextMenu = Me.contextMenu1
         Me.textMJESECISPLATERSM.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.MJESECISPLATERSM"))
         Me.textMJESECISPLATERSM.Location = New System.Drawing.Point(240, 290)
-        Me.textMJESECISPLATERSM.Nullable = True
         Me.textMJESECISPLATERSM.MaxLength = 2
         Me.textMJESECISPLATERSM.Name = "textMJESECISPLATERSM"
         Me.textMJESECISPLATERSM.Size = New System.Drawing.Size(40, 21)
@@ -333,7 +322,6 @@ Partial Class RSMAFormUserControl
         Me.textGODINAISPLATERSM.ContextMenu = Me.contextMenu1
         Me.textGODINAISPLATERSM.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSMADataSet1, "RSMA.GODINAISPLATERSM"))
         Me.textGODINAISPLATERSM.Location = New System.Drawing.Point(240, 316)
-        Me.textGODINAISPLATERSM.Nullable = True
         Me.textGODINAISPLATERSM.MaxLength = 4
         Me.textGODINAISPLATERSM.Name = "textGODINAISPLATERSM"
         Me.textGODINAISPLATERSM.Size = New System.Drawing.Size(44, 21)

@@ -67,7 +67,6 @@ Partial Class RSVRSTEOBRACUNAFormUserControl
         Me.textNAZIVRSVRSTEOBRACUNA.ContextMenu = Me.contextMenu1
         Me.textNAZIVRSVRSTEOBRACUNA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSVRSTEOBRACUNADataSet1, "RSVRSTEOBRACUNA.NAZIVRSVRSTEOBRACUNA"))
         Me.textNAZIVRSVRSTEOBRACUNA.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVRSVRSTEOBRACUNA.Nullable = True
         Me.textNAZIVRSVRSTEOBRACUNA.MaxLength = 100
         Me.textNAZIVRSVRSTEOBRACUNA.Name = "textNAZIVRSVRSTEOBRACUNA"
         Me.textNAZIVRSVRSTEOBRACUNA.Size = New System.Drawing.Size(420, 21)

@@ -67,7 +67,6 @@ Partial Class RSVRSTEOBVEZNIKAFormUserControl
         Me.textNAZIVRSVRSTEOBVEZNIKA.ContextMenu = Me.contextMenu1
         Me.textNAZIVRSVRSTEOBVEZNIKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRSVRSTEOBVEZNIKADataSet1, "RSVRSTEOBVEZNIKA.NAZIVRSVRSTEOBVEZNIKA"))
         Me.textNAZIVRSVRSTEOBVEZNIKA.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVRSVRSTEOBVEZNIKA.Nullable = True
         Me.textNAZIVRSVRSTEOBVEZNIKA.MaxLength = 100
         Me.textNAZIVRSVRSTEOBVEZNIKA.Name = "textNAZIVRSVRSTEOBVEZNIKA"
         Me.textNAZIVRSVRSTEOBVEZNIKA.Size = New System.Drawing.Size(420, 21)

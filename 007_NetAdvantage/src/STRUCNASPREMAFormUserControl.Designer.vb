@@ -68,7 +68,6 @@ Partial Class STRUCNASPREMAFormUserControl
         Me.textNAZIVSTRUCNASPREMA.ContextMenu = Me.contextMenu1
         Me.textNAZIVSTRUCNASPREMA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsSTRUCNASPREMADataSet1, "STRUCNASPREMA.NAZIVSTRUCNASPREMA"))
         Me.textNAZIVSTRUCNASPREMA.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVSTRUCNASPREMA.Nullable = True
         Me.textNAZIVSTRUCNASPREMA.MaxLength = 50
         Me.textNAZIVSTRUCNASPREMA.Name = "textNAZIVSTRUCNASPREMA"
         Me.textNAZIVSTRUCNASPREMA.Size = New System.Drawing.Size(412, 21)

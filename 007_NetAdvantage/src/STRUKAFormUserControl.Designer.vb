@@ -68,7 +68,6 @@ Partial Class STRUKAFormUserControl
         Me.textNAZIVSTRUKA.ContextMenu = Me.contextMenu1
         Me.textNAZIVSTRUKA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsSTRUKADataSet1, "STRUKA.NAZIVSTRUKA"))
         Me.textNAZIVSTRUKA.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVSTRUKA.Nullable = True
         Me.textNAZIVSTRUKA.MaxLength = 50
         Me.textNAZIVSTRUKA.Name = "textNAZIVSTRUKA"
         Me.textNAZIVSTRUKA.Size = New System.Drawing.Size(412, 21)

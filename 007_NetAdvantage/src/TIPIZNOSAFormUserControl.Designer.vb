@@ -68,7 +68,6 @@ Partial Class TIPIZNOSAFormUserControl
         Me.textNAZIVTIPAIZNOSA.ContextMenu = Me.contextMenu1
         Me.textNAZIVTIPAIZNOSA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsTIPIZNOSADataSet1, "TIPIZNOSA.NAZIVTIPAIZNOSA"))
         Me.textNAZIVTIPAIZNOSA.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVTIPAIZNOSA.Nullable = True
         Me.textNAZIVTIPAIZNOSA.MaxLength = 50
         Me.textNAZIVTIPAIZNOSA.Name = "textNAZIVTIPAIZNOSA"
         Me.textNAZIVTIPAIZNOSA.Size = New System.Drawing.Size(412, 21)

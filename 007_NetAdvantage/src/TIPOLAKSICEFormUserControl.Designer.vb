@@ -68,7 +68,6 @@ Partial Class TIPOLAKSICEFormUserControl
         Me.textNAZIVTIPOLAKSICE.ContextMenu = Me.contextMenu1
         Me.textNAZIVTIPOLAKSICE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsTIPOLAKSICEDataSet1, "TIPOLAKSICE.NAZIVTIPOLAKSICE"))
         Me.textNAZIVTIPOLAKSICE.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVTIPOLAKSICE.Nullable = True
         Me.textNAZIVTIPOLAKSICE.MaxLength = 50
         Me.textNAZIVTIPOLAKSICE.Name = "textNAZIVTIPOLAKSICE"
         Me.textNAZIVTIPOLAKSICE.Size = New System.Drawing.Size(412, 21)

@@ -68,7 +68,6 @@ Partial Class TITULAFormUserControl
         Me.textNAZIVTITULA.ContextMenu = Me.contextMenu1
         Me.textNAZIVTITULA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsTITULADataSet1, "TITULA.NAZIVTITULA"))
         Me.textNAZIVTITULA.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVTITULA.Nullable = True
         Me.textNAZIVTITULA.MaxLength = 50
         Me.textNAZIVTITULA.Name = "textNAZIVTITULA"
         Me.textNAZIVTITULA.Size = New System.Drawing.Size(412, 21)

@@ -72,7 +72,6 @@ Partial Class VALUTEFormUserControl
         Me.textNAZIVVALUTA.ContextMenu = Me.contextMenu1
         Me.textNAZIVVALUTA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVALUTEDataSet1, "VALUTE.NAZIVVALUTA"))
         Me.textNAZIVVALUTA.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVVALUTA.Nullable = True
         Me.textNAZIVVALUTA.MaxLength = 50
         Me.textNAZIVVALUTA.Name = "textNAZIVVALUTA"
         Me.textNAZIVVALUTA.Size = New System.Drawing.Size(412, 21)

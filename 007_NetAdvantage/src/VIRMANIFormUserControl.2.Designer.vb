@@ -140,7 +140,6 @@ Partial Class VIRMANIFormUserControl
         Me.textSIFRAOBRACUNAVIRMAN.ContextMenu = Me.contextMenu1
         Me.textSIFRAOBRACUNAVIRMAN.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.SIFRAOBRACUNAVIRMAN"))
         Me.textSIFRAOBRACUNAVIRMAN.Location = New System.Drawing.Point(240, 4)
-        Me.textSIFRAOBRACUNAVIRMAN.Nullable = True
         Me.textSIFRAOBRACUNAVIRMAN.MaxLength = 11
         Me.textSIFRAOBRACUNAVIRMAN.Name = "textSIFRAOBRACUNAVIRMAN"
         Me.textSIFRAOBRACUNAVIRMAN.Size = New System.Drawing.Size(100, 21)
@@ -156,7 +155,6 @@ Partial Class VIRMANIFormUserControl
         Me.textPLA1.ContextMenu = Me.contextMenu1
         Me.textPLA1.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.PLA1"))
         Me.textPLA1.Location = New System.Drawing.Point(240, 30)
-        Me.textPLA1.Nullable = True
         Me.textPLA1.MaxLength = 20
         Me.textPLA1.Name = "textPLA1"
         Me.textPLA1.Size = New System.Drawing.Size(172, 21)
@@ -172,7 +170,6 @@ Partial Class VIRMANIFormUserControl
         Me.textPLA2.ContextMenu = Me.contextMenu1
         Me.textPLA2.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.PLA2"))
         Me.textPLA2.Location = New System.Drawing.Point(240, 56)
-        Me.textPLA2.Nullable = True
         Me.textPLA2.MaxLength = 20
         Me.textPLA2.Name = "textPLA2"
         Me.textPLA2.Size = New System.Drawing.Size(172, 21)
@@ -188,7 +185,6 @@ Partial Class VIRMANIFormUserControl
         Me.textPLA3.ContextMenu = Me.contextMenu1
         Me.textPLA3.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.PLA3"))
         Me.textPLA3.Location = New System.Drawing.Point(240, 82)
-        Me.textPLA3.Nullable = True
         Me.textPLA3.MaxLength = 20
         Me.textPLA3.Name = "textPLA3"
         Me.textPLA3.Size = New System.Drawing.Size(172, 21)
@@ -204,7 +200,6 @@ Partial Class VIRMANIFormUserControl
         Me.textBROJRACUNAPLA.ContextMenu = Me.contextMenu1
         Me.textBROJRACUNAPLA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.BROJRACUNAPLA"))
         Me.textBROJRACUNAPLA.Location = New System.Drawing.Point(240, 108)
-        Me.textBROJRACUNAPLA.Nullable = True
         Me.textBROJRACUNAPLA.MaxLength = 18
         Me.textBROJRACUNAPLA.Name = "textBROJRACUNAPLA"
         Me.textBROJRACUNAPLA.Size = New System.Drawing.Size(156, 21)
@@ -220,7 +215,6 @@ Partial Class VIRMANIFormUserControl
         Me.textMODELZADUZENJA.ContextMenu = Me.contextMenu1
         Me.textMODELZADUZENJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.MODELZADUZENJA"))
         Me.textMODELZADUZENJA.Location = New System.Drawing.Point(240, 134)
-        Me.textMODELZADUZENJA.Nullable = True
         Me.textMODELZADUZENJA.MaxLength = 2
         Me.textMODELZADUZENJA.Name = "textMODELZADUZENJA"
         Me.textMODELZADUZENJA.Size = New System.Drawing.Size(40, 21)
@@ -236,7 +230,6 @@ Partial Class VIRMANIFormUserControl
         Me.textPOZIVZADUZENJA.ContextMenu = Me.contextMenu1
         Me.textPOZIVZADUZENJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.POZIVZADUZENJA"))
         Me.textPOZIVZADUZENJA.Location = New System.Drawing.Point(240, 160)
-        Me.textPOZIVZADUZENJA.Nullable = True
         Me.textPOZIVZADUZENJA.MaxLength = 22
         Me.textPOZIVZADUZENJA.Name = "textPOZIVZADUZENJA"
         Me.textPOZIVZADUZENJA.Size = New System.Drawing.Size(188, 21)
@@ -252,7 +245,6 @@ Partial Class VIRMANIFormUserControl
         Me.textPRI1.ContextMenu = Me.contextMenu1
         Me.textPRI1.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.PRI1"))
         Me.textPRI1.Location = New System.Drawing.Point(240, 186)
-        Me.textPRI1.Nullable = True
         Me.textPRI1.MaxLength = 20
         Me.textPRI1.Name = "textPRI1"
         Me.textPRI1.Size = New System.Drawing.Size(172, 21)
@@ -268,7 +260,6 @@ Partial Class VIRMANIFormUserControl
         Me.textPRI2.ContextMenu = Me.contextMenu1
         Me.textPRI2.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.PRI2"))
         Me.textPRI2.Location = New System.Drawing.Point(240, 212)
-        Me.textPRI2.Nullable = True
         Me.textPRI2.MaxLength = 20
         Me.textPRI2.Name = "textPRI2"
         Me.textPRI2.Size = New System.Drawing.Size(172, 21)
@@ -284,7 +275,6 @@ Partial Class VIRMANIFormUserControl
         Me.textPRI3.ContextMenu = Me.contextMenu1
         Me.textPRI3.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.PRI3"))
         Me.textPRI3.Location = New System.Drawing.Point(240, 238)
-        Me.textPRI3.Nullable = True
         Me.textPRI3.MaxLength = 20
         Me.textPRI3.Name = "textPRI3"
         Me.textPRI3.Size = New System.Drawing.Size(172, 21)
@@ -300,7 +290,6 @@ Partial Class VIRMANIFormUserControl
         Me.textBROJRACUNAPRI.ContextMenu = Me.contextMenu1
         Me.textBROJRACUNAPRI.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.BROJRACUNAPRI"))
         Me.textBROJRACUNAPRI.Location = New System.Drawing.Point(240, 264)
-        Me.textBROJRACUNAPRI.Nullable = True
         Me.textBROJRACUNAPRI.MaxLength = 18
         Me.textBROJRACUNAPRI.Name = "textBROJRACUNAPRI"
         Me.textBROJRACUNAPRI.Size = New System.Drawing.Size(156, 21)
@@ -316,7 +305,6 @@ Partial Class VIRMANIFormUserControl
         Me.textMODELODOBRENJA.ContextMenu = Me.contextMenu1
         Me.textMODELODOBRENJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.MODELODOBRENJA"))
         Me.textMODELODOBRENJA.Location = New System.Drawing.Point(240, 290)
-        Me.textMODELODOBRENJA.Nullable = True
         Me.textMODELODOBRENJA.MaxLength = 2
         Me.textMODELODOBRENJA.Name = "textMODELODOBRENJA"
         Me.textMODELODOBRENJA.Size = New System.Drawing.Size(40, 21)
@@ -332,7 +320,6 @@ Partial Class VIRMANIFormUserControl
         Me.textPOZIVODOBRENJA.ContextMenu = Me.contextMenu1
         Me.textPOZIVODOBRENJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.POZIVODOBRENJA"))
         Me.textPOZIVODOBRENJA.Location = New System.Drawing.Point(240, 316)
-        Me.textPOZIVODOBRENJA.Nullable = True
         Me.textPOZIVODOBRENJA.MaxLength = 22
         Me.textPOZIVODOBRENJA.Name = "textPOZIVODOBRENJA"
         Me.textPOZIVODOBRENJA.Size = New System.Drawing.Size(188, 21)
@@ -348,7 +335,6 @@ Partial Class VIRMANIFormUserControl
         Me.textSIFRAOPISAPLACANJAVIRMAN.ContextMenu = Me.contextMenu1
         Me.textSIFRAOPISAPLACANJAVIRMAN.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.SIFRAOPISAPLACANJAVIRMAN"))
         Me.textSIFRAOPISAPLACANJAVIRMAN.Location = New System.Drawing.Point(240, 342)
-        Me.textSIFRAOPISAPLACANJAVIRMAN.Nullable = True
         Me.textSIFRAOPISAPLACANJAVIRMAN.MaxLength = 2
         Me.textSIFRAOPISAPLACANJAVIRMAN.Name = "textSIFRAOPISAPLACANJAVIRMAN"
         Me.textSIFRAOPISAPLACANJAVIRMAN.Size = New System.Drawing.Size(40, 21)
@@ -364,7 +350,6 @@ Partial Class VIRMANIFormUserControl
         Me.textOPISPLACANJAVIRMAN.ContextMenu = Me.contextMenu1
         Me.textOPISPLACANJAVIRMAN.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.OPISPLACANJAVIRMAN"))
         Me.textOPISPLACANJAVIRMAN.Location = New System.Drawing.Point(240, 368)
-        Me.textOPISPLACANJAVIRMAN.Nullable = True
         Me.textOPISPLACANJAVIRMAN.MaxLength = 36
         Me.textOPISPLACANJAVIRMAN.Name = "textOPISPLACANJAVIRMAN"
         Me.textOPISPLACANJAVIRMAN.Size = New System.Drawing.Size(300, 21)
@@ -410,7 +395,6 @@ Partial Class VIRMANIFormUserControl
         Me.textIZVORDOKUMENTA.ContextMenu = Me.contextMenu1
         Me.textIZVORDOKUMENTA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.IZVORDOKUMENTA"))
         Me.textIZVORDOKUMENTA.Location = New System.Drawing.Point(240, 446)
-        Me.textIZVORDOKUMENTA.Nullable = True
         Me.textIZVORDOKUMENTA.MaxLength = 3
         Me.textIZVORDOKUMENTA.Name = "textIZVORDOKUMENTA"
         Me.textIZVORDOKUMENTA.Size = New System.Drawing.Size(40, 21)
@@ -458,7 +442,6 @@ Partial Class VIRMANIFormUserControl
         Me.textNAMJENA.ContextMenu = Me.contextMenu1
         Me.textNAMJENA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.NAMJENA"))
         Me.textNAMJENA.Location = New System.Drawing.Point(240, 524)
-        Me.textNAMJENA.Nullable = True
         Me.textNAMJENA.MaxLength = 20
         Me.textNAMJENA.Name = "textNAMJENA"
         Me.textNAMJENA.Size = New System.Drawing.Size(172, 21)
@@ -474,7 +457,6 @@ Partial Class VIRMANIFormUserControl
         Me.textHUB3_SIFRANAMJENE.ContextMenu = Me.contextMenu1
         Me.textHUB3_SIFRANAMJENE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.HUB3_SIFRANAMJENE"))
         Me.textHUB3_SIFRANAMJENE.Location = New System.Drawing.Point(240, 550)
-        Me.textHUB3_SIFRANAMJENE.Nullable = True
         Me.textHUB3_SIFRANAMJENE.MaxLength = 4
         Me.textHUB3_SIFRANAMJENE.Name = "textHUB3_SIFRANAMJENE"
         Me.textHUB3_SIFRANAMJENE.Size = New System.Drawing.Size(44, 21)
@@ -504,7 +486,6 @@ Partial Class VIRMANIFormUserControl
         Me.textSIFRAVRSTEOSOBNOGPRIMANJA.ContextMenu = Me.contextMenu1
         Me.textSIFRAVRSTEOSOBNOGPRIMANJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVIRMANIDataSet1, "VIRMANI.SIFRAVRSTEOSOBNOGPRIMANJA"))
         Me.textSIFRAVRSTEOSOBNOGPRIMANJA.Location = New System.Drawing.Point(240, 602)
-        Me.textSIFRAVRSTEOSOBNOGPRIMANJA.Nullable = True
         Me.textSIFRAVRSTEOSOBNOGPRIMANJA.MaxLength = 4
         Me.textSIFRAVRSTEOSOBNOGPRIMANJA.Name = "textSIFRAVRSTEOSOBNOGPRIMANJA"
         Me.textSIFRAVRSTEOSOBNOGPRIMANJA.Size = New System.Drawing.Size(44, 21)

@@ -68,7 +68,6 @@ Partial Class VRSTADOPRINOSFormUserControl
         Me.textNAZIVVRSTADOPRINOS.ContextMenu = Me.contextMenu1
         Me.textNAZIVVRSTADOPRINOS.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVRSTADOPRINOSDataSet1, "VRSTADOPRINOS.NAZIVVRSTADOPRINOS"))
         Me.textNAZIVVRSTADOPRINOS.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVVRSTADOPRINOS.Nullable = True
         Me.textNAZIVVRSTADOPRINOS.MaxLength = 50
         Me.textNAZIVVRSTADOPRINOS.Name = "textNAZIVVRSTADOPRINOS"
         Me.textNAZIVVRSTADOPRINOS.Size = New System.Drawing.Size(412, 21)

@@ -68,7 +68,6 @@ Partial Class VRSTAOBUSTAVEFormUserControl
         Me.textNAZIVVRSTAOBUSTAVE.ContextMenu = Me.contextMenu1
         Me.textNAZIVVRSTAOBUSTAVE.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsVRSTAOBUSTAVEDataSet1, "VRSTEOBUSTAVA.NAZIVVRSTAOBUSTAVE"))
         Me.textNAZIVVRSTAOBUSTAVE.Location = New System.Drawing.Point(240, 30)
-        Me.textNAZIVVRSTAOBUSTAVE.Nullable = True
         Me.textNAZIVVRSTAOBUSTAVE.MaxLength = 50
         Me.textNAZIVVRSTAOBUSTAVE.Name = "textNAZIVVRSTAOBUSTAVE"
         Me.textNAZIVVRSTAOBUSTAVE.Size = New System.Drawing.Size(412, 21)

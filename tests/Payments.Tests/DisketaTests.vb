@@ -91,6 +91,37 @@ Public Class DisketaTests
         End Try
     End Sub
 
+    ''' <summary>A bank added in its dialog with only its name keeps empty text in the other fields, and the chooser still opens.</summary>
+    <Fact>
+    Public Sub BankaUnesenaSamoSNazivomNeRusiOdabirBanke()
+        Using ekran As New Ekran
+            ekran.Odgovor = Function(f)
+                                If TypeOf f Is BANKEForm Then
+                                    Ekran.Potomci(f).First(Function(c) c.Name = "textNAZIVBANKE1").Text = "Gotovina"
+                                    CType(f, BANKEForm).Confirm(True)
+                                End If
+                                Return TypeOf f Is BANKEForm OrElse TypeOf f Is BANKEWorkWith
+                            End Function
+            Using banke As New BANKEWorkWith
+                banke.Show()
+                Application.DoEvents()
+                ' "Insert - Novi" of the task panel, pressed with the left button and clicked.
+                Dim novi = Ekran.Potomci(banke).OfType(Of Button)().First(Function(b) b.Text.StartsWith("Insert"))
+                GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(novi, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                novi.PerformClick()
+            End Using
+            Using cn As New SqlConnection(Obracun.Baza())
+                cn.Open()
+                Assert.Equal(Of Object)("", New SqlCommand("SELECT VBDIBANKE FROM BANKE WHERE NAZIVBANKE1 = 'Gotovina'", cn).ExecuteScalar())
+            End Using
+            ekran.OdaberiObracun()
+            Dim mapa = Disketa(ekran, "2360000", "btnGeneriraj")
+            Assert.DoesNotContain(ekran.Poruke, Function(p) p.StartsWith("Greška"))
+            Assert.Single(Directory.GetFiles(mapa))
+        End Using
+        Izvrsi("DELETE FROM BANKE WHERE NAZIVBANKE1 = 'Gotovina'")
+    End Sub
+
     ''' <summary>The HZZO file: the run's fixed deductions of the code typed in, a header with their total and a line per employee.</summary>
     <Fact>
     Public Sub DisketaZaHZZONosiObustaveUpisaneSifre()
