@@ -192,4 +192,20 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>Kovač ticked by a double click on his row stays ticked on screen after moving to Horvat and the
+    ''' save that resets the employees' list (as leaving the screen and every group job save), and still counts.</summary>
+    <Fact>
+    Public Sub TickSetByDoubleClickStaysShownAfterTheSave()
+        Using screen = StartedRun()
+            Dim grid = screen.Field(Of Infragistics.Win.UltraWinGrid.UltraGrid)("UltraGrid2")
+            grid.Rows(1).Activate() : grid.Rows(1).Selected = True
+            GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                Invoke(grid, {New DataGridViewCellEventArgs(2, 1)})
+            grid.Rows(0).Activate() : grid.Rows(0).Selected = True
+            screen.Run("SnimiObracunNaBazu")
+            Assert.True(CBool(DirectCast(grid, DataGridView).Rows(1).Cells("OZNACEN").Value))
+            Assert.Equal(1, CInt(PayrollScreen.Invoke(screen.Form, "BrojOznacenihRadnika")))
+        End Using
+    End Sub
+
 End Class

@@ -434,13 +434,10 @@ namespace Infragistics.Win.UltraWinGrid
             }
             else if (e.ListChangedType == System.ComponentModel.ListChangedType.Reset)
                 ApplyLayout();
-            foreach (DataGridViewRow r in base.Rows)
-            {
-                Dictionary<string, object> kept = UnboundValues(r);
-                if (kept != null)
-                    foreach (KeyValuePair<string, object> v in new List<KeyValuePair<string, object>>(kept))
-                        if (Columns.Contains(v.Key) && !Equals(r.Cells[v.Key].Value, v.Value)) r.Cells[v.Key].Value = v.Value;
-            }
+            if (shownList != null) shownList.ListChanged -= ListChangedAfterGrid;
+            shownList = base.DataSource == null || BindingContext == null ? null : (CurrencyManager)BindingContext[base.DataSource, base.DataMember];
+            if (shownList != null) shownList.ListChanged += ListChangedAfterGrid;
+            foreach (DataGridViewRow r in base.Rows) RestoreUnbound(r);
             base.OnDataBindingComplete(e);
             CheckScrolled();
         }
@@ -476,6 +473,7 @@ namespace Infragistics.Win.UltraWinGrid
         // The values of the designer's own (unbound) columns, kept per data row: the WinForms grid on Mono makes
         // its rows anew when its list is reset (e.g. by AcceptChanges while saving), which would lose them.
         private readonly ConditionalWeakTable<object, Dictionary<string, object>> unboundValues = new ConditionalWeakTable<object, Dictionary<string, object>>();
+        private bool restoring;
 
         internal Dictionary<string, object> UnboundValues(DataGridViewRow row)
         {
@@ -484,8 +482,32 @@ namespace Infragistics.Win.UltraWinGrid
             return item == null ? null : unboundValues.GetValue(item, k => new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase));
         }
 
+        // The WinForms grid on Mono makes its rows anew on a reset of its list without raising DataBindingComplete:
+        // the kept values go back into the new rows after it (this handler is added after the grid's own).
+        private CurrencyManager shownList;
+
+        private void ListChangedAfterGrid(object sender, ListChangedEventArgs e)
+        {
+            if (e.ListChangedType == ListChangedType.Reset) foreach (DataGridViewRow r in base.Rows) RestoreUnbound(r);
+        }
+
+        // Puts a row's kept values back into its cells; as the grid keeps them across a refresh, no cell changes.
+        private void RestoreUnbound(DataGridViewRow r)
+        {
+            Dictionary<string, object> kept = UnboundValues(r);
+            if (kept == null) return;
+            restoring = true;
+            try
+            {
+                foreach (KeyValuePair<string, object> v in kept)
+                    if (Columns.Contains(v.Key) && !Equals(r.Cells[v.Key].Value, v.Value)) r.Cells[v.Key].Value = v.Value;
+            }
+            finally { restoring = false; }
+        }
+
         protected override void OnCellValueChanged(DataGridViewCellEventArgs e)
         {
+            if (restoring) return;
             if (e.RowIndex >= 0 && e.ColumnIndex >= 0 && string.IsNullOrEmpty(Columns[e.ColumnIndex].DataPropertyName))
             {
                 Dictionary<string, object> kept = UnboundValues(base.Rows[e.RowIndex]);
