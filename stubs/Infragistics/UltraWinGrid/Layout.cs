@@ -234,7 +234,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal UltraGridColumn Column { get; set; }
         public Appearance Appearance { get { return appearance; } set { appearance = value; } }
         public string Caption { get { return caption; } set { caption = value; if (Column != null) Column.Apply(); } }
-        public int VisiblePosition { get { return visiblePosition; } set { visiblePosition = value; } }
+        public int VisiblePosition { get { return visiblePosition; } set { visiblePosition = value; if (Column != null) Column.Move(); } }
         public bool Fixed { get; set; }
     }
 
@@ -309,6 +309,19 @@ namespace Infragistics.Win.UltraWinGrid
             if (c == null) return;
             width = c.Width;
             if (!widthOnly) { hidden = !c.Visible; header.VisiblePosition = c.DisplayIndex; }
+        }
+
+        // A position set while the grid shows the column moves it there at once, the others shifting, as the grid does.
+        // The WinForms grid on Mono sorts equal display indexes in no set order, so each column in turn goes last.
+        internal void Move()
+        {
+            var c = GridColumn;
+            if (c == null || header.VisiblePosition < 0 || c.DisplayIndex == header.VisiblePosition) return;
+            var order = new List<DataGridViewColumn>();
+            foreach (DataGridViewColumn o in c.DataGridView.Columns) if (o != c) order.Add(o);
+            order.Sort((a, b) => a.DisplayIndex.CompareTo(b.DisplayIndex));
+            order.Insert(Math.Min(header.VisiblePosition, order.Count), c);
+            foreach (DataGridViewColumn o in order) o.DisplayIndex = order.Count;
         }
 
         internal void Apply()
