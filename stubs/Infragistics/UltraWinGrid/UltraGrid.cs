@@ -166,6 +166,14 @@ namespace Infragistics.Win.UltraWinGrid
 
         public void BeginUpdate() { updateDepth++; }
 
+        // The WinForms grid on Mono repaints at each change of its list, also of a list filled on a worker thread
+        // (between BeginUpdate and EndUpdate), and so changes its paint buffer while the form's thread paints from it.
+        protected override void OnInvalidated(InvalidateEventArgs e)
+        {
+            if (InvokeRequired) BeginInvoke(new Action<InvalidateEventArgs>(base.OnInvalidated), e);
+            else base.OnInvalidated(e);
+        }
+
         public void EndUpdate()
         {
             if (updateDepth > 0 && --updateDepth == 0) Invalidate();
