@@ -65,17 +65,13 @@ Public Class OtherJobsTests
                 "KORISNIK1VBDI, KORISNIK1ZIRO, KORISNIK2ADRESA, KORISNIK2MJESTO, KORISNIK2NAZIV, KORISNIK2VBDI, KORISNIK2ZIRO, NADLEZNAPU, STAZUKOEFICIJENTU, OIBKORISNIK, MBKORISNIK) " &
                 "VALUES (1, 'ured@firma.hr', '040 311 112', 'Ana', '040 311 111', 'Glavna 1', 'Čakovec', 'Firma d.o.o.', '2340009', '1100000001', 'Trg 2', 'Čakovec', 'Riznica', '1001005', '1863000160', 'Čakovec', 0, '12345678903', '01234567')")
         Dim shown As String = Nothing
-        ' The menu command as frmMain's toolbar raises it (the main window itself is not shown).
         Using main As New frmMain
-            Dim menu = CType(GetType(frmMain).GetProperty("ultraToolbarsManager1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(main),
-                             Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
             WhileDialogIsOpen(Sub(d As KORISNIKForm)
                                   shown = Editor(d, "textKORISNIK1NAZIV").Text
                                   Editor(d, "textKORISNIK1NAZIV").Focus()
                                   Editor(d, "textKORISNIK1NAZIV").Text = "Nova firma d.o.o."
                                   d.Confirm(True)
-                              End Sub, Sub() menu.GetType().GetMethod("OnToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-                                  Invoke(menu, {New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(menu.Tools("KorisnikAplikacije"))}))
+                              End Sub, Sub() MenuCommand(main, "KorisnikAplikacije"))
         End Using
         Assert.Equal("Firma d.o.o.", shown)
         Assert.Equal("Nova firma d.o.o.", Scalar(connection, "SELECT KORISNIK1NAZIV FROM KORISNIK WHERE IDKORISNIK = 1"))
@@ -87,14 +83,11 @@ Public Class OtherJobsTests
                 "KORISNIK1MJESTO = 'Čakovec', KORISNIK1VBDI = '2340009', KORISNIK1ZIRO = '1100000001', KORISNIK2ADRESA = 'Trg 2', KORISNIK2MJESTO = 'Čakovec', KORISNIK2NAZIV = 'Riznica', " &
                 "KORISNIK2VBDI = '1001005', KORISNIK2ZIRO = '1863000160', NADLEZNAPU = 'Čakovec'")
         Using main As New frmMain
-            Dim menu = CType(GetType(frmMain).GetProperty("ultraToolbarsManager1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(main),
-                             Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
             WhileDialogIsOpen(Sub(d As KORISNIKForm)
                                   Editor(d, "textKORISNIK1NAZIV").Focus()
                                   Editor(d, "textKORISNIK1NAZIV").Text = "Nova firma d.o.o."
                                   d.Confirm(True)
-                              End Sub, Sub() menu.GetType().GetMethod("OnToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-                                  Invoke(menu, {New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(menu.Tools("KorisnikAplikacije"))}))
+                              End Sub, Sub() MenuCommand(main, "KorisnikAplikacije"))
         End Using
         Assert.Equal("", Scalar(connection, "SELECT MBKORISNIK FROM KORISNIK WHERE IDKORISNIK = 1"))
         Using recap As New frmRekapitulacije
@@ -106,13 +99,10 @@ Public Class OtherJobsTests
     Public Sub AFreshCatalogHasTheCompanyRecordAndBothCrisisTaxBands()
         Dim company As String = Nothing
         Using main As New frmMain
-            Dim menu = CType(GetType(frmMain).GetProperty("ultraToolbarsManager1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(main),
-                             Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
             WhileDialogIsOpen(Sub(d As KORISNIKForm)
                                   company = Editor(d, "textIDKORISNIK").Text
                                   d.Close()
-                              End Sub, Sub() menu.GetType().GetMethod("OnToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-                                  Invoke(menu, {New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(menu.Tools("KorisnikAplikacije"))}))
+                              End Sub, Sub() MenuCommand(main, "KorisnikAplikacije"))
         End Using
         Dim bands As New List(Of String)
         Using form As New frmKrizniPorez, timer As New Timer With {.Interval = 100}

@@ -126,7 +126,14 @@ Friend Module Screen
         Throw New ArgumentException("no task " & key)
     End Sub
 
-    Private Sub Raise(target As Control, method As String, e As EventArgs)
+    ''' <summary>A command of frmMain's menu, as its toolbar raises it (the main window itself is not shown).</summary>
+    Friend Sub MenuCommand(main As NetAdvantage.frmMain, key As String)
+        Dim menu = CType(GetType(NetAdvantage.frmMain).GetProperty("ultraToolbarsManager1", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(main),
+                         Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+        Raise(menu, "OnToolClick", New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(menu.Tools(key)))
+    End Sub
+
+    Private Sub Raise(target As Object, method As String, e As EventArgs)
         target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
     End Sub
 
