@@ -99,16 +99,16 @@ Namespace VGHelper
         End Function
 
         ''' <summary>
-        ''' The digits of a text. With bSamoPrviBroj only the first run of digits ("12 - Plaća 2010"
-        ''' gives "12"), otherwise every digit.
+        ''' The digits of a text. With bSveBrojke every digit ("2392007-1100012348" gives
+        ''' "23920071100012348"), otherwise only the first run of digits ("12 - Plaća 2010" gives "12").
         ''' </summary>
-        Public Function IzvuciSamoBrojke(ByVal tekst As Object, ByVal bSamoPrviBroj As Boolean) As String
+        Public Function IzvuciSamoBrojke(ByVal tekst As Object, ByVal bSveBrojke As Boolean) As String
             Dim s As String = N2T(tekst, "")
             Dim sb As New System.Text.StringBuilder
             For Each c As Char In s
                 If Char.IsDigit(c) Then
                     sb.Append(c)
-                ElseIf bSamoPrviBroj AndAlso sb.Length > 0 Then
+                ElseIf Not bSveBrojke AndAlso sb.Length > 0 Then
                     Exit For
                 End If
             Next

@@ -91,6 +91,25 @@ Public Class DisketaTests
         End Try
     End Sub
 
+    ''' <summary>PBZ, with the employer's account 2392007-1100012348: the header carries all 17 digits of it.</summary>
+    <Fact>
+    Public Sub DisketaZaPBZNosiCijeliRacunPlatitelja()
+        Izvrsi("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, VBDIBANKE, ZRNBANKE) VALUES (5, 'PBZ', '2340009', '1000000005'); " &
+               "UPDATE RADNIK SET IDBANKE = 5 WHERE IDRADNIK = 2; UPDATE KORISNIK SET KORISNIK1VBDI = '2392007', KORISNIK1ZIRO = '1100012348'")
+        Try
+            Using ekran As New Ekran
+                ekran.OdaberiObracun()
+                Dim mapa = Disketa(ekran, "2340009", "btnGeneriraj")
+                Assert.Equal({"0" & "23920071100012348" & Space(27),
+                              "91" & "00001" & "0000000129870" & Date.Today.ToString("ddMMyyyy") & "00000000" & Space(7),
+                              "1" & "00001" & "3200000002" & " " & "0000000129870" & Space(13)},
+                             File.ReadAllLines(Path.Combine(mapa, "PL" & Date.Today.ToString("ddMMyy") & "01.TXT")))
+            End Using
+        Finally
+            Izvrsi("UPDATE KORISNIK SET KORISNIK1VBDI = '2484008', KORISNIK1ZIRO = '1100000001'; UPDATE RADNIK SET IDBANKE = 2 WHERE IDRADNIK = 2; DELETE FROM BANKE WHERE IDBANKE = 5")
+        End Try
+    End Sub
+
     ''' <summary>A bank added in its dialog with only its name keeps empty text in the other fields, and the chooser still opens.</summary>
     <Fact>
     Public Sub BankaUnesenaSamoSNazivomNeRusiOdabirBanke()

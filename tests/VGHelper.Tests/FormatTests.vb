@@ -11,11 +11,11 @@ Public Class FormatTests
         Assert.Equal("0000000000", DBFunkcije.BrojVodeceNule(DBNull.Value, 10))
     End Sub
 
-    ' A code typed as "12 - Plaća 2010" is looked up by its first number only.
+    ' A code typed as "12 - Plaća 2010" is looked up by its first number only; True keeps every digit.
     <Fact>
     Public Sub FirstNumberOfACodeIsTakenWithoutTheRest()
-        Assert.Equal("12", DBFunkcije.IzvuciSamoBrojke("12 - Plaća 2010", True))
-        Assert.Equal("122010", DBFunkcije.IzvuciSamoBrojke("12 - Plaća 2010", False))
+        Assert.Equal("12", DBFunkcije.IzvuciSamoBrojke("12 - Plaća 2010", False))
+        Assert.Equal("122010", DBFunkcije.IzvuciSamoBrojke("12 - Plaća 2010", True))
     End Sub
 
     ' The check digit follows the OIB rule (ISO 7064 MOD 11,10) that the employee form checks.
