@@ -37,6 +37,7 @@ Public Class RSMADataSet
 		Me.Relations.Add("RSMA_RSMA1", New DataColumn() {tableRSMA.Columns("IDENTIFIKATOROBRASCA")}, New DataColumn() {tableRSMA1.Columns("IDENTIFIKATOROBRASCA")})
 		Me.Relations("RSMA_RSMA1").Nested = True
 		AddHandler tableRSMA1.RowChanged, AddressOf RSMA1RowChanged
+		AddHandler tableRSMA1.RowDeleted, AddressOf RSMA1RowChanged
 		ExtendedProperties.Add("DataAdapterName", "RSMADataAdapter")
 		ExtendedProperties.Add("DataSetName", "RSMADataSet")
 		ExtendedProperties.Add("DataAdapterInterfaceName", "IRSMADataAdapter")
@@ -47,11 +48,12 @@ Public Class RSMADataSet
 
 	''' <summary>
 	''' Page A's totals (section III) are the sums of page B's rows of the same form: each RSMA amount
-	''' is the sum of the RSMA1 column of the same name ending in RSMB.
+	''' is the sum of the RSMA1 column of the same name ending in RSMB. A deleted row, found through its
+	''' original values, is no longer among the form's child rows.
 	''' </summary>
 	Private Sub RSMA1RowChanged(ByVal sender As Object, ByVal e As DataRowChangeEventArgs)
-		If e.Action <> DataRowAction.Add AndAlso e.Action <> DataRowAction.Change Then Return
-		Dim rowRSMA As DataRow = e.Row.GetParentRow("RSMA_RSMA1")
+		If e.Action <> DataRowAction.Add AndAlso e.Action <> DataRowAction.Change AndAlso e.Action <> DataRowAction.Delete Then Return
+		Dim rowRSMA As DataRow = e.Row.GetParentRow("RSMA_RSMA1", If(e.Action = DataRowAction.Delete, DataRowVersion.Original, DataRowVersion.Default))
 		If rowRSMA Is Nothing Then Return
 		For Each stupac As String In New String() {"IZNOSOBRACUNANEPLACE", "IZNOSOSNOVICEZADOPRINOSE", "MIO1", "MIO2", "IZNOSISPLACENEPLACE"}
 			Dim zbroj As Decimal = 0

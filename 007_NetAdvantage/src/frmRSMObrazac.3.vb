@@ -19,6 +19,7 @@ Partial Public Class frmRSMObrazac
         DAKORISNIK.Fill(DSKORISNIK)
         DARADNIK.Fill(DSRADNIK)
         postavi_binding()
+        AddHandler RsmaDataSet1.RSMA1.RowDeleted, AddressOf RSMA1RowDeleted
         ' The lookup tables are filled before the combos and labels are bound to RSMA.
         darsvrsteobracuna.Fill(RsvrsteobracunaDataSet1)
         darsvrsteobveznika.Fill(RsvrsteobveznikaDataSet1)

@@ -119,6 +119,12 @@ Partial Public Class frmRSMObrazac
         SNIMI_RSM()
     End Sub
 
+    Private Sub RSMA1RowDeleted(ByVal sender As Object, ByVal e As DataRowChangeEventArgs)
+        ' The data set has summed the rows left into RSMA; Mono's CurrencyManager passes a changed row
+        ' to the bound fields only while it is editing, so page A reads RSMA anew.
+        CType(Me.BindingContext.Item(RsmaDataSet1.RSMA), CurrencyManager).Refresh()
+    End Sub
+
     Public Sub SNIMI_RSM()
         ' Both bound tables must finish pending edits before Update, or the last edited value is
         ' not sent.

@@ -78,6 +78,22 @@ Public Class RSmTests
         End Using
     End Sub
 
+    ''' <summary>A page-B row deleted with the Delete key: page A's totals are at once those of the row left (Kovač).</summary>
+    <Fact>
+    Public Sub BrisanjeRedaStraniceBIdeUZbrojeveStraniceA()
+        Using d As New Dijalozi, f As New frmRSMObrazac
+            f.Show()
+            Dijalozi.Klikni(f.Controls.Find("sifraobracuna", True)(0), "Odaberi")
+            Dim grid = CType(f.Controls.Find("UltraGrid1", True)(0), DataGridView)
+            d.Odgovor = DialogResult.Yes
+            grid.CurrentCell = grid.Rows(0).Cells("IZNOSOBRACUNANEPLACERSMB")
+            grid.Rows(0).Selected = True
+            GetType(DataGridView).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, {New KeyEventArgs(Keys.Delete)})
+            Assert.Equal(1, grid.Rows.Count)
+            Assert.Equal({2000D, 2000D, 300D, 100D, 1298.7D}, {"iznosobracunaneplace", "iznososnovicezadoprinose", "mio1", "mio2", "iznosisplaceneplace"}.Select(Function(n) CDec(CType(f.Controls.Find(n, True)(0), Object).Value)))
+        End Using
+    End Sub
+
     ''' <summary>A page-B cell edited and left with Enter, then one with Tab: page A's totals follow, on screen and in RSMA.</summary>
     <Fact>
     Public Sub IzmjenaRedaStraniceBIdeUZbrojeveStraniceA()
