@@ -11,6 +11,7 @@ Public Class frmPregledObracuna
     Friend WithEvents grdObracuni As System.Windows.Forms.DataGridView
     Friend WithEvents btnOdaberi As System.Windows.Forms.Button
     Friend WithEvents btnOdustani As System.Windows.Forms.Button
+    Friend WithEvents btnObracuni As System.Windows.Forms.Button
 
     Private m_sVrstaObracuna As String
     Private m_dtObracuni As New DataTable("OBRACUN")
@@ -54,6 +55,7 @@ Public Class frmPregledObracuna
         Me.grdObracuni = New System.Windows.Forms.DataGridView
         Me.btnOdaberi = New System.Windows.Forms.Button
         Me.btnOdustani = New System.Windows.Forms.Button
+        Me.btnObracuni = New System.Windows.Forms.Button
         Me.grdObracuni.Location = New System.Drawing.Point(8, 8)
         Me.grdObracuni.Size = New System.Drawing.Size(576, 320)
         Me.grdObracuni.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
@@ -73,12 +75,17 @@ Public Class frmPregledObracuna
         Me.btnOdustani.Size = New System.Drawing.Size(84, 24)
         Me.btnOdustani.Anchor = AnchorStyles.Bottom Or AnchorStyles.Right
         Me.btnOdustani.DialogResult = DialogResult.Cancel
+        Me.btnObracuni.Text = "O&bračuni"
+        Me.btnObracuni.Location = New System.Drawing.Point(8, 336)
+        Me.btnObracuni.Size = New System.Drawing.Size(84, 24)
+        Me.btnObracuni.Anchor = AnchorStyles.Bottom Or AnchorStyles.Left
         Me.AcceptButton = Me.btnOdaberi
         Me.CancelButton = Me.btnOdustani
         Me.ClientSize = New System.Drawing.Size(592, 368)
         Me.Controls.Add(Me.grdObracuni)
         Me.Controls.Add(Me.btnOdaberi)
         Me.Controls.Add(Me.btnOdustani)
+        Me.Controls.Add(Me.btnObracuni)
         Me.StartPosition = FormStartPosition.CenterParent
         Me.ShowInTaskbar = False
         Me.MinimizeBox = False
@@ -107,6 +114,15 @@ Public Class frmPregledObracuna
 
     Private Sub btnOdaberi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOdaberi.Click
         Odaberi()
+    End Sub
+
+    ''' <summary>The runs list (where a run is locked or its purpose changed); the list here is refilled after it.</summary>
+    Private Sub btnObracuni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnObracuni.Click
+        Dim frm As New OBRACUNWorkWith
+        frm.ShowDialog()
+        frm.Dispose()
+        m_dtObracuni.Clear()
+        frmPregledObracuna_Load(sender, e)
     End Sub
 
     Private Sub grdObracuni_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles grdObracuni.CellDoubleClick

@@ -69,4 +69,43 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A run paid in December, locked and given a purpose in the runs list that the picker opens: the
+    ''' picker lists it locked, and the run opens read-only with the annual tax group.
+    ''' </summary>
+    <Fact>
+    Public Sub RunLockedInThePickersRunsListOpensWithTheAnnualTax()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollLockRun")
+        Using screen As New PayrollScreen(connection)
+            screen.Field(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)("mjesecisplate").Value = "12"
+            screen.StartRun()
+            screen.OnPicker = Sub(picker) picker.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "O&bračuni")?.PerformClick()
+            screen.OnDialog = Function(f)
+                                  If f.GetType().Name = "OBRACUNWorkWith" Then
+                                      PayrollScreen.Invoke(f, "DataGrid_KeyDown", f, New KeyEventArgs(Keys.Enter))
+                                      f.Close()
+                                  ElseIf f.GetType().Name = "OBRACUNForm" Then
+                                      Dim editor = PayrollScreen.Member(Of Control)(f, "OBRACUNFormUserControl1")
+                                      Dim locked = PayrollScreen.Member(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor)(editor, "checkZAKLJ")
+                                      Dim purpose = PayrollScreen.Member(Of Control)(editor, "textSVRHAOBRACUNA")
+                                      locked.Focus()
+                                      locked.Checked = True
+                                      purpose.Focus()
+                                      purpose.Text = "Prosinac"
+                                      PayrollScreen.Invoke(f, "OBRACUNForm_KeyDown", f, New KeyEventArgs(Keys.F3))
+                                  Else
+                                      Return False
+                                  End If
+                                  Return True
+                              End Function
+            screen.ChooseRun = screen.Field(Of Control)("sifraobracuna").Text
+            screen.Run("PregledObracuna")
+
+            Assert.True(screen.Field(Of Boolean)("otvoreniObracunZakljucan"))
+            Assert.False(screen.Field(Of Boolean)("moguceispravke"))
+            Assert.True(screen.Field(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)("uebRadniciUObracunu").Groups("obracunporeza").Visible)
+            Assert.Equal("Prosinac", screen.Field(Of Control)("infrTxtOpis").Text)
+        End Using
+    End Sub
+
 End Class

@@ -5,6 +5,7 @@ Imports System.Reflection
 ''' catalog with the code lists a run needs. Modal dialogs are answered by a timer: the run picker
 ''' picks <see cref="ChooseRun"/> (or is cancelled), <see cref="OnDialog"/> may take any other dialog,
 ''' the rest (message boxes) are answered No and their captions kept in <see cref="Dialogs"/>.
+''' <see cref="OnPicker"/> may use the picker before the run is picked.
 ''' </summary>
 Friend NotInheritable Class PayrollScreen
     Implements IDisposable
@@ -14,6 +15,7 @@ Friend NotInheritable Class PayrollScreen
     Public ReadOnly Dialogs As New List(Of String)
     Public ChooseRun As String
     Public OnDialog As Func(Of Form, Boolean)
+    Public OnPicker As Action(Of Form)
     Private ReadOnly answer As New Timer With {.Interval = 100}
 
     ''' <summary>Tax group 1: contributions 15 % + 5 % from gross, 16.5 % on gross; tax 20 % up to 4200
@@ -93,6 +95,7 @@ Friend NotInheritable Class PayrollScreen
     Private Sub Reply(f As Form)
         Dim picker = TryCast(f, NetAdvantage.frmPregledObracuna)
         If picker IsNot Nothing Then
+            If OnPicker IsNot Nothing Then OnPicker(picker)
             Dim grid = picker.Controls.OfType(Of DataGridView)().Single()
             Dim row = grid.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) CStr(r.Cells("IDOBRACUN").Value) = ChooseRun)
             If row Is Nothing Then
