@@ -159,7 +159,6 @@ Partial Public Class frmObracun
     Me.povratPorezaDS = New DataSet
 
     Dim obracunString As String = sifraobracuna.Text
-    Dim idRadnik As Integer = CInt(Me.UltraGrid2.Selected.Rows(0).Cells("IdRadnik").Value)
 
     Dim dbc As New SqlConnection(g_sCnnString)
     ' The OBRACUN2, OBRACUN3, OBRACUN4 and OBRACUN6 totals are correlated subqueries rather than

@@ -462,13 +462,14 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
                 rows.Add(row);
             }
         var cols = new (string name, SqlType type)[n];
+        var derived = Derived(t);
         for (int i = 0; i < n; i++)
         {
             var item = tr.Items?.Count == n ? tr.Items[i] : null;
             var type = Declared(schema.Rows[i]["BaseTableName"] as string, schema.Rows[i]["BaseColumnName"] as string);
             bool declared = type != null;
             var name = reader.GetName(i);
-            type ??= Infer(item != null ? Hint(item.Expr) : ColumnType(name), rows.Select(r => r[i]).Where(v => v != null).ToList());
+            type ??= Infer(item != null ? Hint(item.Expr, derived) : ColumnType(name), rows.Select(r => r[i]).Where(v => v != null).ToList());
             if (item != null && item.Alias == null && !(item.Expr.Count == 1 && item.Expr[0].IsIdent) && !(item.Expr.Count > 2 && item.Expr[^2].IsOp(".") && item.Expr[^1].IsIdent)) name = "";
             foreach (var row in rows)
             {
@@ -537,8 +538,19 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
         return columns.GetValueOrDefault(name);
     }
 
-    /// <summary>What type an expression gives, from what it computes and the first column it names.</summary>
-    SqlType Hint(List<Tok> e)
+    /// <summary>The types of the named columns of derived tables, FROM|JOIN (SELECT ...) alias, inner ones first.</summary>
+    Dictionary<string, SqlType> Derived(List<Tok> t)
+    {
+        var types = new Dictionary<string, SqlType>(StringComparer.OrdinalIgnoreCase);
+        for (int i = t.Count - 2; i > 0; i--)
+            if (t[i].IsOp("(") && t[i + 1].Is("SELECT") && (t[i - 1].Is("FROM") || t[i - 1].Is("JOIN")))
+                foreach (var item in Translator.Items(t.GetRange(i + 1, Translator.Match(t, i) - i - 1)) ?? [])
+                    if (item.Alias != null && Hint(item.Expr, types) is { } type) types.TryAdd(item.Alias, type);
+        return types;
+    }
+
+    /// <summary>What type an expression gives, from what it computes and the first column it names (a derived table's column first).</summary>
+    SqlType Hint(List<Tok> e, Dictionary<string, SqlType> derived = null)
     {
         string f = e.Count > 1 && e[0].Kind == K.Word && e[1].IsOp("(") ? e[0].Text.ToLowerInvariant() : null;
         if (e.Any(x => x.Is("last_insert_rowid"))) return SqlType.Of("decimal", 0, 38, 0);
@@ -548,7 +560,7 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
         if (e.Count == 1 && e[0].Kind == K.Str) return SqlType.Of("nvarchar", 4000);
         int start = e.Count > 0 && e[0].Is("CASE") ? e.FindIndex(x => x.Is("THEN")) + 1 : 0;
         for (int i = start; i < e.Count; i++)
-            if (e[i].IsIdent && !(i + 1 < e.Count && (e[i + 1].IsOp("(") || e[i + 1].IsOp("."))) && ColumnType(e[i].Name) is { } type) return type;
+            if (e[i].IsIdent && !(i + 1 < e.Count && (e[i + 1].IsOp("(") || e[i + 1].IsOp("."))) && (derived?.GetValueOrDefault(e[i].Name) ?? ColumnType(e[i].Name)) is { } type) return type;
         return null;
     }
 

@@ -94,7 +94,7 @@ static class Translator
         return sb.ToString();
     }
 
-    static int Match(List<Tok> t, int open)
+    public static int Match(List<Tok> t, int open)
     {
         for (int d = 0, i = open; i < t.Count; i++)
         {

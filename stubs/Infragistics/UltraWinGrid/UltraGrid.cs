@@ -485,18 +485,28 @@ namespace Infragistics.Win.UltraWinGrid
 
         internal Dictionary<string, object> UnboundValues(DataGridViewRow row)
         {
-            var view = row.DataBoundItem as System.Data.DataRowView;
-            object item = view != null ? view.Row : row.DataBoundItem;
+            object item = Item(row);
             return item == null ? null : unboundValues.GetValue(item, k => new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase));
         }
 
+        private static object Item(DataGridViewRow row)
+        {
+            var view = row.DataBoundItem as System.Data.DataRowView;
+            return view != null ? view.Row : row.DataBoundItem;
+        }
+
         // The WinForms grid on Mono makes its rows anew on a reset of its list without raising DataBindingComplete:
-        // the kept values go back into the new rows after it (this handler is added after the grid's own).
+        // the kept values go back into the new rows after it (this handler is added after the grid's own). It also
+        // selects its list's current row then; the grid keeps the rows the user or the code selected.
         private CurrencyManager shownList;
+        private readonly List<object> selectedItems = new List<object>();
 
         private void ListChangedAfterGrid(object sender, ListChangedEventArgs e)
         {
-            if (e.ListChangedType == ListChangedType.Reset) foreach (DataGridViewRow r in base.Rows) RestoreUnbound(r);
+            if (e.ListChangedType != ListChangedType.Reset) return;
+            bool kept = false;
+            foreach (DataGridViewRow r in base.Rows) { RestoreUnbound(r); kept |= selectedItems.Contains(Item(r)); }
+            if (kept) foreach (DataGridViewRow r in base.Rows) r.Selected = selectedItems.Contains(Item(r));
         }
 
         // Puts a row's kept values back into its cells; as the grid keeps them across a refresh, no cell changes.
@@ -618,6 +628,8 @@ namespace Infragistics.Win.UltraWinGrid
         {
             if (--selecting > 0 || !selectionChanged) return;
             selectionChanged = false;
+            selectedItems.Clear();
+            foreach (DataGridViewRow r in SelectedRows) if (Item(r) != null) selectedItems.Add(Item(r));
             if (AfterSelectChange != null) AfterSelectChange(this, new AfterSelectChangeEventArgs(typeof(UltraGridRow)));
         }
 
