@@ -73,6 +73,25 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>F3 pressed once in the element's code (the key reaching the combo as the window system hands it
+    ''' over) deletes the element on the ticked employees with one success message.</summary>
+    <Fact>
+    Public Sub GroupDeleteOfAGrossElementByF3DeletesItOnce()
+        Using screen = StartedRun()
+            TickEmployees(screen, 0, 1)
+            screen.OnDialog = Function(f)
+                                  If TypeOf f IsNot NetAdvantage.frmObracunElementGrupnoBrisi Then Return False
+                                  Dim combo = PayrollScreen.Member(Of Control)(f, "ucboSifra")
+                                  combo.Text = "1"
+                                  PayrollScreen.Invoke(combo, "WndProc", Message.Create(combo.Handle, &H100, New IntPtr(Keys.F3), IntPtr.Zero))
+                                  Return True
+                              End Function
+            screen.ClickItem("brisibruto")
+            Assert.Equal({"Element je uspješno izbrisan za radnike na kojima je pronađen!"}, screen.Dialogs)
+            Assert.Equal(0, CInt(Scalar(screen, "SELECT COUNT(*) FROM OBRACUN2 WHERE IDELEMENT = 1")))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ShortRecapTotalsTheRun()
         Using screen = StartedRun()

@@ -104,6 +104,10 @@ namespace Infragistics.Win.UltraWinGrid
 
         protected virtual void OnValueChanged(EventArgs e) { if (ValueChanged != null) ValueChanged(this, e); }
 
+        // Mono's ComboBox previews a key on the form itself, then hands it to its inner text box, whose
+        // preview comes here: passing it on would raise the form's KeyDown (KeyPreview) a second time.
+        protected override bool ProcessKeyPreview(ref Message m) { return false; }
+
         private void OnEditorButtonClick(EditorButtonBase button)
         {
             if (EditorButtonClick != null) EditorButtonClick(this, new EditorButtonEventArgs(button, null));
