@@ -37,6 +37,21 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>The panel "Pregled obračuna trenutnog radnika" lists the current employee's recap lines.</summary>
+    <Fact>
+    Public Sub RecapPanelShowsTheCurrentEmployeesLines()
+        Using screen As New PayrollScreen(PayrollScreen.CreateCatalog("PayrollRecapPanel"))
+            screen.StartRun()
+            Dim panel = screen.Field(Of Infragistics.Win.UltraWinGrid.UltraGrid)("UltraGrid3")
+            Dim paid = Function() panel.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().
+                           Single(Function(r) CStr(r.Cells("opis").Value) = "ZA ISPLATU").Cells("iznos").Text
+            screen.SelectEmployee(0)
+            Assert.Equal("6.548,00", paid())
+            screen.SelectEmployee(1)
+            Assert.Equal("4.566,80", paid())
+        End Using
+    End Sub
+
     ''' <summary>
     ''' "Prekovremeni rad" 1000 for both ticked employees, saved while the run's save is open on another
     ''' connection: Horvat gross 11000, contributions 36.5 % = 4015, tax 4200 × 20 % + 2400 × 30 % = 1560;

@@ -216,10 +216,13 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 if (followsRelation) base.DataSource = null;
                 followsRelation = false;
-                base.DataMember = dataMember;
+                // A DataSet without a DataMember shows its first table (the WinForms grid would show nothing).
+                var set = dataSource as System.Data.DataSet;
+                string member = dataMember == "" && set != null && set.Tables.Count > 0 ? set.Tables[0].TableName : dataMember;
+                base.DataMember = member;
                 base.DataSource = dataSource;
                 // The WinForms grid on Mono drops its DataMember when a new source is set after its window exists.
-                base.DataMember = dataMember;
+                base.DataMember = member;
                 return;
             }
             if (BindingContext == null) return;
