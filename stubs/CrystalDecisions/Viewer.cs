@@ -1,4 +1,4 @@
-// Stand-in for the report viewer control: no report is laid out or printed. Setting ReportSource
+// Stand-in for the report viewer control: no report is laid out or printed. When shown, it
 // shows plainly what the program put into the report: its title texts, parameter values,
 // selection formula and margins on a first tab, then one grid per bound table (subreports'
 // tables included), filtered by the simple one-table conditions of the selection formula.
@@ -31,7 +31,14 @@ namespace CrystalDecisions.Windows.Forms
         public object ReportSource
         {
             get { return reportSource; }
-            set { reportSource = value; Display(value as ReportDocument); }
+            set { reportSource = value; if (Created) Display(value as ReportDocument); }
+        }
+
+        /// <summary>Shows the report as it stands when the viewer is shown, parameters set after ReportSource included.</summary>
+        protected override void OnLoad(EventArgs e)
+        {
+            base.OnLoad(e);
+            Display(reportSource as ReportDocument);
         }
 
         void Display(ReportDocument report)

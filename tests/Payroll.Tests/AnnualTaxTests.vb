@@ -10,7 +10,7 @@ Public Class AnnualTaxTests
     ''' Horvat's year: gross 120000, contributions 24000, allowance 12 × 2200 = 26400, base 69600;
     ''' 2023's rates: 26400 × 12 % + 43200 × 25 % = 13968, surtax 1396.80, against 15840 and 1584
     ''' withheld. The refund of 1872 + 187.20 takes all of December's 1320 + 132; the printout then
-    ''' lists both employees' twelve months.
+    ''' lists both employees' twelve months under the year and the company.
     ''' </summary>
     <Fact>
     Public Sub AnnualTaxOfALockedDecemberRunWritesTheYearAndRefundsDecember()
@@ -50,12 +50,16 @@ Public Class AnnualTaxTests
                 Assert.Equal(0D, CDec(New SqlCommand("SELECT SUM(OBRACUNATIPOREZ) FROM OBRACUN4 WHERE IDOBRACUN = '2023-12-001' AND IDRADNIK = 1", cn).ExecuteScalar()))
             End Using
 
+            ' The preview shows the parameters the printout sets after handing the report over.
+            Dim described As String = Nothing
             screen.OnDialog = Function(f)
                                   If TypeOf f IsNot NetAdvantage.frmPregledIzvjestaja Then Return False
+                                  described = PayrollScreen.Descendants(f).OfType(Of TextBox)().First().Text
                                   f.Close()
                                   Return True
                               End Function
             screen.ClickItem("dnr")
+            Assert.Contains("Godina = 2023" & Environment.NewLine & "Naziv = Firma d.o.o.", described)
             Dim printed = screen.Field(Of DataSet)("povratPorezaDS").Tables(0)
             Assert.Equal(24, printed.Rows.Count)
             Assert.Equal(69600D, CDec(printed.Rows(11)("PoreznaOsnovicaCorr")))
