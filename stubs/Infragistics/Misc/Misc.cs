@@ -27,6 +27,8 @@ namespace Infragistics.Win.Misc
 
     public class UltraButton : Button, ISupportInitialize
     {
+        // Image before text, as the library lays it out; Mono draws no text in a low button whose image overlays it.
+        public UltraButton() { TextImageRelation = TextImageRelation.ImageBeforeText; }
         public void BeginInit() { }
         public void EndInit() { }
 
