@@ -52,6 +52,27 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>A click on Horvat, the first employee of a new run, shows and keeps the run's month as his working period.</summary>
+    <Fact>
+    Public Sub ClickOnTheFirstEmployeeGivesHimTheRunsMonthAsPeriod()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollPeriod")
+        Using screen As New PayrollScreen(connection)
+            screen.StartRun()
+            Dim grid = screen.Field(Of Infragistics.Win.UltraWinGrid.UltraGrid)("UltraGrid2")
+            Dim cell = grid.GetCellDisplayRectangle(grid.Columns("PREZIME").Index, 0, False)
+            PayrollScreen.Invoke(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0))
+            Application.DoEvents()
+
+            Dim month = New Date(CInt(screen.Field(Of Control)("godinaobracuna").Text), CInt(screen.Field(Of Control)("mjesecobracuna").Text), 1)
+            Assert.Equal(month, screen.Field(Of DateTimePicker)("PocetakPeriodaDateTimePicker").Value)
+            Using cn As New SqlConnection(connection)
+                cn.Open()
+                Assert.Equal(month, CDate(New SqlCommand("SELECT POCETAKPERIODA FROM OBRACUN1 WHERE IDRADNIK = 1", cn).ExecuteScalar()))
+                Assert.Equal(month.AddMonths(1).AddDays(-1), CDate(New SqlCommand("SELECT ZAVRSETAKPERIODA FROM OBRACUN1 WHERE IDRADNIK = 1", cn).ExecuteScalar()))
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>
     ''' "Prekovremeni rad" 1000 for both ticked employees, saved while the run's save is open on another
     ''' connection: Horvat gross 11000, contributions 36.5 % = 4015, tax 4200 × 20 % + 2400 × 30 % = 1560;

@@ -622,8 +622,9 @@ namespace Infragistics.Win.UltraWinGrid
 
         // AfterSelectChange tells of rows the user (mouse, keys) or the code (row.Selected) selected;
         // the grid following its list's position, or selecting again after its list was reset (e.g.
-        // by AcceptChanges while saving), only moves the active row. It is raised once the click, key
-        // or selection is done with, so a save it sets off doesn't reset the list under the WinForms grid.
+        // by AcceptChanges while saving), only moves the active row (the WinForms grid selects that row, which
+        // the user or the code then selects anew). It is raised once the click, key or selection is done with,
+        // so a save it sets off doesn't reset the list under the WinForms grid.
         private int selecting;
         private bool selectionChanged;
 
@@ -639,7 +640,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal void Select(DataGridViewRow row, bool value)
         {
             selecting++;
-            try { row.Selected = value; } finally { EndSelecting(); }
+            try { if (value) Choose(row.Index); row.Selected = value; } finally { EndSelecting(); }
         }
 
         protected override void OnMouseDown(MouseEventArgs e)
@@ -647,7 +648,12 @@ namespace Infragistics.Win.UltraWinGrid
             // A click takes the focus, as the grid does; on Mono the window keeps none after a modal dialog closed.
             Focus();
             selecting++;
-            try { base.OnMouseDown(e); } finally { EndSelecting(); }
+            try { Choose(HitTest(e.X, e.Y).RowIndex); base.OnMouseDown(e); } finally { EndSelecting(); }
+        }
+
+        private void Choose(int index)
+        {
+            if (index >= 0 && base.Rows[index].Selected && !selectedItems.Contains(Item(base.Rows[index]))) selectionChanged = true;
         }
 
         protected override void OnSelectionChanged(EventArgs e)
