@@ -19,9 +19,10 @@ public class MainFormTests
             foreach (var statement in new[] {
                 "INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, VBDIBANKE, ZRNBANKE) VALUES (5, 'Banka', '2340009', '1100000001')",
                 "INSERT INTO OPCINA (IDOPCINE, NAZIVOPCINE, PRIREZ, VBDIOPCINA, ZRNOPCINA) VALUES ('0140', 'Čakovec', 10, '1001005', '1863000160')",
-                "INSERT INTO SKUPPOREZAIDOPRINOSA (IDSKUPPOREZAIDOPRINOSA, NAZIVSKUPPOREZAIDOPRINOSA) VALUES (1, 'Radnici')",
-                Employee(1, "Horvat", "Ivan"), Employee(2, "Kovač", "Ana") })
+                "INSERT INTO SKUPPOREZAIDOPRINOSA (IDSKUPPOREZAIDOPRINOSA, NAZIVSKUPPOREZAIDOPRINOSA) VALUES (1, 'Radnici')" })
                 new SqlCommand(statement, cn).ExecuteNonQuery();
+            Employee(cn, 1, "Horvat", "Ivan");
+            Employee(cn, 2, "Kovač", "Ana");
         }
         var file = Path.Combine(Path.GetTempPath(), "CalneLioTests-oib.txt");
         File.WriteAllText(file, "1;0105980330001;12345678903\r\n7;0101990330999;11111111119\r\n2;0105980330002;98765432106\r\n");
@@ -72,12 +73,18 @@ public class MainFormTests
         }
     }
 
-    static string Employee(int id, string surname, string name)
+    static void Employee(SqlConnection cn, int id, string surname, string name)
     {
-        return "INSERT INTO RADNIK (IDRADNIK, AKTIVAN, DANISTAZA, DATUMRODJENJA, DATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI, GODINESTAZA, IDBANKE, IME, IPIDENTIFIKATOR, JMBG, KOEFICIJENT, KUCNIBROJ, MJESECISTAZA, MJESTO, OIB, " +
+        var insert = new SqlCommand("INSERT INTO RADNIK (IDRADNIK, AKTIVAN, DANISTAZA, DATUMRODJENJA, DATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI, GODINESTAZA, IDBANKE, IME, IPIDENTIFIKATOR, JMBG, KOEFICIJENT, KUCNIBROJ, MJESECISTAZA, MJESTO, OIB, " +
             "OPCINARADAIDOPCINE, OPCINASTANOVANJAIDOPCINE, OPISPLACANJANETO, POSTOTAKOSLOBODJENJAODPOREZA, PREZIME, RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA, SIFRAOPISAPLACANJANETO, SPOL, TEKUCI, TJEDNIFONDSATI, TJEDNIFONDSATISTAZ, ULICA, " +
-            "UZIMAUOBZIROSNOVICEDOPRINOSA, ZBIRNINETO) VALUES (" + id + ", 1, 0, '1980-05-01', '2020-01-01', 0, 5, '" + name + "', '0', '010598033000" + id + "', 1, '1', 0, 'Čakovec', '', " +
-            "'0140', '0140', 'Plaća', 0, '" + surname + "', 1, '00', 'M', '123456789" + id + "', 40, 40, 'Glavna', 1, 0)";
+            "UZIMAUOBZIROSNOVICEDOPRINOSA, ZBIRNINETO) VALUES (@id, 1, 0, '1980-05-01', '2020-01-01', 0, 5, @name, '0', @jmbg, 1, '1', 0, 'Čakovec', '', " +
+            "'0140', '0140', 'Plaća', 0, @surname, 1, '00', 'M', @account, 40, 40, 'Glavna', 1, 0)", cn);
+        insert.Parameters.AddWithValue("@id", id);
+        insert.Parameters.AddWithValue("@name", name);
+        insert.Parameters.AddWithValue("@jmbg", "010598033000" + id);
+        insert.Parameters.AddWithValue("@surname", surname);
+        insert.Parameters.AddWithValue("@account", "123456789" + id);
+        insert.ExecuteNonQuery();
     }
 
     static IEnumerable<Control> Controls(Control c)
