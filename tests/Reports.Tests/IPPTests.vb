@@ -32,4 +32,40 @@ Public Class IPPTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ZatvoreniIPPSPorukomNeRusiProgramKadGaSkupljacZavrsi()
+        ' A process of its own that runs the steps below; Mono reads ZalbeNexProg.exe.config as it loads the program.
+        Dim mapa = AppDomain.CurrentDomain.BaseDirectory
+        Dim ab = AppDomain.CurrentDomain.DefineDynamicAssembly(New Reflection.AssemblyName("IPPProces"), Reflection.Emit.AssemblyBuilderAccess.Save, mapa)
+        Dim t = ab.DefineDynamicModule("IPPProces", "IPPProces.exe").DefineType("Start")
+        Dim main = t.DefineMethod("Main", Reflection.MethodAttributes.Public Or Reflection.MethodAttributes.Static, Nothing, Type.EmptyTypes)
+        Dim il = main.GetILGenerator()
+        il.Emit(Reflection.Emit.OpCodes.Call, GetType(IPPTests).GetMethod(NameOf(NeispravanMjesecCetiriPuta)))
+        il.Emit(Reflection.Emit.OpCodes.Ret)
+        t.CreateType() : ab.SetEntryPoint(main) : ab.Save("IPPProces.exe")
+        Using p = Process.Start(New ProcessStartInfo("mono", "IPPProces.exe") With {.WorkingDirectory = mapa, .UseShellExecute = False})
+            Assert.True(p.WaitForExit(120000))
+            Assert.Equal(0, p.ExitCode)
+        End Using
+    End Sub
+
+    ''' <summary>Opens the form as the menu does (New, ShowDialog, never disposed), F4 on month 13 shows the message, closes it; four times, with other work between (the collector runs), then collects.</summary>
+    Public Shared Sub NeispravanMjesecCetiriPuta()
+        Dim poruka As New Timer With {.Interval = 100}
+        AddHandler poruka.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso Not TypeOf x Is frmIPP).ToList().ForEach(Sub(x) x.DialogResult = DialogResult.OK)
+        poruka.Start()
+        For i = 1 To 4
+            Dim f As New frmIPP
+            AddHandler f.Shown, Sub()
+                                    CType(f.Controls.Find("mjesecobracuna", True)(0), Object).Value = "13"
+                                    Dijalozi.Klikni(f, "F4 - &Ispis")
+                                    f.Close()
+                                End Sub
+            f.ShowDialog()
+            For k = 1 To 20000 : Dim o = New Object(50) {} : Next
+        Next
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+    End Sub
+
 End Class
