@@ -58,6 +58,27 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>The element's code, typed in, brings its 150 % into the dialog: 10 hours at 50 add 750.</summary>
+    <Fact>
+    Public Sub GrossElementEnteredByCodeTakesItsPercentage()
+        Using screen = StartedRun()
+            screen.SelectEmployee(1)
+            screen.OnDialog = Function(f)
+                                  If f.GetType().Name <> "frmObracunElementUnos" Then Return False
+                                  For Each field In {"ucboSifra=3", "unueBrojSati=10", "unueSatnica=50"}
+                                      Dim c = PayrollScreen.Member(Of Control)(f, field.Split("="c)(0))
+                                      c.Focus()
+                                      c.Text = field.Split("="c)(1)
+                                  Next
+                                  PayrollScreen.Invoke(f, "Spremi")
+                                  Return True
+                              End Function
+            screen.ClickItem("unesibruto")
+            Assert.Empty(screen.Dialogs)
+            Assert.Equal("6.750,00", screen.Recap("Bruto primanja"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RemovingATickedEmployeeLeavesTheOtherInTheRun()
         Using screen = StartedRun()

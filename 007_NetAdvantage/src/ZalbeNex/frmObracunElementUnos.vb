@@ -346,6 +346,10 @@ Public Class frmObracunElementUnos
             Me.BindingContext(Me._drv).Current("POSTOTAK") = 0
             Me.BindingContext(Me._drv).Current("RAZDOBLJESESMIJEPREKLAPATI") = False
         End If
+        ' Mono's bindings to the row view miss changes made on the row itself: show the name and
+        ' percentage just set.
+        lblNaziv.DataBindings("Text").ReadValue()
+        unuePostotak.DataBindings("Value").ReadValue()
 
     End Sub
 
