@@ -203,7 +203,8 @@ Partial Public Class frmMain
     Overloads Sub PrikaziChildFormu(ByRef m_bfrmXPrikazana As Boolean, ByRef m_frmX As System.Windows.Forms.Form, ByRef m_frmNew As System.Windows.Forms.Form)
         If m_bfrmXPrikazana Then
             If Not (m_frmX Is Nothing) Then
-                m_frmX.Focus()
+                ' Activate brings the open screen to the front; under Mono Focus leaves it behind.
+                m_frmX.Activate()
             End If
             Return
         End If

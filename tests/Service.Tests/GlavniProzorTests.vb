@@ -46,6 +46,20 @@ Public Class GlavniProzorTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ChoosingAnOpenScreenAgainBringsItToTheFront()
+        Baza()
+        Using ekran As New Ekran With {.Odgovor = DialogResult.No}, main As New frmMain
+            main.Show()
+            Dim gumbi = Ekran.Svi(main).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).ToList()
+            For Each gumb In {"Radnici", "Obustave", "Radnici"}
+                gumbi.First(Function(i) i.Text = gumb).PerformClick()
+                Application.DoEvents()
+            Next
+            Assert.Same(main.m_frmRADNIK, main.ActiveMdiChild)
+        End Using
+    End Sub
+
     Private Shared Function frmMainVerzija() As String
         Using main As New frmMain
             Return main.VerzijaBaze()
