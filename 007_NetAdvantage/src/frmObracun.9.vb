@@ -76,6 +76,9 @@ Partial Public Class frmObracun
   End Sub
 
   Sub podesiparametreobracuna()
+    ' A month typed as one digit is padded as the defaults are: run IDs ("yyyy-mm-nnn") are ordered as text.
+    mjesecobracuna.Value = DBFunkcije.BrojVodeceNule(mjesecobracuna.Value, 2, 0, False, "")
+    mjesecisplate.Value = DBFunkcije.BrojVodeceNule(mjesecisplate.Value, 2, 0, False, "")
     Dim maxmjesec As Integer = Date.DaysInMonth(godinaobracuna.Value, mjesecobracuna.Value)
 
     Dim cn As New SqlConnection

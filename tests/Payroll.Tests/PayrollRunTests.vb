@@ -37,6 +37,21 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>A payout month typed as "1" makes the run "yyyy-01-001": run IDs are ordered as text (a loan's
+    ''' earlier instalments are those of runs with a lower ID).</summary>
+    <Fact>
+    Public Sub PayoutMonthTypedAsOneDigitKeepsTheRunIdInOrder()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollMonthDigit")
+        Using screen As New PayrollScreen(connection)
+            screen.Field(Of Control)("mjesecisplate").Text = "1"
+            screen.StartRun()
+            Using cn As New SqlConnection(connection)
+                cn.Open()
+                Assert.Equal(Today.Year & "-01-001|01", CStr(New SqlCommand("SELECT IDOBRACUN || '|' || MJESECISPLATE FROM OBRACUN", cn).ExecuteScalar()))
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>The panel "Pregled obračuna trenutnog radnika" lists the current employee's recap lines.</summary>
     <Fact>
     Public Sub RecapPanelShowsTheCurrentEmployeesLines()
