@@ -75,6 +75,37 @@ Public Class EmployeeDialogTests
     End Sub
 
     <Fact>
+    Public Sub DeleteKeysOnTheListGoThroughTheScreensOwnDeletesAlone()
+        For Each id In {7, 8, 9}
+            AddEmployee(connection, id)
+            Execute(connection, "INSERT INTO RADNIK1 (IDRADNIK, ELEMENTZADUZENJEIDELEMENT, ZADIZNOS, ZADPOSTOTAK, ZADSATI, ZADSATNICA) VALUES (" & id & ", 1, 1600, 100, 160, 10)")
+        Next
+        Dim shown As String = Nothing
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Dim grid = Descendants(screen).OfType(Of Components.RADNIKUserDataGrid)().First().DataGrid
+            Dim bruto = CType(Editor(screen, "ugrdBruto"), Infragistics.Win.UltraWinGrid.UltraGrid)
+            ' Shift+Delete on employee 8's standing item, then Delete on employee 9 and "Obriši" in the dialog (keys as the grid gets them).
+            grid.Rows(1).Activate()
+            grid.Rows(1).Selected = True
+            bruto.ActiveRow = bruto.Rows(0)
+            Assert.Single(Messages(Sub() Raise(grid, "OnKeyDown", New KeyEventArgs(Keys.Delete Or Keys.Shift))))
+            Assert.Equal(3, grid.Rows.Count)
+            grid.Rows(2).Activate()
+            grid.Rows(2).Selected = True
+            WhileDialogIsOpen(Sub(d As cfrmRADNIKForm)
+                                  shown = Editor(d, "textIDRADNIK").Text
+                                  d.Confirm(True, True)
+                              End Sub, Sub() Raise(grid, "OnKeyDown", New KeyEventArgs(Keys.Delete)))
+            Assert.Equal({7, 8}, grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Select(Function(r) CInt(r.Cells("IDRADNIK").Value)))
+        End Using
+        Assert.Equal("9", shown)
+        ' Employees 7 and 8 stay; 8's standing item and 9 with his are deleted.
+        Assert.Equal("7,8|7", Scalar(connection, "SELECT (SELECT GROUP_CONCAT(IDRADNIK) FROM RADNIK) || '|' || (SELECT GROUP_CONCAT(IDRADNIK) FROM RADNIK1)"))
+    End Sub
+
+    <Fact>
     Public Sub CopyStartsTheNewEmployeeFromTheSelectedOne()
         AddEmployee(connection, 7)
         Using screen As New cfrmRADNIKWorkWith

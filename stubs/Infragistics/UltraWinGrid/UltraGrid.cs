@@ -319,12 +319,17 @@ namespace Infragistics.Win.UltraWinGrid
             }
         }
 
-        // Keys the code mapped to actions beyond the Tab mappings the grid starts with.
+        // Keys the code mapped to actions beyond the Tab mappings the grid starts with. Delete deletes the selected rows
+        // where the Override allows it as it stands now (the code may set it after binding), each through BeforeRowsDeleted
+        // and its prompt: the WinForms grid on Mono removes them from its list unasked.
         protected override bool ProcessDataGridViewKey(KeyEventArgs e)
         {
             selecting++;
             try
             {
+                if (e.KeyCode == Keys.Delete)
+                    foreach (UltraGridRow r in Selected.Rows)
+                        if (!r.GridRow.IsNewRow && (layout.Override.AllowDelete == DefaultableBoolean.False || !ConfirmDelete(r))) return false;
                 foreach (GridKeyActionMapping m in keyActionMappings.Added)
                     if (m.KeyCode == e.KeyCode && !e.Shift && !e.Control && !e.Alt)
                         return PerformAction(m.ActionCode, false, false);
