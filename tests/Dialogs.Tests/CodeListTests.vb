@@ -63,6 +63,34 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
+    Public Sub TaxCellOfTheAddRowTakesAClickAfterItsName()
+        Sql("INSERT INTO POREZ (IDPOREZ, NAZIVPOREZ) VALUES (@p0, @p1)", 5, "Porez na dohodak")
+        Using screen As New NetAdvantage.SKUPPOREZAIDOPRINOSAWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Dim cell As String = Nothing
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.SKUPPOREZAIDOPRINOSAForm)
+                                                  BankDialogTests.Editor(d, "textNAZIVSKUPPOREZAIDOPRINOSA").Text = "Grupa B"
+                                                  ' A click on the add row's name adds a blank row, then one on that row's tax code
+                                                  ' (whose button opens the tax list, closed here unchosen).
+                                                  Dim grid = CType(BankDialogTests.Editor(d, "grdLevelSKUPPOREZAIDOPRINOSA1"), UltraGrid)
+                                                  Dim row = grid.NewRowIndex
+                                                  For Each column In {"NAZIVPOREZ", "IDPOREZ"}
+                                                      Dim bounds = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, True)
+                                                      Dim point = grid.PointToScreen(New Drawing.Point(bounds.X + 5, bounds.Y + 5))
+                                                      Message(grid, point, &H201, 1) ' WM_LBUTTONDOWN
+                                                      Message(grid, point, &H202, 0) ' WM_LBUTTONUP
+                                                  Next
+                                                  cell = grid.ActiveCell.Column.Key
+                                                  grid.ActiveRow.Cells("IDPOREZ").Value = 5
+                                                  d.Confirm(True)
+                                              End Sub, Sub() BankDialogTests.Task(screen, "INS"))
+            Assert.Equal("IDPOREZ", cell)
+        End Using
+        Assert.Equal(5, CInt(Scalar("SELECT IDPOREZ FROM SKUPPOREZAIDOPRINOSA1 WHERE IDSKUPPOREZAIDOPRINOSA = 1")))
+    End Sub
+
+    <Fact>
     Public Sub GroupWithATaxOpensShowingIt()
         Sql("INSERT INTO POREZ (IDPOREZ, NAZIVPOREZ, VRIJEDIOD, VRIJEDIDO) VALUES (@p0, @p1, @p2, @p3)", 5, "Porez na dohodak", #1/1/2000#, #12/31/2099#)
         Sql("INSERT INTO SKUPPOREZAIDOPRINOSA (IDSKUPPOREZAIDOPRINOSA, NAZIVSKUPPOREZAIDOPRINOSA) VALUES (@p0, @p1)", 1, "Grupa A")

@@ -93,6 +93,34 @@ Friend Class Ekran
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Double-clicks an order's row in its first cell as X delivers it: each press goes to the control on top there (the
+    ''' grid, or the cell editor that the first press opened), and a second press on the same control is a double-click.
+    ''' </summary>
+    Public Sub Dvoklik(red As Integer)
+        Dim grid = Potomci(Forma).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().Single()
+        Dim celija = grid.GetCellDisplayRectangle(0, red, True)
+        Dim tocka = grid.PointToScreen(New Drawing.Point(celija.X + 5, celija.Y + 5))
+        Cursor.Position = tocka ' the WinForms grid on Mono takes the double-clicked cell from the pointer
+        Dim prvi As Control = Nothing
+        For Each poruka In {&H201, &H203} ' WM_LBUTTONDOWN, WM_LBUTTONDBLCLK
+            Dim c As Control = grid
+            Do While c.GetChildAtPoint(c.PointToClient(tocka), GetChildAtPointSkip.Invisible) IsNot Nothing
+                c = c.GetChildAtPoint(c.PointToClient(tocka), GetChildAtPointSkip.Invisible)
+            Loop
+            Mis(c, tocka, If(c Is prvi, poruka, &H201), 1)
+            Mis(c, tocka, &H202, 0) ' WM_LBUTTONUP
+            prvi = c
+        Next
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Mis(c As Control, tocka As Drawing.Point, poruka As Integer, tipke As Integer)
+        Dim p = c.PointToClient(tocka)
+        Dim m = Message.Create(c.Handle, poruka, New IntPtr(tipke), New IntPtr(p.Y << 16 Or p.X))
+        GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, New Object() {m})
+    End Sub
+
     Public ReadOnly Property Virmani As DataTable
         Get
             Return CType(Potomci(Forma).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().Single().DataSource, DataSet).Tables("VIRMANI")

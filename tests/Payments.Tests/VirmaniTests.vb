@@ -61,6 +61,29 @@ Public Class VirmaniTests
         End Using
     End Sub
 
+    ''' <summary>After "Skini oznake" a double-click ticks an order and a second one takes the tick off; HUB 1-1 prints the ticked order alone.</summary>
+    <Fact>
+    Public Sub DvoklikOznacujeVirmanZaMatricniHUB11()
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            Ekran.Klikni(ekran.Forma, "ubtnVirmaniMakniOznake")
+            For Each red In {0, 0, 5}
+                ekran.Dvoklik(red)
+            Next
+            Assert.Equal({743.36D}, ekran.Virmani.Select("OZNACEN = 1").Select(Function(r) CDec(r("IZNOS"))))
+            Using cn As New SqlConnection(Obracun.Baza())
+                cn.Open()
+                Dim cmd As New SqlCommand("SELECT SUM(IZNOS) FROM VIRMANI WHERE SIFRAOBRACUNAVIRMAN = @s AND OZNACEN = 1", cn)
+                cmd.Parameters.AddWithValue("@s", Obracun.Sifra)
+                Assert.Equal(743.36D, CDec(cmd.ExecuteScalar()))
+            End Using
+            Assert.Empty(ekran.Poruke)
+            Dim tekst = File.ReadAllText(Path.Combine(UMapi(ekran, "Matrični pisač - HUB 1-1"), "virmani.txt"), Text.Encoding.GetEncoding(852))
+            Assert.Equal(1, tekst.Split(ChrW(27)).Length - 1)
+            Assert.Contains("* 743,36", tekst)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub MatricniHUB3PiseVirmaneUDatoteku()
         Using ekran As New Ekran

@@ -474,6 +474,22 @@ namespace Infragistics.Win.UltraWinGrid
             if (e.RowIndex >= 0 && DoubleClickRow != null) DoubleClickRow(this, new DoubleClickRowEventArgs(Wrap(base.Rows[e.RowIndex])));
         }
 
+        // A click on the current cell opens its editor, which then takes the second click of a double-click.
+        private int lastMouseDown;
+
+        protected override void OnEditingControlShowing(DataGridViewEditingControlShowingEventArgs e)
+        {
+            base.OnEditingControlShowing(e);
+            e.Control.MouseDown -= EditorMouseDown;
+            e.Control.MouseDown += EditorMouseDown;
+        }
+
+        private void EditorMouseDown(object sender, MouseEventArgs e)
+        {
+            if (CurrentCell != null && Environment.TickCount - lastMouseDown <= SystemInformation.DoubleClickTime)
+                BeginInvoke(new Action<DataGridViewCellEventArgs>(OnCellDoubleClick), new DataGridViewCellEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex));
+        }
+
         protected override void OnCellContentClick(DataGridViewCellEventArgs e)
         {
             base.OnCellContentClick(e);
@@ -545,11 +561,30 @@ namespace Infragistics.Win.UltraWinGrid
             finally { updatingCell = false; }
         }
 
-        // Moving to another cell (Enter, Tab, a click) commits the open edit before the new cell is taken: the WinForms
-        // grid on Mono takes the new cell first and keeps it after the commit, whose AfterCellUpdate may reset the list.
+        // Moving to another cell (Enter, Tab, a click) is done with the cell left before the new cell is taken: its open
+        // edit is committed, BeforeCellDeactivate raised and, leaving the row, the add row ended. The WinForms grid on Mono
+        // takes the new cell first and keeps it after its rows changed (a save that resets the list, a blank add row
+        // dropped; it raises RowLeave also within a row). Its own moves meanwhile only move; a click that moved opens no
+        // editor.
+        private bool leaving;
+
         protected override bool SetCurrentCellAddressCore(int columnIndex, int rowIndex, bool setAnchorCellAddress, bool validateCurrentCell, bool throughMouseClick)
         {
-            if (IsCurrentCellInEditMode && (columnIndex != CurrentCellAddress.X || rowIndex != CurrentCellAddress.Y) && !EndEdit()) return false;
+            if (!leaving && CurrentCell != null && rowIndex >= 0 && (columnIndex != CurrentCellAddress.X || rowIndex != CurrentCellAddress.Y))
+            {
+                leaving = true;
+                try
+                {
+                    if (IsCurrentCellInEditMode && !EndEdit()) return false;
+                    var c = new CancelEventArgs();
+                    if (BeforeCellDeactivate != null) BeforeCellDeactivate(this, c);
+                    if (c.Cancel) return false;
+                    int row = CurrentCellAddress.Y;
+                    if (rowIndex != row && EndAddRow(row, true) && rowIndex > row) rowIndex--;
+                    throughMouseClick = false;
+                }
+                finally { leaving = false; }
+            }
             return base.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick);
         }
 
@@ -563,28 +598,11 @@ namespace Infragistics.Win.UltraWinGrid
             }
         }
 
-        protected override void OnCellValidating(DataGridViewCellValidatingEventArgs e)
-        {
-            base.OnCellValidating(e);
-            if (BeforeCellDeactivate != null && !e.Cancel)
-            {
-                var c = new CancelEventArgs();
-                BeforeCellDeactivate(this, c);
-                e.Cancel = c.Cancel;
-            }
-        }
-
         // The add row: entering it adds one item to the bound list (the WinForms grid on Mono adds two). Leaving the
         // row keeps the item when it was given values and drops it otherwise; leaving the grid keeps a changed one.
         protected override void OnUserAddedRow(DataGridViewRowEventArgs e)
         {
             if (!ending && BindingContext != null && base.DataSource != null) ((CurrencyManager)BindingContext[base.DataSource, base.DataMember]).AddNew();
-        }
-
-        protected override void OnRowLeave(DataGridViewCellEventArgs e)
-        {
-            EndAddRow(e.RowIndex, true);
-            base.OnRowLeave(e);
         }
 
         protected override void OnLeave(EventArgs e)
@@ -598,13 +616,13 @@ namespace Infragistics.Win.UltraWinGrid
         // list report it added a second time, and the WinForms grid on Mono then shows it twice.
         private bool ending;
 
-        private void EndAddRow(int index, bool dropUnchanged)
+        private bool EndAddRow(int index, bool dropUnchanged)
         {
             var item = NewRowIndex >= 0 && index >= 0 && index < base.Rows.Count ? base.Rows[index].DataBoundItem as System.Data.DataRowView : null;
-            if (item == null || !item.IsNew) return;
+            if (item == null || !item.IsNew) return false;
             bool changed = false;
             foreach (System.Data.DataColumn c in item.Row.Table.Columns) changed |= !Equals(item.Row[c], c.DefaultValue);
-            if (!changed && !dropUnchanged) return;
+            if (!changed && !dropUnchanged) return false;
             ending = true;
             try
             {
@@ -612,6 +630,7 @@ namespace Infragistics.Win.UltraWinGrid
                 item.CancelEdit();
             }
             finally { ending = false; }
+            return !changed;
         }
 
         protected override void OnCurrentCellChanged(EventArgs e)
@@ -647,6 +666,7 @@ namespace Infragistics.Win.UltraWinGrid
         {
             // A click takes the focus, as the grid does; on Mono the window keeps none after a modal dialog closed.
             Focus();
+            lastMouseDown = Environment.TickCount;
             selecting++;
             try { Choose(HitTest(e.X, e.Y).RowIndex); base.OnMouseDown(e); } finally { EndSelecting(); }
         }
