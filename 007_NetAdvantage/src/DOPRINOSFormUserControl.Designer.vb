@@ -347,7 +347,7 @@ Partial Class DOPRINOSFormUserControl
         Me.textMINDOPRINOS.MaskInput = "{LOC}-nnnnnnnnn.nn"
         Me.textMINDOPRINOS.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Decimal
         Me.textMINDOPRINOS.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        Me.textMINDOPRINOS.Nullable = True
+        Me.textMINDOPRINOS.Nullable = False
         Me.textMINDOPRINOS.Name = "textMINDOPRINOS"
         Me.textMINDOPRINOS.Size = New System.Drawing.Size(100, 21)
         Me.textMINDOPRINOS.TabIndex = 14
@@ -365,7 +365,7 @@ Partial Class DOPRINOSFormUserControl
         Me.textMAXDOPRINOS.MaskInput = "{LOC}-nnnnnnnnn.nn"
         Me.textMAXDOPRINOS.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Decimal
         Me.textMAXDOPRINOS.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        Me.textMAXDOPRINOS.Nullable = True
+        Me.textMAXDOPRINOS.Nullable = False
         Me.textMAXDOPRINOS.Name = "textMAXDOPRINOS"
         Me.textMAXDOPRINOS.Size = New System.Drawing.Size(100, 21)
         Me.textMAXDOPRINOS.TabIndex = 15

@@ -83,6 +83,22 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
+    Public Sub ContributionSavedWithoutBaseLimitsHasLimitsOfZero()
+        ' The run compares the limits with 0 (no limit); a NULL stopped it with "Operator '>' is not defined for type 'DBNull'".
+        Using screen As New NetAdvantage.DOPRINOSWorkWith
+            screen.Show()
+            Application.DoEvents()
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.DOPRINOSForm)
+                                                  BankDialogTests.Editor(d, "textNAZIVDOPRINOS").Text = "MIO I. stup"
+                                                  BankDialogTests.Editor(d, "textIDVRSTADOPRINOS").Text = "2"
+                                                  BankDialogTests.Editor(d, "textSTOPA").Text = "15"
+                                                  d.Confirm(True)
+                                              End Sub, Sub() BankDialogTests.Task(screen, "INS"))
+        End Using
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM DOPRINOS WHERE MINDOPRINOS = 0 AND MAXDOPRINOS = 0")))
+    End Sub
+
+    <Fact>
     Public Sub ClickOnTheSidePanelTaskOpensTheDialog()
         Using screen As New NetAdvantage.BANKEWorkWith
             screen.Show()
