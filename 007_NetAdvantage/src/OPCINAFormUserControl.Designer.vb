@@ -97,7 +97,7 @@ Partial Class OPCINAFormUserControl
         Me.textPRIREZ.MaskInput = "{LOC}-nnnnnnnnn.nn"
         Me.textPRIREZ.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Decimal
         Me.textPRIREZ.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        Me.textPRIREZ.Nullable = True
+        Me.textPRIREZ.Nullable = False
         Me.textPRIREZ.Name = "textPRIREZ"
         Me.textPRIREZ.Size = New System.Drawing.Size(100, 21)
         Me.textPRIREZ.TabIndex = 2

@@ -99,6 +99,21 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
+    Public Sub MunicipalitySavedWithoutSurtaxHasSurtaxOfZero()
+        ' The run multiplies the tax by it; a NULL stopped it with "Operator '*' is not defined for type 'Decimal' and type 'DBNull'".
+        Using screen As New NetAdvantage.OPCINAWorkWith
+            screen.Show()
+            Application.DoEvents()
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.OPCINAForm)
+                                                  BankDialogTests.Editor(d, "textIDOPCINE").Text = "0470"
+                                                  BankDialogTests.Editor(d, "textNAZIVOPCINE").Text = "Sveta Nedelja"
+                                                  d.Confirm(True)
+                                              End Sub, Sub() BankDialogTests.Task(screen, "INS"))
+        End Using
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM OPCINA WHERE IDOPCINE = '0470' AND PRIREZ = 0")))
+    End Sub
+
+    <Fact>
     Public Sub ClickOnTheSidePanelTaskOpensTheDialog()
         Using screen As New NetAdvantage.BANKEWorkWith
             screen.Show()
