@@ -126,7 +126,7 @@ Public Class frmDisketaOdaberiBanku
                     Close()
                 Case "2407000"
                     'OTP
-                    Dim CurMan As CurrencyManager = Me.BindingContext(BankeDataSet1, "banke")
+                    Dim CurMan As CurrencyManager = Me.BindingContext(BankeDataSet1, "BANKE")
                     Dim RowView As DataRowView
                     If CurMan.Count > -1 Then
                         RowView = CurMan.Current

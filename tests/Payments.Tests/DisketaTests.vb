@@ -110,6 +110,23 @@ Public Class DisketaTests
         End Try
     End Sub
 
+    ''' <summary>OTP, listed after ZABA and chosen in the chooser: the header carries OTP's own model and reference.</summary>
+    <Fact>
+    Public Sub DisketaZaOTPNosiModelIPozivOdabraneBanke()
+        Izvrsi("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, VBDIBANKE, ZRNBANKE, MOBANKA, POBANKA) VALUES (5, 'OTP', '2407000', '1000000005', '01', '12345-6789'); " &
+               "UPDATE RADNIK SET IDBANKE = 5 WHERE IDRADNIK = 2")
+        Try
+            Using ekran As New Ekran
+                ekran.OdaberiObracun()
+                Dim mapa = Disketa(ekran, "2407000", "btnGeneriraj")
+                Dim zaglavlje = File.ReadAllLines(Directory.GetFiles(mapa).Single(), Text.Encoding.GetEncoding(1250))(0)
+                Assert.Contains("24840081100000001" & "01" & "12345-6789".PadRight(22) & "Isplata plaće", zaglavlje)
+            End Using
+        Finally
+            Izvrsi("UPDATE RADNIK SET IDBANKE = 2 WHERE IDRADNIK = 2; DELETE FROM BANKE WHERE IDBANKE = 5")
+        End Try
+    End Sub
+
     ''' <summary>A bank added in its dialog with only its name keeps empty text in the other fields, and the chooser still opens.</summary>
     <Fact>
     Public Sub BankaUnesenaSamoSNazivomNeRusiOdabirBanke()
