@@ -167,9 +167,9 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 
         'IZNOS STAVLJANJE U STRUKTURU
         Dim iznos As Decimal = Math.Round(Convert.ToDecimal(VirmaniDataSet1.VIRMANI.Compute("SUM(IZNOS)", "OZNACEN=1")), 2)
-        ' Both separators are removed so the result does not depend on culture. The digits are in
-        ' hundredths only when the value prints with two decimals, e.g. 1234.56 gives "123456".
-        Dim stringIznos = iznos.ToString().Replace(",", String.Empty).Replace(".", String.Empty)
+        ' Written with two decimals and both separators removed, so the result is in hundredths
+        ' whatever the culture, e.g. 1234.56 gives "123456" and 150 gives "15000".
+        Dim stringIznos = iznos.ToString("0.00").Replace(",", String.Empty).Replace(".", String.Empty)
 
         DatumIzvrsenjaNaloga = DATUMIZVRSENJA.Value
 
@@ -253,7 +253,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
                 ' IZNOS leaves the amount empty, and SUM in the total skips that row too.
                 If Not (DrVirmani.Item("IZNOS") Is System.DBNull.Value) Then
                     iznos = Math.Round(Convert.ToDecimal(DrVirmani.Item("IZNOS")), 2)
-                    IznosTransakcije = iznos.ToString().Replace(",", String.Empty).Replace(".", String.Empty)
+                    IznosTransakcije = iznos.ToString("0.00").Replace(",", String.Empty).Replace(".", String.Empty)
                 End If
 
                 If DrVirmani.Item("SifraVrsteOsobnogPrimanja") IsNot System.DBNull.Value Then

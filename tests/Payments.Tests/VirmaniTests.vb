@@ -61,6 +61,21 @@ Public Class VirmaniTests
         End Using
     End Sub
 
+    ''' <summary>An amount typed into the grid without decimals (800) goes into the file in hundredths, as the total does.</summary>
+    <Fact>
+    Public Sub IznosUpisanBezDecimalaIdeUDatotekuZbrojnogNalogaUStotinkama()
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            Dim grid = Ekran.Potomci(ekran.Forma).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().Single()
+            Dim red = Enumerable.Range(0, grid.Rows.Count).First(Function(i) CStr(grid.Rows(i).Cells("PRI1").Value) = "Horvat Ivan")
+            grid.Rows(red).Cells("IZNOS").Value = 800D
+            Dim mapa = UMapi(ekran, "Snimi datoteku zbrojnog naloga")
+            Dim slogovi = File.ReadAllLines(Path.Combine(mapa, "ZN" & Date.Today.ToString("yyyyMMdd") & ".txt"), Text.Encoding.GetEncoding(1250))
+            Assert.Contains("00007" & "00000000000000355164", slogovi(1))
+            Assert.Contains("000000000080000", slogovi.Single(Function(s) s.Contains("Horvat Ivan")))
+        End Using
+    End Sub
+
     ''' <summary>After "Skini oznake" a double-click ticks an order and a second one takes the tick off; HUB 1-1 prints the ticked order alone.</summary>
     <Fact>
     Public Sub DvoklikOznacujeVirmanZaMatricniHUB11()
