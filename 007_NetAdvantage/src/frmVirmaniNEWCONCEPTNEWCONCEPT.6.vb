@@ -399,7 +399,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 		dr("HUB3_SIFRANAMJENE") = VirmaniDataSet1.VIRMANI.Rows(0)("HUB3_SIFRANAMJENE")
 		dr("HUB3_HITNO") = False
 		VirmaniDataSet1.VIRMANI.Rows.Add(dr)
-		Me.BindingContext(VirmaniDataSet1, "virmani").Position = Me.BindingContext(VirmaniDataSet1, "virmani").Count
+		Me.BindingContext(VirmaniDataSet1, "VIRMANI").Position = Me.BindingContext(VirmaniDataSet1, "VIRMANI").Count
 	End Sub
 
 	Private Sub UltraGrid1_BeforeCellDeactivate(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles UltraGrid1.BeforeCellDeactivate

@@ -76,6 +76,17 @@ Public Class VirmaniTests
         End Using
     End Sub
 
+    ''' <summary>"Dodaj virman" adds an order and moves the grid to it.</summary>
+    <Fact>
+    Public Sub DodajVirmanPrelaziNaNoviVirman()
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            Ekran.Klikni(ekran.Forma, "UltraButton1")
+            Dim grid = Ekran.Potomci(ekran.Forma).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().Single()
+            Assert.Equal(ekran.Virmani.Rows.Count - 1, grid.ActiveRow.Index)
+        End Using
+    End Sub
+
     ''' <summary>After "Skini oznake" a double-click ticks an order and a second one takes the tick off; HUB 1-1 prints the ticked order alone.</summary>
     <Fact>
     Public Sub DvoklikOznacujeVirmanZaMatricniHUB11()
