@@ -251,8 +251,7 @@ Partial Public Class frmObracun
     End Sub
 
     ''' <summary>
-    ''' The header is saved every time the form loses activation, including when a dialog opens over
-    ''' it.
+    ''' The run is saved when the form loses activation; a dialog opened over it need not take it.
     ''' </summary>
     Private Sub frmObracun_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
         SnimiObracunNaBazu()
@@ -281,6 +280,9 @@ Partial Public Class frmObracun
     ' PREGLED OBRACUNA
     '****************************
     Public Sub PregledObracuna()
+        ' The run on screen is saved first: a recalculation has already removed its taxes from the
+        ' catalog, and picking a run reloads it from there.
+        SnimiObracunNaBazu()
 
         Dim tfrmPregledObracuna As New frmPregledObracuna("PL")
         tfrmPregledObracuna.ShowDialog()

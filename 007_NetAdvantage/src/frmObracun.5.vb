@@ -322,6 +322,7 @@ Partial Public Class frmObracun
 
     Private Sub IzlazIzObracuna()
         If MsgBox("Izlaz iz obračuna?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            SnimiObracunNaBazu()
             ZapocniPonovo()
             ' Tab 1 stays disabled until something else enables it again, so the user cannot
             ' return to the calculation tab.

@@ -58,6 +58,33 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>A net element added to Horvat stays, with his taxes, when the run is picked again, also after
+    ''' leaving it: the recalculation has already removed his taxes from the catalog, the run is reloaded from there.</summary>
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub NetElementAndTaxesStayWhenTheRunIsPickedAgain(leaveFirst As Boolean)
+        Using screen = StartedRun()
+            screen.SelectEmployee(0)
+            screen.OnDialog = Function(f)
+                                  If f.GetType().Name <> "frmObracunElementUnos" Then
+                                      f.DialogResult = DialogResult.Yes   ' "Izlaz iz obračuna?"
+                                      Return True
+                                  End If
+                                  PayrollScreen.Member(Of Control)(f, "ucboSifra").Text = "2"
+                                  PayrollScreen.Member(Of Infragistics.Win.UltraWinEditors.UltraNumericEditor)(f, "unueIznos").Value = 300D
+                                  PayrollScreen.Invoke(f, "Spremi")
+                                  Return True
+                              End Function
+            screen.ClickItem("unesineto")
+            If leaveFirst Then screen.ClickItem("izlazizobracuna")
+            screen.ChooseRun = Today.ToString("yyyy-MM") & "-001"
+            screen.Run("PregledObracuna")
+            screen.SelectEmployee(0)
+            Assert.Equal("6.848,00", screen.Recap("ZA ISPLATU"))
+        End Using
+    End Sub
+
     ''' <summary>The element's code, typed in, brings its 150 % into the dialog: 10 hours at 50 add 750.</summary>
     <Fact>
     Public Sub GrossElementEnteredByCodeTakesItsPercentage()
