@@ -91,6 +91,31 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
+    Public Sub AddRowTakesASecondTaxAfterTheFirst()
+        Sql("INSERT INTO POREZ (IDPOREZ, NAZIVPOREZ) VALUES (@p0, @p1)", 5, "Porez na dohodak")
+        Sql("INSERT INTO POREZ (IDPOREZ, NAZIVPOREZ) VALUES (@p0, @p1)", 6, "Prirez")
+        Using screen As New NetAdvantage.SKUPPOREZAIDOPRINOSAWorkWith
+            screen.Show()
+            Application.DoEvents()
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.SKUPPOREZAIDOPRINOSAForm)
+                                                  BankDialogTests.Editor(d, "textNAZIVSKUPPOREZAIDOPRINOSA").Text = "Grupa B"
+                                                  ' Each tax is given in the add row, after a click on its tax code (whose button opens the
+                                                  ' tax list, closed here unchosen).
+                                                  Dim grid = CType(BankDialogTests.Editor(d, "grdLevelSKUPPOREZAIDOPRINOSA1"), UltraGrid)
+                                                  For Each tax In {5, 6}
+                                                      Dim bounds = grid.GetCellDisplayRectangle(grid.Columns("IDPOREZ").Index, grid.NewRowIndex, True)
+                                                      Dim point = grid.PointToScreen(New Drawing.Point(bounds.X + 5, bounds.Y + 5))
+                                                      Message(grid, point, &H201, 1) ' WM_LBUTTONDOWN
+                                                      Message(grid, point, &H202, 0) ' WM_LBUTTONUP
+                                                      grid.ActiveRow.Cells("IDPOREZ").Value = tax
+                                                  Next
+                                                  d.Confirm(True)
+                                              End Sub, Sub() BankDialogTests.Task(screen, "INS"))
+        End Using
+        Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM SKUPPOREZAIDOPRINOSA1 WHERE IDSKUPPOREZAIDOPRINOSA = 1 AND IDPOREZ IN (5, 6)")))
+    End Sub
+
+    <Fact>
     Public Sub GroupWithATaxOpensShowingIt()
         Sql("INSERT INTO POREZ (IDPOREZ, NAZIVPOREZ, VRIJEDIOD, VRIJEDIDO) VALUES (@p0, @p1, @p2, @p3)", 5, "Porez na dohodak", #1/1/2000#, #12/31/2099#)
         Sql("INSERT INTO SKUPPOREZAIDOPRINOSA (IDSKUPPOREZAIDOPRINOSA, NAZIVSKUPPOREZAIDOPRINOSA) VALUES (@p0, @p1)", 1, "Grupa A")

@@ -586,6 +586,8 @@ namespace Infragistics.Win.UltraWinGrid
                     if (c.Cancel) return false;
                     int row = CurrentCellAddress.Y;
                     if (rowIndex != row && EndAddRow(row, true) && rowIndex > row) rowIndex--;
+                    // Ending it may have put the WinForms grid on the add row's cell already, which then adds no item there.
+                    if (rowIndex == NewRowIndex && CurrentCell == base.Rows.SharedRow(rowIndex).Cells[columnIndex]) OnUserAddedRow(new DataGridViewRowEventArgs(base.Rows[rowIndex]));
                     throughMouseClick = false;
                 }
                 finally { leaving = false; }
