@@ -106,6 +106,31 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>Enter on Horvat in the employees' grid (the screen's quick menu, B, amount 11000, save) changes his
+    ''' gross element and leaves him the current employee: 8800 - 1560 - 156 = 7084.00 paid.</summary>
+    <Fact>
+    Public Sub EnterOnAnEmployeeEditsHisGrossElementAndStaysOnHim()
+        Using screen = StartedRun()
+            screen.OnDialog = Function(f)
+                                  If f.GetType().Name = "frmBrziIzbornik" Then
+                                      PayrollScreen.Invoke(f, "frmBrziIzbornik_KeyUp", f, New KeyEventArgs(Keys.B))
+                                  ElseIf f.GetType().Name = "frmObracunElementUnos" Then
+                                      PayrollScreen.Member(Of Infragistics.Win.UltraWinEditors.UltraNumericEditor)(f, "unueIznos").Value = 11000D
+                                      PayrollScreen.Invoke(f, "Spremi")
+                                  Else
+                                      Return False
+                                  End If
+                                  Return True
+                              End Function
+            screen.SelectEmployee(0)
+            Dim grid = screen.Field(Of Control)("UltraGrid2")
+            PayrollScreen.Invoke(grid, "WndProc", Message.Create(grid.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero))
+            Application.DoEvents()
+            Assert.Equal("Horvat", CStr(screen.Field(Of CurrencyManager)("m_cm").Current("PREZIME")))
+            Assert.Equal("7.084,00", screen.Recap("ZA ISPLATU"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RemovingATickedEmployeeLeavesTheOtherInTheRun()
         Using screen = StartedRun()

@@ -321,7 +321,8 @@ namespace Infragistics.Win.UltraWinGrid
 
         // Keys the code mapped to actions beyond the Tab mappings the grid starts with. Delete deletes the selected rows
         // where the Override allows it as it stands now (the code may set it after binding), each through BeforeRowsDeleted
-        // and its prompt: the WinForms grid on Mono removes them from its list unasked.
+        // and its prompt: the WinForms grid on Mono removes them from its list unasked. An unmapped Enter commits an open
+        // edit and stays on its row (the WinForms grid on Mono moves down, also after the code's own Enter handlers).
         protected override bool ProcessDataGridViewKey(KeyEventArgs e)
         {
             selecting++;
@@ -333,6 +334,7 @@ namespace Infragistics.Win.UltraWinGrid
                 foreach (GridKeyActionMapping m in keyActionMappings.Added)
                     if (m.KeyCode == e.KeyCode && !e.Shift && !e.Control && !e.Alt)
                         return PerformAction(m.ActionCode, false, false);
+                if (e.KeyCode == Keys.Enter) { EndEdit(); return true; }
                 return base.ProcessDataGridViewKey(e);
             }
             finally { EndSelecting(); }
