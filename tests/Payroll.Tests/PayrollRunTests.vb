@@ -88,6 +88,25 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>A click on Horvat's gross element only selects its row (RowSelect): a second click on the cell opens no editor.</summary>
+    <Fact>
+    Public Sub SecondClickOnAGrossElementOpensNoEditor()
+        Using screen As New PayrollScreen(PayrollScreen.CreateCatalog("PayrollElementClick"))
+            screen.StartRun()
+            screen.SelectEmployee(0)
+            Dim grid = screen.Field(Of Infragistics.Win.UltraWinGrid.UltraGrid)("ugrdBruto")
+            Dim cell = grid.GetCellDisplayRectangle(grid.Columns("NAZIVELEMENT").Index, 0, False)
+            For i = 1 To 2
+                Dim click As New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0)
+                PayrollScreen.Invoke(grid, "OnMouseDown", click)
+                PayrollScreen.Invoke(grid, "OnMouseUp", click)
+                Application.DoEvents()
+            Next
+            Assert.Equal("Redovni rad", CStr(grid.Rows(0).Cells("NAZIVELEMENT").Value))
+            Assert.False(grid.IsCurrentCellInEditMode)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' "Prekovremeni rad" 1000 for both ticked employees, saved while the run's save is open on another
     ''' connection: Horvat gross 11000, contributions 36.5 % = 4015, tax 4200 × 20 % + 2400 × 30 % = 1560;

@@ -479,6 +479,15 @@ namespace Infragistics.Win.UltraWinGrid
             if (e.RowIndex >= 0 && DoubleClickRow != null) DoubleClickRow(this, new DoubleClickRowEventArgs(Wrap(base.Rows[e.RowIndex])));
         }
 
+        // Where the Override (the band's, else the layout's, as it stands now) says RowSelect, a click only selects the row:
+        // no cell goes into edit mode, save a check box, which the click still ticks.
+        protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e)
+        {
+            CellClickAction a = layout.Bands[0].Override.CellClickAction;
+            if ((a == CellClickAction.Default ? layout.Override.CellClickAction : a) == CellClickAction.RowSelect && !(Columns[e.ColumnIndex] is DataGridViewCheckBoxColumn)) e.Cancel = true;
+            base.OnCellBeginEdit(e);
+        }
+
         // A click on the current cell opens its editor, which then takes the second click of a double-click.
         private int lastMouseDown;
 
