@@ -43,14 +43,16 @@ Public Class frmIPP
 
         Me.Height = 260 : Me.Width = 400 ' 2 Korak
 
+        ' Focus, not Select: under Mono no window has the keys once the message closes, and Select
+        ' gives them to no field of a form without them, so Esc (Zatvori) went nowhere.
         If Not (VGHelper.DBFunkcije.N20(mjesecobracuna.Value) >= 1 And VGHelper.DBFunkcije.N20(mjesecobracuna.Value) <= 12) Then
             MessageBox.Show("Odaberite ispravan mjesec obračuna (od 01 do 12) za koji želite izvještaj!", "Ispis", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            mjesecobracuna.Select() : Exit Sub
+            mjesecobracuna.Focus() : Exit Sub
         End If
 
         If Not (VGHelper.DBFunkcije.N20(godinaobracuna.Value) >= 1900 And VGHelper.DBFunkcije.N20(godinaobracuna.Value) <= 2999) Then
             MessageBox.Show("Odaberite ispravnu godinu obračuna za koju želite izvještaj!", "Ispis", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            godinaobracuna.Select() : Exit Sub
+            godinaobracuna.Focus() : Exit Sub
         End If
 
         Me.Cursor = Cursors.WaitCursor

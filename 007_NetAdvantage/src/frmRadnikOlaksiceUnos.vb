@@ -166,8 +166,6 @@ Public Class frmRadnikOlaksiceUnos
         Dim uspjesnoUzetElement As Boolean
 
         If Not drArrayOlaksice Is Nothing AndAlso drArrayOlaksice.Length > 0 Then
-            ' Writing through BindingContext updates the bound row, so the name and amount labels
-            ' refresh with it.
             Me.BindingContext(_drv).Current("ZADOLAKSICENAZIVOLAKSICE") = drArrayOlaksice(0)("NAZIVOLAKSICE")
             Me.BindingContext(_drv).Current("ZADOLAKSICEIZNOSOLAKSICE") = drArrayOlaksice(0)("IZNOSOLAKSICE")
             uspjesnoUzetElement = True
@@ -178,6 +176,11 @@ Public Class frmRadnikOlaksiceUnos
             Me.BindingContext(_drv).Current("ZADOLAKSICENAZIVOLAKSICE") = ""
             Me.BindingContext(_drv).Current("ZADOLAKSICEIZNOSOLAKSICE") = 0
         End If
+        ' Mono's bindings to the row view miss changes made on the row itself: show them (the
+        ' code being typed keeps its text).
+        For Each b As Binding In Me.BindingContext(_drv).Bindings
+            If b.Control IsNot sender Then b.ReadValue()
+        Next
 
     End Sub
 

@@ -163,6 +163,11 @@ Public Class frmRadnikOsobniOdbitakUnos
             Me.BindingContext(_drv).Current("NAZIVOSOBNIODBITAK") = ""
             Me.BindingContext(_drv).Current("FAKTOROSOBNOGODBITKA") = 0
         End If
+        ' Mono's bindings to the row view miss changes made on the row itself: show them (the
+        ' code being typed keeps its text).
+        For Each b As Binding In Me.BindingContext(_drv).Bindings
+            If b.Control IsNot sender Then b.ReadValue()
+        Next
     End Sub
 
     Private Sub SelectOSOBNIODBITAK()

@@ -83,6 +83,24 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
+    Public Sub DeductionsTypeCodeTypedShowsTheTypesName()
+        Dim shown As String = Nothing
+        Using screen As New NetAdvantage.OBUSTAVAWorkWith
+            screen.Show()
+            Application.DoEvents()
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.OBUSTAVAForm)
+                                                  Dim code = BankDialogTests.Editor(d, "textVRSTAOBUSTAVE")
+                                                  code.Focus()
+                                                  code.Text = "1"
+                                                  BankDialogTests.Editor(d, "textMOOBUSTAVA").Focus()
+                                                  shown = BankDialogTests.Editor(d, "textNAZIVVRSTAOBUSTAVE").Text
+                                                  d.Close()
+                                              End Sub, Sub() BankDialogTests.Task(screen, "INS"))
+        End Using
+        Assert.Equal("Fiksne", shown)
+    End Sub
+
+    <Fact>
     Public Sub ClickOnTheSidePanelTaskOpensTheDialog()
         Using screen As New NetAdvantage.BANKEWorkWith
             screen.Show()

@@ -133,7 +133,7 @@ Friend Module Screen
         Raise(menu, "OnToolClick", New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(menu.Tools(key)))
     End Sub
 
-    Private Sub Raise(target As Object, method As String, e As EventArgs)
+    Friend Sub Raise(target As Object, method As String, e As EventArgs)
         target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
     End Sub
 

@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports NetAdvantage
 
 ''' <summary>
@@ -66,6 +67,61 @@ Public Class StandingItemsTests
     Public Sub PersonalAllowanceIsAddedToTheEmployee()
         Enter(Of frmRadnikOsobniOdbitakUnos)("osobniodbitak", Sub(d) Type(d, "ucboSifra", "1"))
         Assert.Equal(1, CInt(Scalar(connection, "SELECT COUNT(*) FROM RADNIK3 WHERE IDRADNIK = 7 AND OSOBNIODBITAKZADUZENJEIDOSOBNIODBITAK = 1")))
+    End Sub
+
+    <Fact>
+    Public Sub TypedReliefAndAllowanceCodesShowTheirNameAndAmount()
+        AddEmployee(connection, 7)
+        Dim shown As New List(Of String)
+        ' The code typed as a user types it (its text, then the key let go); the labels are read.
+        Dim type = Function(d As Form, amount As String)
+                       Dim code = Editor(d, "ucboSifra")
+                       code.Focus()
+                       code.Text = "1"
+                       Raise(code, "OnKeyUp", New KeyEventArgs(Keys.D1))
+                       Dim labels = Editor(d, "lblNaziv").Text & " " & Editor(d, amount).Text
+                       d.Close()
+                       Return labels
+                   End Function
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Dim tabs = CType(Editor(screen, "UltraTabControl1"), Infragistics.Win.UltraWinTabControl.UltraTabControl)
+            tabs.SelectedTab = tabs.Tabs("olaksice")
+            WhileDialogIsOpen(Sub(d As frmRadnikOlaksiceUnos) shown.Add(type(d, "lblIznos")), Sub() Task(screen, "INS", "UltraExplorerBar2"))
+            tabs.SelectedTab = tabs.Tabs("osobniodbitak")
+            WhileDialogIsOpen(Sub(d As frmRadnikOsobniOdbitakUnos) shown.Add(type(d, "lblFaktor")), Sub() Task(screen, "INS", "UltraExplorerBar2"))
+        End Using
+        Assert.Equal({"Dobrovoljno 50,00", "Osnovni 1,00"}, shown)
+    End Sub
+
+    <Fact>
+    Public Sub EscClosesTheDeductionDialogAfterItsPickerClosed()
+        AddEmployee(connection, 7)
+        Dim closed As Boolean
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Dim tabs = CType(Editor(screen, "UltraTabControl1"), Infragistics.Win.UltraWinTabControl.UltraTabControl)
+            tabs.SelectedTab = tabs.Tabs("obustave")
+            WhileDialogIsOpen(Sub(d As frmRadnikObustaveUnos)
+                                  Type(d, "ucboSifra", "1")
+                                  ' The code's "..." opens the deductions' picker, which is closed.
+                                  Using closer As New Timer With {.Interval = 100}
+                                      AddHandler closer.Tick, Sub() Application.OpenForms.OfType(Of OBUSTAVAWorkWith)().ToList().ForEach(Sub(f) f.Close())
+                                      closer.Start()
+                                      Descendants(Editor(d, "ucboSifra")).OfType(Of Button)().Single().PerformClick()
+                                  End Using
+                                  ' Esc goes where Mono sends a key: to the window that holds the keyboard.
+                                  Dim keys = Control.FromHandle(CType(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GetFocus", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing), IntPtr))
+                                  AddHandler d.FormClosing, Sub(o, e) closed = Not e.Cancel
+                                  If keys IsNot Nothing AndAlso d.Contains(keys) Then keys.PreProcessMessage(Message.Create(keys.Handle, &H100, New IntPtr(Windows.Forms.Keys.Escape), IntPtr.Zero))
+                                  Dim byEsc = closed
+                                  If Not byEsc Then d.Close()
+                                  closed = byEsc
+                              End Sub, Sub() Task(screen, "INS", "UltraExplorerBar2"))
+        End Using
+        Assert.True(closed)
     End Sub
 
     <Fact>

@@ -33,6 +33,21 @@ Public Class IPPTests
     End Sub
 
     <Fact>
+    Public Sub EscZatvaraIPPNakonPorukeONeispravnomMjesecu()
+        Using d As New Dijalozi, f As New frmIPP
+            f.Show()
+            CType(f.Controls.Find("mjesecobracuna", True)(0), Object).Value = "13"
+            Dijalozi.Klikni(f, "F4 - &Ispis")
+            ' Esc ide kamo ga Mono šalje: prozoru koji drži tipkovnicu.
+            Dim tipke = Control.FromHandle(CType(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GetFocus", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).Invoke(Nothing, Nothing), IntPtr))
+            Assert.True(tipke IsNot Nothing AndAlso f.Contains(tipke), "tipkovnicu nakon poruke ne drži polje obrasca")
+            tipke.PreProcessMessage(Message.Create(tipke.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero))
+            Assert.True(f.IsDisposed)
+            Assert.Single(d.Poruke)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ZatvoreniIPPSPorukomNeRusiProgramKadGaSkupljacZavrsi()
         ' A process of its own that runs the steps below; Mono reads ZalbeNexProg.exe.config as it loads the program.
         Dim mapa = AppDomain.CurrentDomain.BaseDirectory

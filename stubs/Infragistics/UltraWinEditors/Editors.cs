@@ -62,7 +62,9 @@ namespace Infragistics.Win.UltraWinEditors
             list.Add(button);
             var eb = button as EditorButton;
             var b = new Button { Text = eb != null && !string.IsNullOrEmpty(eb.Text) ? eb.Text : "...", Dock = DockStyle.Right, Width = 22, Cursor = Cursors.Default, TabStop = false };
-            b.Click += delegate { click(button); };
+            // The editor keeps the focus, as the real one does: under Mono no window has it once a picker
+            // the button opened has closed, so the dialog's keys (Esc, F3) went nowhere.
+            b.Click += delegate { click(button); if (owner.FindForm() != null && !owner.FindForm().ContainsFocus) owner.Focus(); };
             owner.Controls.Add(b);
             return button;
         }

@@ -104,6 +104,12 @@ namespace Infragistics.Win.UltraWinGrid
 
         protected virtual void OnValueChanged(EventArgs e) { if (ValueChanged != null) ValueChanged(this, e); }
 
+        // Mono keeps the text of the row a fill selected (undone above) as the combo's own and raises no
+        // TextChanged when that code is typed: a typed text is reported, as the real combo does.
+        private string reportedText = "";
+        protected override void OnTextChanged(EventArgs e) { reportedText = Text; base.OnTextChanged(e); }
+        protected override void OnKeyUp(KeyEventArgs e) { base.OnKeyUp(e); if (Text != reportedText) OnTextChanged(EventArgs.Empty); }
+
         // Mono's ComboBox previews a key on the form itself, then hands it to its inner text box, whose
         // preview comes here: passing it on would raise the form's KeyDown (KeyPreview) a second time.
         protected override bool ProcessKeyPreview(ref Message m) { return false; }
