@@ -106,6 +106,25 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>Escape in a new gross element's dialog (its code list dropped down, no code picked) closes it.</summary>
+    <Fact>
+    Public Sub EscapeClosesTheNewElementDialogWithNoCode()
+        Using screen = StartedRun()
+            Dim stayedOpen As Boolean
+            screen.OnDialog = Function(f)
+                                  If f.GetType().Name <> "frmObracunElementUnos" Then Return False
+                                  Dim combo = PayrollScreen.Member(Of Control)(f, "ucboSifra")
+                                  Dim escape = Message.Create(combo.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero)
+                                  combo.PreProcessMessage(escape)
+                                  stayedOpen = f.Visible
+                                  f.DialogResult = DialogResult.Cancel
+                                  Return True
+                              End Function
+            screen.ClickItem("unesibruto")
+            Assert.False(stayedOpen)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RemovingATickedEmployeeLeavesTheOtherInTheRun()
         Using screen = StartedRun()

@@ -417,6 +417,9 @@ Public Class frmObracunElementUnos
 
     Private Sub frmObracunElementUnos_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Zatvori()
+        ' Mono validates every field before a modal dialog closes (Windows does not): an empty code is no
+        ' number for the row's idelement, and the dialog would stay open.
+        e.Cancel = False
     End Sub
 
     Private Sub udteDoDatuma_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles udteDoDatuma.GotFocus
