@@ -106,6 +106,27 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>A gross element added to Kovač (code 3, 500) shows as one row more in the gross elements'
+    ''' grid, with no blank row under it.</summary>
+    <Fact>
+    Public Sub NewGrossElementLeavesNoBlankRowInItsGrid()
+        Using screen = StartedRun()
+            screen.SelectEmployee(1)
+            screen.OnDialog = Function(f)
+                                  If f.GetType().Name <> "frmObracunElementUnos" Then Return False
+                                  For Each field In {"ucboSifra=3", "unueIznos=500"}
+                                      Dim c = PayrollScreen.Member(Of Control)(f, field.Split("="c)(0))
+                                      c.Focus()
+                                      c.Text = field.Split("="c)(1)
+                                  Next
+                                  PayrollScreen.Invoke(f, "Spremi")
+                                  Return True
+                              End Function
+            screen.ClickItem("unesibruto")
+            Assert.Equal(2, screen.Field(Of DataGridView)("ugrdBruto").Rows.Count)
+        End Using
+    End Sub
+
     ''' <summary>Enter on Horvat in the employees' grid (the screen's quick menu, B, amount 11000, save) changes his
     ''' gross element and leaves him the current employee: 8800 - 1560 - 156 = 7084.00 paid.</summary>
     <Fact>

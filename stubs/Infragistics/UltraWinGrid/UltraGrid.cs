@@ -532,12 +532,14 @@ namespace Infragistics.Win.UltraWinGrid
 
         // The WinForms grid on Mono makes its rows anew on a reset of its list without raising DataBindingComplete:
         // the kept values go back into the new rows after it (this handler is added after the grid's own). It also
-        // selects its list's current row then; the grid keeps the rows the user or the code selected.
+        // selects its list's current row then; the grid keeps the rows the user or the code selected. An item added by
+        // the code and committed is reported added twice, and the WinForms grid shows a blank row more: the rows are made anew.
         private CurrencyManager shownList;
         private readonly List<object> selectedItems = new List<object>();
 
         private void ListChangedAfterGrid(object sender, ListChangedEventArgs e)
         {
+            if (e.ListChangedType == ListChangedType.ItemAdded && base.Rows.Count > shownList.Count + (NewRowIndex >= 0 ? 1 : 0)) shownList.Refresh();
             if (e.ListChangedType != ListChangedType.Reset) return;
             bool kept = false;
             foreach (DataGridViewRow r in base.Rows) { RestoreUnbound(r); kept |= selectedItems.Contains(Item(r)); }
