@@ -76,10 +76,7 @@ Public Class CodeListTests
                                                   Dim grid = CType(BankDialogTests.Editor(d, "grdLevelSKUPPOREZAIDOPRINOSA1"), UltraGrid)
                                                   Dim row = grid.NewRowIndex
                                                   For Each column In {"NAZIVPOREZ", "IDPOREZ"}
-                                                      Dim bounds = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, True)
-                                                      Dim point = grid.PointToScreen(New Drawing.Point(bounds.X + 5, bounds.Y + 5))
-                                                      Message(grid, point, &H201, 1) ' WM_LBUTTONDOWN
-                                                      Message(grid, point, &H202, 0) ' WM_LBUTTONUP
+                                                      ClickCell(grid, column, row)
                                                   Next
                                                   cell = grid.ActiveCell.Column.Key
                                                   grid.ActiveRow.Cells("IDPOREZ").Value = 5
@@ -103,10 +100,7 @@ Public Class CodeListTests
                                                   ' tax list, closed here unchosen).
                                                   Dim grid = CType(BankDialogTests.Editor(d, "grdLevelSKUPPOREZAIDOPRINOSA1"), UltraGrid)
                                                   For Each tax In {5, 6}
-                                                      Dim bounds = grid.GetCellDisplayRectangle(grid.Columns("IDPOREZ").Index, grid.NewRowIndex, True)
-                                                      Dim point = grid.PointToScreen(New Drawing.Point(bounds.X + 5, bounds.Y + 5))
-                                                      Message(grid, point, &H201, 1) ' WM_LBUTTONDOWN
-                                                      Message(grid, point, &H202, 0) ' WM_LBUTTONUP
+                                                      ClickCell(grid, "IDPOREZ", grid.NewRowIndex)
                                                       grid.ActiveRow.Cells("IDPOREZ").Value = tax
                                                   Next
                                                   d.Confirm(True)
@@ -210,6 +204,14 @@ Public Class CodeListTests
                                                        End Sub)
             Assert.True(opened)
         End Using
+    End Sub
+
+    ''' <summary>A left click inside a grid's cell, pressed and released as the user does.</summary>
+    Private Shared Sub ClickCell(grid As UltraGrid, column As String, row As Integer)
+        Dim bounds = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, True)
+        Dim point = grid.PointToScreen(New Drawing.Point(bounds.X + 5, bounds.Y + 5))
+        Message(grid, point, &H201, 1) ' WM_LBUTTONDOWN
+        Message(grid, point, &H202, 0) ' WM_LBUTTONUP
     End Sub
 
     ''' <summary>A mouse message at the screen point handed to the control's window procedure.</summary>

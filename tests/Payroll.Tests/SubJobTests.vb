@@ -21,6 +21,20 @@ Public Class SubJobTests
         End Using
     End Function
 
+    ''' <summary>Answers the element dialog: each "field=text" typed into its field in turn, then saved.</summary>
+    Private Shared Function ElementTyped(ParamArray fields As String()) As Func(Of Form, Boolean)
+        Return Function(f)
+                   If f.GetType().Name <> "frmObracunElementUnos" Then Return False
+                   For Each field In fields
+                       Dim c = PayrollScreen.Member(Of Control)(f, field.Split("="c)(0))
+                       c.Focus()
+                       c.Text = field.Split("="c)(1)
+                   Next
+                   PayrollScreen.Invoke(f, "Spremi")
+                   Return True
+               End Function
+    End Function
+
     Private Shared Sub TickEmployees(screen As PayrollScreen, ParamArray positions As Integer())
         Dim grid = screen.Field(Of Infragistics.Win.UltraWinGrid.UltraGrid)("UltraGrid2")
         For i = 0 To grid.Rows.Count - 1
@@ -90,16 +104,7 @@ Public Class SubJobTests
     Public Sub GrossElementEnteredByCodeTakesItsPercentage()
         Using screen = StartedRun()
             screen.SelectEmployee(1)
-            screen.OnDialog = Function(f)
-                                  If f.GetType().Name <> "frmObracunElementUnos" Then Return False
-                                  For Each field In {"ucboSifra=3", "unueBrojSati=10", "unueSatnica=50"}
-                                      Dim c = PayrollScreen.Member(Of Control)(f, field.Split("="c)(0))
-                                      c.Focus()
-                                      c.Text = field.Split("="c)(1)
-                                  Next
-                                  PayrollScreen.Invoke(f, "Spremi")
-                                  Return True
-                              End Function
+            screen.OnDialog = ElementTyped("ucboSifra=3", "unueBrojSati=10", "unueSatnica=50")
             screen.ClickItem("unesibruto")
             Assert.Empty(screen.Dialogs)
             Assert.Equal("6.750,00", screen.Recap("Bruto primanja"))
@@ -112,16 +117,7 @@ Public Class SubJobTests
     Public Sub NewGrossElementLeavesNoBlankRowInItsGrid()
         Using screen = StartedRun()
             screen.SelectEmployee(1)
-            screen.OnDialog = Function(f)
-                                  If f.GetType().Name <> "frmObracunElementUnos" Then Return False
-                                  For Each field In {"ucboSifra=3", "unueIznos=500"}
-                                      Dim c = PayrollScreen.Member(Of Control)(f, field.Split("="c)(0))
-                                      c.Focus()
-                                      c.Text = field.Split("="c)(1)
-                                  Next
-                                  PayrollScreen.Invoke(f, "Spremi")
-                                  Return True
-                              End Function
+            screen.OnDialog = ElementTyped("ucboSifra=3", "unueIznos=500")
             screen.ClickItem("unesibruto")
             Assert.Equal(2, screen.Field(Of DataGridView)("ugrdBruto").Rows.Count)
         End Using
