@@ -338,11 +338,15 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
 
     object Scalar(List<Tok> expr, Dictionary<string, object> pars)
     {
-        var tr = Translator.Translate([new Tok(K.Word, "SELECT"), .. expr], ColumnType);
+        var tr = Translator.Translate([new Tok(K.Word, "SELECT"), .. expr], ColumnType, NumberIn(pars));
         using var cmd = Command(tr, pars);
         var v = cmd.ExecuteScalar();
         return v is DBNull ? null : v;
     }
+
+    /// <summary>Which parameters hold a number (a text column compared with one converts to a number).</summary>
+    static Func<string, bool> NumberIn(Dictionary<string, object> pars) =>
+        p => pars.GetValueOrDefault(p) is int or long or short or byte or decimal or double or float;
 
     /// <summary>A value written in EXEC's argument list or a parameter's default.</summary>
     static object Value(List<Tok> v, Dictionary<string, object> pars)
@@ -446,7 +450,7 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
     /// <summary>Runs one translated statement; a result set goes out as COLMETADATA and ROWs (only COLMETADATA under FMTONLY).</summary>
     (ushort cmd, long rows) Execute(TdsWriter w, List<Tok> t, Dictionary<string, object> pars)
     {
-        var tr = Translator.Translate(t, ColumnType);
+        var tr = Translator.Translate(t, ColumnType, NumberIn(pars));
         if (fmtOnly && tr.CurCmd != 0xC1) return (0, 0);
         using var cmd = Command(tr, pars);
         using var reader = cmd.ExecuteReader();

@@ -154,8 +154,9 @@ static class Translator
 
     // ---------------------------------------------------------------- statements
 
-    /// <summary>Translates one statement (SELECT/INSERT/UPDATE/DELETE/CREATE TABLE|VIEW|INDEX/DROP ...).</summary>
-    public static Translated Translate(List<Tok> stmt, Func<string, SqlType> columnType)
+    /// <summary>Translates one statement (SELECT/INSERT/UPDATE/DELETE/CREATE TABLE|VIEW|INDEX/DROP ...);
+    /// numberParam tells which @names hold a number.</summary>
+    public static Translated Translate(List<Tok> stmt, Func<string, SqlType> columnType, Func<string, bool> numberParam)
     {
         var t = Common(stmt);
         if (t.Count > 2 && t[0].Is("CREATE") && t[1].Is("TABLE")) t = CreateTable(t);
@@ -169,7 +170,7 @@ static class Translator
         if (t.Count > 1 && (t[0].Is("COMMIT") || t[0].Is("ROLLBACK"))) t = [t[0]];
         Top(t);
         Concatenation(t, columnType);
-        NumericComparison(t, columnType);
+        NumericComparison(t, columnType, numberParam);
         var first = t.Count > 0 ? t[0].Text.ToUpperInvariant() : "";
         return new Translated
         {
@@ -287,7 +288,7 @@ static class Translator
     }
 
     /// <summary>A text column compared with a number compares as a number, as SQL Server converts it.</summary>
-    static void NumericComparison(List<Tok> t, Func<string, SqlType> columnType)
+    static void NumericComparison(List<Tok> t, Func<string, SqlType> columnType, Func<string, bool> numberParam)
     {
         for (int i = 1; i < t.Count - 1; i++)
         {
@@ -297,8 +298,9 @@ static class Translator
             bool leftText = !assignment && t[i - 1].IsIdent && columnType(t[i - 1].Name)?.IsString == true && (ls == i - 1 || t[ls].IsIdent);
             bool rightText = t[re].IsIdent && columnType(t[re].Name)?.IsString == true && t[i + 1].IsIdent;
             Tok[] open = [new(K.Word, "CAST"), new(K.Op, "(")], close = [new(K.Word, "AS"), new(K.Word, "REAL"), new(K.Op, ")")];
-            if (leftText && t[i + 1].Kind == K.Num && re == i + 1) { t.InsertRange(i, close); t.InsertRange(ls, open); i += 5; }
-            else if (rightText && t[i - 1].Kind == K.Num && ls == i - 1) { t.InsertRange(re + 1, close); t.InsertRange(i + 1, open); }
+            bool Num(Tok x) => x.Kind == K.Num || x.Kind == K.Param && numberParam(x.Text);
+            if (leftText && Num(t[i + 1]) && re == i + 1) { t.InsertRange(i, close); t.InsertRange(ls, open); i += 5; }
+            else if (rightText && Num(t[i - 1]) && ls == i - 1) { t.InsertRange(re + 1, close); t.InsertRange(i + 1, open); }
             // and a text value or parameter compared with a number expression (int outranks nvarchar)
             else if (!assignment && !(ls > 0 && t[ls - 1].Is("SELECT")) && Single(t, ls, i - 1) && IsNumber(t, i + 1, re, columnType))
             {

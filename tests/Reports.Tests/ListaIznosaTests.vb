@@ -25,6 +25,30 @@ Public Class ListaIznosaTests
     End Sub
 
     <Fact>
+    Public Sub ListaIznosaZaMjesec01DajeKrizniPorezIsplataTogMjeseca()
+        Using cn As New SqlConnection(Obracun.Baza())
+            cn.Open()
+            Obracun.Sql(cn, "INSERT INTO OBRACUN (IDOBRACUN, VRSTAOBRACUNA, MJESECOBRACUNA, GODINAOBRACUNA, MJESECISPLATE, GODINAISPLATE, DATUMISPLATE, DATUMOBRACUNASTAZA, " &
+                "TJEDNIFONDSATIOBRACUN, MJESECNIFONDSATIOBRACUN, OSNOVNIOO, OBRACUNSKAOSNOVICA, OBRPOSTOTNIH, OBRFIKSNIH, OBRKREDITNIH, ZAKLJ) " &
+                "VALUES (@p0, 'PL', '01', '2026', '02', '2026', @p1, @p1, 40, 168, 560, 1000, 0, 0, 0, 0)", "2026-01-001", #2/10/2026#)
+            Obracun.Sql(cn, "INSERT INTO KrizniPorezStavke (DatumIsplate, KrizniPorezStavkaIznos, KrizniPorezStavkaNeto, ObracunID, RadnikID) VALUES (@p0, 40, 2000, @p1, 1)",
+                        #2/10/2026#, "2026-01-001")
+        End Using
+        Using d As New Dijalozi, f As New frmListaIznosaRadnika
+            f.Show()
+            Dim polje = Function(n As String) CType(f.Controls.Find(n, True)(0), Object)
+            polje("rbtnMjesec").Checked = True
+            polje("mjesecobracuna").Value = "01"
+            polje("godinaobracuna").Value = 2026
+            Dijalozi.Klikni(f, "F4 - &Ispis")
+            Assert.Empty(d.Poruke)
+            Dim kp = CType(d.Izvjestaji.Single().Database.Tables("KrizniPorezStavke").DataSource, DataTable).Rows.Cast(Of DataRow)()
+            Assert.Equal({"Horvat"}, kp.Select(Function(x) CStr(x("Prezime"))))
+            Assert.Equal({40D}, kp.Select(Function(x) CDec(x("KrizniPorezStavkaIznos"))))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub IspisBezObracunaTraziObracun()
         Obracun.Baza()
         Using d As New Dijalozi, f As New frmListaIznosaRadnika

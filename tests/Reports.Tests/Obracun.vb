@@ -42,7 +42,7 @@ Friend NotInheritable Class Obracun
         Next
     End Sub
 
-    Private Shared Sub Sql(ByVal cn As SqlConnection, ByVal tekst As String, ByVal ParamArray v As Object())
+    Friend Shared Sub Sql(ByVal cn As SqlConnection, ByVal tekst As String, ByVal ParamArray v As Object())
         Dim cmd As New SqlCommand(tekst, cn)
         For i As Integer = 0 To v.Length - 1
             cmd.Parameters.AddWithValue("@p" & i, v(i))
