@@ -1,6 +1,7 @@
 Imports NetAdvantage
 
-''' <summary>Obrazac ID: the chosen run's tax and contribution totals on the form and in its report.</summary>
+''' <summary>Obrazac ID: the chosen run's tax and contribution totals on the form and in its report; a month typed as one digit
+''' finds the runs of that month as "01" does (here and in Lista iznosa by month).</summary>
 <Collection("UI")>
 Public Class ObrazacIDTests
 
@@ -23,6 +24,41 @@ Public Class ObrazacIDTests
             Assert.Equal({56.64D, 301.3D}, det.Rows.Cast(Of DataRow)().Select(Function(x) CDec(x("OBRACUNANOUKUPNO"))))
             Assert.Equal("PROSINCU", r.ParameterValues.First(Function(p) p.Key = "mjesec_ime").Value)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub MjesecJednomZnamenkomDajeIsteBrojkeKaoDvjema()
+        ' For this test the run is calculated and paid out in month 01.
+        Dim mjesec = Sub(obracuna As String, isplate As String)
+                         Using cn As New SqlConnection(Obracun.Baza()), cmd As New SqlCommand("UPDATE OBRACUN SET MJESECOBRACUNA = @o, MJESECISPLATE = @i WHERE IDOBRACUN = @id", cn)
+                             cn.Open()
+                             cmd.Parameters.AddWithValue("@o", obracuna) : cmd.Parameters.AddWithValue("@i", isplate) : cmd.Parameters.AddWithValue("@id", Obracun.Id)
+                             cmd.ExecuteNonQuery()
+                         End Using
+                     End Sub
+        mjesec("01", "01")
+        Try
+            Using d As New Dijalozi, f As New frmObrazacID, l As New frmListaIznosaRadnika
+                f.Show() : l.Show()
+                Dim polje = Function(x As Form, n As String) CType(x.Controls.Find(n, True)(0), Object)
+                ' Obrazac ID by payout month (header fields and lines), then Lista iznosa by month of calculation.
+                Dim brojke = Function(m As String)
+                                 polje(f, "mjesecisplate").Value = m : polje(f, "godinaisplate").Value = "2026"
+                                 Dijalozi.Klikni(f, "F9 - Generiraj")
+                                 polje(l, "rbtnMjesec").Checked = True : polje(l, "mjesecobracuna").Value = m : polje(l, "godinaobracuna").Value = "2026"
+                                 Dijalozi.Klikni(l, "F4 - &Ispis")
+                                 Return Dijalozi.Svi(f).Where(Function(c) c.Name.StartsWith("unueRedak")).Select(Function(c) CDec(CType(c, Object).Value)) _
+                                     .Concat(CType(polje(f, "UltraGrid1").DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("OBRACUNANOUKUPNO")))) _
+                                     .Concat(d.Izvjestaji.Last().Database.Tables("Table").DataSource.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("UKUPNOBRUTO")))).ToList()
+                             End Function
+                Dim dvije = brojke("01")
+                Assert.All({3000D, 56.64D, 301.3D, 1000D, 2000D}, Sub(x) Assert.Contains(x, dvije))
+                Assert.Equal(dvije, brojke("1"))
+                Assert.Empty(d.Poruke)
+            End Using
+        Finally
+            mjesec("11", "12")
+        End Try
     End Sub
 
 End Class
