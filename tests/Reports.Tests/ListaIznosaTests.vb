@@ -34,18 +34,27 @@ Public Class ListaIznosaTests
             Obracun.Sql(cn, "INSERT INTO KrizniPorezStavke (DatumIsplate, KrizniPorezStavkaIznos, KrizniPorezStavkaNeto, ObracunID, RadnikID) VALUES (@p0, 40, 2000, @p1, 1)",
                         #2/10/2026#, "2026-01-001")
         End Using
-        Using d As New Dijalozi, f As New frmListaIznosaRadnika
-            f.Show()
-            Dim polje = Function(n As String) CType(f.Controls.Find(n, True)(0), Object)
-            polje("rbtnMjesec").Checked = True
-            polje("mjesecobracuna").Value = "01"
-            polje("godinaobracuna").Value = 2026
-            Dijalozi.Klikni(f, "F4 - &Ispis")
-            Assert.Empty(d.Poruke)
-            Dim kp = CType(d.Izvjestaji.Single().Database.Tables("KrizniPorezStavke").DataSource, DataTable).Rows.Cast(Of DataRow)()
-            Assert.Equal({"Horvat"}, kp.Select(Function(x) CStr(x("Prezime"))))
-            Assert.Equal({40D}, kp.Select(Function(x) CDec(x("KrizniPorezStavkaIznos"))))
-        End Using
+        Try
+            Using d As New Dijalozi, f As New frmListaIznosaRadnika
+                f.Show()
+                Dim polje = Function(n As String) CType(f.Controls.Find(n, True)(0), Object)
+                polje("rbtnMjesec").Checked = True
+                polje("mjesecobracuna").Value = "01"
+                polje("godinaobracuna").Value = 2026
+                Dijalozi.Klikni(f, "F4 - &Ispis")
+                Assert.Empty(d.Poruke)
+                Dim kp = CType(d.Izvjestaji.Single().Database.Tables("KrizniPorezStavke").DataSource, DataTable).Rows.Cast(Of DataRow)()
+                Assert.Equal({"Horvat"}, kp.Select(Function(x) CStr(x("Prezime"))))
+                Assert.Equal({40D}, kp.Select(Function(x) CDec(x("KrizniPorezStavkaIznos"))))
+            End Using
+        Finally
+            ' the run is this test's own: the other reports of the catalog see only theirs
+            Using cn As New SqlConnection(Obracun.Baza())
+                cn.Open()
+                Obracun.Sql(cn, "DELETE FROM KrizniPorezStavke WHERE ObracunID = @p0", "2026-01-001")
+                Obracun.Sql(cn, "DELETE FROM OBRACUN WHERE IDOBRACUN = @p0", "2026-01-001")
+            End Using
+        End Try
     End Sub
 
     <Fact>
