@@ -248,7 +248,8 @@ Partial Public Class frmMain
         ElseIf nodeKey = "ObracunNEW" Then
             PrikaziChildFormu(m_bPrikazanoObracunNEWCONCEPT, m_frmObracunNEWCONCEPT, New frmObracunNEW)
         ElseIf nodeKey = "KorekcijaIznosa" Then
-
+            Dim frmKorekcija As New frmKorekcijaIznosa
+            frmKorekcija.ShowDialog()
         ElseIf nodeKey = "Novosti" Then
 
             Dim fNewInfoForm As SplashForm = New SplashForm()

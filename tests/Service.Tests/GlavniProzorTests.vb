@@ -60,6 +60,23 @@ Public Class GlavniProzorTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheTreesServisItemOpensTheAmountCorrection()
+        Baza()
+        Using ekran As New Ekran With {.Odgovor = DialogResult.No}, main As New frmMain
+            main.Show()
+            Dim stablo = Ekran.Svi(main).OfType(Of Infragistics.Win.UltraWinTree.UltraTree)().Single()
+            Dim servis = stablo.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode)().Single(Function(n) n.Text = "Servis")
+            servis.Expand()
+            Application.DoEvents()
+            ' the tree opens the item under the pointer
+            Dim cvor = servis.Nodes("KorekcijaIznosa").Bounds
+            Cursor.Position = stablo.PointToScreen(New Drawing.Point(cvor.X + 5, cvor.Y + cvor.Height \ 2))
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(stablo, {EventArgs.Empty})
+            Assert.Contains("Ručna korekcija iznosa: ", ekran.Poruke)
+        End Using
+    End Sub
+
     Private Shared Function frmMainVerzija() As String
         Using main As New frmMain
             Return main.VerzijaBaze()
