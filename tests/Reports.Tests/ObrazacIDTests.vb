@@ -1,7 +1,8 @@
 Imports NetAdvantage
 
 ''' <summary>Obrazac ID: the chosen run's tax and contribution totals on the form and in its report; a month typed as one digit
-''' finds the runs of that month as "01" does (here and in Lista iznosa by month).</summary>
+''' finds the runs of that month as "01" does (here and in Lista iznosa by month); each click reaches its control though the
+''' month or year it leaves regenerates the form meanwhile.</summary>
 <Collection("UI")>
 Public Class ObrazacIDTests
 
@@ -59,6 +60,46 @@ Public Class ObrazacIDTests
         Finally
             mjesec("11", "12")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub SvakiKlikStizeIakoPoljeKojeSeNapustaGenerira()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmObrazacID
+            f.Show()
+            Dim polje = Function(n As String) f.Controls.Find(n, True)(0)
+            ' From the month into the year, then F9 once (the year is regenerated), then back into the year.
+            polje("mjesecisplate").Focus()
+            Klik(polje("godinaisplate"))
+            polje("godinaisplate").Text = "2027"
+            Klik(Dijalozi.Svi(f).OfType(Of Button)().First(Function(b) b.Text = "F9 - Generiraj"))
+            Assert.Equal("2027.", polje("lblGodina").Text)
+            Klik(polje("godinaisplate"))
+            Assert.True(polje("godinaisplate").Focused)
+            Assert.Empty(d.Poruke)
+        End Using
+    End Sub
+
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (name As IntPtr) As IntPtr
+    Private Declare Function XSync Lib "libX11.so.6" (display As IntPtr, discard As Integer) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (display As IntPtr) As Integer
+    Private Declare Function XTestFakeMotionEvent Lib "libXtst.so.6" (display As IntPtr, screen As Integer, x As Integer, y As Integer, delay As IntPtr) As Integer
+    Private Declare Function XTestFakeButtonEvent Lib "libXtst.so.6" (display As IntPtr, button As Integer, press As Integer, delay As IntPtr) As Integer
+
+    ''' <summary>A left click of the X server's own mouse in the middle of the control, pressed and released at once as a quick
+    ''' user does, so the release waits in the queue while the press is handled.</summary>
+    Private Shared Sub Klik(c As Control)
+        Dim p = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
+        Dim x = XOpenDisplay(IntPtr.Zero)
+        XTestFakeMotionEvent(x, -1, p.X, p.Y, IntPtr.Zero)
+        XTestFakeButtonEvent(x, 1, 1, IntPtr.Zero)
+        XTestFakeButtonEvent(x, 1, 0, IntPtr.Zero)
+        XSync(x, 0)
+        XCloseDisplay(x)
+        For i = 1 To 25
+            Threading.Thread.Sleep(20)
+            Application.DoEvents()
+        Next
     End Sub
 
 End Class

@@ -53,6 +53,24 @@ namespace Infragistics.Win.Misc
         public DefaultableBoolean UseFlatMode { get; set; }
         public bool AcceptsFocus { get; set; }
         public Color ImageTransparentColor { get; set; }
+
+        // A press is dropped, as .NET drops it, when its button came up during the focus change it caused (a Validating
+        // handler that pumps messages handles the release first): Mono still captured the mouse, and the next click was lost.
+        private MouseButtons? buttonsAtPress;
+
+        protected override void WndProc(ref Message m)
+        {
+            if (m.Msg != 0x201) { base.WndProc(ref m); return; } // WM_LBUTTONDOWN
+            buttonsAtPress = MouseButtons;
+            try { base.WndProc(ref m); }
+            finally { buttonsAtPress = null; }
+        }
+
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            if (buttonsAtPress.HasValue && buttonsAtPress != MouseButtons) { Capture = false; return; }
+            base.OnMouseDown(e);
+        }
     }
 
     public class UltraGroupBox : GroupBox, ISupportInitialize
