@@ -77,8 +77,11 @@ Partial Public Class frmObracun
 
   Sub podesiparametreobracuna()
     ' A month typed as one digit is padded as the defaults are: run IDs ("yyyy-mm-nnn") are ordered as text.
+    ' The padding changes no month, so the staž date typed for it stays.
+    Dim datumStaza As Object = DATUMOBRACUNASTAZA.Value
     mjesecobracuna.Value = DBFunkcije.BrojVodeceNule(mjesecobracuna.Value, 2, 0, False, "")
     mjesecisplate.Value = DBFunkcije.BrojVodeceNule(mjesecisplate.Value, 2, 0, False, "")
+    DATUMOBRACUNASTAZA.Value = datumStaza
     Dim maxmjesec As Integer = Date.DaysInMonth(godinaobracuna.Value, mjesecobracuna.Value)
 
     Dim cn As New SqlConnection

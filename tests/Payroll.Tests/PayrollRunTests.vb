@@ -178,4 +178,21 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>A staž date typed for the run's month typed as "1" is the run's: padding the month to "01" at the
+    ''' start changes no month, so the date is not set back to the previous month's last day.</summary>
+    <Fact>
+    Public Sub StazDateTypedForMonthTypedAsOneDigitIsKept()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollStazDate")
+        Using screen As New PayrollScreen(connection)
+            screen.Field(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)("godinaobracuna").Value = "2027"
+            screen.Field(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)("mjesecobracuna").Value = "1"
+            screen.Field(Of Infragistics.Win.UltraWinEditors.UltraDateTimeEditor)("DATUMOBRACUNASTAZA").Value = New Date(2027, 1, 31)
+            screen.StartRun()
+            Using cn As New SqlConnection(connection)
+                cn.Open()
+                Assert.Equal(New Date(2027, 1, 31), CDate(New SqlCommand("SELECT DATUMOBRACUNASTAZA FROM OBRACUN", cn).ExecuteScalar()))
+            End Using
+        End Using
+    End Sub
+
 End Class
