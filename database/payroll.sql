@@ -929,7 +929,9 @@ VALUES (1, N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'', N'',
 GO
 -- Crisis tax bands (frmKrizniPorez edits them, the run screen picks the highest band the net pay
 -- exceeds, valid on the payout month): 2 % above 3,000 and 4 % above 6,000, while the tax was in force.
-INSERT INTO KrizniPorez (KrizniPorezID, KrizniPorezStopa, KrizniPorezIznos, KrizniPorezNaRazliku, VrijediOd, VrijediDo) VALUES (1, 2, 3000, 0, '20090801', '20100630')
+-- The first row holds the tax's payment (the order screen reads it for every run): to the state budget.
+INSERT INTO KrizniPorez (KrizniPorezID, KrizniPorezStopa, KrizniPorezIznos, KrizniPorezNaRazliku, VrijediOd, VrijediDo, KrizniPorezPrimatelj1, KrizniPorezPrimatelj2, KrizniPorezPrimateljVBDI, KrizniPorezPrimateljRacun, KrizniPorezModelOdobrenja, KrizniPorezPozivOdobrenja, KrizniPorezSifraOpisaPlacanja, KrizniPorezOpisPlacanja)
+VALUES (1, 2, 3000, 0, '20090801', '20100630', N'Državni proračun', N'', N'1001005', N'1863000160', 68, N'', 0, N'Posebni porez')
 GO
 INSERT INTO KrizniPorez (KrizniPorezID, KrizniPorezStopa, KrizniPorezIznos, KrizniPorezNaRazliku, VrijediOd, VrijediDo) VALUES (2, 4, 6000, 0, '20090801', '20101031')
 GO

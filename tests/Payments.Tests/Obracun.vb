@@ -3,7 +3,7 @@ Imports NetAdvantage
 ''' <summary>
 ''' A small computed payroll run on the SQL stand-in, saved the way ProcedureTests saves it (code lists
 ''' and employees through 004's adapters, the run through OBRACUNDataAdapter), plus the employer
-''' (KORISNIK, the payer of the orders) and the crisis-tax settings row the order screen reads.
+''' (KORISNIK, the payer of the orders); the crisis-tax row the order screen reads is the catalog's own.
 ''' Horvat (ZABA, 2360000, Zagreb) nets 743,36, Kovač (Erste, 2402006, Split) 1.298,70.
 ''' </summary>
 Friend Module Obracun
@@ -66,15 +66,6 @@ Friend Module Obracun
                 k.Parameters.AddWithValue(CStr(p(0)), p(1))
             Next
             k.ExecuteNonQuery()
-            Dim kp As New SqlCommand("DELETE FROM KrizniPorez; INSERT INTO KrizniPorez (KrizniPorezID, KrizniPorezIznos, KrizniPorezModelOdobrenja, KrizniPorezModelZaduzenja, " &
-                "KrizniPorezNaRazliku, KrizniPorezOpisPlacanja, KrizniPorezPozivOdobrenja, KrizniPorezPozivZaduzenja, KrizniPorezPrimatelj1, " &
-                "KrizniPorezPrimatelj2, KrizniPorezPrimateljRacun, KrizniPorezPrimateljVBDI, KrizniPorezSifraOpisaPlacanja, KrizniPorezStopa) " &
-                "VALUES (1, 3000, 68, 68, 0, @opis, @poziv, '', @pri1, @pri2, '1863000160', '1001005', 20, 2)", cn)
-            kp.Parameters.AddWithValue("@opis", "Posebni porez")
-            kp.Parameters.AddWithValue("@poziv", "1899-")
-            kp.Parameters.AddWithValue("@pri1", "Državni proračun")
-            kp.Parameters.AddWithValue("@pri2", "Zagreb")
-            kp.ExecuteNonQuery()
         End Using
 
         Dim banke As New ZalbeNex.BANKEDataSet

@@ -123,4 +123,16 @@ Public Class VirmaniTests
         End Using
     End Sub
 
+    ''' <summary>The crisis-tax order of a run is made from the catalog's own crisis-tax row: unticked (no crisis tax), to the state budget.</summary>
+    <Fact>
+    Public Sub VirmanKriznogPorezaIzRedaKatalogaIdeDrzavnomProracunu()
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            Assert.Empty(ekran.Poruke)
+            Dim krizni = ekran.Virmani.Select("NAMJENA = 'Posebni (kriz) porez'").Single()
+            Assert.Equal("1001005-1863000160", krizni("BROJRACUNAPRI"))
+            Assert.False(CBool(krizni("OZNACEN")))
+        End Using
+    End Sub
+
 End Class
