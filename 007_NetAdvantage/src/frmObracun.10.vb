@@ -60,7 +60,10 @@ Partial Public Class frmObracun
         ' Called directly with Nothing for sender and arguments, so it must not use either.
         AzurirajDatumObracunaStaza(Nothing, Nothing)
         ' The flags are raised only while CheckBox2 and CheckBox3 are reset; CheckBox1 is set
-        ' without one.
+        ' without one. Their handlers skip the toggle then, so the reliefs and deductions are
+        ' switched off here, as the screen starts.
+        obracunavaolaksice = False
+        obracunavaobustave = False
         suspend_checkbox2 = True
         suspend_checkbox3 = True
         CheckBox1.Checked = True

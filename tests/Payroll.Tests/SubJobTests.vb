@@ -302,6 +302,36 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>Leaving a run whose deductions were computed (Shift+Esc) starts the next run without them, as the
+    ''' screen's first run: "Obračunaj obustave" then computes them (it took away those the start had put in).</summary>
+    <Fact>
+    Public Sub LeavingARunWithDeductionsStartsTheNextWithoutThem()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollDeductLeave")
+        Using cn As New SqlConnection(connection)
+            cn.Open()
+            For Each statement In {
+                "INSERT INTO OBUSTAVA (IDOBUSTAVA, NAZIVOBUSTAVA, VRSTAOBUSTAVE, VBDIOBUSTAVA, ZRNOBUSTAVA, PRIMATELJOBUSTAVA1, PRIMATELJOBUSTAVA2, PRIMATELJOBUSTAVA3) VALUES (1, 'Ovrha', 0, '2402006', '1234567891', 'Sud', '', '')",
+                "INSERT INTO RADNIK2 (IDRADNIK, ZADOBUSTAVAIDOBUSTAVA, DATUMUGOVORA, OPISPLACANJAUNIQUE, SIFRAOPISAPLACANJAUNIQUE, MOOBUSTAVAUNIQUE, POOBUSTAVAUNIQUE, MZOBUSTAVAUNIQUE, PZOBUSTAVAUNIQUE, ZADBROJRATAOBUSTAVE, ZADISPLACENOKASA, ZADIZNOSOBUSTAVE, ZADIZNOSUVALUTI, ZADPOSTOTAKOBUSTAVE, ZADSALDOKASA, ZADUKUPNIZNOSKREDITA, ZADVECOTPLACENOBROJRATA, ZADVECOTPLACENOUKUPNIIZNOS) VALUES (1, 1, '2020-01-01', 'Ovrha', '99', '', '', '', '', 0, 0, 0, 0, 10, 0, 0, 0, 0)"}
+                Call New SqlCommand(statement, cn).ExecuteNonQuery()
+            Next
+        End Using
+        Using screen As New PayrollScreen(connection)
+            screen.StartRun()
+            screen.ClickItem("obracunajobustave")
+            screen.OnDialog = Function(f)
+                                  f.DialogResult = DialogResult.Yes
+                                  Return True
+                              End Function
+            screen.ClickItem("izlazizobracuna")
+            screen.OnDialog = Nothing
+            screen.StartRun()
+            Const second = "SELECT COUNT(*) FROM OBRACUN5 WHERE IDOBRACUN LIKE '%-002'"
+            Assert.Equal(0, CInt(Scalar(screen, second)))
+            screen.ClickItem("obracunajobustave")
+            Assert.Equal(1, CInt(Scalar(screen, second)))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub SeverancePayOfTheTickedEmployeeGoesToThePreview()
         Using screen = StartedRun()
