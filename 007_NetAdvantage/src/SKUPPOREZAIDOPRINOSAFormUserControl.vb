@@ -503,8 +503,8 @@ Public Class SKUPPOREZAIDOPRINOSAFormUserControl
             grdDataRow.Item("MINDOPRINOS") = oRow.Item("MINDOPRINOS")
             grdDataRow.Item("MAXDOPRINOS") = oRow.Item("MAXDOPRINOS")
             grdDataRow.Item("STOPA") = oRow.Item("STOPA")
-            ' The contribution-type code is copied, but its name column is not.
             grdDataRow.Item("IDVRSTADOPRINOS") = oRow.Item("IDVRSTADOPRINOS")
+            grdDataRow.Item("NAZIVVRSTADOPRINOS") = oRow.Item("NAZIVVRSTADOPRINOS")
 
             e.Cell.Value = CType(e.Cell.Row.ListObject, DataRowView).Row.Item(e.Cell.Column.Key)
         End If

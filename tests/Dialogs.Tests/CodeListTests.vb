@@ -179,6 +179,28 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
+    Public Sub ContributionPickedInTheGroupShowsItsTypesName()
+        Sql("INSERT INTO DOPRINOS (IDDOPRINOS, NAZIVDOPRINOS, IDVRSTADOPRINOS, VRIJEDIOD, VRIJEDIDO) VALUES (@p0, @p1, @p2, @p3, @p4)", 3, "MIO I. stup", 2, #1/1/2000#, #12/31/2099#)
+        Using d As New NetAdvantage.SKUPPOREZAIDOPRINOSAForm
+            d.SKUPPOREZAIDOPRINOSAController = New NetAdvantage.SKUPPOREZAIDOPRINOSAController
+            d.SKUPPOREZAIDOPRINOSAController.Mode = NetAdvantage.VallevanMode.Insert
+            d.Show()
+            Application.DoEvents()
+            Dim tabs = CType(BankDialogTests.Editor(d, "tabtabGrids"), Infragistics.Win.UltraWinTabControl.UltraTabControl)
+            tabs.SelectedTab = tabs.Tabs(1)
+            Application.DoEvents()
+            ' A click on the contributions' add row opens their list, where the user chooses one.
+            Dim grid = CType(BankDialogTests.Editor(d, "grdLevelSKUPPOREZAIDOPRINOSA2"), UltraGrid)
+            BankDialogTests.WhileDialogIsOpen(Sub(list As NetAdvantage.DOPRINOSWorkWith)
+                                                  Dim rows = BankDialogTests.Descendants(list).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
+                                                  rows.ActiveRow = rows.GetRow(ChildRow.First)
+                                                  BankDialogTests.Task(list, "SEL")
+                                              End Sub, Sub() ClickCell(grid, "IDDOPRINOS", grid.NewRowIndex))
+            Assert.Equal("Doprinosi iz plaće", grid.Rows(0).Cells("NAZIVVRSTADOPRINOS").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ClickOnTheSidePanelTaskOpensTheDialog()
         Using screen As New NetAdvantage.BANKEWorkWith
             screen.Show()
