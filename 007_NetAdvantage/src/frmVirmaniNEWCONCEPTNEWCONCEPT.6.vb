@@ -214,9 +214,9 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 
 		Dim Rpt As CrystalDecisions.CrystalReports.Engine.ReportClass
 		If type.Equals("2013") Then
-			Rpt = New rptRekapIsplata
-		Else
 			Rpt = New rptRekapIsplata2013
+		Else
+			Rpt = New rptRekapIsplata
 		End If
 
 		' Only rows with ZBIRNINETO set appear on the list.

@@ -58,6 +58,16 @@ Public Class IspisiTests
         End Using
     End Sub
 
+    ''' <summary>"Ispis liste isplata za banke (2013)" shows the 2013 layout of the payout list and the plain item the older one (the two were swapped).</summary>
+    <Fact>
+    Public Sub ListaIsplataZaBanke2013DajeIzvjestaj2013()
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            Assert.IsType(Of rptRekapIsplata2013)(Izvjestaj(ekran, "Ispis liste isplata za banke (2013)"))
+            Assert.IsType(Of rptRekapIsplata)(Izvjestaj(ekran, "Ispis liste isplata za banke"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Prilog1ZbrajaOznaceneVirmaneKaoPlacu()
         Using ekran As New Ekran
