@@ -35,6 +35,10 @@ Public Class SubJobTests
                End Function
     End Function
 
+    Private Shared Function Editor(f As Form, name As String) As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+        Return PayrollScreen.Member(Of Infragistics.Win.UltraWinEditors.UltraNumericEditor)(f, name)
+    End Function
+
     Private Shared Sub TickEmployees(screen As PayrollScreen, ParamArray positions As Integer())
         Dim grid = screen.Field(Of Infragistics.Win.UltraWinGrid.UltraGrid)("UltraGrid2")
         For i = 0 To grid.Rows.Count - 1
@@ -352,6 +356,26 @@ Public Class SubJobTests
 
     ''' <summary>Kovač ticked by a double click on his row stays ticked on screen after moving to Horvat and the
     ''' save that resets the employees' list (as leaving the screen and every group job save), and still counts.</summary>
+    ''' <summary>"Neto u bruto" (F8) after 500 added to Kovač's gross: the month's amounts so far are those of the
+    ''' recalculated run, 6500 gross and 6500 - 1300 - 292 - 29.20 = 4878.80 net.</summary>
+    <Fact>
+    Public Sub NetToGrossTakesTheMonthsAmountsOfTheRecalculatedRun()
+        Using screen = StartedRun()
+            screen.SelectEmployee(1)
+            screen.OnDialog = ElementTyped("ucboSifra=3", "unueIznos=500")
+            screen.ClickItem("unesibruto")
+            Dim shown = ""
+            screen.OnDialog = Function(f)
+                                  If TypeOf f IsNot NetAdvantage.frmNetoUBruto Then Return False
+                                  shown = CDec(Editor(f, "prethodnibruto").Value) & "|" & CDec(Editor(f, "prethodnineto").Value)
+                                  f.Close()
+                                  Return True
+                              End Function
+            screen.Run("NetoUBruto")
+            Assert.Equal(6500D & "|" & 4878.8D, shown)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TickSetByDoubleClickStaysShownAfterTheSave()
         Using screen = StartedRun()

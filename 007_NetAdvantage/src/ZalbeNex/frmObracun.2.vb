@@ -366,6 +366,8 @@ Partial Public Class frmObracun
     Private Sub NetoUBruto()
         ' With no employees in the run there is no current row, so nothing opens.
         If m_cm.Count = 0 Then Exit Sub
+        ' The form reads the month's amounts from the catalog, so the recalculated run is saved first.
+        SnimiObracunNaBazu()
         Dim selRow As DataRowView = m_cm.Current
         Dim frm As New frmNetoUBruto(Me.godinaisplate.Value, Me.mjesecisplate.Value, selRow!idradnik, Me.osnovnioo.Value)
         frm.ShowDialog()
