@@ -376,6 +376,23 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>The gross average (F11) over overtime, after 500 of it added to Kovač in the run, counts those 500.</summary>
+    <Fact>
+    Public Sub GrossAverageCountsTheElementJustAddedToTheRun()
+        Using screen = StartedRun()
+            screen.SelectEmployee(1)
+            screen.OnDialog = ElementTyped("ucboSifra=3", "unueIznos=500")
+            screen.ClickItem("unesibruto")
+            screen.Run("ProsjekBruto")
+            Using f = Application.OpenForms.OfType(Of NetAdvantage.frmProsjekBrutoElemenata)().Single()
+                Dim elements = PayrollScreen.Member(Of CheckedListBox)(f, "chlstElementi")
+                elements.SetItemChecked(elements.Items.IndexOf("Prekovremeni rad"), True)
+                PayrollScreen.Invoke(f, "btnCalc_Click", Nothing, EventArgs.Empty)
+                Assert.Equal("500,00 kn", PayrollScreen.Member(Of Control)(f, "lblIznosSuma").Text)
+            End Using
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TickSetByDoubleClickStaysShownAfterTheSave()
         Using screen = StartedRun()

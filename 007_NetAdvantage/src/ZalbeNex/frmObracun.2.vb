@@ -374,6 +374,8 @@ Partial Public Class frmObracun
     End Sub
     Private Sub ProsjekBruto()
         If Me.m_cm.Count = 0 Then Exit Sub
+        ' The form reads the elements from the catalog, so the run's changes are saved first.
+        SnimiObracunNaBazu()
         Dim selRow As DataRowView = m_cm.Current
         Dim frm As New frmProsjekBrutoElemenata(selRow!idradnik)
         frm.Show()
