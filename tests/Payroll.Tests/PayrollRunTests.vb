@@ -37,6 +37,20 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>A second run in the payout month takes what the first left: Horvat's allowance (2200) and the
+    ''' 20 % bracket (4200) are used, so 8000 is taxed at 30 %: 2400, surtax 240, paid 5360.</summary>
+    <Fact>
+    Public Sub SecondRunOfThePayoutMonthTakesTheAllowanceOnce()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollSecondRun")
+        Using screen As New PayrollScreen(connection)
+            screen.StartRun()
+            screen.Run("ZapocniPonovo")
+            screen.StartRun()
+            screen.SelectEmployee(0)
+            Assert.Equal("5.360,00", screen.Recap("ZA ISPLATU"))
+        End Using
+    End Sub
+
     ''' <summary>A payout month typed as "1" makes the run "yyyy-01-001": run IDs are ordered as text (a loan's
     ''' earlier instalments are those of runs with a lower ID).</summary>
     <Fact>

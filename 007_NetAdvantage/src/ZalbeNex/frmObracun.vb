@@ -749,7 +749,9 @@ Imports Vallevan.Data
                 Progress.SetupAndShow(Me, "Započinjem obračun sa označenim radnicima!", True, False)
                 ' Any exception from the calculation is shown in a message box and swallowed. The
                 ' code after this block still runs, so the results tab opens even when the
-                ' calculation failed.
+                ' calculation failed. The run is saved first: the month's earlier runs (allowance,
+                ' tax brackets, reliefs) are found through this run's header in the catalog.
+                SnimiObracunNaBazu()
                 Obracun_Za_Sve(Progress)
             Catch ex As Exception
                 MsgBox(ex.Message)
