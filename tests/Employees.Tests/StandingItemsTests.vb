@@ -140,4 +140,21 @@ Public Class StandingItemsTests
         Assert.Equal(0, CInt(Scalar(connection, "SELECT COUNT(*) FROM RADNIK1 WHERE IDRADNIK = 7")))
     End Sub
 
+    <Fact>
+    Public Sub ListRefillsWhileALowerGridCellIsBeingEdited()
+        AddEmployee(connection, 7)
+        Execute(connection, "INSERT INTO RADNIK1 (IDRADNIK, ELEMENTZADUZENJEIDELEMENT, ZADIZNOS, ZADPOSTOTAK, ZADSATI, ZADSATNICA) VALUES (7, 1, 1600, 100, 160, 10)")
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            ' A click on a cell edits it (EditAndSelectText); the list then refills, as after its F2 or Insert dialog.
+            Dim grid = CType(Editor(screen, "ugrdBruto"), Infragistics.Win.UltraWinGrid.UltraGrid)
+            grid.ActiveCell = grid.Rows(0).Cells("ZADIZNOS")
+            grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, False, False)
+            screen.FillData()
+            Application.DoEvents()
+            Assert.Equal(1600D, CDec(grid.Rows(0).Cells("ZADIZNOS").Value))
+        End Using
+    End Sub
+
 End Class

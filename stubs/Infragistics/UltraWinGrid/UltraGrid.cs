@@ -490,6 +490,12 @@ namespace Infragistics.Win.UltraWinGrid
             base.OnCellBeginEdit(e);
         }
 
+        // The WinForms grid on Mono keeps a cell it edits when its list drops that cell's row, and leaves it later.
+        protected override void OnCellLeave(DataGridViewCellEventArgs e)
+        {
+            if (e.RowIndex < base.Rows.Count) base.OnCellLeave(e);
+        }
+
         // A click on the current cell opens its editor, which then takes the second click of a double-click.
         private int lastMouseDown;
 
