@@ -244,6 +244,26 @@ Public Class CodeListTests
         GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, args)
     End Sub
 
+    <Fact>
+    Public Sub RSmCalculationKindUsedByAFormIsNotDeleted()
+        ' A saved R-Sm form names the kind; the delete is refused with the table that uses it.
+        Sql("INSERT INTO RSVRSTEOBRACUNA VALUES (@p0, @p1)", "01", "Plaća")
+        Sql("INSERT INTO RSMA (IDENTIFIKATOROBRASCA, SIFRAOBRACUNARSM, IDRSVRSTEOBRACUNA) VALUES (@p0, @p1, @p2)", "0001", "1", "01")
+        Dim messages As New List(Of String)
+        Using screen As New NetAdvantage.RSVRSTEOBRACUNAWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
+            grid.ActiveRow = grid.GetRow(ChildRow.First)
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.RSVRSTEOBRACUNAForm)
+                                                  d.Confirm(True, True)
+                                                  If d.Visible Then d.Close()
+                                              End Sub, Sub() BankDialogTests.Task(screen, "DLT"), messages)
+        End Using
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM RSVRSTEOBRACUNA")))
+        Assert.Contains("tablica RSMA", Assert.Single(messages))
+    End Sub
+
     Private Sub Sql(text As String, ParamArray values As Object())
         Using cn As New SqlConnection(connection)
             cn.Open()
