@@ -433,7 +433,7 @@ Partial Public Class cctlRADNIKFormUserControl
         editorButton2.Text = "..."
         Me.textIDSTRUCNASPREMA.ButtonsRight.Add(editorButton2)
         Me.textIDSTRUCNASPREMA.ContextMenu = Me.contextMenu1
-        Me.textIDSTRUCNASPREMA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRADNIKDataSet1, "RADNIK.POTREBNASTRUCNASPREMAIDSTRUCNASPREMA"))
+        Me.textIDSTRUCNASPREMA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRADNIKDataSet1, "RADNIK.IDSTRUCNASPREMA"))
         Me.errorProviderValidator1.SetDisplayName(Me.textIDSTRUCNASPREMA, "")
         Me.textIDSTRUCNASPREMA.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
         Me.textIDSTRUCNASPREMA.ForeColor = System.Drawing.Color.MidnightBlue

@@ -106,6 +106,30 @@ Public Class EmployeeDialogTests
     End Sub
 
     <Fact>
+    Public Sub QualificationIsShownAndSavedApartFromTheRequiredOne()
+        AddEmployee(connection, 7)
+        Execute(connection, "INSERT INTO STRUCNASPREMA VALUES (1, 'VSS')", "INSERT INTO STRUCNASPREMA VALUES (2, 'SSS')",
+                "INSERT INTO STRUCNASPREMA VALUES (3, 'NSS')", "UPDATE RADNIK SET IDSTRUCNASPREMA = 1, POTREBNASTRUCNASPREMAIDSTRUCNASPREMA = 2")
+        Dim shown As String = Nothing
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Dim grid = Descendants(screen).OfType(Of Components.RADNIKUserDataGrid)().First().DataGrid
+            grid.ActiveRow = grid.Rows(0)
+            WhileDialogIsOpen(Sub(d As cfrmRADNIKForm)
+                                  CType(Editor(d, "UltraTabControl1"), TabControl).SelectedIndex = 2
+                                  shown = Editor(d, "textIDSTRUCNASPREMA").Text & "|" & Editor(d, "textPOTREBNASTRUCNASPREMAIDSTRUCNASPREMA").Text
+                                  Editor(d, "textIDSTRUCNASPREMA").Focus()
+                                  Editor(d, "textIDSTRUCNASPREMA").Text = "3"
+                                  Editor(d, "textIDSTRUKA").Focus()
+                                  d.Confirm(True)
+                              End Sub, Sub() Task(screen, "UPD"))
+        End Using
+        Assert.Equal("1|2", shown)
+        Assert.Equal("3|2", Scalar(connection, "SELECT IDSTRUCNASPREMA || '|' || POTREBNASTRUCNASPREMAIDSTRUCNASPREMA FROM RADNIK WHERE IDRADNIK = 7"))
+    End Sub
+
+    <Fact>
     Public Sub CopyStartsTheNewEmployeeFromTheSelectedOne()
         AddEmployee(connection, 7)
         Using screen As New cfrmRADNIKWorkWith
