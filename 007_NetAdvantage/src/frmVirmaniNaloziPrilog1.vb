@@ -92,6 +92,8 @@ Public Class frmVirmaniNaloziPrilog1
 		AddHandler unuePlacaSvota.ValueChanged, AddressOf AzurirajSveukupnoRedak
 		AddHandler unueJubilarneSvota.ValueChanged, AddressOf AzurirajSveukupnoRedak
 		AddHandler unueTekuciSvota.ValueChanged, AddressOf AzurirajSveukupnoRedak
+		' The counts and sums the caller set before showing the form are totalled at once.
+		AzurirajSveukupnoRedak(Me, EventArgs.Empty)
 
 		AddHandler unuePlacaBroj.GotFocus, AddressOf BrojcanoPolje_GotFocus
 		AddHandler unueJubilarneBroj.GotFocus, AddressOf BrojcanoPolje_GotFocus

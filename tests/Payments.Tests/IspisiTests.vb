@@ -75,7 +75,7 @@ Public Class IspisiTests
             ekran.OdaberiObracun()
             ekran.Odgovor = Function(f)
                                 If Not TypeOf f Is frmVirmaniNaloziPrilog1 Then Return False
-                                For Each ime In {"unuePlacaBroj", "unuePlacaSvota", "unueJubilarneBroj"}
+                                For Each ime In {"unuePlacaBroj", "unuePlacaSvota", "unueJubilarneBroj", "unueSveukupnoBroj", "unueSveukupnoSvota"}
                                     iznosi(ime) = CType(Ekran.Potomci(f).First(Function(c) c.Name = ime), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value
                                 Next
                                 f.DialogResult = DialogResult.Cancel
@@ -85,6 +85,8 @@ Public Class IspisiTests
             Assert.Equal(7D, CDec(iznosi("unuePlacaBroj")))
             Assert.Equal(3495D, CDec(iznosi("unuePlacaSvota")))
             Assert.Equal(0D, VGHelper.DBFunkcije.N20(iznosi("unueJubilarneBroj")))
+            ' The totals row shows them on opening (it stayed empty until a figure was typed).
+            Assert.Equal({7D, 3495D}, {CDec(iznosi("unueSveukupnoBroj")), CDec(iznosi("unueSveukupnoSvota"))})
         End Using
     End Sub
 
