@@ -21,12 +21,14 @@ Public Class frmDisketaHZZO
     End Sub
 
     ''' <summary>
-    ''' KeyPreview is on, so F9 and Escape reach the form even while an editor has focus.
+    ''' KeyPreview is on, so F9, F5 and Escape reach the form even while an editor has focus.
     ''' </summary>
     Private Sub frmDisketaPBZ_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.F9
                 Call Generiraj()
+            Case Keys.F5
+                UltraButton1.PerformClick()
             Case Keys.Escape
                 Call Zatvori()
         End Select

@@ -192,6 +192,29 @@ Public Class DisketaTests
         End Try
     End Sub
 
+    ''' <summary>F5, the key its "F5 - Ispiši" button names, shows the HZZO report (the key did nothing).</summary>
+    <Fact>
+    Public Sub F5NaDisketiZaHZZOIspisuje()
+        Dim prikazan As Object = Nothing
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            ekran.Odgovor = Function(f)
+                                If TypeOf f Is frmPregledIzvjestaja Then
+                                    prikazan = f.Controls.OfType(Of CrystalDecisions.Windows.Forms.CrystalReportViewer)().Single().ReportSource
+                                    f.Close()
+                                ElseIf TypeOf f Is frmDisketaHZZO Then
+                                    GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {New KeyEventArgs(Keys.F5)})
+                                    f.Close()
+                                Else
+                                    Return False
+                                End If
+                                Return True
+                            End Function
+            ekran.Klik("Snimi disketu za HZZO")
+        End Using
+        Assert.IsType(Of rptHZZO)(prikazan)
+    End Sub
+
     Private Shared Sub Izvrsi(sql As String)
         Using cn As New SqlConnection(Obracun.Baza())
             cn.Open()
