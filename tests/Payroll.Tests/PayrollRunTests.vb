@@ -121,6 +121,27 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>Picking employees (RowSelect): a click on Kovač's tick only selects him; a double-click on it ticks him.</summary>
+    <Fact>
+    Public Sub DoubleClickOnAPickedEmployeesTickFlipsIt()
+        Using screen As New PayrollScreen(PayrollScreen.CreateCatalog("PayrollPickTick"))
+            Dim grid = screen.Field(Of Infragistics.Win.UltraWinGrid.UltraGrid)("UltraGrid1")
+            Dim column = grid.Columns("OZNACEN").Index
+            Dim cell = grid.GetCellDisplayRectangle(column, 1, False)
+            Dim click As New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2, 0)
+            For i = 1 To 2
+                PayrollScreen.Invoke(grid, "OnMouseDown", click)
+                PayrollScreen.Invoke(grid, "OnMouseUp", click)
+                PayrollScreen.Invoke(grid, "OnMouseClick", click)
+                Application.DoEvents()
+                If i = 1 Then Assert.False(CBool(DirectCast(grid, DataGridView).Rows(1).Cells(column).EditedFormattedValue))
+            Next
+            PayrollScreen.Invoke(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(column, 1))
+            grid.Rows(0).Activate()
+            Assert.True(CBool(grid.Rows(1).Cells("Oznacen").Value))
+        End Using
+    End Sub
+
     ''' <summary>
     ''' "Prekovremeni rad" 1000 for both ticked employees, saved while the run's save is open on another
     ''' connection: Horvat gross 11000, contributions 36.5 % = 4015, tax 4200 × 20 % + 2400 × 30 % = 1560;

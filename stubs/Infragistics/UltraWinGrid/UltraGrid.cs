@@ -482,11 +482,15 @@ namespace Infragistics.Win.UltraWinGrid
         }
 
         // Where the Override (the band's, else the layout's, as it stands now) says RowSelect, a click only selects the row:
-        // no cell goes into edit mode, save a check box, which the click still ticks.
+        // no cell goes into edit mode, nor is a check box ticked (the WinForms grid on Mono ticks it on a click all the same).
+        private bool RowSelect
+        {
+            get { CellClickAction a = layout.Bands[0].Override.CellClickAction; return (a == CellClickAction.Default ? layout.Override.CellClickAction : a) == CellClickAction.RowSelect; }
+        }
+
         protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e)
         {
-            CellClickAction a = layout.Bands[0].Override.CellClickAction;
-            if ((a == CellClickAction.Default ? layout.Override.CellClickAction : a) == CellClickAction.RowSelect && !(Columns[e.ColumnIndex] is DataGridViewCheckBoxColumn)) e.Cancel = true;
+            if (RowSelect) e.Cancel = true;
             base.OnCellBeginEdit(e);
         }
 
@@ -514,6 +518,7 @@ namespace Infragistics.Win.UltraWinGrid
 
         protected override void OnCellContentClick(DataGridViewCellEventArgs e)
         {
+            if (e.ColumnIndex >= 0 && Columns[e.ColumnIndex] is DataGridViewCheckBoxColumn && RowSelect) return;
             base.OnCellContentClick(e);
             if (e.RowIndex >= 0 && Columns[e.ColumnIndex] is DataGridViewButtonColumn && ClickCellButton != null)
                 ClickCellButton(this, new CellEventArgs(Wrap(base.Rows[e.RowIndex]).Cells[Columns[e.ColumnIndex]]));
