@@ -733,6 +733,17 @@ namespace Infragistics.Win.UltraWinGrid
             CheckScrolled();
         }
 
+        // Mono's grid scrolls again to its horizontal scroll bar's value on every resize, also when it grows wide
+        // enough for all its columns and hides the bar, so the first columns stayed out of sight with no bar
+        // (a recap grid scrolled to its current cell while its form was minimized).
+        protected override void OnResize(EventArgs e)
+        {
+            int width = (RowHeadersVisible ? RowHeadersWidth : 0) + (VerticalScrollBar.Visible ? VerticalScrollBar.Width : 0);
+            foreach (DataGridViewColumn c in Columns) if (c.Visible) width += c.Width;
+            if (width <= ClientSize.Width) HorizontalScrollBar.Value = 0;
+            base.OnResize(e);
+        }
+
         // The WinForms grid on Mono moves its rows (FirstDisplayedScrollingRowIndex) without raising
         // Scroll or repainting, so a timer looks for the move while the grid has its window.
         protected override void OnHandleCreated(EventArgs e)
