@@ -354,8 +354,6 @@ Public Class SubJobTests
         End Using
     End Sub
 
-    ''' <summary>Kovač ticked by a double click on his row stays ticked on screen after moving to Horvat and the
-    ''' save that resets the employees' list (as leaving the screen and every group job save), and still counts.</summary>
     ''' <summary>"Neto u bruto" (F8) after 500 added to Kovač's gross: the month's amounts so far are those of the
     ''' recalculated run, 6500 gross and 6500 - 1300 - 292 - 29.20 = 4878.80 net.</summary>
     <Fact>
@@ -393,6 +391,8 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>Kovač ticked by a double click on his row stays ticked on screen after moving to Horvat and the
+    ''' save that resets the employees' list (as leaving the screen and every group job save), and still counts.</summary>
     <Fact>
     Public Sub TickSetByDoubleClickStaysShownAfterTheSave()
         Using screen = StartedRun()
