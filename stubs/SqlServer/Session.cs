@@ -473,7 +473,7 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
             var type = Declared(schema.Rows[i]["BaseTableName"] as string, schema.Rows[i]["BaseColumnName"] as string);
             bool declared = type != null;
             var name = reader.GetName(i);
-            type ??= Infer(item != null ? Hint(item.Expr, derived) : ColumnType(name), rows.Select(r => r[i]).Where(v => v != null).ToList());
+            type ??= Infer(item != null ? Hint(item.Expr, derived) : derived.GetValueOrDefault(name) ?? ColumnType(name), rows.Select(r => r[i]).Where(v => v != null).ToList());
             if (item != null && item.Alias == null && !(item.Expr.Count == 1 && item.Expr[0].IsIdent) && !(item.Expr.Count > 2 && item.Expr[^2].IsOp(".") && item.Expr[^1].IsIdent)) name = "";
             foreach (var row in rows)
             {
@@ -542,15 +542,27 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
         return columns.GetValueOrDefault(name);
     }
 
-    /// <summary>The types of the named columns of derived tables, FROM|JOIN (SELECT ...) alias, inner ones first.</summary>
+    /// <summary>The types of the named columns of derived tables, FROM|JOIN (SELECT ...) alias, inner ones first, and of views, FROM|JOIN view.</summary>
     Dictionary<string, SqlType> Derived(List<Tok> t)
     {
         var types = new Dictionary<string, SqlType>(StringComparer.OrdinalIgnoreCase);
-        for (int i = t.Count - 2; i > 0; i--)
-            if (t[i].IsOp("(") && t[i + 1].Is("SELECT") && (t[i - 1].Is("FROM") || t[i - 1].Is("JOIN")))
+        for (int i = t.Count - 1; i > 0; i--)
+            if (t[i].IsOp("(") && i + 1 < t.Count && t[i + 1].Is("SELECT") && (t[i - 1].Is("FROM") || t[i - 1].Is("JOIN")))
+            {
                 foreach (var item in Translator.Items(t.GetRange(i + 1, Translator.Match(t, i) - i - 1)) ?? [])
                     if (item.Alias != null && Hint(item.Expr, types) is { } type) types.TryAdd(item.Alias, type);
+            }
+            else if ((t[i - 1].Is("FROM") || t[i - 1].Is("JOIN")) && t[i].IsIdent && View(t[i].Name) is string sql)
+                foreach (var item in Translator.Items(Translator.Tokenize(sql).SkipWhile(x => !x.Is("SELECT")).ToList()) ?? [])
+                    if ((item.Alias ?? (item.Expr[^1].IsIdent ? item.Expr[^1].Name : null)) is { } column && Hint(item.Expr) is { } type) types.TryAdd(column, type);
         return types;
+        string View(string name)
+        {
+            using var cmd = db.CreateCommand();
+            cmd.CommandText = "SELECT sql FROM sqlite_master WHERE type = 'view' AND name = @n COLLATE NOCASE";
+            cmd.Parameters.AddWithValue("@n", name);
+            return cmd.ExecuteScalar() as string;
+        }
     }
 
     /// <summary>What type an expression gives, from what it computes and the first column it names (a derived table's column first).</summary>

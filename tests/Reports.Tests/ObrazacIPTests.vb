@@ -27,6 +27,7 @@ Public Class ObrazacIPTests
             Dim datoteka = System.Xml.Linq.XDocument.Load(IO.Path.Combine(d.Putanja, "IP_98765432106_01.xml"))
             Assert.Equal("12345678902", datoteka.Descendants().Where(Function(x) x.Name.LocalName = "Radnik").Last().Attribute("oib").Value)
             Assert.Equal("1298.70", datoteka.Descendants().Where(Function(x) x.Name.LocalName = "NetoIspl").Last().Value)
+            Assert.Equal("1040.00", datoteka.Descendants().Where(Function(x) x.Name.LocalName = "PorOsn").Last().Value)
             Assert.IsType(Of rptIPPopratni)(d.Izvjestaji.Last())
             ' The archive: the loaded forms as IP.xml in the current folder.
             IO.File.Delete("IP.xml")
