@@ -14,6 +14,15 @@ Public Class SubJobTests
         Return screen
     End Function
 
+    ''' <summary>A started run where Kovač has gross element 3 of 500 added through the element dialog.</summary>
+    Private Shared Function StartedRunWith500ForKovac(<Runtime.CompilerServices.CallerMemberName> Optional test As String = "") As PayrollScreen
+        Dim screen = StartedRun(test)
+        screen.SelectEmployee(1)
+        screen.OnDialog = ElementTyped("ucboSifra=3", "unueIznos=500")
+        screen.ClickItem("unesibruto")
+        Return screen
+    End Function
+
     Private Shared Function Scalar(screen As PayrollScreen, sql As String) As Object
         Using cn As New SqlConnection(ZalbeNex.Configuration.ConnectionString)
             cn.Open()
@@ -119,10 +128,7 @@ Public Class SubJobTests
     ''' grid, with no blank row under it.</summary>
     <Fact>
     Public Sub NewGrossElementLeavesNoBlankRowInItsGrid()
-        Using screen = StartedRun()
-            screen.SelectEmployee(1)
-            screen.OnDialog = ElementTyped("ucboSifra=3", "unueIznos=500")
-            screen.ClickItem("unesibruto")
+        Using screen = StartedRunWith500ForKovac()
             Assert.Equal(2, screen.Field(Of DataGridView)("ugrdBruto").Rows.Count)
         End Using
     End Sub
@@ -358,10 +364,7 @@ Public Class SubJobTests
     ''' recalculated run, 6500 gross and 6500 - 1300 - 292 - 29.20 = 4878.80 net.</summary>
     <Fact>
     Public Sub NetToGrossTakesTheMonthsAmountsOfTheRecalculatedRun()
-        Using screen = StartedRun()
-            screen.SelectEmployee(1)
-            screen.OnDialog = ElementTyped("ucboSifra=3", "unueIznos=500")
-            screen.ClickItem("unesibruto")
+        Using screen = StartedRunWith500ForKovac()
             Dim shown = ""
             screen.OnDialog = Function(f)
                                   If TypeOf f IsNot NetAdvantage.frmNetoUBruto Then Return False
@@ -377,10 +380,7 @@ Public Class SubJobTests
     ''' <summary>The gross average (F11) over overtime, after 500 of it added to Kovač in the run, counts those 500.</summary>
     <Fact>
     Public Sub GrossAverageCountsTheElementJustAddedToTheRun()
-        Using screen = StartedRun()
-            screen.SelectEmployee(1)
-            screen.OnDialog = ElementTyped("ucboSifra=3", "unueIznos=500")
-            screen.ClickItem("unesibruto")
+        Using screen = StartedRunWith500ForKovac()
             screen.Run("ProsjekBruto")
             Using f = Application.OpenForms.OfType(Of NetAdvantage.frmProsjekBrutoElemenata)().Single()
                 Dim elements = PayrollScreen.Member(Of CheckedListBox)(f, "chlstElementi")
