@@ -286,9 +286,9 @@ Public Class frmIspisPlatnihListiPoOrgJed
         rptStavkeIzvjestaja.SetParameterValue("MATICNI_BROJ", dsKorisnik.KORISNIK.Rows(0).Item("MBKORISNIK"))
         rptStavkeIzvjestaja.SetParameterValue("TELEFON", dsKorisnik.KORISNIK.Rows(0).Item("KONTAKTTELEFON"))
         rptStavkeIzvjestaja.SetParameterValue("FAX", dsKorisnik.KORISNIK.Rows(0).Item("KONTAKTFAX"))
-        ' This test compares the type name as a string, so renaming or moving a report class
-        ' changes which parameters are set.
-        If rptStavkeIzvjestaja.GetType().ToString() <> "rptStaraPlatnaLista" Then
+        ' This test compares the class name (without its namespace) as a string, so renaming a
+        ' report class changes which parameters are set.
+        If rptStavkeIzvjestaja.GetType().Name <> "rptStaraPlatnaLista" Then
             rptStavkeIzvjestaja.SetParameterValue("OIB_FIRME", dsKorisnik.KORISNIK.Rows(0).Item("OIBKORISNIK"))
             ' The account is the bank code and the account number joined by a dash, for example
             ' "1234567-1234567890".
@@ -299,7 +299,7 @@ Public Class frmIspisPlatnihListiPoOrgJed
             If odabirIzvjestaja <> "PotpisnaLista" Then
                 rptStavkeIzvjestaja.SetParameterValue("MJ_FOND_SATI", MjBrojSati)
             End If
-            If (rptStavkeIzvjestaja.GetType().ToString() = "rptPlatnaListaBezKP") Then
+            If (rptStavkeIzvjestaja.GetType().Name = "rptPlatnaListaBezKP") Then
                 ' The StazUKoef flag is read from the first Korisnik row.
                 Dim cmd As New SqlClient.SqlCommand("SELECT TOP 1 STAZUKOEFICIJENTU FROM Korisnik")
                 cmd.Connection = New SqlClient.SqlConnection(g_sCnnString)

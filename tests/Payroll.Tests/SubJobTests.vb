@@ -249,6 +249,8 @@ Public Class SubJobTests
             screen.ClickItem("ispisiplatne")
             Assert.Empty(screen.Dialogs)
             Assert.IsType(Of NetAdvantage.rptPlatnaListaBezKP)(shown)   ' no crisis tax after 2010
+            ' The company's "service in the coefficient" flag (1 in KORISNIK) reaches the pay slip.
+            Assert.Equal(True, shown.ParameterValues.Single(Function(p) p.Key = "StazUKoef").Value)
         End Using
     End Sub
 
