@@ -107,6 +107,7 @@ Public Class frmKarticeObustava
             S_OD_KARTICA_OBUSTAVA.Parameters("@doradnika").Value = ucboDoRadnika.Value
             Dim da As New SqlDataAdapter
             da.SelectCommand = S_OD_KARTICA_OBUSTAVA
+            DsKarticeObustava1.Clear()
             da.Fill(DsKarticeObustava1, "karticeobustava")
 
             Dim rpt As New rptKarticeObustava

@@ -73,6 +73,8 @@ Public Class ReportTests
             card.Show()
             timer.Start()
             card.Ispis()
+            ' A second print of the same cards shows them once, not twice.
+            card.Ispis()
         End Using
 
         Assert.Null(unexpected)
