@@ -462,7 +462,7 @@ Partial Public Class frmObracun
                     BindingContext.Item(ObracunDataSet1.OBRACUN1).EndCurrentEdit()
 
                     bCorrect = True
-                Catch ex As Exception
+                Catch ex As System.Exception
                     ' Any failure in the block above ends here, including a referenced row that is
                     ' missing. With bCorrect False the employee gets no pay items and no
                     ' recalculation, no message is shown, and the loop moves on to the next ticked
