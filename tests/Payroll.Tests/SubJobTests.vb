@@ -391,6 +391,25 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>F11's period typed a key at a time over the preset, "15.2.2026." into "Od" and "20.3.2026." into "Do",
+    ''' snaps to the months' first and last day and averages over those two months.</summary>
+    <Fact>
+    Public Sub TypedPeriodOfTheGrossAverageSnapsToWholeMonths()
+        Using screen = StartedRun()
+            screen.Run("ProsjekBruto")
+            Using f = Application.OpenForms.OfType(Of NetAdvantage.frmProsjekBrutoElemenata)().Single()
+                For Each typed In {"dteOD=15.2.2026.", "dteDO=20.3.2026."}
+                    Dim field = PayrollScreen.Member(Of TextBox)(f, typed.Split("="c)(0))
+                    field.SelectAll()
+                    For Each key In typed.Split("="c)(1) : field.SelectedText = key : Next
+                Next
+                PayrollScreen.Member(Of CheckedListBox)(f, "chlstElementi").SetItemChecked(0, True)
+                PayrollScreen.Invoke(f, "btnCalc_Click", Nothing, EventArgs.Empty)
+                Assert.Equal("1.2.2026.|31.3.2026.|2", String.Join("|", {"dteOD", "dteDO", "lblMjeseci"}.Select(Function(n) PayrollScreen.Member(Of Control)(f, n).Text)))
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>Kovač ticked by a double click on his row stays ticked on screen after moving to Horvat and the
     ''' save that resets the employees' list (as leaving the screen and every group job save), and still counts.</summary>
     <Fact>

@@ -122,8 +122,11 @@ namespace Infragistics.Win.UltraWinEditors
         protected override void OnTextChanged(EventArgs e)
         {
             base.OnTextChanged(e);
-            if (!settingValue) OnValueChanged(EventArgs.Empty);
+            if (IsValue(Text.Trim()) && !settingValue) OnValueChanged(EventArgs.Empty);
         }
+
+        // Whether a text is a value (a half-typed date is none).
+        protected virtual bool IsValue(string text) { return true; }
 
         protected virtual void OnValueChanged(EventArgs e) { if (ValueChanged != null) ValueChanged(this, e); }
 
@@ -196,14 +199,34 @@ namespace Infragistics.Win.UltraWinEditors
     {
         public DateTime DateTime { get { var v = Value; return v is DateTime ? (DateTime)v : DateTime.MinValue; } set { Value = value; } }
 
+        // Masked as the short date (d.M.yyyy. in hr-HR): a text is a new value only when empty or a whole date;
+        // while it is half typed, Value stays the last whole date.
+        private object last = DBNull.Value;
+
+        protected override bool IsValue(string text)
+        {
+            DateTime d;
+            var whole = System.DateTime.TryParseExact(text, CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern, CultureInfo.CurrentCulture, DateTimeStyles.None, out d);
+            if (text.Length > 0 && !whole) return false;
+            last = whole ? (object)d : DBNull.Value;
+            return true;
+        }
+
         protected override object Parse(string text)
         {
-            return System.DateTime.Parse(text.TrimEnd('.'), CultureInfo.CurrentCulture);
+            return last;
+        }
+
+        // Leaving the field closes a date typed without the pattern's last dot, as the mask's literal does.
+        protected override void OnValidating(CancelEventArgs e)
+        {
+            if (!IsValue(Text.Trim()) && IsValue(Text.Trim() + ".")) Value = last;
+            base.OnValidating(e);
         }
 
         protected override string Format(object value)
         {
-            return value is DateTime ? ((DateTime)value).ToString(FormatString ?? "d", CultureInfo.CurrentCulture) : Convert.ToString(value, CultureInfo.CurrentCulture);
+            return value is DateTime ? ((DateTime)value).ToString(string.IsNullOrEmpty(FormatString) ? "d" : FormatString, CultureInfo.CurrentCulture) : Convert.ToString(value, CultureInfo.CurrentCulture);
         }
     }
 
