@@ -97,12 +97,11 @@ Partial Public Class frmObracun
         Dim godObr As Integer = Me.sifraobracuna.Text.Substring(0, 4)
         Dim mjObr As Integer = Me.sifraobracuna.Text.Substring(5, 2)
         ' And binds tighter than Or, so this reads: before 2009, or 2009 up to July, or a locked
-        ' run. Groups(8) is found by position, so reordering the explorer groups changes what gets
-        ' switched.
+        ' run.
         If godObr < 2009 Or (godObr = 2009 And mjObr <= 7 Or otvoreniObracunZakljucan) Then
-            Me.uebRadniciUObracunu.Groups(8).Enabled = False 'onemoguci na prikaz kriznog poreza
+            Me.uebRadniciUObracunu.Groups("krizniporez").Enabled = False 'onemoguci na prikaz kriznog poreza
         Else
-            Me.uebRadniciUObracunu.Groups(8).Enabled = True 'ukljuci krizni porez
+            Me.uebRadniciUObracunu.Groups("krizniporez").Enabled = True 'ukljuci krizni porez
         End If
     End Sub
 

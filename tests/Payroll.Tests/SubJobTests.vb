@@ -307,6 +307,19 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>A locked run picked again keeps "Trenutni obračun" (recap, leaving) at hand and shuts the crisis-tax group.</summary>
+    <Fact>
+    Public Sub LockedRunKeepsItsJobsAndShutsTheCrisisTax()
+        Using screen = StartedRun()
+            Scalar(screen, "UPDATE OBRACUN SET ZAKLJ = 1")
+            screen.ChooseRun = screen.Field(Of Control)("sifraobracuna").Text
+            screen.Run("PregledObracuna")
+            Dim bar = screen.Field(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)("uebRadniciUObracunu")
+            Assert.True(bar.Groups("trenutniobracun").Enabled)
+            Assert.False(bar.Groups("krizniporez").Enabled)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TickingDeductionsAndReliefsComputesThemIntoTheRun()
         Dim connection = PayrollScreen.CreateCatalog("PayrollDeductRelief")
