@@ -275,4 +275,12 @@ Public Class ELEMENTFormUserControl
         End If
     End Sub
 
+    Private Sub CheckForeignKeyValueExistanceVRSTAELEMENTA(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textIDVRSTAELEMENTA.Validating
+        ' A typed code shows its type's name, as a choice in the picker does; an unknown code shows none.
+        Dim vrste As New VRSTAELEMENTDataSet
+        Dim nasao As Boolean = textIDVRSTAELEMENTA.Text.Trim <> "" AndAlso DataAdapterFactory.GetVRSTAELEMENTDataAdapter.FillByIDVRSTAELEMENTA(vrste, CInt(textIDVRSTAELEMENTA.Value))
+        Me.ELEMENTController.ELEMENTDataSet.Tables("ELEMENT").Rows(0).Item("NAZIVVRSTAELEMENT") = If(nasao, vrste.VRSTAELEMENT.Rows(0)("NAZIVVRSTAELEMENT"), "")
+        textNAZIVVRSTAELEMENT.DataBindings("Text").ReadValue()
+    End Sub
+
 End Class

@@ -179,6 +179,36 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
+    Public Sub ContributionTypeCodeTypedShowsTheTypesName()
+        Using screen As New NetAdvantage.DOPRINOSWorkWith
+            Assert.Equal("Doprinosi iz plaće", TypedCodesName(Of NetAdvantage.DOPRINOSForm)(screen, "textIDVRSTADOPRINOS", "textSTOPA", "textNAZIVVRSTADOPRINOS"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElementTypeCodeTypedShowsTheTypesName()
+        Using screen As New NetAdvantage.ELEMENTWorkWith
+            Assert.Equal("Bruto", TypedCodesName(Of NetAdvantage.ELEMENTForm)(screen, "textIDVRSTAELEMENTA", "textPOSTOTAK", "textNAZIVVRSTAELEMENT"))
+        End Using
+    End Sub
+
+    ''' <summary>Code 2 typed in a new record's dialog (Insert on the screen), then the next field entered: the name shown beside the code.</summary>
+    Private Shared Function TypedCodesName(Of T As Form)(screen As Form, codeField As String, nextField As String, nameField As String) As String
+        Dim shown As String = Nothing
+        screen.Show()
+        Application.DoEvents()
+        BankDialogTests.WhileDialogIsOpen(Sub(d As T)
+                                              Dim code = BankDialogTests.Editor(d, codeField)
+                                              code.Focus()
+                                              code.Text = "2"
+                                              BankDialogTests.Editor(d, nextField).Focus()
+                                              shown = BankDialogTests.Editor(d, nameField).Text
+                                              d.Close()
+                                          End Sub, Sub() BankDialogTests.Task(screen, "INS"))
+        Return shown
+    End Function
+
+    <Fact>
     Public Sub ContributionPickedInTheGroupShowsItsTypesName()
         Sql("INSERT INTO DOPRINOS (IDDOPRINOS, NAZIVDOPRINOS, IDVRSTADOPRINOS, VRIJEDIOD, VRIJEDIDO) VALUES (@p0, @p1, @p2, @p3, @p4)", 3, "MIO I. stup", 2, #1/1/2000#, #12/31/2099#)
         Using d As New NetAdvantage.SKUPPOREZAIDOPRINOSAForm
