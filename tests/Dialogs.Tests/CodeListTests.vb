@@ -228,6 +228,28 @@ Public Class CodeListTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SortedByAHeaderTheListEditsTheRowThatWasSelected()
+        Dim banks = {"Zagrebačka banka", "Addiko banka", "Erste banka"}
+        For i = 0 To 2
+            Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", i + 1, banks(i))
+        Next
+        Using screen As New NetAdvantage.BANKEWorkWith
+            screen.Show()
+            Application.DoEvents()
+            ' The user clicks Erste banka, then the name's header: it sorts to the second row.
+            Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
+            ClickCell(grid, "NAZIVBANKE1", 2)
+            ClickCell(grid, "NAZIVBANKE1", -1)
+            Dim shown As String = Nothing
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.BANKEForm)
+                                                  shown = BankDialogTests.Editor(d, "textNAZIVBANKE1").Text
+                                                  d.Close()
+                                              End Sub, Sub() BankDialogTests.Task(screen, "UPD"))
+            Assert.Equal("Erste banka", shown)
+        End Using
+    End Sub
+
     ''' <summary>A left click inside a grid's cell, pressed and released as the user does.</summary>
     Private Shared Sub ClickCell(grid As UltraGrid, column As String, row As Integer)
         Dim bounds = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, True)

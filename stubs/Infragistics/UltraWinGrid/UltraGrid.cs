@@ -475,6 +475,17 @@ namespace Infragistics.Win.UltraWinGrid
                     InitializeRow(this, new InitializeRowEventArgs(Wrap(base.Rows[i]), false));
         }
 
+        // A sort by a header click keeps the active row, as the grid does: the WinForms grid on Mono keeps the active
+        // row's index, so another row became active while the selection stayed with the row sorted elsewhere.
+        protected override void OnColumnHeaderMouseClick(DataGridViewCellMouseEventArgs e)
+        {
+            object item = CurrentCell == null ? null : Item(base.Rows[CurrentCell.RowIndex]);
+            int col = CurrentCell == null ? -1 : CurrentCell.ColumnIndex;
+            base.OnColumnHeaderMouseClick(e);
+            foreach (DataGridViewRow r in base.Rows)
+                if (item != null && Item(r) == item) { MoveTo(r.Index, col); break; }
+        }
+
         protected override void OnCellDoubleClick(DataGridViewCellEventArgs e)
         {
             base.OnCellDoubleClick(e);
