@@ -250,6 +250,31 @@ Public Class CodeListTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub NameTypedInThePickersFilterRowNarrowsItToTheBankPicked()
+        Dim banks = {"Zagrebačka banka", "Addiko banka", "Erste banka"}
+        For i = 0 To 2
+            Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", i + 1, banks(i))
+        Next
+        ' The employee dialog's bank button opens the banks to pick from; the user types into the filter
+        ' row's cell under the name's header, then Enter goes to the first row left and Enter picks it.
+        Dim controller As New NetAdvantage.RADNIKController
+        Dim shown As Integer
+        BankDialogTests.WhileDialogIsOpen(Sub(list As NetAdvantage.BANKEWorkWith)
+                                              Dim grid = BankDialogTests.Descendants(list).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
+                                              Dim header = grid.GetCellDisplayRectangle(grid.Columns("NAZIVBANKE1").Index, -1, True)
+                                              Dim filter = grid.GetChildAtPoint(New Drawing.Point(header.X + 5, header.Bottom - 5))
+                                              filter.Text = "er"
+                                              shown = grid.Rows.Count
+                                              For Each c In {filter, grid}
+                                                  Dim m = Windows.Forms.Message.Create(c.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
+                                                  GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {m})
+                                              Next
+                                          End Sub, Sub() controller.SelectBANKEIDBANKE(Nothing, Nothing))
+        Assert.Equal(1, shown)
+        Assert.Equal(3, CInt(controller.FormState.KeysRow("IDBANKE")))
+    End Sub
+
     ''' <summary>A left click inside a grid's cell, pressed and released as the user does.</summary>
     Private Shared Sub ClickCell(grid As UltraGrid, column As String, row As Integer)
         Dim bounds = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, True)

@@ -153,6 +153,7 @@ namespace Infragistics.Win.UltraWinGrid
             set
             {
                 if (value == null) { CurrentCell = null; return; }
+                if (value.Row == rows.FilterRow) { ShowFilterRow(value.Column.Key); return; }
                 DataGridViewCell c = value.GridCell;
                 if (c != null && c.Visible) CurrentCell = c;
             }
@@ -436,6 +437,64 @@ namespace Infragistics.Win.UltraWinGrid
             if (o.RowSelectors == DefaultableBoolean.False) RowHeadersVisible = false;
             // An add row (the WinForms grid's new row, at the bottom) where the layout allows adding and cells can be edited.
             AllowUserToAddRows = o.AllowAddNew != AllowAddNew.Default && o.AllowAddNew != AllowAddNew.No && !ReadOnly;
+            ShowFilterRow(null);
+        }
+
+        // The filter row, where the layout asks for one: a box under each column's header; the rows shown are those
+        // whose text starts with what is typed (the grid's default operator), through the bound list's filter.
+        // Enter or Down goes on to the first row shown.
+        private readonly List<TextBox> filterBoxes = new List<TextBox>();
+
+        private void ShowFilterRow(string focusKey)
+        {
+            if (layout.Override.FilterUIType != FilterUIType.FilterRow || layout.Override.AllowRowFiltering != DefaultableBoolean.True) return;
+            if (filterBoxes.Count == 0)
+            {
+                ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing;
+                ColumnHeadersHeight += 32;
+            }
+            filterBoxes.RemoveAll(b => { bool gone = ((DataGridViewColumn)b.Tag).DataGridView != this; if (gone) b.Dispose(); return gone; });
+            TextBox focus = null;
+            foreach (DataGridViewColumn c in VisibleColumns())
+            {
+                TextBox box = filterBoxes.Find(b => b.Tag == c);
+                if (box == null)
+                {
+                    filterBoxes.Add(box = new TextBox { Tag = c, BorderStyle = BorderStyle.FixedSingle });
+                    box.TextChanged += delegate { Filter(); };
+                    box.KeyDown += FilterKeyDown;
+                    box.PreviewKeyDown += (s, e) => e.IsInputKey |= e.KeyCode == Keys.Enter;
+                    Controls.Add(box);
+                }
+                Rectangle r = GetCellDisplayRectangle(c.Index, -1, false);
+                box.SetBounds(r.X, r.Bottom - 20, r.Width, 20);
+                box.Visible = r.Width > 0;
+                if (focus == null || string.Equals(c.DataPropertyName, focusKey, StringComparison.OrdinalIgnoreCase)) focus = box;
+            }
+            if (focusKey != null && focus != null) focus.Focus();
+        }
+
+        private void Filter()
+        {
+            var list = base.DataSource == null || BindingContext == null ? null : ((CurrencyManager)BindingContext[base.DataSource, base.DataMember]).List as IBindingListView;
+            if (list == null || !list.SupportsFiltering) return;
+            var parts = new List<string>();
+            foreach (TextBox b in filterBoxes)
+            {
+                string key = ((DataGridViewColumn)b.Tag).DataPropertyName;
+                if (b.Text == "" || string.IsNullOrEmpty(key)) continue;
+                string text = System.Text.RegularExpressions.Regex.Replace(b.Text, @"[\[\]*%]", "[$0]").Replace("'", "''");
+                parts.Add("CONVERT([" + key + "], 'System.String') LIKE '" + text + "*'");
+            }
+            list.Filter = string.Join(" AND ", parts);
+        }
+
+        private void FilterKeyDown(object sender, KeyEventArgs e)
+        {
+            if (e.KeyCode != Keys.Enter && e.KeyCode != Keys.Down) return;
+            e.SuppressKeyPress = true;
+            Focus();
+            if (PerformAction(UltraGridAction.FirstRowInGrid, false, false)) ActiveRow.Selected = true;
         }
 
         protected override void OnDataSourceChanged(EventArgs e) { layoutInitialized = false; base.OnDataSourceChanged(e); }
@@ -463,6 +522,7 @@ namespace Infragistics.Win.UltraWinGrid
         protected override void OnColumnWidthChanged(DataGridViewColumnEventArgs e)
         {
             base.OnColumnWidthChanged(e);
+            ShowFilterRow(null);
             UltraGridColumn c = layout.Bands[0].Columns.Find(string.IsNullOrEmpty(e.Column.DataPropertyName) ? e.Column.Name : e.Column.DataPropertyName);
             if (c != null) c.ReadBack(true);
         }
@@ -746,6 +806,7 @@ namespace Infragistics.Win.UltraWinGrid
         protected override void OnScroll(ScrollEventArgs e)
         {
             base.OnScroll(e);
+            ShowFilterRow(null);
             CheckScrolled();
         }
 
@@ -758,6 +819,7 @@ namespace Infragistics.Win.UltraWinGrid
             foreach (DataGridViewColumn c in Columns) if (c.Visible) width += c.Width;
             if (width <= ClientSize.Width) HorizontalScrollBar.Value = 0;
             base.OnResize(e);
+            ShowFilterRow(null);
         }
 
         // The WinForms grid on Mono moves its rows (FirstDisplayedScrollingRowIndex) without raising
