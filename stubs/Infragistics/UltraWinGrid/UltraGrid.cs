@@ -442,7 +442,7 @@ namespace Infragistics.Win.UltraWinGrid
 
         // The filter row, where the layout asks for one: a box under each column's header; the rows shown are those
         // whose text starts with what is typed (the grid's default operator), through the bound list's filter.
-        // Enter or Down goes on to the first row shown.
+        // Tab goes to the next column's box, Enter or Down on to the first row shown.
         private readonly List<TextBox> filterBoxes = new List<TextBox>();
 
         private void ShowFilterRow(string focusKey)
@@ -463,7 +463,7 @@ namespace Infragistics.Win.UltraWinGrid
                     filterBoxes.Add(box = new TextBox { Tag = c, BorderStyle = BorderStyle.FixedSingle });
                     box.TextChanged += delegate { Filter(); };
                     box.KeyDown += FilterKeyDown;
-                    box.PreviewKeyDown += (s, e) => e.IsInputKey |= e.KeyCode == Keys.Enter;
+                    box.PreviewKeyDown += (s, e) => e.IsInputKey |= e.KeyCode == Keys.Enter || e.KeyCode == Keys.Tab;
                     Controls.Add(box);
                 }
                 Rectangle r = GetCellDisplayRectangle(c.Index, -1, false);
@@ -491,6 +491,14 @@ namespace Infragistics.Win.UltraWinGrid
 
         private void FilterKeyDown(object sender, KeyEventArgs e)
         {
+            if (e.KeyCode == Keys.Tab)
+            {
+                List<DataGridViewColumn> cols = VisibleColumns();
+                int i = cols.IndexOf((DataGridViewColumn)((Control)sender).Tag) + (e.Shift ? -1 : 1);
+                TextBox next = i >= 0 && i < cols.Count ? filterBoxes.Find(b => b.Tag == cols[i]) : null;
+                if (next != null) next.Focus();
+                e.SuppressKeyPress = true;
+            }
             if (e.KeyCode != Keys.Enter && e.KeyCode != Keys.Down) return;
             e.SuppressKeyPress = true;
             Focus();
