@@ -37,7 +37,7 @@ CREATE PROCEDURE S_OD_VIRMANI_ZA_OBRACUN
 AS
 -- Payment orders of a run: contributions, taxes and surtax per municipality of residence
 -- (apart or together), deductions, reliefs and net pay (one order per employee, or one per
--- bank for employees paid collectively). The payer is employer 1 (its second account when
+-- bank for employees paid collectively; a protected amount to the employee's second account). The payer is employer 1 (its second account when
 -- @drugikorisnik = '1'); debit model and reference only when @zaduzenje = '1'; institutional
 -- credit references get the employer's OIB (MB when @ForsirajMB = '1') after the stored prefix.
 SELECT
@@ -129,21 +129,33 @@ FROM (
     UNION ALL
     SELECT 6, r.IDRADNIK, r.PREZIME + ' ' + r.IME, r.ULICA + ' ' + r.KUCNIBROJ, r.MJESTO,
         b.VBDIBANKE + '-' + r.TEKUCI, '', '', '', '',
-        0, '', r.SIFRAOPISAPLACANJANETO, r.OPISPLACANJANETO, t.UKUPNOZAISPLATU, N'Neto plaća'
+        0, '', r.SIFRAOPISAPLACANJANETO, r.OPISPLACANJANETO, t.UKUPNOZAISPLATU - ISNULL(o1.ZASTICENIIZNOS, 0), N'Neto plaća'
     FROM V_OD_OBRACUN_RADNIK_TOTALI t
     INNER JOIN RADNIK r ON r.IDRADNIK = t.IDRADNIK
     INNER JOIN BANKE b ON b.IDBANKE = r.IDBANKE
-    WHERE t.IDOBRACUN = @IDOBRACUN AND r.ZBIRNINETO = 0 AND t.UKUPNOZAISPLATU > 0
+    INNER JOIN OBRACUN1 o1 ON o1.IDOBRACUN = t.IDOBRACUN AND o1.IDRADNIK = t.IDRADNIK
+    WHERE t.IDOBRACUN = @IDOBRACUN AND r.ZBIRNINETO = 0 AND t.UKUPNOZAISPLATU - ISNULL(o1.ZASTICENIIZNOS, 0) > 0
+    UNION ALL
+    -- The run's protected amount (ZASTICENIIZNOS) goes to the employee's protected account
+    -- (second bank and account, as the payslips print it); the rest of the net to the usual one.
+    SELECT 6, r.IDRADNIK, r.PREZIME + ' ' + r.IME, r.ULICA + ' ' + r.KUCNIBROJ, r.MJESTO,
+        b.VBDIBANKE + '-' + r.TEKUCI2, '', '', '', '',
+        0, '', r.SIFRAOPISAPLACANJANETO, r.OPISPLACANJANETO, o1.ZASTICENIIZNOS, N'Neto plaća'
+    FROM OBRACUN1 o1
+    INNER JOIN RADNIK r ON r.IDRADNIK = o1.IDRADNIK
+    INNER JOIN BANKE b ON b.IDBANKE = r.IDBANKE2
+    WHERE o1.IDOBRACUN = @IDOBRACUN AND o1.ZASTICENIIZNOS > 0
     UNION ALL
     SELECT 7, b.IDBANKE, MAX(b.NAZIVBANKE1), MAX(b.NAZIVBANKE2), ISNULL(MAX(b.NAZIVBANKE3), ''),
         MAX(b.VBDIBANKE) + '-' + MAX(b.ZRNBANKE), MAX(b.MOBANKA), MAX(b.POBANKA), '', '',
-        0, '', MAX(b.SIFRAOPISPLACANJABANKE), MAX(b.OPISPLACANJABANKE), SUM(t.UKUPNOZAISPLATU), N'Neto plaće'
+        0, '', MAX(b.SIFRAOPISPLACANJABANKE), MAX(b.OPISPLACANJABANKE), SUM(t.UKUPNOZAISPLATU - ISNULL(o1.ZASTICENIIZNOS, 0)), N'Neto plaće'
     FROM V_OD_OBRACUN_RADNIK_TOTALI t
     INNER JOIN RADNIK r ON r.IDRADNIK = t.IDRADNIK
     INNER JOIN BANKE b ON b.IDBANKE = r.IDBANKE
+    INNER JOIN OBRACUN1 o1 ON o1.IDOBRACUN = t.IDOBRACUN AND o1.IDRADNIK = t.IDRADNIK
     WHERE t.IDOBRACUN = @IDOBRACUN AND r.ZBIRNINETO = 1
     GROUP BY b.IDBANKE
-    HAVING SUM(t.UKUPNOZAISPLATU) > 0
+    HAVING SUM(t.UKUPNOZAISPLATU - ISNULL(o1.ZASTICENIIZNOS, 0)) > 0
 ) V
 CROSS JOIN KORISNIK k
 WHERE k.IDKORISNIK = 1

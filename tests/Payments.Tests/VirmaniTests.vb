@@ -123,6 +123,30 @@ Public Class VirmaniTests
         End Using
     End Sub
 
+    ''' <summary>The run's protected amount (ZASTICENIIZNOS, "Isplata na zaštićeni račun") goes to the employee's protected account (second bank), the rest of the net to the usual one.</summary>
+    <Fact>
+    Public Sub ZasticeniIznosIdeNaZasticeniRacun()
+        Dim sql = Sub(s As String)
+                      Using cn As New SqlConnection(Obracun.Baza())
+                          cn.Open()
+                          Dim cmd As New SqlCommand(s, cn)
+                          cmd.Parameters.AddWithValue("@s", Obracun.Sifra)
+                          cmd.ExecuteNonQuery()
+                      End Using
+                  End Sub
+        sql("UPDATE RADNIK SET IDBANKE2 = 1, TEKUCI2 = '3300000002' WHERE IDRADNIK = 2; UPDATE OBRACUN1 SET ZASTICENIIZNOS = 500 WHERE IDOBRACUN = @s AND IDRADNIK = 2")
+        Try
+            Using ekran As New Ekran
+                ekran.OdaberiObracun()
+                Dim iznos = Function(racun As String) ekran.Virmani.Select("NAMJENA = 'Neto plaća' AND BROJRACUNAPRI = '" & racun & "'").Select(Function(r) CDec(r("IZNOS"))).ToArray()
+                Assert.Equal({798.7D}, iznos("2402006-3200000002"))
+                Assert.Equal({500D}, iznos("2360000-3300000002"))
+            End Using
+        Finally
+            sql("UPDATE RADNIK SET IDBANKE2 = NULL, TEKUCI2 = NULL WHERE IDRADNIK = 2; UPDATE OBRACUN1 SET ZASTICENIIZNOS = NULL WHERE IDOBRACUN = @s AND IDRADNIK = 2")
+        End Try
+    End Sub
+
     ''' <summary>The crisis-tax order of a run is made from the catalog's own crisis-tax row: unticked (no crisis tax), to the state budget.</summary>
     <Fact>
     Public Sub VirmanKriznogPorezaIzRedaKatalogaIdeDrzavnomProracunu()
