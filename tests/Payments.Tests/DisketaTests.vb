@@ -73,6 +73,24 @@ Public Class DisketaTests
         Izvrsi("UPDATE RADNIK SET IDBANKE = 2 WHERE IDRADNIK = 2")
     End Sub
 
+    ''' <summary>The run's protected amount (ZASTICENIIZNOS) goes in the file and on the list of the protected account's bank (second bank),
+    ''' the rest of the net in the usual bank's (the whole net went to the usual bank).</summary>
+    <Fact>
+    Public Sub ZasticeniIznosIdeUDisketuIListuBankeZasticenogRacuna()
+        Izvrsi("UPDATE RADNIK SET IDBANKE2 = 1, TEKUCI2 = '3300000002' WHERE IDRADNIK = 2; UPDATE OBRACUN1 SET ZASTICENIIZNOS = 500 WHERE IDOBRACUN = @s AND IDRADNIK = 2")
+        Try
+            Using ekran As New Ekran
+                ekran.OdaberiObracun()
+                Assert.Contains("000050000" & "3300000002", File.ReadAllText(Directory.GetFiles(Disketa(ekran, "2360000", "btnGeneriraj")).Single()))
+                Assert.Contains("32000000020000000079870", File.ReadAllText(Path.Combine(Disketa(ekran, "2402006", "F9 - &Generiraj"), "PLACA.TXT")))
+                Dim isplate = IspisiTests.Izvjestaj(ekran, "Ispis liste isplata za banke").Database.Tables("ISPLATE").DataSource
+                Assert.Equal({798.7D, 500D}, {"3200000002", "3300000002"}.Select(Function(t) CDec(isplate.Select("TEKUCI = '" & t & "'").Single()("UKUPNOZAISPLATU"))))
+            End Using
+        Finally
+            Izvrsi("UPDATE RADNIK SET IDBANKE2 = NULL, TEKUCI2 = NULL WHERE IDRADNIK = 2; UPDATE OBRACUN1 SET ZASTICENIIZNOS = NULL WHERE IDOBRACUN = @s AND IDRADNIK = 2")
+        End Try
+    End Sub
+
     ''' <summary>Međimurska banka, with the employer's account there: the amount, a field that '*' ends, is the net as long as it is.</summary>
     <Fact>
     Public Sub DisketaZaMedjimurskuNosiNetoBezVodecihNula()

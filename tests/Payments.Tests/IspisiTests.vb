@@ -10,7 +10,7 @@ Public Class IspisiTests
     End Sub
 
     ''' <summary>Runs the action and returns the report the preview was given (the preview is then closed).</summary>
-    Private Shared Function Izvjestaj(ekran As Ekran, akcija As String) As ReportDocument
+    Friend Shared Function Izvjestaj(ekran As Ekran, akcija As String) As ReportDocument
         Dim prikazan As ReportDocument = Nothing
         ekran.Odgovor = Function(f)
                             If Not TypeOf f Is frmPregledIzvjestaja Then Return False
