@@ -305,6 +305,60 @@ Public Class CodeListTests
         Assert.Equal(3, CInt(controller.FormState.KeysRow("IDBANKE")))
     End Sub
 
+    <Fact>
+    Public Sub FilterTypedAndClearedTheListEditsTheRowThatWasSelected()
+        Dim banks = {"Zagrebačka banka", "Addiko banka", "Erste banka"}
+        For i = 0 To 2
+            Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", i + 1, banks(i))
+        Next
+        Using screen As New NetAdvantage.BANKEWorkWith
+            screen.Show()
+            Application.DoEvents()
+            ' The user clicks Erste banka, types "e" under the name's header, then clears it: all three show again.
+            Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
+            ClickCell(grid, "NAZIVBANKE1", 2)
+            Dim header = grid.GetCellDisplayRectangle(grid.Columns("NAZIVBANKE1").Index, -1, True)
+            Dim filter = grid.GetChildAtPoint(New Drawing.Point(header.X + 5, header.Bottom - 5))
+            filter.Text = "e"
+            filter.Text = ""
+            Dim shown As String = Nothing
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.BANKEForm)
+                                                  shown = BankDialogTests.Editor(d, "textNAZIVBANKE1").Text
+                                                  d.Close()
+                                              End Sub, Sub() BankDialogTests.Task(screen, "UPD"))
+            Assert.Equal(3, grid.Rows.Count)
+            Assert.Equal("Erste banka", shown)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FilterTypedInAColumnScrolledToKeepsTheGridWhereItWas()
+        For i = 1 To 3
+            Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, VBDIBANKE) VALUES (@p0, @p1, @p2)", i, "Banka " & i, "240000" & i)
+        Next
+        Using screen As New NetAdvantage.BANKEWorkWith
+            screen.Show()
+            screen.WindowState = FormWindowState.Normal
+            screen.Size = New Drawing.Size(500, 400)
+            Application.DoEvents()
+            ' The user scrolls the list to the right, types into the first box in sight and clears it.
+            Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
+            Dim bar = CType(GetType(DataGridView).GetProperty("HorizontalScrollBar", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(grid), ScrollBar)
+            For i = 1 To 8
+                Message(bar, bar.PointToScreen(New Drawing.Point(bar.Width - 5, 5)), &H201, 1)
+                Message(bar, bar.PointToScreen(New Drawing.Point(bar.Width - 5, 5)), &H202, 0)
+            Next
+            Application.DoEvents()
+            Dim filter = grid.GetChildAtPoint(New Drawing.Point(grid.RowHeadersWidth + 10, grid.ColumnHeadersHeight - 5))
+            Dim shown = filter.Bounds
+            filter.Text = "x"
+            filter.Text = ""
+            Application.DoEvents()
+            Assert.NotEqual(grid.Columns(0), filter.Tag)
+            Assert.Equal(shown, filter.Bounds)
+        End Using
+    End Sub
+
     ''' <summary>A left click inside a grid's cell, pressed and released as the user does.</summary>
     Private Shared Sub ClickCell(grid As UltraGrid, column As String, row As Integer)
         Dim bounds = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, True)

@@ -486,7 +486,12 @@ namespace Infragistics.Win.UltraWinGrid
                 string text = System.Text.RegularExpressions.Regex.Replace(b.Text, @"[\[\]*%]", "[$0]").Replace("'", "''");
                 parts.Add("CONVERT([" + key + "], 'System.String') LIKE '" + text + "*'");
             }
-            list.Filter = string.Join(" AND ", parts);
+            // The WinForms grid on Mono scrolls back to its first column when its list is filtered; a resize scrolls it
+            // again to its scroll bar's value.
+            int scrolled = HorizontalScrollBar.Value;
+            KeepingActiveRow(() => list.Filter = string.Join(" AND ", parts));
+            HorizontalScrollBar.Value = scrolled;
+            OnResize(EventArgs.Empty);
         }
 
         private void FilterKeyDown(object sender, KeyEventArgs e)
@@ -543,13 +548,18 @@ namespace Infragistics.Win.UltraWinGrid
                     InitializeRow(this, new InitializeRowEventArgs(Wrap(base.Rows[i]), false));
         }
 
-        // A sort by a header click keeps the active row, as the grid does: the WinForms grid on Mono keeps the active
-        // row's index, so another row became active while the selection stayed with the row sorted elsewhere.
+        // A sort by a header click, or a filter typed, keeps the active row, as the grid does: the WinForms grid on Mono
+        // keeps the active row's index, so another row became active while the selection stayed with the row moved elsewhere.
         protected override void OnColumnHeaderMouseClick(DataGridViewCellMouseEventArgs e)
+        {
+            KeepingActiveRow(() => base.OnColumnHeaderMouseClick(e));
+        }
+
+        private void KeepingActiveRow(Action change)
         {
             object item = CurrentCell == null ? null : Item(base.Rows[CurrentCell.RowIndex]);
             int col = CurrentCell == null ? -1 : CurrentCell.ColumnIndex;
-            base.OnColumnHeaderMouseClick(e);
+            change();
             foreach (DataGridViewRow r in base.Rows)
                 if (item != null && Item(r) == item) { MoveTo(r.Index, col); break; }
         }
