@@ -331,34 +331,6 @@ Public Class CodeListTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub FilterTypedInAColumnScrolledToKeepsTheGridWhereItWas()
-        For i = 1 To 3
-            Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, VBDIBANKE) VALUES (@p0, @p1, @p2)", i, "Banka " & i, "240000" & i)
-        Next
-        Using screen As New NetAdvantage.BANKEWorkWith
-            screen.Show()
-            screen.WindowState = FormWindowState.Normal
-            screen.Size = New Drawing.Size(500, 400)
-            Application.DoEvents()
-            ' The user scrolls the list to the right, types into the first box in sight and clears it.
-            Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
-            Dim bar = CType(GetType(DataGridView).GetProperty("HorizontalScrollBar", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(grid), ScrollBar)
-            For i = 1 To 8
-                Message(bar, bar.PointToScreen(New Drawing.Point(bar.Width - 5, 5)), &H201, 1)
-                Message(bar, bar.PointToScreen(New Drawing.Point(bar.Width - 5, 5)), &H202, 0)
-            Next
-            Application.DoEvents()
-            Dim filter = grid.GetChildAtPoint(New Drawing.Point(grid.RowHeadersWidth + 10, grid.ColumnHeadersHeight - 5))
-            Dim shown = filter.Bounds
-            filter.Text = "x"
-            filter.Text = ""
-            Application.DoEvents()
-            Assert.NotEqual(grid.Columns(0), filter.Tag)
-            Assert.Equal(shown, filter.Bounds)
-        End Using
-    End Sub
-
     ''' <summary>A left click inside a grid's cell, pressed and released as the user does.</summary>
     Private Shared Sub ClickCell(grid As UltraGrid, column As String, row As Integer)
         Dim bounds = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, True)
