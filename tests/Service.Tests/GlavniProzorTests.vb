@@ -12,7 +12,7 @@ Public Class GlavniProzorTests
     Private Shared Sub Baza()
         Konfiguracija.Zapisi()
         TestSupport.TestDatabase.Create("VGOD_SERVIS", "payroll.sql")
-        If IO.Directory.Exists("/tmp/ServiceTests") Then IO.Directory.Delete("/tmp/ServiceTests", True)
+        If IO.Directory.Exists(Konfiguracija.Mapa) Then IO.Directory.Delete(Konfiguracija.Mapa, True)
     End Sub
 
     <Fact>
@@ -33,13 +33,13 @@ Public Class GlavniProzorTests
     Public Sub TheDailyBackupIsMadeWhereTheNextStartFindsIt()
         Baza()
         ' the backup folder, as the installation makes it
-        IO.Directory.CreateDirectory("/tmp/ServiceTests/zastita")
+        IO.Directory.CreateDirectory(Konfiguracija.Mapa & "zastita")
         Using ekran As New Ekran, main As New frmMain
             main.Show()
             Assert.Equal(2, ekran.Poruke.Count)
             Assert.EndsWith("Zaštita uspješno izvršena!", ekran.Poruke(1))
         End Using
-        Assert.True(IO.File.Exists("/tmp/ServiceTests/zastita/VGOD_SERVIS" & frmMainVerzija() & ".bak"))
+        Assert.True(IO.File.Exists(Konfiguracija.Mapa & "zastita/VGOD_SERVIS" & frmMainVerzija() & ".bak"))
         Using ekran As New Ekran, main As New frmMain
             main.Show()
             Assert.Empty(ekran.Poruke)

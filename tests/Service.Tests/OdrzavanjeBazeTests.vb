@@ -9,7 +9,7 @@ Imports NetAdvantage
 <Collection("UI")>
 Public Class OdrzavanjeBazeTests
 
-    Private Const Zastita As String = "/tmp/ServiceTests/zastita/"
+    Private Shared ReadOnly Zastita As String = Konfiguracija.Mapa & "zastita/"
 
     ''' <summary>Catalogs VGOD_SERVIS (payroll) and VGOD_SERVIS2 (empty); the config names VGOD_SERVIS, last as in the program's config.</summary>
     Public Shared Sub Baze()
@@ -25,7 +25,7 @@ Public Class OdrzavanjeBazeTests
             Call New SqlCommand("CREATE DATABASE VGOD_SERVIS2", cn).ExecuteNonQuery()
         End Using
         SqlConnection.ClearAllPools()
-        If IO.Directory.Exists("/tmp/ServiceTests") Then IO.Directory.Delete("/tmp/ServiceTests", True)
+        If IO.Directory.Exists(Konfiguracija.Mapa) Then IO.Directory.Delete(Konfiguracija.Mapa, True)
     End Sub
 
     Private Shared Function Skalar(catalog As String, sql As String) As Object
