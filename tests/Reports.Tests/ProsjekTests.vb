@@ -36,4 +36,20 @@ Public Class ProsjekTests
         End Using
     End Sub
 
+    ''' <summary>A current date typed without its last dot counts when the toolbar's Ispiši (which takes no focus) prints.</summary>
+    <Fact>
+    Public Sub ProsjekPlaceUzimaDatumUpisanBezZadnjeTocke()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmProsjekPlace(1)
+            f.Show()
+            Dim datum = CType(f.Controls.Find("tekucidatum", True)(0), TextBox)
+            datum.Focus() : datum.SelectAll()
+            For Each key In "15.01.2027" : datum.SelectedText = key : Next
+            CType(f.Controls.Find("prosjekza", True)(0), Object).Value = 1
+            Dijalozi.Svi(f).OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.OfType(Of ToolStripItem)()).First(Function(i) i.Text.EndsWith("Ispiši")).PerformClick()
+            Dim r = Assert.IsType(Of rptProsjekPlace)(d.Izvjestaji.Single())
+            Assert.Equal({#12/10/2026#}, r.Database.Tables("PROSJEKPLACE").DataSource.Rows.Cast(Of DataRow)().Select(Function(x) CDate(x("DATUM"))))
+        End Using
+    End Sub
+
 End Class

@@ -214,6 +214,8 @@ namespace Infragistics.Win.UltraWinEditors
 
         protected override object Parse(string text)
         {
+            // A date typed without the pattern's last dot is whole when read, as the mask's literal closes it.
+            if (!IsValue(text)) IsValue(text + ".");
             return last;
         }
 
