@@ -31,17 +31,11 @@ Public Class SplashForm
 		m_StartTicks = System.Environment.TickCount
 
 	End Sub
-	' Public entry point to start up a separate Splash screen thread
-	' Actual screen instance starts up in separate UI thread of
-	' execution so that it will be lively (animating) while the main
-	' application thread is off doing application load/startup
+	' Public entry point to show the Splash screen, on the caller's window thread: Mono's windows and
+	' drawing (timers, caret, fonts) are not safe for a second one, and the program died at random later.
 	Public Sub AsyncShow()
 
-		'Create new thread to run this Splash screen form
-		m_Thread = New Thread(New ThreadStart(AddressOf Me.ThreadMain))
-		' New threads are foreground by default, so the process stays alive until this form
-		' closes.
-		m_Thread.Start()
+		Me.Show()
 
 	End Sub
 	' thread procedure which instantiates, initializes, and starts up
@@ -136,8 +130,6 @@ Public Class SplashForm
 		Dim fileName As String
 		Dim putanja As String
 
-		' Started here, where this thread has its message queue: started before Application.Run,
-		' Mono keeps the timer aside and later hands it to the main thread, whose loop then spins.
 		tmr.Enabled = True
 
 		' Dir returns "" when osql.exe is absent. The file is then taken from the parent of the

@@ -77,6 +77,26 @@ Public Class GlavniProzorTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheNewsAtTheStartOpenOnTheProgramsWindowThread()
+        Baza()
+        Dim novosti = IO.Path.Combine(IO.Path.GetDirectoryName(Environment.CurrentDirectory.TrimEnd(IO.Path.DirectorySeparatorChar)), "novosti.txt")
+        IO.File.WriteAllText(novosti, "Nova verzija.")
+        Try
+            Using ekran As New Ekran With {.Odgovor = DialogResult.No}, main As New frmMain
+                main.Show()
+                For k = 1 To 50 : Application.DoEvents() : Threading.Thread.Sleep(10) : Next
+                Dim f = Application.OpenForms.OfType(Of SplashForm)().Single()
+                ' Mono's windows and drawing are not safe for a second window thread: the program died at random later.
+                Dim drugaNit = f.InvokeRequired
+                f.AsyncClose()
+                Assert.False(drugaNit)
+            End Using
+        Finally
+            IO.File.Delete(novosti)
+        End Try
+    End Sub
+
     Private Shared Function frmMainVerzija() As String
         Using main As New frmMain
             Return main.VerzijaBaze()
