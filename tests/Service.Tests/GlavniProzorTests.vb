@@ -86,7 +86,7 @@ Public Class GlavniProzorTests
             Using ekran As New Ekran With {.Odgovor = DialogResult.No}, main As New frmMain
                 main.Show()
                 For k = 1 To 50 : Application.DoEvents() : Threading.Thread.Sleep(10) : Next
-                Dim f = Application.OpenForms.OfType(Of SplashForm)().Single()
+                Dim f = Application.OpenForms.OfType(Of SplashForm)().Single(Function(x) x.Visible)
                 ' Mono's windows and drawing are not safe for a second window thread: the program died at random later.
                 Dim drugaNit = f.InvokeRequired
                 f.AsyncClose()
