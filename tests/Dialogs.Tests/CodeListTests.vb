@@ -331,6 +331,31 @@ Public Class CodeListTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub FilterThatLeftNoRowsClearedTheListEditsTheRowThatWasSelected()
+        Dim banks = {"Zagrebačka banka", "Addiko banka", "Erste banka"}
+        For i = 0 To 2
+            Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", i + 1, banks(i))
+        Next
+        Using screen As New NetAdvantage.BANKEWorkWith
+            screen.Show()
+            Application.DoEvents()
+            ' The user clicks Erste banka, mistypes "x" under the name's header (no bank left), then clears it.
+            Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
+            ClickCell(grid, "NAZIVBANKE1", 2)
+            Dim header = grid.GetCellDisplayRectangle(grid.Columns("NAZIVBANKE1").Index, -1, True)
+            Dim filter = grid.GetChildAtPoint(New Drawing.Point(header.X + 5, header.Bottom - 5))
+            filter.Text = "x"
+            filter.Text = ""
+            Dim shown As String = Nothing
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.BANKEForm)
+                                                  shown = BankDialogTests.Editor(d, "textNAZIVBANKE1").Text
+                                                  d.Close()
+                                              End Sub, Sub() BankDialogTests.Task(screen, "UPD"))
+            Assert.Equal("Erste banka", shown)
+        End Using
+    End Sub
+
     ''' <summary>A left click inside a grid's cell, pressed and released as the user does.</summary>
     Private Shared Sub ClickCell(grid As UltraGrid, column As String, row As Integer)
         Dim bounds = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, True)

@@ -489,7 +489,7 @@ namespace Infragistics.Win.UltraWinGrid
             // The WinForms grid on Mono scrolls back to its first column when its list is filtered; a resize scrolls it
             // again to its scroll bar's value.
             int scrolled = HorizontalScrollBar.Value;
-            KeepingActiveRow(() => list.Filter = string.Join(" AND ", parts));
+            KeepingActiveRow(() => list.Filter = string.Join(" AND ", parts), hiddenActive);
             HorizontalScrollBar.Value = scrolled;
             OnResize(EventArgs.Empty);
         }
@@ -550,18 +550,24 @@ namespace Infragistics.Win.UltraWinGrid
 
         // A sort by a header click, or a filter typed, keeps the active row, as the grid does: the WinForms grid on Mono
         // keeps the active row's index, so another row became active while the selection stayed with the row moved elsewhere.
+        // A row the filter hides stays the active one until the user moves: it is active again once the filter shows it.
         protected override void OnColumnHeaderMouseClick(DataGridViewCellMouseEventArgs e)
         {
             KeepingActiveRow(() => base.OnColumnHeaderMouseClick(e));
         }
 
-        private void KeepingActiveRow(Action change)
+        private object hiddenActive;
+        private bool keeping;
+
+        private void KeepingActiveRow(Action change, object hidden = null)
         {
-            object item = CurrentCell == null ? null : Item(base.Rows[CurrentCell.RowIndex]);
-            int col = CurrentCell == null ? -1 : CurrentCell.ColumnIndex;
-            change();
+            object item = hidden ?? (CurrentCell == null ? null : Item(base.Rows[CurrentCell.RowIndex]));
+            int col = CurrentCell == null ? FirstVisibleColumn() : CurrentCell.ColumnIndex;
+            keeping = true;
+            try { change(); } finally { keeping = false; }
+            hiddenActive = item;
             foreach (DataGridViewRow r in base.Rows)
-                if (item != null && Item(r) == item) { MoveTo(r.Index, col); break; }
+                if (item != null && Item(r) == item) { MoveTo(r.Index, col); hiddenActive = null; break; }
         }
 
         protected override void OnCellDoubleClick(DataGridViewCellEventArgs e)
@@ -756,6 +762,7 @@ namespace Infragistics.Win.UltraWinGrid
         protected override void OnCurrentCellChanged(EventArgs e)
         {
             base.OnCurrentCellChanged(e);
+            if (!keeping) hiddenActive = null;
             if (CurrentCell != null && binding == 0 && AfterCellActivate != null) AfterCellActivate(this, EventArgs.Empty);
         }
 
