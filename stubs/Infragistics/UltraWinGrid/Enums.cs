@@ -84,7 +84,7 @@ namespace Infragistics.Win.UltraWinGrid
 
     public class ColumnFiltersCollection
     {
-        // The stand-in grid filters nothing, so there is nothing to clear.
+        // The filter row's boxes hold the only filters, and no layout keeps them, so there is nothing to clear.
         public void ClearAllFilters() { }
     }
 
