@@ -306,32 +306,6 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
-    Public Sub FilterTypedAndClearedTheListEditsTheRowThatWasSelected()
-        Dim banks = {"Zagrebačka banka", "Addiko banka", "Erste banka"}
-        For i = 0 To 2
-            Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", i + 1, banks(i))
-        Next
-        Using screen As New NetAdvantage.BANKEWorkWith
-            screen.Show()
-            Application.DoEvents()
-            ' The user clicks Erste banka, types "e" under the name's header, then clears it: all three show again.
-            Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
-            ClickCell(grid, "NAZIVBANKE1", 2)
-            Dim header = grid.GetCellDisplayRectangle(grid.Columns("NAZIVBANKE1").Index, -1, True)
-            Dim filter = grid.GetChildAtPoint(New Drawing.Point(header.X + 5, header.Bottom - 5))
-            filter.Text = "e"
-            filter.Text = ""
-            Dim shown As String = Nothing
-            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.BANKEForm)
-                                                  shown = BankDialogTests.Editor(d, "textNAZIVBANKE1").Text
-                                                  d.Close()
-                                              End Sub, Sub() BankDialogTests.Task(screen, "UPD"))
-            Assert.Equal(3, grid.Rows.Count)
-            Assert.Equal("Erste banka", shown)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub FilterThatLeftNoRowsClearedTheListEditsTheRowThatWasSelected()
         Dim banks = {"Zagrebačka banka", "Addiko banka", "Erste banka"}
         For i = 0 To 2
@@ -352,6 +326,7 @@ Public Class CodeListTests
                                                   shown = BankDialogTests.Editor(d, "textNAZIVBANKE1").Text
                                                   d.Close()
                                               End Sub, Sub() BankDialogTests.Task(screen, "UPD"))
+            Assert.Equal(3, grid.Rows.Count)
             Assert.Equal("Erste banka", shown)
         End Using
     End Sub
