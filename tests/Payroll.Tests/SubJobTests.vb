@@ -177,8 +177,10 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>Horvat removed from the run leaves Kovač in it; F9 on the first tab with both ticked there adds Horvat
+    ''' back with his pay and skips Kovač, already in the run.</summary>
     <Fact>
-    Public Sub RemovingATickedEmployeeLeavesTheOtherInTheRun()
+    Public Sub RemovingATickedEmployeeLeavesTheOtherInTheRunAndF9AddsHimBack()
         Using screen = StartedRun()
             TickEmployees(screen, 0)
             screen.OnDialog = Function(f)
@@ -189,29 +191,14 @@ Public Class SubJobTests
             Assert.Equal(1, CInt(Scalar(screen, "SELECT COUNT(*) FROM OBRACUN1")))
             Assert.Equal(2, CInt(Scalar(screen, "SELECT IDRADNIK FROM OBRACUN1")))
             Assert.Equal(0, CInt(Scalar(screen, "SELECT COUNT(*) FROM OBRACUN4 WHERE IDRADNIK = 1")))
-        End Using
-    End Sub
-
-    ''' <summary>Kovač removed from the run and added back with F9 on the first tab while Horvat, already in the
-    ''' run, is still ticked there: Horvat is skipped, Kovač comes back with his pay.</summary>
-    <Fact>
-    Public Sub AddingTickedEmployeesSkipsOnesAlreadyInTheRun()
-        Using screen = StartedRun()
-            TickEmployees(screen, 1)
-            screen.OnDialog = Function(f)
-                                  f.DialogResult = DialogResult.Yes
-                                  Return True
-                              End Function
-            screen.ClickItem("brisiradnike")
             screen.OnDialog = Nothing
             screen.StartRun()
             Assert.Equal({1, 2}, screen.Field(Of ZalbeNex.OBRACUNDataSet)("ObracunDataSet1").OBRACUN1.Select("", "IDRADNIK").Select(Function(r) CInt(r("IDRADNIK"))))
-            Assert.Equal("4.566,80", screen.Recap("ZA ISPLATU"))
+            screen.SelectEmployee(1)   ' Horvat, added after Kovač
+            Assert.Equal("6.548,00", screen.Recap("ZA ISPLATU"))
         End Using
     End Sub
 
-    ''' <summary>F3 pressed once in the element's code (the key reaching the combo as the window system hands it
-    ''' over) deletes the element on the ticked employees with one success message.</summary>
     <Fact>
     Public Sub GroupDeleteOfAGrossElementByF3DeletesItOnce()
         Using screen = StartedRun()
