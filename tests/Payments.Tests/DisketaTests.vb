@@ -233,7 +233,7 @@ Public Class DisketaTests
         Assert.IsType(Of rptHZZO)(prikazan)
     End Sub
 
-    Private Shared Sub Izvrsi(sql As String)
+    Friend Shared Sub Izvrsi(sql As String)
         Using cn As New SqlConnection(Obracun.Baza())
             cn.Open()
             Dim cmd As New SqlCommand(sql, cn)

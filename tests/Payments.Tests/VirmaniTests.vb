@@ -126,15 +126,7 @@ Public Class VirmaniTests
     ''' <summary>The run's protected amount (ZASTICENIIZNOS, "Isplata na zaštićeni račun") goes to the employee's protected account (second bank), the rest of the net to the usual one.</summary>
     <Fact>
     Public Sub ZasticeniIznosIdeNaZasticeniRacun()
-        Dim sql = Sub(s As String)
-                      Using cn As New SqlConnection(Obracun.Baza())
-                          cn.Open()
-                          Dim cmd As New SqlCommand(s, cn)
-                          cmd.Parameters.AddWithValue("@s", Obracun.Sifra)
-                          cmd.ExecuteNonQuery()
-                      End Using
-                  End Sub
-        sql("UPDATE RADNIK SET IDBANKE2 = 1, TEKUCI2 = '3300000002' WHERE IDRADNIK = 2; UPDATE OBRACUN1 SET ZASTICENIIZNOS = 500 WHERE IDOBRACUN = @s AND IDRADNIK = 2")
+        DisketaTests.Izvrsi("UPDATE RADNIK SET IDBANKE2 = 1, TEKUCI2 = '3300000002' WHERE IDRADNIK = 2; UPDATE OBRACUN1 SET ZASTICENIIZNOS = 500 WHERE IDOBRACUN = @s AND IDRADNIK = 2")
         Try
             Using ekran As New Ekran
                 ekran.OdaberiObracun()
@@ -143,7 +135,7 @@ Public Class VirmaniTests
                 Assert.Equal({500D}, iznos("2360000-3300000002"))
             End Using
         Finally
-            sql("UPDATE RADNIK SET IDBANKE2 = NULL, TEKUCI2 = NULL WHERE IDRADNIK = 2; UPDATE OBRACUN1 SET ZASTICENIIZNOS = NULL WHERE IDOBRACUN = @s AND IDRADNIK = 2")
+            DisketaTests.Izvrsi("UPDATE RADNIK SET IDBANKE2 = NULL, TEKUCI2 = NULL WHERE IDRADNIK = 2; UPDATE OBRACUN1 SET ZASTICENIIZNOS = NULL WHERE IDOBRACUN = @s AND IDRADNIK = 2")
         End Try
     End Sub
 
