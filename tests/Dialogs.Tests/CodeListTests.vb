@@ -260,40 +260,20 @@ Public Class CodeListTests
 
     <Fact>
     Public Sub SortedByAHeaderTheListEditsTheRowThatWasSelected()
-        Dim banks = {"Zagrebačka banka", "Addiko banka", "Erste banka"}
-        For i = 0 To 2
-            Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", i + 1, banks(i))
-        Next
-        Using screen As New NetAdvantage.BANKEWorkWith
-            screen.Show()
-            Application.DoEvents()
-            ' The user clicks Erste banka, then the name's header: it sorts to the second row.
-            Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
-            ClickCell(grid, "NAZIVBANKE1", 2)
-            ClickCell(grid, "NAZIVBANKE1", -1)
-            Dim shown As String = Nothing
-            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.BANKEForm)
-                                                  shown = BankDialogTests.Editor(d, "textNAZIVBANKE1").Text
-                                                  d.Close()
-                                              End Sub, Sub() BankDialogTests.Task(screen, "UPD"))
-            Assert.Equal("Erste banka", shown)
-        End Using
+        ' The user clicks Erste banka, then the name's header: it sorts to the second row.
+        Assert.Equal("Erste banka", EditedAfterClickingErste(Sub(grid) ClickCell(grid, "NAZIVBANKE1", -1)))
     End Sub
 
     <Fact>
     Public Sub NameTypedInThePickersFilterRowNarrowsItToTheBankPicked()
-        Dim banks = {"Zagrebačka banka", "Addiko banka", "Erste banka"}
-        For i = 0 To 2
-            Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", i + 1, banks(i))
-        Next
+        ThreeBanks()
         ' The employee dialog's bank button opens the banks to pick from; the user types into the filter
         ' row's cell under the name's header, then Enter goes to the first row left and Enter picks it.
         Dim controller As New NetAdvantage.RADNIKController
         Dim shown As Integer
         BankDialogTests.WhileDialogIsOpen(Sub(list As NetAdvantage.BANKEWorkWith)
                                               Dim grid = BankDialogTests.Descendants(list).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
-                                              Dim header = grid.GetCellDisplayRectangle(grid.Columns("NAZIVBANKE1").Index, -1, True)
-                                              Dim filter = grid.GetChildAtPoint(New Drawing.Point(header.X + 5, header.Bottom - 5))
+                                              Dim filter = NameFilter(grid)
                                               filter.Text = "er"
                                               shown = grid.Rows.Count
                                               For Each c In {filter, grid}
@@ -307,29 +287,46 @@ Public Class CodeListTests
 
     <Fact>
     Public Sub FilterThatLeftNoRowsClearedTheListEditsTheRowThatWasSelected()
+        Dim rows As Integer
+        ' The user clicks Erste banka, mistypes "x" under the name's header (no bank left), then clears it.
+        Assert.Equal("Erste banka", EditedAfterClickingErste(Sub(grid)
+                                                                 NameFilter(grid).Text = "x"
+                                                                 NameFilter(grid).Text = ""
+                                                                 rows = grid.Rows.Count
+                                                             End Sub))
+        Assert.Equal(3, rows)
+    End Sub
+
+    Private Sub ThreeBanks()
         Dim banks = {"Zagrebačka banka", "Addiko banka", "Erste banka"}
         For i = 0 To 2
             Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", i + 1, banks(i))
         Next
+    End Sub
+
+    ''' <summary>The banks' list with Erste banka clicked, then what the user does next: the name the edit dialog opens with.</summary>
+    Private Function EditedAfterClickingErste(action As Action(Of UltraGrid)) As String
+        ThreeBanks()
         Using screen As New NetAdvantage.BANKEWorkWith
             screen.Show()
             Application.DoEvents()
-            ' The user clicks Erste banka, mistypes "x" under the name's header (no bank left), then clears it.
             Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
             ClickCell(grid, "NAZIVBANKE1", 2)
-            Dim header = grid.GetCellDisplayRectangle(grid.Columns("NAZIVBANKE1").Index, -1, True)
-            Dim filter = grid.GetChildAtPoint(New Drawing.Point(header.X + 5, header.Bottom - 5))
-            filter.Text = "x"
-            filter.Text = ""
+            action(grid)
             Dim shown As String = Nothing
             BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.BANKEForm)
                                                   shown = BankDialogTests.Editor(d, "textNAZIVBANKE1").Text
                                                   d.Close()
                                               End Sub, Sub() BankDialogTests.Task(screen, "UPD"))
-            Assert.Equal(3, grid.Rows.Count)
-            Assert.Equal("Erste banka", shown)
+            Return shown
         End Using
-    End Sub
+    End Function
+
+    ''' <summary>The filter row's box under the name's header.</summary>
+    Private Shared Function NameFilter(grid As UltraGrid) As Control
+        Dim header = grid.GetCellDisplayRectangle(grid.Columns("NAZIVBANKE1").Index, -1, True)
+        Return grid.GetChildAtPoint(New Drawing.Point(header.X + 5, header.Bottom - 5))
+    End Function
 
     ''' <summary>A left click inside a grid's cell, pressed and released as the user does.</summary>
     Private Shared Sub ClickCell(grid As UltraGrid, column As String, row As Integer)
