@@ -71,6 +71,12 @@ Partial Public Class frmObracun
         CheckBox3.Checked = False
         suspend_checkbox2 = False
         suspend_checkbox3 = False
+        ' A run opened with the picker may have shut these (PregledObracuna); a new run has them
+        ' open, as the screen starts.
+        otvoreniObracunZakljucan = False
+        chkKrizniPorez.Enabled = True
+        CheckBox2.Enabled = True
+        CheckBox3.Enabled = True
         mjesecobracuna.Focus()
         ' Selecting the month text lets typing replace it.
         mjesecobracuna.SelectAll()

@@ -213,6 +213,34 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>A locked run picked has its deductions, reliefs and crisis-tax groups shut; after "Izlaz iz
+    ''' trenutnog obračuna" the next run has them open, as a screen just opened.</summary>
+    <Fact>
+    Public Sub RunStartedAfterLeavingALockedOneHasItsDeductionsReliefsAndCrisisTaxOpen()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollAfterLocked")
+        Using screen As New PayrollScreen(connection)
+            screen.StartRun()
+            Using cn As New SqlConnection(connection)
+                cn.Open()
+                Call New SqlCommand("UPDATE OBRACUN SET ZAKLJ = 1", cn).ExecuteNonQuery()
+            End Using
+            screen.ChooseRun = screen.Field(Of Control)("sifraobracuna").Text
+            screen.Run("PregledObracuna")
+            Dim groups = screen.Field(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)("uebRadniciUObracunu").Groups
+            Dim open = Function() {"obustave", "olaksice", "krizniporez"}.Select(Function(key) groups(key).Enabled).ToArray()
+            Assert.Equal({False, False, False}, open())
+
+            screen.OnDialog = Function(f)
+                                  f.DialogResult = DialogResult.Yes   ' "Izlaz iz obračuna?"
+                                  Return True
+                              End Function
+            screen.ClickItem("izlazizobracuna")
+            screen.OnDialog = Nothing
+            screen.StartRun()
+            Assert.Equal({True, True, True}, open())
+        End Using
+    End Sub
+
     ''' <summary>A staž date typed for the run's month typed as "1" is the run's: padding the month to "01" at the
     ''' start changes no month, so the date is not set back to the previous month's last day.</summary>
     <Fact>
