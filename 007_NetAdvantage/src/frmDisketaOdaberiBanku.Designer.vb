@@ -148,6 +148,7 @@ Partial Class frmDisketaOdaberiBanku
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.UltraGrid1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.KeyPreview = True
         Me.Name = "frmDisketaOdaberiBanku"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

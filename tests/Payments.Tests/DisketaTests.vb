@@ -233,6 +233,31 @@ Public Class DisketaTests
         Assert.IsType(Of rptHZZO)(prikazan)
     End Sub
 
+    ''' <summary>F10, the key the bank chooser's "F10 - Odaberi" names, pressed in its list opens the chosen bank's form (the key did nothing).</summary>
+    <Fact>
+    Public Sub F10UOdabiruBankeOtvaraFormuBanke()
+        Dim otvorena As Form = Nothing
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            ekran.Odgovor = Function(f)
+                                If TypeOf f Is frmDisketaOdaberiBanku Then
+                                    Dim grid = Ekran.Potomci(f).First(Function(c) c.Name = "UltraGrid1")
+                                    Dim tipka = Message.Create(grid.Handle, &H100, New IntPtr(Keys.F10), IntPtr.Zero) ' WM_KEYDOWN
+                                    GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, New Object() {tipka})
+                                    f.Close()
+                                ElseIf TypeOf f Is frmDisketaZABA Then
+                                    otvorena = f
+                                    f.Close()
+                                Else
+                                    Return False
+                                End If
+                                Return True
+                            End Function
+            ekran.Klik("Snimi disketu za banku")
+        End Using
+        Assert.IsType(Of frmDisketaZABA)(otvorena)
+    End Sub
+
     Friend Shared Sub Izvrsi(sql As String)
         Using cn As New SqlConnection(Obracun.Baza())
             cn.Open()
