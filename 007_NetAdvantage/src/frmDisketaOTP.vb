@@ -38,6 +38,8 @@ Public Class frmDisketaOTP
         Select Case e.KeyCode
             Case Windows.Forms.Keys.F9
                 Generiraj()
+            Case Windows.Forms.Keys.F5
+                PopratniList()
             Case Windows.Forms.Keys.Escape
                 Zatvori()
         End Select

@@ -14,10 +14,7 @@ Public Class DisketaTests
         Directory.CreateDirectory(mapa)
         ekran.Odgovor = Function(f)
                             If TypeOf f Is frmDisketaOdaberiBanku Then
-                                Dim grid = Ekran.Potomci(f).First(Function(c) c.Name = "UltraGrid1")
-                                Dim cm = CType(f.BindingContext(CType(grid, Infragistics.Win.UltraWinGrid.UltraGrid).DataSource, "BANKE"), CurrencyManager)
-                                cm.Position = Enumerable.Range(0, cm.Count).First(Function(i) CStr(CType(cm.List(i), DataRowView)("VBDIBANKE")) = vbdi)
-                                Ekran.Klikni(f, "btnOdaberi")
+                                OdaberiBanku(f, vbdi)
                             ElseIf f.GetType().Name.StartsWith("frmDisketa") Then
                                 Ekran.Klikni(f, gumb)
                                 f.Close()   ' a form that could not write its file stays open
@@ -31,6 +28,14 @@ Public Class DisketaTests
         ekran.Klik("Snimi disketu za banku")
         Return mapa
     End Function
+
+    ''' <summary>Chooses the bank by its VBDI in the bank chooser.</summary>
+    Friend Shared Sub OdaberiBanku(f As Form, vbdi As String)
+        Dim grid = Ekran.Potomci(f).First(Function(c) c.Name = "UltraGrid1")
+        Dim cm = CType(f.BindingContext(CType(grid, Infragistics.Win.UltraWinGrid.UltraGrid).DataSource, "BANKE"), CurrencyManager)
+        cm.Position = Enumerable.Range(0, cm.Count).First(Function(i) CStr(CType(cm.List(i), DataRowView)("VBDIBANKE")) = vbdi)
+        Ekran.Klikni(f, "btnOdaberi")
+    End Sub
 
     <Fact>
     Public Sub DisketaZaZABUImaZaglavljeSaZbrojemIStavkuZaNetoRadnika()
@@ -231,6 +236,37 @@ Public Class DisketaTests
             ekran.Klik("Snimi disketu za HZZO")
         End Using
         Assert.IsType(Of rptHZZO)(prikazan)
+    End Sub
+
+    ''' <summary>F5, the key OTP's "F5 - Popratni list" names, shows the accompanying list of OTP's payouts (the key did nothing).</summary>
+    <Fact>
+    Public Sub F5NaDisketiZaOTPIspisujePopratniList()
+        Izvrsi("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, VBDIBANKE, ZRNBANKE) VALUES (5, 'OTP', '2407000', '1000000005'); UPDATE RADNIK SET IDBANKE = 5 WHERE IDRADNIK = 2")
+        Dim prikazan As Object = Nothing
+        Try
+            Using ekran As New Ekran
+                ekran.OdaberiObracun()
+                ekran.Odgovor = Function(f)
+                                    If TypeOf f Is frmDisketaOdaberiBanku Then
+                                        OdaberiBanku(f, "2407000")
+                                    ElseIf TypeOf f Is frmDisketaOTP Then
+                                        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {New KeyEventArgs(Keys.F5)})
+                                        f.Close()
+                                    ElseIf TypeOf f Is frmPregledIzvjestaja Then
+                                        prikazan = f.Controls.OfType(Of CrystalDecisions.Windows.Forms.CrystalReportViewer)().Single().ReportSource
+                                        f.Close()
+                                    Else
+                                        Return False
+                                    End If
+                                    Return True
+                                End Function
+                ekran.Klik("Snimi disketu za banku")
+            End Using
+        Finally
+            Izvrsi("UPDATE RADNIK SET IDBANKE = 2 WHERE IDRADNIK = 2; DELETE FROM BANKE WHERE IDBANKE = 5")
+        End Try
+        Dim isplate = Assert.IsType(Of rptRekapIsplata)(prikazan).Database.Tables("ISPLATE").DataSource
+        Assert.Equal(1298.7D, CDec(isplate.Rows.Cast(Of DataRow)().Single()("UKUPNOZAISPLATU")))
     End Sub
 
     ''' <summary>F10, the key the bank chooser's "F10 - Odaberi" names, pressed in its list opens the chosen bank's form (the key did nothing).</summary>
