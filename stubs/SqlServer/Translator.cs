@@ -168,6 +168,7 @@ static class Translator
         if (t.Count > 1 && t[0].Is("INSERT") && !t[1].Is("INTO")) t.Insert(1, new Tok(K.Word, "INTO"));
         if (t.Count > 1 && t[0].Is("BEGIN") && (t[1].Is("TRAN") || t[1].Is("TRANSACTION"))) t = [t[0]];
         if (t.Count > 1 && (t[0].Is("COMMIT") || t[0].Is("ROLLBACK"))) t = [t[0]];
+        if (t.Count > 3 && t[0].Is("INSERT")) DateValues(t, columnType);
         Top(t);
         Concatenation(t, columnType);
         NumericComparison(t, columnType, numberParam);
@@ -285,6 +286,17 @@ static class Translator
                 || o.Count > 2 && o[^2].IsOp(".") && columnType(o[^1].Name)?.IsNumeric == true))
                 foreach (var p in pluses) t[p] = new Tok(K.Op, "||");
         }
+    }
+
+    /// <summary>A date literal inserted into a datetime column ('20100630') is kept as dates are kept, so it compares as a date.</summary>
+    static void DateValues(List<Tok> t, Func<string, SqlType> columnType)
+    {
+        int open = t.FindIndex(x => x.IsOp("(")), values = t.FindIndex(x => x.Is("VALUES"));
+        if (open < 0 || values < open || values + 1 >= t.Count || !t[values + 1].IsOp("(")) return;
+        var columns = Args(t, open); var items = Args(t, values + 1);
+        for (int k = 0; k < columns.Count && k < items.Count; k++)
+            if (columns[k].Count == 1 && items[k].Count == 1 && items[k][0].Kind == K.Str && columnType(columns[k][0].Name)?.Name == "datetime" && Tds.ParseDate(items[k][0].Text[1..^1]) is { } d)
+                t[t.FindIndex(x => ReferenceEquals(x, items[k][0]))] = new Tok(K.Str, "'" + Tds.FormatDate(d) + "'");
     }
 
     /// <summary>A text column compared with a number compares as a number, as SQL Server converts it.</summary>

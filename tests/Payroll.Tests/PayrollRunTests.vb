@@ -241,6 +241,21 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>A run paid in July 2010 with the crisis tax: the catalog's 2 % band above 3,000 ended in June, so
+    ''' Kovač's net 4566.80 is under the one band left (4 % above 6,000) and is paid whole.</summary>
+    <Fact>
+    Public Sub CrisisTaxTakesOnlyTheBandsInForceInThePayoutMonth()
+        Using screen As New PayrollScreen(PayrollScreen.CreateCatalog("PayrollCrisisTax"))
+            For Each field In {"godinaobracuna|2010", "mjesecobracuna|06", "godinaisplate|2010", "mjesecisplate|07"}
+                screen.Field(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)(field.Split("|"c)(0)).Value = field.Split("|"c)(1)
+            Next
+            screen.StartRun()
+            screen.ClickItem("dodajKP")
+            screen.SelectEmployee(1)
+            Assert.Equal("4.566,80", screen.Recap("ZA ISPLATU"))
+        End Using
+    End Sub
+
     ''' <summary>A staž date typed for the run's month typed as "1" is the run's: padding the month to "01" at the
     ''' start changes no month, so the date is not set back to the previous month's last day.</summary>
     <Fact>
