@@ -730,7 +730,7 @@ Partial Public Class frmObrazacIP
         ' Val gives 0 for a cancelled or non-numeric entry, and that 0 is stored.
         Dim SIF_OPCINE As Integer = Val(InputBox("Izmjena šifre općine: ", "Izmjena šifre općine", e.Row.Cells("IDOPCINESTANOVANJA").Text))
 
-        Me.DsObrazacIP1.DETALJI.Rows(e.Row.Index).Item("IDOPCINESTANOVANJA") = SIF_OPCINE
+        CType(e.Row.ListObject, DataRowView).Row.Item("IDOPCINESTANOVANJA") = SIF_OPCINE
         Me.UltraGrid2.Show()
 
     End Sub

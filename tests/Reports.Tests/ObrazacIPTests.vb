@@ -37,6 +37,28 @@ Public Class ObrazacIPTests
     End Sub
 
     <Fact>
+    Public Sub SifraOpcineMijenjaSeMjesecuOdabranogRadnika()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmObrazacIP
+            f.Show()
+            CType(f.Controls.Find("ucboGodina", True)(0), Object).Value = "2026"
+            Application.DoEvents()
+            ' Kovač picked above, then a double click on his month, the code offered (his "0002") confirmed.
+            CType(f.Controls.Find("UltraGrid1", True)(0), Infragistics.Win.UltraWinGrid.UltraGrid).Rows(1).Activate()
+            Application.DoEvents()
+            Dim mjeseci = CType(f.Controls.Find("UltraGrid2", True)(0), Infragistics.Win.UltraWinGrid.UltraGrid)
+            Dim upit As New Timer With {.Interval = 100}
+            AddHandler upit.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Izmjena šifre općine").ToList().ForEach(Sub(x) Dijalozi.Klikni(x, "OK"))
+            upit.Start()
+            GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                Invoke(mjeseci, {New DataGridViewCellEventArgs(1, 0)})
+            upit.Dispose()
+            Dim detalji = CType(mjeseci.DataSource, DataSet).Tables("DETALJI")
+            Assert.Equal({"0001", "2"}, detalji.Rows.Cast(Of DataRow)().OrderBy(Function(x) CStr(x("JMBG"))).Select(Function(x) CStr(x("IDOPCINESTANOVANJA"))))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub XmlDatotekaProlaziProvjeruAIzmijenjenaNe()
         Obracun.Baza()
         Using d As New Dijalozi, f As New frmObrazacIP
