@@ -36,13 +36,6 @@ Public Class frmIPP
 
     Private Sub Ispis()
 
-        drugikorak = True
-
-        mjesecobracuna.ReadOnly = True
-        godinaobracuna.ReadOnly = True
-
-        Me.Height = 260 : Me.Width = 400 ' 2 Korak
-
         ' Focus, not Select: under Mono no window has the keys once the message closes, and Select
         ' gives them to no field of a form without them, so Esc (Zatvori) went nowhere.
         If Not (VGHelper.DBFunkcije.N20(mjesecobracuna.Value) >= 1 And VGHelper.DBFunkcije.N20(mjesecobracuna.Value) <= 12) Then
@@ -54,6 +47,13 @@ Public Class frmIPP
             MessageBox.Show("Odaberite ispravnu godinu obračuna za koju želite izvještaj!", "Ispis", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             godinaobracuna.Focus() : Exit Sub
         End If
+
+        drugikorak = True
+
+        mjesecobracuna.ReadOnly = True
+        godinaobracuna.ReadOnly = True
+
+        Me.Height = 260 : Me.Width = 400 ' 2 Korak
 
         Me.Cursor = Cursors.WaitCursor
 

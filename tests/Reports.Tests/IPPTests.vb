@@ -48,6 +48,23 @@ Public Class IPPTests
     End Sub
 
     <Fact>
+    Public Sub MjesecIspravljenNakonPorukeIdeUIspis()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmIPP
+            f.Show()
+            Dim mjesec = CType(f.Controls.Find("mjesecobracuna", True)(0), Object)
+            mjesec.Value = "13"
+            Dijalozi.Klikni(f, "F4 - &Ispis")
+            ' The month corrected after the message: the first step again, then the print of that month.
+            mjesec.Value = "10"
+            Dijalozi.Klikni(f, "F4 - &Ispis")
+            Assert.Empty(d.Izvjestaji)
+            Dijalozi.Klikni(f, "F4 - &Ispis")
+            Assert.Equal("10", Assert.Single(d.Izvjestaji).ParameterValues.First(Function(p) p.Key = "MJESEC").Value)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ZatvoreniIPPSPorukomNeRusiProgramKadGaSkupljacZavrsi()
         ' A process of its own that runs the steps below; Mono reads ZalbeNexProg.exe.config as it loads the program.
         Dim mapa = AppDomain.CurrentDomain.BaseDirectory
