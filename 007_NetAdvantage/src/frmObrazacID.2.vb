@@ -8,7 +8,7 @@ Partial Public Class frmObrazacID
         ' F9 on any tab other than the first falls out of the Select and goes to the base class.
         If msg.Msg = &H100 Or msg.Msg = &H104 Then
             Select Case keyData
-                Case Keys.F5
+                Case Keys.F4, Keys.F5
                     Ispis()
                     Return True
                 Case Keys.F9

@@ -63,6 +63,19 @@ Public Class ObrazacIDTests
     End Sub
 
     <Fact>
+    Public Sub F4KojuGumbImenujeIspisujeObrazac()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmObrazacID
+            f.Show()
+            Dim polje = f.Controls.Find("godinaisplate", True)(0)
+            polje.Focus()
+            polje.PreProcessMessage(Message.Create(polje.Handle, &H100, New IntPtr(Keys.F4), IntPtr.Zero))
+            Application.DoEvents()
+            Assert.IsType(Of rptObrazacID2011)(d.Izvjestaji.Single())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SvakiKlikStizeIakoPoljeKojeSeNapustaGenerira()
         Obracun.Baza()
         Using d As New Dijalozi, f As New frmObrazacID
