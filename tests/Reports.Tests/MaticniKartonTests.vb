@@ -23,6 +23,19 @@ Public Class MaticniKartonTests
     End Sub
 
     <Fact>
+    Public Sub EscZatvaraKartonNakonPregledaIspisa()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmMaticniKarton
+            f.Show()
+            Dijalozi.Klikni(f, "F4 - &Ispis")
+            Assert.Single(d.Izvjestaji)
+            ' Esc ide kamo ga Mono šalje: prozoru koji drži tipkovnicu.
+            Dim tipke = Control.FromHandle(CType(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GetFocus", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).Invoke(Nothing, Nothing), IntPtr))
+            Assert.True(tipke IsNot Nothing AndAlso f.Contains(tipke), "tipkovnicu nakon pregleda ne drži polje kartona")
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ZbirniZaCijeluUstanovuZbrajaSveRadnike()
         Obracun.Baza()
         Using d As New Dijalozi, f As New frmMaticniKarton
