@@ -411,23 +411,37 @@ Public Class SubJobTests
         End Using
     End Sub
 
-    ''' <summary>F11's period typed a key at a time over the preset, "15.2.2026." into "Od" and "20.3.2026." into "Do",
-    ''' snaps to the months' first and last day and averages over those two months.</summary>
-    <Fact>
-    Public Sub TypedPeriodOfTheGrossAverageSnapsToWholeMonths()
-        Using screen = StartedRun()
+    ''' <summary>F11's period typed a key at a time, "15.2.2026." into "Od" and "20.3.2026." into "Do", each over the
+    ''' field's text selected (the field first emptied when <paramref name="emptiedFirst"/>), then "Izračunaj":
+    ''' "Od|Do|months" as shown.</summary>
+    Private Shared Function GrossAverageOverTypedPeriod(emptiedFirst As Boolean, <Runtime.CompilerServices.CallerMemberName> Optional test As String = "") As String
+        Using screen = StartedRun(test)
             screen.Run("ProsjekBruto")
             Using f = Application.OpenForms.OfType(Of NetAdvantage.frmProsjekBrutoElemenata)().Single()
                 For Each typed In {"dteOD=15.2.2026.", "dteDO=20.3.2026."}
                     Dim field = PayrollScreen.Member(Of TextBox)(f, typed.Split("="c)(0))
                     field.SelectAll()
+                    If emptiedFirst Then field.SelectedText = "" : field.SelectAll()
                     For Each key In typed.Split("="c)(1) : field.SelectedText = key : Next
                 Next
                 PayrollScreen.Member(Of CheckedListBox)(f, "chlstElementi").SetItemChecked(0, True)
                 PayrollScreen.Invoke(f, "btnCalc_Click", Nothing, EventArgs.Empty)
-                Assert.Equal("1.2.2026.|31.3.2026.|2", String.Join("|", {"dteOD", "dteDO", "lblMjeseci"}.Select(Function(n) PayrollScreen.Member(Of Control)(f, n).Text)))
+                Return String.Join("|", {"dteOD", "dteDO", "lblMjeseci"}.Select(Function(n) PayrollScreen.Member(Of Control)(f, n).Text))
             End Using
         End Using
+    End Function
+
+    ''' <summary>F11's period typed over the preset snaps to the months' first and last day and averages over those two months.</summary>
+    <Fact>
+    Public Sub TypedPeriodOfTheGrossAverageSnapsToWholeMonths()
+        Assert.Equal("1.2.2026.|31.3.2026.|2", GrossAverageOverTypedPeriod(False))
+    End Sub
+
+    ''' <summary>F11's "Od" and "Do" emptied (Ctrl+A, BackSpace) before the period is typed: no error, and the dates typed
+    ''' after still snap to whole months and average over those two.</summary>
+    <Fact>
+    Public Sub PeriodOfTheGrossAverageTypedAfterEmptyingStillSnaps()
+        Assert.Equal("1.2.2026.|31.3.2026.|2", GrossAverageOverTypedPeriod(True))
     End Sub
 
     ''' <summary>Kovač ticked by a double click on his row stays ticked on screen after moving to Horvat and the

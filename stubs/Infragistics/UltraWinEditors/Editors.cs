@@ -1,8 +1,8 @@
 // Stand-in for the UI library's editors and masked edit, which no registry here serves: text
 // boxes with a bindable Value (ValueChanged), parsed by editor kind (text, number, currency,
-// date; DBNull when empty and nullable), right-hand editor buttons raising EditorButtonClick, a
-// check box with a bindable CheckedValue, and a combo over value-list items. Only the members the
-// project's code uses; appearances, masks and display styles are plain properties.
+// date; DBNull when empty and nullable, null for a date cleared), right-hand editor buttons raising
+// EditorButtonClick, a check box with a bindable CheckedValue, and a combo over value-list items. Only
+// the members the project's code uses; appearances, masks and display styles are plain properties.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -200,15 +200,16 @@ namespace Infragistics.Win.UltraWinEditors
         public DateTime DateTime { get { var v = Value; return v is DateTime ? (DateTime)v : DateTime.MinValue; } set { Value = value; } }
 
         // Masked as the short date (d.M.yyyy. in hr-HR): a text is a new value only when empty or a whole date;
-        // while it is half typed, Value stays the last whole date.
-        private object last = DBNull.Value;
+        // while it is half typed, Value stays the last whole date. Emptied, it is null, as the real one's is once cleared.
+        private object last;
+        protected override object EmptyValue { get { return null; } }
 
         protected override bool IsValue(string text)
         {
             DateTime d;
             var whole = System.DateTime.TryParseExact(text, CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern, CultureInfo.CurrentCulture, DateTimeStyles.None, out d);
             if (text.Length > 0 && !whole) return false;
-            last = whole ? (object)d : DBNull.Value;
+            last = whole ? (object)d : null;
             return true;
         }
 
