@@ -49,7 +49,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
     Private Sub DATUMPREDAJE_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DATUMPREDAJE.ValueChanged
         Dim drIFRE As DataRow
         For Each drIFRE In VirmaniDataSet1.VIRMANI
-            drIFRE("DATUMPODNOSENJA") = DATUMPREDAJE.Value
+            drIFRE("DATUMPODNOSENJA") = If(DATUMPREDAJE.Value, DBNull.Value)
         Next
         ' EndCurrentEdit commits the row being edited in the bound grid so that Update also saves
         ' it.
@@ -63,7 +63,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
     Private Sub DATUMIZVRSENJA_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DATUMIZVRSENJA.ValueChanged
         Dim drIFRE As DataRow
         For Each drIFRE In VirmaniDataSet1.VIRMANI
-            drIFRE("DATUMVALUTE") = DATUMIZVRSENJA.Value
+            drIFRE("DATUMVALUTE") = If(DATUMIZVRSENJA.Value, DBNull.Value)
         Next
         Me.BindingContext(VirmaniDataSet1.VIRMANI).EndCurrentEdit()
         Try

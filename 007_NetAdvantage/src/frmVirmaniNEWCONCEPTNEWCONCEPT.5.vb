@@ -268,8 +268,8 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
             novi("OPISPLACANJAVIRMAN") = red("OPISPLACANJAVIRMAN")
 
             novi("OZNACEN") = True
-            novi("DATUMVALUTE") = DATUMIZVRSENJA.Value
-            novi("DATUMPODNOSENJA") = DATUMPREDAJE.Value
+            novi("DATUMVALUTE") = If(DATUMIZVRSENJA.Value, DBNull.Value)
+            novi("DATUMPODNOSENJA") = If(DATUMPREDAJE.Value, DBNull.Value)
             novi("izvordokumenta") = izvordokumenta.Value
             novi("iznos") = red("iznos")
             novi("namjena") = red("namjena")
@@ -343,8 +343,8 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         novi("pozivodobrenja") = rowKP.KrizniPorezPozivOdobrenja & poziv02
         novi("sifraopisaplacanjavirman") = FixLeadingZero(rowKP.KrizniPorezSifraOpisaPlacanja)
         novi("OPISPLACANJAVIRMAN") = rowKP.KrizniPorezOpisPlacanja
-        novi("DATUMVALUTE") = DATUMIZVRSENJA.Value
-        novi("DATUMPODNOSENJA") = DATUMPREDAJE.Value
+        novi("DATUMVALUTE") = If(DATUMIZVRSENJA.Value, DBNull.Value)
+        novi("DATUMPODNOSENJA") = If(DATUMPREDAJE.Value, DBNull.Value)
         novi("izvordokumenta") = izvordokumenta.Value
         novi("iznos") = iznosKP
         novi("namjena") = "Posebni (kriz) porez"
