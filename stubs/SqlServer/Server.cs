@@ -101,6 +101,10 @@ static class Catalogs
         cmd.CommandText = "VACUUM INTO @file";
         cmd.Parameters.AddWithValue("@file", target);
         cmd.ExecuteNonQuery();
+        // the backup names the database it holds, as SQL Server's backup set does (Restore reads it)
+        cmd.CommandText = "ATTACH @file AS bak; CREATE TABLE bak.__backup_of(name TEXT); INSERT INTO bak.__backup_of VALUES (@name); DETACH bak";
+        cmd.Parameters.AddWithValue("@name", name);
+        cmd.ExecuteNonQuery();
     }
 
     public static void Restore(string name, string disk)
@@ -109,6 +113,22 @@ static class Catalogs
         if (!File.Exists(source)) throw new SqlError(3201, 16, $"Cannot open backup device '{disk}'. Operating system error 2(The system cannot find the file specified.).");
         var file = FileOf(name) ?? Path.Combine(Dir, name + ".db");
         File.Copy(source, file + ".restore", true);
+        string of;
+        using (var c = new SqliteConnection(new SqliteConnectionStringBuilder { DataSource = file + ".restore", Pooling = false }.ToString()))
+        {
+            c.Open();
+            using var cmd = c.CreateCommand();
+            cmd.CommandText = "CREATE TABLE IF NOT EXISTS __backup_of(name TEXT); SELECT name FROM __backup_of";
+            of = cmd.ExecuteScalar() as string;
+            cmd.CommandText = "DROP TABLE __backup_of";
+            cmd.ExecuteNonQuery();
+        }
+        // a backup of another database does not replace an existing one (SQL Server without WITH REPLACE)
+        if (of != null && FileOf(name) != null && !of.Equals(name, StringComparison.OrdinalIgnoreCase))
+        {
+            File.Delete(file + ".restore");
+            throw new SqlError(3154, 16, $"The backup set holds a backup of a database other than the existing '{name}' database.");
+        }
         File.Move(file + ".restore", file, true);
         Bump(name);
     }

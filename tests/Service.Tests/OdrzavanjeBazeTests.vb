@@ -78,6 +78,18 @@ Public Class OdrzavanjeBazeTests
     End Sub
 
     <Fact>
+    Public Sub ANewCatalogFromAnotherCatalogsBackupLeavesTheCatalogOfThatNameAlone()
+        Baze()
+        Using f As New frmOdrzavanjeBazePodataka, ekran As New Ekran With {.Datoteka = Zastita & "VGOD_SERVIS2.bak", .Pojam = "SERVIS"}
+            f.Show()
+            Skalar("VGOD_SERVIS2", "BACKUP DATABASE VGOD_SERVIS2 TO DISK = '" & Zastita & "VGOD_SERVIS2.bak'")
+            Ekran.Klikni(f, "Otvaranje nove baze")
+            ' SQL Server refuses a backup of another database over an existing one (error 3154)
+            Assert.Equal(2, CInt(Skalar("VGOD_SERVIS", "SELECT COUNT(*) FROM VRSTAELEMENT")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RestoresTheChosenCatalogFromItsBackup()
         Baze()
         Skalar("VGOD_SERVIS2", "CREATE TABLE T (A int); INSERT INTO T VALUES (1)")
