@@ -77,7 +77,8 @@ static class Catalogs
         {
             c.Open();
             using var cmd = c.CreateCommand();
-            cmd.CommandText = "CREATE TABLE __procedures(name TEXT PRIMARY KEY COLLATE NOCASE, params TEXT, body TEXT)";
+            // the header's user version keeps when the catalog was made (sysdatabases.crdate)
+            cmd.CommandText = $"CREATE TABLE __procedures(name TEXT PRIMARY KEY COLLATE NOCASE, params TEXT, body TEXT); PRAGMA user_version = {DateTimeOffset.UtcNow.ToUnixTimeSeconds()}";
             cmd.ExecuteNonQuery();
         }
         Bump(name);
@@ -120,7 +121,7 @@ static class Catalogs
             using var cmd = c.CreateCommand();
             cmd.CommandText = "CREATE TABLE IF NOT EXISTS __backup_of(name TEXT); SELECT name FROM __backup_of";
             of = cmd.ExecuteScalar() as string;
-            cmd.CommandText = "DROP TABLE __backup_of";
+            cmd.CommandText = $"DROP TABLE __backup_of; PRAGMA user_version = {DateTimeOffset.UtcNow.ToUnixTimeSeconds()}";
             cmd.ExecuteNonQuery();
         }
         // a backup of another database does not replace an existing one (SQL Server without WITH REPLACE)
@@ -131,6 +132,17 @@ static class Catalogs
         }
         File.Move(file + ".restore", file, true);
         Bump(name);
+    }
+
+    /// <summary>When the catalog was made or restored, as Create and Restore keep it (a file without it: its last change).</summary>
+    public static DateTime Created(string file)
+    {
+        using var c = new SqliteConnection(new SqliteConnectionStringBuilder { DataSource = file, Mode = SqliteOpenMode.ReadOnly, Pooling = false }.ToString());
+        c.Open();
+        using var cmd = c.CreateCommand();
+        cmd.CommandText = "PRAGMA user_version";
+        var made = Convert.ToInt64(cmd.ExecuteScalar());
+        return made == 0 ? File.GetLastWriteTime(file) : DateTimeOffset.FromUnixTimeSeconds(made).LocalDateTime;
     }
 
     /// <summary>A backup path as the program names it: a path of this machine (/...) as it stands, the others

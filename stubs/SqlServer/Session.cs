@@ -608,7 +608,7 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
              "CREATE TEMP TABLE IF NOT EXISTS sys_databases(name nvarchar(128) COLLATE CI, database_id int, create_date datetime text, state_desc nvarchar(60));" +
              "DELETE FROM temp.sysdatabases; DELETE FROM temp.sys_databases");
         var list = new List<(string name, string file, DateTime created)> { ("master", "", DateTime.Today) };
-        list.AddRange(Catalogs.Files.Select(f => (Path.GetFileNameWithoutExtension(f), f, File.GetLastWriteTime(f))));
+        list.AddRange(Catalogs.Files.Select(f => (Path.GetFileNameWithoutExtension(f), f, Catalogs.Created(f))));
         for (int i = 0; i < list.Count; i++)
         {
             var (name, file, created) = list[i];

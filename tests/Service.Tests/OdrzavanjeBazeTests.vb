@@ -66,6 +66,19 @@ Public Class OdrzavanjeBazeTests
     End Sub
 
     <Fact>
+    Public Sub ListsACatalogWithTheDateItWasMadeNotItsLastChange()
+        Baze()
+        Dim napravljena = Now
+        Threading.Thread.Sleep(1500)
+        Skalar("VGOD_SERVIS2", "CREATE TABLE T (A int)")
+        Using f As New frmOdrzavanjeBazePodataka, ekran As New Ekran
+            f.Show()
+            Dim grid = Ekran.Svi(f).OfType(Of UltraGrid)().Single()
+            Assert.True(CDate(grid.Rows(Imena(grid).IndexOf("VGOD_SERVIS2")).Cells("CRDATE").Value) <= napravljena)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub OpensANewCatalogFromABackupFile()
         Baze()
         Using f As New frmOdrzavanjeBazePodataka, ekran As New Ekran With {.Datoteka = Zastita & "VGOD_SERVIS.bak", .Pojam = "SERVIS_NOVA"}
