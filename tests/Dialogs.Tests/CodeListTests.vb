@@ -192,6 +192,14 @@ Public Class CodeListTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ReliefGroupCodeTypedShowsTheGroupsName()
+        Sql("INSERT INTO GRUPEOLAKSICA (IDGRUPEOLAKSICA, NAZIVGRUPEOLAKSICA, MAXIMALNIIZNOSGRUPE) VALUES (@p0, @p1, @p2)", 2, "Dopunsko i dobrovoljno", 500)
+        Using screen As New NetAdvantage.OLAKSICEWorkWith
+            Assert.Equal("Dopunsko i dobrovoljno", TypedCodesName(Of NetAdvantage.OLAKSICEForm)(screen, "textIDGRUPEOLAKSICA", "textIZNOSOLAKSICE", "textNAZIVGRUPEOLAKSICA"))
+        End Using
+    End Sub
+
     ''' <summary>Code 2 typed in a new record's dialog (Insert on the screen), then the next field entered: the name shown beside the code.</summary>
     Private Shared Function TypedCodesName(Of T As Form)(screen As Form, codeField As String, nextField As String, nameField As String) As String
         Dim shown As String = Nothing
