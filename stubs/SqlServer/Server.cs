@@ -77,7 +77,8 @@ static class Catalogs
         {
             c.Open();
             using var cmd = c.CreateCommand();
-            cmd.CommandText = "CREATE TABLE __procedures(name TEXT PRIMARY KEY COLLATE NOCASE, params TEXT, body TEXT)";
+            // the header's user version keeps when the catalog was made (sysdatabases.crdate)
+            cmd.CommandText = $"CREATE TABLE __procedures(name TEXT PRIMARY KEY COLLATE NOCASE, params TEXT, body TEXT); PRAGMA user_version = {DateTimeOffset.UtcNow.ToUnixTimeSeconds()}";
             cmd.ExecuteNonQuery();
         }
         Bump(name);
@@ -101,6 +102,10 @@ static class Catalogs
         cmd.CommandText = "VACUUM INTO @file";
         cmd.Parameters.AddWithValue("@file", target);
         cmd.ExecuteNonQuery();
+        // the backup names the database it holds, as SQL Server's backup set does (Restore reads it)
+        cmd.CommandText = "ATTACH @file AS bak; CREATE TABLE bak.__backup_of(name TEXT); INSERT INTO bak.__backup_of VALUES (@name); DETACH bak";
+        cmd.Parameters.AddWithValue("@name", name);
+        cmd.ExecuteNonQuery();
     }
 
     public static void Restore(string name, string disk)
@@ -109,8 +114,35 @@ static class Catalogs
         if (!File.Exists(source)) throw new SqlError(3201, 16, $"Cannot open backup device '{disk}'. Operating system error 2(The system cannot find the file specified.).");
         var file = FileOf(name) ?? Path.Combine(Dir, name + ".db");
         File.Copy(source, file + ".restore", true);
+        string of;
+        using (var c = new SqliteConnection(new SqliteConnectionStringBuilder { DataSource = file + ".restore", Pooling = false }.ToString()))
+        {
+            c.Open();
+            using var cmd = c.CreateCommand();
+            cmd.CommandText = "CREATE TABLE IF NOT EXISTS __backup_of(name TEXT); SELECT name FROM __backup_of";
+            of = cmd.ExecuteScalar() as string;
+            cmd.CommandText = $"DROP TABLE __backup_of; PRAGMA user_version = {DateTimeOffset.UtcNow.ToUnixTimeSeconds()}";
+            cmd.ExecuteNonQuery();
+        }
+        // a backup of another database does not replace an existing one (SQL Server without WITH REPLACE)
+        if (of != null && FileOf(name) != null && !of.Equals(name, StringComparison.OrdinalIgnoreCase))
+        {
+            File.Delete(file + ".restore");
+            throw new SqlError(3154, 16, $"The backup set holds a backup of a database other than the existing '{name}' database.");
+        }
         File.Move(file + ".restore", file, true);
         Bump(name);
+    }
+
+    /// <summary>When the catalog was made or restored, as Create and Restore keep it (a file without it: its last change).</summary>
+    public static DateTime Created(string file)
+    {
+        using var c = new SqliteConnection(new SqliteConnectionStringBuilder { DataSource = file, Mode = SqliteOpenMode.ReadOnly, Pooling = false }.ToString());
+        c.Open();
+        using var cmd = c.CreateCommand();
+        cmd.CommandText = "PRAGMA user_version";
+        var made = Convert.ToInt64(cmd.ExecuteScalar());
+        return made == 0 ? File.GetLastWriteTime(file) : DateTimeOffset.FromUnixTimeSeconds(made).LocalDateTime;
     }
 
     /// <summary>A backup path as the program names it: a path of this machine (/...) as it stands, the others

@@ -66,6 +66,19 @@ Public Class OdrzavanjeBazeTests
     End Sub
 
     <Fact>
+    Public Sub ListsACatalogWithTheDateItWasMadeNotItsLastChange()
+        Baze()
+        Dim napravljena = Now
+        Threading.Thread.Sleep(1500)
+        Skalar("VGOD_SERVIS2", "CREATE TABLE T (A int)")
+        Using f As New frmOdrzavanjeBazePodataka, ekran As New Ekran
+            f.Show()
+            Dim grid = Ekran.Svi(f).OfType(Of UltraGrid)().Single()
+            Assert.True(CDate(grid.Rows(Imena(grid).IndexOf("VGOD_SERVIS2")).Cells("CRDATE").Value) <= napravljena)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub OpensANewCatalogFromABackupFile()
         Baze()
         Using f As New frmOdrzavanjeBazePodataka, ekran As New Ekran With {.Datoteka = Zastita & "VGOD_SERVIS.bak", .Pojam = "SERVIS_NOVA"}
@@ -74,6 +87,18 @@ Public Class OdrzavanjeBazeTests
             Ekran.Klikni(f, "Otvaranje nove baze")
             Assert.Contains("VGOD_SERVIS_NOVA", Imena(Ekran.Svi(f).OfType(Of UltraGrid)().Single()))
             Assert.Equal(2, CInt(Skalar("VGOD_SERVIS_NOVA", "SELECT COUNT(*) FROM VRSTAELEMENT")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ANewCatalogFromAnotherCatalogsBackupLeavesTheCatalogOfThatNameAlone()
+        Baze()
+        Using f As New frmOdrzavanjeBazePodataka, ekran As New Ekran With {.Datoteka = Zastita & "VGOD_SERVIS2.bak", .Pojam = "SERVIS"}
+            f.Show()
+            Skalar("VGOD_SERVIS2", "BACKUP DATABASE VGOD_SERVIS2 TO DISK = '" & Zastita & "VGOD_SERVIS2.bak'")
+            Ekran.Klikni(f, "Otvaranje nove baze")
+            ' SQL Server refuses a backup of another database over an existing one (error 3154)
+            Assert.Equal(2, CInt(Skalar("VGOD_SERVIS", "SELECT COUNT(*) FROM VRSTAELEMENT")))
         End Using
     End Sub
 
