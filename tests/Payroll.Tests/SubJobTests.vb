@@ -412,7 +412,7 @@ Public Class SubJobTests
     End Sub
 
     ''' <summary>F11's period typed a key at a time, "15.2.2026." into "Od" and "20.3.2026." into "Do", each over the
-    ''' field's text selected (the field first emptied when <paramref name="emptiedFirst"/>), then "Izračunaj":
+    ''' field's text selected (the field first emptied, and typed into straight after, when <paramref name="emptiedFirst"/>), then "Izračunaj":
     ''' "Od|Do|months" as shown.</summary>
     Private Shared Function GrossAverageOverTypedPeriod(emptiedFirst As Boolean, <Runtime.CompilerServices.CallerMemberName> Optional test As String = "") As String
         Using screen = StartedRun(test)
@@ -421,7 +421,7 @@ Public Class SubJobTests
                 For Each typed In {"dteOD=15.2.2026.", "dteDO=20.3.2026."}
                     Dim field = PayrollScreen.Member(Of TextBox)(f, typed.Split("="c)(0))
                     field.SelectAll()
-                    If emptiedFirst Then field.SelectedText = "" : field.SelectAll()
+                    If emptiedFirst Then field.Focus() : field.SelectedText = ""
                     For Each key In typed.Split("="c)(1) : field.SelectedText = key : Next
                 Next
                 PayrollScreen.Member(Of CheckedListBox)(f, "chlstElementi").SetItemChecked(0, True)

@@ -78,7 +78,7 @@ namespace Infragistics.Win.UltraWinEditors
         public void EndInit() { }
 
         private readonly EditorButtonsCollection buttonsRight;
-        private bool settingValue;
+        protected bool settingValue;
 
         protected TextEditorControlBase() { buttonsRight = new EditorButtonsCollection(this, OnEditorButtonClick); }
 
@@ -211,6 +211,14 @@ namespace Infragistics.Win.UltraWinEditors
             if (text.Length > 0 && !whole) return false;
             last = whole ? (object)d : null;
             return true;
+        }
+
+        // A date the form's code puts in while the field is being typed in is selected, so what is typed next
+        // replaces it, as typing over the real one's mask does.
+        protected override void OnTextChanged(EventArgs e)
+        {
+            if (settingValue && Focused) SelectAll();
+            base.OnTextChanged(e);
         }
 
         protected override object Parse(string text)
