@@ -62,6 +62,9 @@ Public Class RSmTests
             Dim stupci = {"IZNOSOBRACUNANEPLACE", "IZNOSOSNOVICEZADOPRINOSE", "MIO1", "MIO2", "IZNOSISPLACENEPLACE"}
             Dim zbrojevi = {3000D, 3000D, 450D, 150D, 2042.06D}
             Assert.Equal(zbrojevi, stupci.Select(Function(n) CDec(CType(f.Controls.Find(n.ToLower(), True)(0), Object).Value)))
+            ' Shown as their masks have them: page A's fields with the group separator, page B's cells with two decimals.
+            Dim stranicaB = CType(f.Controls.Find("UltraGrid1", True)(0), Infragistics.Win.UltraWinGrid.UltraGrid)
+            Assert.Equal({"3.000,00", "1000,00"}, {f.Controls.Find("iznosobracunaneplace", True)(0).Text, stranicaB.Rows(0).Cells("IZNOSOBRACUNANEPLACERSMB").Text})
             Using cn As New SqlConnection(baza)
                 cn.Open()
                 Dim r = New SqlCommand("SELECT " & String.Join(", ", stupci) & " FROM RSMA", cn).ExecuteReader()

@@ -356,6 +356,13 @@ namespace Infragistics.Win.UltraWinMaskedEdit
             }
         }
 
+        // A number shows the decimals its mask has, with the mask's group separators ("{LOC} n,nnn,nnn.nn": 3.000,00).
+        protected override string Format(object value)
+        {
+            int dot = (InputMask ?? "").LastIndexOf('.');
+            return dot >= 0 && value is IFormattable ? ((IFormattable)value).ToString("N" + (InputMask.Length - dot - 1), CultureInfo.CurrentCulture) : base.Format(value);
+        }
+
         protected override void OnTextChanged(EventArgs e)
         {
             base.OnTextChanged(e);

@@ -332,6 +332,8 @@ namespace Infragistics.Win.UltraWinGrid
             if (width > 0) c.Width = width;
             c.Visible = !hidden;
             if (format != null) c.DefaultCellStyle.Format = format;
+            // A number shows the decimals its mask has ("{LOC}-nnnnnnnnnn.nn": two).
+            else if (MaskInput != null && MaskInput.Contains(".")) c.DefaultCellStyle.Format = "F" + (MaskInput.Length - MaskInput.LastIndexOf('.') - 1);
             c.ReadOnly = cellActivation != Activation.AllowEdit;
         }
     }
