@@ -130,6 +130,22 @@ Public Class EmployeeDialogTests
     End Sub
 
     <Fact>
+    Public Sub ReopenedEmployeeShowsTheSurtaxOfTheMunicipalityOfResidence()
+        AddEmployee(connection, 7)
+        Dim shown As String = Nothing
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Descendants(screen).OfType(Of Components.RADNIKUserDataGrid)().First().DataGrid.Rows(0).Activate()
+            WhileDialogIsOpen(Sub(d As cfrmRADNIKForm)
+                                  shown = Editor(d, "labelOPCINASTANOVANJAPRIREZ").Text
+                                  d.Close()
+                              End Sub, Sub() Task(screen, "UPD"))
+        End Using
+        Assert.Equal("10,00", shown)
+    End Sub
+
+    <Fact>
     Public Sub CopyStartsTheNewEmployeeFromTheSelectedOne()
         AddEmployee(connection, 7)
         Using screen As New cfrmRADNIKWorkWith
