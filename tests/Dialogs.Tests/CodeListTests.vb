@@ -130,6 +130,25 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
+    Public Sub ListTakesTheKeysAgainOnceItsDialogCloses()
+        ' Under Mono no window had the keys once the dialog closed, so Esc, Insert or Delete did nothing until the list was clicked.
+        Sql("INSERT INTO OPCINA (IDOPCINE, NAZIVOPCINE, PRIREZ) VALUES (@p0, @p1, @p2)", "0133", "Zagreb", 18)
+        Using screen As New NetAdvantage.OPCINAWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
+            grid.Focus()
+            ' Delete on the list shows the municipality to delete; Esc closes it unchanged.
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.OPCINAForm) d.Close(),
+                                              Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New KeyEventArgs(Keys.Delete)}))
+            Assert.True(screen.ContainsFocus, "no window has the keys after Delete's dialog")
+            ' Likewise after the copy opened from the side panel.
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.OPCINAForm) d.Close(), Sub() BankDialogTests.Task(screen, "ICO"))
+            Assert.True(screen.ContainsFocus, "no window has the keys after the copy's dialog")
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ContributionSavedWithoutBaseLimitsHasLimitsOfZero()
         ' The run compares the limits with 0 (no limit); a NULL stopped it with "Operator '>' is not defined for type 'DBNull'".
         Using screen As New NetAdvantage.DOPRINOSWorkWith

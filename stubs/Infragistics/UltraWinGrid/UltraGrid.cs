@@ -574,7 +574,10 @@ namespace Infragistics.Win.UltraWinGrid
         {
             base.OnCellDoubleClick(e);
             if (e.RowIndex >= 0 && DoubleClickRow != null) DoubleClickRow(this, new DoubleClickRowEventArgs(Wrap(base.Rows[e.RowIndex])));
+            DialogKeys.Back(this);
         }
+
+        protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); DialogKeys.Back(this); }
 
         // Where the Override (the band's, else the layout's, as it stands now) says RowSelect, a click only selects the row:
         // no cell goes into edit mode, nor is a check box ticked (the WinForms grid on Mono ticks it on a click all the same).
