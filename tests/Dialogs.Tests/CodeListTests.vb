@@ -149,6 +149,31 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
+    Public Sub ListOpensAgainInTheOrderItWasLeftIn()
+        ' Closing saves the list's layout, which holds the order chosen by a header click; it came back unsorted.
+        Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", 1, "Erste")
+        Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", 2, "Zagrebačka")
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+        Try
+            Using screen As New NetAdvantage.BANKEWorkWith
+                screen.Show()
+                Application.DoEvents()
+                Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
+                grid.Sort(grid.Columns("NAZIVBANKE1"), ComponentModel.ListSortDirection.Descending)
+                screen.GetType().GetMethod("SnimiGridLayout", flags).Invoke(screen, Nothing)
+            End Using
+            Using screen As New NetAdvantage.BANKEWorkWith
+                screen.Show()
+                Application.DoEvents()
+                Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
+                Assert.Equal("Zagrebačka", grid.Rows(0).Cells("NAZIVBANKE1").Value)
+            End Using
+        Finally
+            IO.File.Delete(Application.StartupPath & "\BANKE.lyt")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ContributionSavedWithoutBaseLimitsHasLimitsOfZero()
         ' The run compares the limits with 0 (no limit); a NULL stopped it with "Operator '>' is not defined for type 'DBNull'".
         Using screen As New NetAdvantage.DOPRINOSWorkWith

@@ -55,7 +55,8 @@ namespace Infragistics.Win.UltraWinGrid
         public RowsCollection Rows { get { return Grid == null ? null : Grid.Rows; } }
         public UltraGridUIElement UIElement { get { return new UltraGridUIElement(Grid, null); } }
 
-        // Saves band 0's column widths, visibility and order, one "key<TAB>width<TAB>hidden<TAB>position" line each.
+        // Saves band 0's column widths, visibility and order, one "key<TAB>width<TAB>hidden<TAB>position" line each, and the
+        // sort a header click chose as a "key<TAB>direction" line.
         public void Save(Stream stream) { Save(stream, PropertyCategories.All); }
 
         public void Save(Stream stream, PropertyCategories categories)
@@ -65,6 +66,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 c.ReadBack(false);
                 w.WriteLine(c.Key + "\t" + c.Width + "\t" + c.Hidden + "\t" + c.Header.VisiblePosition);
+                if (Grid != null && c.GridColumn != null && c.GridColumn == Grid.SortedColumn) w.WriteLine(c.Key + "\t" + Grid.SortOrder);
             }
             w.Flush();
             if (stream.CanSeek) stream.SetLength(stream.Position);
@@ -74,16 +76,19 @@ namespace Infragistics.Win.UltraWinGrid
         {
             var r = new StreamReader(stream, System.Text.Encoding.UTF8, false, 1024, true);
             string line;
+            DataGridViewColumn sorted = null; bool descending = false;
             while ((line = r.ReadLine()) != null)
             {
                 string[] f = line.Split('\t');
                 int width, position; bool hidden;
+                if (f.Length == 2 && Bands[0].Columns.Find(f[0]) != null) { sorted = Bands[0].Columns.Find(f[0]).GridColumn; descending = f[1] == "Descending"; }
                 if (f.Length != 4 || !int.TryParse(f[1], out width) || !bool.TryParse(f[2], out hidden) || !int.TryParse(f[3], out position))
                     continue;
                 UltraGridColumn c = Bands[0].Columns[f[0]];
                 c.Width = width; c.Hidden = hidden; c.Header.VisiblePosition = position;
             }
             if (Grid != null) Grid.ApplyLayout();
+            if (sorted != null) Grid.Sort(sorted, descending ? System.ComponentModel.ListSortDirection.Descending : System.ComponentModel.ListSortDirection.Ascending);
         }
     }
 
