@@ -341,22 +341,22 @@ Partial Public Class frmRadnikObustaveUnos
         ' An empty, non-numeric or unknown code takes this branch.
         If bNasao = False Then
 
-            Me.BindingContext(_drv).Current("NAZIVOBUSTAVA") = ""
+            Me.BindingContext(_drv).Current("ZADOBUSTAVANAZIVOBUSTAVA") = ""
             Me.BindingContext(_drv).Current("MOOBUSTAVAUNIQUE") = ""
             Me.BindingContext(_drv).Current("POOBUSTAVAUNIQUE") = ""
             Me.BindingContext(_drv).Current("MZOBUSTAVAUNIQUE") = ""
             Me.BindingContext(_drv).Current("PZOBUSTAVAUNIQUE") = ""
-            Me.BindingContext(_drv).Current("VBDIOBUSTAVA") = ""
-            Me.BindingContext(_drv).Current("ZRNOBUSTAVA") = ""
-            Me.BindingContext(_drv).Current("PRIMATELJOBUSTAVA1") = ""
-            Me.BindingContext(_drv).Current("PRIMATELJOBUSTAVA2") = ""
-            Me.BindingContext(_drv).Current("PRIMATELJOBUSTAVA3") = ""
-            Me.BindingContext(_drv).Current("SIFRAOPISAPLACANJAOBUSTAVA") = ""
-            Me.BindingContext(_drv).Current("OPISPLACANJAOBUSTAVA") = ""
-            Me.BindingContext(_drv).Current("POSTOTAKOBUSTAVE") = 0.0
-            Me.BindingContext(_drv).Current("IZNOSOBUSTAVE") = 0.0
-            Me.BindingContext(_drv).Current("IZNOSUVALUTI") = 0.0
-            Me.BindingContext(_drv).Current("BROJRATAOBUSTAVE") = 0.0
+            Me.BindingContext(_drv).Current("ZADOBUSTAVAVBDIOBUSTAVA") = ""
+            Me.BindingContext(_drv).Current("ZADOBUSTAVAZRNOBUSTAVA") = ""
+            Me.BindingContext(_drv).Current("ZADOBUSTAVAPRIMATELJOBUSTAVA1") = ""
+            Me.BindingContext(_drv).Current("ZADOBUSTAVAPRIMATELJOBUSTAVA2") = ""
+            Me.BindingContext(_drv).Current("ZADOBUSTAVAPRIMATELJOBUSTAVA3") = ""
+            Me.BindingContext(_drv).Current("SIFRAOPISAPLACANJAUNIQUE") = ""
+            Me.BindingContext(_drv).Current("OPISPLACANJAUNIQUE") = ""
+            Me.BindingContext(_drv).Current("ZADPOSTOTAKOBUSTAVE") = 0.0
+            Me.BindingContext(_drv).Current("ZADIZNOSOBUSTAVE") = 0.0
+            Me.BindingContext(_drv).Current("ZADIZNOSUVALUTI") = 0.0
+            Me.BindingContext(_drv).Current("ZADBROJRATAOBUSTAVE") = 0.0
 
             Me.BindingContext(_drv).Current("ZADISPLACENOKASA") = 0.0
         End If
