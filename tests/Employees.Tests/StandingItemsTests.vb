@@ -153,6 +153,21 @@ Public Class StandingItemsTests
     End Sub
 
     <Fact>
+    Public Sub EscWithTheCodesListOpenClosesOnlyTheList()
+        Execute(connection, "INSERT INTO OBUSTAVA (IDOBUSTAVA, NAZIVOBUSTAVA, VRSTAOBUSTAVE, VBDIOBUSTAVA, ZRNOBUSTAVA, OPISPLACANJAOBUSTAVA, SIFRAOPISAPLACANJAOBUSTAVA) " &
+                "VALUES (2, 'Sindikat', 0, '2402006', '1234567891', 'Članarina', '99')")
+        Enter(Of frmRadnikObustaveUnos)("obustave", Sub(d)
+                                                        ' An empty code drops its list on entry; Esc goes where Mono sends a key, then F3 saves.
+                                                        Type(d, "ucboSifra", "2")
+                                                        Dim keys = Control.FromHandle(CType(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GetFocus", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing), IntPtr))
+                                                        keys.PreProcessMessage(Message.Create(keys.Handle, &H100, New IntPtr(Windows.Forms.Keys.Escape), IntPtr.Zero))
+                                                        Assert.True(d.Visible, "Esc closed the dialog")
+                                                        Assert.False(CType(Editor(d, "ucboSifra"), ComboBox).DroppedDown)
+                                                    End Sub)
+        Assert.Equal(1, CInt(Scalar(connection, "SELECT COUNT(*) FROM RADNIK2 WHERE IDRADNIK = 7 AND ZADOBUSTAVAIDOBUSTAVA = 2")))
+    End Sub
+
+    <Fact>
     Public Sub StandingItemIsDeletedFromTheEmployee()
         AddEmployee(connection, 7)
         Execute(connection, "INSERT INTO RADNIK1 (IDRADNIK, ELEMENTZADUZENJEIDELEMENT, ZADIZNOS, ZADPOSTOTAK, ZADSATI, ZADSATNICA) VALUES (7, 1, 1600, 100, 160, 10)")

@@ -114,6 +114,14 @@ namespace Infragistics.Win.UltraWinGrid
         // preview comes here: passing it on would raise the form's KeyDown (KeyPreview) a second time.
         protected override bool ProcessKeyPreview(ref Message m) { return false; }
 
+        // Esc with the list dropped down closes the list and goes no further, as the real combo
+        // keeps it: the forms' ProcessCmdKey would take it for their own Esc (cancel and close).
+        protected override bool ProcessCmdKey(ref Message msg, Keys keyData)
+        {
+            if (keyData == Keys.Escape && DroppedDown) { DroppedDown = false; return true; }
+            return base.ProcessCmdKey(ref msg, keyData);
+        }
+
         private void OnEditorButtonClick(EditorButtonBase button)
         {
             if (EditorButtonClick != null) EditorButtonClick(this, new EditorButtonEventArgs(button, null));
