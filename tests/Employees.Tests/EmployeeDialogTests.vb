@@ -162,4 +162,29 @@ Public Class EmployeeDialogTests
         Assert.Equal("Horvat|0140", Scalar(connection, "SELECT PREZIME || '|' || OPCINARADAIDOPCINE FROM RADNIK WHERE IDRADNIK = 8"))
     End Sub
 
+    <Fact>
+    Public Sub TypedCoefficientIsSavedAsShown()
+        AddEmployee(connection, 7)
+        Dim shown As String = Nothing
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Descendants(screen).OfType(Of Components.RADNIKUserDataGrid)().First().DataGrid.Rows(0).Activate()
+            WhileDialogIsOpen(Sub(d As cfrmRADNIKForm)
+                                  ' "1.5" typed over the selected value: the dot is no key of the field's mask ({LOC}-nnnnnnn.nnnnnnnnnn) in hr-HR, so 15 is shown as saved.
+                                  Dim c = CType(Editor(d, "textKOEFICIJENT"), TextBox)
+                                  c.Focus()
+                                  c.SelectAll()
+                                  For Each ch In "1.5"
+                                      Dim m = Message.Create(c.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)
+                                      GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {m})
+                                  Next
+                                  shown = c.Text
+                                  Editor(d, "textPREZIME").Focus()
+                                  d.Confirm(True)
+                              End Sub, Sub() Task(screen, "UPD"))
+        End Using
+        Assert.Equal("15|15", shown & "|" & CDbl(Stored("KOEFICIJENT")))
+    End Sub
+
 End Class

@@ -183,6 +183,17 @@ namespace Infragistics.Win.UltraWinEditors
             return (int)Math.Round(d);
         }
 
+        // A key the mask can't take is refused, as the mask refuses it: digits, the decimal separator once where the
+        // mask has decimals, a leading minus where it has one (a dot typed in hr-HR is none, and "1.5" was read as 15).
+        protected override void OnKeyPress(KeyPressEventArgs e)
+        {
+            string mask = MaskInput ?? (NumericType == NumericType.Integer ? "-n" : "-n.n"), c = e.KeyChar.ToString(), rest = Text.Remove(SelectionStart, SelectionLength);
+            var nf = CultureInfo.CurrentCulture.NumberFormat;
+            e.Handled = !(char.IsControl(e.KeyChar) || char.IsDigit(e.KeyChar) || (c == nf.NumberDecimalSeparator && mask.Contains(".") && !rest.Contains(c))
+                || (c == nf.NegativeSign && mask.Contains("-") && SelectionStart == 0 && !rest.StartsWith(c)));
+            base.OnKeyPress(e);
+        }
+
         protected override string Format(object value)
         {
             var f = value as IFormattable;
