@@ -67,4 +67,27 @@ Public Class ListaIznosaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ListaIznosaZaMjesecUtipkanUPoljaUzimaSamoZnamenkeKolikoMaskaIma()
+        Obracun.Baza()
+        Using d As New Dijalozi, f As New frmListaIznosaRadnika
+            f.Show()
+            CType(f.Controls.Find("rbtnMjesec", True)(0), RadioButton).Checked = True
+            ' utipkano preko označenog: maska "nn" ne uzima slovo, "nnnn" ne uzima petu znamenku
+            For Each polje In {"mjesecobracuna=0a1", "godinaobracuna=20265"}
+                Dim c = CType(f.Controls.Find(polje.Split("="c)(0), True)(0), TextBox)
+                c.Focus()
+                c.SelectAll()
+                For Each z In polje.Split("="c)(1)
+                    GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                        Invoke(c, {Message.Create(c.Handle, &H102, New IntPtr(AscW(z)), IntPtr.Zero)})
+                Next
+            Next
+            Dijalozi.Klikni(f, "F4 - &Ispis")
+            Assert.Empty(d.Poruke)
+            Assert.StartsWith("LISTA IZNOSA RADNIKA ZA MJESEC OBRAČUNA: 01 / 2026",
+                              CType(d.Izvjestaji.Single().ReportDefinition.ReportObjects("txtNaslov"), CrystalDecisions.CrystalReports.Engine.TextObject).Text)
+        End Using
+    End Sub
+
 End Class

@@ -2,7 +2,8 @@
 // boxes with a bindable Value (ValueChanged), parsed by editor kind (text, number, currency,
 // date; DBNull when empty and nullable, null for a date cleared), right-hand editor buttons raising
 // EditorButtonClick, a check box with a bindable CheckedValue, and a combo over value-list items. Only
-// the members the project's code uses; appearances, masks and display styles are plain properties.
+// the members the project's code uses; appearances and display styles are plain properties, masks refuse the keys
+// they can't take (numbers, digits alone).
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -372,6 +373,15 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         {
             int dot = (InputMask ?? "").LastIndexOf('.');
             return dot >= 0 && value is IFormattable ? ((IFormattable)value).ToString("N" + (InputMask.Length - dot - 1), CultureInfo.CurrentCulture) : base.Format(value);
+        }
+
+        // A mask of digits alone ("##", "nnnn") takes digits, as many as it has places; another key is refused.
+        protected override void OnKeyPress(KeyPressEventArgs e)
+        {
+            var mask = InputMask ?? "";
+            if (mask.Length > 0 && mask.Trim('#', 'n') == "" && !char.IsControl(e.KeyChar))
+                e.Handled = !char.IsDigit(e.KeyChar) || Text.Length - SelectionLength >= mask.Length;
+            base.OnKeyPress(e);
         }
 
         protected override void OnTextChanged(EventArgs e)
