@@ -163,28 +163,32 @@ Public Class EmployeeDialogTests
     End Sub
 
     <Fact>
-    Public Sub TypedCoefficientIsSavedAsShown()
+    Public Sub TypedNumbersAreSavedAsShown()
         AddEmployee(connection, 7)
-        Dim shown As String = Nothing
+        Dim shown As String = ""
         Using screen As New cfrmRADNIKWorkWith
             screen.Show()
             Application.DoEvents()
             Descendants(screen).OfType(Of Components.RADNIKUserDataGrid)().First().DataGrid.Rows(0).Activate()
             WhileDialogIsOpen(Sub(d As cfrmRADNIKForm)
-                                  ' "1.5" typed over the selected value: the dot is no key of the field's mask ({LOC}-nnnnnnn.nnnnnnnnnn) in hr-HR, so 15 is shown as saved.
-                                  Dim c = CType(Editor(d, "textKOEFICIJENT"), TextBox)
-                                  c.Focus()
-                                  c.SelectAll()
-                                  For Each ch In "1.5"
-                                      Dim m = Message.Create(c.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)
-                                      GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {m})
+                                  ' Typed over the selected values: the masks take no dot in hr-HR ({LOC}-nnnnnnn.nnnnnnnnnn), so "1.5" is 15,
+                                  ' and no third decimal ({LOC}-nnn.nn), so "37,555" is 37,55.
+                                  For Each field In {"textKOEFICIJENT=1.5", "textTJEDNIFONDSATI=37,555"}
+                                      Dim c = CType(Editor(d, field.Split("="c)(0)), TextBox)
+                                      c.Focus()
+                                      c.SelectAll()
+                                      For Each ch In field.Split("="c)(1)
+                                          Dim m = Message.Create(c.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)
+                                          GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {m})
+                                      Next
+                                      shown &= c.Text & "|"
                                   Next
-                                  shown = c.Text
                                   Editor(d, "textPREZIME").Focus()
                                   d.Confirm(True)
                               End Sub, Sub() Task(screen, "UPD"))
         End Using
-        Assert.Equal("15|15", shown & "|" & CDbl(Stored("KOEFICIJENT")))
+        Assert.Equal("15|37,55|", shown)
+        Assert.Equal("15|37,55", CDbl(Stored("KOEFICIJENT")) & "|" & CDbl(Stored("TJEDNIFONDSATI")))
     End Sub
 
 End Class

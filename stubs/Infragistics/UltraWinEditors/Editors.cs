@@ -10,6 +10,7 @@ using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Globalization;
+using System.Linq;
 using System.Windows.Forms;
 using Infragistics.Win;
 
@@ -184,14 +185,18 @@ namespace Infragistics.Win.UltraWinEditors
             return (int)Math.Round(d);
         }
 
-        // A key the mask can't take is refused, as the mask refuses it: digits, the decimal separator once where the
-        // mask has decimals, a leading minus where it has one (a dot typed in hr-HR is none, and "1.5" was read as 15).
+        // A key the mask can't take is refused, as the mask refuses it: a digit while the mask has a place for it before or
+        // after the decimal separator, that separator once where the mask has decimals, a leading minus where it has one
+        // (a dot typed in hr-HR is none, and "1.5" was read as 15; a third decimal typed in "nnn.nn" was shown, not saved).
         protected override void OnKeyPress(KeyPressEventArgs e)
         {
-            string mask = MaskInput ?? (NumericType == NumericType.Integer ? "-n" : "-n.n"), c = e.KeyChar.ToString(), rest = Text.Remove(SelectionStart, SelectionLength);
+            string mask = MaskInput ?? (NumericType == NumericType.Integer ? "-" : "-."), c = e.KeyChar.ToString(), rest = Text.Remove(SelectionStart, SelectionLength);
             var nf = CultureInfo.CurrentCulture.NumberFormat;
-            e.Handled = !(char.IsControl(e.KeyChar) || char.IsDigit(e.KeyChar) || (c == nf.NumberDecimalSeparator && mask.Contains(".") && !rest.Contains(c))
-                || (c == nf.NegativeSign && mask.Contains("-") && SelectionStart == 0 && !rest.StartsWith(c)));
+            int dot = mask.IndexOf('.'), sep = rest.IndexOf(nf.NumberDecimalSeparator);
+            bool decimals = sep >= 0 && SelectionStart > sep;
+            string places = dot < 0 ? mask : decimals ? mask.Substring(dot) : mask.Remove(dot), typed = sep < 0 ? rest : decimals ? rest.Substring(sep) : rest.Remove(sep);
+            e.Handled = !(char.IsControl(e.KeyChar) || (char.IsDigit(e.KeyChar) && (!mask.Contains("n") || typed.Count(char.IsDigit) < places.Count(p => p == 'n')))
+                || (c == nf.NumberDecimalSeparator && dot >= 0 && sep < 0) || (c == nf.NegativeSign && mask.Contains("-") && SelectionStart == 0 && !rest.StartsWith(c)));
             base.OnKeyPress(e);
         }
 
