@@ -120,4 +120,21 @@ Public Class RSmTests
         End Using
     End Sub
 
+    ''' <summary>An amount of page A typed over with a dot, which its mask ({LOC} n,nnn,nnn.nn) has not in hr-HR: what is shown is its value.</summary>
+    <Fact>
+    Public Sub IznosStraniceAUtipkanSTockomPrikazujeSvojuVrijednost()
+        Using d As New Dijalozi, f As New frmRSMObrazac
+            f.Show()
+            Dijalozi.Klikni(f.Controls.Find("sifraobracuna", True)(0), "Odaberi")
+            Dim c = CType(f.Controls.Find("mio1", True)(0), TextBox)
+            c.Focus()
+            c.SelectAll()
+            For Each z In "1.5"
+                GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                    Invoke(c, {Message.Create(c.Handle, &H102, New IntPtr(AscW(z)), IntPtr.Zero)})
+            Next
+            Assert.Equal("15|15", c.Text & "|" & CDec(CType(c, Object).Value))
+        End Using
+    End Sub
+
 End Class

@@ -3,7 +3,7 @@
 // date; DBNull when empty and nullable, null for a date cleared), right-hand editor buttons raising
 // EditorButtonClick, a check box with a bindable CheckedValue, and a combo over value-list items. Only
 // the members the project's code uses; appearances and display styles are plain properties, masks refuse the keys
-// they can't take (numbers, digits alone).
+// they can't take (number masks).
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -169,6 +169,19 @@ namespace Infragistics.Win.UltraWinEditors
         public object MaxValue { get; set; }
         public Infragistics.Win.UltraWinMaskedEdit.MaskedEditTabNavigation TabNavigation { get; set; }
         public SpinButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
+
+        // Whether a number mask ("{LOC}-nnn.nn", "##") takes a typed key, as the real mask does: a digit while the mask has a
+        // place for it before or after the decimal separator, that separator once where it has decimals, a leading minus where it has one.
+        protected bool NumberMaskTakes(string mask, char key)
+        {
+            string c = key.ToString(), rest = Text.Remove(SelectionStart, SelectionLength);
+            var nf = CultureInfo.CurrentCulture.NumberFormat;
+            int dot = mask.IndexOf('.'), sep = rest.IndexOf(nf.NumberDecimalSeparator);
+            bool decimals = sep >= 0 && SelectionStart > sep;
+            string places = dot < 0 ? mask : decimals ? mask.Substring(dot) : mask.Remove(dot), typed = sep < 0 ? rest : decimals ? rest.Substring(sep) : rest.Remove(sep);
+            return char.IsControl(key) || (char.IsDigit(key) && (mask.IndexOfAny(new[] { 'n', '#' }) < 0 || typed.Count(char.IsDigit) < places.Count(p => p == 'n' || p == '#')))
+                || (c == nf.NumberDecimalSeparator && dot >= 0 && sep < 0) || (c == nf.NegativeSign && mask.Contains("-") && SelectionStart == 0 && !rest.StartsWith(c));
+        }
     }
 
     public class UltraNumericEditor : UltraWinEditorMaskedControlBase
@@ -185,18 +198,11 @@ namespace Infragistics.Win.UltraWinEditors
             return (int)Math.Round(d);
         }
 
-        // A key the mask can't take is refused, as the mask refuses it: a digit while the mask has a place for it before or
-        // after the decimal separator, that separator once where the mask has decimals, a leading minus where it has one
-        // (a dot typed in hr-HR is none, and "1.5" was read as 15; a third decimal typed in "nnn.nn" was shown, not saved).
+        // A key the mask can't take is refused (a dot typed in hr-HR is none, and "1.5" was read as 15; a third decimal
+        // typed in "nnn.nn" was shown, not saved).
         protected override void OnKeyPress(KeyPressEventArgs e)
         {
-            string mask = MaskInput ?? (NumericType == NumericType.Integer ? "-" : "-."), c = e.KeyChar.ToString(), rest = Text.Remove(SelectionStart, SelectionLength);
-            var nf = CultureInfo.CurrentCulture.NumberFormat;
-            int dot = mask.IndexOf('.'), sep = rest.IndexOf(nf.NumberDecimalSeparator);
-            bool decimals = sep >= 0 && SelectionStart > sep;
-            string places = dot < 0 ? mask : decimals ? mask.Substring(dot) : mask.Remove(dot), typed = sep < 0 ? rest : decimals ? rest.Substring(sep) : rest.Remove(sep);
-            e.Handled = !(char.IsControl(e.KeyChar) || (char.IsDigit(e.KeyChar) && (!mask.Contains("n") || typed.Count(char.IsDigit) < places.Count(p => p == 'n')))
-                || (c == nf.NumberDecimalSeparator && dot >= 0 && sep < 0) || (c == nf.NegativeSign && mask.Contains("-") && SelectionStart == 0 && !rest.StartsWith(c)));
+            e.Handled = !NumberMaskTakes(MaskInput ?? (NumericType == NumericType.Integer ? "-" : "-."), e.KeyChar);
             base.OnKeyPress(e);
         }
 
@@ -380,12 +386,12 @@ namespace Infragistics.Win.UltraWinMaskedEdit
             return dot >= 0 && value is IFormattable ? ((IFormattable)value).ToString("N" + (InputMask.Length - dot - 1), CultureInfo.CurrentCulture) : base.Format(value);
         }
 
-        // A mask of digits alone ("##", "nnnn") takes digits, as many as it has places; another key is refused.
+        // A number mask ("##", "nnnn", "{LOC} n,nnn,nnn.nn") refuses a key it can't take: a letter or an extra digit in a
+        // month or year was kept, and a dot typed in an amount was shown while its value was read as thousands.
         protected override void OnKeyPress(KeyPressEventArgs e)
         {
-            var mask = InputMask ?? "";
-            if (mask.Length > 0 && mask.Trim('#', 'n') == "" && !char.IsControl(e.KeyChar))
-                e.Handled = !char.IsDigit(e.KeyChar) || Text.Length - SelectionLength >= mask.Length;
+            var mask = (InputMask ?? "").Replace("{LOC}", "");
+            if (mask.Length > 0 && mask.All(ch => "n#.,- ".IndexOf(ch) >= 0)) e.Handled = !NumberMaskTakes(mask, e.KeyChar);
             base.OnKeyPress(e);
         }
 
