@@ -2,13 +2,15 @@
 // boxes with a bindable Value (ValueChanged), parsed by editor kind (text, number, currency,
 // date; DBNull when empty and nullable, null for a date cleared), right-hand editor buttons raising
 // EditorButtonClick, a check box with a bindable CheckedValue, and a combo over value-list items. Only
-// the members the project's code uses; appearances, masks and display styles are plain properties.
+// the members the project's code uses; appearances and display styles are plain properties, masks refuse the keys
+// they can't take (number masks).
 using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Globalization;
+using System.Linq;
 using System.Windows.Forms;
 using Infragistics.Win;
 
@@ -167,6 +169,19 @@ namespace Infragistics.Win.UltraWinEditors
         public object MaxValue { get; set; }
         public Infragistics.Win.UltraWinMaskedEdit.MaskedEditTabNavigation TabNavigation { get; set; }
         public SpinButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
+
+        // Whether a number mask ("{LOC}-nnn.nn", "##") takes a typed key, as the real mask does: a digit while the mask has a
+        // place for it before or after the decimal separator, that separator once where it has decimals, a leading minus where it has one.
+        protected bool NumberMaskTakes(string mask, char key)
+        {
+            string c = key.ToString(), rest = Text.Remove(SelectionStart, SelectionLength);
+            var nf = CultureInfo.CurrentCulture.NumberFormat;
+            int dot = mask.IndexOf('.'), sep = rest.IndexOf(nf.NumberDecimalSeparator);
+            bool decimals = sep >= 0 && SelectionStart > sep;
+            string places = dot < 0 ? mask : decimals ? mask.Substring(dot) : mask.Remove(dot), typed = sep < 0 ? rest : decimals ? rest.Substring(sep) : rest.Remove(sep);
+            return char.IsControl(key) || (char.IsDigit(key) && (mask.IndexOfAny(new[] { 'n', '#' }) < 0 || typed.Count(char.IsDigit) < places.Count(p => p == 'n' || p == '#')))
+                || (c == nf.NumberDecimalSeparator && dot >= 0 && sep < 0) || (c == nf.NegativeSign && mask.Contains("-") && SelectionStart == 0 && !rest.StartsWith(c));
+        }
     }
 
     public class UltraNumericEditor : UltraWinEditorMaskedControlBase
@@ -181,6 +196,14 @@ namespace Infragistics.Win.UltraWinEditors
             if (NumericType == NumericType.Double) return (double)d;
             if (NumericType == NumericType.Decimal) return d;
             return (int)Math.Round(d);
+        }
+
+        // A key the mask can't take is refused (a dot typed in hr-HR is none, and "1.5" was read as 15; a third decimal
+        // typed in "nnn.nn" was shown, not saved).
+        protected override void OnKeyPress(KeyPressEventArgs e)
+        {
+            e.Handled = !NumberMaskTakes(MaskInput ?? (NumericType == NumericType.Integer ? "-" : "-."), e.KeyChar);
+            base.OnKeyPress(e);
         }
 
         protected override string Format(object value)
@@ -361,6 +384,15 @@ namespace Infragistics.Win.UltraWinMaskedEdit
         {
             int dot = (InputMask ?? "").LastIndexOf('.');
             return dot >= 0 && value is IFormattable ? ((IFormattable)value).ToString("N" + (InputMask.Length - dot - 1), CultureInfo.CurrentCulture) : base.Format(value);
+        }
+
+        // A number mask ("##", "nnnn", "{LOC} n,nnn,nnn.nn") refuses a key it can't take: a letter or an extra digit in a
+        // month or year was kept, and a dot typed in an amount was shown while its value was read as thousands.
+        protected override void OnKeyPress(KeyPressEventArgs e)
+        {
+            var mask = (InputMask ?? "").Replace("{LOC}", "");
+            if (mask.Length > 0 && mask.All(ch => "n#.,- ".IndexOf(ch) >= 0)) e.Handled = !NumberMaskTakes(mask, e.KeyChar);
+            base.OnKeyPress(e);
         }
 
         protected override void OnTextChanged(EventArgs e)
