@@ -281,6 +281,9 @@ Partial Public Class frmRadnikObustaveUnos
     ''' </summary>
     Private Sub frmRadnikObustaveUnos_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Zatvori()
+        ' Mono validates every field before a modal dialog closes (Windows does not): an empty code is no
+        ' number for the row's code column, and the dialog would stay open.
+        e.Cancel = False
     End Sub
 
     Private Sub ucboSifra_Validating(ByVal sender As Object, ByVal e As CancelEventArgs) Handles ucboSifra.Validating

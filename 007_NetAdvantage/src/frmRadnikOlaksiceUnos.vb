@@ -224,6 +224,9 @@ Public Class frmRadnikOlaksiceUnos
 
     Private Sub frmRadnikOlaksiceUnos_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Zatvori()
+        ' Mono validates every field before a modal dialog closes (Windows does not): an empty code is no
+        ' number for the row's code column, and the dialog would stay open.
+        e.Cancel = False
     End Sub
 
     Private Sub btnFocus_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFocus.GotFocus

@@ -21,6 +21,7 @@ Public Class StandingItemsTests
             Dim shown As New List(Of String)
             WhileDialogIsOpen(Sub(d As T)
                                   fill(d)
+                                  If d.IsDisposed OrElse Not d.Visible Then Return
                                   Descendants(d).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).
                                       First(Function(i) i.Text = "F3 - Spremi").PerformClick()
                               End Sub, Sub() Task(screen, "INS", "UltraExplorerBar2"), shown)
@@ -165,6 +166,19 @@ Public Class StandingItemsTests
                                                         Assert.False(CType(Editor(d, "ucboSifra"), ComboBox).DroppedDown)
                                                     End Sub)
         Assert.Equal(1, CInt(Scalar(connection, "SELECT COUNT(*) FROM RADNIK2 WHERE IDRADNIK = 7 AND ZADOBUSTAVAIDOBUSTAVA = 2")))
+    End Sub
+
+    <Fact>
+    Public Sub EscWithNoCodePickedClosesTheDeductionDialog()
+        Dim stayedOpen As Boolean
+        Enter(Of frmRadnikObustaveUnos)("obustave", Sub(d)
+                                                        ' The first Esc closes the code's dropped-down list, the second the dialog, though no code is picked.
+                                                        Dim keys = Control.FromHandle(CType(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GetFocus", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing), IntPtr))
+                                                        For i = 1 To 2 : keys.PreProcessMessage(Message.Create(keys.Handle, &H100, New IntPtr(Windows.Forms.Keys.Escape), IntPtr.Zero)) : Next
+                                                        stayedOpen = d.Visible
+                                                        If stayedOpen Then d.Dispose()
+                                                    End Sub)
+        Assert.False(stayedOpen, "the dialog stayed open")
     End Sub
 
     <Fact>

@@ -167,7 +167,8 @@ Public Class SubJobTests
                                   If f.GetType().Name <> "frmObracunElementUnos" Then Return False
                                   Dim combo = PayrollScreen.Member(Of Control)(f, "ucboSifra")
                                   Dim escape = Message.Create(combo.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero)
-                                  combo.PreProcessMessage(escape)
+                                  ' The first Escape closes the code's dropped-down list, the second is the dialog's.
+                                  combo.PreProcessMessage(escape) : combo.PreProcessMessage(escape)
                                   stayedOpen = f.Visible
                                   f.DialogResult = DialogResult.Cancel
                                   Return True
