@@ -334,21 +334,17 @@ Partial Public Class frmObracun
             ObracunDataSet1.Clear()
             daObracun.FillByIDOBRACUN(Me.ObracunDataSet1, tfrmPregledObracuna.OdabraniObracun)
 
-            If Me.ObracunDataSet1.OBRACUN6.Rows.Count > 0 Then
-                ' The suspend flags mark these Checked changes as coming from the load, not from
-                ' the user.
-                suspend_checkbox2 = True
-                obracunavaolaksice = True
-                CheckBox2.Checked = obracunavaolaksice
-                suspend_checkbox2 = False
-            End If
+            ' The suspend flags mark these Checked changes as coming from the load, not from
+            ' the user. A run with none taken has them off, whatever the run shown before had.
+            suspend_checkbox2 = True
+            obracunavaolaksice = Me.ObracunDataSet1.OBRACUN6.Rows.Count > 0
+            CheckBox2.Checked = obracunavaolaksice
+            suspend_checkbox2 = False
 
-            If Me.ObracunDataSet1.OBRACUN5.Rows.Count > 0 Then
-                suspend_checkbox3 = True
-                obracunavaobustave = True
-                CheckBox3.Checked = obracunavaobustave
-                suspend_checkbox3 = False
-            End If
+            suspend_checkbox3 = True
+            obracunavaobustave = Me.ObracunDataSet1.OBRACUN5.Rows.Count > 0
+            CheckBox3.Checked = obracunavaobustave
+            suspend_checkbox3 = False
 
             'Napuni obrazac 
             mjesecobracuna.Value = ObracunDataSet1.OBRACUN.Rows(0)("mjesecobracuna")

@@ -273,4 +273,33 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>A run picked has deductions taken only where it has them stored: Horvat's 500 fixed deduction,
+    ''' taken in a later run, is not taken in the first run when its reliefs are recalculated (paid 6548).</summary>
+    <Fact>
+    Public Sub RunPickedWithoutDeductionsTakesNoneOfThoseOfTheRunShownBefore()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollPickedDeductions")
+        Using cn As New SqlConnection(connection)
+            cn.Open()
+            Call New SqlCommand("INSERT INTO OBUSTAVA (IDOBUSTAVA, NAZIVOBUSTAVA, VRSTAOBUSTAVE, MOOBUSTAVA, MZOBUSTAVA, OPISPLACANJAOBUSTAVA, POOBUSTAVA, PZOBUSTAVA, PRIMATELJOBUSTAVA1, " &
+                "SIFRAOPISAPLACANJAOBUSTAVA, VBDIOBUSTAVA, ZRNOBUSTAVA) VALUES (1, 'Sindikat', 1, '00', '', 'Sindikat', '', '', 'Sindikat', '00', '2340009', '1100000001'); " &
+                "INSERT INTO RADNIK2 (IDRADNIK, ZADOBUSTAVAIDOBUSTAVA, DATUMUGOVORA, OPISPLACANJAUNIQUE, SIFRAOPISAPLACANJAUNIQUE, ZADBROJRATAOBUSTAVE, ZADISPLACENOKASA, ZADIZNOSOBUSTAVE, " &
+                "ZADIZNOSUVALUTI, ZADPOSTOTAKOBUSTAVE, ZADSALDOKASA, ZADUKUPNIZNOSKREDITA, ZADVECOTPLACENOBROJRATA, ZADVECOTPLACENOUKUPNIIZNOS) VALUES (1, 1, '2020-01-01', 'Sindikat', '00', 0, 0, 500, 0, 0, 0, 0, 0, 0)", cn).ExecuteNonQuery()
+        End Using
+        Using screen As New PayrollScreen(connection)
+            screen.StartRun()
+            Dim first = screen.Field(Of Control)("sifraobracuna").Text
+            screen.Run("ZapocniPonovo")
+            For Each field In {"godinaobracuna", "godinaisplate"}
+                screen.Field(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)(field).Value = "2030"
+            Next
+            screen.StartRun()
+            screen.ClickItem("obracunajobustave")
+            screen.ChooseRun = first
+            screen.Run("PregledObracuna")
+            screen.ClickItem("obracunajolaksice")
+            screen.SelectEmployee(0)
+            Assert.Equal("6.548,00", screen.Recap("ZA ISPLATU"))
+        End Using
+    End Sub
+
 End Class
