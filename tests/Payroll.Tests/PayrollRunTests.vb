@@ -302,4 +302,19 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>"Obračun volonterskog rada" ticked before F9 is the run's: it is stored on the run's header, as a
+    ''' tick on a started run is (the RS-M form reads it there).</summary>
+    <Fact>
+    Public Sub VolunteerWorkTickedBeforeTheStartIsStoredOnTheRun()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollVolunteer")
+        Using screen As New PayrollScreen(connection)
+            screen.Field(Of CheckBox)("chkVolonterskiRad").Checked = True
+            screen.StartRun()
+            Using cn As New SqlConnection(connection)
+                cn.Open()
+                Assert.True(CBool(New SqlCommand("SELECT ISNULL(VolonterskiRad, 0) FROM OBRACUN", cn).ExecuteScalar()))
+            End Using
+        End Using
+    End Sub
+
 End Class

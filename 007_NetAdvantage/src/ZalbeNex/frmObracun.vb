@@ -750,8 +750,10 @@ Imports Vallevan.Data
                 ' Any exception from the calculation is shown in a message box and swallowed. The
                 ' code after this block still runs, so the results tab opens even when the
                 ' calculation failed. The run is saved first: the month's earlier runs (allowance,
-                ' tax brackets, reliefs) are found through this run's header in the catalog.
+                ' tax brackets, reliefs) are found through this run's header in the catalog; the volunteer
+                ' box ticked before the start is stored for it, as a tick on a started run is.
                 SnimiObracunNaBazu()
+                chkVolonterskiRad_CheckedChanged(Nothing, Nothing)
                 Obracun_Za_Sve(Progress)
             Catch ex As Exception
                 MsgBox(ex.Message)
