@@ -100,27 +100,20 @@ Public Class StandingItemsTests
     Public Sub DeductionCodeChangedToAnUnknownOneClearsTheDeductionsDetails()
         Execute(connection, "INSERT INTO OBUSTAVA (IDOBUSTAVA, NAZIVOBUSTAVA, VRSTAOBUSTAVE, VBDIOBUSTAVA, ZRNOBUSTAVA, OPISPLACANJAOBUSTAVA, SIFRAOPISAPLACANJAOBUSTAVA) " &
                 "VALUES (2, 'Sindikat', 0, '2402006', '1234567891', 'Članarina', '99')")
-        AddEmployee(connection, 7)
         Dim shown As String = Nothing
-        Using screen As New cfrmRADNIKWorkWith
-            screen.Show()
-            Application.DoEvents()
-            Dim tabs = CType(Editor(screen, "UltraTabControl1"), Infragistics.Win.UltraWinTabControl.UltraTabControl)
-            tabs.SelectedTab = tabs.Tabs("obustave")
-            WhileDialogIsOpen(Sub(d As frmRadnikObustaveUnos)
-                                  Try
-                                      Type(d, "ucboSifra", "2")
-                                      Editor(d, "textPOSTOTAKOBUSTAVE").Focus()
-                                      ' The code is then changed to one with no deduction and checked, as on leaving it.
-                                      Editor(d, "ucboSifra").Text = "9"
-                                      Raise(Editor(d, "ucboSifra"), "OnValidating", New System.ComponentModel.CancelEventArgs())
-                                      shown = Editor(d, "lblNaziv").Text & "|" & Editor(d, "textZRNOBUSTAVA").Text
-                                  Finally
-                                      ' Closing checks the code again, so a code that cannot be checked would keep the dialog open.
-                                      d.Dispose()
-                                  End Try
-                              End Sub, Sub() Task(screen, "INS", "UltraExplorerBar2"))
-        End Using
+        Enter(Of frmRadnikObustaveUnos)("obustave", Sub(d)
+                                                        Try
+                                                            Type(d, "ucboSifra", "2")
+                                                            Editor(d, "textPOSTOTAKOBUSTAVE").Focus()
+                                                            ' The code is then changed to one with no deduction and checked, as on leaving it.
+                                                            Editor(d, "ucboSifra").Text = "9"
+                                                            Raise(Editor(d, "ucboSifra"), "OnValidating", New System.ComponentModel.CancelEventArgs())
+                                                            shown = Editor(d, "lblNaziv").Text & "|" & Editor(d, "textZRNOBUSTAVA").Text
+                                                        Finally
+                                                            ' Closing checks the code again, so a code that cannot be checked would keep the dialog open.
+                                                            d.Dispose()
+                                                        End Try
+                                                    End Sub)
         Assert.Equal("|", shown)
     End Sub
 
