@@ -261,6 +261,39 @@ Public Class CodeListTests
     End Function
 
     <Fact>
+    Public Sub UnusedRecordDeletedFromTheListsWithATypeCodeClosesItsDialog()
+        ' Mono validates every field as a dialog closes, and a type code's check wrote the type's name into the
+        ' dialog's first row, which the delete had removed: "There is no row at position 0." and the dialog stayed open.
+        Sql("INSERT INTO ELEMENT (IDELEMENT, NAZIVELEMENT, IDVRSTAELEMENTA) VALUES (@p0, @p1, @p2)", 11, "Prekovremeni rad", 1)
+        Sql("INSERT INTO DOPRINOS (IDDOPRINOS, NAZIVDOPRINOS, IDVRSTADOPRINOS, VRIJEDIOD, VRIJEDIDO) VALUES (@p0, @p1, @p2, @p3, @p4)", 3, "MIO I. stup", 2, #1/1/2000#, #12/31/2099#)
+        Sql("INSERT INTO GRUPEOLAKSICA (IDGRUPEOLAKSICA, NAZIVGRUPEOLAKSICA) VALUES (@p0, @p1)", 2, "Dopunsko i dobrovoljno")
+        Sql("INSERT INTO OLAKSICE (IDOLAKSICE, NAZIVOLAKSICE, IDGRUPEOLAKSICA) VALUES (@p0, @p1, @p2)", 5, "Dopunsko osiguranje", 2)
+        Using screen As New NetAdvantage.ELEMENTWorkWith
+            Assert.False(StaysOpenAfterDelete(Of NetAdvantage.ELEMENTForm)(screen, Sub(d) d.Confirm(True)), "Elementi")
+        End Using
+        Using screen As New NetAdvantage.DOPRINOSWorkWith
+            Assert.False(StaysOpenAfterDelete(Of NetAdvantage.DOPRINOSForm)(screen, Sub(d) d.Confirm(True)), "Doprinosi")
+        End Using
+        Using screen As New NetAdvantage.OLAKSICEWorkWith
+            Assert.False(StaysOpenAfterDelete(Of NetAdvantage.OLAKSICEForm)(screen, Sub(d) d.Confirm(True)), "Osiguranja-olakšice")
+        End Using
+        Assert.Equal(0, CInt(Scalar("SELECT (SELECT COUNT(*) FROM ELEMENT) + (SELECT COUNT(*) FROM DOPRINOS) + (SELECT COUNT(*) FROM OLAKSICE)")))
+    End Sub
+
+    ''' <summary>Delete on the screen's list, then the dialog's Delete (confirm): whether the dialog stayed open.</summary>
+    Private Shared Function StaysOpenAfterDelete(Of T As Form)(screen As Form, confirm As Action(Of T)) As Boolean
+        Dim stayedOpen As Boolean
+        screen.Show()
+        Application.DoEvents()
+        BankDialogTests.WhileDialogIsOpen(Sub(d As T)
+                                              confirm(d)
+                                              stayedOpen = d.Visible
+                                              If stayedOpen Then d.Dispose()
+                                          End Sub, Sub() BankDialogTests.Task(screen, "DLT"))
+        Return stayedOpen
+    End Function
+
+    <Fact>
     Public Sub ContributionPickedInTheGroupShowsItsTypesName()
         Sql("INSERT INTO DOPRINOS (IDDOPRINOS, NAZIVDOPRINOS, IDVRSTADOPRINOS, VRIJEDIOD, VRIJEDIDO) VALUES (@p0, @p1, @p2, @p3, @p4)", 3, "MIO I. stup", 2, #1/1/2000#, #12/31/2099#)
         Using d As New NetAdvantage.SKUPPOREZAIDOPRINOSAForm
