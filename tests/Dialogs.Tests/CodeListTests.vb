@@ -268,6 +268,7 @@ Public Class CodeListTests
         Sql("INSERT INTO DOPRINOS (IDDOPRINOS, NAZIVDOPRINOS, IDVRSTADOPRINOS, VRIJEDIOD, VRIJEDIDO) VALUES (@p0, @p1, @p2, @p3, @p4)", 3, "MIO I. stup", 2, #1/1/2000#, #12/31/2099#)
         Sql("INSERT INTO GRUPEOLAKSICA (IDGRUPEOLAKSICA, NAZIVGRUPEOLAKSICA) VALUES (@p0, @p1)", 2, "Dopunsko i dobrovoljno")
         Sql("INSERT INTO OLAKSICE (IDOLAKSICE, NAZIVOLAKSICE, IDGRUPEOLAKSICA) VALUES (@p0, @p1, @p2)", 5, "Dopunsko osiguranje", 2)
+        Sql("INSERT INTO OBUSTAVA (IDOBUSTAVA, NAZIVOBUSTAVA, VRSTAOBUSTAVE) VALUES (@p0, @p1, @p2)", 9, "Sindikat", 1)
         Using screen As New NetAdvantage.ELEMENTWorkWith
             Assert.False(StaysOpenAfterDelete(Of NetAdvantage.ELEMENTForm)(screen, Sub(d) d.Confirm(True)), "Elementi")
         End Using
@@ -277,7 +278,10 @@ Public Class CodeListTests
         Using screen As New NetAdvantage.OLAKSICEWorkWith
             Assert.False(StaysOpenAfterDelete(Of NetAdvantage.OLAKSICEForm)(screen, Sub(d) d.Confirm(True)), "Osiguranja-olakšice")
         End Using
-        Assert.Equal(0, CInt(Scalar("SELECT (SELECT COUNT(*) FROM ELEMENT) + (SELECT COUNT(*) FROM DOPRINOS) + (SELECT COUNT(*) FROM OLAKSICE)")))
+        Using screen As New NetAdvantage.OBUSTAVAWorkWith
+            Assert.False(StaysOpenAfterDelete(Of NetAdvantage.OBUSTAVAForm)(screen, Sub(d) d.Confirm(True)), "Obustave")
+        End Using
+        Assert.Equal(0, CInt(Scalar("SELECT (SELECT COUNT(*) FROM ELEMENT) + (SELECT COUNT(*) FROM DOPRINOS) + (SELECT COUNT(*) FROM OLAKSICE) + (SELECT COUNT(*) FROM OBUSTAVA)")))
     End Sub
 
     ''' <summary>Delete on the screen's list, then the dialog's Delete (confirm): whether the dialog stayed open.</summary>
