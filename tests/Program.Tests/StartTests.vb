@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The program's start: frmMain opens against the catalog its config names, on the SQL Server
-''' stand-in, and its toolbar opens the employee screen.
+''' stand-in, and its toolbar opens the employee screen; an error of a form's key goes to the error box.
 ''' </summary>
 Public Class StartTests
 
@@ -51,6 +51,55 @@ Public Class StartTests
             Assert.Equal(1, Descendants(employees).OfType(Of NetAdvantage.Components.RADNIKUserDataGrid)().First().DataView.Count)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AKeysErrorGoesToTheErrorBoxAndTheProgramGoesOn()
+        VGHelper.Config.Save_Config_Parameter("ConnectionString", TestSupport.TestDatabase.ConnectionString("ProgramStart"))
+        System.Configuration.ConfigurationManager.RefreshSection("appSettings")
+        TestSupport.TestDatabase.Create("ProgramStart")
+
+        ' In the running program: each box is answered (the backup offer No, the error box Ignore); Obrazac ID
+        ' opens, its month is emptied and the key F4 pressed, which fails; then (or after 10 s) the main window
+        ' closes, outside the timer's tick, which answers the boxes its closing brings.
+        Dim boxes As New List(Of String), obrazac As NetAdvantage.frmObrazacID = Nothing, ticks = 0, closing = False
+        Dim steps As New Timer With {.Interval = 300}
+        AddHandler steps.Tick, Sub()
+                                   ticks += 1
+                                   Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                   If box IsNot Nothing Then
+                                       boxes.Add(box.Text & ": " & CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                                       box.DialogResult = If(box.Text = "Application Error", DialogResult.Ignore, DialogResult.No)
+                                   ElseIf obrazac Is Nothing Then
+                                       obrazac = New NetAdvantage.frmObrazacID With {.MdiParent = Application.OpenForms.OfType(Of NetAdvantage.frmMain)().Single()}
+                                       obrazac.Show()
+                                       Dim month = obrazac.Controls.Find("mjesecisplate", True)(0)
+                                       month.Focus()
+                                       month.Text = ""
+                                       Dim x = XOpenDisplay(IntPtr.Zero)
+                                       XTestFakeKeyEvent(x, XKeysymToKeycode(x, New IntPtr(&HFFC1)), 1, IntPtr.Zero)
+                                       XTestFakeKeyEvent(x, XKeysymToKeycode(x, New IntPtr(&HFFC1)), 0, IntPtr.Zero)
+                                       XCloseDisplay(x)
+                                   ElseIf (boxes.Exists(Function(b) b.StartsWith("Application Error")) OrElse ticks > 33) AndAlso Not closing Then
+                                       closing = True
+                                       obrazac.MdiParent.BeginInvoke(New MethodInvoker(AddressOf obrazac.MdiParent.Close))
+                                   End If
+                               End Sub
+        steps.Start()
+        Try
+            GetType(NetAdvantage.frmMain).Assembly.GetType("NetAdvantage.Program").GetMethod("Main").Invoke(Nothing, Nothing)
+        Finally
+            ' Closes what is left open; a loop that an error escaped left its state behind, which a loop run to its
+            ' quit clears for the next test.
+            Application.ExitThread() : Application.Run()
+            steps.Dispose()
+        End Try
+        Assert.Contains(boxes, Function(b) b.StartsWith("Application Error") AndAlso b.Contains("'DBNull' to type 'Integer'"))
+    End Sub
+
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (name As IntPtr) As IntPtr
+    Private Declare Function XKeysymToKeycode Lib "libX11.so.6" (display As IntPtr, keysym As IntPtr) As Byte
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (display As IntPtr) As Integer
+    Private Declare Function XTestFakeKeyEvent Lib "libXtst.so.6" (display As IntPtr, keycode As Integer, press As Integer, delay As IntPtr) As Integer
 
     Private Shared Function Descendants(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Descendants(x)))
