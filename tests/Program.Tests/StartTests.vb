@@ -58,28 +58,32 @@ Public Class StartTests
         System.Configuration.ConfigurationManager.RefreshSection("appSettings")
         TestSupport.TestDatabase.Create("ProgramStart")
 
-        ' In the running program: each box is answered (the backup offer No, the error box Ignore); Obrazac ID
-        ' opens, its month is emptied and the key F4 pressed, which fails; then (or after 10 s) the main window
-        ' closes, outside the timer's tick, which answers the boxes its closing brings.
-        Dim boxes As New List(Of String), obrazac As NetAdvantage.frmObrazacID = Nothing, ticks = 0, closing = False
+        ' In the running program: each box is answered (the backup offer No, the error box Ignore) and each report
+        ' preview closed; Obrazac ID opens and F4 is pressed twice at once, which opens one preview (the second F4
+        ' comes in the DoEvents of the first one's Ispis, which only dispatches keys); then its month is emptied and
+        ' F4 pressed, which fails; then (or after 13 s) the main window closes, outside the timer's tick, which
+        ' answers the boxes its closing brings.
+        Dim boxes As New List(Of String), previews = 0, obrazac As NetAdvantage.frmObrazacID = Nothing, ticks = 0, emptied = False, closing = False
         Dim steps As New Timer With {.Interval = 300}
         AddHandler steps.Tick, Sub()
                                    ticks += 1
                                    Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                                   If box IsNot Nothing Then
+                                   If TypeOf box Is NetAdvantage.frmPregledIzvjestaja Then
+                                       previews += 1
+                                       box.DialogResult = DialogResult.Cancel
+                                   ElseIf box IsNot Nothing Then
                                        boxes.Add(box.Text & ": " & CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
                                        box.DialogResult = If(box.Text = "Application Error", DialogResult.Ignore, DialogResult.No)
                                    ElseIf obrazac Is Nothing Then
                                        obrazac = New NetAdvantage.frmObrazacID With {.MdiParent = Application.OpenForms.OfType(Of NetAdvantage.frmMain)().Single()}
                                        obrazac.Show()
-                                       Dim month = obrazac.Controls.Find("mjesecisplate", True)(0)
-                                       month.Focus()
-                                       month.Text = ""
-                                       Dim x = XOpenDisplay(IntPtr.Zero)
-                                       XTestFakeKeyEvent(x, XKeysymToKeycode(x, New IntPtr(&HFFC1)), 1, IntPtr.Zero)
-                                       XTestFakeKeyEvent(x, XKeysymToKeycode(x, New IntPtr(&HFFC1)), 0, IntPtr.Zero)
-                                       XCloseDisplay(x)
-                                   ElseIf (boxes.Exists(Function(b) b.StartsWith("Application Error")) OrElse ticks > 33) AndAlso Not closing Then
+                                       obrazac.Controls.Find("mjesecisplate", True)(0).Focus()
+                                       PressF4(2)
+                                   ElseIf ticks > 10 AndAlso Not emptied Then
+                                       emptied = True
+                                       obrazac.Controls.Find("mjesecisplate", True)(0).Text = ""
+                                       PressF4(1)
+                                   ElseIf (boxes.Exists(Function(b) b.StartsWith("Application Error")) OrElse ticks > 43) AndAlso Not closing Then
                                        closing = True
                                        obrazac.MdiParent.BeginInvoke(New MethodInvoker(AddressOf obrazac.MdiParent.Close))
                                    End If
@@ -93,7 +97,18 @@ Public Class StartTests
             Application.ExitThread() : Application.Run()
             steps.Dispose()
         End Try
+        Assert.Equal(1, previews)
         Assert.Contains(boxes, Function(b) b.StartsWith("Application Error") AndAlso b.Contains("'DBNull' to type 'Integer'"))
+    End Sub
+
+    ''' <summary>Presses F4 so many times at once, through XTest.</summary>
+    Private Shared Sub PressF4(times As Integer)
+        Dim x = XOpenDisplay(IntPtr.Zero)
+        For i = 1 To times
+            XTestFakeKeyEvent(x, XKeysymToKeycode(x, New IntPtr(&HFFC1)), 1, IntPtr.Zero)
+            XTestFakeKeyEvent(x, XKeysymToKeycode(x, New IntPtr(&HFFC1)), 0, IntPtr.Zero)
+        Next
+        XCloseDisplay(x)
     End Sub
 
     Private Declare Function XOpenDisplay Lib "libX11.so.6" (name As IntPtr) As IntPtr
