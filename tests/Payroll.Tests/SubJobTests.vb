@@ -178,6 +178,34 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>A code changed to one with no element clears the element's percentage (150 % of code 3 before), and
+    ''' Escape closes the dialog.</summary>
+    <Fact>
+    Public Sub UnknownElementCodeClearsThePercentageAndEscapeClosesTheDialog()
+        Using screen = StartedRun()
+            Dim percentage As Decimal = -1, stayedOpen = True
+            screen.OnDialog = Function(f)
+                                  If f.GetType().Name <> "frmObracunElementUnos" Then Return False
+                                  Dim combo = PayrollScreen.Member(Of Control)(f, "ucboSifra")
+                                  Try
+                                      For Each code In {"3", "99"}
+                                          combo.Focus() : combo.Text = code
+                                          Editor(f, "unueBrojSati").Focus()
+                                      Next
+                                      percentage = CDec(Editor(f, "unuePostotak").Value)
+                                      combo.PreProcessMessage(Message.Create(combo.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero))
+                                      stayedOpen = f.Visible
+                                  Finally
+                                      f.DialogResult = DialogResult.Cancel
+                                  End Try
+                                  Return True
+                              End Function
+            screen.ClickItem("unesibruto")
+            Assert.Equal(0D, percentage)
+            Assert.False(stayedOpen)
+        End Using
+    End Sub
+
     ''' <summary>Horvat removed from the run leaves Kovač in it; F9 on the first tab with both ticked there adds Horvat
     ''' back with his pay and skips Kovač, already in the run.</summary>
     <Fact>

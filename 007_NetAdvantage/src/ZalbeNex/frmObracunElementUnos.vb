@@ -343,7 +343,7 @@ Public Class frmObracunElementUnos
         If oznaceno = False Then
             Me.BindingContext(Me._drv).Current("IDOSNOVAOSIGURANJA") = DBNull.Value
             Me.BindingContext(Me._drv).Current("NAZIVELEMENT") = ""
-            Me.BindingContext(Me._drv).Current("POSTOTAK") = 0
+            Me.BindingContext(Me._drv).Current("OBRPOSTOTAK") = 0
             Me.BindingContext(Me._drv).Current("RAZDOBLJESESMIJEPREKLAPATI") = False
         End If
         ' Mono's bindings to the row view miss changes made on the row itself: show the name and
