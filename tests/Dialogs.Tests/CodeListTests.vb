@@ -269,31 +269,25 @@ Public Class CodeListTests
         Sql("INSERT INTO GRUPEOLAKSICA (IDGRUPEOLAKSICA, NAZIVGRUPEOLAKSICA) VALUES (@p0, @p1)", 2, "Dopunsko i dobrovoljno")
         Sql("INSERT INTO OLAKSICE (IDOLAKSICE, NAZIVOLAKSICE, IDGRUPEOLAKSICA) VALUES (@p0, @p1, @p2)", 5, "Dopunsko osiguranje", 2)
         Sql("INSERT INTO OBUSTAVA (IDOBUSTAVA, NAZIVOBUSTAVA, VRSTAOBUSTAVE) VALUES (@p0, @p1, @p2)", 9, "Sindikat", 1)
-        Using screen As New NetAdvantage.ELEMENTWorkWith
-            Assert.False(StaysOpenAfterDelete(Of NetAdvantage.ELEMENTForm)(screen, Sub(d) d.Confirm(True)), "Elementi")
-        End Using
-        Using screen As New NetAdvantage.DOPRINOSWorkWith
-            Assert.False(StaysOpenAfterDelete(Of NetAdvantage.DOPRINOSForm)(screen, Sub(d) d.Confirm(True)), "Doprinosi")
-        End Using
-        Using screen As New NetAdvantage.OLAKSICEWorkWith
-            Assert.False(StaysOpenAfterDelete(Of NetAdvantage.OLAKSICEForm)(screen, Sub(d) d.Confirm(True)), "Osiguranja-olakšice")
-        End Using
-        Using screen As New NetAdvantage.OBUSTAVAWorkWith
-            Assert.False(StaysOpenAfterDelete(Of NetAdvantage.OBUSTAVAForm)(screen, Sub(d) d.Confirm(True)), "Obustave")
-        End Using
+        Assert.False(StaysOpenAfterDelete(Of NetAdvantage.ELEMENTWorkWith, NetAdvantage.ELEMENTForm)(), "Elementi")
+        Assert.False(StaysOpenAfterDelete(Of NetAdvantage.DOPRINOSWorkWith, NetAdvantage.DOPRINOSForm)(), "Doprinosi")
+        Assert.False(StaysOpenAfterDelete(Of NetAdvantage.OLAKSICEWorkWith, NetAdvantage.OLAKSICEForm)(), "Osiguranja-olakšice")
+        Assert.False(StaysOpenAfterDelete(Of NetAdvantage.OBUSTAVAWorkWith, NetAdvantage.OBUSTAVAForm)(), "Obustave")
         Assert.Equal(0, CInt(Scalar("SELECT (SELECT COUNT(*) FROM ELEMENT) + (SELECT COUNT(*) FROM DOPRINOS) + (SELECT COUNT(*) FROM OLAKSICE) + (SELECT COUNT(*) FROM OBUSTAVA)")))
     End Sub
 
-    ''' <summary>Delete on the screen's list, then the dialog's Delete (confirm): whether the dialog stayed open.</summary>
-    Private Shared Function StaysOpenAfterDelete(Of T As Form)(screen As Form, confirm As Action(Of T)) As Boolean
+    ''' <summary>Delete on a new list screen, then the dialog's Delete (confirm): whether the dialog stayed open.</summary>
+    Private Shared Function StaysOpenAfterDelete(Of TScreen As {Form, New}, TDialog As Form)() As Boolean
         Dim stayedOpen As Boolean
-        screen.Show()
-        Application.DoEvents()
-        BankDialogTests.WhileDialogIsOpen(Sub(d As T)
-                                              confirm(d)
-                                              stayedOpen = d.Visible
-                                              If stayedOpen Then d.Dispose()
-                                          End Sub, Sub() BankDialogTests.Task(screen, "DLT"))
+        Using screen As New TScreen
+            screen.Show()
+            Application.DoEvents()
+            BankDialogTests.WhileDialogIsOpen(Sub(d As TDialog)
+                                                  CObj(d).Confirm(True)
+                                                  stayedOpen = d.Visible
+                                                  If stayedOpen Then d.Dispose()
+                                              End Sub, Sub() BankDialogTests.Task(screen, "DLT"))
+        End Using
         Return stayedOpen
     End Function
 
