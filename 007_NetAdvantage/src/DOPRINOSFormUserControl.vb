@@ -256,7 +256,7 @@ Public Class DOPRINOSFormUserControl
 
     Private Sub CheckForeignKeyValueExistanceVRSTADOPRINOS(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textIDVRSTADOPRINOS.Validating
         ' A typed code shows its type's name, as a choice in the picker does; an unknown code shows none.
-        If Me.DOPRINOSController.DOPRINOSDataSet.Tables("DOPRINOS").Rows.Count = 0 Then Exit Sub ' a deleted record leaves no row
+        If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
         Dim vrste As New VRSTADOPRINOSDataSet
         Dim nasao As Boolean = textIDVRSTADOPRINOS.Text.Trim <> "" AndAlso DataAdapterFactory.GetVRSTADOPRINOSDataAdapter.FillByIDVRSTADOPRINOS(vrste, CInt(textIDVRSTADOPRINOS.Value))
         Me.DOPRINOSController.DOPRINOSDataSet.Tables("DOPRINOS").Rows(0).Item("NAZIVVRSTADOPRINOS") = If(nasao, vrste.VRSTADOPRINOS.Rows(0)("NAZIVVRSTADOPRINOS"), "")

@@ -277,7 +277,7 @@ Public Class ELEMENTFormUserControl
 
     Private Sub CheckForeignKeyValueExistanceVRSTAELEMENTA(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textIDVRSTAELEMENTA.Validating
         ' A typed code shows its type's name, as a choice in the picker does; an unknown code shows none.
-        If Me.ELEMENTController.ELEMENTDataSet.Tables("ELEMENT").Rows.Count = 0 Then Exit Sub ' a deleted record leaves no row
+        If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
         Dim vrste As New VRSTAELEMENTDataSet
         Dim nasao As Boolean = textIDVRSTAELEMENTA.Text.Trim <> "" AndAlso DataAdapterFactory.GetVRSTAELEMENTDataAdapter.FillByIDVRSTAELEMENTA(vrste, CInt(textIDVRSTAELEMENTA.Value))
         Me.ELEMENTController.ELEMENTDataSet.Tables("ELEMENT").Rows(0).Item("NAZIVVRSTAELEMENT") = If(nasao, vrste.VRSTAELEMENT.Rows(0)("NAZIVVRSTAELEMENT"), "")

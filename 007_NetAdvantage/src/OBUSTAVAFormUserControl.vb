@@ -254,7 +254,7 @@ Public Class OBUSTAVAFormUserControl
 
     Private Sub CheckForeignKeyValueExistanceVRSTAOBUSTAVE(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textVRSTAOBUSTAVE.Validating
         ' A typed code shows its type's name, as a choice in the picker does; an unknown code shows none.
-        If Me.OBUSTAVAController.OBUSTAVADataSet.Tables("OBUSTAVA").Rows.Count = 0 Then Exit Sub ' a deleted record leaves no row
+        If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
         Dim vrste As New VRSTAOBUSTAVEDataSet
         Dim nasao As Boolean = textVRSTAOBUSTAVE.Text.Trim <> "" AndAlso DataAdapterFactory.GetVRSTAOBUSTAVEDataAdapter.FillByVRSTAOBUSTAVE(vrste, CShort(textVRSTAOBUSTAVE.Value))
         Me.OBUSTAVAController.OBUSTAVADataSet.Tables("OBUSTAVA").Rows(0).Item("NAZIVVRSTAOBUSTAVE") = If(nasao, vrste.VRSTEOBUSTAVA.Rows(0)("NAZIVVRSTAOBUSTAVE"), "")

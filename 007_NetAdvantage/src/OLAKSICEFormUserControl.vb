@@ -270,7 +270,7 @@ Public Class OLAKSICEFormUserControl
 
     Private Sub CheckForeignKeyValueExistanceGRUPEOLAKSICA(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textIDGRUPEOLAKSICA.Validating
         ' A typed code shows its group's name, as a choice in the picker does; an unknown code shows none.
-        If Me.OLAKSICEController.OLAKSICEDataSet.Tables("OLAKSICE").Rows.Count = 0 Then Exit Sub ' a deleted record leaves no row
+        If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
         Dim grupe As New GRUPEOLAKSICADataSet
         Dim nasao As Boolean = textIDGRUPEOLAKSICA.Text.Trim <> "" AndAlso DataAdapterFactory.GetGRUPEOLAKSICADataAdapter.FillByIDGRUPEOLAKSICA(grupe, CInt(textIDGRUPEOLAKSICA.Value))
         Me.OLAKSICEController.OLAKSICEDataSet.Tables("OLAKSICE").Rows(0).Item("NAZIVGRUPEOLAKSICA") = If(nasao, grupe.GRUPEOLAKSICA.Rows(0)("NAZIVGRUPEOLAKSICA"), "")
@@ -279,7 +279,7 @@ Public Class OLAKSICEFormUserControl
 
     Private Sub CheckForeignKeyValueExistanceTIPOLAKSICE(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textIDTIPOLAKSICE.Validating
         ' A typed code shows its type's name, as a choice in the picker does; an unknown code shows none.
-        If Me.OLAKSICEController.OLAKSICEDataSet.Tables("OLAKSICE").Rows.Count = 0 Then Exit Sub ' a deleted record leaves no row
+        If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
         Dim tipovi As New TIPOLAKSICEDataSet
         Dim nasao As Boolean = textIDTIPOLAKSICE.Text.Trim <> "" AndAlso DataAdapterFactory.GetTIPOLAKSICEDataAdapter.FillByIDTIPOLAKSICE(tipovi, CInt(textIDTIPOLAKSICE.Value))
         Me.OLAKSICEController.OLAKSICEDataSet.Tables("OLAKSICE").Rows(0).Item("NAZIVTIPOLAKSICE") = If(nasao, tipovi.TIPOLAKSICE.Rows(0)("NAZIVTIPOLAKSICE"), "")

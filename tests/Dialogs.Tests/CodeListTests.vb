@@ -264,11 +264,7 @@ Public Class CodeListTests
     Public Sub UnusedRecordDeletedFromTheListsWithATypeCodeClosesItsDialog()
         ' Mono validates every field as a dialog closes, and a type code's check wrote the type's name into the
         ' dialog's first row, which the delete had removed: "There is no row at position 0." and the dialog stayed open.
-        Sql("INSERT INTO ELEMENT (IDELEMENT, NAZIVELEMENT, IDVRSTAELEMENTA) VALUES (@p0, @p1, @p2)", 11, "Prekovremeni rad", 1)
-        Sql("INSERT INTO DOPRINOS (IDDOPRINOS, NAZIVDOPRINOS, IDVRSTADOPRINOS, VRIJEDIOD, VRIJEDIDO) VALUES (@p0, @p1, @p2, @p3, @p4)", 3, "MIO I. stup", 2, #1/1/2000#, #12/31/2099#)
-        Sql("INSERT INTO GRUPEOLAKSICA (IDGRUPEOLAKSICA, NAZIVGRUPEOLAKSICA) VALUES (@p0, @p1)", 2, "Dopunsko i dobrovoljno")
-        Sql("INSERT INTO OLAKSICE (IDOLAKSICE, NAZIVOLAKSICE, IDGRUPEOLAKSICA) VALUES (@p0, @p1, @p2)", 5, "Dopunsko osiguranje", 2)
-        Sql("INSERT INTO OBUSTAVA (IDOBUSTAVA, NAZIVOBUSTAVA, VRSTAOBUSTAVE) VALUES (@p0, @p1, @p2)", 9, "Sindikat", 1)
+        OneRecordInEachOfTheFourLists()
         Assert.False(StaysOpenAfterDelete(Of NetAdvantage.ELEMENTWorkWith, NetAdvantage.ELEMENTForm)(), "Elementi")
         Assert.False(StaysOpenAfterDelete(Of NetAdvantage.DOPRINOSWorkWith, NetAdvantage.DOPRINOSForm)(), "Doprinosi")
         Assert.False(StaysOpenAfterDelete(Of NetAdvantage.OLAKSICEWorkWith, NetAdvantage.OLAKSICEForm)(), "Osiguranja-olakšice")
@@ -276,8 +272,40 @@ Public Class CodeListTests
         Assert.Equal(0, CInt(Scalar("SELECT (SELECT COUNT(*) FROM ELEMENT) + (SELECT COUNT(*) FROM DOPRINOS) + (SELECT COUNT(*) FROM OLAKSICE) + (SELECT COUNT(*) FROM OBUSTAVA)")))
     End Sub
 
-    ''' <summary>Delete on a new list screen, then the dialog's Delete (confirm): whether the dialog stayed open.</summary>
-    Private Shared Function StaysOpenAfterDelete(Of TScreen As {Form, New}, TDialog As Form)() As Boolean
+    <Fact>
+    Public Sub RecordInUseIsKeptInTheListsWithATypeCodeAndItsDialogCloses()
+        ' The refused delete leaves the dialog's row deleted, and the type code's check, run as the dialog closed, wrote
+        ' into it: "Deleted row information cannot be accessed through the row." and the dialog stayed open.
+        OneRecordInEachOfTheFourLists()
+        Sql("INSERT INTO RADNIK1 (IDRADNIK, ELEMENTZADUZENJEIDELEMENT) VALUES (@p0, @p1)", 1, 11)
+        Sql("INSERT INTO SKUPPOREZAIDOPRINOSA (IDSKUPPOREZAIDOPRINOSA, NAZIVSKUPPOREZAIDOPRINOSA) VALUES (@p0, @p1)", 1, "Grupa A")
+        Sql("INSERT INTO SKUPPOREZAIDOPRINOSA2 (IDSKUPPOREZAIDOPRINOSA, IDDOPRINOS) VALUES (@p0, @p1)", 1, 3)
+        Sql("INSERT INTO RADNIK4 (IDRADNIK, ZADOLAKSICEIDOLAKSICE) VALUES (@p0, @p1)", 1, 5)
+        Sql("INSERT INTO RADNIK2 (IDRADNIK, ZADOBUSTAVAIDOBUSTAVA, DATUMUGOVORA, OPISPLACANJAUNIQUE, SIFRAOPISAPLACANJAUNIQUE, ZADBROJRATAOBUSTAVE, ZADISPLACENOKASA, ZADIZNOSOBUSTAVE, " &
+            "ZADIZNOSUVALUTI, ZADPOSTOTAKOBUSTAVE, ZADSALDOKASA, ZADUKUPNIZNOSKREDITA, ZADVECOTPLACENOBROJRATA, ZADVECOTPLACENOUKUPNIIZNOS) " &
+            "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p5, @p5, @p5, @p5, @p5, @p5, @p5, @p5)", 1, 9, #1/1/2020#, "Sindikat", "99", 0)
+        Dim messages As New List(Of String)
+        Assert.True(StaysOpenAfterDelete(Of NetAdvantage.ELEMENTWorkWith, NetAdvantage.ELEMENTForm)(messages), "Elementi")
+        Assert.True(StaysOpenAfterDelete(Of NetAdvantage.DOPRINOSWorkWith, NetAdvantage.DOPRINOSForm)(messages), "Doprinosi")
+        Assert.True(StaysOpenAfterDelete(Of NetAdvantage.OLAKSICEWorkWith, NetAdvantage.OLAKSICEForm)(messages), "Osiguranja-olakšice")
+        Assert.True(StaysOpenAfterDelete(Of NetAdvantage.OBUSTAVAWorkWith, NetAdvantage.OBUSTAVAForm)(messages), "Obustave")
+        Assert.Equal(4, messages.Where(Function(m) m.Contains("koristi tablica")).Count())
+        Assert.Equal(4, CInt(Scalar("SELECT (SELECT COUNT(*) FROM ELEMENT) + (SELECT COUNT(*) FROM DOPRINOS) + (SELECT COUNT(*) FROM OLAKSICE) + (SELECT COUNT(*) FROM OBUSTAVA)")))
+    End Sub
+
+    Private Sub OneRecordInEachOfTheFourLists()
+        Sql("INSERT INTO ELEMENT (IDELEMENT, NAZIVELEMENT, IDVRSTAELEMENTA) VALUES (@p0, @p1, @p2)", 11, "Prekovremeni rad", 1)
+        Sql("INSERT INTO DOPRINOS (IDDOPRINOS, NAZIVDOPRINOS, IDVRSTADOPRINOS, VRIJEDIOD, VRIJEDIDO) VALUES (@p0, @p1, @p2, @p3, @p4)", 3, "MIO I. stup", 2, #1/1/2000#, #12/31/2099#)
+        Sql("INSERT INTO GRUPEOLAKSICA (IDGRUPEOLAKSICA, NAZIVGRUPEOLAKSICA) VALUES (@p0, @p1)", 2, "Dopunsko i dobrovoljno")
+        Sql("INSERT INTO OLAKSICE (IDOLAKSICE, NAZIVOLAKSICE, IDGRUPEOLAKSICA) VALUES (@p0, @p1, @p2)", 5, "Dopunsko osiguranje", 2)
+        Sql("INSERT INTO OBUSTAVA (IDOBUSTAVA, NAZIVOBUSTAVA, VRSTAOBUSTAVE) VALUES (@p0, @p1, @p2)", 9, "Sindikat", 1)
+    End Sub
+
+    ''' <summary>
+    ''' Delete on a new list screen, then the dialog's Delete (confirm) and, if the dialog stayed open, its "Esc - Zatvori":
+    ''' whether it stayed open after the Delete. The message boxes shown meanwhile go to messages.
+    ''' </summary>
+    Private Shared Function StaysOpenAfterDelete(Of TScreen As {Form, New}, TDialog As Form)(Optional messages As List(Of String) = Nothing) As Boolean
         Dim stayedOpen As Boolean
         Using screen As New TScreen
             screen.Show()
@@ -285,8 +313,9 @@ Public Class CodeListTests
             BankDialogTests.WhileDialogIsOpen(Sub(d As TDialog)
                                                   CObj(d).Confirm(True)
                                                   stayedOpen = d.Visible
-                                                  If stayedOpen Then d.Dispose()
-                                              End Sub, Sub() BankDialogTests.Task(screen, "DLT"))
+                                                  If stayedOpen Then d.Close()
+                                                  If d.Visible Then d.Dispose()
+                                              End Sub, Sub() BankDialogTests.Task(screen, "DLT"), messages)
         End Using
         Return stayedOpen
     End Function
