@@ -348,6 +348,12 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
+    Public Sub RowSelectorClickedTheListEditsThatRow()
+        ' The user clicks Erste banka, then the grey selector left of the first row: that row is the one edited.
+        Assert.Equal("Zagrebačka banka", EditedAfterClickingErste(Sub(grid) ClickCell(grid, Nothing, 0)))
+    End Sub
+
+    <Fact>
     Public Sub NameTypedInThePickersFilterRowNarrowsItToTheBankPicked()
         ThreeBanks()
         ' The employee dialog's bank button opens the banks to pick from; the user types into the filter
@@ -411,9 +417,9 @@ Public Class CodeListTests
         Return grid.GetChildAtPoint(New Drawing.Point(header.X + 5, header.Bottom - 5))
     End Function
 
-    ''' <summary>A left click inside a grid's cell, pressed and released as the user does.</summary>
+    ''' <summary>A left click inside a grid's cell (a row's selector where no column is named), pressed and released as the user does.</summary>
     Private Shared Sub ClickCell(grid As UltraGrid, column As String, row As Integer)
-        Dim bounds = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, True)
+        Dim bounds = grid.GetCellDisplayRectangle(If(column Is Nothing, -1, grid.Columns(column).Index), row, True)
         Dim point = grid.PointToScreen(New Drawing.Point(bounds.X + 5, bounds.Y + 5))
         Message(grid, point, &H201, 1) ' WM_LBUTTONDOWN
         Message(grid, point, &H202, 0) ' WM_LBUTTONUP

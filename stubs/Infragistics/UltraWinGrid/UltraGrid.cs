@@ -798,7 +798,21 @@ namespace Infragistics.Win.UltraWinGrid
             Focus();
             lastMouseDown = Environment.TickCount;
             selecting++;
-            try { Choose(HitTest(e.X, e.Y).RowIndex); base.OnMouseDown(e); } finally { EndSelecting(); }
+            HitTestInfo hit = HitTest(e.X, e.Y);
+            try
+            {
+                Choose(hit.RowIndex);
+                base.OnMouseDown(e);
+                // A click on a row's selector makes that row the active one, as the grid does, and keeps the rows the click selected
+                // (the WinForms grid on Mono only selects them, and selects its list's current row alone when that moves).
+                if (hit.Type == DataGridViewHitTestType.RowHeader && FirstVisibleColumn() >= 0)
+                {
+                    var chosen = new ArrayList(SelectedRows);
+                    SetCurrentCellAddressCore(FirstVisibleColumn(), hit.RowIndex, false, true, false);
+                    foreach (DataGridViewRow r in base.Rows) r.Selected = chosen.Contains(r);
+                }
+            }
+            finally { EndSelecting(); }
         }
 
         private void Choose(int index)
