@@ -206,6 +206,31 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    ''' <summary>An amount typed into Horvat's gross element (10000), left for the hours, then Escape: his element and pay
+    ''' stay as they were.</summary>
+    <Fact>
+    Public Sub AmountTypedThenEscapeLeavesTheElementAndPayAsTheyWere()
+        Using screen = StartedRun()
+            screen.OnDialog = Function(f)
+                                  If f.GetType().Name <> "frmObracunElementUnos" Then Return False
+                                  Dim amount = Editor(f, "unueIznos"), hours = Editor(f, "unueBrojSati")
+                                  Try
+                                      amount.Focus() : amount.Text = "12500"
+                                      hours.Focus()
+                                      hours.PreProcessMessage(Message.Create(hours.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero))
+                                  Finally
+                                      f.DialogResult = DialogResult.Cancel
+                                  End Try
+                                  Return True
+                              End Function
+            screen.SelectEmployee(0)
+            screen.ClickItem("izmjenibruto")
+            screen.SelectEmployee(1) : screen.SelectEmployee(0)
+            Assert.Equal(10000D, CDec(screen.Field(Of DataView)("dvBruto")(0)("OBRIZNOS")))
+            Assert.Equal("6.548,00", screen.Recap("ZA ISPLATU"))
+        End Using
+    End Sub
+
     ''' <summary>Horvat removed from the run leaves Kovač in it; F9 on the first tab with both ticked there adds Horvat
     ''' back with his pay and skips Kovač, already in the run.</summary>
     <Fact>

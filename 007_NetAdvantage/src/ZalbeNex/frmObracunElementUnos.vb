@@ -35,6 +35,9 @@ Public Class frmObracunElementUnos
 
     Private Sub frmObracunElementUnos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NapuniElemente()
+        ' What the fields write goes into an edit of the row, which Zatvori cancels (Windows' bindings begin
+        ' it as they write, Mono's write straight into the row).
+        Me._drv.BeginEdit()
 
         With ucboSifra
             .DataBindings.Add("Text", _drv, "idelement")
@@ -304,12 +307,13 @@ Public Class frmObracunElementUnos
     End Function
 
     ''' <summary>
-    ''' Cancels the pending edit and ignores any error. It always returns True, so closing is never
-    ''' blocked.
+    ''' Cancels the pending edit and shows the row's values again in the fields, as Mono validates every
+    ''' field as the dialog closes and would write a typed value into the row after the cancel. Ignores
+    ''' any error. It always returns True, so closing is never blocked.
     ''' </summary>
     Private Function Zatvori() As Boolean
         Try
-            Me._drv.CancelEdit()
+            Me.BindingContext(Me._drv).CancelCurrentEdit()
         Catch ex As Exception
 
         End Try
