@@ -50,13 +50,13 @@ namespace Vallevan.Caching
 			if (IsCachingEnabled(dataSet)) {
 				DataSet changeDataSet = dataSet.GetChanges();
 				object syncRoot = m_CacheKeyCollection.GetDataSetSyncRoot(GetDataSetName(dataSet));
-				// A null sync root means no entries are cached for this data set, so there is
-				// nothing to merge.
-				if (syncRoot != null) {
+				// A null sync root means no entries are cached for this data set, and null changes
+				// mean nothing is pending, so there is nothing to merge.
+				if (syncRoot != null && changeDataSet != null) {
 					lock(syncRoot) {
 						foreach (CacheKey key in m_CacheKeyCollection.GetKeysForDataSet(GetDataSetName (dataSet))) {
 							DataSet cacheDataSet = GetCacheData (key.Key);
-							if (MergeChanges (changeDataSet, cacheDataSet)) {
+							if (cacheDataSet != null && MergeChanges (changeDataSet, cacheDataSet)) {
 								// Accepting changes here makes deleted rows actually leave the
 								// cached copy before it is stored again.
 								cacheDataSet.AcceptChanges ();

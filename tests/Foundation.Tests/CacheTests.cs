@@ -46,6 +46,7 @@ public class CacheTests
         var again = NewDataSet();
         cache.Retrieve(again, "Fill", FillMethod.Fill, new string[0], new object[0]);
         Assert.Single(again.Tables[0].Rows);
+        cache.Update(ds, 10);
 
         cache.Invalidate(ds);
         Assert.False(cache.Retrieve(NewDataSet(), "Fill", FillMethod.Fill, new string[0], new object[0]));
