@@ -39,15 +39,15 @@ namespace Vallevan.Caching {
 					currentList = new Hashtable();
 					m_DataSetKeys.Add(dataSetName, currentList);
 				}
-				// Add throws if the key string is already present, so callers must check that the
-				// item is not cached first.
-				m_Keys.Add(key.Key, key);
+				// An entry still left for the key string by a removal whose refresh has not yet
+				// run is replaced.
+				m_Keys[key.Key] = key;
 				lock (currentList.SyncRoot) {
 					// A new Fill entry evicts every other entry for the data set, and a new FillBy
 					// evicts the FillPageBy entries with the same parameter names, since the wider
 					// result now answers them.
 					if (evictLowerScope) RemoveLowerScopeEntries(currentList, fillMethodType, parameterNames);
-					currentList.Add(key.Key, key);
+					currentList[key.Key] = key;
 				}
 			}
 		}
@@ -91,9 +91,10 @@ namespace Vallevan.Caching {
 			CacheItemRemovedReason removalReason)
 		{
 			lock(m_DataSetKeys.SyncRoot) {
-				// Assumes the key was registered; after Flush has replaced the tables the lookup
-				// returns null and the cast key is used anyway.
+				// After Flush has replaced the tables the lookup returns null and there is nothing
+				// to drop.
 				CacheKey key = (CacheKey) m_Keys[stringKey];
+				if (key == null) return;
 				m_Keys.Remove(stringKey);
 				Hashtable currentList = (Hashtable) m_DataSetKeys[key.DataSetName];
 				lock(currentList.SyncRoot) {
