@@ -11,6 +11,8 @@ public class ConnectionInfoTests
         Assert.Equal("127.0.0.1,14330", info.DataSource);
         Assert.Equal("VGOD_DEMO", info.InitialCatalog);
         Assert.Equal("Data Source=127.0.0.1,14330;Initial Catalog=VGOD_DEMO;Pwd=korisnik;User ID=sa;", info.ToString());
+        info.Pwd = "kori;snik";
+        Assert.Equal("Data Source=127.0.0.1,14330;Initial Catalog=VGOD_DEMO;Pwd=\"kori;snik\";User ID=sa;", info.ToString());
     }
 
     [Fact]
