@@ -10,8 +10,8 @@ Public Class bankeupdateredundancy
     Private m_IDBANKE As Int32
     Private m__NAZIVBANKE2IsNull As Boolean
     Private m_NAZIVBANKE2 As String
-    Private W15IDBANKE As Int32
-    Private AV2GXV5 As String
+    Private savedIDBANKE As Int32
+    Private newNAZIVBANKE2 As String
     Private Gx_err As Int16
     Private dsDefault As Vallevan.Data.DataStore
     Private resourceManager As System.Resources.ResourceManager
@@ -48,20 +48,20 @@ Public Class bankeupdateredundancy
         BANKEUpdat2 = cmBANKEUpdat2.FetchData
         Do While cmBANKEUpdat2.HasMoreRows
             m_NAZIVBANKE2 = dsDefault.Db.GetString(BANKEUpdat2, 1, m__NAZIVBANKE2IsNull)
-            W15IDBANKE = m_IDBANKE
+            savedIDBANKE = m_IDBANKE
             ' A null name leaves this at the empty string set by Initialize, so the empty string
             ' is written instead of a previous bank's name.
             If Not m__NAZIVBANKE2IsNull Then
-                AV2GXV5 = m_NAZIVBANKE2
+                newNAZIVBANKE2 = m_NAZIVBANKE2
             End If
             cmBANKEUpdat3 = connDefault.GetCommand("UPDATE [OBRACUN1] SET [NAZIVBANKE2]=@NAZIVBANKE2 ", False)
             If cmBANKEUpdat3.IDbCommand.Parameters.Count = 0 Then
                 ' With size 20, ADO.NET truncates longer names to 20 characters when sending them.
                 cmBANKEUpdat3.IDbCommand.Parameters.Add(New SqlParameter("@NAZIVBANKE2", SqlDbType.NVarChar, 20))
             End If
-            cmBANKEUpdat3.SetParameter(0, AV2GXV5)
+            cmBANKEUpdat3.SetParameter(0, newNAZIVBANKE2)
             cmBANKEUpdat3.ExecuteStmt()
-            m_IDBANKE = W15IDBANKE
+            m_IDBANKE = savedIDBANKE
             ' Only the first matching row is used. If no bank row matches, no update runs and the
             ' empty-result case is raised as a warning rather than an error.
             Exit Do
@@ -77,8 +77,8 @@ Public Class bankeupdateredundancy
         resourceManager = Vallevan.Utils.ResourceManager.Instance
         m__NAZIVBANKE2IsNull = False
         m_NAZIVBANKE2 = ""
-        W15IDBANKE = 0
-        AV2GXV5 = ""
+        savedIDBANKE = 0
+        newNAZIVBANKE2 = ""
         Gx_err = 0
     End Sub
 

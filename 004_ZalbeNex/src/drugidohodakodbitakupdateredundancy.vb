@@ -18,11 +18,11 @@ Public Class drugidohodakodbitakupdateredundancy
     Dim DRUGIDOHOD2 As System.Data.IDataReader
     Dim m_IDDRUGIDOHODAKODBITAK As Integer
     Dim m_STOPADRUGIDOHODAKODBITAK As Decimal
-    Dim AV2GXV416 As Decimal
+    Dim newSTOPADRUGIDOHODAKODBITAK As Decimal
     Dim m__NAZIVDRUGIDOHODAKODBITAKIsNull As Boolean
     Dim m__STOPADRUGIDOHODAKODBITAKIsNull As Boolean
     Dim m_NAZIVDRUGIDOHODAKODBITAK As String
-    Dim AV3GXV415 As String
+    Dim newNAZIVDRUGIDOHODAKODBITAK As String
 
     Dim cmDRUGIDOHOD3 As Vallevan.Data.ReadWriteCommand
     Private dsDefault As DataStore
@@ -64,8 +64,8 @@ Public Class drugidohodakodbitakupdateredundancy
         Do While cmDRUGIDOHOD2.HasMoreRows
             m_NAZIVDRUGIDOHODAKODBITAK = dsDefault.Db.GetString(DRUGIDOHOD2, 1, m__NAZIVDRUGIDOHODAKODBITAKIsNull)
             m_STOPADRUGIDOHODAKODBITAK = dsDefault.Db.GetDecimal(DRUGIDOHOD2, 2, m__STOPADRUGIDOHODAKODBITAKIsNull)
-            AV3GXV415 = m_NAZIVDRUGIDOHODAKODBITAK
-            AV2GXV416 = m_STOPADRUGIDOHODAKODBITAK
+            newNAZIVDRUGIDOHODAKODBITAK = m_NAZIVDRUGIDOHODAKODBITAK
+            newSTOPADRUGIDOHODAKODBITAK = m_STOPADRUGIDOHODAKODBITAK
             'UpdateDRUGIDOHODAKODBITAK
             cmDRUGIDOHOD3 = connDefault.GetCommand("UPDATE [OBRACUN8] SET [NAZIVDRUGIDOHODAKODBITAK]=@NAZIVDRUGIDOHODAKODBITAK, [STOPADRUGIDOHODAKODBITAK]=@STOPADRUGIDOHODAKODBITAK  WHERE [IDDRUGIDOHODAKODBITAK] = @IDDRUGIDOHODAKODBITAK", False)
             If cmDRUGIDOHOD3.IDbCommand.Parameters.Count = 0 Then
@@ -73,8 +73,8 @@ Public Class drugidohodakodbitakupdateredundancy
                 cmDRUGIDOHOD3.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@STOPADRUGIDOHODAKODBITAK", System.Data.SqlDbType.Decimal))
                 cmDRUGIDOHOD3.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDDRUGIDOHODAKODBITAK", System.Data.SqlDbType.Int))
             End If
-            cmDRUGIDOHOD3.SetParameter(0, AV3GXV415)
-            cmDRUGIDOHOD3.SetParameter(1, AV2GXV416)
+            cmDRUGIDOHOD3.SetParameter(0, newNAZIVDRUGIDOHODAKODBITAK)
+            cmDRUGIDOHOD3.SetParameter(1, newSTOPADRUGIDOHODAKODBITAK)
             cmDRUGIDOHOD3.SetParameter(2, m_IDDRUGIDOHODAKODBITAK)
             cmDRUGIDOHOD3.ExecuteStmt()
             ' Only the first fetched row is copied. One UPDATE already covers every OBRACUN8 row
@@ -96,8 +96,8 @@ Public Class drugidohodakodbitakupdateredundancy
         m_NAZIVDRUGIDOHODAKODBITAK = ""
         m__STOPADRUGIDOHODAKODBITAKIsNull = False
         m_STOPADRUGIDOHODAKODBITAK = 0
-        AV3GXV415 = ""
-        AV2GXV416 = 0
+        newNAZIVDRUGIDOHODAKODBITAK = ""
+        newSTOPADRUGIDOHODAKODBITAK = 0
         Gx_err = 0
     End Sub
 

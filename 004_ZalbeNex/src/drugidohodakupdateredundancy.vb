@@ -18,9 +18,9 @@ Public Class drugidohodakupdateredundancy
     Dim DRUGIDOHOD2 As System.Data.IDataReader
     Dim m_KOLONAIDDOBRASCA As Short
     Dim m_IDDRUGIDOHODAK As Integer
-    Dim AV3GXV393 As Short
+    Dim newKOLONAIDDOBRASCA As Short
     Dim m_STOPAPDVA As Integer
-    Dim AV2GXV414 As Integer
+    Dim newSTOPAPDVA As Integer
     Dim m__KOLONAIDDOBRASCAIsNull As Boolean
     Dim m__STOPAPDVAIsNull As Boolean
 
@@ -63,8 +63,8 @@ Public Class drugidohodakupdateredundancy
         Do While cmDRUGIDOHOD2.HasMoreRows
             m_KOLONAIDDOBRASCA = dsDefault.Db.GetInt16(DRUGIDOHOD2, 1, m__KOLONAIDDOBRASCAIsNull)
             m_STOPAPDVA = dsDefault.Db.GetInt32(DRUGIDOHOD2, 2, m__STOPAPDVAIsNull)
-            AV3GXV393 = m_KOLONAIDDOBRASCA
-            AV2GXV414 = m_STOPAPDVA
+            newKOLONAIDDOBRASCA = m_KOLONAIDDOBRASCA
+            newSTOPAPDVA = m_STOPAPDVA
             'UpdateDRUGIDOHODAK
             cmDRUGIDOHOD3 = connDefault.GetCommand("UPDATE [OBRACUN1] SET [KOLONAIDDOBRASCA]=@KOLONAIDDOBRASCA, [STOPAPDVA]=@STOPAPDVA  WHERE [IDDRUGIDOHODAK] = @IDDRUGIDOHODAK", False)
             If cmDRUGIDOHOD3.IDbCommand.Parameters.Count = 0 Then
@@ -72,8 +72,8 @@ Public Class drugidohodakupdateredundancy
                 cmDRUGIDOHOD3.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@STOPAPDVA", System.Data.SqlDbType.Int))
                 cmDRUGIDOHOD3.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDDRUGIDOHODAK", System.Data.SqlDbType.Int))
             End If
-            cmDRUGIDOHOD3.SetParameter(0, AV3GXV393)
-            cmDRUGIDOHOD3.SetParameter(1, AV2GXV414)
+            cmDRUGIDOHOD3.SetParameter(0, newKOLONAIDDOBRASCA)
+            cmDRUGIDOHOD3.SetParameter(1, newSTOPAPDVA)
             cmDRUGIDOHOD3.SetParameter(2, m_IDDRUGIDOHODAK)
             cmDRUGIDOHOD3.ExecuteStmt()
             ' Leaves after the first row. The single UPDATE has already changed all matching
@@ -94,8 +94,8 @@ Public Class drugidohodakupdateredundancy
         m_KOLONAIDDOBRASCA = 0
         m__STOPAPDVAIsNull = False
         m_STOPAPDVA = 0
-        AV3GXV393 = 0
-        AV2GXV414 = 0
+        newKOLONAIDDOBRASCA = 0
+        newSTOPAPDVA = 0
         Gx_err = 0
     End Sub
 

@@ -25,13 +25,13 @@ Public Class elementupdateredundancy
     Private m_IDELEMENT As Integer
     Private m_IDVRSTAELEMENTA As Integer
 
-    Private AV2GXV39 As Integer
+    Private newIDVRSTAELEMENTA As Integer
 
     Private m__NAZIVELEMENTIsNull As Boolean
     Private m__IDVRSTAELEMENTAIsNull As Boolean
     Private m_NAZIVELEMENT As String
 
-    Private AV3GXV38 As String
+    Private newNAZIVELEMENT As String
 
     Private connELEMENTUpd2 As ReadOnlyConnection
     Private cmELEMENTUpd2 As ReadOnlyCommand
@@ -91,8 +91,8 @@ Public Class elementupdateredundancy
             m_NAZIVELEMENT = dsDefault.Db.GetString(ELEMENTUpd2, 1, m__NAZIVELEMENTIsNull)
             m_IDVRSTAELEMENTA = dsDefault.Db.GetInt32(ELEMENTUpd2, 2, m__IDVRSTAELEMENTAIsNull)
 
-            AV3GXV38 = m_NAZIVELEMENT
-            AV2GXV39 = m_IDVRSTAELEMENTA
+            newNAZIVELEMENT = m_NAZIVELEMENT
+            newIDVRSTAELEMENTA = m_IDVRSTAELEMENTA
 
             ' Overwrites the name and type in every stored calculation row for this element,
             ' however many there are.
@@ -108,8 +108,8 @@ Public Class elementupdateredundancy
                 cmELEMENTUpd3.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDVRSTAELEMENTA", SqlDbType.Int))
                 cmELEMENTUpd3.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDELEMENT", SqlDbType.Int))
             End If
-            cmELEMENTUpd3.SetParameter(0, AV3GXV38)
-            cmELEMENTUpd3.SetParameter(1, AV2GXV39)
+            cmELEMENTUpd3.SetParameter(0, newNAZIVELEMENT)
+            cmELEMENTUpd3.SetParameter(1, newIDVRSTAELEMENTA)
             cmELEMENTUpd3.SetParameter(2, m_IDELEMENT)
             cmELEMENTUpd3.ExecuteStmt()
 
@@ -134,8 +134,8 @@ Public Class elementupdateredundancy
         m_NAZIVELEMENT = ""
         m__IDVRSTAELEMENTAIsNull = False
         m_IDVRSTAELEMENTA = 0
-        AV3GXV38 = ""
-        AV2GXV39 = 0
+        newNAZIVELEMENT = ""
+        newIDVRSTAELEMENTA = 0
 
         Gx_err = 0
     End Sub

@@ -16,10 +16,10 @@ Public Class olaksiceupdateredundancy
     Private m_IDOLAKSICE As Int32
     Private m_IDGRUPEOLAKSICA As Int32
     Private m_IDTIPOLAKSICE As Int32
-    Private AV15GXV54 As Int32
-    Private AV14GXV141 As Int32
+    Private newIDGRUPEOLAKSICA As Int32
+    Private newIDTIPOLAKSICE As Int32
     Private m_IZNOSOLAKSICE As Decimal
-    Private AV13GXV128 As Decimal
+    Private newIZNOSOLAKSICE As Decimal
     Private m__NAZIVOLAKSICEIsNull As Boolean
     Private m__IDGRUPEOLAKSICAIsNull As Boolean
     Private m__IDTIPOLAKSICEIsNull As Boolean
@@ -47,18 +47,18 @@ Public Class olaksiceupdateredundancy
     Private m_PRIMATELJOLAKSICA3 As String
     Private m_SIFRAOPISAPLACANJAOLAKSICA As String
     Private m_OPISPLACANJAOLAKSICA As String
-    Private AV16GXV127 As String
-    Private AV12GXV129 As String
-    Private AV11GXV130 As String
-    Private AV10GXV131 As String
-    Private AV9GXV132 As String
-    Private AV8GXV133 As String
-    Private AV7GXV134 As String
-    Private AV6GXV135 As String
-    Private AV5GXV136 As String
-    Private AV4GXV137 As String
-    Private AV3GXV138 As String
-    Private AV2GXV139 As String
+    Private newNAZIVOLAKSICE As String
+    Private newMOOLAKSICA As String
+    Private newPOOLAKSICA As String
+    Private newMZOLAKSICA As String
+    Private newPZOLAKSICA As String
+    Private newVBDIOLAKSICA As String
+    Private newRZRNOLAKSICA As String
+    Private newPRIMATELJOLAKSICA1 As String
+    Private newPRIMATELJOLAKSICA2 As String
+    Private newPRIMATELJOLAKSICA3 As String
+    Private newSIFRAOPISAPLACANJAOLAKSICA As String
+    Private newOPISPLACANJAOLAKSICA As String
     Private dsDefault As DataStore
     Private resourceManager As System.Resources.ResourceManager
     Private connDefault As ReadWriteConnection
@@ -133,49 +133,49 @@ Public Class olaksiceupdateredundancy
             ' receives an empty string or zero for it, never NULL and never a value left from an
             ' earlier call.
             If (Not (m__NAZIVOLAKSICEIsNull)) Then
-                AV16GXV127 = m_NAZIVOLAKSICE
+                newNAZIVOLAKSICE = m_NAZIVOLAKSICE
             End If
             If (Not (m__IDGRUPEOLAKSICAIsNull)) Then
-                AV15GXV54 = m_IDGRUPEOLAKSICA
+                newIDGRUPEOLAKSICA = m_IDGRUPEOLAKSICA
             End If
             If (Not (m__IDTIPOLAKSICEIsNull)) Then
-                AV14GXV141 = m_IDTIPOLAKSICE
+                newIDTIPOLAKSICE = m_IDTIPOLAKSICE
             End If
             If (Not (m__IZNOSOLAKSICEIsNull)) Then
-                AV13GXV128 = m_IZNOSOLAKSICE
+                newIZNOSOLAKSICE = m_IZNOSOLAKSICE
             End If
             If (Not (m__MOOLAKSICAIsNull)) Then
-                AV12GXV129 = m_MOOLAKSICA
+                newMOOLAKSICA = m_MOOLAKSICA
             End If
             If (Not (m__POOLAKSICAIsNull)) Then
-                AV11GXV130 = m_POOLAKSICA
+                newPOOLAKSICA = m_POOLAKSICA
             End If
             If (Not (m__MZOLAKSICAIsNull)) Then
-                AV10GXV131 = m_MZOLAKSICA
+                newMZOLAKSICA = m_MZOLAKSICA
             End If
             If (Not (m__PZOLAKSICAIsNull)) Then
-                AV9GXV132 = m_PZOLAKSICA
+                newPZOLAKSICA = m_PZOLAKSICA
             End If
             If (Not (m__VBDIOLAKSICAIsNull)) Then
-                AV8GXV133 = m_VBDIOLAKSICA
+                newVBDIOLAKSICA = m_VBDIOLAKSICA
             End If
             If (Not (m__RZRNOLAKSICAIsNull)) Then
-                AV7GXV134 = m_RZRNOLAKSICA
+                newRZRNOLAKSICA = m_RZRNOLAKSICA
             End If
             If (Not (m__PRIMATELJOLAKSICA1IsNull)) Then
-                AV6GXV135 = m_PRIMATELJOLAKSICA1
+                newPRIMATELJOLAKSICA1 = m_PRIMATELJOLAKSICA1
             End If
             If (Not (m__PRIMATELJOLAKSICA2IsNull)) Then
-                AV5GXV136 = m_PRIMATELJOLAKSICA2
+                newPRIMATELJOLAKSICA2 = m_PRIMATELJOLAKSICA2
             End If
             If (Not (m__PRIMATELJOLAKSICA3IsNull)) Then
-                AV4GXV137 = m_PRIMATELJOLAKSICA3
+                newPRIMATELJOLAKSICA3 = m_PRIMATELJOLAKSICA3
             End If
             If (Not (m__SIFRAOPISAPLACANJAOLAKSICAIsNull)) Then
-                AV3GXV138 = m_SIFRAOPISAPLACANJAOLAKSICA
+                newSIFRAOPISAPLACANJAOLAKSICA = m_SIFRAOPISAPLACANJAOLAKSICA
             End If
             If (Not (m__OPISPLACANJAOLAKSICAIsNull)) Then
-                AV2GXV139 = m_OPISPLACANJAOLAKSICA
+                newOPISPLACANJAOLAKSICA = m_OPISPLACANJAOLAKSICA
             End If
             ' Updates every OBRACUN6 row for this IDOLAKSICE in one statement. A match on zero
             ' rows is not an error.
@@ -208,21 +208,21 @@ Public Class olaksiceupdateredundancy
             End If
             ' Indexes 0 to 15 follow the order in which the parameters are added above, not their
             ' names; reordering either list silently writes values into the wrong columns.
-            cmOLAKSICEUp3.SetParameter(0, AV16GXV127)
-            cmOLAKSICEUp3.SetParameter(1, AV15GXV54)
-            cmOLAKSICEUp3.SetParameter(2, AV14GXV141)
-            cmOLAKSICEUp3.SetParameter(3, AV13GXV128)
-            cmOLAKSICEUp3.SetParameter(4, AV12GXV129)
-            cmOLAKSICEUp3.SetParameter(5, AV11GXV130)
-            cmOLAKSICEUp3.SetParameter(6, AV10GXV131)
-            cmOLAKSICEUp3.SetParameter(7, AV9GXV132)
-            cmOLAKSICEUp3.SetParameter(8, AV8GXV133)
-            cmOLAKSICEUp3.SetParameter(9, AV7GXV134)
-            cmOLAKSICEUp3.SetParameter(10, AV6GXV135)
-            cmOLAKSICEUp3.SetParameter(11, AV5GXV136)
-            cmOLAKSICEUp3.SetParameter(12, AV4GXV137)
-            cmOLAKSICEUp3.SetParameter(13, AV3GXV138)
-            cmOLAKSICEUp3.SetParameter(14, AV2GXV139)
+            cmOLAKSICEUp3.SetParameter(0, newNAZIVOLAKSICE)
+            cmOLAKSICEUp3.SetParameter(1, newIDGRUPEOLAKSICA)
+            cmOLAKSICEUp3.SetParameter(2, newIDTIPOLAKSICE)
+            cmOLAKSICEUp3.SetParameter(3, newIZNOSOLAKSICE)
+            cmOLAKSICEUp3.SetParameter(4, newMOOLAKSICA)
+            cmOLAKSICEUp3.SetParameter(5, newPOOLAKSICA)
+            cmOLAKSICEUp3.SetParameter(6, newMZOLAKSICA)
+            cmOLAKSICEUp3.SetParameter(7, newPZOLAKSICA)
+            cmOLAKSICEUp3.SetParameter(8, newVBDIOLAKSICA)
+            cmOLAKSICEUp3.SetParameter(9, newRZRNOLAKSICA)
+            cmOLAKSICEUp3.SetParameter(10, newPRIMATELJOLAKSICA1)
+            cmOLAKSICEUp3.SetParameter(11, newPRIMATELJOLAKSICA2)
+            cmOLAKSICEUp3.SetParameter(12, newPRIMATELJOLAKSICA3)
+            cmOLAKSICEUp3.SetParameter(13, newSIFRAOPISAPLACANJAOLAKSICA)
+            cmOLAKSICEUp3.SetParameter(14, newOPISPLACANJAOLAKSICA)
             cmOLAKSICEUp3.SetParameter(15, m_IDOLAKSICE)
             cmOLAKSICEUp3.ExecuteStmt()
             ' Only the first row is used. IDOLAKSICE is filtered by equality, so one UPDATE covers
@@ -273,21 +273,21 @@ Public Class olaksiceupdateredundancy
         m_SIFRAOPISAPLACANJAOLAKSICA = ""
         m__OPISPLACANJAOLAKSICAIsNull = False
         m_OPISPLACANJAOLAKSICA = ""
-        AV16GXV127 = ""
-        AV15GXV54 = 0
-        AV14GXV141 = 0
-        AV13GXV128 = CType(0, Decimal)
-        AV12GXV129 = ""
-        AV11GXV130 = ""
-        AV10GXV131 = ""
-        AV9GXV132 = ""
-        AV8GXV133 = ""
-        AV7GXV134 = ""
-        AV6GXV135 = ""
-        AV5GXV136 = ""
-        AV4GXV137 = ""
-        AV3GXV138 = ""
-        AV2GXV139 = ""
+        newNAZIVOLAKSICE = ""
+        newIDGRUPEOLAKSICA = 0
+        newIDTIPOLAKSICE = 0
+        newIZNOSOLAKSICE = CType(0, Decimal)
+        newMOOLAKSICA = ""
+        newPOOLAKSICA = ""
+        newMZOLAKSICA = ""
+        newPZOLAKSICA = ""
+        newVBDIOLAKSICA = ""
+        newRZRNOLAKSICA = ""
+        newPRIMATELJOLAKSICA1 = ""
+        newPRIMATELJOLAKSICA2 = ""
+        newPRIMATELJOLAKSICA3 = ""
+        newSIFRAOPISAPLACANJAOLAKSICA = ""
+        newOPISPLACANJAOLAKSICA = ""
 
         Gx_err = 0
     End Sub

@@ -8,7 +8,7 @@ Public Class osnovaosiguranjaupdateredundancy
 	Private m__NAZIVOSNOVAOSIGURANJAIsNull as Boolean
 	Private m_IDOSNOVAOSIGURANJA As String
 	Private m_NAZIVOSNOVAOSIGURANJA As String
-	Private AV2GXV51 As String
+	Private newNAZIVOSNOVAOSIGURANJA As String
 	Dim dsDefault As Vallevan.Data.DataStore
 	Dim resourceManager As System.Resources.ResourceManager
 	Dim connDefault As Vallevan.Data.ReadWriteConnection
@@ -44,10 +44,10 @@ Public Class osnovaosiguranjaupdateredundancy
 		OSNOVAOSIG2 = cmOSNOVAOSIG2.FetchData()
 		Do while cmOSNOVAOSIG2.HasMoreRows
 			m_NAZIVOSNOVAOSIGURANJA = dsDefault.Db.GetString(OSNOVAOSIG2, 1, m__NAZIVOSNOVAOSIGURANJAIsNull)
-			' A NULL name leaves AV2GXV51 at the empty string set by Initialize, so the rows get
+			' A NULL name leaves newNAZIVOSNOVAOSIGURANJA at the empty string set by Initialize, so the rows get
 			' "" rather than NULL.
 			If Not m__NAZIVOSNOVAOSIGURANJAIsNull Then
-				AV2GXV51 = m_NAZIVOSNOVAOSIGURANJA
+				newNAZIVOSNOVAOSIGURANJA = m_NAZIVOSNOVAOSIGURANJA
 			End If
 			cmOSNOVAOSIG3 = connDefault.GetCommand("UPDATE [OBRACUN2] SET [NAZIVOSNOVAOSIGURANJA]=@NAZIVOSNOVAOSIGURANJA  WHERE [IDOSNOVAOSIGURANJA] = @IDOSNOVAOSIGURANJA", false)
 			If cmOSNOVAOSIG3.IDbCommand.Parameters.Count = 0 Then
@@ -55,7 +55,7 @@ Public Class osnovaosiguranjaupdateredundancy
 				cmOSNOVAOSIG3.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDOSNOVAOSIGURANJA", System.Data.SqlDbType.NVarChar, 2))
 			End If
 			' Indexes follow the order of the Add calls above: 0 is the name, 1 is the code.
-			cmOSNOVAOSIG3.SetParameter(0,AV2GXV51)
+			cmOSNOVAOSIG3.SetParameter(0,newNAZIVOSNOVAOSIGURANJA)
 			cmOSNOVAOSIG3.SetParameter(1,m_IDOSNOVAOSIGURANJA)
 			cmOSNOVAOSIG3.ExecuteStmt()
 			' Only the first matching row is used, so at most one UPDATE runs. If the code has no
@@ -74,7 +74,7 @@ Public Class osnovaosiguranjaupdateredundancy
 		resourceManager = Vallevan.Utils.ResourceManager.Instance
 		m__NAZIVOSNOVAOSIGURANJAIsNull = false
 		m_NAZIVOSNOVAOSIGURANJA = ""
-		AV2GXV51 = ""
+		newNAZIVOSNOVAOSIGURANJA = ""
 		Gx_err = 0
 	End Sub
 

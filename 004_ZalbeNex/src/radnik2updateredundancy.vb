@@ -18,7 +18,7 @@ Public Class radnik2updateredundancy
 
     ' Instance fields declarations
     Private m_VRSTAOBUSTAVE As Int16
-    Private AV5GXV299 As Int16
+    Private newVRSTAOBUSTAVE As Int16
     Private Gx_err As Int16
     Private m_IDRADNIK As Int32
     Private m_IDOBUSTAVA As Int32
@@ -29,13 +29,13 @@ Public Class radnik2updateredundancy
     Private m_UKUPNIZNOSKREDITA As Decimal
     Private m_VECOTPLACENOBROJRATA As Decimal
     Private m_VECOTPLACENOUKUPNIIZNOS As Decimal
-    Private AV9GXV198 As Decimal
-    Private AV8GXV199 As Decimal
-    Private AV7GXV122 As Decimal
-    Private AV6GXV200 As Decimal
-    Private AV4GXV300 As Decimal
-    Private AV3GXV301 As Decimal
-    Private AV2GXV302 As Decimal
+    Private newPOSTOTAKOBUSTAVE As Decimal
+    Private newIZNOSOBUSTAVE As Decimal
+    Private newBROJRATAOBUSTAVE As Decimal
+    Private newIZNOSUVALUTI As Decimal
+    Private newUKUPNIZNOSKREDITA As Decimal
+    Private newVECOTPLACENOBROJRATA As Decimal
+    Private newVECOTPLACENOUKUPNIIZNOS As Decimal
     Private m__POSTOTAKOBUSTAVEIsNull As Boolean
     Private m__IZNOSOBUSTAVEIsNull As Boolean
     Private m__BROJRATAOBUSTAVEIsNull As Boolean
@@ -131,28 +131,28 @@ Public Class radnik2updateredundancy
             ' A NULL column leaves the AV value as it was, and execute resets it to 0 just before
             ' this. A NULL in RADNIK2 is therefore written to OBRACUN5 as 0, not as NULL.
             If Not m__POSTOTAKOBUSTAVEIsNull Then
-                AV9GXV198 = m_POSTOTAKOBUSTAVE
+                newPOSTOTAKOBUSTAVE = m_POSTOTAKOBUSTAVE
             End If
             If Not m__IZNOSOBUSTAVEIsNull Then
-                AV8GXV199 = m_IZNOSOBUSTAVE
+                newIZNOSOBUSTAVE = m_IZNOSOBUSTAVE
             End If
             If Not m__BROJRATAOBUSTAVEIsNull Then
-                AV7GXV122 = m_BROJRATAOBUSTAVE
+                newBROJRATAOBUSTAVE = m_BROJRATAOBUSTAVE
             End If
             If Not m__IZNOSUVALUTIIsNull Then
-                AV6GXV200 = m_IZNOSUVALUTI
+                newIZNOSUVALUTI = m_IZNOSUVALUTI
             End If
             If Not m__VRSTAOBUSTAVEIsNull Then
-                AV5GXV299 = m_VRSTAOBUSTAVE
+                newVRSTAOBUSTAVE = m_VRSTAOBUSTAVE
             End If
             If Not m__UKUPNIZNOSKREDITAIsNull Then
-                AV4GXV300 = m_UKUPNIZNOSKREDITA
+                newUKUPNIZNOSKREDITA = m_UKUPNIZNOSKREDITA
             End If
             If Not m__VECOTPLACENOBROJRATAIsNull Then
-                AV3GXV301 = m_VECOTPLACENOBROJRATA
+                newVECOTPLACENOBROJRATA = m_VECOTPLACENOBROJRATA
             End If
             If Not m__VECOTPLACENOUKUPNIIZNOSIsNull Then
-                AV2GXV302 = m_VECOTPLACENOUKUPNIIZNOS
+                newVECOTPLACENOUKUPNIIZNOS = m_VECOTPLACENOUKUPNIIZNOS
             End If
             ' Every OBRACUN5 row with this IDRADNIK and IDOBUSTAVA is overwritten, one per
             ' calculation that used the deduction.
@@ -173,14 +173,14 @@ Public Class radnik2updateredundancy
             End If
             ' Indexes follow the order in which the parameters were added above. The ten values
             ' must stay in that order, with the two keys last.
-            cmRADNIK2Upd3.SetParameter(0, AV9GXV198)
-            cmRADNIK2Upd3.SetParameter(1, AV8GXV199)
-            cmRADNIK2Upd3.SetParameter(2, AV7GXV122)
-            cmRADNIK2Upd3.SetParameter(3, AV6GXV200)
-            cmRADNIK2Upd3.SetParameter(4, AV5GXV299)
-            cmRADNIK2Upd3.SetParameter(5, AV4GXV300)
-            cmRADNIK2Upd3.SetParameter(6, AV3GXV301)
-            cmRADNIK2Upd3.SetParameter(7, AV2GXV302)
+            cmRADNIK2Upd3.SetParameter(0, newPOSTOTAKOBUSTAVE)
+            cmRADNIK2Upd3.SetParameter(1, newIZNOSOBUSTAVE)
+            cmRADNIK2Upd3.SetParameter(2, newBROJRATAOBUSTAVE)
+            cmRADNIK2Upd3.SetParameter(3, newIZNOSUVALUTI)
+            cmRADNIK2Upd3.SetParameter(4, newVRSTAOBUSTAVE)
+            cmRADNIK2Upd3.SetParameter(5, newUKUPNIZNOSKREDITA)
+            cmRADNIK2Upd3.SetParameter(6, newVECOTPLACENOBROJRATA)
+            cmRADNIK2Upd3.SetParameter(7, newVECOTPLACENOUKUPNIIZNOS)
             cmRADNIK2Upd3.SetParameter(8, m_IDRADNIK)
             cmRADNIK2Upd3.SetParameter(9, m_IDOBUSTAVA)
             cmRADNIK2Upd3.ExecuteStmt()
@@ -223,14 +223,14 @@ Public Class radnik2updateredundancy
         m_VECOTPLACENOBROJRATA = 0
         m__VECOTPLACENOUKUPNIIZNOSIsNull = False
         m_VECOTPLACENOUKUPNIIZNOS = 0
-        AV9GXV198 = 0
-        AV8GXV199 = 0
-        AV7GXV122 = 0
-        AV6GXV200 = 0
-        AV5GXV299 = 0
-        AV4GXV300 = 0
-        AV3GXV301 = 0
-        AV2GXV302 = 0
+        newPOSTOTAKOBUSTAVE = 0
+        newIZNOSOBUSTAVE = 0
+        newBROJRATAOBUSTAVE = 0
+        newIZNOSUVALUTI = 0
+        newVRSTAOBUSTAVE = 0
+        newUKUPNIZNOSKREDITA = 0
+        newVECOTPLACENOBROJRATA = 0
+        newVECOTPLACENOUKUPNIIZNOS = 0
         Gx_err = 0
     End Sub
 

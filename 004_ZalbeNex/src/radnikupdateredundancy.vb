@@ -15,11 +15,11 @@ Public Class radnikupdateredundancy
 	Private  Gx_err As Short
 	Private  m_IDRADNIK As Integer
 	Private  m_KOEFICIJENT As Decimal
-	Private  AV3GXV86 As Decimal
+	Private  newKOEFICIJENT As Decimal
 	Private  m__KOEFICIJENTIsNull As Boolean
 	Private  m__IPIDENTIFIKATORIsNull As Boolean
 	Private  m_IPIDENTIFIKATOR As String
-	Private  AV2GXV90 As String
+	Private  newIPIDENTIFIKATOR As String
     Private dsDefault As Vallevan.Data.DataStore
     Private resourceManager As System.Resources.ResourceManager
     Private connDefault As Vallevan.Data.ReadWriteConnection
@@ -74,10 +74,10 @@ Public Class radnikupdateredundancy
 			' A NULL column keeps the value Initialize set, so a NULL coefficient is written as
 			' zero and a NULL identifier as an empty string.
 			If (Not m__KOEFICIJENTIsNull) Then
-				AV3GXV86 = m_KOEFICIJENT
+				newKOEFICIJENT = m_KOEFICIJENT
 			End If
 			If (Not m__IPIDENTIFIKATORIsNull) Then
-				AV2GXV90 = m_IPIDENTIFIKATOR
+				newIPIDENTIFIKATOR = m_IPIDENTIFIKATOR
 			End If
 
                   ' This updates every OBRACUN1 row of the employee, not one calculation.
@@ -89,8 +89,8 @@ Public Class radnikupdateredundancy
                       cmRADNIKUpda3.IDbCommand.Parameters.Add(New SqlParameter("@IDRADNIK", SqlDbType.Int))
                   End If
                   ' Indexes follow the order added above: coefficient, identifier, employee.
-                  cmRADNIKUpda3.SetParameter(0, AV3GXV86)
-                  cmRADNIKUpda3.SetParameter(1, AV2GXV90)
+                  cmRADNIKUpda3.SetParameter(0, newKOEFICIJENT)
+                  cmRADNIKUpda3.SetParameter(1, newIPIDENTIFIKATOR)
                   cmRADNIKUpda3.SetParameter(2, m_IDRADNIK)
                   cmRADNIKUpda3.ExecuteStmt()
 
@@ -116,8 +116,8 @@ Public Class radnikupdateredundancy
         m_KOEFICIJENT = Nothing
         m__IPIDENTIFIKATORIsNull = False
         m_IPIDENTIFIKATOR = ""
-        AV3GXV86 = Nothing
-        AV2GXV90 = ""
+        newKOEFICIJENT = Nothing
+        newIPIDENTIFIKATOR = ""
         Gx_err = 0
     End Sub
 

@@ -15,7 +15,7 @@ Public Class vrstaelementupdateredundancy
     Private m_IDVRSTAELEMENTA As Integer
     Private m__NAZIVVRSTAELEMENTIsNull As Boolean
     Private m_NAZIVVRSTAELEMENT As String
-    Private AV2GXV50 As String
+    Private newNAZIVVRSTAELEMENT As String
 
     Private dsDefault As Vallevan.Data.DataStore
     Private resourceManager As System.Resources.ResourceManager
@@ -65,14 +65,14 @@ Public Class vrstaelementupdateredundancy
         ' nothing in OBRACUN2 changes.
         While Me.cmVRSTAELEME2.HasMoreRows
             Me.m_NAZIVVRSTAELEMENT = Me.dsDefault.Db.GetString(Me.VRSTAELEME2, 1, Me.m__NAZIVVRSTAELEMENTIsNull)
-            Me.AV2GXV50 = Me.m_NAZIVVRSTAELEMENT
+            Me.newNAZIVVRSTAELEMENT = Me.m_NAZIVVRSTAELEMENT
             Me.cmVRSTAELEME3 = Me.connDefault.GetCommand( _
                      "UPDATE [OBRACUN2] SET [NAZIVVRSTAELEMENT]=@NAZIVVRSTAELEMENT  WHERE [IDVRSTAELEMENTA] = @IDVRSTAELEMENTA", False)
             If Me.cmVRSTAELEME3.IDbCommand.Parameters.Count = 0 Then
                 Me.cmVRSTAELEME3.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@NAZIVVRSTAELEMENT", System.Data.SqlDbType.NVarChar, 50))
                 Me.cmVRSTAELEME3.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDVRSTAELEMENTA", System.Data.SqlDbType.Int))
             End If
-            Me.cmVRSTAELEME3.SetParameter(0, Me.AV2GXV50)
+            Me.cmVRSTAELEME3.SetParameter(0, Me.newNAZIVVRSTAELEMENT)
             Me.cmVRSTAELEME3.SetParameter(1, Me.m_IDVRSTAELEMENTA)
             ' Updates all matching OBRACUN2 rows. Zero matches is not an error.
             Me.cmVRSTAELEME3.ExecuteStmt()
@@ -92,7 +92,7 @@ Public Class vrstaelementupdateredundancy
 
         Me.m__NAZIVVRSTAELEMENTIsNull = False
         Me.m_NAZIVVRSTAELEMENT = ""
-        Me.AV2GXV50 = ""
+        Me.newNAZIVVRSTAELEMENT = ""
         Me.Gx_err = 0
     End Sub
 End Class
