@@ -778,10 +778,10 @@ startRow As Integer, maxRows As Integer) As Integer
 		cmRADNIK4.ExecuteStmt
 
 		' Tabla de actualiza descriptores (start)
-		Dim radnikupdateredundancy_1 as [radnikupdateredundancy]
+		Dim radnikupdateredundancyobj as [radnikupdateredundancy]
 
-		radnikupdateredundancy_1 = new [radnikupdateredundancy](dsDefault)
-		radnikupdateredundancy_1.execute(rowRADNIK4.IDRADNIK)
+		radnikupdateredundancyobj = new [radnikupdateredundancy](dsDefault)
+		radnikupdateredundancyobj.execute(rowRADNIK4.IDRADNIK)
 
 		' Tabla de actualiza descriptores (end)
 		

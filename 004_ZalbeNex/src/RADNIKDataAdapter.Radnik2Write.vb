@@ -135,8 +135,8 @@ Partial Public Class RADNIKDataAdapter
         End With
         ' Refreshes the employee's redundant totals once the row is written. In this class it runs
         ' only after an update, keyed by the row's IDRADNIK.
-        Dim p As New radnikupdateredundancy(dsDefault)
-        p.execute(rowRADNIK2.IDRADNIK)
+        Dim radnikupdateredundancyobj As New radnikupdateredundancy(dsDefault)
+        radnikupdateredundancyobj.execute(rowRADNIK2.IDRADNIK)
         OnRADNIK2Updated(New RADNIK2EventArgs(rowRADNIK2, StatementType.Update))
         EndLevelRadnik2()
     End Sub

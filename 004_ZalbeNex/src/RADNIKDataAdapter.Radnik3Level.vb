@@ -264,11 +264,11 @@ Dim reader As IDataReader
 
 		AfterConfirmRadnik3()
 
-		Dim K0 As radnikupdateredundancy
-		K0 = New radnikupdateredundancy(dsDefault)
+		Dim radnikupdateredundancyobj As radnikupdateredundancy
+		radnikupdateredundancyobj = New radnikupdateredundancy(dsDefault)
 		' RADNIK3 stores only the two key columns, so no UPDATE statement is sent; only the
 		' employee-level routine runs.
-		K0.execute(rowRADNIK3.IDRADNIK)
+		radnikupdateredundancyobj.execute(rowRADNIK3.IDRADNIK)
 		OnRADNIK3Updated(New ZalbeNex.RADNIKDataAdapter.RADNIK3EventArgs(rowRADNIK3, System.Data.StatementType.Update))
 
 		EndLevelRadnik3()
