@@ -3,33 +3,14 @@ using System.Text;
 namespace Vallevan.Caching {
 	/// <summary>
 	/// How a cached result was read, which decides how a broader cached result can stand in for
-	/// it. The adapters name the five kinds in their own words; each name is kept here.
+	/// it.
 	/// </summary>
 	public enum FillMethod {
 		Fill,
 		FillByPrimaryKey,
 		FillPage,
 		FillBy,
-		FillPageBy,
-
-		All = Fill, AllRows = Fill, ChildRows = Fill, DataSet = Fill, DataSetMethod = Fill,
-		FillAll = Fill, FullTable = Fill, PageOnly = Fill,
-
-		ByPrimaryKey = FillByPrimaryKey, PrimaryKey = FillByPrimaryKey,
-		DataSetMethodWithPrimaryKey = FillByPrimaryKey, FillByDataKey = FillByPrimaryKey,
-		Both = FillByPrimaryKey, AnyArguments = FillByPrimaryKey, SingleKey = FillByPrimaryKey,
-		Other = FillByPrimaryKey, Select = FillByPrimaryKey,
-
-		Page = FillPage, PageRange = FillPage, PagedAll = FillPage, PagedFullTable = FillPage,
-		DataSetMethodPartial = FillPage, DataOnly = FillPage,
-
-		By = FillBy, ByNonUniqueKey = FillBy, FillByKey = FillBy, FillByParameters = FillBy,
-		DataSetMethodWithOneParameter = FillBy, DirectDependents = FillBy, MultiKey = FillBy,
-		ScanStart = FillBy,
-
-		IndexPageRange = FillPageBy, PageByNonUniqueKey = FillPageBy, FillPageByKey = FillPageBy,
-		FillPageByParameters = FillPageBy, DataSetMethodWithOneParameterPartial = FillPageBy,
-		PagedDependents = FillPageBy, PageMultiKey = FillPageBy, ScanPage = FillPageBy
+		FillPageBy
 	}
 
 	/// <summary>

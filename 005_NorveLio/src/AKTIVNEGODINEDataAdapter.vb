@@ -95,7 +95,7 @@ Public Class AKTIVNEGODINEDataAdapter
 		Dim c As Vallevan.Caching.Cache = EnterpriseLibrary.Instance.GetCache()
 
 		' Try to get a cached resultset
-		If Not c.Retrieve(dataSet, "FillByAKTIVNAGODINA", Vallevan.Caching.FillMethod.By, New String() {"AKTIVNAGODINA"}, _
+		If Not c.Retrieve(dataSet, "FillByAKTIVNAGODINA", Vallevan.Caching.FillMethod.FillBy, New String() {"AKTIVNAGODINA"}, _
 				New Object() {aKTIVNAGODINA}) Then
 
 			' No cached resultset, so we need to run the database queries
@@ -117,7 +117,7 @@ Public Class AKTIVNEGODINEDataAdapter
 
 				' Load succesfull: add this dataset to the cache
 				If RcdFound63 <>  0 Then
-					EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByAKTIVNAGODINA", Vallevan.Caching.FillMethod.By, New String() {"AKTIVNAGODINA"}, _
+					EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByAKTIVNAGODINA", Vallevan.Caching.FillMethod.FillBy, New String() {"AKTIVNAGODINA"}, _
 							New Object() {aKTIVNAGODINA}, Configuration.Cache.PrettyOften)
 				End If
 			Finally
@@ -153,7 +153,7 @@ Public Class AKTIVNEGODINEDataAdapter
 			Fill(dataSet, fillDataParameters(0).Value.ToString)
 		Else
 			' Try to get a cached resultset
-			If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", Vallevan.Caching.FillMethod.All, New String() {}, _
+			If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {}, _
 					New Object() {}) Then
 				Try
 					InitializeMembers()
@@ -167,7 +167,7 @@ Public Class AKTIVNEGODINEDataAdapter
 					dataSet.AcceptChanges
 
 					' Load succesfull: add this dataset to the cache
-					EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", Vallevan.Caching.FillMethod.All, New String() {}, _
+					EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {}, _
 							New Object() {}, Configuration.Cache.PrettyOften)
 
 				Finally
@@ -194,7 +194,7 @@ Public Class AKTIVNEGODINEDataAdapter
 #Region " FillPage method "
 	Public Overridable Function FillPage(ByVal dataSet As AKTIVNEGODINEDataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IAKTIVNEGODINEDataAdapter.FillPage
 		' The cache key includes startRow and maxRows, so each page is cached separately.
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", Vallevan.Caching.FillMethod.Page, New String() {}, _
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", Vallevan.Caching.FillMethod.FillPage, New String() {}, _
 				New Object() {}, startRow, maxRows) Then
 
 			InitializeMembers()
@@ -208,7 +208,7 @@ Public Class AKTIVNEGODINEDataAdapter
 				dataSet.AcceptChanges
 
 				' Load succesfull: add this dataset to the cache
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", Vallevan.Caching.FillMethod.Page, New String() {}, _
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", Vallevan.Caching.FillMethod.FillPage, New String() {}, _
 						New Object() {}, startRow, maxRows, Configuration.Cache.PrettyOften)
 			Finally
 				Cleanup()

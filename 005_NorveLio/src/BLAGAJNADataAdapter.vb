@@ -472,7 +472,7 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
 
     Public Overridable Function FillByBLGDOKIDDOKUMENT(ByVal dataSet As BLAGAJNADataSet, ByVal bLGDOKIDDOKUMENT As Integer) As Boolean
         ' A cache hit fills dataSet and returns True without touching the database.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByBLGDOKIDDOKUMENT", FillMethod.DataSetMethodWithPrimaryKey, New String() {"BLGDOKIDDOKUMENT"}, New Object() {bLGDOKIDDOKUMENT}) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByBLGDOKIDDOKUMENT", FillMethod.FillByPrimaryKey, New String() {"BLGDOKIDDOKUMENT"}, New Object() {bLGDOKIDDOKUMENT}) Then
 
             ' InitializeMembers replaces BLAGAJNASet with a new set, so the caller's set must
             ' be assigned after it.
@@ -491,7 +491,7 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
                 ' Only a found header is cached, so a missing id is queried again on every
                 ' call.
                 If RcdFound55 <> 0 Then
-                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByBLGDOKIDDOKUMENT", FillMethod.DataSetMethodWithPrimaryKey, New String() {"BLGDOKIDDOKUMENT"}, New Object() {bLGDOKIDDOKUMENT}, Configuration.Cache.PrettyOften)
+                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByBLGDOKIDDOKUMENT", FillMethod.FillByPrimaryKey, New String() {"BLGDOKIDDOKUMENT"}, New Object() {bLGDOKIDDOKUMENT}, Configuration.Cache.PrettyOften)
                 End If
 
             Finally
@@ -531,13 +531,13 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
             Fill(dataSet, Integer.Parse(fillDataParameters(0).Value.ToString))
         Else
 
-            If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", FillMethod.DataSetMethod, New String() {}, New Object() {}) Then
+            If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}) Then
                 Try
                     InitializeMembers()
                     Me.BLAGAJNASet = dataSet
                     LoadChildBlagajna(0, -1)
                     dataSet.AcceptChanges()
-                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "Fill", FillMethod.DataSetMethod, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
+                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
                 Finally
                     Me.Cleanup()
                 End Try
@@ -547,7 +547,7 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
     End Function
 
     Public Overridable Function FillByBLGKONTOIDKONTO(ByVal dataSet As BLAGAJNADataSet, ByVal bLGKONTOIDKONTO As String) As Integer
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByBLGKONTOIDKONTO", FillMethod.DataSetMethodWithOneParameter, New String() {"BLGKONTOIDKONTO"}, New Object() {bLGKONTOIDKONTO}) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByBLGKONTOIDKONTO", FillMethod.FillBy, New String() {"BLGKONTOIDKONTO"}, New Object() {bLGKONTOIDKONTO}) Then
 
             InitializeMembers()
             Me.BLAGAJNASet = dataSet
@@ -560,7 +560,7 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
                 dataSet.AcceptChanges()
 
                 ' Cached even when no header matched, unlike FillByBLGDOKIDDOKUMENT.
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByBLGKONTOIDKONTO", FillMethod.DataSetMethodWithOneParameter, New String() {"BLGKONTOIDKONTO"}, New Object() {bLGKONTOIDKONTO}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByBLGKONTOIDKONTO", FillMethod.FillBy, New String() {"BLGKONTOIDKONTO"}, New Object() {bLGKONTOIDKONTO}, Configuration.Cache.PrettyOften)
             Finally
                 Me.Cleanup()
             End Try
@@ -572,7 +572,7 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
     End Function
 
     Public Overridable Function FillPageByBLGKONTOIDKONTO(ByVal dataSet As BLAGAJNADataSet, ByVal bLGKONTOIDKONTO As String, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByBLGKONTOIDKONTO", FillMethod.DataSetMethodWithOneParameterPartial, New String() {"BLGKONTOIDKONTO"}, New Object() {bLGKONTOIDKONTO}, startRow, maxRows) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByBLGKONTOIDKONTO", FillMethod.FillPageBy, New String() {"BLGKONTOIDKONTO"}, New Object() {bLGKONTOIDKONTO}, startRow, maxRows) Then
 
             InitializeMembers()
             Me.BLAGAJNASet = dataSet
@@ -586,7 +586,7 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
 
                 ' The cache key includes startRow and maxRows, so each page is cached
                 ' separately.
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByBLGKONTOIDKONTO", FillMethod.DataSetMethodWithOneParameterPartial, New String() {"BLGKONTOIDKONTO"}, New Object() {bLGKONTOIDKONTO}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByBLGKONTOIDKONTO", FillMethod.FillPageBy, New String() {"BLGKONTOIDKONTO"}, New Object() {bLGKONTOIDKONTO}, startRow, maxRows, Configuration.Cache.PrettyOften)
             Finally
                 Me.Cleanup()
             End Try
@@ -646,7 +646,7 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
 
     Public Overridable Function FillPage(ByVal dataSet As BLAGAJNADataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IBLAGAJNADataAdapter.FillPage
 
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPage", FillMethod.DataSetMethodPartial, New String() {}, New Object() {}, startRow, maxRows) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows) Then
 
             InitializeMembers()
             Me.BLAGAJNASet = dataSet
@@ -654,7 +654,7 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
             Try
                 LoadChildBlagajna(startRow, maxRows)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPage", FillMethod.DataSetMethodPartial, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.PrettyOften)
             Finally
                 Me.Cleanup()
             End Try

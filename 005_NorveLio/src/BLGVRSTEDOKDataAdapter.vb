@@ -105,7 +105,7 @@ Public Class BLGVRSTEDOKDataAdapter
 
 	Public Overridable Function FillByIDBLGVRSTEDOK(ByVal dataSet As BLGVRSTEDOKDataSet, ByVal iDBLGVRSTEDOK As Integer) As Boolean Implements IBLGVRSTEDOKDataAdapter.FillByIDBLGVRSTEDOK
 		' On a cache hit the method returns True without touching the database.
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDBLGVRSTEDOK", Vallevan.Caching.FillMethod.PrimaryKey, New String() {"IDBLGVRSTEDOK"}, New Object() {iDBLGVRSTEDOK}) Then
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDBLGVRSTEDOK", Vallevan.Caching.FillMethod.FillByPrimaryKey, New String() {"IDBLGVRSTEDOK"}, New Object() {iDBLGVRSTEDOK}) Then
 			Me.InitializeMembers()
 			Me.BLGVRSTEDOKSet = dataSet
 			Me.rowBLGVRSTEDOK = Me.BLGVRSTEDOKSet.BLGVRSTEDOK.NewBLGVRSTEDOKRow
@@ -118,7 +118,7 @@ Public Class BLGVRSTEDOKDataAdapter
 				dataSet.AcceptChanges()
 				' Only found rows are cached, so a missing key goes to the database on every call.
 				If Not (RcdFound52 = 0) Then
-					EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDBLGVRSTEDOK", Vallevan.Caching.FillMethod.PrimaryKey, New String() {"IDBLGVRSTEDOK"}, New Object() {iDBLGVRSTEDOK}, Configuration.Cache.PrettyOften)
+					EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDBLGVRSTEDOK", Vallevan.Caching.FillMethod.FillByPrimaryKey, New String() {"IDBLGVRSTEDOK"}, New Object() {iDBLGVRSTEDOK}, Configuration.Cache.PrettyOften)
 				End If
 			Finally
 				Me.Cleanup()
@@ -145,13 +145,13 @@ Public Class BLGVRSTEDOKDataAdapter
 		If Not (fillDataParameters Is Nothing) Then
 			Fill(dataSet, Integer.Parse(fillDataParameters(0).Value.ToString()))
 		Else
-			If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", Vallevan.Caching.FillMethod.All, New String() {}, New Object() {}) Then
+			If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {}, New Object() {}) Then
 				Try
 					Me.InitializeMembers()
 					Me.BLGVRSTEDOKSet = dataSet
 					Me.LoadChildBlgvrstedok(0, -1)
 					dataSet.AcceptChanges()
-					EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", Vallevan.Caching.FillMethod.All, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
+					EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
 				Finally
 					Me.Cleanup()
 				End Try
@@ -176,13 +176,13 @@ Public Class BLGVRSTEDOKDataAdapter
 	End Function
 
 	Public Overridable Function FillPage(ByVal dataSet As BLGVRSTEDOKDataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IBLGVRSTEDOKDataAdapter.FillPage
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", Vallevan.Caching.FillMethod.Page, New String() {}, New Object() {}, startRow, maxRows) Then
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", Vallevan.Caching.FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows) Then
 			Me.InitializeMembers()
 			Me.BLGVRSTEDOKSet = dataSet
 			Try
 				Me.LoadChildBlgvrstedok(startRow, maxRows)
 				dataSet.AcceptChanges()
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", Vallevan.Caching.FillMethod.Page, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", Vallevan.Caching.FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.PrettyOften)
 			Finally
 				Me.Cleanup()
 			End Try

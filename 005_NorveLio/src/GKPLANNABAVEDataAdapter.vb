@@ -157,7 +157,7 @@ Public Class GKPLANNABAVEDataAdapter
     Public Overridable Function FillByIDGKSTAVKAIDPLANNABAVE(ByVal dataSet As GKPLANNABAVEDataSet, ByVal iDGKSTAVKA As Integer, ByVal iDPLANNABAVE As Integer) As Boolean Implements IGKPLANNABAVEDataAdapter.FillByIDGKSTAVKAIDPLANNABAVE
         ' On a cache hit the dataset is filled from the cache and the method returns True without
         ' reading the database.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDGKSTAVKAIDPLANNABAVE", FillMethod.SingleKey, New String() {"IDGKSTAVKA", "IDPLANNABAVE"}, New Object() {iDGKSTAVKA, iDPLANNABAVE}) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDGKSTAVKAIDPLANNABAVE", FillMethod.FillByPrimaryKey, New String() {"IDGKSTAVKA", "IDPLANNABAVE"}, New Object() {iDGKSTAVKA, iDPLANNABAVE}) Then
             InitializeMembers()
             Me.GKPLANNABAVESet = dataSet
             ' The new row carries the key values for GetByPrimaryKey. It is added to the table
@@ -171,7 +171,7 @@ Public Class GKPLANNABAVEDataAdapter
                 ' Only found records are cached, so a missing key is looked up again on the next
                 ' call.
                 If RcdFound4 <> 0 Then
-                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDGKSTAVKAIDPLANNABAVE", FillMethod.SingleKey, New String() {"IDGKSTAVKA", "IDPLANNABAVE"}, New Object() {iDGKSTAVKA, iDPLANNABAVE}, Configuration.Cache.PrettyOften)
+                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDGKSTAVKAIDPLANNABAVE", FillMethod.FillByPrimaryKey, New String() {"IDGKSTAVKA", "IDPLANNABAVE"}, New Object() {iDGKSTAVKA, iDPLANNABAVE}, Configuration.Cache.PrettyOften)
                 End If
             Finally
                 Cleanup()
@@ -206,14 +206,14 @@ Public Class GKPLANNABAVEDataAdapter
         End If
 
 
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", FillMethod.All, New String() {}, New Object() {}) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}) Then
             Try
                 InitializeMembers()
                 Me.GKPLANNABAVESet = dataSet
                 ' Start row 0 and maxRows -1 load every row.
                 LoadChildGkplannabave(0, -1)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "Fill", FillMethod.All, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -225,7 +225,7 @@ Public Class GKPLANNABAVEDataAdapter
 
   Public Overridable Function FillByIDPLANNABAVE(ByVal dataSet As GKPLANNABAVEDataSet, ByVal iDPLANNABAVE As Integer) As Integer Implements IGKPLANNABAVEDataAdapter.FillByIDPLANNABAVE
 
-            If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDPLANNABAVE", FillMethod.MultiKey, New String() {"IDPLANNABAVE"}, New Object() {iDPLANNABAVE}) Then
+            If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDPLANNABAVE", FillMethod.FillBy, New String() {"IDPLANNABAVE"}, New Object() {iDPLANNABAVE}) Then
                 InitializeMembers()
                 Me.GKPLANNABAVESet = dataSet
                 rowGKPLANNABAVE = Me.GKPLANNABAVESet.GKPLANNABAVE.NewGKPLANNABAVERow
@@ -234,7 +234,7 @@ Public Class GKPLANNABAVEDataAdapter
                     ' Start row 0 and maxRows -1 load every row for this IDPLANNABAVE.
                     LoadByIDPLANNABAVE(0, -1)
                     dataSet.AcceptChanges()
-                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDPLANNABAVE", FillMethod.MultiKey, New String() {"IDPLANNABAVE"}, New Object() {iDPLANNABAVE}, Configuration.Cache.PrettyOften)
+                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDPLANNABAVE", FillMethod.FillBy, New String() {"IDPLANNABAVE"}, New Object() {iDPLANNABAVE}, Configuration.Cache.PrettyOften)
                 Finally
                     Cleanup()
                 End Try
@@ -247,7 +247,7 @@ Public Class GKPLANNABAVEDataAdapter
 
     Public Overridable Function FillPageByIDPLANNABAVE(ByVal dataSet As GKPLANNABAVEDataSet, ByVal iDPLANNABAVE As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IGKPLANNABAVEDataAdapter.FillPageByIDPLANNABAVE
 
-            If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDPLANNABAVE", FillMethod.PageMultiKey, New String() {"IDPLANNABAVE"}, New Object() {iDPLANNABAVE}, startRow, maxRows) Then
+            If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDPLANNABAVE", FillMethod.FillPageBy, New String() {"IDPLANNABAVE"}, New Object() {iDPLANNABAVE}, startRow, maxRows) Then
                 InitializeMembers()
                 Me.GKPLANNABAVESet = dataSet
                 rowGKPLANNABAVE = Me.GKPLANNABAVESet.GKPLANNABAVE.NewGKPLANNABAVERow
@@ -255,7 +255,7 @@ Public Class GKPLANNABAVEDataAdapter
                 Try
                     LoadByIDPLANNABAVE(startRow, maxRows)
                     dataSet.AcceptChanges()
-                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDPLANNABAVE", FillMethod.PageMultiKey, New String() {"IDPLANNABAVE"}, New Object() {iDPLANNABAVE}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDPLANNABAVE", FillMethod.FillPageBy, New String() {"IDPLANNABAVE"}, New Object() {iDPLANNABAVE}, startRow, maxRows, Configuration.Cache.PrettyOften)
                 Finally
                     Cleanup()
                 End Try
@@ -305,7 +305,7 @@ Public Class GKPLANNABAVEDataAdapter
 
     Public Overridable Function FillByIDGKSTAVKA(ByVal dataSet As GKPLANNABAVEDataSet, ByVal iDGKSTAVKA As Integer) As Integer Implements IGKPLANNABAVEDataAdapter.FillByIDGKSTAVKA
 
-            If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDGKSTAVKA", FillMethod.MultiKey, New String() {"IDGKSTAVKA"}, New Object() {iDGKSTAVKA}) Then
+            If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDGKSTAVKA", FillMethod.FillBy, New String() {"IDGKSTAVKA"}, New Object() {iDGKSTAVKA}) Then
                 InitializeMembers()
                 Me.GKPLANNABAVESet = dataSet
                 rowGKPLANNABAVE = Me.GKPLANNABAVESet.GKPLANNABAVE.NewGKPLANNABAVERow
@@ -314,7 +314,7 @@ Public Class GKPLANNABAVEDataAdapter
                     ' Start row 0 and maxRows -1 load every row for this IDGKSTAVKA.
                     LoadByIDGKSTAVKA(0, -1)
                     dataSet.AcceptChanges()
-                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDGKSTAVKA", FillMethod.MultiKey, New String() {"IDGKSTAVKA"}, New Object() {iDGKSTAVKA}, Configuration.Cache.PrettyOften)
+                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDGKSTAVKA", FillMethod.FillBy, New String() {"IDGKSTAVKA"}, New Object() {iDGKSTAVKA}, Configuration.Cache.PrettyOften)
                 Finally
                     Cleanup()
                 End Try
@@ -325,7 +325,7 @@ Public Class GKPLANNABAVEDataAdapter
 
     Public Overridable Function FillPageByIDGKSTAVKA(ByVal dataSet As GKPLANNABAVEDataSet, ByVal iDGKSTAVKA As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IGKPLANNABAVEDataAdapter.FillPageByIDGKSTAVKA
 
-            If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDGKSTAVKA", FillMethod.PageMultiKey, New String() {"IDGKSTAVKA"}, New Object() {iDGKSTAVKA}, startRow, maxRows) Then
+            If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDGKSTAVKA", FillMethod.FillPageBy, New String() {"IDGKSTAVKA"}, New Object() {iDGKSTAVKA}, startRow, maxRows) Then
                 InitializeMembers()
                 Me.GKPLANNABAVESet = dataSet
                 rowGKPLANNABAVE = Me.GKPLANNABAVESet.GKPLANNABAVE.NewGKPLANNABAVERow
@@ -333,7 +333,7 @@ Public Class GKPLANNABAVEDataAdapter
                 Try
                     LoadByIDGKSTAVKA(startRow, maxRows)
                     dataSet.AcceptChanges()
-                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDGKSTAVKA", FillMethod.PageMultiKey, New String() {"IDGKSTAVKA"}, New Object() {iDGKSTAVKA}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDGKSTAVKA", FillMethod.FillPageBy, New String() {"IDGKSTAVKA"}, New Object() {iDGKSTAVKA}, startRow, maxRows, Configuration.Cache.PrettyOften)
                 Finally
                     Cleanup()
                 End Try
@@ -393,13 +393,13 @@ Public Class GKPLANNABAVEDataAdapter
 
     Public Overridable Function FillPage(ByVal dataSet As GKPLANNABAVEDataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IGKPLANNABAVEDataAdapter.FillPage
 
-        If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", FillMethod.PagedAll, New String() {}, New Object() {}, startRow, maxRows) Then
+        If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows) Then
             InitializeMembers()
             Me.GKPLANNABAVESet = dataSet
             Try
                 LoadChildGkplannabave(startRow, maxRows)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", FillMethod.PagedAll, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try

@@ -320,7 +320,7 @@ Public Class INSTALACIJADataAdapter
 
         cache = EnterpriseLibrary.Instance.GetCache
         ' A cache hit returns without touching the database and without calling InitializeMembers.
-        If cache.Retrieve(dataSet, "FillByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNERPROIZVODZADUZENJEIDPROIZVOD", FillMethod.Select, New String() {"TKODOBIVAPAUSALIDDJELATNIK", "PARTNERZADUZENJEIDPARTNER", "PROIZVODZADUZENJEIDPROIZVOD"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK, pARTNERZADUZENJEIDPARTNER, pROIZVODZADUZENJEIDPROIZVOD}) Then
+        If cache.Retrieve(dataSet, "FillByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNERPROIZVODZADUZENJEIDPROIZVOD", FillMethod.FillByPrimaryKey, New String() {"TKODOBIVAPAUSALIDDJELATNIK", "PARTNERZADUZENJEIDPARTNER", "PROIZVODZADUZENJEIDPROIZVOD"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK, pARTNERZADUZENJEIDPARTNER, pROIZVODZADUZENJEIDPROIZVOD}) Then
             Return True
         End If
 
@@ -340,7 +340,7 @@ Public Class INSTALACIJADataAdapter
             dataSet.AcceptChanges()
             If (RcdFound6 <> 0) Then
                 cache = EnterpriseLibrary.Instance.GetCache
-                cache.Add(dataSet, "FillByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNERPROIZVODZADUZENJEIDPROIZVOD", FillMethod.Select, New String() {"TKODOBIVAPAUSALIDDJELATNIK", "PARTNERZADUZENJEIDPARTNER", "PROIZVODZADUZENJEIDPROIZVOD"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK, pARTNERZADUZENJEIDPARTNER, pROIZVODZADUZENJEIDPROIZVOD}, Configuration.Cache.PrettyOften)
+                cache.Add(dataSet, "FillByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNERPROIZVODZADUZENJEIDPROIZVOD", FillMethod.FillByPrimaryKey, New String() {"TKODOBIVAPAUSALIDDJELATNIK", "PARTNERZADUZENJEIDPARTNER", "PROIZVODZADUZENJEIDPROIZVOD"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK, pARTNERZADUZENJEIDPARTNER, pROIZVODZADUZENJEIDPROIZVOD}, Configuration.Cache.PrettyOften)
             End If
         Finally
             ' Cleanup disposes the DataStore even when loading throws. RcdFound6 keeps its value
@@ -404,7 +404,7 @@ Public Class INSTALACIJADataAdapter
         Dim cache As Cache
 
         cache = EnterpriseLibrary.Instance.GetCache
-        If cache.Retrieve(dataSet, "FillByPARTNERZADUZENJEIDPARTNER", FillMethod.ScanStart, New String() {"PARTNERZADUZENJEIDPARTNER"}, New Object() {pARTNERZADUZENJEIDPARTNER}) Then
+        If cache.Retrieve(dataSet, "FillByPARTNERZADUZENJEIDPARTNER", FillMethod.FillBy, New String() {"PARTNERZADUZENJEIDPARTNER"}, New Object() {pARTNERZADUZENJEIDPARTNER}) Then
             Return 0
         End If
 
@@ -416,7 +416,7 @@ Public Class INSTALACIJADataAdapter
             LoadByPARTNERZADUZENJEIDPARTNER(0, -1)
             dataSet.AcceptChanges()
             cache = EnterpriseLibrary.Instance.GetCache
-            cache.Add(dataSet, "FillByPARTNERZADUZENJEIDPARTNER", FillMethod.ScanStart, New String() {"PARTNERZADUZENJEIDPARTNER"}, New Object() {pARTNERZADUZENJEIDPARTNER}, Configuration.Cache.PrettyOften)
+            cache.Add(dataSet, "FillByPARTNERZADUZENJEIDPARTNER", FillMethod.FillBy, New String() {"PARTNERZADUZENJEIDPARTNER"}, New Object() {pARTNERZADUZENJEIDPARTNER}, Configuration.Cache.PrettyOften)
         Finally
             Cleanup()
         End Try
@@ -433,7 +433,7 @@ Public Class INSTALACIJADataAdapter
         Dim cache As Cache
 
         cache = EnterpriseLibrary.Instance.GetCache
-        If cache.Retrieve(dataSet, "FillPageByPARTNERZADUZENJEIDPARTNER", FillMethod.ScanPage, New String() {"PARTNERZADUZENJEIDPARTNER"}, New Object() {pARTNERZADUZENJEIDPARTNER}, startRow, maxRows) Then
+        If cache.Retrieve(dataSet, "FillPageByPARTNERZADUZENJEIDPARTNER", FillMethod.FillPageBy, New String() {"PARTNERZADUZENJEIDPARTNER"}, New Object() {pARTNERZADUZENJEIDPARTNER}, startRow, maxRows) Then
             Return 0
         End If
 
@@ -445,7 +445,7 @@ Public Class INSTALACIJADataAdapter
             LoadByPARTNERZADUZENJEIDPARTNER(startRow, maxRows)
             dataSet.AcceptChanges()
             cache = EnterpriseLibrary.Instance.GetCache
-            cache.Add(dataSet, "FillPageByPARTNERZADUZENJEIDPARTNER", FillMethod.ScanPage, New String() {"PARTNERZADUZENJEIDPARTNER"}, New Object() {pARTNERZADUZENJEIDPARTNER}, startRow, maxRows, Configuration.Cache.PrettyOften)
+            cache.Add(dataSet, "FillPageByPARTNERZADUZENJEIDPARTNER", FillMethod.FillPageBy, New String() {"PARTNERZADUZENJEIDPARTNER"}, New Object() {pARTNERZADUZENJEIDPARTNER}, startRow, maxRows, Configuration.Cache.PrettyOften)
         Finally
             Cleanup()
         End Try
@@ -497,7 +497,7 @@ Public Class INSTALACIJADataAdapter
         Dim cache As Cache
 
         cache = EnterpriseLibrary.Instance.GetCache
-        If cache.Retrieve(dataSet, "FillByPROIZVODZADUZENJEIDPROIZVOD", FillMethod.ScanStart, New String() {"PROIZVODZADUZENJEIDPROIZVOD"}, New Object() {pROIZVODZADUZENJEIDPROIZVOD}) Then
+        If cache.Retrieve(dataSet, "FillByPROIZVODZADUZENJEIDPROIZVOD", FillMethod.FillBy, New String() {"PROIZVODZADUZENJEIDPROIZVOD"}, New Object() {pROIZVODZADUZENJEIDPROIZVOD}) Then
             Return 0
         End If
 
@@ -509,7 +509,7 @@ Public Class INSTALACIJADataAdapter
             LoadByPROIZVODZADUZENJEIDPROIZVOD(0, -1)
             dataSet.AcceptChanges()
             cache = EnterpriseLibrary.Instance.GetCache
-            cache.Add(dataSet, "FillByPROIZVODZADUZENJEIDPROIZVOD", FillMethod.ScanStart, New String() {"PROIZVODZADUZENJEIDPROIZVOD"}, New Object() {pROIZVODZADUZENJEIDPROIZVOD}, Configuration.Cache.PrettyOften)
+            cache.Add(dataSet, "FillByPROIZVODZADUZENJEIDPROIZVOD", FillMethod.FillBy, New String() {"PROIZVODZADUZENJEIDPROIZVOD"}, New Object() {pROIZVODZADUZENJEIDPROIZVOD}, Configuration.Cache.PrettyOften)
         Finally
             Cleanup()
         End Try
@@ -521,7 +521,7 @@ Public Class INSTALACIJADataAdapter
         Dim cache As Cache
 
         cache = EnterpriseLibrary.Instance.GetCache
-        If cache.Retrieve(dataSet, "FillPageByPROIZVODZADUZENJEIDPROIZVOD", FillMethod.ScanPage, New String() {"PROIZVODZADUZENJEIDPROIZVOD"}, New Object() {pROIZVODZADUZENJEIDPROIZVOD}, startRow, maxRows) Then
+        If cache.Retrieve(dataSet, "FillPageByPROIZVODZADUZENJEIDPROIZVOD", FillMethod.FillPageBy, New String() {"PROIZVODZADUZENJEIDPROIZVOD"}, New Object() {pROIZVODZADUZENJEIDPROIZVOD}, startRow, maxRows) Then
             Return 0
         End If
 
@@ -533,7 +533,7 @@ Public Class INSTALACIJADataAdapter
             LoadByPROIZVODZADUZENJEIDPROIZVOD(startRow, maxRows)
             dataSet.AcceptChanges()
             cache = EnterpriseLibrary.Instance.GetCache
-            cache.Add(dataSet, "FillPageByPROIZVODZADUZENJEIDPROIZVOD", FillMethod.ScanPage, New String() {"PROIZVODZADUZENJEIDPROIZVOD"}, New Object() {pROIZVODZADUZENJEIDPROIZVOD}, startRow, maxRows, Configuration.Cache.PrettyOften)
+            cache.Add(dataSet, "FillPageByPROIZVODZADUZENJEIDPROIZVOD", FillMethod.FillPageBy, New String() {"PROIZVODZADUZENJEIDPROIZVOD"}, New Object() {pROIZVODZADUZENJEIDPROIZVOD}, startRow, maxRows, Configuration.Cache.PrettyOften)
         Finally
             Cleanup()
         End Try
@@ -578,7 +578,7 @@ Public Class INSTALACIJADataAdapter
         Dim cache As Cache
 
         cache = EnterpriseLibrary.Instance.GetCache
-        If cache.Retrieve(dataSet, "FillByTKODOBIVAPAUSALIDDJELATNIK", FillMethod.ScanStart, New String() {"TKODOBIVAPAUSALIDDJELATNIK"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK}) Then
+        If cache.Retrieve(dataSet, "FillByTKODOBIVAPAUSALIDDJELATNIK", FillMethod.FillBy, New String() {"TKODOBIVAPAUSALIDDJELATNIK"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK}) Then
             Return 0
         End If
 
@@ -590,7 +590,7 @@ Public Class INSTALACIJADataAdapter
             LoadByTKODOBIVAPAUSALIDDJELATNIK(0, -1)
             dataSet.AcceptChanges()
             cache = EnterpriseLibrary.Instance.GetCache
-            cache.Add(dataSet, "FillByTKODOBIVAPAUSALIDDJELATNIK", FillMethod.ScanStart, New String() {"TKODOBIVAPAUSALIDDJELATNIK"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK}, Configuration.Cache.PrettyOften)
+            cache.Add(dataSet, "FillByTKODOBIVAPAUSALIDDJELATNIK", FillMethod.FillBy, New String() {"TKODOBIVAPAUSALIDDJELATNIK"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK}, Configuration.Cache.PrettyOften)
         Finally
             Cleanup()
         End Try
@@ -602,7 +602,7 @@ Public Class INSTALACIJADataAdapter
         Dim cache As Cache
 
         cache = EnterpriseLibrary.Instance.GetCache
-        If cache.Retrieve(dataSet, "FillPageByTKODOBIVAPAUSALIDDJELATNIK", FillMethod.ScanPage, New String() {"TKODOBIVAPAUSALIDDJELATNIK"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK}, startRow, maxRows) Then
+        If cache.Retrieve(dataSet, "FillPageByTKODOBIVAPAUSALIDDJELATNIK", FillMethod.FillPageBy, New String() {"TKODOBIVAPAUSALIDDJELATNIK"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK}, startRow, maxRows) Then
             Return 0
         End If
 
@@ -614,7 +614,7 @@ Public Class INSTALACIJADataAdapter
             LoadByTKODOBIVAPAUSALIDDJELATNIK(startRow, maxRows)
             dataSet.AcceptChanges()
             cache = EnterpriseLibrary.Instance.GetCache
-            cache.Add(dataSet, "FillPageByTKODOBIVAPAUSALIDDJELATNIK", FillMethod.ScanPage, New String() {"TKODOBIVAPAUSALIDDJELATNIK"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK}, startRow, maxRows, Configuration.Cache.PrettyOften)
+            cache.Add(dataSet, "FillPageByTKODOBIVAPAUSALIDDJELATNIK", FillMethod.FillPageBy, New String() {"TKODOBIVAPAUSALIDDJELATNIK"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK}, startRow, maxRows, Configuration.Cache.PrettyOften)
         Finally
             Cleanup()
         End Try
@@ -659,7 +659,7 @@ Public Class INSTALACIJADataAdapter
         Dim cache As Cache
 
         cache = EnterpriseLibrary.Instance.GetCache
-        If cache.Retrieve(dataSet, "FillByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER", FillMethod.ScanStart, New String() {"TKODOBIVAPAUSALIDDJELATNIK", "PARTNERZADUZENJEIDPARTNER"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK, pARTNERZADUZENJEIDPARTNER}) Then
+        If cache.Retrieve(dataSet, "FillByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER", FillMethod.FillBy, New String() {"TKODOBIVAPAUSALIDDJELATNIK", "PARTNERZADUZENJEIDPARTNER"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK, pARTNERZADUZENJEIDPARTNER}) Then
             Return 0
         End If
 
@@ -672,7 +672,7 @@ Public Class INSTALACIJADataAdapter
             LoadByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER(0, -1)
             dataSet.AcceptChanges()
             cache = EnterpriseLibrary.Instance.GetCache
-            cache.Add(dataSet, "FillByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER", FillMethod.ScanStart, New String() {"TKODOBIVAPAUSALIDDJELATNIK", "PARTNERZADUZENJEIDPARTNER"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK, pARTNERZADUZENJEIDPARTNER}, Configuration.Cache.PrettyOften)
+            cache.Add(dataSet, "FillByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER", FillMethod.FillBy, New String() {"TKODOBIVAPAUSALIDDJELATNIK", "PARTNERZADUZENJEIDPARTNER"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK, pARTNERZADUZENJEIDPARTNER}, Configuration.Cache.PrettyOften)
         Finally
             Cleanup()
         End Try
@@ -684,7 +684,7 @@ Public Class INSTALACIJADataAdapter
         Dim cache As Cache
 
         cache = EnterpriseLibrary.Instance.GetCache
-        If cache.Retrieve(dataSet, "FillPageByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER", FillMethod.ScanPage, New String() {"TKODOBIVAPAUSALIDDJELATNIK", "PARTNERZADUZENJEIDPARTNER"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK, pARTNERZADUZENJEIDPARTNER}, startRow, maxRows) Then
+        If cache.Retrieve(dataSet, "FillPageByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER", FillMethod.FillPageBy, New String() {"TKODOBIVAPAUSALIDDJELATNIK", "PARTNERZADUZENJEIDPARTNER"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK, pARTNERZADUZENJEIDPARTNER}, startRow, maxRows) Then
             Return 0
         End If
 
@@ -697,7 +697,7 @@ Public Class INSTALACIJADataAdapter
             LoadByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER(startRow, maxRows)
             dataSet.AcceptChanges()
             cache = EnterpriseLibrary.Instance.GetCache
-            cache.Add(dataSet, "FillPageByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER", FillMethod.ScanPage, New String() {"TKODOBIVAPAUSALIDDJELATNIK", "PARTNERZADUZENJEIDPARTNER"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK, pARTNERZADUZENJEIDPARTNER}, startRow, maxRows, Configuration.Cache.PrettyOften)
+            cache.Add(dataSet, "FillPageByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER", FillMethod.FillPageBy, New String() {"TKODOBIVAPAUSALIDDJELATNIK", "PARTNERZADUZENJEIDPARTNER"}, New Object() {tKODOBIVAPAUSALIDDJELATNIK, pARTNERZADUZENJEIDPARTNER}, startRow, maxRows, Configuration.Cache.PrettyOften)
         Finally
             Cleanup()
         End Try

@@ -430,7 +430,7 @@ Public Class IRADataAdapter
     ''' cached, so a missing key goes to the database again on every call.
     ''' </summary>
     Public Overridable Overloads Function FillByIDIRAIRAGODINAIDDOKUMENT(ByVal dataSet As IRADataSet, ByVal iDIRA As Integer, ByVal iRAGODINA As String, ByVal iDDOKUMENT As Integer) As Boolean Implements IIRADataAdapter.FillByIDIRAIRAGODINAIDDOKUMENT
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDIRAIRAGODINAIDDOKUMENT", Vallevan.Caching.FillMethod.Other, New String() {"IDIRA", "IRAGODINA", "IDDOKUMENT"}, New Object() {iDIRA, iRAGODINA, iDDOKUMENT}) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDIRAIRAGODINAIDDOKUMENT", Vallevan.Caching.FillMethod.FillByPrimaryKey, New String() {"IDIRA", "IRAGODINA", "IDDOKUMENT"}, New Object() {iDIRA, iRAGODINA, iDDOKUMENT}) Then
             InitializeMembers()
             IRASet = dataSet
             ' A probe row, because GetByPrimaryKey reads its parameters from rowIRA. It joins the
@@ -446,7 +446,7 @@ Public Class IRADataAdapter
                 ' including edits the caller made before this call.
                 dataSet.AcceptChanges()
                 If RcdFound68 <> 0 Then
-                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDIRAIRAGODINAIDDOKUMENT", Vallevan.Caching.FillMethod.Other, New String() {"IDIRA", "IRAGODINA", "IDDOKUMENT"}, New Object() {iDIRA, iRAGODINA, iDDOKUMENT}, Configuration.Cache.PrettyOften)
+                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDIRAIRAGODINAIDDOKUMENT", Vallevan.Caching.FillMethod.FillByPrimaryKey, New String() {"IDIRA", "IRAGODINA", "IDDOKUMENT"}, New Object() {iDIRA, iRAGODINA, iDDOKUMENT}, Configuration.Cache.PrettyOften)
                 End If
             Finally
                 ' Disposes dsDefault even when the load throws.
@@ -506,7 +506,7 @@ Public Class IRADataAdapter
     Public Overridable Overloads Function FillByIDDOKUMENT(ByVal dataSet As IRADataSet, ByVal iDDOKUMENT As Integer) As Integer Implements IIRADataAdapter.FillByIDDOKUMENT
         ' Loads every IRA row for one IDDOKUMENT, ordered by IDIRA, IRAGODINA, IDDOKUMENT. Unlike
         ' the full-key fill, this caches an empty result as well.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDDOKUMENT", Vallevan.Caching.FillMethod.FillByKey, New String() {"IDDOKUMENT"}, New Object() {iDDOKUMENT}) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDDOKUMENT", Vallevan.Caching.FillMethod.FillBy, New String() {"IDDOKUMENT"}, New Object() {iDDOKUMENT}) Then
             InitializeMembers()
             IRASet = dataSet
             ' The probe row carries IDDOKUMENT to ScanByIDDOKUMENT. ScanLoadIra then overwrites
@@ -517,7 +517,7 @@ Public Class IRADataAdapter
             Try
                 LoadByIDDOKUMENT(0, -1)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDDOKUMENT", Vallevan.Caching.FillMethod.FillByKey, New String() {"IDDOKUMENT"}, New Object() {iDDOKUMENT}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDDOKUMENT", Vallevan.Caching.FillMethod.FillBy, New String() {"IDDOKUMENT"}, New Object() {iDDOKUMENT}, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -529,7 +529,7 @@ Public Class IRADataAdapter
     Public Overridable Overloads Function FillPageByIDDOKUMENT(ByVal dataSet As IRADataSet, ByVal iDDOKUMENT As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRADataAdapter.FillPageByIDDOKUMENT
         ' Paged variant. startRow is the number of rows to skip and maxRows is the page size. Both
         ' are part of the cache key, so each page is cached separately.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDDOKUMENT", Vallevan.Caching.FillMethod.FillPageByKey, New String() {"IDDOKUMENT"}, New Object() {iDDOKUMENT}, startRow, maxRows) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDDOKUMENT", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IDDOKUMENT"}, New Object() {iDDOKUMENT}, startRow, maxRows) Then
 
             InitializeMembers()
             IRASet = dataSet
@@ -538,7 +538,7 @@ Public Class IRADataAdapter
             Try
                 LoadByIDDOKUMENT(startRow, maxRows)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDDOKUMENT", Vallevan.Caching.FillMethod.FillPageByKey, New String() {"IDDOKUMENT"}, New Object() {iDDOKUMENT}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDDOKUMENT", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IDDOKUMENT"}, New Object() {iDDOKUMENT}, startRow, maxRows, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -590,7 +590,7 @@ Public Class IRADataAdapter
     'Fills all IRASet rows using foreign key IRAGODINA
     Public Overridable Overloads Function FillByIRAGODINA(ByVal dataSet As IRADataSet, ByVal iRAGODINA As String) As Integer Implements IIRADataAdapter.FillByIRAGODINA
         ' Loads every IRA row whose IRAGODINA equals the given value, ordered by the full key.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIRAGODINA", Vallevan.Caching.FillMethod.FillByKey, New String() {"IRAGODINA"}, New Object() {iRAGODINA}) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIRAGODINA", Vallevan.Caching.FillMethod.FillBy, New String() {"IRAGODINA"}, New Object() {iRAGODINA}) Then
             InitializeMembers()
             IRASet = dataSet
             rowIRA = IRASet.IRA.NewIRARow
@@ -598,7 +598,7 @@ Public Class IRADataAdapter
             Try
                 LoadByIRAGODINA(0, -1)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIRAGODINA", Vallevan.Caching.FillMethod.FillByKey, New String() {"IRAGODINA"}, New Object() {iRAGODINA}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIRAGODINA", Vallevan.Caching.FillMethod.FillBy, New String() {"IRAGODINA"}, New Object() {iRAGODINA}, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -610,7 +610,7 @@ Public Class IRADataAdapter
     Public Overridable Overloads Function FillPageByIRAGODINA(ByVal dataSet As IRADataSet, ByVal iRAGODINA As String, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRADataAdapter.FillPageByIRAGODINA
         ' Paged variant filtered by IRAGODINA. startRow is the number of rows skipped and maxRows
         ' is the page size.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIRAGODINA", Vallevan.Caching.FillMethod.FillPageByKey, New String() {"IRAGODINA"}, New Object() {iRAGODINA}, startRow, maxRows) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIRAGODINA", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IRAGODINA"}, New Object() {iRAGODINA}, startRow, maxRows) Then
 
             InitializeMembers()
             IRASet = dataSet
@@ -619,7 +619,7 @@ Public Class IRADataAdapter
             Try
                 LoadByIRAGODINA(startRow, maxRows)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIRAGODINA", Vallevan.Caching.FillMethod.FillPageByKey, New String() {"IRAGODINA"}, New Object() {iRAGODINA}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIRAGODINA", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IRAGODINA"}, New Object() {iRAGODINA}, startRow, maxRows, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -666,7 +666,7 @@ Public Class IRADataAdapter
     'Fills all IRASet rows using foreign key IDTIPIRA
     Public Overridable Overloads Function FillByIDTIPIRA(ByVal dataSet As IRADataSet, ByVal iDTIPIRA As Integer) As Integer Implements IIRADataAdapter.FillByIDTIPIRA
         ' Loads every IRA row of one IDTIPIRA, ordered by the full key.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDTIPIRA", Vallevan.Caching.FillMethod.FillByKey, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDTIPIRA", Vallevan.Caching.FillMethod.FillBy, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}) Then
             InitializeMembers()
             IRASet = dataSet
             rowIRA = IRASet.IRA.NewIRARow
@@ -674,7 +674,7 @@ Public Class IRADataAdapter
             Try
                 LoadByIDTIPIRA(0, -1)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDTIPIRA", Vallevan.Caching.FillMethod.FillByKey, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDTIPIRA", Vallevan.Caching.FillMethod.FillBy, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -685,7 +685,7 @@ Public Class IRADataAdapter
     'Fills a page of IRASet rows using foreign key IDTIPIRA
     Public Overridable Overloads Function FillPageByIDTIPIRA(ByVal dataSet As IRADataSet, ByVal iDTIPIRA As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRADataAdapter.FillPageByIDTIPIRA
         ' Paged variant filtered by IDTIPIRA, cached per startRow and maxRows.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDTIPIRA", Vallevan.Caching.FillMethod.FillPageByKey, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}, startRow, maxRows) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDTIPIRA", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}, startRow, maxRows) Then
 
             InitializeMembers()
             IRASet = dataSet
@@ -694,7 +694,7 @@ Public Class IRADataAdapter
             Try
                 LoadByIDTIPIRA(startRow, maxRows)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDTIPIRA", Vallevan.Caching.FillMethod.FillPageByKey, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDTIPIRA", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}, startRow, maxRows, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -739,7 +739,7 @@ Public Class IRADataAdapter
     'Fills all IRASet rows using foreign key IDPARTNER
     Public Overridable Overloads Function FillByIDPARTNER(ByVal dataSet As IRADataSet, ByVal iDPARTNER As Integer) As Integer Implements IIRADataAdapter.FillByIDPARTNER
         ' Loads every IRA row of one IDPARTNER, ordered by the full key.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDPARTNER", Vallevan.Caching.FillMethod.FillByKey, New String() {"IDPARTNER"}, New Object() {iDPARTNER}) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDPARTNER", Vallevan.Caching.FillMethod.FillBy, New String() {"IDPARTNER"}, New Object() {iDPARTNER}) Then
             InitializeMembers()
             IRASet = dataSet
             rowIRA = IRASet.IRA.NewIRARow
@@ -747,7 +747,7 @@ Public Class IRADataAdapter
             Try
                 LoadByIDPARTNER(0, -1)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDPARTNER", Vallevan.Caching.FillMethod.FillByKey, New String() {"IDPARTNER"}, New Object() {iDPARTNER}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDPARTNER", Vallevan.Caching.FillMethod.FillBy, New String() {"IDPARTNER"}, New Object() {iDPARTNER}, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -758,7 +758,7 @@ Public Class IRADataAdapter
     'Fills a page of IRASet rows using foreign key IDPARTNER
     Public Overridable Overloads Function FillPageByIDPARTNER(ByVal dataSet As IRADataSet, ByVal iDPARTNER As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRADataAdapter.FillPageByIDPARTNER
         ' Paged variant filtered by IDPARTNER, cached per startRow and maxRows.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDPARTNER", Vallevan.Caching.FillMethod.FillPageByKey, New String() {"IDPARTNER"}, New Object() {iDPARTNER}, startRow, maxRows) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDPARTNER", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IDPARTNER"}, New Object() {iDPARTNER}, startRow, maxRows) Then
 
             InitializeMembers()
             IRASet = dataSet
@@ -767,7 +767,7 @@ Public Class IRADataAdapter
             Try
                 LoadByIDPARTNER(startRow, maxRows)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDPARTNER", Vallevan.Caching.FillMethod.FillPageByKey, New String() {"IDPARTNER"}, New Object() {iDPARTNER}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDPARTNER", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IDPARTNER"}, New Object() {iDPARTNER}, startRow, maxRows, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -813,7 +813,7 @@ Public Class IRADataAdapter
     Public Overridable Overloads Function FillByIDIRA(ByVal dataSet As IRADataSet, ByVal iDIRA As Integer) As Integer Implements IIRADataAdapter.FillByIDIRA
         ' Loads every row with this IDIRA, whatever its IRAGODINA and IDDOKUMENT. The result can
         ' therefore hold several rows.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDIRA", Vallevan.Caching.FillMethod.FillByKey, New String() {"IDIRA"}, New Object() {iDIRA}) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDIRA", Vallevan.Caching.FillMethod.FillBy, New String() {"IDIRA"}, New Object() {iDIRA}) Then
             InitializeMembers()
             IRASet = dataSet
             rowIRA = IRASet.IRA.NewIRARow
@@ -821,7 +821,7 @@ Public Class IRADataAdapter
             Try
                 LoadByIDIRA(0, -1)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDIRA", Vallevan.Caching.FillMethod.FillByKey, New String() {"IDIRA"}, New Object() {iDIRA}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDIRA", Vallevan.Caching.FillMethod.FillBy, New String() {"IDIRA"}, New Object() {iDIRA}, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -832,7 +832,7 @@ Public Class IRADataAdapter
     'Fills a page of IRASet rows using primary key index IDIRA
     Public Overridable Overloads Function FillPageByIDIRA(ByVal dataSet As IRADataSet, ByVal iDIRA As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRADataAdapter.FillPageByIDIRA
         ' Paged variant filtered by IDIRA, cached per startRow and maxRows.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDIRA", Vallevan.Caching.FillMethod.FillPageByKey, New String() {"IDIRA"}, New Object() {iDIRA}, startRow, maxRows) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDIRA", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IDIRA"}, New Object() {iDIRA}, startRow, maxRows) Then
 
             InitializeMembers()
             IRASet = dataSet
@@ -841,7 +841,7 @@ Public Class IRADataAdapter
             Try
                 LoadByIDIRA(startRow, maxRows)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDIRA", Vallevan.Caching.FillMethod.FillPageByKey, New String() {"IDIRA"}, New Object() {iDIRA}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDIRA", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IDIRA"}, New Object() {iDIRA}, startRow, maxRows, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -887,7 +887,7 @@ Public Class IRADataAdapter
     Public Overridable Overloads Function FillByIDIRAIRAGODINA(ByVal dataSet As IRADataSet, ByVal iDIRA As Integer, ByVal iRAGODINA As String) As Integer Implements IIRADataAdapter.FillByIDIRAIRAGODINA
         ' Loads the rows matching IDIRA and IRAGODINA. Different IDDOKUMENT values can still yield
         ' several rows.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDIRAIRAGODINA", Vallevan.Caching.FillMethod.FillByKey, New String() {"IDIRA", "IRAGODINA"}, New Object() {iDIRA, iRAGODINA}) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDIRAIRAGODINA", Vallevan.Caching.FillMethod.FillBy, New String() {"IDIRA", "IRAGODINA"}, New Object() {iDIRA, iRAGODINA}) Then
 
 
             InitializeMembers()
@@ -898,7 +898,7 @@ Public Class IRADataAdapter
             Try
                 LoadByIDIRAIRAGODINA(0, -1)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDIRAIRAGODINA", Vallevan.Caching.FillMethod.FillByKey, New String() {"IDIRA", "IRAGODINA"}, New Object() {iDIRA, iRAGODINA}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDIRAIRAGODINA", Vallevan.Caching.FillMethod.FillBy, New String() {"IDIRA", "IRAGODINA"}, New Object() {iDIRA, iRAGODINA}, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -909,7 +909,7 @@ Public Class IRADataAdapter
     'Fills a page of IRASet rows using composite primary key index IDIRAIRAGODINA
     Public Overridable Overloads Function FillPageByIDIRAIRAGODINA(ByVal dataSet As IRADataSet, ByVal iDIRA As Integer, ByVal iRAGODINA As String, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRADataAdapter.FillPageByIDIRAIRAGODINA
         ' Paged variant filtered by IDIRA and IRAGODINA, cached per startRow and maxRows.
-        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDIRAIRAGODINA", Vallevan.Caching.FillMethod.FillPageByKey, New String() {"IDIRA", "IRAGODINA"}, New Object() {iDIRA, iRAGODINA}, startRow, maxRows) Then
+        If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDIRAIRAGODINA", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IDIRA", "IRAGODINA"}, New Object() {iDIRA, iRAGODINA}, startRow, maxRows) Then
 
             InitializeMembers()
             IRASet = dataSet
@@ -919,7 +919,7 @@ Public Class IRADataAdapter
             Try
                 LoadByIDIRAIRAGODINA(startRow, maxRows)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDIRAIRAGODINA", Vallevan.Caching.FillMethod.FillPageByKey, New String() {"IDIRA", "IRAGODINA"}, New Object() {iDIRA, iRAGODINA}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDIRAIRAGODINA", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IDIRA", "IRAGODINA"}, New Object() {iDIRA, iRAGODINA}, startRow, maxRows, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try

@@ -22,7 +22,7 @@ Partial Public Class IRASPRANCADataAdapter
 	Public Overridable Function FillPageByIDMJESTOTROSKA(ByVal dataSet As IRASPRANCADataSet, ByVal iDMJESTOTROSKA As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRASPRANCADataAdapter.FillPageByIDMJESTOTROSKA
 		' When Retrieve returns True the set is filled from the cache and no database call is
 		' made; the key is the method name, the parameter names and values, startRow and maxRows.
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDMJESTOTROSKA", FillMethod.FillPageByParameters, New String() {"IDMJESTOTROSKA"}, New Object() {iDMJESTOTROSKA}, startRow, maxRows) Then
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDMJESTOTROSKA", FillMethod.FillPageBy, New String() {"IDMJESTOTROSKA"}, New Object() {iDMJESTOTROSKA}, startRow, maxRows) Then
 			InitializeMembers()
 			IRASPRANCASet = dataSet
 			' The new row is never added to the table; it only holds the filter value set on the
@@ -34,7 +34,7 @@ Partial Public Class IRASPRANCADataAdapter
 				' Changes are accepted before caching, so the cached set carries no pending row
 				' states.
 				dataSet.AcceptChanges()
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDMJESTOTROSKA", FillMethod.FillPageByParameters, New String() {"IDMJESTOTROSKA"}, New Object() {iDMJESTOTROSKA}, startRow, maxRows, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDMJESTOTROSKA", FillMethod.FillPageBy, New String() {"IDMJESTOTROSKA"}, New Object() {iDMJESTOTROSKA}, startRow, maxRows, Configuration.Cache.PrettyOften)
 			Finally
 				' Cleanup runs whether the load succeeds or throws, and after a throw nothing is
 				' added to the cache.
@@ -78,7 +78,7 @@ Partial Public Class IRASPRANCADataAdapter
 	End Function
 
 	Public Overridable Function FillByIDTIPIRA(ByVal dataSet As IRASPRANCADataSet, ByVal iDTIPIRA As Integer) As Integer Implements IIRASPRANCADataAdapter.FillByIDTIPIRA
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDTIPIRA", FillMethod.FillByParameters, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}) Then
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDTIPIRA", FillMethod.FillBy, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}) Then
 			InitializeMembers()
 			IRASPRANCASet = dataSet
 			rowIRASPRANCA = IRASPRANCASet.IRASPRANCA.NewIRASPRANCARow()
@@ -87,7 +87,7 @@ Partial Public Class IRASPRANCADataAdapter
 				' The unpaged fills pass 0 and -1 in place of a page start and size.
 				LoadByIDTIPIRA(0, -1)
 				dataSet.AcceptChanges()
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDTIPIRA", FillMethod.FillByParameters, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDTIPIRA", FillMethod.FillBy, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}, Configuration.Cache.PrettyOften)
 			Finally
 				Cleanup()
 			End Try
@@ -96,7 +96,7 @@ Partial Public Class IRASPRANCADataAdapter
 	End Function
 
 	Public Overridable Function FillPageByIDTIPIRA(ByVal dataSet As IRASPRANCADataSet, ByVal iDTIPIRA As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRASPRANCADataAdapter.FillPageByIDTIPIRA
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDTIPIRA", FillMethod.FillPageByParameters, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}, startRow, maxRows) Then
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDTIPIRA", FillMethod.FillPageBy, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}, startRow, maxRows) Then
 			InitializeMembers()
 			IRASPRANCASet = dataSet
 			rowIRASPRANCA = IRASPRANCASet.IRASPRANCA.NewIRASPRANCARow()
@@ -104,7 +104,7 @@ Partial Public Class IRASPRANCADataAdapter
 			Try
 				LoadByIDTIPIRA(startRow, maxRows)
 				dataSet.AcceptChanges()
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDTIPIRA", FillMethod.FillPageByParameters, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}, startRow, maxRows, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDTIPIRA", FillMethod.FillPageBy, New String() {"IDTIPIRA"}, New Object() {iDTIPIRA}, startRow, maxRows, Configuration.Cache.PrettyOften)
 			Finally
 				Cleanup()
 			End Try
@@ -137,7 +137,7 @@ Partial Public Class IRASPRANCADataAdapter
 	End Function
 
 	Public Overridable Function FillBySTRANAPRIHODIDSTRANA(ByVal dataSet As IRASPRANCADataSet, ByVal sTRANAPRIHODIDSTRANA As Integer) As Integer Implements IIRASPRANCADataAdapter.FillBySTRANAPRIHODIDSTRANA
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillBySTRANAPRIHODIDSTRANA", FillMethod.FillByParameters, New String() {"STRANAPRIHODIDSTRANA"}, New Object() {sTRANAPRIHODIDSTRANA}) Then
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillBySTRANAPRIHODIDSTRANA", FillMethod.FillBy, New String() {"STRANAPRIHODIDSTRANA"}, New Object() {sTRANAPRIHODIDSTRANA}) Then
 			InitializeMembers()
 			IRASPRANCASet = dataSet
 			rowIRASPRANCA = IRASPRANCASet.IRASPRANCA.NewIRASPRANCARow()
@@ -145,7 +145,7 @@ Partial Public Class IRASPRANCADataAdapter
 			Try
 				LoadBySTRANAPRIHODIDSTRANA(0, -1)
 				dataSet.AcceptChanges()
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillBySTRANAPRIHODIDSTRANA", FillMethod.FillByParameters, New String() {"STRANAPRIHODIDSTRANA"}, New Object() {sTRANAPRIHODIDSTRANA}, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillBySTRANAPRIHODIDSTRANA", FillMethod.FillBy, New String() {"STRANAPRIHODIDSTRANA"}, New Object() {sTRANAPRIHODIDSTRANA}, Configuration.Cache.PrettyOften)
 			Finally
 				Cleanup()
 			End Try
@@ -154,7 +154,7 @@ Partial Public Class IRASPRANCADataAdapter
 	End Function
 
 	Public Overridable Function FillPageBySTRANAPRIHODIDSTRANA(ByVal dataSet As IRASPRANCADataSet, ByVal sTRANAPRIHODIDSTRANA As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRASPRANCADataAdapter.FillPageBySTRANAPRIHODIDSTRANA
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageBySTRANAPRIHODIDSTRANA", FillMethod.FillPageByParameters, New String() {"STRANAPRIHODIDSTRANA"}, New Object() {sTRANAPRIHODIDSTRANA}, startRow, maxRows) Then
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageBySTRANAPRIHODIDSTRANA", FillMethod.FillPageBy, New String() {"STRANAPRIHODIDSTRANA"}, New Object() {sTRANAPRIHODIDSTRANA}, startRow, maxRows) Then
 			InitializeMembers()
 			IRASPRANCASet = dataSet
 			rowIRASPRANCA = IRASPRANCASet.IRASPRANCA.NewIRASPRANCARow()
@@ -162,7 +162,7 @@ Partial Public Class IRASPRANCADataAdapter
 			Try
 				LoadBySTRANAPRIHODIDSTRANA(startRow, maxRows)
 				dataSet.AcceptChanges()
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageBySTRANAPRIHODIDSTRANA", FillMethod.FillPageByParameters, New String() {"STRANAPRIHODIDSTRANA"}, New Object() {sTRANAPRIHODIDSTRANA}, startRow, maxRows, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageBySTRANAPRIHODIDSTRANA", FillMethod.FillPageBy, New String() {"STRANAPRIHODIDSTRANA"}, New Object() {sTRANAPRIHODIDSTRANA}, startRow, maxRows, Configuration.Cache.PrettyOften)
 			Finally
 				Cleanup()
 			End Try
@@ -195,7 +195,7 @@ Partial Public Class IRASPRANCADataAdapter
 	End Function
 
 	Public Overridable Function FillBySTRANAPOTRAZIVANJEIDSTRANA(ByVal dataSet As IRASPRANCADataSet, ByVal sTRANAPOTRAZIVANJEIDSTRANA As Integer) As Integer Implements IIRASPRANCADataAdapter.FillBySTRANAPOTRAZIVANJEIDSTRANA
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillBySTRANAPOTRAZIVANJEIDSTRANA", FillMethod.FillByParameters, New String() {"STRANAPOTRAZIVANJEIDSTRANA"}, New Object() {sTRANAPOTRAZIVANJEIDSTRANA}) Then
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillBySTRANAPOTRAZIVANJEIDSTRANA", FillMethod.FillBy, New String() {"STRANAPOTRAZIVANJEIDSTRANA"}, New Object() {sTRANAPOTRAZIVANJEIDSTRANA}) Then
 			InitializeMembers()
 			IRASPRANCASet = dataSet
 			rowIRASPRANCA = IRASPRANCASet.IRASPRANCA.NewIRASPRANCARow()
@@ -203,7 +203,7 @@ Partial Public Class IRASPRANCADataAdapter
 			Try
 				LoadBySTRANAPOTRAZIVANJEIDSTRANA(0, -1)
 				dataSet.AcceptChanges()
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillBySTRANAPOTRAZIVANJEIDSTRANA", FillMethod.FillByParameters, New String() {"STRANAPOTRAZIVANJEIDSTRANA"}, New Object() {sTRANAPOTRAZIVANJEIDSTRANA}, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillBySTRANAPOTRAZIVANJEIDSTRANA", FillMethod.FillBy, New String() {"STRANAPOTRAZIVANJEIDSTRANA"}, New Object() {sTRANAPOTRAZIVANJEIDSTRANA}, Configuration.Cache.PrettyOften)
 			Finally
 				Cleanup()
 			End Try
@@ -212,7 +212,7 @@ Partial Public Class IRASPRANCADataAdapter
 	End Function
 
 	Public Overridable Function FillPageBySTRANAPOTRAZIVANJEIDSTRANA(ByVal dataSet As IRASPRANCADataSet, ByVal sTRANAPOTRAZIVANJEIDSTRANA As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRASPRANCADataAdapter.FillPageBySTRANAPOTRAZIVANJEIDSTRANA
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageBySTRANAPOTRAZIVANJEIDSTRANA", FillMethod.FillPageByParameters, New String() {"STRANAPOTRAZIVANJEIDSTRANA"}, New Object() {sTRANAPOTRAZIVANJEIDSTRANA}, startRow, maxRows) Then
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageBySTRANAPOTRAZIVANJEIDSTRANA", FillMethod.FillPageBy, New String() {"STRANAPOTRAZIVANJEIDSTRANA"}, New Object() {sTRANAPOTRAZIVANJEIDSTRANA}, startRow, maxRows) Then
 			InitializeMembers()
 			IRASPRANCASet = dataSet
 			rowIRASPRANCA = IRASPRANCASet.IRASPRANCA.NewIRASPRANCARow()
@@ -220,7 +220,7 @@ Partial Public Class IRASPRANCADataAdapter
 			Try
 				LoadBySTRANAPOTRAZIVANJEIDSTRANA(startRow, maxRows)
 				dataSet.AcceptChanges()
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageBySTRANAPOTRAZIVANJEIDSTRANA", FillMethod.FillPageByParameters, New String() {"STRANAPOTRAZIVANJEIDSTRANA"}, New Object() {sTRANAPOTRAZIVANJEIDSTRANA}, startRow, maxRows, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageBySTRANAPOTRAZIVANJEIDSTRANA", FillMethod.FillPageBy, New String() {"STRANAPOTRAZIVANJEIDSTRANA"}, New Object() {sTRANAPOTRAZIVANJEIDSTRANA}, startRow, maxRows, Configuration.Cache.PrettyOften)
 			Finally
 				Cleanup()
 			End Try
@@ -253,7 +253,7 @@ Partial Public Class IRASPRANCADataAdapter
 	End Function
 
 	Public Overridable Function FillBySTRANAPDVIDSTRANA(ByVal dataSet As IRASPRANCADataSet, ByVal sTRANAPDVIDSTRANA As Integer) As Integer Implements IIRASPRANCADataAdapter.FillBySTRANAPDVIDSTRANA
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillBySTRANAPDVIDSTRANA", FillMethod.FillByParameters, New String() {"STRANAPDVIDSTRANA"}, New Object() {sTRANAPDVIDSTRANA}) Then
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillBySTRANAPDVIDSTRANA", FillMethod.FillBy, New String() {"STRANAPDVIDSTRANA"}, New Object() {sTRANAPDVIDSTRANA}) Then
 			InitializeMembers()
 			IRASPRANCASet = dataSet
 			rowIRASPRANCA = IRASPRANCASet.IRASPRANCA.NewIRASPRANCARow()
@@ -261,7 +261,7 @@ Partial Public Class IRASPRANCADataAdapter
 			Try
 				LoadBySTRANAPDVIDSTRANA(0, -1)
 				dataSet.AcceptChanges()
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillBySTRANAPDVIDSTRANA", FillMethod.FillByParameters, New String() {"STRANAPDVIDSTRANA"}, New Object() {sTRANAPDVIDSTRANA}, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillBySTRANAPDVIDSTRANA", FillMethod.FillBy, New String() {"STRANAPDVIDSTRANA"}, New Object() {sTRANAPDVIDSTRANA}, Configuration.Cache.PrettyOften)
 			Finally
 				Cleanup()
 			End Try
@@ -270,7 +270,7 @@ Partial Public Class IRASPRANCADataAdapter
 	End Function
 
 	Public Overridable Function FillPageBySTRANAPDVIDSTRANA(ByVal dataSet As IRASPRANCADataSet, ByVal sTRANAPDVIDSTRANA As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRASPRANCADataAdapter.FillPageBySTRANAPDVIDSTRANA
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageBySTRANAPDVIDSTRANA", FillMethod.FillPageByParameters, New String() {"STRANAPDVIDSTRANA"}, New Object() {sTRANAPDVIDSTRANA}, startRow, maxRows) Then
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageBySTRANAPDVIDSTRANA", FillMethod.FillPageBy, New String() {"STRANAPDVIDSTRANA"}, New Object() {sTRANAPDVIDSTRANA}, startRow, maxRows) Then
 			InitializeMembers()
 			IRASPRANCASet = dataSet
 			rowIRASPRANCA = IRASPRANCASet.IRASPRANCA.NewIRASPRANCARow()
@@ -278,7 +278,7 @@ Partial Public Class IRASPRANCADataAdapter
 			Try
 				LoadBySTRANAPDVIDSTRANA(startRow, maxRows)
 				dataSet.AcceptChanges()
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageBySTRANAPDVIDSTRANA", FillMethod.FillPageByParameters, New String() {"STRANAPDVIDSTRANA"}, New Object() {sTRANAPDVIDSTRANA}, startRow, maxRows, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageBySTRANAPDVIDSTRANA", FillMethod.FillPageBy, New String() {"STRANAPDVIDSTRANA"}, New Object() {sTRANAPDVIDSTRANA}, startRow, maxRows, Configuration.Cache.PrettyOften)
 			Finally
 				Cleanup()
 			End Try

@@ -137,7 +137,7 @@ Partial Public Class IRASPRANCADataAdapter
     Public Overridable Function FillByIDIRASPRANCA(ByVal dataSet As IRASPRANCADataSet, ByVal iDIRASPRANCA As Integer) As Boolean Implements IIRASPRANCADataAdapter.FillByIDIRASPRANCA
         ' A cache hit reads nothing from the database, skips Cleanup and returns True without
         ' looking at RcdFound8; this method caches only found records.
-        If EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDIRASPRANCA", FillMethod.ByPrimaryKey, New String() {"IDIRASPRANCA"}, New Object() {iDIRASPRANCA}) = False Then
+        If EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDIRASPRANCA", FillMethod.FillByPrimaryKey, New String() {"IDIRASPRANCA"}, New Object() {iDIRASPRANCA}) = False Then
             ' InitializeMembers replaces IRASPRANCASet with a fresh dataset, so it has to run
             ' before the caller's dataset is assigned two lines below; swapping the two would
             ' load into a set the caller never sees.
@@ -162,7 +162,7 @@ Partial Public Class IRASPRANCADataAdapter
                     ' Only a found record is cached. A key with no row goes back to the
                     ' database on every call, so a record inserted later is picked up on the
                     ' next fill instead of being hidden behind a cached miss.
-                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDIRASPRANCA", FillMethod.ByPrimaryKey, New String() {"IDIRASPRANCA"}, New Object() {iDIRASPRANCA}, Configuration.Cache.PrettyOften)
+                    EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDIRASPRANCA", FillMethod.FillByPrimaryKey, New String() {"IDIRASPRANCA"}, New Object() {iDIRASPRANCA}, Configuration.Cache.PrettyOften)
                 End If
             Finally
                 Cleanup()
@@ -197,7 +197,7 @@ Partial Public Class IRASPRANCADataAdapter
             ' throws IRASPRANCANotFoundException. While fillDataParameters is set, the
             ' parameterless cache entry is neither read nor written.
             Fill(dataSet, Int32.Parse(fillDataParameters(0).Value.ToString()))
-        ElseIf EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", FillMethod.ChildRows, New String() {}, New Object() {}) = False Then
+        ElseIf EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}) = False Then
             Try
                 InitializeMembers()
 
@@ -212,7 +212,7 @@ Partial Public Class IRASPRANCADataAdapter
                 ' The whole-table result is cached with empty key arrays, so every
                 ' parameterless Fill asks the cache with the same arguments and gets the table
                 ' as it was when the entry was added.
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", FillMethod.ChildRows, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
 
             Finally
                 Cleanup()
@@ -223,7 +223,7 @@ Partial Public Class IRASPRANCADataAdapter
     End Function
 
     Public Overridable Function FillByIDORGJED(ByVal dataSet As IRASPRANCADataSet, ByVal iDORGJED As Integer) As Integer Implements IIRASPRANCADataAdapter.FillByIDORGJED
-        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDORGJED", FillMethod.ByNonUniqueKey, New String() {"IDORGJED"}, New Object() {iDORGJED}) = False Then
+        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDORGJED", FillMethod.FillBy, New String() {"IDORGJED"}, New Object() {iDORGJED}) = False Then
             InitializeMembers()
 
             IRASPRANCASet = dataSet ' important! establish dataset so we can fill a possible sub-dataset
@@ -239,7 +239,7 @@ Partial Public Class IRASPRANCADataAdapter
                 ' Unlike the primary-key fill, this caches the result even when no row
                 ' matched, so an empty answer for this IDORGJED value is served from the cache
                 ' while the entry lasts.
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDORGJED", FillMethod.ByNonUniqueKey, New String() {"IDORGJED"}, New Object() {iDORGJED}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDORGJED", FillMethod.FillBy, New String() {"IDORGJED"}, New Object() {iDORGJED}, Configuration.Cache.PrettyOften)
 
             Finally
                 Cleanup()
@@ -251,7 +251,7 @@ Partial Public Class IRASPRANCADataAdapter
     End Function
 
     Public Overridable Function FillPageByIDORGJED(ByVal dataSet As IRASPRANCADataSet, ByVal iDORGJED As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRASPRANCADataAdapter.FillPageByIDORGJED
-        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDORGJED", FillMethod.PageByNonUniqueKey, New String() {"IDORGJED"}, New Object() {iDORGJED}, startRow, maxRows) = False Then
+        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDORGJED", FillMethod.FillPageBy, New String() {"IDORGJED"}, New Object() {iDORGJED}, startRow, maxRows) = False Then
             InitializeMembers()
 
             IRASPRANCASet = dataSet ' important! establish dataset so we can fill a possible sub-dataset
@@ -267,7 +267,7 @@ Partial Public Class IRASPRANCADataAdapter
                 ' The cache key includes startRow and maxRows, so each page and each page size
                 ' is its own entry; a page of 20 rows from row 40 never answers a request for
                 ' 10 rows from row 40.
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDORGJED", FillMethod.PageByNonUniqueKey, New String() {"IDORGJED"}, New Object() {iDORGJED}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDORGJED", FillMethod.FillPageBy, New String() {"IDORGJED"}, New Object() {iDORGJED}, startRow, maxRows, Configuration.Cache.PrettyOften)
 
             Finally
                 Cleanup()
@@ -317,7 +317,7 @@ Partial Public Class IRASPRANCADataAdapter
     End Function
 
     Public Overridable Function FillByIDKONTAPRIHODAIDKONTO(ByVal dataSet As IRASPRANCADataSet, ByVal iDKONTAPRIHODAIDKONTO As String) As Integer Implements IIRASPRANCADataAdapter.FillByIDKONTAPRIHODAIDKONTO
-        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDKONTAPRIHODAIDKONTO", FillMethod.ByNonUniqueKey, New String() {"IDKONTAPRIHODAIDKONTO"}, New Object() {iDKONTAPRIHODAIDKONTO}) = False Then
+        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDKONTAPRIHODAIDKONTO", FillMethod.FillBy, New String() {"IDKONTAPRIHODAIDKONTO"}, New Object() {iDKONTAPRIHODAIDKONTO}) = False Then
             InitializeMembers()
 
             IRASPRANCASet = dataSet ' important! establish dataset so we can fill a possible sub-dataset
@@ -330,7 +330,7 @@ Partial Public Class IRASPRANCADataAdapter
 
                 dataSet.AcceptChanges()
 
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDKONTAPRIHODAIDKONTO", FillMethod.ByNonUniqueKey, New String() {"IDKONTAPRIHODAIDKONTO"}, New Object() {iDKONTAPRIHODAIDKONTO}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDKONTAPRIHODAIDKONTO", FillMethod.FillBy, New String() {"IDKONTAPRIHODAIDKONTO"}, New Object() {iDKONTAPRIHODAIDKONTO}, Configuration.Cache.PrettyOften)
 
             Finally
                 Cleanup()
@@ -341,7 +341,7 @@ Partial Public Class IRASPRANCADataAdapter
     End Function
 
     Public Overridable Function FillPageByIDKONTAPRIHODAIDKONTO(ByVal dataSet As IRASPRANCADataSet, ByVal iDKONTAPRIHODAIDKONTO As String, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRASPRANCADataAdapter.FillPageByIDKONTAPRIHODAIDKONTO
-        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDKONTAPRIHODAIDKONTO", FillMethod.PageByNonUniqueKey, New String() {"IDKONTAPRIHODAIDKONTO"}, New Object() {iDKONTAPRIHODAIDKONTO}, startRow, maxRows) = False Then
+        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDKONTAPRIHODAIDKONTO", FillMethod.FillPageBy, New String() {"IDKONTAPRIHODAIDKONTO"}, New Object() {iDKONTAPRIHODAIDKONTO}, startRow, maxRows) = False Then
             InitializeMembers()
 
             IRASPRANCASet = dataSet ' important! establish dataset so we can fill a possible sub-dataset
@@ -354,7 +354,7 @@ Partial Public Class IRASPRANCADataAdapter
 
                 dataSet.AcceptChanges()
 
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDKONTAPRIHODAIDKONTO", FillMethod.PageByNonUniqueKey, New String() {"IDKONTAPRIHODAIDKONTO"}, New Object() {iDKONTAPRIHODAIDKONTO}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDKONTAPRIHODAIDKONTO", FillMethod.FillPageBy, New String() {"IDKONTAPRIHODAIDKONTO"}, New Object() {iDKONTAPRIHODAIDKONTO}, startRow, maxRows, Configuration.Cache.PrettyOften)
 
             Finally
                 Cleanup()
@@ -399,7 +399,7 @@ Partial Public Class IRASPRANCADataAdapter
     End Function
 
     Public Overridable Function FillByIDKONTAPOTRAZIVANJAIDKONTO(ByVal dataSet As IRASPRANCADataSet, ByVal iDKONTAPOTRAZIVANJAIDKONTO As String) As Integer Implements IIRASPRANCADataAdapter.FillByIDKONTAPOTRAZIVANJAIDKONTO
-        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDKONTAPOTRAZIVANJAIDKONTO", FillMethod.ByNonUniqueKey, New String() {"IDKONTAPOTRAZIVANJAIDKONTO"}, New Object() {iDKONTAPOTRAZIVANJAIDKONTO}) = False Then
+        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDKONTAPOTRAZIVANJAIDKONTO", FillMethod.FillBy, New String() {"IDKONTAPOTRAZIVANJAIDKONTO"}, New Object() {iDKONTAPOTRAZIVANJAIDKONTO}) = False Then
             InitializeMembers()
 
             IRASPRANCASet = dataSet ' important! establish dataset so we can fill a possible sub-dataset
@@ -412,7 +412,7 @@ Partial Public Class IRASPRANCADataAdapter
 
                 dataSet.AcceptChanges()
 
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDKONTAPOTRAZIVANJAIDKONTO", FillMethod.ByNonUniqueKey, New String() {"IDKONTAPOTRAZIVANJAIDKONTO"}, New Object() {iDKONTAPOTRAZIVANJAIDKONTO}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDKONTAPOTRAZIVANJAIDKONTO", FillMethod.FillBy, New String() {"IDKONTAPOTRAZIVANJAIDKONTO"}, New Object() {iDKONTAPOTRAZIVANJAIDKONTO}, Configuration.Cache.PrettyOften)
 
             Finally
                 Cleanup()
@@ -423,7 +423,7 @@ Partial Public Class IRASPRANCADataAdapter
     End Function
 
     Public Overridable Function FillPageByIDKONTAPOTRAZIVANJAIDKONTO(ByVal dataSet As IRASPRANCADataSet, ByVal iDKONTAPOTRAZIVANJAIDKONTO As String, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRASPRANCADataAdapter.FillPageByIDKONTAPOTRAZIVANJAIDKONTO
-        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDKONTAPOTRAZIVANJAIDKONTO", FillMethod.PageByNonUniqueKey, New String() {"IDKONTAPOTRAZIVANJAIDKONTO"}, New Object() {iDKONTAPOTRAZIVANJAIDKONTO}, startRow, maxRows) = False Then
+        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDKONTAPOTRAZIVANJAIDKONTO", FillMethod.FillPageBy, New String() {"IDKONTAPOTRAZIVANJAIDKONTO"}, New Object() {iDKONTAPOTRAZIVANJAIDKONTO}, startRow, maxRows) = False Then
             InitializeMembers()
 
             IRASPRANCASet = dataSet ' important! establish dataset so we can fill a possible sub-dataset
@@ -436,7 +436,7 @@ Partial Public Class IRASPRANCADataAdapter
 
                 dataSet.AcceptChanges()
 
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDKONTAPOTRAZIVANJAIDKONTO", FillMethod.PageByNonUniqueKey, New String() {"IDKONTAPOTRAZIVANJAIDKONTO"}, New Object() {iDKONTAPOTRAZIVANJAIDKONTO}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDKONTAPOTRAZIVANJAIDKONTO", FillMethod.FillPageBy, New String() {"IDKONTAPOTRAZIVANJAIDKONTO"}, New Object() {iDKONTAPOTRAZIVANJAIDKONTO}, startRow, maxRows, Configuration.Cache.PrettyOften)
 
             Finally
                 Cleanup()
@@ -479,7 +479,7 @@ Partial Public Class IRASPRANCADataAdapter
     End Function
 
     Public Overridable Function FillByIDKONTAPDVIDKONTO(ByVal dataSet As IRASPRANCADataSet, ByVal iDKONTAPDVIDKONTO As String) As Integer Implements IIRASPRANCADataAdapter.FillByIDKONTAPDVIDKONTO
-        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDKONTAPDVIDKONTO", FillMethod.ByNonUniqueKey, New String() {"IDKONTAPDVIDKONTO"}, New Object() {iDKONTAPDVIDKONTO}) = False Then
+        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDKONTAPDVIDKONTO", FillMethod.FillBy, New String() {"IDKONTAPDVIDKONTO"}, New Object() {iDKONTAPDVIDKONTO}) = False Then
             InitializeMembers()
 
             IRASPRANCASet = dataSet ' important! establish dataset so we can fill a possible sub-dataset
@@ -492,7 +492,7 @@ Partial Public Class IRASPRANCADataAdapter
 
                 dataSet.AcceptChanges()
 
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDKONTAPDVIDKONTO", FillMethod.ByNonUniqueKey, New String() {"IDKONTAPDVIDKONTO"}, New Object() {iDKONTAPDVIDKONTO}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDKONTAPDVIDKONTO", FillMethod.FillBy, New String() {"IDKONTAPDVIDKONTO"}, New Object() {iDKONTAPDVIDKONTO}, Configuration.Cache.PrettyOften)
 
             Finally
                 Cleanup()
@@ -503,7 +503,7 @@ Partial Public Class IRASPRANCADataAdapter
     End Function
 
     Public Overridable Function FillPageByIDKONTAPDVIDKONTO(ByVal dataSet As IRASPRANCADataSet, ByVal iDKONTAPDVIDKONTO As String, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IIRASPRANCADataAdapter.FillPageByIDKONTAPDVIDKONTO
-        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDKONTAPDVIDKONTO", FillMethod.PageByNonUniqueKey, New String() {"IDKONTAPDVIDKONTO"}, New Object() {iDKONTAPDVIDKONTO}, startRow, maxRows) = False Then
+        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDKONTAPDVIDKONTO", FillMethod.FillPageBy, New String() {"IDKONTAPDVIDKONTO"}, New Object() {iDKONTAPDVIDKONTO}, startRow, maxRows) = False Then
             InitializeMembers()
 
             IRASPRANCASet = dataSet ' important! establish dataset so we can fill a possible sub-dataset
@@ -516,7 +516,7 @@ Partial Public Class IRASPRANCADataAdapter
 
                 dataSet.AcceptChanges()
 
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDKONTAPDVIDKONTO", FillMethod.PageByNonUniqueKey, New String() {"IDKONTAPDVIDKONTO"}, New Object() {iDKONTAPDVIDKONTO}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDKONTAPDVIDKONTO", FillMethod.FillPageBy, New String() {"IDKONTAPDVIDKONTO"}, New Object() {iDKONTAPDVIDKONTO}, startRow, maxRows, Configuration.Cache.PrettyOften)
 
             Finally
                 Cleanup()
@@ -559,7 +559,7 @@ Partial Public Class IRASPRANCADataAdapter
     End Function
 
     Public Overridable Function FillByIDMJESTOTROSKA(ByVal dataSet As IRASPRANCADataSet, ByVal iDMJESTOTROSKA As Integer) As Integer Implements IIRASPRANCADataAdapter.FillByIDMJESTOTROSKA
-        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDMJESTOTROSKA", FillMethod.ByNonUniqueKey, New String() {"IDMJESTOTROSKA"}, New Object() {iDMJESTOTROSKA}) = False Then
+        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDMJESTOTROSKA", FillMethod.FillBy, New String() {"IDMJESTOTROSKA"}, New Object() {iDMJESTOTROSKA}) = False Then
             InitializeMembers()
 
             IRASPRANCASet = dataSet ' important! establish dataset so we can fill a possible sub-dataset
@@ -572,7 +572,7 @@ Partial Public Class IRASPRANCADataAdapter
 
                 dataSet.AcceptChanges()
 
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDMJESTOTROSKA", FillMethod.ByNonUniqueKey, New String() {"IDMJESTOTROSKA"}, New Object() {iDMJESTOTROSKA}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDMJESTOTROSKA", FillMethod.FillBy, New String() {"IDMJESTOTROSKA"}, New Object() {iDMJESTOTROSKA}, Configuration.Cache.PrettyOften)
 
             Finally
                 Cleanup()

@@ -119,7 +119,7 @@ End Function
 Public Overridable Overloads Function FillByIDKONTO(ByVal dataSet As KONTODataSet, ByVal iDKONTO As String) As Boolean
     ' On a cache hit the data set is filled from the cache and True is returned with no query.
     ' Only found accounts are cached below, so a missing key is queried on every call.
-    If (EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDKONTO", Vallevan.Caching.FillMethod.AnyArguments, New String() {"IDKONTO"}, New Object() {iDKONTO})) = False Then
+    If (EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDKONTO", Vallevan.Caching.FillMethod.FillByPrimaryKey, New String() {"IDKONTO"}, New Object() {iDKONTO})) = False Then
         InitializeMembers()
         KONTOSet = dataSet
         rowKONTO = KONTOSet.KONTO.NewKONTORow
@@ -128,7 +128,7 @@ Public Overridable Overloads Function FillByIDKONTO(ByVal dataSet As KONTODataSe
             LoadTableKonto()
             dataSet.AcceptChanges()
             If RcdFound9 <> 0 Then
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDKONTO", Vallevan.Caching.FillMethod.AnyArguments, New String() {"IDKONTO"}, New Object() {iDKONTO}, NorveLio.Configuration.Cache.HardlyEver)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDKONTO", Vallevan.Caching.FillMethod.FillByPrimaryKey, New String() {"IDKONTO"}, New Object() {iDKONTO}, NorveLio.Configuration.Cache.HardlyEver)
             End If
         Finally
             Cleanup()
@@ -158,13 +158,13 @@ Public Overridable Overloads Function [Fill](ByVal dataSet As KONTODataSet) As I
     If (Not (fillDataParameters) Is Nothing) Then
         Fill(dataSet, fillDataParameters(0).Value.ToString)
     Else
-        If EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", Vallevan.Caching.FillMethod.FullTable, New String() {}, New Object() {}) = False Then
+        If EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {}, New Object() {}) = False Then
             Try
                 InitializeMembers()
                 KONTOSet = dataSet
                 LoadChildKonto(0, -1)
                 dataSet.AcceptChanges()
-                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "Fill", Vallevan.Caching.FillMethod.FullTable, New String() {}, New Object() {}, NorveLio.Configuration.Cache.HardlyEver)
+                EnterpriseLibrary.Instance.GetCache.Add(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {}, New Object() {}, NorveLio.Configuration.Cache.HardlyEver)
             Finally
                 Cleanup()
             End Try
@@ -177,7 +177,7 @@ End Function
 ''' Unlike FillByIDKONTO, an empty result is cached as well.
 ''' </summary>
 Public Overridable Overloads Function FillByIDAKTIVNOST(ByVal dataSet As KONTODataSet, ByVal iDAKTIVNOST As Integer) As Integer
-    If (EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDAKTIVNOST", Vallevan.Caching.FillMethod.DirectDependents, New String() {"IDAKTIVNOST"}, New Object() {iDAKTIVNOST})) = False Then
+    If (EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillByIDAKTIVNOST", Vallevan.Caching.FillMethod.FillBy, New String() {"IDAKTIVNOST"}, New Object() {iDAKTIVNOST})) = False Then
         InitializeMembers()
         KONTOSet = dataSet
         rowKONTO = KONTOSet.KONTO.NewKONTORow
@@ -185,7 +185,7 @@ Public Overridable Overloads Function FillByIDAKTIVNOST(ByVal dataSet As KONTODa
         Try
             LoadByIDAKTIVNOST(0, -1)
             dataSet.AcceptChanges()
-            EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDAKTIVNOST", Vallevan.Caching.FillMethod.DirectDependents, New String() {"IDAKTIVNOST"}, New Object() {iDAKTIVNOST}, NorveLio.Configuration.Cache.HardlyEver)
+            EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillByIDAKTIVNOST", Vallevan.Caching.FillMethod.FillBy, New String() {"IDAKTIVNOST"}, New Object() {iDAKTIVNOST}, NorveLio.Configuration.Cache.HardlyEver)
         Finally
             Cleanup()
         End Try
@@ -195,7 +195,7 @@ End Function
 
 Public Overridable Overloads Function FillPageByIDAKTIVNOST(ByVal dataSet As KONTODataSet, ByVal iDAKTIVNOST As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer
     ' startRow and maxRows are part of the cache key, so each page is cached separately.
-    If (EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDAKTIVNOST", Vallevan.Caching.FillMethod.PagedDependents, New String() {"IDAKTIVNOST"}, New Object() {iDAKTIVNOST}, startRow, maxRows) = False) Then
+    If (EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPageByIDAKTIVNOST", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IDAKTIVNOST"}, New Object() {iDAKTIVNOST}, startRow, maxRows) = False) Then
         InitializeMembers()
         KONTOSet = dataSet
         rowKONTO = KONTOSet.KONTO.NewKONTORow
@@ -203,7 +203,7 @@ Public Overridable Overloads Function FillPageByIDAKTIVNOST(ByVal dataSet As KON
         Try
             LoadByIDAKTIVNOST(startRow, maxRows)
             dataSet.AcceptChanges()
-            EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDAKTIVNOST", Vallevan.Caching.FillMethod.PagedDependents, New String() {"IDAKTIVNOST"}, New Object() {iDAKTIVNOST}, startRow, maxRows, Configuration.Cache.HardlyEver)
+            EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPageByIDAKTIVNOST", Vallevan.Caching.FillMethod.FillPageBy, New String() {"IDAKTIVNOST"}, New Object() {iDAKTIVNOST}, startRow, maxRows, Configuration.Cache.HardlyEver)
         Finally
             Cleanup()
         End Try
@@ -265,13 +265,13 @@ Public Overridable Overloads Function [Fill](ByVal dataSet As System.Data.DataSe
     Return 0
 End Function
 Public Overridable Overloads Function FillPage(ByVal dataSet As KONTODataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer
-    If (EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPage", Vallevan.Caching.FillMethod.PagedFullTable, New String() {}, New Object() {}, startRow, maxRows) = False) Then
+    If (EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPage", Vallevan.Caching.FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows) = False) Then
         InitializeMembers()
         KONTOSet = dataSet
         Try
             LoadChildKonto(startRow, maxRows)
             dataSet.AcceptChanges()
-            EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPage", Vallevan.Caching.FillMethod.PagedFullTable, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.HardlyEver)
+            EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPage", Vallevan.Caching.FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.HardlyEver)
         Finally
             Cleanup()
         End Try

@@ -173,7 +173,7 @@ Public Class KORISNIKDataAdapter
 	Public Overridable Overloads Function FillByIDKORISNIK(dataSet As KORISNIKDataSet, iDKORISNIK As String ) As Boolean Implements IKORISNIKDataAdapter.FillByIDKORISNIK
 		' On a cache hit the dataset is filled from the cache and True is returned without
 		' touching the database.
-		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDKORISNIK", FillMethod.FillByDataKey, New String() { _
+		If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDKORISNIK", FillMethod.FillByPrimaryKey, New String() { _
 				"IDKORISNIK" _
 			}, New Object() { _
 				iDKORISNIK _
@@ -199,7 +199,7 @@ Public Class KORISNIKDataAdapter
 				' Only a found record is cached, so a miss queries the database again on the
 				' next call.
 				If RcdFound10 <> 0 Then
-					EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDKORISNIK", FillMethod.FillByDataKey, New String() { _
+					EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDKORISNIK", FillMethod.FillByPrimaryKey, New String() { _
 							"IDKORISNIK" _
 						}, New Object() { _
 							iDKORISNIK _
@@ -242,7 +242,7 @@ Public Class KORISNIKDataAdapter
 		' and the cache for the full list is bypassed.
 		If Not FillDataParameters Is Nothing Then
 			Fill(dataSet, FillDataParameters(0).Value.ToString())
-		Else If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", FillMethod.FillAll, New String() {}, New Object() {}) Then
+		Else If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}) Then
 			Try
 				InitializeMembers()
 				KORISNIKSet = dataSet
@@ -251,7 +251,7 @@ Public Class KORISNIKDataAdapter
 				
 				dataSet.AcceptChanges()
 				' Unlike the keyed fill, the full list is cached even when it is empty.
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", FillMethod.FillAll, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
 			Finally
 				Cleanup()
 			End Try

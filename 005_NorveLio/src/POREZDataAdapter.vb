@@ -145,7 +145,7 @@ Public Class POREZDataAdapter
         If EnterpriseLibrary.Instance.GetCache().Retrieve( _
                 CType(dataSet, System.Data.DataSet), _
                 "FillByIDPOREZ", _
-                Vallevan.Caching.FillMethod.PrimaryKey, _
+                Vallevan.Caching.FillMethod.FillByPrimaryKey, _
                 New String() {"IDPOREZ"}, _
                 New Object() {iDPOREZ}) Then
 
@@ -174,7 +174,7 @@ Public Class POREZDataAdapter
                 EnterpriseLibrary.Instance.GetCache().Add( _
                       CType(dataSet, System.Data.DataSet), _
                       "FillByIDPOREZ", _
-                      Vallevan.Caching.FillMethod.PrimaryKey, _
+                      Vallevan.Caching.FillMethod.FillByPrimaryKey, _
                       New String() {"IDPOREZ"}, _
                       New Object() {iDPOREZ}, _
                       Configuration.Cache.PrettyOften)
@@ -217,7 +217,7 @@ Public Class POREZDataAdapter
             If EnterpriseLibrary.Instance.GetCache().Retrieve( _
                       CType(dataSet, System.Data.DataSet), _
                       "Fill", _
-                      Vallevan.Caching.FillMethod.AllRows, _
+                      Vallevan.Caching.FillMethod.Fill, _
                       New String() {}, _
                       New Object() {}) Then
                 Exit Function
@@ -235,7 +235,7 @@ Public Class POREZDataAdapter
                 EnterpriseLibrary.Instance.GetCache().Add( _
                       CType(dataSet, System.Data.DataSet), _
                       "Fill", _
-                      Vallevan.Caching.FillMethod.AllRows, _
+                      Vallevan.Caching.FillMethod.Fill, _
                       New String() {}, _
                       New Object() {}, _
                       Configuration.Cache.PrettyOften)
@@ -271,7 +271,7 @@ Public Class POREZDataAdapter
         If EnterpriseLibrary.Instance.GetCache().Retrieve( _
                  CType(dataSet, System.Data.DataSet), _
                  "FillPage", _
-                 Vallevan.Caching.FillMethod.Page, _
+                 Vallevan.Caching.FillMethod.FillPage, _
                  New String() {}, _
                  New Object() {}, _
                  startRow, maxRows) Then
@@ -290,7 +290,7 @@ Public Class POREZDataAdapter
             EnterpriseLibrary.Instance.GetCache().Add( _
                      CType(dataSet, System.Data.DataSet), _
                      "FillPage", _
-                     Vallevan.Caching.FillMethod.Page, _
+                     Vallevan.Caching.FillMethod.FillPage, _
                      New String() {}, _
                      New Object() {}, _
                      startRow, maxRows, _

@@ -146,7 +146,7 @@ Partial Public Class RACUNDataAdapter
 	End Function
 		
 	Public Overridable Function FillByIDRACUNRACUNGODINA(ByVal dataSet As RACUNDataSet, ByVal iDRACUN As Integer, ByVal rACUNGODINA As String) As Boolean Implements IRACUNDataAdapter.FillByIDRACUNRACUNGODINA
-		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDRACUNRACUNGODINA", FillMethod.PrimaryKey, New String() { "IDRACUN", "RACUNGODINA" }, New Object() { iDRACUN, rACUNGODINA }) Then
+		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillByIDRACUNRACUNGODINA", FillMethod.FillByPrimaryKey, New String() { "IDRACUN", "RACUNGODINA" }, New Object() { iDRACUN, rACUNGODINA }) Then
 			Return True
 		End If
 		
@@ -169,7 +169,7 @@ Partial Public Class RACUNDataAdapter
 			' Only a found invoice is cached, so a miss goes back to the database on the next
 			' call.
 			If RcdFound60 <> 0 Then
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDRACUNRACUNGODINA", FillMethod.PrimaryKey, New String() { "IDRACUN", "RACUNGODINA" }, New Object() { iDRACUN, rACUNGODINA }, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillByIDRACUNRACUNGODINA", FillMethod.FillByPrimaryKey, New String() { "IDRACUN", "RACUNGODINA" }, New Object() { iDRACUN, rACUNGODINA }, Configuration.Cache.PrettyOften)
 			End If
 	
 		Finally
@@ -197,7 +197,7 @@ Partial Public Class RACUNDataAdapter
 		' RACUNGODINA.
 		If Not fillDataParameters Is Nothing Then
 			Fill(dataSet, Integer.Parse(fillDataParameters(0).Value.ToString), fillDataParameters(1).Value.ToString)	
-		ElseIf Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", FillMethod.DataSet, New String() {}, New Object() {}) Then		
+		ElseIf Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}) Then		
 			Try	
 				InitializeMembers
 
@@ -208,7 +208,7 @@ Partial Public Class RACUNDataAdapter
 					
 				dataSet.AcceptChanges()
 					
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", FillMethod.DataSet, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
 					
 			Finally
 				Cleanup
@@ -244,7 +244,7 @@ Partial Public Class RACUNDataAdapter
 	
 	Public Overridable Function FillPageByPARTNERRACUNIDPARTNER(ByVal dataSet As RACUNDataSet, ByVal pARTNERRACUNIDPARTNER As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IRACUNDataAdapter.FillPageByPARTNERRACUNIDPARTNER
 		' The cache key includes startRow and maxRows, so each page is stored as its own entry.
-		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByPARTNERRACUNIDPARTNER", FillMethod.IndexPageRange, New String() { "PARTNERRACUNIDPARTNER" }, New Object() { pARTNERRACUNIDPARTNER }, startRow, maxRows) Then
+		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByPARTNERRACUNIDPARTNER", FillMethod.FillPageBy, New String() { "PARTNERRACUNIDPARTNER" }, New Object() { pARTNERRACUNIDPARTNER }, startRow, maxRows) Then
 			Return 0
 		End If
 		
@@ -258,7 +258,7 @@ Partial Public Class RACUNDataAdapter
 		Try
 			LoadByPARTNERRACUNIDPARTNER(startRow, maxRows)
 			dataSet.AcceptChanges()
-			EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByPARTNERRACUNIDPARTNER", FillMethod.IndexPageRange, New String() { "PARTNERRACUNIDPARTNER" }, New Object() { pARTNERRACUNIDPARTNER }, startRow, maxRows, Configuration.Cache.PrettyOften)		
+			EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByPARTNERRACUNIDPARTNER", FillMethod.FillPageBy, New String() { "PARTNERRACUNIDPARTNER" }, New Object() { pARTNERRACUNIDPARTNER }, startRow, maxRows, Configuration.Cache.PrettyOften)		
 		Finally
 			Cleanup
 		End Try
@@ -321,7 +321,7 @@ Partial Public Class RACUNDataAdapter
 	End Function
 	
 	Public Overridable Function FillPageByIDIRASPRANCA(ByVal dataSet As RACUNDataSet, ByVal iDIRASPRANCA As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IRACUNDataAdapter.FillPageByIDIRASPRANCA
-		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDIRASPRANCA", FillMethod.IndexPageRange, New String() { "IDIRASPRANCA" }, New Object() { iDIRASPRANCA }, startRow, maxRows) Then
+		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDIRASPRANCA", FillMethod.FillPageBy, New String() { "IDIRASPRANCA" }, New Object() { iDIRASPRANCA }, startRow, maxRows) Then
 			Return 0
 		End If
 		
@@ -335,7 +335,7 @@ Partial Public Class RACUNDataAdapter
 		Try
 			LoadByIDIRASPRANCA(startRow, maxRows)
 			dataSet.AcceptChanges()
-			EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDIRASPRANCA", FillMethod.IndexPageRange, New String() { "IDIRASPRANCA" }, New Object() { iDIRASPRANCA }, startRow, maxRows, Configuration.Cache.PrettyOften)		
+			EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDIRASPRANCA", FillMethod.FillPageBy, New String() { "IDIRASPRANCA" }, New Object() { iDIRASPRANCA }, startRow, maxRows, Configuration.Cache.PrettyOften)		
 		Finally
 			Cleanup
 		End Try
@@ -394,7 +394,7 @@ Partial Public Class RACUNDataAdapter
 	End Function
 	
 	Public Overridable Function FillPageByIDRACUN(ByVal dataSet As RACUNDataSet, ByVal iDRACUN As Integer, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IRACUNDataAdapter.FillPageByIDRACUN
-		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDRACUN", FillMethod.IndexPageRange, New String() { "IDRACUN" }, New Object() { iDRACUN }, startRow, maxRows) Then
+		If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPageByIDRACUN", FillMethod.FillPageBy, New String() { "IDRACUN" }, New Object() { iDRACUN }, startRow, maxRows) Then
 			Return 0
 		End If
 		
@@ -408,7 +408,7 @@ Partial Public Class RACUNDataAdapter
 		Try
 			LoadByIDRACUN(startRow, maxRows)
 			dataSet.AcceptChanges()
-			EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDRACUN", FillMethod.IndexPageRange, New String() { "IDRACUN" }, New Object() { iDRACUN }, startRow, maxRows, Configuration.Cache.PrettyOften)		
+			EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPageByIDRACUN", FillMethod.FillPageBy, New String() { "IDRACUN" }, New Object() { iDRACUN }, startRow, maxRows, Configuration.Cache.PrettyOften)		
 		Finally
 			Cleanup
 		End Try
@@ -462,7 +462,7 @@ Partial Public Class RACUNDataAdapter
 	End Function
 
     Public Overridable Function FillPage(ByVal dataSet As RACUNDataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IRACUNDataAdapter.FillPage
-    	If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", FillMethod.PageRange, New String() {}, New Object() {}, startRow, maxRows) Then    	
+    	If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows) Then    	
 			InitializeMembers
 
 			RACUNSet = dataSet
@@ -472,7 +472,7 @@ Partial Public Class RACUNDataAdapter
 				LoadChildRacun(startRow, maxRows)
 					
 				dataSet.AcceptChanges()
-				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", FillMethod.PageRange, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.PrettyOften)				
+				EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.PrettyOften)				
 			Finally
 				Cleanup
 			End Try			      

@@ -172,7 +172,7 @@ Public Class TIPPROIZVODADataAdapter
    ''' Only found records are cached, so a missing key is queried again on each call.
    ''' </summary>
    Public Overridable Function FillByIDTIPPROIZVODA(ByVal dataSet As TIPPROIZVODADataSet, ByVal iDTIPPROIZVODA As Int32) As Boolean Implements ITIPPROIZVODADataAdapter.FillByIDTIPPROIZVODA
-      If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataset, "FillByIDTIPPROIZVODA", FillMethod.Both, New String() {"IDTIPPROIZVODA"}, New Object() {iDTIPPROIZVODA}) Then
+      If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataset, "FillByIDTIPPROIZVODA", FillMethod.FillByPrimaryKey, New String() {"IDTIPPROIZVODA"}, New Object() {iDTIPPROIZVODA}) Then
          InitializeMembers()
          TIPPROIZVODASet = dataSet
          rowTIPPROIZVODA = TIPPROIZVODASet.TIPPROIZVODA.NewTIPPROIZVODARow()
@@ -181,7 +181,7 @@ Public Class TIPPROIZVODADataAdapter
             LoadTableTipproizvoda()
             dataSet.AcceptChanges()
             If RcdFound22 <> 0 Then
-               EnterpriseLibrary.Instance.GetCache.Add(dataset, "FillByIDTIPPROIZVODA", FillMethod.Both, New String() {"IDTIPPROIZVODA"}, New Object() {iDTIPPROIZVODA}, NorveLio.Configuration.Cache.PrettyOften)
+               EnterpriseLibrary.Instance.GetCache.Add(dataset, "FillByIDTIPPROIZVODA", FillMethod.FillByPrimaryKey, New String() {"IDTIPPROIZVODA"}, New Object() {iDTIPPROIZVODA}, NorveLio.Configuration.Cache.PrettyOften)
             End If
          Finally
             Cleanup()
@@ -208,13 +208,13 @@ Public Class TIPPROIZVODADataAdapter
       If Not fillDataParameters Is Nothing Then
          Fill(dataSet, Integer.Parse(fillDataParameters(0).Value.ToString()))
       Else
-         If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", FillMethod.PageOnly, New String() {}, New Object() {}) Then
+         If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}) Then
             Try
                InitializeMembers()
                TIPPROIZVODASet = dataSet
                LoadChildTipproizvoda(0, -1)
                dataSet.AcceptChanges()
-               EnterpriseLibrary.Instance.GetCache.Add(dataSet, "Fill", FillMethod.PageOnly, New String() {}, New Object() {}, NorveLio.Configuration.Cache.PrettyOften)
+               EnterpriseLibrary.Instance.GetCache.Add(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}, NorveLio.Configuration.Cache.PrettyOften)
             Finally
                Cleanup()
             End Try
@@ -243,13 +243,13 @@ Public Class TIPPROIZVODADataAdapter
    ''' The cache entry is keyed by startRow and maxRows, so each page is cached separately.
    ''' </summary>
    Public Overridable Function FillPage(ByVal dataSet As TIPPROIZVODADataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements ITIPPROIZVODADataAdapter.FillPage
-      If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPage", FillMethod.DataOnly, New String() {}, New Object() {}, startRow, maxRows) Then
+      If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows) Then
          InitializeMembers()
          TIPPROIZVODASet = dataSet
          Try
             LoadChildTipproizvoda(startRow, maxRows)
             dataSet.AcceptChanges()
-            EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPage", FillMethod.DataOnly, New String() {}, New Object() {}, startRow, maxRows, NorveLio.Configuration.Cache.PrettyOften)
+            EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows, NorveLio.Configuration.Cache.PrettyOften)
          Finally
             Cleanup()
          End Try
