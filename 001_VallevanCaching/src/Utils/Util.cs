@@ -39,7 +39,7 @@ namespace Vallevan.Utils
 		/// <summary>A date keeps only its day; any other value comes back as it is.</summary>
 		public static object ResetTimeObject(object value)
 		{
-			return value is DateTime ? (object) ((DateTime) value).Date : value;
+			return value is DateTime ? ((DateTime) value).Date : value;
 		}
 
 		/// <summary>
@@ -74,8 +74,7 @@ namespace Vallevan.Utils
 				if (column.Expression.Length == 0)
 					values[column.Ordinal] = row[column, version];
 			}
-			DataRow copy = table.LoadDataRow(values, true);
-			return copy;
+			return table.LoadDataRow(values, true);
 		}
 	}
 
