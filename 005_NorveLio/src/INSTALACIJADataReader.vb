@@ -1,4 +1,4 @@
-Imports VG.Helper
+Imports VGHelper
 
 ''' <summary>
 ''' Reads installation rows together with the employee, partner and product names. Each Open method
