@@ -907,17 +907,18 @@ INNER JOIN BANKE b ON b.IDBANKE = r.IDBANKE
 INNER JOIN SKUPPOREZAIDOPRINOSA s ON s.IDSKUPPOREZAIDOPRINOSA = r.RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA
 LEFT JOIN BENEFICIRANI ben ON ben.IDBENEFICIRANI = r.IDBENEFICIRANI
 GO
--- Rows the code hard-wires. Element kinds: 1 = net, 2 = gross (frmObracun.4, frmObracun.19).
+-- Rows the code hard-wires. Element kinds: 1 = net, 2 = gross (frmObracun's m_cm_PositionChanged
+-- and GodisnjiObracunPoreza_LoadRadnik).
 INSERT INTO VRSTAELEMENT (IDVRSTAELEMENTA, NAZIVVRSTAELEMENT) VALUES (1, N'Neto')
 GO
 INSERT INTO VRSTAELEMENT (IDVRSTAELEMENTA, NAZIVVRSTAELEMENT) VALUES (2, N'Bruto')
 GO
--- Contribution kinds: 1 = on top of gross, 2 = out of gross (frmObracun.8 DVdOPNA / DVdOPIZ).
+-- Contribution kinds: 1 = on top of gross, 2 = out of gross (frmObracun's novi_obracun, DVdOPNA / DVdOPIZ).
 INSERT INTO VRSTADOPRINOS (IDVRSTADOPRINOS, NAZIVVRSTADOPRINOS) VALUES (1, N'Doprinosi na plaću')
 GO
 INSERT INTO VRSTADOPRINOS (IDVRSTADOPRINOS, NAZIVVRSTADOPRINOS) VALUES (2, N'Doprinosi iz plaće')
 GO
--- Deduction kinds: 0 = percentage, 1 = fixed, 2 = loan (frmImportDos, frmObracun.8).
+-- Deduction kinds: 0 = percentage, 1 = fixed, 2 = loan (frmImportDos, frmObracun's novi_obracun).
 INSERT INTO VRSTAOBUSTAVE (VRSTAOBUSTAVE, NAZIVVRSTAOBUSTAVE) VALUES (0, N'Postotne')
 GO
 INSERT INTO VRSTAOBUSTAVE (VRSTAOBUSTAVE, NAZIVVRSTAOBUSTAVE) VALUES (1, N'Fiksne')

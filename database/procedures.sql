@@ -2,7 +2,8 @@
 -- columns its caller in 007_NetAdvantage reads, from the payroll tables and the view
 -- V_OD_OBRACUN_RADNIK_TOTALI (one row per employee and run). Amounts of a run are summed per
 -- employee there; the procedures only filter, join and group them.
--- Contribution ids 1 and 3 are pension pillar I and 2 is pillar II, as frmObracun.21 reads them.
+-- Contribution ids 1 and 3 are pension pillar I and 2 is pillar II, as frmObracun's
+-- GodisnjiObracunPoreza_Izvjestaj_DohvatiPodatkeDNR reads them.
 CREATE PROCEDURE S_OD_OBRACUN_PRETHODNE_ISPLATE_U_MJESECU
     @IDOBRACUN varchar(11)
 AS
