@@ -89,18 +89,18 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
                  15, 0, 0x07, 0xD0, 0, 0, 0x02, 0x00, 0x00]);
     }
 
-    bool Login(TdsWriter w, byte[] p)
+    bool Login(TdsWriter w, byte[] payload)
     {
         string Field(int at)
         {
-            int offset = BitConverter.ToUInt16(p, at), length = BitConverter.ToUInt16(p, at + 2);
-            return Encoding.Unicode.GetString(p, offset, length * 2);
+            int offset = BitConverter.ToUInt16(payload, at), length = BitConverter.ToUInt16(payload, at + 2);
+            return Encoding.Unicode.GetString(payload, offset, length * 2);
         }
-        int size = BitConverter.ToInt32(p, 8);
+        int size = BitConverter.ToInt32(payload, 8);
         var user = Field(40);
-        int pOff = BitConverter.ToUInt16(p, 44), pLen = BitConverter.ToUInt16(p, 46) * 2;
-        var pw = new byte[pLen];
-        for (int i = 0; i < pLen; i++) { int b = p[pOff + i] ^ 0xA5; pw[i] = (byte)((b << 4 | b >> 4) & 0xFF); }
+        int pwOffset = BitConverter.ToUInt16(payload, 44), pwLength = BitConverter.ToUInt16(payload, 46) * 2;
+        var pw = new byte[pwLength];
+        for (int i = 0; i < pwLength; i++) { int b = payload[pwOffset + i] ^ 0xA5; pw[i] = (byte)((b << 4 | b >> 4) & 0xFF); }
         var password = Encoding.Unicode.GetString(pw);
         var database = Field(68);
         if (database == "") database = "master";
@@ -124,7 +124,7 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
         w.EnvChange(2, "us_english", "");
         w.LoginAck();
         w.EnvChange(4, size.ToString(CultureInfo.InvariantCulture), packetSize.ToString(CultureInfo.InvariantCulture));
-        if ((p[27] & 0x10) != 0) { w.Byte(0xAE); w.Byte(0xFF); }
+        if ((payload[27] & 0x10) != 0) { w.Byte(0xAE); w.Byte(0xFF); }
         w.Done(0xFD, 0, 0, 0);
         w.Finish();
         w.SendTo(net, packetSize);
@@ -256,7 +256,7 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
                 var head = t[0].Text.ToUpperInvariant();
                 var second = t.Count > 1 ? t[1].Text.ToUpperInvariant() : "";
                 if (head == "RETURN")
-                    return (t.Count > 1 && t[1].Kind == K.Num ? int.Parse(t[1].Text, CultureInfo.InvariantCulture) : 0, false);
+                    return (t.Count > 1 && t[1].Kind == TokenKind.Num ? int.Parse(t[1].Text, CultureInfo.InvariantCulture) : 0, false);
                 if (head is "EXEC" or "EXECUTE")
                 {
                     if (fmtOnly) { w.Done(done, More, 0, 0); continue; }
@@ -272,7 +272,7 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
                     case ("SET", _): Set(t, pars); break;
                     case ("DECLARE", _):
                         for (int i = 1; i < t.Count; i++)
-                            if (t[i].Kind == K.Param) pars[t[i].Text.ToLowerInvariant()] = null;
+                            if (t[i].Kind == TokenKind.Param) pars[t[i].Text.ToLowerInvariant()] = null;
                         break;
                     case ("USE", _):
                         var old = catalog;
@@ -302,7 +302,7 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
                         break;
                     case ("ALTER", "VIEW"):
                         Exec($"DROP VIEW IF EXISTS {Translator.Render(t.Skip(2).TakeWhile(x => !x.Is("AS")))}");
-                        (cmd, rows) = Execute(w, [new Tok(K.Word, "CREATE"), .. t.Skip(1)], pars);
+                        (cmd, rows) = Execute(w, [new Tok(TokenKind.Word, "CREATE"), .. t.Skip(1)], pars);
                         break;
                     default:
                         if (t.Any(x => x.Name.Equals("sysdatabases", StringComparison.OrdinalIgnoreCase) || x.Name.Equals("databases", StringComparison.OrdinalIgnoreCase))) SystemTables();
@@ -326,7 +326,7 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
 
     void Set(List<Tok> t, Dictionary<string, object> pars)
     {
-        if (t.Count > 2 && t[1].Kind == K.Param && t[2].IsOp("="))
+        if (t.Count > 2 && t[1].Kind == TokenKind.Param && t[2].IsOp("="))
         {
             pars[t[1].Text.ToLowerInvariant()] = Scalar(t.Skip(3).ToList(), pars);
             return;
@@ -338,7 +338,7 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
 
     object Scalar(List<Tok> expr, Dictionary<string, object> pars)
     {
-        var tr = Translator.Translate([new Tok(K.Word, "SELECT"), .. expr], ColumnType, NumberIn(pars));
+        var tr = Translator.Translate([new Tok(TokenKind.Word, "SELECT"), .. expr], ColumnType, NumberIn(pars));
         using var cmd = Command(tr, pars);
         var v = cmd.ExecuteScalar();
         return v is DBNull ? null : v;
@@ -351,19 +351,19 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
     /// <summary>A value written in EXEC's argument list or a parameter's default.</summary>
     static object Value(List<Tok> v, Dictionary<string, object> pars)
     {
-        if (v.Count == 2 && v[0].IsOp("-") && v[1].Kind == K.Num) return -(decimal.Parse(v[1].Text, CultureInfo.InvariantCulture));
+        if (v.Count == 2 && v[0].IsOp("-") && v[1].Kind == TokenKind.Num) return -(decimal.Parse(v[1].Text, CultureInfo.InvariantCulture));
         if (v.Count != 1 || v[0].Is("NULL") || v[0].Is("DEFAULT")) return null;
         var x = v[0];
         return x.Kind switch
         {
-            K.Str => x.Text[1..^1].Replace("''", "'"),
-            K.Num => long.TryParse(x.Text, out var l) ? l : decimal.Parse(x.Text, CultureInfo.InvariantCulture),
-            K.Param => pars.GetValueOrDefault(x.Text.ToLowerInvariant()),
+            TokenKind.Str => x.Text[1..^1].Replace("''", "'"),
+            TokenKind.Num => long.TryParse(x.Text, out var l) ? l : decimal.Parse(x.Text, CultureInfo.InvariantCulture),
+            TokenKind.Param => pars.GetValueOrDefault(x.Text.ToLowerInvariant()),
             _ => x.Name,
         };
     }
 
-    static string Text(Tok t, Dictionary<string, object> pars) => t.Kind == K.Param ? Convert.ToString(pars.GetValueOrDefault(t.Text.ToLowerInvariant())) : t.Kind == K.Str ? t.Text[1..^1].Replace("''", "'") : t.Name;
+    static string Text(Tok t, Dictionary<string, object> pars) => t.Kind == TokenKind.Param ? Convert.ToString(pars.GetValueOrDefault(t.Text.ToLowerInvariant())) : t.Kind == TokenKind.Str ? t.Text[1..^1].Replace("''", "'") : t.Name;
 
     // ---------------------------------------------------------------- procedures
 
@@ -568,12 +568,12 @@ sealed class Session(TcpClient client, Dictionary<string, string> logins)
     /// <summary>What type an expression gives, from what it computes and the first column it names (a derived table's column first).</summary>
     SqlType Hint(List<Tok> e, Dictionary<string, SqlType> derived = null)
     {
-        string f = e.Count > 1 && e[0].Kind == K.Word && e[1].IsOp("(") ? e[0].Text.ToLowerInvariant() : null;
+        string f = e.Count > 1 && e[0].Kind == TokenKind.Word && e[1].IsOp("(") ? e[0].Text.ToLowerInvariant() : null;
         if (e.Any(x => x.Is("last_insert_rowid"))) return SqlType.Of("decimal", 0, 38, 0);
         if (f is "count" or "len" or "year" or "month" or "day") return SqlType.Of("int");
         if (f == "todatetime") return SqlType.Of("datetime");
         if (f == "cast") return SqlType.Parse(string.Concat(e.SkipWhile(x => !x.Is("AS")).Skip(1).SkipLast(1).Select(x => x.Text)));
-        if (e.Count == 1 && e[0].Kind == K.Str) return SqlType.Of("nvarchar", 4000);
+        if (e.Count == 1 && e[0].Kind == TokenKind.Str) return SqlType.Of("nvarchar", 4000);
         int start = e.Count > 0 && e[0].Is("CASE") ? e.FindIndex(x => x.Is("THEN")) + 1 : 0;
         for (int i = start; i < e.Count; i++)
             if (e[i].IsIdent && !(i + 1 < e.Count && (e[i + 1].IsOp("(") || e[i + 1].IsOp("."))) && (derived?.GetValueOrDefault(e[i].Name) ?? ColumnType(e[i].Name)) is { } type) return type;

@@ -3,15 +3,15 @@ using System.Text;
 
 namespace SqlServer;
 
-enum K { Word, Quoted, Str, Num, Param, Op }
+enum TokenKind { Word, Quoted, Str, Num, Param, Op }
 
-sealed record Tok(K Kind, string Text)
+sealed record Tok(TokenKind Kind, string Text)
 {
-    public bool Is(string word) => Kind == K.Word && Text.Equals(word, StringComparison.OrdinalIgnoreCase);
-    public bool IsOp(string op) => Kind == K.Op && Text == op;
-    public bool IsIdent => Kind is K.Word or K.Quoted;
+    public bool Is(string word) => Kind == TokenKind.Word && Text.Equals(word, StringComparison.OrdinalIgnoreCase);
+    public bool IsOp(string op) => Kind == TokenKind.Op && Text == op;
+    public bool IsIdent => Kind is TokenKind.Word or TokenKind.Quoted;
     /// <summary>An identifier without its brackets or quotes.</summary>
-    public string Name => Kind == K.Quoted ? Text[1..^1].Replace("]]", "]") : Text;
+    public string Name => Kind == TokenKind.Quoted ? Text[1..^1].Replace("]]", "]") : Text;
     public override string ToString() => Text;
 }
 
@@ -53,35 +53,35 @@ static class Translator
                 if (c != '\'') { i++; start++; }
                 i++;
                 while (i < n && !(sql[i] == '\'' && (i + 1 >= n || sql[i + 1] != '\''))) i += sql[i] == '\'' ? 2 : 1;
-                list.Add(new Tok(K.Str, sql.Substring(start, Math.Min(i + 1, n) - start))); i++;
+                list.Add(new Tok(TokenKind.Str, sql.Substring(start, Math.Min(i + 1, n) - start))); i++;
             }
             else if (c == '[' || c == '"')
             {
                 char close = c == '[' ? ']' : '"'; i++;
                 while (i < n && !(sql[i] == close && (i + 1 >= n || sql[i + 1] != close))) i += sql[i] == close ? 2 : 1;
                 var inner = sql.Substring(start + 1, Math.Min(i, n) - start - 1);
-                list.Add(new Tok(K.Quoted, c == '[' ? "[" + inner + "]" : "[" + inner.Replace("\"\"", "\"").Replace("]", "]]") + "]")); i++;
+                list.Add(new Tok(TokenKind.Quoted, c == '[' ? "[" + inner + "]" : "[" + inner.Replace("\"\"", "\"").Replace("]", "]]") + "]")); i++;
             }
             else if (char.IsDigit(c) || (c == '.' && i + 1 < n && char.IsDigit(sql[i + 1])))
             {
                 while (i < n && (char.IsLetterOrDigit(sql[i]) || sql[i] == '.' || ((sql[i] == '+' || sql[i] == '-') && (sql[i - 1] == 'e' || sql[i - 1] == 'E')))) i++;
-                list.Add(new Tok(K.Num, sql[start..i]));
+                list.Add(new Tok(TokenKind.Num, sql[start..i]));
             }
             else if (c == '@')
             {
                 i++; while (i < n && (char.IsLetterOrDigit(sql[i]) || sql[i] is '_' or '@' or '#' or '$')) i++;
-                list.Add(new Tok(K.Param, sql[start..i]));
+                list.Add(new Tok(TokenKind.Param, sql[start..i]));
             }
             else if (char.IsLetter(c) || c == '_' || c == '#')
             {
                 while (i < n && (char.IsLetterOrDigit(sql[i]) || sql[i] is '_' or '#' or '$' or '@')) i++;
-                list.Add(new Tok(K.Word, sql[start..i]));
+                list.Add(new Tok(TokenKind.Word, sql[start..i]));
             }
             else
             {
                 var two = i + 1 < n ? sql.Substring(i, 2) : "";
-                if (two is "<=" or ">=" or "<>" or "!=" or "||" or "!<" or "!>") { list.Add(new Tok(K.Op, two)); i += 2; }
-                else { list.Add(new Tok(K.Op, c.ToString())); i++; }
+                if (two is "<=" or ">=" or "<>" or "!=" or "||" or "!<" or "!>") { list.Add(new Tok(TokenKind.Op, two)); i += 2; }
+                else { list.Add(new Tok(TokenKind.Op, c.ToString())); i++; }
             }
         }
         return list;
@@ -135,7 +135,7 @@ static class Translator
     static bool StartsStatement(Tok t, List<Tok> cur, bool updateSet)
     {
         var prev = cur[^1];
-        if (t.Kind != K.Word) return false;
+        if (t.Kind != TokenKind.Word) return false;
         if ((prev.Is("ON") || prev.Is("FOR") || prev.Is("AFTER")) && (t.Is("INSERT") || t.Is("UPDATE") || t.Is("DELETE"))) return false;
         switch (t.Text.ToUpperInvariant())
         {
@@ -162,10 +162,10 @@ static class Translator
         if (t.Count > 2 && t[0].Is("CREATE") && t[1].Is("TABLE")) t = CreateTable(t);
         else if (t.Count > 2 && t[0].Is("CREATE") && t.Take(4).Any(x => x.Is("INDEX"))) t = CreateIndex(t);
         else if (t.Count > 4 && t[0].Is("ALTER") && t[1].Is("TABLE") && t[3].Is("ADD") && !t[4].Is("CONSTRAINT") && !t[4].Is("COLUMN")) t = AlterTableAdd(t);
-        if (t.Count > 1 && t[0].Is("TRUNCATE") && t[1].Is("TABLE")) t = [new Tok(K.Word, "DELETE"), new Tok(K.Word, "FROM"), .. t.Skip(2)];
+        if (t.Count > 1 && t[0].Is("TRUNCATE") && t[1].Is("TABLE")) t = [new Tok(TokenKind.Word, "DELETE"), new Tok(TokenKind.Word, "FROM"), .. t.Skip(2)];
         if (t.Count > 2 && t[0].Is("DROP") && t[1].Is("INDEX") && t.Count > 4 && t[3].IsOp(".")) t = [t[0], t[1], t[4]];
-        if (t.Count > 1 && t[0].Is("DELETE") && !t[1].Is("FROM")) t.Insert(1, new Tok(K.Word, "FROM"));
-        if (t.Count > 1 && t[0].Is("INSERT") && !t[1].Is("INTO")) t.Insert(1, new Tok(K.Word, "INTO"));
+        if (t.Count > 1 && t[0].Is("DELETE") && !t[1].Is("FROM")) t.Insert(1, new Tok(TokenKind.Word, "FROM"));
+        if (t.Count > 1 && t[0].Is("INSERT") && !t[1].Is("INTO")) t.Insert(1, new Tok(TokenKind.Word, "INTO"));
         if (t.Count > 1 && t[0].Is("BEGIN") && (t[1].Is("TRAN") || t[1].Is("TRANSACTION"))) t = [t[0]];
         if (t.Count > 1 && (t[0].Is("COMMIT") || t[0].Is("ROLLBACK"))) t = [t[0]];
         if (t.Count > 3 && t[0].Is("INSERT")) DateValues(t, columnType);
@@ -177,7 +177,7 @@ static class Translator
         {
             Sql = Render(t),
             Items = first == "SELECT" ? Items(t) : null,
-            Params = t.Where(x => x.Kind == K.Param).Select(x => x.Text).Distinct().ToList(),
+            Params = t.Where(x => x.Kind == TokenKind.Param).Select(x => x.Text).Distinct().ToList(),
             CurCmd = first switch { "SELECT" => (ushort)0xC1, "INSERT" => (ushort)0xC3, "DELETE" => (ushort)0xC4, "UPDATE" => (ushort)0xC5, _ => (ushort)0 },
         };
     }
@@ -189,7 +189,7 @@ static class Translator
         for (int i = 0; i < t.Count; i++)
         {
             var x = t[i];
-            Tok Next(int k = 1) => i + k < t.Count ? t[i + k] : new Tok(K.Op, "");
+            Tok Next(int k = 1) => i + k < t.Count ? t[i + k] : new Tok(TokenKind.Op, "");
             if (x.IsIdent && x.Name.Equals("dbo", StringComparison.OrdinalIgnoreCase) && Next().IsOp("."))
             {
                 t.RemoveRange(i, 2);
@@ -199,9 +199,9 @@ static class Translator
             if (x.IsIdent && Next().IsOp(".") && Next(2).IsOp(".")) { t.RemoveRange(i, 3); i--; continue; }
             if (x.IsIdent && x.Name.Equals("sys", StringComparison.OrdinalIgnoreCase) && Next().IsOp(".") && Next(2).IsIdent)
             {
-                t[i] = new Tok(K.Word, "sys_" + Next(2).Name); t.RemoveRange(i + 1, 2); continue;
+                t[i] = new Tok(TokenKind.Word, "sys_" + Next(2).Name); t.RemoveRange(i + 1, 2); continue;
             }
-            if (x.IsOp("(") && Next().Kind == K.Word && Hints.Contains(Next().Text))
+            if (x.IsOp("(") && Next().Kind == TokenKind.Word && Hints.Contains(Next().Text))
             {
                 int close = Match(t, i);
                 int from = i > 0 && t[i - 1].Is("WITH") ? i - 1 : i;
@@ -209,28 +209,28 @@ static class Translator
             }
             switch (x.Kind)
             {
-                case K.Param when x.Text.StartsWith("@@"):
+                case TokenKind.Param when x.Text.StartsWith("@@"):
                     var v = x.Text.ToUpperInvariant();
-                    if (v == "@@IDENTITY") { t[i] = new Tok(K.Word, "last_insert_rowid"); t.InsertRange(i + 1, [new Tok(K.Op, "("), new Tok(K.Op, ")")]); }
-                    else if (v == "@@ROWCOUNT") { t[i] = new Tok(K.Word, "changes"); t.InsertRange(i + 1, [new Tok(K.Op, "("), new Tok(K.Op, ")")]); }
-                    else if (v == "@@VERSION") t[i] = new Tok(K.Str, "'Microsoft SQL Server 2019 (stand-in over SQLite)'");
-                    else if (v == "@@ERROR" || v == "@@TRANCOUNT") t[i] = new Tok(K.Num, "0");
+                    if (v == "@@IDENTITY") { t[i] = new Tok(TokenKind.Word, "last_insert_rowid"); t.InsertRange(i + 1, [new Tok(TokenKind.Op, "("), new Tok(TokenKind.Op, ")")]); }
+                    else if (v == "@@ROWCOUNT") { t[i] = new Tok(TokenKind.Word, "changes"); t.InsertRange(i + 1, [new Tok(TokenKind.Op, "("), new Tok(TokenKind.Op, ")")]); }
+                    else if (v == "@@VERSION") t[i] = new Tok(TokenKind.Str, "'Microsoft SQL Server 2019 (stand-in over SQLite)'");
+                    else if (v == "@@ERROR" || v == "@@TRANCOUNT") t[i] = new Tok(TokenKind.Num, "0");
                     break;
-                case K.Param: t[i] = new Tok(K.Param, x.Text.ToLowerInvariant()); break;
-                case K.Str when x.Text.Equals("'true'", StringComparison.OrdinalIgnoreCase): t[i] = new Tok(K.Num, "1"); break;
-                case K.Str when x.Text.Equals("'false'", StringComparison.OrdinalIgnoreCase): t[i] = new Tok(K.Num, "0"); break;
-                case K.Word when Next().IsOp("("):
+                case TokenKind.Param: t[i] = new Tok(TokenKind.Param, x.Text.ToLowerInvariant()); break;
+                case TokenKind.Str when x.Text.Equals("'true'", StringComparison.OrdinalIgnoreCase): t[i] = new Tok(TokenKind.Num, "1"); break;
+                case TokenKind.Str when x.Text.Equals("'false'", StringComparison.OrdinalIgnoreCase): t[i] = new Tok(TokenKind.Num, "0"); break;
+                case TokenKind.Word when Next().IsOp("("):
                     var name = x.Text.ToUpperInvariant();
-                    if (name == "ISNULL") t[i] = new Tok(K.Word, "ifnull");
-                    else if (name == "SUBSTRING") t[i] = new Tok(K.Word, "substr");
-                    else if (name == "SCOPE_IDENTITY") t[i] = new Tok(K.Word, "last_insert_rowid");
-                    else if (name == "LEFT" || name == "RIGHT") t[i] = new Tok(K.Word, "tsql_" + name.ToLowerInvariant());
+                    if (name == "ISNULL") t[i] = new Tok(TokenKind.Word, "ifnull");
+                    else if (name == "SUBSTRING") t[i] = new Tok(TokenKind.Word, "substr");
+                    else if (name == "SCOPE_IDENTITY") t[i] = new Tok(TokenKind.Word, "last_insert_rowid");
+                    else if (name == "LEFT" || name == "RIGHT") t[i] = new Tok(TokenKind.Word, "tsql_" + name.ToLowerInvariant());
                     else if (name == "CAST")
                     {
                         int close = Match(t, i + 1);
-                        if (close >= 2 && t[close - 2].Is("AS") && t[close - 1].Kind == K.Word && t[close - 1].Text.ToLowerInvariant() is "datetime" or "smalldatetime" or "date" or "datetime2")
+                        if (close >= 2 && t[close - 2].Is("AS") && t[close - 1].Kind == TokenKind.Word && t[close - 1].Text.ToLowerInvariant() is "datetime" or "smalldatetime" or "date" or "datetime2")
                         {
-                            t.RemoveRange(close - 2, 2); t[i] = new Tok(K.Word, "todatetime");
+                            t.RemoveRange(close - 2, 2); t[i] = new Tok(TokenKind.Word, "todatetime");
                         }
                     }
                     break;
@@ -259,7 +259,7 @@ static class Translator
                 else if (t[k].IsOp(")") && depth-- == 0) break;
                 else if (depth == 0 && (t[k].IsOp(";") || t[k].Is("UNION") || t[k].Is("EXCEPT") || t[k].Is("INTERSECT"))) break;
             }
-            if (!percent) t.InsertRange(k, [new Tok(K.Word, "LIMIT"), .. limit]);
+            if (!percent) t.InsertRange(k, [new Tok(TokenKind.Word, "LIMIT"), .. limit]);
         }
     }
 
@@ -282,9 +282,9 @@ static class Translator
             }
             done.UnionWith(pluses);
             // as in T-SQL, a number among the operands makes it an addition
-            if (operands.Any(o => IsString(o, columnType)) && !operands.Any(o => o.Count == 1 && (o[0].Kind == K.Num || (o[0].IsIdent && columnType(o[0].Name)?.IsNumeric == true))
+            if (operands.Any(o => IsString(o, columnType)) && !operands.Any(o => o.Count == 1 && (o[0].Kind == TokenKind.Num || (o[0].IsIdent && columnType(o[0].Name)?.IsNumeric == true))
                 || o.Count > 2 && o[^2].IsOp(".") && columnType(o[^1].Name)?.IsNumeric == true))
-                foreach (var p in pluses) t[p] = new Tok(K.Op, "||");
+                foreach (var p in pluses) t[p] = new Tok(TokenKind.Op, "||");
         }
     }
 
@@ -295,8 +295,8 @@ static class Translator
         if (open < 0 || values < open || values + 1 >= t.Count || !t[values + 1].IsOp("(")) return;
         var columns = Args(t, open); var items = Args(t, values + 1);
         for (int k = 0; k < columns.Count && k < items.Count; k++)
-            if (columns[k].Count == 1 && items[k].Count == 1 && items[k][0].Kind == K.Str && columnType(columns[k][0].Name)?.Name == "datetime" && Tds.ParseDate(items[k][0].Text[1..^1]) is { } d)
-                t[t.FindIndex(x => ReferenceEquals(x, items[k][0]))] = new Tok(K.Str, "'" + Tds.FormatDate(d) + "'");
+            if (columns[k].Count == 1 && items[k].Count == 1 && items[k][0].Kind == TokenKind.Str && columnType(columns[k][0].Name)?.Name == "datetime" && Tds.ParseDate(items[k][0].Text[1..^1]) is { } d)
+                t[t.FindIndex(x => ReferenceEquals(x, items[k][0]))] = new Tok(TokenKind.Str, "'" + Tds.FormatDate(d) + "'");
     }
 
     /// <summary>A text column compared with a number compares as a number, as SQL Server converts it.</summary>
@@ -304,22 +304,22 @@ static class Translator
     {
         for (int i = 1; i < t.Count - 1; i++)
         {
-            if (t[i].Kind != K.Op || t[i].Text is not ("=" or "<" or ">" or "<=" or ">=" or "<>" or "!=")) continue;
+            if (t[i].Kind != TokenKind.Op || t[i].Text is not ("=" or "<" or ">" or "<=" or ">=" or "<>" or "!=")) continue;
             int ls = LeftStart(t, i - 1), re = RightEnd(t, i + 1);
             bool assignment = ls > 0 && (t[ls - 1].Is("SET") || t[ls - 1].IsOp(","));
             bool leftText = !assignment && t[i - 1].IsIdent && columnType(t[i - 1].Name)?.IsString == true && (ls == i - 1 || t[ls].IsIdent);
             bool rightText = t[re].IsIdent && columnType(t[re].Name)?.IsString == true && t[i + 1].IsIdent;
-            Tok[] open = [new(K.Word, "CAST"), new(K.Op, "(")], close = [new(K.Word, "AS"), new(K.Word, "REAL"), new(K.Op, ")")];
-            bool Num(Tok x) => x.Kind == K.Num || x.Kind == K.Param && numberParam(x.Text);
+            Tok[] open = [new(TokenKind.Word, "CAST"), new(TokenKind.Op, "(")], close = [new(TokenKind.Word, "AS"), new(TokenKind.Word, "REAL"), new(TokenKind.Op, ")")];
+            bool Num(Tok x) => x.Kind == TokenKind.Num || x.Kind == TokenKind.Param && numberParam(x.Text);
             if (leftText && Num(t[i + 1]) && re == i + 1) { t.InsertRange(i, close); t.InsertRange(ls, open); i += 5; }
             else if (rightText && Num(t[i - 1]) && ls == i - 1) { t.InsertRange(re + 1, close); t.InsertRange(i + 1, open); }
             // and a text value or parameter compared with a number expression (int outranks nvarchar)
             else if (!assignment && !(ls > 0 && t[ls - 1].Is("SELECT")) && Single(t, ls, i - 1) && IsNumber(t, i + 1, re, columnType))
             {
-                t.InsertRange(i, [new Tok(K.Word, "AS"), new Tok(K.Word, "NUMERIC"), new Tok(K.Op, ")")]); t.InsertRange(ls, open); i += 5;
+                t.InsertRange(i, [new Tok(TokenKind.Word, "AS"), new Tok(TokenKind.Word, "NUMERIC"), new Tok(TokenKind.Op, ")")]); t.InsertRange(ls, open); i += 5;
             }
             else if (Single(t, i + 1, re) && IsNumber(t, ls, i - 1, columnType))
-                { t.InsertRange(re + 1, [new Tok(K.Word, "AS"), new Tok(K.Word, "NUMERIC"), new Tok(K.Op, ")")]); t.InsertRange(i + 1, open); }
+                { t.InsertRange(re + 1, [new Tok(TokenKind.Word, "AS"), new Tok(TokenKind.Word, "NUMERIC"), new Tok(TokenKind.Op, ")")]); t.InsertRange(i + 1, open); }
         }
     }
 
@@ -328,7 +328,7 @@ static class Translator
 
     /// <summary>A lone text literal or parameter from s to e, not part of an arithmetic expression.</summary>
     static bool Single(List<Tok> t, int s, int e) =>
-        s == e && (t[s].Kind == K.Str || t[s].Kind == K.Param && !t[s].Text.StartsWith("@@"))
+        s == e && (t[s].Kind == TokenKind.Str || t[s].Kind == TokenKind.Param && !t[s].Text.StartsWith("@@"))
         && !(s > 0 && Arithmetic.Any(t[s - 1].IsOp)) && !(e + 1 < t.Count && Arithmetic.Any(t[e + 1].IsOp));
 
     /// <summary>Whether the term from s to e, with the terms joined to it by arithmetic, is a number expression: a number,
@@ -338,11 +338,11 @@ static class Translator
         var terms = new List<(int s, int e)> { (s, e) };
         for (int a = s; a >= 2 && Arithmetic.Any(t[a - 1].IsOp) && IsOperandEnd(t[a - 2]); ) { a = LeftStart(t, a - 2); terms.Add((a, terms[^1].s - 2)); }
         for (int b = e; b + 2 < t.Count && Arithmetic.Any(t[b + 1].IsOp); ) { int from = b + 2; b = RightEnd(t, from); terms.Add((from, b)); }
-        return terms.Any(x => x.s == x.e && t[x.s].Kind == K.Num || x.e > x.s && t[x.s].Kind == K.Word && t[x.s + 1].IsOp("(") && NumberFunctions.Contains(t[x.s].Text)
+        return terms.Any(x => x.s == x.e && t[x.s].Kind == TokenKind.Num || x.e > x.s && t[x.s].Kind == TokenKind.Word && t[x.s + 1].IsOp("(") && NumberFunctions.Contains(t[x.s].Text)
             || terms.Count > 1 && t[x.e].IsIdent && columnType(t[x.e].Name)?.IsNumeric == true);
     }
 
-    static bool IsOperandEnd(Tok x) => x.Kind is K.Str or K.Num or K.Param or K.Quoted || x.IsOp(")") || (x.Kind == K.Word && !Keywords.Contains(x.Text));
+    static bool IsOperandEnd(Tok x) => x.Kind is TokenKind.Str or TokenKind.Num or TokenKind.Param or TokenKind.Quoted || x.IsOp(")") || (x.Kind == TokenKind.Word && !Keywords.Contains(x.Text));
 
     static int LeftStart(List<Tok> t, int end)
     {
@@ -350,7 +350,7 @@ static class Translator
         if (t[s].IsOp(")"))
         {
             for (int d = 0; s >= 0; s--) { if (t[s].IsOp(")")) d++; else if (t[s].IsOp("(") && --d == 0) break; }
-            if (s > 0 && t[s - 1].Kind == K.Word && !Keywords.Contains(t[s - 1].Text)) s--;
+            if (s > 0 && t[s - 1].Kind == TokenKind.Word && !Keywords.Contains(t[s - 1].Text)) s--;
             return Math.Max(s, 0);
         }
         while (s >= 2 && t[s - 1].IsOp(".") && t[s - 2].IsIdent) s -= 2;
@@ -362,7 +362,7 @@ static class Translator
         if (s >= t.Count) return t.Count - 1;
         if (t[s].IsOp("-") || t[s].IsOp("+")) return RightEnd(t, s + 1);
         if (t[s].IsOp("(")) return Match(t, s);
-        if (t[s].Kind == K.Word && s + 1 < t.Count && t[s + 1].IsOp("(")) return Match(t, s + 1);
+        if (t[s].Kind == TokenKind.Word && s + 1 < t.Count && t[s + 1].IsOp("(")) return Match(t, s + 1);
         while (s + 2 < t.Count && t[s + 1].IsOp(".") && t[s + 2].IsIdent) s += 2;
         return s;
     }
@@ -370,9 +370,9 @@ static class Translator
     static bool IsString(List<Tok> o, Func<string, SqlType> columnType)
     {
         if (o.Count == 0) return false;
-        if (o.Count == 1) return o[0].Kind == K.Str || (o[0].IsIdent && columnType(o[0].Name)?.IsString == true);
-        if (o[0].IsOp("(")) return o.Any(x => x.Kind == K.Str || x.IsOp("||"));
-        if (o[0].Kind == K.Word && o[1].IsOp("("))
+        if (o.Count == 1) return o[0].Kind == TokenKind.Str || (o[0].IsIdent && columnType(o[0].Name)?.IsString == true);
+        if (o[0].IsOp("(")) return o.Any(x => x.Kind == TokenKind.Str || x.IsOp("||"));
+        if (o[0].Kind == TokenKind.Word && o[1].IsOp("("))
         {
             var f = o[0].Text;
             if (StringFunctions.Contains(f)) return true;
@@ -412,9 +412,9 @@ static class Translator
             if (end || (d == 0 && t[i].IsOp(",")))
             {
                 if (cur.Count == 0 || cur[^1].IsOp("*")) return null;
-                bool aliased = cur.Count >= 2 && (cur[^1].IsIdent || cur[^1].Kind == K.Str) && !cur[^1].Is("END")
-                    && (cur[^2].Is("AS") || cur[^2].IsIdent || cur[^2].IsOp(")") || cur[^2].Kind is K.Str or K.Num or K.Param);
-                string alias = aliased ? (cur[^1].Kind == K.Str ? cur[^1].Text[1..^1] : cur[^1].Name) : null;
+                bool aliased = cur.Count >= 2 && (cur[^1].IsIdent || cur[^1].Kind == TokenKind.Str) && !cur[^1].Is("END")
+                    && (cur[^2].Is("AS") || cur[^2].IsIdent || cur[^2].IsOp(")") || cur[^2].Kind is TokenKind.Str or TokenKind.Num or TokenKind.Param);
+                string alias = aliased ? (cur[^1].Kind == TokenKind.Str ? cur[^1].Text[1..^1] : cur[^1].Name) : null;
                 if (aliased) cur.RemoveRange(cur.Count - (cur[^2].Is("AS") ? 2 : 1), cur[^2].Is("AS") ? 2 : 1);
                 items.Add(new SelectItem(cur, alias));
                 if (end) break;
@@ -435,10 +435,10 @@ static class Translator
         var result = t.GetRange(0, open + 1);
         foreach (var item in Args(t, open).Select(Definition).Where(x => x.Count > 0))
         {
-            if (result.Count > open + 1) result.Add(new Tok(K.Op, ","));
+            if (result.Count > open + 1) result.Add(new Tok(TokenKind.Op, ","));
             result.AddRange(item);
         }
-        result.Add(new Tok(K.Op, ")"));
+        result.Add(new Tok(TokenKind.Op, ")"));
         return result;
     }
 
@@ -455,8 +455,8 @@ static class Translator
         var result = new List<Tok>();
         foreach (var column in columns.Select(Definition))
         {
-            if (result.Count > 0) result.Add(new Tok(K.Op, ";"));
-            result.AddRange([.. head, new Tok(K.Word, "COLUMN"), .. column]);
+            if (result.Count > 0) result.Add(new Tok(TokenKind.Op, ";"));
+            result.AddRange([.. head, new Tok(TokenKind.Word, "COLUMN"), .. column]);
         }
         return result;
     }
@@ -486,8 +486,8 @@ static class Translator
             declared = "INTEGER";
         }
         else if (type.Name == "datetime") declared += " text";
-        var column = new List<Tok> { it[0], new(K.Word, declared) };
-        if (type.IsString && identity < 0) column.AddRange([new Tok(K.Word, "COLLATE"), new Tok(K.Word, "CI")]);
+        var column = new List<Tok> { it[0], new(TokenKind.Word, declared) };
+        if (type.IsString && identity < 0) column.AddRange([new Tok(TokenKind.Word, "COLLATE"), new Tok(TokenKind.Word, "CI")]);
         column.AddRange(rest);
         return column;
     }
@@ -521,7 +521,7 @@ static class Translator
         var cur = new List<Tok>();
         void Flush()
         {
-            if (cur.Count == 0 || cur[0].Kind != K.Param) { cur = []; return; }
+            if (cur.Count == 0 || cur[0].Kind != TokenKind.Param) { cur = []; return; }
             int eq = cur.FindIndex(x => x.IsOp("="));
             var typeToks = cur.Skip(1).Take((eq < 0 ? cur.Count : eq) - 1).Where(x => !x.Is("OUTPUT") && !x.Is("OUT") && !x.Is("AS")).ToList();
             var def = eq < 0 ? null : Render(cur.Skip(eq + 1).Where(x => !x.Is("OUTPUT") && !x.Is("OUT")));
@@ -549,7 +549,7 @@ static class Translator
     public static (string name, List<(string name, List<Tok> value)> args) Exec(List<Tok> t)
     {
         int i = 1;
-        if (i + 1 < t.Count && t[i].Kind == K.Param && t[i + 1].IsOp("=")) i += 2;
+        if (i + 1 < t.Count && t[i].Kind == TokenKind.Param && t[i + 1].IsOp("=")) i += 2;
         string name = t[i].Name;
         while (i + 2 < t.Count && t[i + 1].IsOp(".")) { i += 2; name = t[i].Name; }
         i++;
@@ -559,7 +559,7 @@ static class Translator
         {
             if (cur.Count == 0) return;
             cur.RemoveAll(x => x.Is("OUTPUT") || x.Is("OUT"));
-            if (cur.Count > 2 && cur[0].Kind == K.Param && cur[1].IsOp("=")) args.Add((cur[0].Text.ToLowerInvariant(), cur.Skip(2).ToList()));
+            if (cur.Count > 2 && cur[0].Kind == TokenKind.Param && cur[1].IsOp("=")) args.Add((cur[0].Text.ToLowerInvariant(), cur.Skip(2).ToList()));
             else args.Add((null, cur));
             cur = [];
         }
