@@ -9,7 +9,7 @@ namespace SqlServer;
 
 sealed class Session(TcpClient client, Dictionary<string, string> logins)
 {
-    const ushort More = 0x01, Error = 0x02, Count = 0x10;
+    internal const ushort More = 0x01, Error = 0x02, Count = 0x10;
     Stream net;
     int packetSize = 4096;
     string catalog = "master", loginCatalog = "master";

@@ -203,7 +203,7 @@ sealed class TdsWriter
         if (lastDone < 0) { Done(0xFD, 0, 0, 0); return; }
         long end = buf.Position; buf.Position = lastDone;
         var status = (ushort)(buf.ReadByte() | buf.ReadByte() << 8);
-        buf.Position = lastDone; UShort((ushort)(status & ~1)); buf.Position = end;
+        buf.Position = lastDone; UShort((ushort)(status & ~Session.More)); buf.Position = end;
     }
 
     public void ColMetadata(IList<(string name, SqlType type)> cols)
