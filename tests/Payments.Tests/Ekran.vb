@@ -33,8 +33,7 @@ Friend Class Ekran
     Private Sub Tick(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f Is Forma OrElse Not f.Visible OrElse Not m_Vidjeni.Add(f) Then Continue For
-            Dim prozor = f
-            f.BeginInvoke(New MethodInvoker(Sub() Odgovori(prozor)))
+            f.BeginInvoke(New MethodInvoker(Sub() Odgovori(f)))
         Next
     End Sub
 

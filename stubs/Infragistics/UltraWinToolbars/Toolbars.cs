@@ -352,8 +352,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 else
                 {
                     item = menu ? (ToolStripItem)new ToolStripMenuItem() : new ToolStripButton();
-                    ToolBase clicked = tool;
-                    item.Click += delegate { OnToolClick(new ToolClickEventArgs(clicked)); };
+                    item.Click += delegate { OnToolClick(new ToolClickEventArgs(tool)); };
                 }
                 item.Text = p.Caption;
                 item.Visible = p.Visible;
