@@ -153,14 +153,13 @@ Public Class CodeListTests
         ' Closing saves the list's layout, which holds the order chosen by a header click; it came back unsorted.
         Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", 1, "Erste")
         Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", 2, "Zagrebačka")
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
         Try
             Using screen As New NetAdvantage.BANKEWorkWith
                 screen.Show()
                 Application.DoEvents()
                 Dim grid = BankDialogTests.Descendants(screen).OfType(Of UltraGrid)().First(Function(g) g.Rows.Count > 0)
                 grid.Sort(grid.Columns("NAZIVBANKE1"), ComponentModel.ListSortDirection.Descending)
-                screen.GetType().GetMethod("SnimiGridLayout", flags).Invoke(screen, Nothing)
+                screen.GetType().GetMethod("SnimiGridLayout", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(screen, Nothing)
             End Using
             Using screen As New NetAdvantage.BANKEWorkWith
                 screen.Show()
@@ -458,8 +457,7 @@ Public Class CodeListTests
     Private Shared Sub Message(c As Control, point As Drawing.Point, msg As Integer, buttons As Integer)
         Dim p = c.PointToClient(point)
         Dim m = Windows.Forms.Message.Create(c.Handle, msg, New IntPtr(buttons), New IntPtr(p.Y << 16 Or p.X))
-        Dim args As Object() = {m}
-        GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, args)
+        GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {m})
     End Sub
 
     <Fact>

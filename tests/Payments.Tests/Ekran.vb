@@ -87,8 +87,7 @@ Friend Class Ekran
     End Sub
 
     Public Sub Klik(tekst As String)
-        Dim b = Potomci(Kontrola("UltraExplorerBar2")).OfType(Of Button)().First(Function(x) x.Text = tekst)
-        b.PerformClick()
+        Potomci(Kontrola("UltraExplorerBar2")).OfType(Of Button)().First(Function(x) x.Text = tekst).PerformClick()
         Application.DoEvents()
     End Sub
 

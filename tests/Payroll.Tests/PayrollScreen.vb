@@ -144,8 +144,7 @@ Friend NotInheritable Class PayrollScreen
     ''' <summary>F9 on the first tab: starts the run with the ticked employees.</summary>
     Public Sub StartRun()
         Run("Parametri_OznaciSve")
-        Dim button = Field(Of Control)("ubtnZapocniObracun")
-        Run("ubtnZapocniObracun_Click", button, Nothing)
+        Run("ubtnZapocniObracun_Click", Field(Of Control)("ubtnZapocniObracun"), Nothing)
     End Sub
 
     ''' <summary>Clicks an item of the run's task bar (the explorer bar beside the employees).</summary>
@@ -164,8 +163,7 @@ Friend NotInheritable Class PayrollScreen
 
     ''' <summary>A line of the current employee's recap, e.g. "ZA ISPLATU".</summary>
     Public Function Recap(line As String) As String
-        Dim recapSet = Field(Of DataSet)("DsRekapitulacija1")
-        Return CStr(recapSet.Tables(0).Select().First(Function(r) CStr(r("opis")) = line)("iznos"))
+        Return CStr(Field(Of DataSet)("DsRekapitulacija1").Tables(0).Select().First(Function(r) CStr(r("opis")) = line)("iznos"))
     End Function
 
     Public Shared Function Descendants(c As Control) As IEnumerable(Of Control)

@@ -40,9 +40,8 @@ Public Class StartTests
             Assert.Equal(connection, ZalbeNex.Configuration.ConnectionString)
             Assert.Equal(connection, GetType(NetAdvantage.frmMain).Assembly.GetType("NetAdvantage.modGlobal").GetField("g_sCnnString").GetValue(Nothing))
 
-            Dim radnici = Descendants(main).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).
-                First(Function(i) i.Text = "Radnici")
-            radnici.PerformClick()
+            Descendants(main).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).
+                First(Function(i) i.Text = "Radnici").PerformClick()
             Application.DoEvents()
 
             Dim employees = main.MdiChildren.OfType(Of NetAdvantage.cfrmRADNIKWorkWith)().Single()
