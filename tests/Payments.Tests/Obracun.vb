@@ -26,12 +26,12 @@ Friend Module Obracun
         t.Rows.Add(r)
     End Sub
 
-    Private Sub Uplata(ByVal t As DataTable, ByVal x As String)
+    Private Sub Uplata(ByVal t As DataTable, ByVal sifrarnik As String)
         For Each r As DataRow In t.Rows
-            r("MO" & x) = "68" : r("PO" & x) = "8133" : r("MZ" & x) = "68" : r("PZ" & x) = "12345678901"
-            r("PRIMATELJ" & x & "1") = "Državni proračun" : r("PRIMATELJ" & x & "2") = "Zagreb"
-            r("SIFRAOPISAPLACANJA" & x) = "20" : r("OPISPLACANJA" & x) = r("NAZIV" & x)
-            If t.Columns.Contains("VBDI" & x) Then r("VBDI" & x) = "1001005" : r("ZRN" & x) = "1863000160"
+            r("MO" & sifrarnik) = "68" : r("PO" & sifrarnik) = "8133" : r("MZ" & sifrarnik) = "68" : r("PZ" & sifrarnik) = "12345678901"
+            r("PRIMATELJ" & sifrarnik & "1") = "Državni proračun" : r("PRIMATELJ" & sifrarnik & "2") = "Zagreb"
+            r("SIFRAOPISAPLACANJA" & sifrarnik) = "20" : r("OPISPLACANJA" & sifrarnik) = r("NAZIV" & sifrarnik)
+            If t.Columns.Contains("VBDI" & sifrarnik) Then r("VBDI" & sifrarnik) = "1001005" : r("ZRN" & sifrarnik) = "1863000160"
         Next
     End Sub
 
@@ -55,7 +55,7 @@ Friend Module Obracun
 
         Using cn As New SqlConnection(cs)
             cn.Open()
-            Dim k As New SqlCommand("DELETE FROM KORISNIK; INSERT INTO KORISNIK (IDKORISNIK, EMAIL, KONTAKTFAX, KONTAKTOSOBA, KONTAKTTELEFON, KORISNIK1ADRESA, KORISNIK1MJESTO, " &
+            Dim cmd As New SqlCommand("DELETE FROM KORISNIK; INSERT INTO KORISNIK (IDKORISNIK, EMAIL, KONTAKTFAX, KONTAKTOSOBA, KONTAKTTELEFON, KORISNIK1ADRESA, KORISNIK1MJESTO, " &
                 "KORISNIK1NAZIV, KORISNIK1VBDI, KORISNIK1ZIRO, KORISNIK2ADRESA, KORISNIK2MJESTO, KORISNIK2NAZIV, KORISNIK2VBDI, KORISNIK2ZIRO, MBKORISNIK, " &
                 "MBKORISNIKJEDINICA, NADLEZNAPU, OIBKORISNIK, RKP, STAZUKOEFICIJENTU) VALUES (1, @e, '', @o, '', @a, @m, @n, @v, @z, '', '', '', '', '', " &
                 "@mb, @mbj, @m, @oib, 12345, 0)", cn)
@@ -63,9 +63,9 @@ Friend Module Obracun
                                        New Object() {"@m", "Zagreb"}, New Object() {"@n", "Firma d.o.o."}, New Object() {"@v", "2484008"},
                                        New Object() {"@z", "1100000001"}, New Object() {"@mb", "01234567"}, New Object() {"@mbj", "0001"},
                                        New Object() {"@oib", "98765432109"}}
-                k.Parameters.AddWithValue(CStr(p(0)), p(1))
+                cmd.Parameters.AddWithValue(CStr(p(0)), p(1))
             Next
-            k.ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
         End Using
 
         Dim banke As New ZalbeNex.BANKEDataSet

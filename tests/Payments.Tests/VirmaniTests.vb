@@ -11,12 +11,12 @@ Public Class VirmaniTests
         Using ekran As New Ekran
             ekran.OdaberiObracun()
             Assert.Empty(ekran.Poruke)
-            Dim v = ekran.Virmani
-            Dim iznos = Function(namjena As String) v.Select("NAMJENA = '" & namjena & "'").Select(Function(r) CDec(r("IZNOS"))).OrderBy(Function(x) x).ToArray()
+            Dim virmani = ekran.Virmani
+            Dim iznos = Function(namjena As String) virmani.Select("NAMJENA = '" & namjena & "'").Select(Function(r) CDec(r("IZNOS"))).OrderBy(Function(x) x).ToArray()
             Assert.Equal({150D, 450D, 495D}, iznos("Doprinosi"))
             Assert.Equal({56.64D, 301.3D}, iznos("Porez i prirez"))
             Assert.Equal({743.36D, 1298.7D}, iznos("Neto plaća"))
-            Dim neto = v.Select("NAMJENA = 'Neto plaća'").OrderBy(Function(r) CDec(r("IZNOS"))).First()
+            Dim neto = virmani.Select("NAMJENA = 'Neto plaća'").OrderBy(Function(r) CDec(r("IZNOS"))).First()
             Assert.Equal("Horvat Ivan", neto("PRI1"))
             Assert.Equal("2360000-3200000001", neto("BROJRACUNAPRI"))
             Assert.Equal("Firma d.o.o.", neto("PLA1"))
@@ -26,7 +26,7 @@ Public Class VirmaniTests
                 cn.Open()
                 Dim cmd As New SqlCommand("SELECT COUNT(*) FROM VIRMANI WHERE SIFRAOBRACUNAVIRMAN = @s", cn)
                 cmd.Parameters.AddWithValue("@s", Obracun.Sifra)
-                Assert.Equal(v.Rows.Count, CInt(cmd.ExecuteScalar()))
+                Assert.Equal(virmani.Rows.Count, CInt(cmd.ExecuteScalar()))
             End Using
         End Using
     End Sub

@@ -33,12 +33,12 @@ Public Class ProcedureTests
     ''' <summary>Gives each code-list row the payment details (model, reference, payee, description; for
     ''' contributions also the bank and account) that OBRACUNDataAdapter copies onto the run's rows,
     ''' where they are required.</summary>
-    Private Shared Sub Uplata(ByVal t As DataTable, ByVal x As String)
+    Private Shared Sub Uplata(ByVal t As DataTable, ByVal sifrarnik As String)
         For Each r As DataRow In t.Rows
-            r("MO" & x) = "68" : r("PO" & x) = "8133" : r("MZ" & x) = "68" : r("PZ" & x) = "12345678901"
-            r("PRIMATELJ" & x & "1") = "Državni proračun" : r("PRIMATELJ" & x & "2") = "Zagreb"
-            r("SIFRAOPISAPLACANJA" & x) = "20" : r("OPISPLACANJA" & x) = r("NAZIV" & x)
-            If t.Columns.Contains("VBDI" & x) Then r("VBDI" & x) = "1001005" : r("ZRN" & x) = "1863000160"
+            r("MO" & sifrarnik) = "68" : r("PO" & sifrarnik) = "8133" : r("MZ" & sifrarnik) = "68" : r("PZ" & sifrarnik) = "12345678901"
+            r("PRIMATELJ" & sifrarnik & "1") = "Državni proračun" : r("PRIMATELJ" & sifrarnik & "2") = "Zagreb"
+            r("SIFRAOPISAPLACANJA" & sifrarnik) = "20" : r("OPISPLACANJA" & sifrarnik) = r("NAZIV" & sifrarnik)
+            If t.Columns.Contains("VBDI" & sifrarnik) Then r("VBDI" & sifrarnik) = "1001005" : r("ZRN" & sifrarnik) = "1863000160"
         Next
     End Sub
 

@@ -102,12 +102,12 @@ Public Class StartTests
 
     ''' <summary>Presses F4 so many times at once, through XTest.</summary>
     Private Shared Sub PressF4(times As Integer)
-        Dim x = XOpenDisplay(IntPtr.Zero)
+        Dim display = XOpenDisplay(IntPtr.Zero)
         For i = 1 To times
-            XTestFakeKeyEvent(x, XKeysymToKeycode(x, New IntPtr(&HFFC1)), 1, IntPtr.Zero)
-            XTestFakeKeyEvent(x, XKeysymToKeycode(x, New IntPtr(&HFFC1)), 0, IntPtr.Zero)
+            XTestFakeKeyEvent(display, XKeysymToKeycode(display, New IntPtr(&HFFC1)), 1, IntPtr.Zero)
+            XTestFakeKeyEvent(display, XKeysymToKeycode(display, New IntPtr(&HFFC1)), 0, IntPtr.Zero)
         Next
-        XCloseDisplay(x)
+        XCloseDisplay(display)
     End Sub
 
     Private Declare Function XOpenDisplay Lib "libX11.so.6" (name As IntPtr) As IntPtr

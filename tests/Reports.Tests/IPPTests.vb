@@ -68,13 +68,13 @@ Public Class IPPTests
     Public Sub ZatvoreniIPPSPorukomNeRusiProgramKadGaSkupljacZavrsi()
         ' A process of its own that runs the steps below; Mono reads ZalbeNexProg.exe.config as it loads the program.
         Dim mapa = AppDomain.CurrentDomain.BaseDirectory
-        Dim ab = AppDomain.CurrentDomain.DefineDynamicAssembly(New Reflection.AssemblyName("IPPProces"), Reflection.Emit.AssemblyBuilderAccess.Save, mapa)
-        Dim t = ab.DefineDynamicModule("IPPProces", "IPPProces.exe").DefineType("Start")
-        Dim main = t.DefineMethod("Main", Reflection.MethodAttributes.Public Or Reflection.MethodAttributes.Static, Nothing, Type.EmptyTypes)
+        Dim sklop = AppDomain.CurrentDomain.DefineDynamicAssembly(New Reflection.AssemblyName("IPPProces"), Reflection.Emit.AssemblyBuilderAccess.Save, mapa)
+        Dim tip = sklop.DefineDynamicModule("IPPProces", "IPPProces.exe").DefineType("Start")
+        Dim main = tip.DefineMethod("Main", Reflection.MethodAttributes.Public Or Reflection.MethodAttributes.Static, Nothing, Type.EmptyTypes)
         Dim il = main.GetILGenerator()
         il.Emit(Reflection.Emit.OpCodes.Call, GetType(IPPTests).GetMethod(NameOf(NeispravanMjesecCetiriPuta)))
         il.Emit(Reflection.Emit.OpCodes.Ret)
-        t.CreateType() : ab.SetEntryPoint(main) : ab.Save("IPPProces.exe")
+        tip.CreateType() : sklop.SetEntryPoint(main) : sklop.Save("IPPProces.exe")
         Using p = Process.Start(New ProcessStartInfo("mono", "IPPProces.exe") With {.WorkingDirectory = mapa, .UseShellExecute = False})
             Assert.True(p.WaitForExit(120000))
             Assert.Equal(0, p.ExitCode)

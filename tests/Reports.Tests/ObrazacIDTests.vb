@@ -16,13 +16,13 @@ Public Class ObrazacIDTests
             Dijalozi.Klikni(f, "F4 - Ispiši")
             Assert.Empty(d.Poruke)
             Dim r = Assert.IsType(Of rptObrazacID2011)(d.Izvjestaji.Single())
-            Dim z = r.Database.Tables("ZAGLAVLJE").DataSource.Rows(0)
+            Dim zaglavlje = r.Database.Tables("ZAGLAVLJE").DataSource.Rows(0)
             Assert.Equal({2D, 3000D, 600D, 2400D, 1120D, 310D, 47.94D, 740D, 148D, 540D, 162D, 357.94D},
                          {"REDAK_II_1", "REDAK_II_2", "REDAK_II_3", "REDAK_II_4", "REDAK_II_5", "REDAK_II_7", "REDAK_II_8",
-                          "REDAK_III_1_1", "REDAK_III_1_2", "REDAK_III_2_1", "REDAK_III_2_2", "REDAK_III_5"}.Select(Function(c) CDec(z(c))))
-            Assert.Equal("Firma d.o.o.", z("NAZIVFIRME"))
-            Dim det = r.Database.Tables("DETALJI").DataSource
-            Assert.Equal({56.64D, 301.3D}, det.Rows.Cast(Of DataRow)().Select(Function(x) CDec(x("OBRACUNANOUKUPNO"))))
+                          "REDAK_III_1_1", "REDAK_III_1_2", "REDAK_III_2_1", "REDAK_III_2_2", "REDAK_III_5"}.Select(Function(c) CDec(zaglavlje(c))))
+            Assert.Equal("Firma d.o.o.", zaglavlje("NAZIVFIRME"))
+            Dim detalji = r.Database.Tables("DETALJI").DataSource
+            Assert.Equal({56.64D, 301.3D}, detalji.Rows.Cast(Of DataRow)().Select(Function(x) CDec(x("OBRACUNANOUKUPNO"))))
             Assert.Equal("PROSINCU", r.ParameterValues.First(Function(p) p.Key = "mjesec_ime").Value)
         End Using
     End Sub
@@ -39,15 +39,15 @@ Public Class ObrazacIDTests
                      End Sub
         mjesec("01", "01")
         Try
-            Using d As New Dijalozi, f As New frmObrazacID, l As New frmListaIznosaRadnika
-                f.Show() : l.Show()
+            Using d As New Dijalozi, f As New frmObrazacID, lista As New frmListaIznosaRadnika
+                f.Show() : lista.Show()
                 Dim polje = Function(x As Form, n As String) CType(x.Controls.Find(n, True)(0), Object)
                 ' Obrazac ID by payout month (header fields and lines), then Lista iznosa by month of calculation.
                 Dim brojke = Function(m As String)
                                  polje(f, "mjesecisplate").Value = m : polje(f, "godinaisplate").Value = "2026"
                                  Dijalozi.Klikni(f, "F9 - Generiraj")
-                                 polje(l, "rbtnMjesec").Checked = True : polje(l, "mjesecobracuna").Value = m : polje(l, "godinaobracuna").Value = "2026"
-                                 Dijalozi.Klikni(l, "F4 - &Ispis")
+                                 polje(lista, "rbtnMjesec").Checked = True : polje(lista, "mjesecobracuna").Value = m : polje(lista, "godinaobracuna").Value = "2026"
+                                 Dijalozi.Klikni(lista, "F4 - &Ispis")
                                  Return Dijalozi.Svi(f).Where(Function(c) c.Name.StartsWith("unueRedak")).Select(Function(c) CDec(CType(c, Object).Value)) _
                                      .Concat(CType(polje(f, "UltraGrid1").DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("OBRACUNANOUKUPNO")))) _
                                      .Concat(d.Izvjestaji.Last().Database.Tables("Table").DataSource.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("UKUPNOBRUTO")))).ToList()
@@ -103,12 +103,12 @@ Public Class ObrazacIDTests
     ''' user does, so the release waits in the queue while the press is handled.</summary>
     Private Shared Sub Klik(c As Control)
         Dim p = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
-        Dim x = XOpenDisplay(IntPtr.Zero)
-        XTestFakeMotionEvent(x, -1, p.X, p.Y, IntPtr.Zero)
-        XTestFakeButtonEvent(x, 1, 1, IntPtr.Zero)
-        XTestFakeButtonEvent(x, 1, 0, IntPtr.Zero)
-        XSync(x, 0)
-        XCloseDisplay(x)
+        Dim display = XOpenDisplay(IntPtr.Zero)
+        XTestFakeMotionEvent(display, -1, p.X, p.Y, IntPtr.Zero)
+        XTestFakeButtonEvent(display, 1, 1, IntPtr.Zero)
+        XTestFakeButtonEvent(display, 1, 0, IntPtr.Zero)
+        XSync(display, 0)
+        XCloseDisplay(display)
         For i = 1 To 25
             Threading.Thread.Sleep(20)
             Application.DoEvents()

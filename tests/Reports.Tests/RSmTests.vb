@@ -45,9 +45,9 @@ Public Class RSmTests
             Dim datoteka = IO.File.ReadAllBytes(IO.Path.Combine(d.Putanja, "REGOS.RM0"))
             Dim hash = String.Concat(Security.Cryptography.SHA1.Create().ComputeHash(datoteka).Select(Function(x) x.ToString("X2")))
             Dim stranicaA = Application.OpenForms.OfType(Of frmPregledIzvjestaja)().Single()
-            Dim s = CType(Dijalozi.Svi(stranicaA).OfType(Of CrystalDecisions.Windows.Forms.CrystalReportViewer)().Single().ReportSource, stranicaAnova)
+            Dim izvjestajA = CType(Dijalozi.Svi(stranicaA).OfType(Of CrystalDecisions.Windows.Forms.CrystalReportViewer)().Single().ReportSource, stranicaAnova)
             stranicaA.Close()
-            Assert.Equal(hash.Substring(0, 10), s.ParameterValues.First(Function(p) p.Key = "hash1").Value)
+            Assert.Equal(hash.Substring(0, 10), izvjestajA.ParameterValues.First(Function(p) p.Key = "hash1").Value)
             Dim redovi = Text.Encoding.Default.GetString(datoteka).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
             Assert.Equal({"0", "3", "5", "5", "7", "9"}, redovi.Select(Function(r) r.Substring(r.Length - 1)))
         End Using

@@ -43,12 +43,12 @@ Public Class RekapitulacijeTests
     <Fact>
     Public Sub StupciOstajuNaVidikuKadProzorNaraste()
         Obracun.Baza()
-        Using d As New Dijalozi, m As New Form With {.IsMdiContainer = True, .Size = New Drawing.Size(800, 600)}, f As New frmRekapitulacije
-            m.Show()
-            f.MdiParent = m
+        Using d As New Dijalozi, glavni As New Form With {.IsMdiContainer = True, .Size = New Drawing.Size(800, 600)}, f As New frmRekapitulacije
+            glavni.Show()
+            f.MdiParent = glavni
             f.Show()
             Dijalozi.Klikni(f, "Otvori obračun")
-            m.Size = New Drawing.Size(1260, 1000)
+            glavni.Size = New Drawing.Size(1260, 1000)
             ' Bruto's first column (Element) is in sight at the grid's left, not scrolled away with no scroll bar.
             Dim bruto = Dijalozi.Svi(f).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().First(Function(g) g.DataMember = "BRUTO")
             Dim mjesto = CType(bruto, DataGridView).HitTest(bruto.RowHeadersWidth + 5, bruto.ColumnHeadersHeight + 5)

@@ -28,9 +28,9 @@ Public Class FormatTests
     ' one year at 20 of 40 hours and factor 1.25 gives 2 years 7 months 15 days.
     <Fact>
     Public Sub ServiceAddsPartTimeAndBenefitedPeriods()
-        Dim g, m, d As Integer
-        VGOD.UkupanRadniStaz(2, 0, 0, #1/1/2020#, #12/31/2020#, 20, 40, 1.25D, g, m, d)
-        Assert.Equal({2, 7, 15}, {g, m, d})
+        Dim years, months, days As Integer
+        VGOD.UkupanRadniStaz(2, 0, 0, #1/1/2020#, #12/31/2020#, 20, 40, 1.25D, years, months, days)
+        Assert.Equal({2, 7, 15}, {years, months, days})
     End Sub
 
 End Class
