@@ -40,28 +40,28 @@ Namespace VGHelper
         Public Shared Function SendFileToPrinter(ByVal printerName As String, ByVal fileName As String) As Boolean
             Dim bytes() As Byte = IO.File.ReadAllBytes(fileName)
             If Environment.OSVersion.Platform <> PlatformID.Win32NT Then
-                Dim p As System.Diagnostics.Process
+                Dim lpr As System.Diagnostics.Process
                 Try
-                    p = System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo("lpr", "-o raw -P """ & printerName & """ """ & IO.Path.GetFullPath(fileName) & """") With {.UseShellExecute = False})
+                    lpr = System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo("lpr", "-o raw -P """ & printerName & """ """ & IO.Path.GetFullPath(fileName) & """") With {.UseShellExecute = False})
                 Catch ex As System.ComponentModel.Win32Exception
                     Return False
                 End Try
-                p.WaitForExit()
-                Return p.ExitCode = 0
+                lpr.WaitForExit()
+                Return lpr.ExitCode = 0
             End If
-            Dim h As IntPtr
-            If Not OpenPrinter(printerName, h, IntPtr.Zero) Then Return False
+            Dim hPrinter As IntPtr
+            If Not OpenPrinter(printerName, hPrinter, IntPtr.Zero) Then Return False
             Try
                 Dim di As New DOCINFO With {.pDocName = IO.Path.GetFileName(fileName), .pDataType = "RAW"}
-                If Not StartDocPrinter(h, 1, di) Then Return False
-                StartPagePrinter(h)
+                If Not StartDocPrinter(hPrinter, 1, di) Then Return False
+                StartPagePrinter(hPrinter)
                 Dim napisano As Integer
-                Dim ok As Boolean = WritePrinter(h, bytes, bytes.Length, napisano)
-                EndPagePrinter(h)
-                EndDocPrinter(h)
+                Dim ok As Boolean = WritePrinter(hPrinter, bytes, bytes.Length, napisano)
+                EndPagePrinter(hPrinter)
+                EndDocPrinter(hPrinter)
                 Return ok AndAlso napisano = bytes.Length
             Finally
-                ClosePrinter(h)
+                ClosePrinter(hPrinter)
             End Try
         End Function
 

@@ -15,14 +15,14 @@ Namespace VGHelper
             If IsDate(datumOd) AndAlso IsDate(datumDo) AndAlso CDate(datumDo) >= CDate(datumOd) Then
                 Dim od As Date = CDate(datumOd).Date
                 Dim [do] As Date = CDate(datumDo).Date.AddDays(1)
-                Dim m As Integer = ([do].Year - od.Year) * 12 + [do].Month - od.Month
-                If od.AddMonths(m) > [do] Then m -= 1
-                Dim razdobljeDana As Decimal = m * 30 + ([do] - od.AddMonths(m)).Days
+                Dim cijeliMjeseci As Integer = ([do].Year - od.Year) * 12 + [do].Month - od.Month
+                If od.AddMonths(cijeliMjeseci) > [do] Then cijeliMjeseci -= 1
+                Dim razdobljeDana As Decimal = cijeliMjeseci * 30 + ([do] - od.AddMonths(cijeliMjeseci)).Days
                 Dim omjer As Decimal = 1D
                 If DBFunkcije.N20(fondSati) <> 0 AndAlso DBFunkcije.N20(fondSatiStaz) <> 0 Then omjer = DBFunkcije.N20(fondSatiStaz) / DBFunkcije.N20(fondSati)
-                Dim f As Decimal = DBFunkcije.N20(faktor)
-                If f = 0 Then f = 1D
-                ukupnoDana += razdobljeDana * omjer * f
+                Dim faktorStaza As Decimal = DBFunkcije.N20(faktor)
+                If faktorStaza = 0 Then faktorStaza = 1D
+                ukupnoDana += razdobljeDana * omjer * faktorStaza
             End If
             Dim cijeliDani As Integer = CInt(Math.Floor(ukupnoDana))
             godineUkupno = cijeliDani \ 360
