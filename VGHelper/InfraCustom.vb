@@ -7,7 +7,7 @@ Namespace VGHelper
 
         ''' <summary>KeyPress handler: Enter moves to the next control, as Tab does.</summary>
         Public Shared Sub G_PretvoriEnterUTab_UltraKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
-            If e.KeyChar = ChrW(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 e.Handled = True
                 Dim c As Control = TryCast(sender, Control)
                 If c IsNot Nothing AndAlso c.FindForm() IsNot Nothing Then c.FindForm().SelectNextControl(c, True, True, True, True)
