@@ -116,7 +116,7 @@ Public Class BankDialogTests
                                    Dim dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
                                    If dialog Is Nothing OrElse done Then Return
                                    done = True
-                                   ' The step runs from the dialog's message loop, so this timer goes on closing message boxes meanwhile.
+                                   ' act runs from the dialog's message loop, so this timer goes on closing message boxes meanwhile.
                                    dialog.BeginInvoke(Sub()
                                                           Try
                                                               act(dialog)

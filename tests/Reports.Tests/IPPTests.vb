@@ -1,6 +1,6 @@
 Imports NetAdvantage
 
-''' <summary>Obrazac IPP: the month's crisis-tax items summed on the form (first step) and printed (second).</summary>
+''' <summary>Obrazac IPP: the month's crisis-tax items summed on the form (first F4) and printed (second).</summary>
 <Collection("UI")>
 Public Class IPPTests
 
@@ -55,7 +55,7 @@ Public Class IPPTests
             Dim mjesec = CType(f.Controls.Find("mjesecobracuna", True)(0), Object)
             mjesec.Value = "13"
             Dijalozi.Klikni(f, "F4 - &Ispis")
-            ' The month corrected after the message: the first step again, then the print of that month.
+            ' The month corrected after the message: the first F4 (the sums) again, then the print of that month.
             mjesec.Value = "10"
             Dijalozi.Klikni(f, "F4 - &Ispis")
             Assert.Empty(d.Izvjestaji)
@@ -66,7 +66,7 @@ Public Class IPPTests
 
     <Fact>
     Public Sub ZatvoreniIPPSPorukomNeRusiProgramKadGaSkupljacZavrsi()
-        ' A process of its own that runs the steps below; Mono reads ZalbeNexProg.exe.config as it loads the program.
+        ' A process of its own that runs NeispravanMjesecCetiriPuta; Mono reads ZalbeNexProg.exe.config as it loads the program.
         Dim mapa = AppDomain.CurrentDomain.BaseDirectory
         Dim sklop = AppDomain.CurrentDomain.DefineDynamicAssembly(New Reflection.AssemblyName("IPPProces"), Reflection.Emit.AssemblyBuilderAccess.Save, mapa)
         Dim tip = sklop.DefineDynamicModule("IPPProces", "IPPProces.exe").DefineType("Start")
