@@ -40,9 +40,8 @@ Public Class StartTests
             Assert.Equal(connection, ZalbeNex.Configuration.ConnectionString)
             Assert.Equal(connection, GetType(NetAdvantage.frmMain).Assembly.GetType("NetAdvantage.modGlobal").GetField("g_sCnnString").GetValue(Nothing))
 
-            Dim radnici = Descendants(main).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).
-                First(Function(i) i.Text = "Radnici")
-            radnici.PerformClick()
+            Descendants(main).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripItem)()).
+                First(Function(i) i.Text = "Radnici").PerformClick()
             Application.DoEvents()
 
             Dim employees = main.MdiChildren.OfType(Of NetAdvantage.cfrmRADNIKWorkWith)().Single()
@@ -103,12 +102,12 @@ Public Class StartTests
 
     ''' <summary>Presses F4 so many times at once, through XTest.</summary>
     Private Shared Sub PressF4(times As Integer)
-        Dim x = XOpenDisplay(IntPtr.Zero)
+        Dim display = XOpenDisplay(IntPtr.Zero)
         For i = 1 To times
-            XTestFakeKeyEvent(x, XKeysymToKeycode(x, New IntPtr(&HFFC1)), 1, IntPtr.Zero)
-            XTestFakeKeyEvent(x, XKeysymToKeycode(x, New IntPtr(&HFFC1)), 0, IntPtr.Zero)
+            XTestFakeKeyEvent(display, XKeysymToKeycode(display, New IntPtr(&HFFC1)), 1, IntPtr.Zero)
+            XTestFakeKeyEvent(display, XKeysymToKeycode(display, New IntPtr(&HFFC1)), 0, IntPtr.Zero)
         Next
-        XCloseDisplay(x)
+        XCloseDisplay(display)
     End Sub
 
     Private Declare Function XOpenDisplay Lib "libX11.so.6" (name As IntPtr) As IntPtr
