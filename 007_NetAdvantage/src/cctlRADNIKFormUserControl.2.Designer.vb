@@ -1,4 +1,0 @@
-Partial Class cctlRADNIKFormUserControl
-    Inherits System.Windows.Forms.UserControl
-
-End Class
