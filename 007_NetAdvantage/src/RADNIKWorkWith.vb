@@ -978,7 +978,7 @@ Public Class RADNIKWorkWith
         If (e.KeyCode = Keys.Delete) Then
             Delete_Click(sender, e)
             DataGrid_SetFocus()
-            'Potreban setfocus zbog bookmarka (bug #500)
+            'Potreban setfocus zbog bookmarka
         ElseIf (e.KeyCode = Keys.Enter) Then
             ' Enter selects in select mode and opens the update dialog otherwise, matching the
             ' double-click handlers wired in Load.
@@ -1022,7 +1022,7 @@ Public Class RADNIKWorkWith
         ElseIf (e.KeyCode = Keys.F4) Then
             Print(sender, e)
             DataGrid_SetFocus()
-            'Potreban setfocus zbog bookmarka (bug #501)
+            'Potreban setfocus zbog bookmarka
         ElseIf (e.KeyCode = Keys.F12) Then
             SaveToExcel(Nothing, Nothing)
             'Focus na listu
