@@ -189,7 +189,7 @@ Public Class GenericFormClass
     Public Sub SetNullItemClickBase(ByVal dataSet As DataSet, ByVal sender As Object)
         Dim stavka As MenuItem = TryCast(sender, MenuItem)
         If stavka Is Nothing Then Exit Sub
-        Dim izbornik As ContextMenu = TryCast(stavka.GetContextMenu(), ContextMenu)
+        Dim izbornik As ContextMenu = stavka.GetContextMenu()
         If izbornik Is Nothing Then Exit Sub
         Dim col As DataColumn = StupacKontrole(izbornik.SourceControl)
         Dim red As DataRow = TekuciRed()
