@@ -1,6 +1,6 @@
--- Accounting catalog of 005_NorveLio (cash desk, invoices in and out, partners, products,
+-- Accounting catalog of NorveLio (cash desk, invoices in and out, partners, products,
 -- purchase plans, ledger lines): its own database, apart from the payroll catalog (it has its
--- own KORISNIK and POREZ). Columns, types and keys follow 005's adapters and DataSets; the
+-- own KORISNIK and POREZ). Columns, types and keys follow NorveLio's adapters and DataSets; the
 -- foreign keys are the references the adapters check. Batches are separated by GO lines.
 CREATE TABLE AKTIVNEGODINE (
     AKTIVNAGODINA nvarchar(4) NOT NULL,

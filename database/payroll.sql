@@ -1,5 +1,5 @@
 -- Payroll catalog (VGOD_*): the tables, views and fixed rows that the payroll programs use
--- (004_ZalbeNex adapters, 007_NetAdvantage forms, 008 grids, 009_CalneLio's RADNIK).
+-- (ZalbeNex adapters, NetAdvantage forms, NetAdvantageComponents grids, CalneLio's RADNIK).
 -- Columns, types, keys and identity columns follow the code that reads and writes them; the
 -- foreign keys are the references the adapters check (their ForeignKeyNotFound exceptions).
 -- Run it on an empty catalog, then procedures.sql; batches are separated by GO lines.

@@ -1,5 +1,5 @@
 -- The 25 stored procedures of the payroll catalog (run after payroll.sql). Each gives the
--- columns its caller in 007_NetAdvantage reads, from the payroll tables and the view
+-- columns its caller in NetAdvantage reads, from the payroll tables and the view
 -- V_OD_OBRACUN_RADNIK_TOTALI (one row per employee and run). Amounts of a run are summed per
 -- employee there; the procedures only filter, join and group them.
 -- Contribution ids 1 and 3 are pension pillar I and 2 is pillar II, as frmObracun's

@@ -2,7 +2,7 @@ Imports NetAdvantage
 
 ''' <summary>
 ''' A small computed payroll run on the SQL stand-in, saved the way ProcedureTests saves it (code lists
-''' and employees through 004's adapters, the run through OBRACUNDataAdapter), plus the employer
+''' and employees through ZalbeNex's adapters, the run through OBRACUNDataAdapter), plus the employer
 ''' (KORISNIK, the payer of the orders); the crisis-tax row the order screen reads is the catalog's own.
 ''' Horvat (ZABA, 2360000, Zagreb) nets 743,36, Kovač (Erste, 2402006, Split) 1.298,70.
 ''' </summary>

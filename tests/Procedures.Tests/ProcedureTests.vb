@@ -2,7 +2,7 @@ Imports Xunit
 
 ''' <summary>
 ''' Report procedures of database/procedures.sql on the SQL stand-in, over a small payroll run: code
-''' lists and employees saved through 004's adapters, the run's rows filled the way frmObracun fills
+''' lists and employees saved through ZalbeNex's adapters, the run's rows filled the way frmObracun fills
 ''' them and saved through OBRACUNDataAdapter; each procedure read the way its form reads it.
 ''' Two employees: Horvat (bank 2360000, Zagreb, surtax 18 %) with gross 1000, Kovač (bank 2402006,
 ''' Split, surtax 15 %) with gross 2000; pension 15 % + 5 % out of gross, health 16,5 % on top, personal

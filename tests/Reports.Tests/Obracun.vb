@@ -1,6 +1,6 @@
 ''' <summary>
 ''' One small payroll run for the report screens, saved as tests/Procedures.Tests saves it: code lists
-''' and employees through 004's adapters, the run's rows through OBRACUNDataAdapter; the company and
+''' and employees through ZalbeNex's adapters, the run's rows through OBRACUNDataAdapter; the company and
 ''' two deductions of Horvat by parameterized SQL. Horvat (Zagreb, surtax 18 %) gross 1000, Kovač
 ''' (Split, 15 %) gross 2000; pension 15 % + 5 % out of gross, health 16,5 % on top, allowance 560,
 ''' tax 20 % up to 500 and 30 % above; Horvat pays a loan of 50 and a fixed deduction of 20.
