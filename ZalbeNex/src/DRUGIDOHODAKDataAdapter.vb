@@ -133,8 +133,8 @@ Public Class DRUGIDOHODAKDataAdapter
 
   'ADONET 1.1
   Overridable Function FillSchema(ByVal dataSet As DataSet, ByVal schemaType As SchemaType) As DataTable() Implements System.Data.IDataAdapter.FillSchema
-    Dim schemaTables(dataSet.Tables.Count) As DataTable
-    dataSet.Tables.CopyTo(schemaTables, dataSet.Tables.Count)
+    Dim schemaTables(dataSet.Tables.Count - 1) As DataTable
+    dataSet.Tables.CopyTo(schemaTables, 0)
     Return schemaTables
   End Function
 
@@ -241,7 +241,11 @@ Public Class DRUGIDOHODAKDataAdapter
   ''' </summary>
   Overridable Function GetRecordCount() As Integer
     InitializeMembers()
-    Return GetInternalRecordCount()
+    Try
+      Return GetInternalRecordCount()
+    Finally
+      Cleanup()
+    End Try
   End Function
 
   Private Function GetInternalRecordCount() As Integer
@@ -275,6 +279,7 @@ Public Class DRUGIDOHODAKDataAdapter
     connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
     DRUGIDOHODAKSet = CType(dataSet, DRUGIDOHODAKDataSet)
     If DRUGIDOHODAKSet Is Nothing Then
+      Cleanup()
       Throw New ArgumentException(resourceManager.GetString("nulldset"))
     Else
       Try
@@ -550,10 +555,10 @@ Public Class DRUGIDOHODAKDataAdapter
 
   Private Sub ScanStartDrugidohodak3()
     connDRUGIDOHODAK3Select2 = dsDefault.GetReadOnlyConnection()
-    ' Both joins are INNER. A link row whose DOPRINOS row is missing is not loaded. Neither is
-    ' one whose DOPRINOS has no matching VRSTADOPRINOS, and that includes a null
-    ' IDVRSTADOPRINOS. NOLOCK lets this read see uncommitted changes of other transactions.
-    cmDRUGIDOHODAK3Select2 = connDRUGIDOHODAK3Select2.GetCommand("SELECT T1.[IDDRUGIDOHODAK], T2.[NAZIVDOPRINOS], T3.[NAZIVVRSTADOPRINOS], T2.[MODOPRINOS], T2.[PODOPRINOS], T2.[MZDOPRINOS], T2.[PZDOPRINOS], T2.[PRIMATELJDOPRINOS1], T2.[PRIMATELJDOPRINOS2], T2.[SIFRAOPISAPLACANJADOPRINOS], T2.[OPISPLACANJADOPRINOS], T2.[VBDIDOPRINOS], T2.[ZRNDOPRINOS], T2.[MINDOPRINOS], T2.[MAXDOPRINOS], T2.[STOPA], T1.[IDDOPRINOS], T2.[IDVRSTADOPRINOS] FROM (([DRUGIDOHODAK3] T1 (NOLOCK) INNER JOIN [DOPRINOS] T2 (NOLOCK) ON T2.[IDDOPRINOS] = T1.[IDDOPRINOS]) INNER JOIN [VRSTADOPRINOS] T3 (NOLOCK) ON T3.[IDVRSTADOPRINOS] = T2.[IDVRSTADOPRINOS]) WHERE T1.[IDDRUGIDOHODAK] = @IDDRUGIDOHODAK ORDER BY T1.[IDDRUGIDOHODAK], T1.[IDDOPRINOS] ", False)
+    ' The DOPRINOS join is INNER, so a link row whose DOPRINOS row is missing is not loaded. The
+    ' VRSTADOPRINOS join is LEFT, so a DOPRINOS with a null IDVRSTADOPRINOS still loads.
+    ' NOLOCK lets this read see uncommitted changes of other transactions.
+    cmDRUGIDOHODAK3Select2 = connDRUGIDOHODAK3Select2.GetCommand("SELECT T1.[IDDRUGIDOHODAK], T2.[NAZIVDOPRINOS], T3.[NAZIVVRSTADOPRINOS], T2.[MODOPRINOS], T2.[PODOPRINOS], T2.[MZDOPRINOS], T2.[PZDOPRINOS], T2.[PRIMATELJDOPRINOS1], T2.[PRIMATELJDOPRINOS2], T2.[SIFRAOPISAPLACANJADOPRINOS], T2.[OPISPLACANJADOPRINOS], T2.[VBDIDOPRINOS], T2.[ZRNDOPRINOS], T2.[MINDOPRINOS], T2.[MAXDOPRINOS], T2.[STOPA], T1.[IDDOPRINOS], T2.[IDVRSTADOPRINOS] FROM (([DRUGIDOHODAK3] T1 (NOLOCK) INNER JOIN [DOPRINOS] T2 (NOLOCK) ON T2.[IDDOPRINOS] = T1.[IDDOPRINOS]) LEFT JOIN [VRSTADOPRINOS] T3 (NOLOCK) ON T3.[IDVRSTADOPRINOS] = T2.[IDVRSTADOPRINOS]) WHERE T1.[IDDRUGIDOHODAK] = @IDDRUGIDOHODAK ORDER BY T1.[IDDRUGIDOHODAK], T1.[IDDOPRINOS] ", False)
     If cmDRUGIDOHODAK3Select2.IDbCommand.Parameters.Count = 0 Then
       cmDRUGIDOHODAK3Select2.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDDRUGIDOHODAK", SqlDbType.Int))
     End If
