@@ -91,8 +91,8 @@ Public Class DRUGIDOHODAKODBITAKDataAdapter
 	End Property
 
 	Public Overridable Function [FillSchema](ByVal dataSet As DataSet, ByVal schemaType As SchemaType) As DataTable() Implements IDataAdapter.FillSchema
-		Dim tables(dataSet.Tables.Count) As DataTable
-		dataSet.Tables.CopyTo(tables, dataSet.Tables.Count)
+		Dim tables(dataSet.Tables.Count - 1) As DataTable
+		dataSet.Tables.CopyTo(tables, 0)
 		Return tables
 	End Function
 
@@ -192,7 +192,11 @@ Public Class DRUGIDOHODAKODBITAKDataAdapter
 	Public Overridable Function GetRecordCount() As Integer
 
 		InitializeMembers()
-		Return GetInternalRecordCount()
+		Try
+			Return GetInternalRecordCount()
+		Finally
+			Cleanup()
+		End Try
 
 	End Function
 
@@ -261,8 +265,8 @@ Public Class DRUGIDOHODAKODBITAKDataAdapter
 
 					End If
 				Next rowDRUGIDOHODAKODBITAK
-				dataSet.AcceptChanges()
 				connDefault.Commit()
+				dataSet.AcceptChanges()
 			Catch ex As Exception
 				connDefault.Rollback()
 				Throw ex
