@@ -68,6 +68,7 @@ Partial Public Class OBRACUNDataAdapter
 
         Dim rConnectionTemp As ReadOnlyConnection
         rConnectionTemp = dsDefault.GetReadOnlyConnection
+        Try
 
 
         ' NOLOCK reads without taking shared locks, so uncommitted changes to the employee can be
@@ -129,15 +130,18 @@ Partial Public Class OBRACUNDataAdapter
             rowOBRACUN1("OPCINASTANOVANJAIDOPCINE") = dsDefault.Db.GetString(rdrTemp, 35)
             rowOBRACUN1("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA") = dsDefault.Db.GetInt32(rdrTemp, 36)
         End If
-        rdrTemp.Close()
-        ' The employee reader and its connection are closed before any lookup starts. Each lookup
-        ' opens and closes its own connection, so only one reader is open at a time.
-        dsDefault.CloseConnection(rConnectionTemp)
+        Finally
+            If rdrTemp IsNot Nothing Then rdrTemp.Close()
+            ' The employee reader and its connection are closed before any lookup starts. Each lookup
+            ' opens and closes its own connection, so only one reader is open at a time.
+            dsDefault.CloseConnection(rConnectionTemp)
+        End Try
 
         ' Each lookup below runs only when its id is set. Otherwise the name columns get fixed
         ' defaults, so they are never left holding the values of a previously loaded employee.
         If Not rowOBRACUN1.IsIDBANKENull Then
             rConnectionBanke = dsDefault.GetReadOnlyConnection
+            Try
             myCMDBanke = rConnectionBanke.GetCommand("SELECT [NAZIVBANKE1], [NAZIVBANKE2], [NAZIVBANKE3], [VBDIBANKE], [ZRNBANKE] FROM [BANKE] (NOLOCK) WHERE [IDBANKE] = @IDBANKE ", False)
             If myCMDBanke.IDbCommand.Parameters.Count = 0 Then
                 myCMDBanke.IDbCommand.Parameters.Add(New SqlParameter("@IDBANKE", SqlDbType.Int))
@@ -155,9 +159,10 @@ Partial Public Class OBRACUNDataAdapter
                 rowOBRACUN1("ZRNBANKE") = dsDefault.Db.GetString(rdrTempBanke, 4)
 
             End If
-            rdrTempBanke.Close()
-
-            dsDefault.CloseConnection(rConnectionBanke)
+            Finally
+                If rdrTempBanke IsNot Nothing Then rdrTempBanke.Close()
+                dsDefault.CloseConnection(rConnectionBanke)
+            End Try
         Else
             ' With no bank id, the first name, VBDI and account get empty strings while names 2
             ' and 3 get DBNull. Code that reads these columns must handle both.
@@ -170,6 +175,7 @@ Partial Public Class OBRACUNDataAdapter
 
         If Not rowOBRACUN1.IsIDBENEFICIRANINull Then
             rConnectionBeneficirani = dsDefault.GetReadOnlyConnection
+            Try
             myCMDBeneficirani = rConnectionBeneficirani.GetCommand("SELECT [NAZIVBENEFICIRANI], [BROJPRIZNATIHMJESECI] FROM [BENEFICIRANI] (NOLOCK) WHERE [IDBENEFICIRANI] = @IDBENEFICIRANI ", False)
             If myCMDBeneficirani.IDbCommand.Parameters.Count = 0 Then
                 ' The size 1 matches the single-character benefit id that is read as a string from
@@ -184,9 +190,10 @@ Partial Public Class OBRACUNDataAdapter
                 rowOBRACUN1("BROJPRIZNATIHMJESECI") = dsDefault.Db.GetInt16(rdrTempBeneficirani, 1)
 
             End If
-            rdrTempBeneficirani.Close()
-
-            dsDefault.CloseConnection(rConnectionBeneficirani)
+            Finally
+                If rdrTempBeneficirani IsNot Nothing Then rdrTempBeneficirani.Close()
+                dsDefault.CloseConnection(rConnectionBeneficirani)
+            End Try
         Else
             rowOBRACUN1("NAZIVBENEFICIRANI") = ""
             ' Zero recognised months, rather than null, lets the seniority step at the end still
@@ -196,6 +203,7 @@ Partial Public Class OBRACUNDataAdapter
 
         If Not rowOBRACUN1.IsIDTITULANull Then
             rConnectionTitula = dsDefault.GetReadOnlyConnection
+            Try
             myCMDTitula = rConnectionTitula.GetCommand("SELECT [NAZIVTITULA] FROM [TITULA] (NOLOCK) WHERE [IDTITULA] = @IDTITULA ", False)
             If myCMDTitula.IDbCommand.Parameters.Count = 0 Then
                 myCMDTitula.IDbCommand.Parameters.Add(New SqlParameter("@IDTITULA", SqlDbType.Int))
@@ -205,14 +213,17 @@ Partial Public Class OBRACUNDataAdapter
             If myCMDTitula.HasMoreRows Then
                 rowOBRACUN1("NAZIVTITULA") = dsDefault.Db.GetString(rdrTempTitula, 0)
             End If
-            rdrTempTitula.Close()
-            dsDefault.CloseConnection(rConnectionTitula)
+            Finally
+                If rdrTempTitula IsNot Nothing Then rdrTempTitula.Close()
+                dsDefault.CloseConnection(rConnectionTitula)
+            End Try
         Else
             rowOBRACUN1("NAZIVTITULA") = ""
         End If
 
         If Not rowOBRACUN1.IsIDRADNOMJESTONull Then
             rConnectionRadnoMjesto = dsDefault.GetReadOnlyConnection
+            Try
             myCMDRadnoMjesto = rConnectionRadnoMjesto.GetCommand("SELECT [NAZIVRADNOMJESTO] FROM [RADNOMJESTO] (NOLOCK) WHERE [IDRADNOMJESTO] = @IDRADNOMJESTO ", False)
             If myCMDRadnoMjesto.IDbCommand.Parameters.Count = 0 Then
                 myCMDRadnoMjesto.IDbCommand.Parameters.Add(New SqlParameter("@IDRADNOMJESTO", SqlDbType.Int))
@@ -222,14 +233,17 @@ Partial Public Class OBRACUNDataAdapter
             If myCMDRadnoMjesto.HasMoreRows Then
                 rowOBRACUN1("NAZIVRADNOMJESTO") = dsDefault.Db.GetString(rdrTempRadnoMjesto, 0)
             End If
-            rdrTempRadnoMjesto.Close()
-            dsDefault.CloseConnection(rConnectionRadnoMjesto)
+            Finally
+                If rdrTempRadnoMjesto IsNot Nothing Then rdrTempRadnoMjesto.Close()
+                dsDefault.CloseConnection(rConnectionRadnoMjesto)
+            End Try
         Else
             rowOBRACUN1("NAZIVRADNOMJESTO") = ""
         End If
 
         If Not rowOBRACUN1.IsIDSTRUCNASPREMANull Then
             rConnectionStrucnaSprema = dsDefault.GetReadOnlyConnection
+            Try
             myCMDStrucnaSprema = rConnectionStrucnaSprema.GetCommand("SELECT [NAZIVSTRUCNASPREMA] FROM [STRUCNASPREMA] (NOLOCK) WHERE [IDSTRUCNASPREMA] = @IDSTRUCNASPREMA ", False)
             If myCMDStrucnaSprema.IDbCommand.Parameters.Count = 0 Then
                 myCMDStrucnaSprema.IDbCommand.Parameters.Add(New SqlParameter("@IDSTRUCNASPREMA", SqlDbType.Int))
@@ -239,14 +253,17 @@ Partial Public Class OBRACUNDataAdapter
             If myCMDStrucnaSprema.HasMoreRows Then
                 rowOBRACUN1("NAZIVSTRUCNASPREMA") = dsDefault.Db.GetString(rdrTempStrucnaSprema, 0)
             End If
-            rdrTempStrucnaSprema.Close()
-            dsDefault.CloseConnection(rConnectionStrucnaSprema)
+            Finally
+                If rdrTempStrucnaSprema IsNot Nothing Then rdrTempStrucnaSprema.Close()
+                dsDefault.CloseConnection(rConnectionStrucnaSprema)
+            End Try
         Else
             rowOBRACUN1("NAZIVSTRUCNASPREMA") = ""
         End If
 
         If Not rowOBRACUN1.IsPOTREBNASTRUCNASPREMAIDSTRUCNASPREMANull Then
             rConnectionPotrebnaStrucnaSpremaIdStrucnaSprema = dsDefault.GetReadOnlyConnection
+            Try
             ' The same STRUCNASPREMA table is read a second time, here for the required
             ' qualification. The alias keeps its name in a column separate from the employee's own
             ' qualification name.
@@ -259,8 +276,10 @@ Partial Public Class OBRACUNDataAdapter
             If myCMDPotrebnaStrucnaSpremaIdStrucnaSprema.HasMoreRows Then
                 rowOBRACUN1("POTREBNASTRUCNASPREMANAZIVSTRUCNASPREMA") = dsDefault.Db.GetString(rdrTempPotrebnaStrucnaSpremaIdStrucnaSprema, 0)
             End If
-            rdrTempPotrebnaStrucnaSpremaIdStrucnaSprema.Close()
-            dsDefault.CloseConnection(rConnectionPotrebnaStrucnaSpremaIdStrucnaSprema)
+            Finally
+                If rdrTempPotrebnaStrucnaSpremaIdStrucnaSprema IsNot Nothing Then rdrTempPotrebnaStrucnaSpremaIdStrucnaSprema.Close()
+                dsDefault.CloseConnection(rConnectionPotrebnaStrucnaSpremaIdStrucnaSprema)
+            End Try
         Else
             ' Unlike the other name lookups, a missing required-qualification id gives DBNull, not
             ' an empty string.
@@ -269,6 +288,7 @@ Partial Public Class OBRACUNDataAdapter
 
         If Not rowOBRACUN1.IsIDSTRUKANull Then
             rConnectionStruka = dsDefault.GetReadOnlyConnection
+            Try
             myCMDStruka = rConnectionStruka.GetCommand("SELECT [NAZIVSTRUKA] FROM [STRUKA] (NOLOCK) WHERE [IDSTRUKA] = @IDSTRUKA ", False)
             If myCMDStruka.IDbCommand.Parameters.Count = 0 Then
                 myCMDStruka.IDbCommand.Parameters.Add(New SqlParameter("@IDSTRUKA", SqlDbType.Int))
@@ -280,15 +300,17 @@ Partial Public Class OBRACUNDataAdapter
                 rowOBRACUN1("NAZIVSTRUKA") = dsDefault.Db.GetString(rdrTempStruka, 0)
 
             End If
-            rdrTempStruka.Close()
-
-            dsDefault.CloseConnection(rConnectionStruka)
+            Finally
+                If rdrTempStruka IsNot Nothing Then rdrTempStruka.Close()
+                dsDefault.CloseConnection(rConnectionStruka)
+            End Try
         Else
             rowOBRACUN1("NAZIVSTRUKA") = ""
         End If
 
         If Not rowOBRACUN1.IsIDORGDIONull Then
             rConnectionOrgDio = dsDefault.GetReadOnlyConnection
+            Try
             myCMDOrgDio = rConnectionOrgDio.GetCommand("SELECT [ORGANIZACIJSKIDIO] FROM [ORGDIO] (NOLOCK) WHERE [IDORGDIO] = @IDORGDIO ", False)
             If myCMDOrgDio.IDbCommand.Parameters.Count = 0 Then
                 myCMDOrgDio.IDbCommand.Parameters.Add(New SqlParameter("@IDORGDIO", SqlDbType.Int))
@@ -300,9 +322,10 @@ Partial Public Class OBRACUNDataAdapter
                 rowOBRACUN1("ORGANIZACIJSKIDIO") = dsDefault.Db.GetString(rdrTempOrgDio, 0)
 
             End If
-            rdrTempOrgDio.Close()
-
-            dsDefault.CloseConnection(rConnectionOrgDio)
+            Finally
+                If rdrTempOrgDio IsNot Nothing Then rdrTempOrgDio.Close()
+                dsDefault.CloseConnection(rConnectionOrgDio)
+            End Try
         Else
             rowOBRACUN1("ORGANIZACIJSKIDIO") = ""
         End If
@@ -310,6 +333,7 @@ Partial Public Class OBRACUNDataAdapter
         'OpcinaRadaIdOpcine
         If Not rowOBRACUN1.IsOPCINARADAIDOPCINENull Then
             rConnectionOpcinaRadaIdOpcine = dsDefault.GetReadOnlyConnection
+            Try
             myCMDOpcinaRadaIdOpcine = rConnectionOpcinaRadaIdOpcine.GetCommand("SELECT [NAZIVOPCINE] AS OPCINARADANAZIVOPCINE, [PRIREZ] AS OPCINARADAPRIREZ FROM [OPCINA] (NOLOCK) WHERE [IDOPCINE] = @OPCINARADAIDOPCINE ", False)
             If myCMDOpcinaRadaIdOpcine.IDbCommand.Parameters.Count = 0 Then
                 ' Municipality ids are strings of up to 4 characters, not integers, so the
@@ -324,9 +348,10 @@ Partial Public Class OBRACUNDataAdapter
                 rowOBRACUN1("OPCINARADAPRIREZ") = dsDefault.Db.GetDecimal(rdrTempOpcinaRadaIdOpcine, 1)
 
             End If
-            rdrTempOpcinaRadaIdOpcine.Close()
-
-            dsDefault.CloseConnection(rConnectionOpcinaRadaIdOpcine)
+            Finally
+                If rdrTempOpcinaRadaIdOpcine IsNot Nothing Then rdrTempOpcinaRadaIdOpcine.Close()
+                dsDefault.CloseConnection(rConnectionOpcinaRadaIdOpcine)
+            End Try
         Else
             ' With no work municipality, the name and surtax are set to DBNull rather than "" or
             ' 0. Surtax consumers must treat null as "not set", not as a zero rate.
@@ -337,6 +362,7 @@ Partial Public Class OBRACUNDataAdapter
         'OpcinaStanovanjaIdOpcine
         If Not rowOBRACUN1.IsOPCINASTANOVANJAIDOPCINENull Then
             rConnectionOpcinaStanovanjaIdOpcine = dsDefault.GetReadOnlyConnection
+            Try
             myCMDOpcinaStanovanjaIdOpcine = rConnectionOpcinaStanovanjaIdOpcine.GetCommand("SELECT [NAZIVOPCINE] AS OPCINASTANOVANJANAZIVOPCINE, [PRIREZ] AS OPCINASTANOVANJAPRIREZ FROM [OPCINA] (NOLOCK) WHERE [IDOPCINE] = @OPCINASTANOVANJAIDOPCINE ", False)
             If myCMDOpcinaStanovanjaIdOpcine.IDbCommand.Parameters.Count = 0 Then
                 myCMDOpcinaStanovanjaIdOpcine.IDbCommand.Parameters.Add(New SqlParameter("@OPCINASTANOVANJAIDOPCINE", SqlDbType.NVarChar, 4))
@@ -349,9 +375,10 @@ Partial Public Class OBRACUNDataAdapter
                 rowOBRACUN1("OPCINASTANOVANJAPRIREZ") = dsDefault.Db.GetDecimal(rdrTempOpcinaStanovanjaIdOpcine, 1)
 
             End If
-            rdrTempOpcinaStanovanjaIdOpcine.Close()
-
-            dsDefault.CloseConnection(rConnectionOpcinaStanovanjaIdOpcine)
+            Finally
+                If rdrTempOpcinaStanovanjaIdOpcine IsNot Nothing Then rdrTempOpcinaStanovanjaIdOpcine.Close()
+                dsDefault.CloseConnection(rConnectionOpcinaStanovanjaIdOpcine)
+            End Try
         Else
             ' Residence municipality follows the same rule as the work municipality: name and
             ' surtax are both DBNull when no id is set.
@@ -364,6 +391,7 @@ Partial Public Class OBRACUNDataAdapter
 
         If Not rowOBRACUN1.IsRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSANull Then
             rConnectionRadnikPorezIDoprinosIdSkupPorezAIDoprinosa = dsDefault.GetReadOnlyConnection
+            Try
             myCMDRadnikPorezIDoprinosIdSkupPorezAIDoprinosa = rConnectionRadnikPorezIDoprinosIdSkupPorezAIDoprinosa.GetCommand("SELECT [NAZIVSKUPPOREZAIDOPRINOSA] AS RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA FROM [SKUPPOREZAIDOPRINOSA] (NOLOCK) WHERE [IDSKUPPOREZAIDOPRINOSA] = @RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA ", False)
             If myCMDRadnikPorezIDoprinosIdSkupPorezAIDoprinosa.IDbCommand.Parameters.Count = 0 Then
                 myCMDRadnikPorezIDoprinosIdSkupPorezAIDoprinosa.IDbCommand.Parameters.Add(New SqlParameter("@RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA", SqlDbType.Int))
@@ -373,8 +401,10 @@ Partial Public Class OBRACUNDataAdapter
             If myCMDRadnikPorezIDoprinosIdSkupPorezAIDoprinosa.HasMoreRows Then
                 rowOBRACUN1("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA") = dsDefault.Db.GetString(rdrTempRadnikPorezIDoprinosIdSkupPorezAIDoprinosa, 0)
             End If
-            rdrTempRadnikPorezIDoprinosIdSkupPorezAIDoprinosa.Close()
-            dsDefault.CloseConnection(rConnectionRadnikPorezIDoprinosIdSkupPorezAIDoprinosa)
+            Finally
+                If rdrTempRadnikPorezIDoprinosIdSkupPorezAIDoprinosa IsNot Nothing Then rdrTempRadnikPorezIDoprinosIdSkupPorezAIDoprinosa.Close()
+                dsDefault.CloseConnection(rConnectionRadnikPorezIDoprinosIdSkupPorezAIDoprinosa)
+            End Try
         Else
             ' A missing tax-and-contribution set id leaves its name DBNull rather than "".
             rowOBRACUN1("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA") = DBNull.Value
