@@ -242,7 +242,7 @@ Partial Public Class OBRACUNDataAdapter
         commandDefault.SetParameter(2, rowOBRACUN.Item("GODINAOBRACUNA"))
         commandDefault.SetParameter(3, rowOBRACUN.Item("MJESECISPLATE"))
         commandDefault.SetParameter(4, rowOBRACUN.Item("GODINAISPLATE"))
-        commandDefault.SetParameterDateTimeObject(5, rowOBRACUN.Item("DATUMISPLATE"))
+        commandDefault.SetParameterDateObject(5, rowOBRACUN.Item("DATUMISPLATE"))
         commandDefault.SetParameter(6, rowOBRACUN.Item("tjednifondsatiobracun"))
         commandDefault.SetParameter(7, rowOBRACUN.Item("MJESECNIFONDSATIOBRACUN"))
         commandDefault.SetParameter(8, rowOBRACUN.Item("OSNOVNIOO"))
