@@ -123,9 +123,12 @@ Partial Class OBRACUNDataAdapter
 					Throw New VALUTEForeignKeyNotFoundException( _
 					System.String.Format(System.Globalization.CultureInfo.InvariantCulture, resourceManager.GetString("inex"), New Object(){"VALUTE"}))
 				End If
+				rowOBRACUN5("NAZIVVALUTA") = ""
+				rowOBRACUN5("TECAJ") = 0
+			Else
+				rowOBRACUN5("NAZIVVALUTA") = dsDefault.Db.GetString(dataReaderVALUTE1, 0)
+				rowOBRACUN5("TECAJ") = dsDefault.Db.GetDecimal(dataReaderVALUTE1, 1)
 			End If
-			rowOBRACUN5("NAZIVVALUTA") = dsDefault.Db.GetString(dataReaderVALUTE1, 0)
-			rowOBRACUN5("TECAJ") = dsDefault.Db.GetDecimal(dataReaderVALUTE1, 1)
 			dataReaderVALUTE1.Close()
 			dsDefault.CloseConnection(connExtTable_VALUTE1)
 		Else
