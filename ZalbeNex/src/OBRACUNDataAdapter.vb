@@ -285,23 +285,33 @@ Partial Public Class OBRACUNDataAdapter
     ''' </summary>
     Public Overridable Function GetRecordCount() As Integer Implements IOBRACUNDataAdapter.GetRecordCount
         InitializeMembers()
-        Return GetInternalRecordCount()
+        Try
+            Return GetInternalRecordCount()
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCount() As Integer
         connOBRACUNSelect1 = dsDefault.GetReadOnlyConnection()
         ' NOLOCK reads without shared locks, so the count can include rows from transactions
         ' that are not yet committed.
-        cmOBRACUNSelect1 = connOBRACUNSelect1.GetCommand("SELECT COUNT(*) FROM [OBRACUN] (NOLOCK) ", False)
-        OBRACUNSelect1 = cmOBRACUNSelect1.FetchData()
         Dim count As Integer
-        If OBRACUNSelect1.IsDBNull(0) Then
-            count = 0
-        Else
-            count = OBRACUNSelect1.GetInt32(0)
-        End If
-        OBRACUNSelect1.Close()
-        dsDefault.CloseConnection(connOBRACUNSelect1)
+        OBRACUNSelect1 = Nothing
+        Try
+            cmOBRACUNSelect1 = connOBRACUNSelect1.GetCommand("SELECT COUNT(*) FROM [OBRACUN] (NOLOCK) ", False)
+            OBRACUNSelect1 = cmOBRACUNSelect1.FetchData()
+            If OBRACUNSelect1.IsDBNull(0) Then
+                count = 0
+            Else
+                count = OBRACUNSelect1.GetInt32(0)
+            End If
+        Finally
+            If OBRACUNSelect1 IsNot Nothing Then
+                OBRACUNSelect1.Close()
+            End If
+            dsDefault.CloseConnection(connOBRACUNSelect1)
+        End Try
         Return count
     End Function
 
@@ -348,8 +358,8 @@ Partial Public Class OBRACUNDataAdapter
                 Next
                 ' This is reached only when every row succeeded. If any row fails, the dataset
                 ' keeps its pending changes so the caller can retry.
-                dataSet.AcceptChanges()
                 connDefault.Commit()
+                dataSet.AcceptChanges()
             Catch ex As Exception
                 Console.WriteLine("Update exception: " & ex.Message & ",  " & ex.StackTrace)
                 ' A rollback failure is only logged, so the exception from the save is the one
