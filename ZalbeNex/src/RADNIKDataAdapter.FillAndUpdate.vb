@@ -390,7 +390,7 @@ startRow As Integer, maxRows As Integer) As Integer
 	''' Passes the value to the typed Fill overload, because RADNIKSet is declared as RADNIKDataSet.
 	''' </summary>
 	Public Overridable Overloads Function Fill(ByVal dataSet As DataSet) As Integer Implements IDataAdapter.Fill, IRADNIKDataAdapter.Fill
-		RADNIKSet = dataSet
+		RADNIKSet = TryCast(dataSet, RADNIKDataSet)
 		If Not RADNIKSet Is Nothing Then
 			Return Fill(RADNIKSet)
 		End If
