@@ -140,7 +140,7 @@ Partial Public Class RADNIKDataAdapter
 	Public Overridable Function FillSchema(ByVal dataSet As DataSet, ByVal schemaType As SchemaType) As DataTable() Implements IDataAdapter.FillSchema
 		' schemaType is not read, and nothing is fetched from the database. The result is built
 		' from the tables already present in the dataset.
-		Dim tables(dataSet.Tables.Count) As DataTable
+		Dim tables(dataSet.Tables.Count - 1) As DataTable
 		dataSet.Tables.CopyTo(tables, 0)
 
 		Return tables
@@ -291,13 +291,17 @@ Partial Public Class RADNIKDataAdapter
 
 	''' <summary>
 	''' InitializeMembers must run first because the count needs dsDefault. It also discards
-	''' RADNIKSet, and no Cleanup follows a count.
+	''' RADNIKSet, and Cleanup follows the count.
 	''' </summary>
 	Public Overridable Function GetRecordCountByIDORGDIO(ByVal iDORGDIO As Int32) As Integer Implements IRADNIKDataAdapter.GetRecordCountByIDORGDIO
 
 		InitializeMembers()
 
-		Return GetInternalRecordCountByIDORGDIO(iDORGDIO)
+		Try
+			Return GetInternalRecordCountByIDORGDIO(iDORGDIO)
+		Finally
+			Cleanup()
+		End Try
 
 	End Function
 
@@ -322,19 +326,25 @@ Partial Public Class RADNIKDataAdapter
 		cmRADNIKSelect1.SetParameter(0, iDORGDIO)
 
 
-		RADNIKSelect1 = cmRADNIKSelect1.FetchData()
-
+		RADNIKSelect1 = Nothing
 		Dim returnValue As Int32
-		' A NULL result is read as 0 rather than being passed to GetInt32.
-		If RADNIKSelect1.IsDBNull(0) Then
-			returnValue = 0
-		Else
-			' COUNT(*) returns an int column, so GetInt32 matches its type.
-			returnValue = RADNIKSelect1.GetInt32(0)
-		End If
-		' The reader is closed before its connection is handed back to the DataStore.
-		RADNIKSelect1.Close()
-		Me.dsDefault.CloseConnection(connRADNIKSelect1)
+		Try
+			RADNIKSelect1 = cmRADNIKSelect1.FetchData()
+
+			' A NULL result is read as 0 rather than being passed to GetInt32.
+			If RADNIKSelect1.IsDBNull(0) Then
+				returnValue = 0
+			Else
+				' COUNT(*) returns an int column, so GetInt32 matches its type.
+				returnValue = RADNIKSelect1.GetInt32(0)
+			End If
+		Finally
+			' The reader is closed before its connection is handed back to the DataStore.
+			If Not RADNIKSelect1 Is Nothing Then
+				RADNIKSelect1.Close()
+			End If
+			Me.dsDefault.CloseConnection(connRADNIKSelect1)
+		End Try
 
 		Return returnValue
 
