@@ -12,21 +12,31 @@ Public Class VallevanTransaction
 
     Public Sub New(ByVal il As System.Data.IsolationLevel)
         ' Reading Connection opens the connection before the transaction begins on it.
-        m_Transaction = Connection.BeginTransaction(il)
+        Try
+            m_Transaction = Connection.BeginTransaction(il)
+        Catch
+            If m_Connection IsNot Nothing Then m_Connection.Dispose()
+            Throw
+        End Try
         ' The transaction is published under a fixed slot name so other code on this thread
         ' can find it.
         Thread.SetData(Thread.GetNamedDataSlot("_Vallevan_Transaction"), m_Transaction)
     End Sub
 
     Public Sub New()
-        m_Transaction = Connection.BeginTransaction
+        Try
+            m_Transaction = Connection.BeginTransaction
+        Catch
+            If m_Connection IsNot Nothing Then m_Connection.Dispose()
+            Throw
+        End Try
         Thread.SetData(Thread.GetNamedDataSlot("_Vallevan_Transaction"), m_Transaction)
     End Sub
 
     Public Sub Dispose() Implements Vallevan.Data.IVallevanTransaction.Dispose
-        ' The slot is released first, then the transaction is disposed before the connection
+        ' The slot is cleared on this thread first, then the transaction is disposed before the connection
         ' it runs on.
-        Thread.FreeNamedDataSlot("_Vallevan_Transaction")
+        Thread.SetData(Thread.GetNamedDataSlot("_Vallevan_Transaction"), Nothing)
         m_Transaction.Dispose()
         m_Connection.Dispose()
     End Sub
