@@ -61,6 +61,7 @@ Public Class drugidohodakodbitakupdateredundancy
         cmDRUGIDOHOD2.SetParameter(0, m_IDDRUGIDOHODAKODBITAK)
         cmDRUGIDOHOD2.ErrorMask = Vallevan.Data.ErrorMask.MASK_NOTFOUND
         DRUGIDOHOD2 = cmDRUGIDOHOD2.FetchData()
+        Try
         Do While cmDRUGIDOHOD2.HasMoreRows
             m_NAZIVDRUGIDOHODAKODBITAK = dsDefault.Db.GetString(DRUGIDOHOD2, 1, m__NAZIVDRUGIDOHODAKODBITAKIsNull)
             m_STOPADRUGIDOHODAKODBITAK = dsDefault.Db.GetDecimal(DRUGIDOHOD2, 2, m__STOPADRUGIDOHODAKODBITAKIsNull)
@@ -81,9 +82,11 @@ Public Class drugidohodakodbitakupdateredundancy
             ' with this key.
             Exit Do
         Loop
+        Finally
         ' The reader is closed only after the update, once its values have been copied.
         DRUGIDOHOD2.Close()
         dsDefault.CloseConnection(connDRUGIDOHOD2)
+        End Try
         Cleanup()
     End Sub
 
