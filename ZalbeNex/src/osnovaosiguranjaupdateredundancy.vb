@@ -41,6 +41,7 @@ Public Class osnovaosiguranjaupdateredundancy
 		End If
 		cmOSNOVAOSIG2.SetParameter(0,m_IDOSNOVAOSIGURANJA)
 		cmOSNOVAOSIG2.ErrorMask=Vallevan.Data.ErrorMask.Ignore_Fetch_No_Data
+		Try
 		OSNOVAOSIG2 = cmOSNOVAOSIG2.FetchData()
 		Do while cmOSNOVAOSIG2.HasMoreRows
 			m_NAZIVOSNOVAOSIGURANJA = dsDefault.Db.GetString(OSNOVAOSIG2, 1, m__NAZIVOSNOVAOSIGURANJAIsNull)
@@ -62,8 +63,10 @@ Public Class osnovaosiguranjaupdateredundancy
 			' row, the loop never runs and OBRACUN2 is left unchanged.
 			Exit Do
 		Loop
-		OSNOVAOSIG2.Close
-		dsDefault.CloseConnection(connOSNOVAOSIG2)
+		Finally
+			If OSNOVAOSIG2 IsNot Nothing Then OSNOVAOSIG2.Close
+			dsDefault.CloseConnection(connOSNOVAOSIG2)
+		End Try
 		Cleanup()
 	End Sub
 
