@@ -99,6 +99,8 @@ Public Class radnik2updateredundancy
 
     Public Sub executePrivate()
         connRADNIK2Upd2 = dsDefault.GetReadOnlyConnection()
+        RADNIK2Upd2 = Nothing
+        Try
 
         ' Using cursor CRADNIK2Upd2
 
@@ -192,8 +194,10 @@ Public Class radnik2updateredundancy
 
         ' The reader is closed and the read-only connection released whether or not a row was
         ' found.
-        RADNIK2Upd2.Close()
-        dsDefault.CloseConnection(connRADNIK2Upd2)
+        Finally
+            If RADNIK2Upd2 IsNot Nothing Then RADNIK2Upd2.Close()
+            dsDefault.CloseConnection(connRADNIK2Upd2)
+        End Try
         Cleanup()
     End Sub
 
