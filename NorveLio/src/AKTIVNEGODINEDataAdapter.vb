@@ -74,8 +74,8 @@ Public Class AKTIVNEGODINEDataAdapter
 	End Property
 
 	Public Overridable Function FillSchema(ByVal dataSet As System.Data.DataSet, ByVal schemaType As System.Data.SchemaType) As DataTable() Implements System.Data.IDataAdapter.FillSchema
-		Dim tables(dataSet.Tables.Count) As DataTable
-		dataSet.Tables.CopyTo(tables, dataSet.Tables.Count)
+		Dim tables(dataSet.Tables.Count - 1) As DataTable
+		dataSet.Tables.CopyTo(tables, 0)
 		Return tables
 	End Function
 #End Region
@@ -146,10 +146,9 @@ Public Class AKTIVNEGODINEDataAdapter
 
 	' Fill method
 	Public Overridable Function Fill(ByVal dataSet As AKTIVNEGODINEDataSet) As Integer Implements IAKTIVNEGODINEDataAdapter.Fill
-		' Once GetFillParameters has been called, this fills by the first parameter's value
-		' instead of loading all rows. That Value must be set beforehand, or ToString fails on
-		' Nothing.
-		If Not fillDataParameters Is Nothing Then
+		' Once GetFillParameters has been called and the first parameter's Value is set, this
+		' fills by that value instead of loading all rows.
+		If Not fillDataParameters Is Nothing AndAlso Not fillDataParameters(0).Value Is Nothing Then
 			Fill(dataSet, fillDataParameters(0).Value.ToString)
 		Else
 			' Try to get a cached resultset
@@ -225,26 +224,33 @@ Public Class AKTIVNEGODINEDataAdapter
 	''' </summary>
 	Public Overridable Function GetRecordCount() As Integer Implements IAKTIVNEGODINEDataAdapter.GetRecordCount
 		InitializeMembers()
-		Return GetInternalRecordCount()
+		Try
+			Return GetInternalRecordCount()
+		Finally
+			Cleanup()
+		End Try
 	End Function
 
 	Private Function GetInternalRecordCount() As Integer
 		Dim recordCount As Integer
 
 		connAKTIVNEGODINESelect1 = dsDefault.GetReadOnlyConnection()
+		AKTIVNEGODINESelect1 = Nothing
+		Try
+			' NOLOCK reads without shared locks, so the count can include rows from transactions
+			' that have not committed yet.
+			cmAKTIVNEGODINESelect1 = connAKTIVNEGODINESelect1.GetCommand("SELECT COUNT(*) FROM [AKTIVNEGODINE] (NOLOCK) ", False)
+			AKTIVNEGODINESelect1 = cmAKTIVNEGODINESelect1.FetchData()
 
-		' NOLOCK reads without shared locks, so the count can include rows from transactions
-		' that have not committed yet.
-		cmAKTIVNEGODINESelect1 = connAKTIVNEGODINESelect1.GetCommand("SELECT COUNT(*) FROM [AKTIVNEGODINE] (NOLOCK) ", False)
-		AKTIVNEGODINESelect1 = cmAKTIVNEGODINESelect1.FetchData()
-
-		If AKTIVNEGODINESelect1.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = AKTIVNEGODINESelect1.GetInt32(0)
-		End If
-		AKTIVNEGODINESelect1.Close
-		dsDefault.CloseConnection (connAKTIVNEGODINESelect1) 
+			If AKTIVNEGODINESelect1.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = AKTIVNEGODINESelect1.GetInt32(0)
+			End If
+		Finally
+			If Not AKTIVNEGODINESelect1 Is Nothing Then AKTIVNEGODINESelect1.Close
+			dsDefault.CloseConnection (connAKTIVNEGODINESelect1) 
+		End Try
 
 		Return recordCount
 	End Function
@@ -265,12 +271,11 @@ Public Class AKTIVNEGODINEDataAdapter
 
 		InitializeMembers()
 
-		' The read-write connection is bound to that transaction when one exists.
-		connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
-
 		AKTIVNEGODINESet = CType(dataSet, AKTIVNEGODINEDataSet)
 
 		If Not AKTIVNEGODINESet Is Nothing Then				
+			' The read-write connection is bound to that transaction when one exists.
+			connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
 			Try                
 				' Every changed row is written in one transaction, and any exception rolls all
 				' of them back before it is thrown again.
@@ -295,13 +300,13 @@ Public Class AKTIVNEGODINEDataAdapter
 						End If
 					End If
 				Next row
+				connDefault.Commit()
 
 				' Update cache
 				EnterpriseLibrary.Instance.GetCache.Update(AKTIVNEGODINESet, Configuration.Cache.PrettyOften)
 
 				' Set the dataset AcceptChanges, so its not seen as "defined" for the update Method
 				dataSet.AcceptChanges
-				connDefault.Commit()
 			Catch ex As Exception						
 				connDefault.Rollback()
 				Throw ex
@@ -311,6 +316,7 @@ Public Class AKTIVNEGODINEDataAdapter
 		Else	
 			' Reached only when Nothing is passed. A DataSet of any other type already fails
 			' in CType above.
+			Cleanup()
 			Throw New ArgumentException(resourceManager.GetString("nulldset"))
 		End If
 		Return 0
