@@ -21,6 +21,7 @@ Public Class AKTIVNEGODINEDataReader
 	Public Sub New()
 	End Sub
     Private Sub init_reader()
+	    Dispose()
 	    Initialize()
 	    dsDefault = New Vallevan.Data.DataStore(New Vallevan.Data.SqlServerHandler, NorveLio.Configuration.ConnectionString)
 	    m_Disposed = False
@@ -65,10 +66,10 @@ Public Class AKTIVNEGODINEDataReader
             ' The nested Finally blocks make the connection close and the store dispose even when
             ' closing the reader throws.
             Try
-                AKTIVNEGODINESelect5.Close()
+                If AKTIVNEGODINESelect5 IsNot Nothing Then AKTIVNEGODINESelect5.Close()
             Finally
                 Try
-                    connDefault.Close()
+                    If connDefault IsNot Nothing Then connDefault.Close()
                 Finally
                     Cleanup()
                 End Try
@@ -79,7 +80,7 @@ Public Class AKTIVNEGODINEDataReader
         Me.Dispose()
     End Sub
     Protected Sub Cleanup()
-        dsDefault.Dispose()
+        If dsDefault IsNot Nothing Then dsDefault.Dispose()
     End Sub
     Private Sub Initialize()
         m_Disposed = False
