@@ -525,9 +525,9 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
     End Function
 
     Public Overridable Function Fill(ByVal dataSet As BLAGAJNADataSet) As Integer
-        ' Once GetFillParameters has created the parameter, this overload loads only the
-        ' header whose id is its value. The value must then be set and parse as an Integer.
-        If fillDataParameters IsNot Nothing Then
+        ' Once GetFillParameters has created the parameter and its value is set, this overload
+        ' loads only the header whose id is that value. The value must parse as an Integer.
+        If fillDataParameters IsNot Nothing AndAlso fillDataParameters(0).Value IsNot Nothing Then
             Fill(dataSet, Integer.Parse(fillDataParameters(0).Value.ToString))
         Else
 
@@ -599,42 +599,52 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
 
     Public Overridable Function GetRecordCountByBLGKONTOIDKONTO(ByVal bLGKONTOIDKONTO As String) As Integer
         Me.InitializeMembers()
-        Return GetInternalRecordCountByBLGKONTOIDKONTO(bLGKONTOIDKONTO)
+        Try
+            Return GetInternalRecordCountByBLGKONTOIDKONTO(bLGKONTOIDKONTO)
+        Finally
+            Me.Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCountByBLGKONTOIDKONTO(ByVal bLGKONTOIDKONTO As String) As Integer
 
         connBLAGAJNASelect1 = dsDefault.GetReadOnlyConnection()
-        ' NOLOCK reads uncommitted rows, so the count can include rows of transactions that
-        ' are not yet committed or are later rolled back.
-        cmBLAGAJNASelect1 = connBLAGAJNASelect1.GetCommand("SELECT COUNT(*) FROM [BLAGAJNA] (NOLOCK) WHERE [BLGKONTOIDKONTO] = @BLGKONTOIDKONTO ", False)
-        ' Parameters are added only when the command has none, so a command that already
-        ' carries them is not given a second set.
-        If cmBLAGAJNASelect1.IDbCommand.Parameters.Count = 0 Then
-            cmBLAGAJNASelect1.IDbCommand.Parameters.Add(New SqlParameter("@BLGKONTOIDKONTO", SqlDbType.NVarChar, 14))
-        End If
-        ' Account ids are right-trimmed before being used as parameters, matching how they are
-        ' stored in rows on load.
-        cmBLAGAJNASelect1.SetParameter(0, StringUtil.ObjectStringRightTrim(bLGKONTOIDKONTO))
+        BLAGAJNASelect1 = Nothing
+        Try
+            ' NOLOCK reads uncommitted rows, so the count can include rows of transactions that
+            ' are not yet committed or are later rolled back.
+            cmBLAGAJNASelect1 = connBLAGAJNASelect1.GetCommand("SELECT COUNT(*) FROM [BLAGAJNA] (NOLOCK) WHERE [BLGKONTOIDKONTO] = @BLGKONTOIDKONTO ", False)
+            ' Parameters are added only when the command has none, so a command that already
+            ' carries them is not given a second set.
+            If cmBLAGAJNASelect1.IDbCommand.Parameters.Count = 0 Then
+                cmBLAGAJNASelect1.IDbCommand.Parameters.Add(New SqlParameter("@BLGKONTOIDKONTO", SqlDbType.NVarChar, 14))
+            End If
+            ' Account ids are right-trimmed before being used as parameters, matching how they are
+            ' stored in rows on load.
+            cmBLAGAJNASelect1.SetParameter(0, StringUtil.ObjectStringRightTrim(bLGKONTOIDKONTO))
 
-        BLAGAJNASelect1 = cmBLAGAJNASelect1.FetchData
+            BLAGAJNASelect1 = cmBLAGAJNASelect1.FetchData
 
-        If BLAGAJNASelect1.IsDBNull(0) Then
-            GetInternalRecordCountByBLGKONTOIDKONTO = 0
-        Else
-            GetInternalRecordCountByBLGKONTOIDKONTO = BLAGAJNASelect1.GetInt32(0)
-        End If
-
-        BLAGAJNASelect1.Close()
-        dsDefault.CloseConnection(connBLAGAJNASelect1)
+            If BLAGAJNASelect1.IsDBNull(0) Then
+                GetInternalRecordCountByBLGKONTOIDKONTO = 0
+            Else
+                GetInternalRecordCountByBLGKONTOIDKONTO = BLAGAJNASelect1.GetInt32(0)
+            End If
+        Finally
+            If Not BLAGAJNASelect1 Is Nothing Then BLAGAJNASelect1.Close()
+            dsDefault.CloseConnection(connBLAGAJNASelect1)
+        End Try
     End Function
 
     Public Overridable Function Fill(ByVal dataSet As DataSet) As Integer Implements IDataAdapter.Fill, IBLAGAJNADataAdapter.Fill
 
-        BLAGAJNASet = dataSet
+        If dataSet Is Nothing Then
+            Throw New ArgumentNullException("dataSet")
+        End If
+        BLAGAJNASet = TryCast(dataSet, BLAGAJNADataSet)
         If BLAGAJNASet IsNot Nothing Then
-            ' A non-null argument must be a BLAGAJNADataSet, since it is cast directly.
-            Return Fill(CType(BLAGAJNASet, BLAGAJNADataSet))
+            ' A BLAGAJNADataSet argument is filled directly; any other set receives a merged copy.
+            Return Fill(BLAGAJNASet)
         End If
 
         BLAGAJNASet = New BLAGAJNADataSet
@@ -667,25 +677,32 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
 
     Public Overridable Function GetRecordCount() As Integer
         InitializeMembers()
-        Return GetInternalRecordCount()
+        Try
+            Return GetInternalRecordCount()
+        Finally
+            Me.Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCount() As Integer
 
         connBLAGAJNASelect2 = dsDefault.GetReadOnlyConnection()
-        ' Like the filtered count, this reads under NOLOCK and can include uncommitted rows.
-        cmBLAGAJNASelect2 = connBLAGAJNASelect2.GetCommand("SELECT COUNT(*) FROM [BLAGAJNA] (NOLOCK) ", False)
+        BLAGAJNASelect2 = Nothing
+        Try
+            ' Like the filtered count, this reads under NOLOCK and can include uncommitted rows.
+            cmBLAGAJNASelect2 = connBLAGAJNASelect2.GetCommand("SELECT COUNT(*) FROM [BLAGAJNA] (NOLOCK) ", False)
 
-        BLAGAJNASelect2 = cmBLAGAJNASelect2.FetchData
+            BLAGAJNASelect2 = cmBLAGAJNASelect2.FetchData
 
-        If BLAGAJNASelect2.IsDBNull(0) Then
-            GetInternalRecordCount = 0
-        Else
-            GetInternalRecordCount = BLAGAJNASelect2.GetInt32(0)
-        End If
-
-        BLAGAJNASelect2.Close()
-        dsDefault.CloseConnection(connBLAGAJNASelect2)
+            If BLAGAJNASelect2.IsDBNull(0) Then
+                GetInternalRecordCount = 0
+            Else
+                GetInternalRecordCount = BLAGAJNASelect2.GetInt32(0)
+            End If
+        Finally
+            If Not BLAGAJNASelect2 Is Nothing Then BLAGAJNASelect2.Close()
+            dsDefault.CloseConnection(connBLAGAJNASelect2)
+        End Try
     End Function
 
     Public Overridable Function GetFillParameters() As IDataParameter() Implements IDataAdapter.GetFillParameters, IBLAGAJNADataAdapter.GetFillParameters
@@ -705,12 +722,12 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
 
         InitializeMembers()
 
-        ' The connection joins Me.Transaction when one is set, including a transaction picked
-        ' up from the thread slot in Initialize.
-        connDefault = dsDefault.GetReadWriteConnection(Me.Transaction)
         BLAGAJNASet = dataSet
 
         If BLAGAJNASet IsNot Nothing Then
+            ' The connection joins Me.Transaction when one is set, including a transaction picked
+            ' up from the thread slot in Initialize.
+            connDefault = dsDefault.GetReadWriteConnection(Me.Transaction)
             Try
                 ' Every header and line in this call goes through one transaction on
                 ' connDefault. The UPDLOCK checks depend on it to hold their locks until
@@ -740,12 +757,12 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
                         End If
                     End If
                 Next
+                connDefault.Commit()
 
                 ' Runs before AcceptChanges, while the set still holds its pending inserts,
                 ' updates and deletes.
                 EnterpriseLibrary.Instance.GetCache.Update(BLAGAJNASet, Configuration.Cache.PrettyOften)
                 dataSet.AcceptChanges()
-                connDefault.Commit()
             Catch e As Exception
                 ' Any failure, including the lock, changed-data and foreign-key exceptions,
                 ' rolls back every header and line written in this call.
@@ -873,7 +890,7 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
                 Throw New PARTNERForeignKeyNotFoundException(String.Format(Globalization.CultureInfo.InvariantCulture, resourceManager.GetString("inex"), New Object() {"PARTNER"}))
             End If
 
-            rowBLAGAJNA1("BLGPARTNERNAZIVPARTNER") = StringUtil.ObjectStringRightTrim(dsDefault.Db.GetString(PARTNER, 0))
+            If cmPARTNER.HasMoreRows() Then rowBLAGAJNA1("BLGPARTNERNAZIVPARTNER") = StringUtil.ObjectStringRightTrim(dsDefault.Db.GetString(PARTNER, 0))
 
             PARTNER.Close()
             dsDefault.CloseConnection(connPARTNER)
