@@ -16,6 +16,7 @@ Public Class BLAGAJNADataReader
 
 
     Private Sub init_reader()
+        Dispose()
         Initialize()
         dsDefault = New DataStore(New SqlServerHandler, Configuration.ConnectionString)
         m_Disposed = False
@@ -69,10 +70,10 @@ Public Class BLAGAJNADataReader
             ' The nested Finally blocks close the connection and dispose the store even if closing
             ' the reader throws.
             Try
-                BLAGAJNASelect6.Close()
+                If BLAGAJNASelect6 IsNot Nothing Then BLAGAJNASelect6.Close()
             Finally
                 Try
-                    connDefault.Close()
+                    If connDefault IsNot Nothing Then connDefault.Close()
                 Finally
                     Cleanup()
                 End Try
@@ -85,7 +86,7 @@ Public Class BLAGAJNADataReader
     End Sub
 
     Protected Sub Cleanup()
-        dsDefault.Dispose()
+        If dsDefault IsNot Nothing Then dsDefault.Dispose()
     End Sub
 
     Private Sub Initialize()
