@@ -90,8 +90,8 @@ Public Class BLGVRSTEDOKDataAdapter
 	End Property
 
 	Public Overridable Function FillSchema(ByVal dataSet As System.Data.DataSet, ByVal schemaType As System.Data.SchemaType) As System.Data.DataTable() Implements System.Data.IDataAdapter.FillSchema
-		Dim result(dataSet.Tables.Count) As DataTable
-		dataSet.Tables.CopyTo(result, dataSet.Tables.Count)
+		Dim result(dataSet.Tables.Count - 1) As DataTable
+		dataSet.Tables.CopyTo(result, 0)
 		Return result
 	End Function
 
@@ -140,9 +140,9 @@ Public Class BLGVRSTEDOKDataAdapter
 	End Function
 
 	Public Overridable Function Fill(ByVal dataSet As BLGVRSTEDOKDataSet) As Integer Implements IBLGVRSTEDOKDataAdapter.Fill
-		' When GetFillParameters has been called, the value of its single parameter is parsed as
-		' the key and only that row is loaded.
-		If Not (fillDataParameters Is Nothing) Then
+		' When GetFillParameters has been called and its single parameter's value is set, that
+		' value is parsed as the key and only that row is loaded.
+		If Not (fillDataParameters Is Nothing) AndAlso Not (fillDataParameters(0).Value Is Nothing) Then
 			Fill(dataSet, Integer.Parse(fillDataParameters(0).Value.ToString()))
 		Else
 			If Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {}, New Object() {}) Then
@@ -192,23 +192,33 @@ Public Class BLGVRSTEDOKDataAdapter
 
 	Public Overridable Function GetRecordCount() As Integer Implements IBLGVRSTEDOKDataAdapter.GetRecordCount
 		InitializeMembers()
-		Return GetInternalRecordCount()
+		Try
+			Return GetInternalRecordCount()
+		Finally
+			Me.Cleanup()
+		End Try
 	End Function
 
 	Private Function GetInternalRecordCount() As Integer
 		Dim returnCount As Integer
 		connBLGVRSTEDOKSelect1 = dsDefault.GetReadOnlyConnection
-		' NOLOCK reads uncommitted data, so the count can include rows from transactions that are
-		' still open.
-		cmBLGVRSTEDOKSelect1 = connBLGVRSTEDOKSelect1.GetCommand("SELECT COUNT(*) FROM [BLGVRSTEDOK] (NOLOCK) ", False)
-		BLGVRSTEDOKSelect1 = cmBLGVRSTEDOKSelect1.FetchData()
-		If (BLGVRSTEDOKSelect1.IsDBNull(0)) Then
-			returnCount = 0
-		Else
-			returnCount = BLGVRSTEDOKSelect1.GetInt32(0)
-		End If
-		BLGVRSTEDOKSelect1.Close()
-		dsDefault.CloseConnection(connBLGVRSTEDOKSelect1)
+		BLGVRSTEDOKSelect1 = Nothing
+		Try
+			' NOLOCK reads uncommitted data, so the count can include rows from transactions that are
+			' still open.
+			cmBLGVRSTEDOKSelect1 = connBLGVRSTEDOKSelect1.GetCommand("SELECT COUNT(*) FROM [BLGVRSTEDOK] (NOLOCK) ", False)
+			BLGVRSTEDOKSelect1 = cmBLGVRSTEDOKSelect1.FetchData()
+			If (BLGVRSTEDOKSelect1.IsDBNull(0)) Then
+				returnCount = 0
+			Else
+				returnCount = BLGVRSTEDOKSelect1.GetInt32(0)
+			End If
+		Finally
+			If Not (BLGVRSTEDOKSelect1 Is Nothing) Then
+				BLGVRSTEDOKSelect1.Close()
+			End If
+			dsDefault.CloseConnection(connBLGVRSTEDOKSelect1)
+		End Try
 		Return returnCount
 	End Function
 
@@ -223,9 +233,9 @@ Public Class BLGVRSTEDOKDataAdapter
 	Public Overridable Function Update(ByVal dataSet As System.Data.DataSet) As Integer Implements System.Data.IDataAdapter.Update, IBLGVRSTEDOKDataAdapter.Update
 		Dim oEnum As IEnumerator
 		InitializeMembers()
-		connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
 		BLGVRSTEDOKSet = CType(dataSet, BLGVRSTEDOKDataSet)
 		If Not (BLGVRSTEDOKSet Is Nothing) Then
+			connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
 			Try
 				connDefault.BeginTransaction()
 				oEnum = BLGVRSTEDOKSet.BLGVRSTEDOK.GetEnumerator
@@ -245,11 +255,11 @@ Public Class BLGVRSTEDOKDataAdapter
 						End If
 					End If
 				Loop
-				EnterpriseLibrary.Instance.GetCache().Update(BLGVRSTEDOKSet, Configuration.Cache.PrettyOften)
-				' AcceptChanges is reached only if every row succeeded. After any failure the
-				' dataset keeps its row states and can be saved again.
-				dataSet.AcceptChanges()
 				connDefault.Commit()
+				EnterpriseLibrary.Instance.GetCache().Update(BLGVRSTEDOKSet, Configuration.Cache.PrettyOften)
+				' AcceptChanges is reached only if every row and the commit succeeded. After any
+				' failure the dataset keeps its row states and can be saved again.
+				dataSet.AcceptChanges()
 			Catch caughtException As Exception
 				' One failing row rolls back every row already written in this call.
 				connDefault.Rollback()
