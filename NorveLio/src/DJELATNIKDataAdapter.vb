@@ -306,8 +306,8 @@ Public Class DJELATNIKDataAdapter
     #Region "Fill methods"
 	Public Overridable Function FillSchema(ByVal dataSet As DataSet, ByVal schemaType As SchemaType) As DataTable() Implements IDataAdapter.FillSchema
                 'The Schema is already in the form of a DataSet.
-		Dim result(dataSet.Tables.Count) As DataTable
-		dataSet.Tables.CopyTo(result, dataSet.Tables.Count)
+		Dim result(dataSet.Tables.Count - 1) As DataTable
+		dataSet.Tables.CopyTo(result, 0)
 		Return result
 	End Function
 
@@ -366,10 +366,9 @@ Public Class DJELATNIKDataAdapter
     End Function
 
     Public Overridable Function [Fill](ByVal dataSet As DJELATNIKDataSet) As Integer Implements IDJELATNIKDataAdapter.Fill
-        ' Once GetFillParameters has been called, this branch always wins and only one key is
-        ' loaded. The parameter's Value must be set and must parse as Int32, or Int32.Parse or
-        ' ToString throws.
-        If Not fillDataParameters Is Nothing Then
+        ' Once GetFillParameters has been called and the parameter's Value is set, this branch
+        ' wins and only one key is loaded. The Value must parse as Int32, or Int32.Parse throws.
+        If Not fillDataParameters Is Nothing AndAlso Not fillDataParameters(0).Value Is Nothing Then
             [Fill](dataSet, Int32.Parse(fillDataParameters(0).Value.ToString))
         ElseIf Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {}, New Object() {}) Then
             Try
@@ -430,21 +429,29 @@ Public Class DJELATNIKDataAdapter
 	#Region "Get Record Count methods"
 	Public Overridable Function GetRecordCount() As Integer Implements IDJELATNIKDataAdapter.GetRecordCount
         Me.InitializeMembers()
-		Return Me.GetInternalRecordCount()
+		Try
+			Return Me.GetInternalRecordCount()
+		Finally
+			Me.Cleanup()
+		End Try
 	End Function
 	Private Function GetInternalRecordCount() As Integer
 		connDJELATNIKSelect1 = dsDefault.GetReadOnlyConnection()
-		' NOLOCK reads without shared locks, so the count can include uncommitted rows.
-		cmDJELATNIKSelect1 = connDJELATNIKSelect1.GetCommand("SELECT COUNT(*) FROM [DJELATNIK] (NOLOCK) ", False)
-		DJELATNIKSelect1 = cmDJELATNIKSelect1.FetchData()
         Dim result As Integer
-        If DJELATNIKSelect1.IsDBNull(0) Then
-            result = 0
-        Else
-            result = DJELATNIKSelect1.GetInt32(0)
-        End If
-		DJELATNIKSelect1.Close()
-        dsDefault.CloseConnection(connDJELATNIKSelect1)
+		DJELATNIKSelect1 = Nothing
+		Try
+			' NOLOCK reads without shared locks, so the count can include uncommitted rows.
+			cmDJELATNIKSelect1 = connDJELATNIKSelect1.GetCommand("SELECT COUNT(*) FROM [DJELATNIK] (NOLOCK) ", False)
+			DJELATNIKSelect1 = cmDJELATNIKSelect1.FetchData()
+			If DJELATNIKSelect1.IsDBNull(0) Then
+				result = 0
+			Else
+				result = DJELATNIKSelect1.GetInt32(0)
+			End If
+		Finally
+			If Not DJELATNIKSelect1 Is Nothing Then DJELATNIKSelect1.Close()
+			dsDefault.CloseConnection(connDJELATNIKSelect1)
+		End Try
         Return result
 	End Function
 	#End Region
@@ -464,11 +471,11 @@ Public Class DJELATNIKDataAdapter
 	#Region "Update methods"
 	Public Overridable Function [Update](ByVal dataSet As DataSet) As Integer Implements IDataAdapter.Update, IDJELATNIKDataAdapter.Update
 		InitializeMembers()
-		connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
         ' A Nothing dataSet reaches the ArgumentException below. A DataSet of another type fails
         ' this cast with InvalidCastException.
         DJELATNIKSet = CType(dataSet, DJELATNIKDataSet)
         If Not DJELATNIKSet Is Nothing Then
+            connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
             Try
                 ' All changed rows are written in one transaction. An exception on any row rolls
                 ' back every row written before it.
@@ -491,13 +498,12 @@ Public Class DJELATNIKDataAdapter
                         End If
                     End If
                 Next
-                ' The cache refresh and AcceptChanges run inside the Try before Commit, so an
-                ' exception from either also rolls the database back.
-                EnterpriseLibrary.Instance.GetCache().Update(DJELATNIKSet, Configuration.Cache.PrettyOften)
-                ' Reached only when every row succeeded. On failure the rows keep their Added,
-                ' Modified or Deleted state and can be submitted again.
-                dataSet.AcceptChanges()
                 connDefault.Commit()
+                ' The cache refresh and AcceptChanges run only after the Commit succeeded.
+                EnterpriseLibrary.Instance.GetCache().Update(DJELATNIKSet, Configuration.Cache.PrettyOften)
+                ' Reached only when every row and the Commit succeeded. On failure the rows keep
+                ' their Added, Modified or Deleted state and can be submitted again.
+                dataSet.AcceptChanges()
             Catch ex As Exception
                 connDefault.Rollback()
                 Throw ex
@@ -505,6 +511,7 @@ Public Class DJELATNIKDataAdapter
                 Cleanup()
             End Try
         Else
+            Cleanup()
             Throw New ArgumentException(resourceManager.GetString("nulldset"))
         End If
         Return 0
