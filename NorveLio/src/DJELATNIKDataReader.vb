@@ -15,6 +15,7 @@ Public Class DJELATNIKDataReader
     Private cmDJELATNIKSelect5 As ReadWriteCommand
     Private DJELATNIKSelect5 As IDataReader
    Private Sub init_reader()
+      Dispose()
       Initialize()
       dsDefault = New DataStore( _
          new SqlServerHandler(), _
@@ -76,12 +77,12 @@ Public Class DJELATNIKDataReader
          ' threw.
          m_Disposed = True
          Try
-            DJELATNIKSelect5.Close()
+            If DJELATNIKSelect5 IsNot Nothing Then DJELATNIKSelect5.Close()
          Finally
             ' Nested Finally blocks make sure the connection close and the data store disposal
             ' still run when an earlier close throws.
             Try
-                connDefault.Close()
+                If connDefault IsNot Nothing Then connDefault.Close()
             finally
                 Cleanup()
             end try
@@ -95,7 +96,7 @@ Public Class DJELATNIKDataReader
 
 
    Protected Sub Cleanup()
-    dsDefault.Dispose()
+    If dsDefault IsNot Nothing Then dsDefault.Dispose()
    End Sub
 
    Private Sub Initialize()
