@@ -200,7 +200,7 @@ Public Class GKPLANNABAVEDataAdapter
 
         ' When GetFillParameters was called and its values were set, this overload loads the
         ' single record they name. Each Value must format to text that parses as an Integer.
-        If fillDataParameters IsNot Nothing Then
+        If fillDataParameters IsNot Nothing AndAlso fillDataParameters(0).Value IsNot Nothing Then
             Fill(dataSet, Integer.Parse(fillDataParameters(0).Value.ToString()), Integer.Parse(fillDataParameters(1).Value.ToString()))
             Return Nothing
         End If
@@ -269,38 +269,46 @@ Public Class GKPLANNABAVEDataAdapter
 
             InitializeMembers()
 
-        Return GetInternalRecordCountByIDPLANNABAVE(iDPLANNABAVE)
+        Try
+            Return GetInternalRecordCountByIDPLANNABAVE(iDPLANNABAVE)
+        Finally
+            Cleanup()
+        End Try
         End Function
 
     Private Function GetInternalRecordCountByIDPLANNABAVE(ByVal iDPLANNABAVE As Integer) As Integer
         connGKPLANNABAVESelect1 = dsDefault.GetReadOnlyConnection()
-        ' NOLOCK reads uncommitted data, so the count can include changes not yet committed.
-        cmGKPLANNABAVESelect1 = connGKPLANNABAVESelect1.GetCommand("SELECT COUNT(*) FROM [GKPLANNABAVE] (NOLOCK) WHERE [IDPLANNABAVE] = @IDPLANNABAVE " _
-            , False)
+        GKPLANNABAVESelect1 = Nothing
+        Try
+            ' NOLOCK reads uncommitted data, so the count can include changes not yet committed.
+            cmGKPLANNABAVESelect1 = connGKPLANNABAVESelect1.GetCommand("SELECT COUNT(*) FROM [GKPLANNABAVE] (NOLOCK) WHERE [IDPLANNABAVE] = @IDPLANNABAVE " _
+                , False)
 
 
 
-        ' Parameters are added only when the command has none, so a command that already carries
-        ' them does not get them twice.
-        If cmGKPLANNABAVESelect1.IDbCommand.Parameters.Count = 0 Then
-            cmGKPLANNABAVESelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDPLANNABAVE", SqlDbType.Int))
-        End If
+            ' Parameters are added only when the command has none, so a command that already carries
+            ' them does not get them twice.
+            If cmGKPLANNABAVESelect1.IDbCommand.Parameters.Count = 0 Then
+                cmGKPLANNABAVESelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDPLANNABAVE", SqlDbType.Int))
+            End If
 
 
-        cmGKPLANNABAVESelect1.SetParameter(0, iDPLANNABAVE)
+            cmGKPLANNABAVESelect1.SetParameter(0, iDPLANNABAVE)
 
-        GKPLANNABAVESelect1 = cmGKPLANNABAVESelect1.FetchData()
+            GKPLANNABAVESelect1 = cmGKPLANNABAVESelect1.FetchData()
 
 
-        ' A null result is treated as 0.
-        If GKPLANNABAVESelect1.IsDBNull(0) Then
-            GetInternalRecordCountByIDPLANNABAVE = 0
-        Else
-            GetInternalRecordCountByIDPLANNABAVE = GKPLANNABAVESelect1.GetInt32(0)
-        End If
-        GKPLANNABAVESelect1.Close()
+            ' A null result is treated as 0.
+            If GKPLANNABAVESelect1.IsDBNull(0) Then
+                GetInternalRecordCountByIDPLANNABAVE = 0
+            Else
+                GetInternalRecordCountByIDPLANNABAVE = GKPLANNABAVESelect1.GetInt32(0)
+            End If
+        Finally
+            If Not GKPLANNABAVESelect1 Is Nothing Then GKPLANNABAVESelect1.Close()
 
-        dsDefault.CloseConnection(connGKPLANNABAVESelect1)
+            dsDefault.CloseConnection(connGKPLANNABAVESelect1)
+        End Try
     End Function
 
     Public Overridable Function FillByIDGKSTAVKA(ByVal dataSet As GKPLANNABAVEDataSet, ByVal iDGKSTAVKA As Integer) As Integer Implements IGKPLANNABAVEDataAdapter.FillByIDGKSTAVKA
@@ -347,39 +355,47 @@ Public Class GKPLANNABAVEDataAdapter
 
             InitializeMembers()
 
-        Return GetInternalRecordCountByIDGKSTAVKA(iDGKSTAVKA)
+        Try
+            Return GetInternalRecordCountByIDGKSTAVKA(iDGKSTAVKA)
+        Finally
+            Cleanup()
+        End Try
         End Function
 
 
     Private Function GetInternalRecordCountByIDGKSTAVKA(ByVal iDGKSTAVKA As Integer) As Integer
         connGKPLANNABAVESelect1 = dsDefault.GetReadOnlyConnection()
-        cmGKPLANNABAVESelect1 = connGKPLANNABAVESelect1.GetCommand("SELECT COUNT(*) FROM [GKPLANNABAVE] (NOLOCK) WHERE [IDGKSTAVKA] = @IDGKSTAVKA " _
-            , False)
+        GKPLANNABAVESelect1 = Nothing
+        Try
+            cmGKPLANNABAVESelect1 = connGKPLANNABAVESelect1.GetCommand("SELECT COUNT(*) FROM [GKPLANNABAVE] (NOLOCK) WHERE [IDGKSTAVKA] = @IDGKSTAVKA " _
+                , False)
 
 
 
-        If cmGKPLANNABAVESelect1.IDbCommand.Parameters.Count = 0 Then
-            cmGKPLANNABAVESelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDGKSTAVKA", SqlDbType.Int))
-        End If
+            If cmGKPLANNABAVESelect1.IDbCommand.Parameters.Count = 0 Then
+                cmGKPLANNABAVESelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDGKSTAVKA", SqlDbType.Int))
+            End If
 
 
-        cmGKPLANNABAVESelect1.SetParameter(0, iDGKSTAVKA)
+            cmGKPLANNABAVESelect1.SetParameter(0, iDGKSTAVKA)
 
-        GKPLANNABAVESelect1 = cmGKPLANNABAVESelect1.FetchData()
+            GKPLANNABAVESelect1 = cmGKPLANNABAVESelect1.FetchData()
 
 
-        If GKPLANNABAVESelect1.IsDBNull(0) Then
-            GetInternalRecordCountByIDGKSTAVKA = 0
-        Else
-            GetInternalRecordCountByIDGKSTAVKA = GKPLANNABAVESelect1.GetInt32(0)
-        End If
-        GKPLANNABAVESelect1.Close()
+            If GKPLANNABAVESelect1.IsDBNull(0) Then
+                GetInternalRecordCountByIDGKSTAVKA = 0
+            Else
+                GetInternalRecordCountByIDGKSTAVKA = GKPLANNABAVESelect1.GetInt32(0)
+            End If
+        Finally
+            If Not GKPLANNABAVESelect1 Is Nothing Then GKPLANNABAVESelect1.Close()
 
-        dsDefault.CloseConnection(connGKPLANNABAVESelect1)
+            dsDefault.CloseConnection(connGKPLANNABAVESelect1)
+        End Try
     End Function
 
     Public Overloads Overridable Function Fill(ByVal dataSet As DataSet) As Integer Implements System.Data.IDataAdapter.Fill, IGKPLANNABAVEDataAdapter.Fill
-        GKPLANNABAVESet = dataSet
+        GKPLANNABAVESet = TryCast(dataSet, GKPLANNABAVEDataSet)
         If Not GKPLANNABAVESet Is Nothing Then
             Return Me.Fill(GKPLANNABAVESet)
         Else
@@ -416,25 +432,33 @@ Public Class GKPLANNABAVEDataAdapter
 
         InitializeMembers()
 
-        Return GetInternalRecordCount()
+        Try
+            Return GetInternalRecordCount()
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCount() As Integer
 
         connGKPLANNABAVESelect2 = dsDefault.GetReadOnlyConnection()
-        cmGKPLANNABAVESelect2 = connGKPLANNABAVESelect2.GetCommand("SELECT COUNT(*) FROM [GKPLANNABAVE] (NOLOCK) ", False)
+        GKPLANNABAVESelect2 = Nothing
+        Try
+            cmGKPLANNABAVESelect2 = connGKPLANNABAVESelect2.GetCommand("SELECT COUNT(*) FROM [GKPLANNABAVE] (NOLOCK) ", False)
 
-        GKPLANNABAVESelect2 = cmGKPLANNABAVESelect2.FetchData()
+            GKPLANNABAVESelect2 = cmGKPLANNABAVESelect2.FetchData()
 
-        ' A null result is treated as 0.
-        If GKPLANNABAVESelect2.IsDBNull(0) Then
-            GetInternalRecordCount = 0
-        Else
-            GetInternalRecordCount = GKPLANNABAVESelect2.GetInt32(0)
-        End If
-        GKPLANNABAVESelect2.Close()
+            ' A null result is treated as 0.
+            If GKPLANNABAVESelect2.IsDBNull(0) Then
+                GetInternalRecordCount = 0
+            Else
+                GetInternalRecordCount = GKPLANNABAVESelect2.GetInt32(0)
+            End If
+        Finally
+            If Not GKPLANNABAVESelect2 Is Nothing Then GKPLANNABAVESelect2.Close()
 
-        dsDefault.CloseConnection(connGKPLANNABAVESelect2)
+            dsDefault.CloseConnection(connGKPLANNABAVESelect2)
+        End Try
     End Function
 
 #End Region
@@ -464,15 +488,13 @@ Public Class GKPLANNABAVEDataAdapter
 
         InitializeMembers()
 
-        ' daCurrentTransaction is passed so that a caller's transaction can be used; Initialize
-        ' may have filled it from the thread data slot.
-        connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
-
-
         GKPLANNABAVESet = dataSet
         Dim row As GKPLANNABAVEDataSet.GKPLANNABAVERow
 
         If Not GKPLANNABAVESet Is Nothing Then
+            ' daCurrentTransaction is passed so that a caller's transaction can be used; Initialize
+            ' may have filled it from the thread data slot.
+            connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
             Try
                 connDefault.BeginTransaction()
                 ' All changed rows go through one transaction. An exception on any row rolls back
@@ -493,9 +515,9 @@ Public Class GKPLANNABAVEDataAdapter
                         End If
                     End If
                 Next row
+                connDefault.Commit()
                 EnterpriseLibrary.Instance.GetCache.Update(GKPLANNABAVESet, Configuration.Cache.PrettyOften)
                 dataSet.AcceptChanges()
-                connDefault.Commit()
             Catch e As Exception
                 connDefault.Rollback()
                 Throw e
@@ -862,7 +884,7 @@ Public Class GKPLANNABAVEDataAdapter
                 ' The page size is clipped to the rows that exist past startRow. With 25 matching
                 ' rows, startRow 20 and maxRows 10: 25 < 30 and 25 >= 20, so 5 rows are fetched
                 ' (rows 21 to 25). With startRow 30 the result is 0 and no page query is built.
-                Dim limitedMaxRows As Integer = CShort(IIf(scrollRows >= (startRow + maxRows), maxRows, CShort(IIf(scrollRows >= startRow, scrollRows - startRow, 0))))
+                Dim limitedMaxRows As Integer = CInt(IIf(scrollRows >= (startRow + maxRows), maxRows, CInt(IIf(scrollRows >= startRow, scrollRows - startRow, 0))))
 
                 If limitedMaxRows = 0 Then
                     Return
@@ -920,7 +942,7 @@ Public Class GKPLANNABAVEDataAdapter
             Else
                 Dim scrollRows As Integer = GetInternalRecordCountByIDGKSTAVKA(rowGKPLANNABAVE.IDGKSTAVKA)
                 ' Same clipping as in ScanByIDPLANNABAVE, counted over the IDGKSTAVKA filter.
-                Dim limitedMaxRows As Integer = CShort(IIf(scrollRows >= (startRow + maxRows), maxRows, CShort(IIf(scrollRows >= startRow, scrollRows - startRow, 0))))
+                Dim limitedMaxRows As Integer = CInt(IIf(scrollRows >= (startRow + maxRows), maxRows, CInt(IIf(scrollRows >= startRow, scrollRows - startRow, 0))))
 
                 If limitedMaxRows = 0 Then
                     Return
@@ -974,7 +996,7 @@ Public Class GKPLANNABAVEDataAdapter
             Else
                 Dim scrollRows As Integer = GetInternalRecordCount()
                 ' Same clipping as in ScanByIDPLANNABAVE, counted over the whole table.
-                Dim limitedMaxRows As Integer = CShort(IIf(scrollRows >= (startRow + maxRows), maxRows, CShort(IIf(scrollRows >= startRow, scrollRows - startRow, 0))))
+                Dim limitedMaxRows As Integer = CInt(IIf(scrollRows >= (startRow + maxRows), maxRows, CInt(IIf(scrollRows >= startRow, scrollRows - startRow, 0))))
 
                 If limitedMaxRows = 0 Then
                     Return
@@ -1043,7 +1065,9 @@ Public Class GKPLANNABAVEDataAdapter
 
     Private Sub ScanEndGkplannabave()
 
-        GKPLANNABAVESelect5.Close()
+        If GKPLANNABAVESelect5 IsNot Nothing Then
+            GKPLANNABAVESelect5.Close()
+        End If
 
         dsDefault.CloseConnection(connGKPLANNABAVESelect5)
     End Sub
