@@ -22,6 +22,7 @@ Implements IDisposable
     ''' flag, so the instance can be opened again after Dispose.
     ''' </summary>
     Private Sub init_reader()
+        Me.Dispose()
         Me.Initialize()
         dsDefault = New Vallevan.Data.DataStore(New Vallevan.Data.SqlServerHandler, Configuration.ConnectionString)
         m_Disposed = False
@@ -94,10 +95,10 @@ Implements IDisposable
         If Not m_Disposed Then
             m_Disposed = True
             Try
-                Me.GKPLANNABAVESelect6.Close()
+                If Me.GKPLANNABAVESelect6 IsNot Nothing Then Me.GKPLANNABAVESelect6.Close()
             Finally
                 Try
-                    Me.connDefault.Close()
+                    If Me.connDefault IsNot Nothing Then Me.connDefault.Close()
                 Finally
                     Me.Cleanup()
                 End Try
@@ -111,7 +112,7 @@ Implements IDisposable
         Me.Dispose()
     End Sub
     Protected Sub Cleanup()
-        dsDefault.Dispose()
+        If dsDefault IsNot Nothing Then dsDefault.Dispose()
     End Sub
     Private Sub Initialize()
         m_Disposed = False
