@@ -20,6 +20,7 @@ Public Class INSTALACIJADataReader
     ''' flag, so the instance can be opened again after Dispose.
     ''' </summary>
     Private Sub init_reader()
+    Dispose()
     Call Initialize()
     dsDefault = New Vallevan.Data.DataStore(New Vallevan.Data.SqlServerHandler, Configuration.ConnectionString)
     m_Disposed = False
@@ -126,12 +127,12 @@ Public Class INSTALACIJADataReader
        If Not m_Disposed Then
             m_Disposed = True
             Try
-                INSTALACIJASelect6.Close()
+                If INSTALACIJASelect6 IsNot Nothing Then INSTALACIJASelect6.Close()
             Finally
                 Try
-                    connDefault.Close()
+                    If connDefault IsNot Nothing Then connDefault.Close()
                 Finally
-                    Call Cleanup()
+                    If dsDefault IsNot Nothing Then Call Cleanup()
                 End Try
             End Try
 
