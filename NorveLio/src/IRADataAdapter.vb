@@ -397,8 +397,8 @@ Public Class IRADataAdapter
     End Property
 
     Public Overridable Function FillSchema(ByVal dataSet As System.Data.DataSet, ByVal schemaType As System.Data.SchemaType) As DataTable() Implements System.Data.IDataAdapter.FillSchema
-        Dim dataTables(dataSet.Tables.Count) As DataTable
-        dataSet.Tables.CopyTo(dataTables, dataSet.Tables.Count)
+        Dim dataTables(dataSet.Tables.Count - 1) As DataTable
+        dataSet.Tables.CopyTo(dataTables, 0)
         Return dataTables
     End Function
 #End Region
@@ -474,12 +474,12 @@ Public Class IRADataAdapter
     'This method loads all records from a datatable
     Public Overridable Overloads Function Fill(ByVal dataSet As IRADataSet) As Integer Implements IIRADataAdapter.Fill
         'Accelerator for IDataRecord based data reader.
-        If fillDataParameters IsNot Nothing Then
+        If fillDataParameters IsNot Nothing AndAlso fillDataParameters(0).Value IsNot Nothing Then
             'Redirect to the fastest Fill method
             Fill(dataSet, Int32.Parse(fillDataParameters(0).Value.ToString), fillDataParameters(1).Value.ToString, Int32.Parse(fillDataParameters(2).Value.ToString))
             ' The redirect above bypasses the cache entry for the whole table and loads only the
-            ' keyed row. All three parameter values must be set. A missing value, or a non-numeric
-            ' IDIRA or IDDOKUMENT, throws before any query runs, and a key with no record throws
+            ' keyed row. All three parameter values must be set. A missing later value, or a
+            ' non-numeric IDIRA or IDDOKUMENT, throws before any query runs, and a key with no record throws
             ' IRANotFoundException.
             Return 0
         End If
@@ -551,7 +551,11 @@ Public Class IRADataAdapter
         ' The count uses NOLOCK, so it can include rows from transactions that are not yet
         ' committed.
         InitializeMembers()
-        Return GetInternalRecordCountByIDDOKUMENT(iDDOKUMENT)
+        Try
+            Return GetInternalRecordCountByIDDOKUMENT(iDDOKUMENT)
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     'Returns the count of records using foreign key IDDOKUMENT
@@ -560,30 +564,34 @@ Public Class IRADataAdapter
         ' All the count methods follow this pattern: one COUNT(*) read on a read-only connection
         ' that is closed before returning.
         connIRASelect1 = dsDefault.GetReadOnlyConnection
-        cmIRASelect1 = connIRASelect1.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) WHERE [IDDOKUMENT] = @IDDOKUMENT ", False)
-
-        ' GetCommand can return a command that already carries its parameters, so they are added
-        ' only when there are none. SetParameter fills them by position, which means the Add order
-        ' fixes the indices.
-        If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
-            cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDDOKUMENT", System.Data.SqlDbType.Int))
-        End If
-        cmIRASelect1.SetParameter(0, CType(iDDOKUMENT, Integer))
-
-
-        IRASelect1 = cmIRASelect1.FetchData
-
-
         Dim retVal As Integer
-        If IRASelect1.IsDBNull(0) Then
-            ' Assigning Nothing to an Integer gives 0, so a NULL count is returned as zero.
-            retVal = Nothing
-        Else
-            retVal = IRASelect1.GetInt32(0)
-        End If
+        IRASelect1 = Nothing
+        Try
+            cmIRASelect1 = connIRASelect1.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) WHERE [IDDOKUMENT] = @IDDOKUMENT ", False)
 
-        IRASelect1.Close()
-        dsDefault.CloseConnection(connIRASelect1)
+            ' GetCommand can return a command that already carries its parameters, so they are added
+            ' only when there are none. SetParameter fills them by position, which means the Add order
+            ' fixes the indices.
+            If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
+                cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDDOKUMENT", System.Data.SqlDbType.Int))
+            End If
+            cmIRASelect1.SetParameter(0, CType(iDDOKUMENT, Integer))
+
+
+            IRASelect1 = cmIRASelect1.FetchData
+
+
+            If IRASelect1.IsDBNull(0) Then
+                ' Assigning Nothing to an Integer gives 0, so a NULL count is returned as zero.
+                retVal = Nothing
+            Else
+                retVal = IRASelect1.GetInt32(0)
+            End If
+
+        Finally
+            If Not IRASelect1 Is Nothing Then IRASelect1.Close()
+            dsDefault.CloseConnection(connIRASelect1)
+        End Try
         Return retVal
     End Function
 
@@ -631,35 +639,43 @@ Public Class IRADataAdapter
     Public Overridable Function GetRecordCountByIRAGODINA(ByVal iRAGODINA As String) As Integer Implements IIRADataAdapter.GetRecordCountByIRAGODINA
         ' Counts IRA rows for one IRAGODINA, using NOLOCK.
         InitializeMembers()
-        Return GetInternalRecordCountByIRAGODINA(iRAGODINA)
+        Try
+            Return GetInternalRecordCountByIRAGODINA(iRAGODINA)
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     'Returns the count of records using foreign key IRAGODINA
     Private Function GetInternalRecordCountByIRAGODINA(ByVal iRAGODINA As String) As Integer
 
         connIRASelect1 = dsDefault.GetReadOnlyConnection
-        cmIRASelect1 = connIRASelect1.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) WHERE [IRAGODINA] = @IRAGODINA ", False)
-
-        If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
-            ' Size 4 matches the other IRAGODINA parameters. Longer values are sent cut to 4
-            ' characters, so they can match a shorter stored value.
-            cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IRAGODINA", System.Data.SqlDbType.NVarChar, 4))
-        End If
-        cmIRASelect1.SetParameter(0, CType(iRAGODINA, String))
-
-
-        IRASelect1 = cmIRASelect1.FetchData
-
-
         Dim retVal As Integer
-        If IRASelect1.IsDBNull(0) Then
-            retVal = Nothing
-        Else
-            retVal = IRASelect1.GetInt32(0)
-        End If
+        IRASelect1 = Nothing
+        Try
+            cmIRASelect1 = connIRASelect1.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) WHERE [IRAGODINA] = @IRAGODINA ", False)
 
-        IRASelect1.Close()
-        dsDefault.CloseConnection(connIRASelect1)
+            If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
+                ' Size 4 matches the other IRAGODINA parameters. Longer values are sent cut to 4
+                ' characters, so they can match a shorter stored value.
+                cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IRAGODINA", System.Data.SqlDbType.NVarChar, 4))
+            End If
+            cmIRASelect1.SetParameter(0, CType(iRAGODINA, String))
+
+
+            IRASelect1 = cmIRASelect1.FetchData
+
+
+            If IRASelect1.IsDBNull(0) Then
+                retVal = Nothing
+            Else
+                retVal = IRASelect1.GetInt32(0)
+            End If
+
+        Finally
+            If Not IRASelect1 Is Nothing Then IRASelect1.Close()
+            dsDefault.CloseConnection(connIRASelect1)
+        End Try
         Return retVal
     End Function
 
@@ -706,33 +722,41 @@ Public Class IRADataAdapter
     Public Overridable Function GetRecordCountByIDTIPIRA(ByVal iDTIPIRA As Integer) As Integer Implements IIRADataAdapter.GetRecordCountByIDTIPIRA
         ' Counts IRA rows for one IDTIPIRA, using NOLOCK.
         InitializeMembers()
-        Return GetInternalRecordCountByIDTIPIRA(iDTIPIRA)
+        Try
+            Return GetInternalRecordCountByIDTIPIRA(iDTIPIRA)
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     'Returns the count of records using foreign key IDTIPIRA
     Private Function GetInternalRecordCountByIDTIPIRA(ByVal iDTIPIRA As Integer) As Integer
 
         connIRASelect1 = dsDefault.GetReadOnlyConnection
-        cmIRASelect1 = connIRASelect1.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) WHERE [IDTIPIRA] = @IDTIPIRA ", False)
-
-        If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
-            cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDTIPIRA", System.Data.SqlDbType.Int))
-        End If
-        cmIRASelect1.SetParameter(0, CType(iDTIPIRA, Integer))
-
-
-        IRASelect1 = cmIRASelect1.FetchData
-
-
         Dim retVal As Integer
-        If IRASelect1.IsDBNull(0) Then
-            retVal = Nothing
-        Else
-            retVal = IRASelect1.GetInt32(0)
-        End If
+        IRASelect1 = Nothing
+        Try
+            cmIRASelect1 = connIRASelect1.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) WHERE [IDTIPIRA] = @IDTIPIRA ", False)
 
-        IRASelect1.Close()
-        dsDefault.CloseConnection(connIRASelect1)
+            If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
+                cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDTIPIRA", System.Data.SqlDbType.Int))
+            End If
+            cmIRASelect1.SetParameter(0, CType(iDTIPIRA, Integer))
+
+
+            IRASelect1 = cmIRASelect1.FetchData
+
+
+            If IRASelect1.IsDBNull(0) Then
+                retVal = Nothing
+            Else
+                retVal = IRASelect1.GetInt32(0)
+            End If
+
+        Finally
+            If Not IRASelect1 Is Nothing Then IRASelect1.Close()
+            dsDefault.CloseConnection(connIRASelect1)
+        End Try
         Return retVal
     End Function
 
@@ -779,33 +803,41 @@ Public Class IRADataAdapter
     Public Overridable Function GetRecordCountByIDPARTNER(ByVal iDPARTNER As Integer) As Integer Implements IIRADataAdapter.GetRecordCountByIDPARTNER
         ' Counts IRA rows for one IDPARTNER, using NOLOCK.
         InitializeMembers()
-        Return GetInternalRecordCountByIDPARTNER(iDPARTNER)
+        Try
+            Return GetInternalRecordCountByIDPARTNER(iDPARTNER)
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     'Returns the count of records using foreign key IDPARTNER
     Private Function GetInternalRecordCountByIDPARTNER(ByVal iDPARTNER As Integer) As Integer
 
         connIRASelect1 = dsDefault.GetReadOnlyConnection
-        cmIRASelect1 = connIRASelect1.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) WHERE [IDPARTNER] = @IDPARTNER ", False)
-
-        If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
-            cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDPARTNER", System.Data.SqlDbType.Int))
-        End If
-        cmIRASelect1.SetParameter(0, CType(iDPARTNER, Integer))
-
-
-        IRASelect1 = cmIRASelect1.FetchData
-
-
         Dim retVal As Integer
-        If IRASelect1.IsDBNull(0) Then
-            retVal = Nothing
-        Else
-            retVal = IRASelect1.GetInt32(0)
-        End If
+        IRASelect1 = Nothing
+        Try
+            cmIRASelect1 = connIRASelect1.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) WHERE [IDPARTNER] = @IDPARTNER ", False)
 
-        IRASelect1.Close()
-        dsDefault.CloseConnection(connIRASelect1)
+            If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
+                cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDPARTNER", System.Data.SqlDbType.Int))
+            End If
+            cmIRASelect1.SetParameter(0, CType(iDPARTNER, Integer))
+
+
+            IRASelect1 = cmIRASelect1.FetchData
+
+
+            If IRASelect1.IsDBNull(0) Then
+                retVal = Nothing
+            Else
+                retVal = IRASelect1.GetInt32(0)
+            End If
+
+        Finally
+            If Not IRASelect1 Is Nothing Then IRASelect1.Close()
+            dsDefault.CloseConnection(connIRASelect1)
+        End Try
         Return retVal
     End Function
 
@@ -853,33 +885,41 @@ Public Class IRADataAdapter
     Public Overridable Function GetRecordCountByIDIRA(ByVal iDIRA As Integer) As Integer Implements IIRADataAdapter.GetRecordCountByIDIRA
         ' Counts IRA rows with this IDIRA across all IRAGODINA and IDDOKUMENT values.
         InitializeMembers()
-        Return GetInternalRecordCountByIDIRA(iDIRA)
+        Try
+            Return GetInternalRecordCountByIDIRA(iDIRA)
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     'Returns the count of records using primary key index IDIRA
     Private Function GetInternalRecordCountByIDIRA(ByVal iDIRA As Integer) As Integer
 
         connIRASelect1 = dsDefault.GetReadOnlyConnection
-        cmIRASelect1 = connIRASelect1.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) WHERE [IDIRA] = @IDIRA ", False)
-
-        If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
-            cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDIRA", System.Data.SqlDbType.Int))
-        End If
-        cmIRASelect1.SetParameter(0, CType(iDIRA, Integer))
-
-
-        IRASelect1 = cmIRASelect1.FetchData
-
-
         Dim retVal As Integer
-        If IRASelect1.IsDBNull(0) Then
-            retVal = Nothing
-        Else
-            retVal = IRASelect1.GetInt32(0)
-        End If
+        IRASelect1 = Nothing
+        Try
+            cmIRASelect1 = connIRASelect1.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) WHERE [IDIRA] = @IDIRA ", False)
 
-        IRASelect1.Close()
-        dsDefault.CloseConnection(connIRASelect1)
+            If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
+                cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDIRA", System.Data.SqlDbType.Int))
+            End If
+            cmIRASelect1.SetParameter(0, CType(iDIRA, Integer))
+
+
+            IRASelect1 = cmIRASelect1.FetchData
+
+
+            If IRASelect1.IsDBNull(0) Then
+                retVal = Nothing
+            Else
+                retVal = IRASelect1.GetInt32(0)
+            End If
+
+        Finally
+            If Not IRASelect1 Is Nothing Then IRASelect1.Close()
+            dsDefault.CloseConnection(connIRASelect1)
+        End Try
         Return retVal
     End Function
 
@@ -931,35 +971,43 @@ Public Class IRADataAdapter
     Public Overridable Function GetRecordCountByIDIRAIRAGODINA(ByVal iDIRA As Integer, ByVal iRAGODINA As String) As Integer Implements IIRADataAdapter.GetRecordCountByIDIRAIRAGODINA
         ' Counts rows matching IDIRA and IRAGODINA, using NOLOCK.
         InitializeMembers()
-        Return GetInternalRecordCountByIDIRAIRAGODINA(iDIRA, iRAGODINA)
+        Try
+            Return GetInternalRecordCountByIDIRAIRAGODINA(iDIRA, iRAGODINA)
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     'Returns the count of records using composite primary key index IDIRAIRAGODINA
     Private Function GetInternalRecordCountByIDIRAIRAGODINA(ByVal iDIRA As Integer, ByVal iRAGODINA As String) As Integer
 
         connIRASelect1 = dsDefault.GetReadOnlyConnection
-        cmIRASelect1 = connIRASelect1.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) WHERE [IDIRA] = @IDIRA and [IRAGODINA] = @IRAGODINA ", False)
-
-        If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
-            cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDIRA", System.Data.SqlDbType.Int))
-            cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IRAGODINA", System.Data.SqlDbType.NVarChar, 4))
-        End If
-        cmIRASelect1.SetParameter(0, CType(iDIRA, Integer))
-        cmIRASelect1.SetParameter(1, CType(iRAGODINA, String))
-
-
-        IRASelect1 = cmIRASelect1.FetchData
-
-
         Dim retVal As Integer
-        If IRASelect1.IsDBNull(0) Then
-            retVal = Nothing
-        Else
-            retVal = IRASelect1.GetInt32(0)
-        End If
+        IRASelect1 = Nothing
+        Try
+            cmIRASelect1 = connIRASelect1.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) WHERE [IDIRA] = @IDIRA and [IRAGODINA] = @IRAGODINA ", False)
 
-        IRASelect1.Close()
-        dsDefault.CloseConnection(connIRASelect1)
+            If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
+                cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDIRA", System.Data.SqlDbType.Int))
+                cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IRAGODINA", System.Data.SqlDbType.NVarChar, 4))
+            End If
+            cmIRASelect1.SetParameter(0, CType(iDIRA, Integer))
+            cmIRASelect1.SetParameter(1, CType(iRAGODINA, String))
+
+
+            IRASelect1 = cmIRASelect1.FetchData
+
+
+            If IRASelect1.IsDBNull(0) Then
+                retVal = Nothing
+            Else
+                retVal = IRASelect1.GetInt32(0)
+            End If
+
+        Finally
+            If Not IRASelect1 Is Nothing Then IRASelect1.Close()
+            dsDefault.CloseConnection(connIRASelect1)
+        End Try
         Return retVal
     End Function
 
@@ -1004,28 +1052,36 @@ Public Class IRADataAdapter
         ' Counts all IRA rows using NOLOCK. FillPage calls this separately from its page query, so
         ' rows added in between shift the page.
         InitializeMembers()
-        Return GetInternalRecordCount()
+        Try
+            Return GetInternalRecordCount()
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     'Returns the count of records in a table
     Private Function GetInternalRecordCount() As Integer
 
         connIRASelect2 = dsDefault.GetReadOnlyConnection
-        cmIRASelect2 = connIRASelect2.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) ", False)
-
-
-        IRASelect2 = cmIRASelect2.FetchData
-
-
         Dim retVal As Integer
-        If IRASelect2.IsDBNull(0) Then
-            retVal = Nothing
-        Else
-            retVal = IRASelect2.GetInt32(0)
-        End If
+        IRASelect2 = Nothing
+        Try
+            cmIRASelect2 = connIRASelect2.GetCommand("SELECT COUNT(*) FROM [IRA] (NOLOCK) ", False)
 
-        IRASelect2.Close()
-        dsDefault.CloseConnection(connIRASelect2)
+
+            IRASelect2 = cmIRASelect2.FetchData
+
+
+            If IRASelect2.IsDBNull(0) Then
+                retVal = Nothing
+            Else
+                retVal = IRASelect2.GetInt32(0)
+            End If
+
+        Finally
+            If Not IRASelect2 Is Nothing Then IRASelect2.Close()
+            dsDefault.CloseConnection(connIRASelect2)
+        End Try
         Return retVal
     End Function
 
@@ -1058,12 +1114,12 @@ Public Class IRADataAdapter
         ' rethrows. The data set then keeps its pending changes, because AcceptChanges is not
         ' reached.
         InitializeMembers()
-        connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
         ' Under Option Strict Off this assignment converts the argument to IRADataSet. Any other
         ' data set type throws InvalidCastException here, and Nothing leads to the
         ' ArgumentException below.
         IRASet = dataSet
         If Not IRASet Is Nothing Then
+            connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
             Try
                 'Begin updating rows from table IRA
                 connDefault.BeginTransaction()
@@ -1089,13 +1145,13 @@ Public Class IRADataAdapter
                         End If
                     End If
                 Next
+                connDefault.Commit()
                 ' This runs while the rows still carry their Added, Modified and Deleted states,
                 ' before AcceptChanges clears them.
                 EnterpriseLibrary.Instance.GetCache.Update(Me.IRASet, Configuration.Cache.PrettyOften)
                 ' Removes the rows marked Deleted from the table and marks all the others
                 ' Unchanged.
                 dataSet.AcceptChanges()
-                connDefault.Commit()
             Catch ex As Exception
                 connDefault.Rollback()
                 Throw ex
@@ -1104,6 +1160,7 @@ Public Class IRADataAdapter
             End Try
 
         Else
+            Cleanup()
             Throw New ArgumentException(resourceManager.GetString("nulldset"))
         End If
 
@@ -1706,10 +1763,9 @@ Public Class IRADataAdapter
                 ' ascending, giving rows 21 to 25. Without clipping to 5, the descending TOP would
                 ' return rows 16 to 25 and repeat part of the previous page.
                 Dim nRecordsCount As Integer = GetInternalRecordCountByIDDOKUMENT(rowIRA.IDDOKUMENT)
-                ' IIf evaluates both branches, so nRecordsCount - startRow is converted by CShort
-                ' even when maxRows is chosen. Any chosen or inner value above 32767 throws
-                ' OverflowException.
-                Dim maxReturn As Integer = CShort(IIf((nRecordsCount >= startRow + maxRows), maxRows, CShort(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
+                ' IIf evaluates both branches, so nRecordsCount - startRow is computed even when
+                ' maxRows is chosen.
+                Dim maxReturn As Integer = CInt(IIf((nRecordsCount >= startRow + maxRows), maxRows, CInt(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
                 ' A page that starts past the last row runs no query. RcdFound68 stays at the 0
                 ' set by Initialize, so LoadDataIra loads nothing, and ScanEndIra still closes the
                 ' connection.
@@ -1728,8 +1784,8 @@ Public Class IRADataAdapter
                           " INNER JOIN [TIPIRA] T3 (NOLOCK) ON T3.[IDTIPIRA] = T1.[IDTIPIRA])" & _
                           " INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER])" & _
                           " WHERE T1.[IDDOKUMENT] = @IDDOKUMENT ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]) DK_A1 " & _
-                          " ORDER BY T1.[IDIRA] DESC, T1.[IRAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2" & _
-                          " ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]"
+                          " ORDER BY DK_A1.[IDIRA] DESC, DK_A1.[IRAGODINA] DESC, DK_A1.[IDDOKUMENT] DESC) DK_A2" & _
+                          " ORDER BY DK_A2.[IDIRA], DK_A2.[IRAGODINA], DK_A2.[IDDOKUMENT]"
 
             End If
         Else
@@ -1779,7 +1835,7 @@ Public Class IRADataAdapter
             Else
                 ' Page window as in ScanByIDDOKUMENT, with the count taken by IRAGODINA.
                 Dim nRecordsCount As Integer = GetInternalRecordCountByIRAGODINA(rowIRA.IRAGODINA)
-                Dim maxReturn As Integer = CShort(IIf((nRecordsCount >= startRow + maxRows), maxRows, CShort(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
+                Dim maxReturn As Integer = CInt(IIf((nRecordsCount >= startRow + maxRows), maxRows, CInt(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
                 If maxReturn = 0 Then
                     Exit Sub
                 End If
@@ -1793,8 +1849,8 @@ Public Class IRADataAdapter
                           " INNER JOIN [TIPIRA] T3 (NOLOCK) ON T3.[IDTIPIRA] = T1.[IDTIPIRA])" & _
                           " INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER])" & _
                           " WHERE T1.[IRAGODINA] = @IRAGODINA ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]) DK_A1 " & _
-                          " ORDER BY T1.[IDIRA] DESC, T1.[IRAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2" & _
-                          " ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]"
+                          " ORDER BY DK_A1.[IDIRA] DESC, DK_A1.[IRAGODINA] DESC, DK_A1.[IDDOKUMENT] DESC) DK_A2" & _
+                          " ORDER BY DK_A2.[IDIRA], DK_A2.[IRAGODINA], DK_A2.[IDDOKUMENT]"
 
             End If
         Else
@@ -1843,7 +1899,7 @@ Public Class IRADataAdapter
             Else
                 ' Page window as in ScanByIDDOKUMENT, with the count taken by IDTIPIRA.
                 Dim nRecordsCount As Integer = GetInternalRecordCountByIDTIPIRA(rowIRA.IDTIPIRA)
-                Dim maxReturn As Integer = CShort(IIf((nRecordsCount >= startRow + maxRows), maxRows, CShort(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
+                Dim maxReturn As Integer = CInt(IIf((nRecordsCount >= startRow + maxRows), maxRows, CInt(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
                 If maxReturn = 0 Then
                     Exit Sub
                 End If
@@ -1857,8 +1913,8 @@ Public Class IRADataAdapter
                           " INNER JOIN [TIPIRA] T3 (NOLOCK) ON T3.[IDTIPIRA] = T1.[IDTIPIRA])" & _
                           " INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER])" & _
                           " WHERE T1.[IDTIPIRA] = @IDTIPIRA ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]) DK_A1 " & _
-                          " ORDER BY T1.[IDIRA] DESC, T1.[IRAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2" & _
-                          " ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]"
+                          " ORDER BY DK_A1.[IDIRA] DESC, DK_A1.[IRAGODINA] DESC, DK_A1.[IDDOKUMENT] DESC) DK_A2" & _
+                          " ORDER BY DK_A2.[IDIRA], DK_A2.[IRAGODINA], DK_A2.[IDDOKUMENT]"
 
             End If
         Else
@@ -1907,7 +1963,7 @@ Public Class IRADataAdapter
             Else
                 ' Page window as in ScanByIDDOKUMENT, with the count taken by IDPARTNER.
                 Dim nRecordsCount As Integer = GetInternalRecordCountByIDPARTNER(rowIRA.IDPARTNER)
-                Dim maxReturn As Integer = CShort(IIf((nRecordsCount >= startRow + maxRows), maxRows, CShort(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
+                Dim maxReturn As Integer = CInt(IIf((nRecordsCount >= startRow + maxRows), maxRows, CInt(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
                 If maxReturn = 0 Then
                     Exit Sub
                 End If
@@ -1921,8 +1977,8 @@ Public Class IRADataAdapter
                           " INNER JOIN [TIPIRA] T3 (NOLOCK) ON T3.[IDTIPIRA] = T1.[IDTIPIRA])" & _
                           " INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER])" & _
                           " WHERE T1.[IDPARTNER] = @IDPARTNER ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]) DK_A1 " & _
-                          " ORDER BY T1.[IDIRA] DESC, T1.[IRAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2" & _
-                          " ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]"
+                          " ORDER BY DK_A1.[IDIRA] DESC, DK_A1.[IRAGODINA] DESC, DK_A1.[IDDOKUMENT] DESC) DK_A2" & _
+                          " ORDER BY DK_A2.[IDIRA], DK_A2.[IRAGODINA], DK_A2.[IDDOKUMENT]"
 
             End If
         Else
@@ -1971,7 +2027,7 @@ Public Class IRADataAdapter
             Else
                 ' Page window as in ScanByIDDOKUMENT, with the count taken by IDIRA.
                 Dim nRecordsCount As Integer = GetInternalRecordCountByIDIRA(rowIRA.IDIRA)
-                Dim maxReturn As Integer = CShort(IIf((nRecordsCount >= startRow + maxRows), maxRows, CShort(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
+                Dim maxReturn As Integer = CInt(IIf((nRecordsCount >= startRow + maxRows), maxRows, CInt(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
                 If maxReturn = 0 Then
                     Exit Sub
                 End If
@@ -1985,8 +2041,8 @@ Public Class IRADataAdapter
                           " INNER JOIN [TIPIRA] T3 (NOLOCK) ON T3.[IDTIPIRA] = T1.[IDTIPIRA])" & _
                           " INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER])" & _
                           " WHERE T1.[IDIRA] = @IDIRA ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]) DK_A1 " & _
-                          " ORDER BY T1.[IDIRA] DESC, T1.[IRAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2" & _
-                          " ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]"
+                          " ORDER BY DK_A1.[IDIRA] DESC, DK_A1.[IRAGODINA] DESC, DK_A1.[IDDOKUMENT] DESC) DK_A2" & _
+                          " ORDER BY DK_A2.[IDIRA], DK_A2.[IRAGODINA], DK_A2.[IDDOKUMENT]"
 
             End If
         Else
@@ -2036,7 +2092,7 @@ Public Class IRADataAdapter
             Else
                 ' Page window as in ScanByIDDOKUMENT, with the count taken by IDIRA and IRAGODINA.
                 Dim nRecordsCount As Integer = GetInternalRecordCountByIDIRAIRAGODINA(rowIRA.IDIRA, rowIRA.IRAGODINA)
-                Dim maxReturn As Integer = CShort(IIf((nRecordsCount >= startRow + maxRows), maxRows, CShort(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
+                Dim maxReturn As Integer = CInt(IIf((nRecordsCount >= startRow + maxRows), maxRows, CInt(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
                 If maxReturn = 0 Then
                     Exit Sub
                 End If
@@ -2050,8 +2106,8 @@ Public Class IRADataAdapter
                           " INNER JOIN [TIPIRA] T3 (NOLOCK) ON T3.[IDTIPIRA] = T1.[IDTIPIRA])" & _
                           " INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER])" & _
                           " WHERE T1.[IDIRA] = @IDIRA and T1.[IRAGODINA] = @IRAGODINA ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]) DK_A1 " & _
-                          " ORDER BY T1.[IDIRA] DESC, T1.[IRAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2" & _
-                          " ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]"
+                          " ORDER BY DK_A1.[IDIRA] DESC, DK_A1.[IRAGODINA] DESC, DK_A1.[IDDOKUMENT] DESC) DK_A2" & _
+                          " ORDER BY DK_A2.[IDIRA], DK_A2.[IRAGODINA], DK_A2.[IDDOKUMENT]"
 
             End If
         Else
@@ -2103,7 +2159,7 @@ Public Class IRADataAdapter
                 ' Page window as in ScanByIDDOKUMENT. Example: 100 rows, startRow 0 never reaches
                 ' here, startRow 95 and maxRows 10 give maxReturn 5.
                 Dim nRecordsCount As Integer = GetInternalRecordCount()
-                Dim maxReturn As Integer = CShort(IIf((nRecordsCount >= startRow + maxRows), maxRows, CShort(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
+                Dim maxReturn As Integer = CInt(IIf((nRecordsCount >= startRow + maxRows), maxRows, CInt(IIf((nRecordsCount >= startRow), (nRecordsCount - startRow), 0))))
                 If maxReturn = 0 Then
                     Exit Sub
                 End If
@@ -2117,8 +2173,8 @@ Public Class IRADataAdapter
                           " INNER JOIN [TIPIRA] T3 (NOLOCK) ON T3.[IDTIPIRA] = T1.[IDTIPIRA])" & _
                           " INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER])" & _
                           " ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]) DK_A1 " & _
-                          " ORDER BY T1.[IDIRA] DESC, T1.[IRAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2" & _
-                          " ORDER BY T1.[IDIRA], T1.[IRAGODINA], T1.[IDDOKUMENT]"
+                          " ORDER BY DK_A1.[IDIRA] DESC, DK_A1.[IRAGODINA] DESC, DK_A1.[IDDOKUMENT] DESC) DK_A2" & _
+                          " ORDER BY DK_A2.[IDIRA], DK_A2.[IRAGODINA], DK_A2.[IDDOKUMENT]"
 
             End If
         Else
