@@ -143,10 +143,10 @@ Public Sub Dispose() Implements IDisposable.Dispose
 
       ' Perform cleanup logic
       Try
-        Me.IRASelect6.Close()
+        If Me.IRASelect6 IsNot Nothing Then Me.IRASelect6.Close()
       Finally
         Try
-          Me.connDefault.Close()
+          If Me.connDefault IsNot Nothing Then Me.connDefault.Close()
         Finally
           Me.Cleanup()
           End Try
@@ -165,7 +165,7 @@ Public Sub Close()
 ''' Disposes only the DataStore. The reader and connection are closed in Dispose before this runs.
 ''' </summary>
 Protected Sub Cleanup()
-  dsDefault.Dispose()
+  If dsDefault IsNot Nothing Then dsDefault.Dispose()
   End Sub
 #End Region
 
@@ -176,9 +176,10 @@ Protected Sub Cleanup()
 
   Private Sub init_reader()
    
+    Dispose()
     Initialize()
-    ' Each Open builds a new DataStore, and the fields keep only the latest store, connection and
-    ' reader. Dispose releases only the objects from the most recent Open.
+    ' Each Open first releases the store, connection and reader of any earlier Open, then builds a
+    ' new DataStore. Dispose releases the objects from the most recent Open.
     Me.dsDefault = New DataStore(New Vallevan.Data.SqlServerHandler(), Configuration.ConnectionString)
     ' Resetting m_Disposed lets an instance be opened again after Dispose, and its next Dispose
     ' then runs cleanup.
