@@ -49,31 +49,39 @@ Partial Public Class IRASPRANCADataAdapter
 	Public Overridable Function GetRecordCountByIDMJESTOTROSKA(ByVal iDMJESTOTROSKA As Integer) As Integer Implements IIRASPRANCADataAdapter.GetRecordCountByIDMJESTOTROSKA
 		' InitializeMembers runs first in every public entry point, before dsDefault is used.
 		InitializeMembers()
-		Return GetInternalRecordCountByIDMJESTOTROSKA(iDMJESTOTROSKA)
+		Try
+			Return GetInternalRecordCountByIDMJESTOTROSKA(iDMJESTOTROSKA)
+		Finally
+			Cleanup()
+		End Try
 	End Function
 
 	Private Function GetInternalRecordCountByIDMJESTOTROSKA(ByVal iDMJESTOTROSKA As Integer) As Integer
 		connIRASPRANCASelect1 = dsDefault.GetReadOnlyConnection()
-		' NOLOCK lets the count include uncommitted rows, and counts never go through the cache,
-		' so a count can differ from the rows a cached page returns.
-		cmIRASPRANCASelect1 = connIRASPRANCASelect1.GetCommand("SELECT COUNT(*) FROM [IRASPRANCA] (NOLOCK) WHERE [IDMJESTOTROSKA] = @IDMJESTOTROSKA ", False)
-		' The parameter is added only when the command has none; later calls set just the value at
-		' index 0.
-		If cmIRASPRANCASelect1.IDbCommand.Parameters.Count = 0 Then
-			cmIRASPRANCASelect1.IDbCommand.Parameters.Add(New SqlParameter("@IDMJESTOTROSKA", SqlDbType.Int))
-		End If
-		cmIRASPRANCASelect1.SetParameter(0, iDMJESTOTROSKA)
-		IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData()
 		Dim recordCount As Integer
-		' COUNT(*) returns a number even with no matching rows, so the DBNull branch yields 0 only
-		' as a guard.
-		If IRASPRANCASelect1.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = IRASPRANCASelect1.GetInt32(0)
-		End If
-		IRASPRANCASelect1.Close()
-		dsDefault.CloseConnection(connIRASPRANCASelect1)
+		IRASPRANCASelect1 = Nothing
+		Try
+			' NOLOCK lets the count include uncommitted rows, and counts never go through the cache,
+			' so a count can differ from the rows a cached page returns.
+			cmIRASPRANCASelect1 = connIRASPRANCASelect1.GetCommand("SELECT COUNT(*) FROM [IRASPRANCA] (NOLOCK) WHERE [IDMJESTOTROSKA] = @IDMJESTOTROSKA ", False)
+			' The parameter is added only when the command has none; later calls set just the value at
+			' index 0.
+			If cmIRASPRANCASelect1.IDbCommand.Parameters.Count = 0 Then
+				cmIRASPRANCASelect1.IDbCommand.Parameters.Add(New SqlParameter("@IDMJESTOTROSKA", SqlDbType.Int))
+			End If
+			cmIRASPRANCASelect1.SetParameter(0, iDMJESTOTROSKA)
+			IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData()
+			' COUNT(*) returns a number even with no matching rows, so the DBNull branch yields 0 only
+			' as a guard.
+			If IRASPRANCASelect1.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = IRASPRANCASelect1.GetInt32(0)
+			End If
+		Finally
+			If Not IRASPRANCASelect1 Is Nothing Then IRASPRANCASelect1.Close()
+			dsDefault.CloseConnection(connIRASPRANCASelect1)
+		End Try
 		Return recordCount
 	End Function
 
@@ -114,25 +122,33 @@ Partial Public Class IRASPRANCADataAdapter
 
 	Public Overridable Function GetRecordCountByIDTIPIRA(ByVal iDTIPIRA As Integer) As Integer Implements IIRASPRANCADataAdapter.GetRecordCountByIDTIPIRA
 		InitializeMembers()
-		Return GetInternalRecordCountByIDTIPIRA(iDTIPIRA)
+		Try
+			Return GetInternalRecordCountByIDTIPIRA(iDTIPIRA)
+		Finally
+			Cleanup()
+		End Try
 	End Function
 
 	Private Function GetInternalRecordCountByIDTIPIRA(ByVal iDTIPIRA As Integer) As Integer
 		connIRASPRANCASelect1 = dsDefault.GetReadOnlyConnection()
-		cmIRASPRANCASelect1 = connIRASPRANCASelect1.GetCommand("SELECT COUNT(*) FROM [IRASPRANCA] (NOLOCK) WHERE [IDTIPIRA] = @IDTIPIRA ", False)
-		If cmIRASPRANCASelect1.IDbCommand.Parameters.Count = 0 Then
-			cmIRASPRANCASelect1.IDbCommand.Parameters.Add(New SqlParameter("@IDTIPIRA", SqlDbType.Int))
-		End If
-		cmIRASPRANCASelect1.SetParameter(0, iDTIPIRA)
-		IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData()
 		Dim recordCount As Integer
-		If IRASPRANCASelect1.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = IRASPRANCASelect1.GetInt32(0)
-		End If
-		IRASPRANCASelect1.Close()
-		dsDefault.CloseConnection(connIRASPRANCASelect1)
+		IRASPRANCASelect1 = Nothing
+		Try
+			cmIRASPRANCASelect1 = connIRASPRANCASelect1.GetCommand("SELECT COUNT(*) FROM [IRASPRANCA] (NOLOCK) WHERE [IDTIPIRA] = @IDTIPIRA ", False)
+			If cmIRASPRANCASelect1.IDbCommand.Parameters.Count = 0 Then
+				cmIRASPRANCASelect1.IDbCommand.Parameters.Add(New SqlParameter("@IDTIPIRA", SqlDbType.Int))
+			End If
+			cmIRASPRANCASelect1.SetParameter(0, iDTIPIRA)
+			IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData()
+			If IRASPRANCASelect1.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = IRASPRANCASelect1.GetInt32(0)
+			End If
+		Finally
+			If Not IRASPRANCASelect1 Is Nothing Then IRASPRANCASelect1.Close()
+			dsDefault.CloseConnection(connIRASPRANCASelect1)
+		End Try
 		Return recordCount
 	End Function
 
@@ -172,25 +188,33 @@ Partial Public Class IRASPRANCADataAdapter
 
 	Public Overridable Function GetRecordCountBySTRANAPRIHODIDSTRANA(ByVal sTRANAPRIHODIDSTRANA As Integer) As Integer Implements IIRASPRANCADataAdapter.GetRecordCountBySTRANAPRIHODIDSTRANA
 		InitializeMembers()
-		Return GetInternalRecordCountBySTRANAPRIHODIDSTRANA(sTRANAPRIHODIDSTRANA)
+		Try
+			Return GetInternalRecordCountBySTRANAPRIHODIDSTRANA(sTRANAPRIHODIDSTRANA)
+		Finally
+			Cleanup()
+		End Try
 	End Function
 
 	Private Function GetInternalRecordCountBySTRANAPRIHODIDSTRANA(ByVal sTRANAPRIHODIDSTRANA As Integer) As Integer
 		connIRASPRANCASelect1 = dsDefault.GetReadOnlyConnection()
-		cmIRASPRANCASelect1 = connIRASPRANCASelect1.GetCommand("SELECT COUNT(*) FROM [IRASPRANCA] (NOLOCK) WHERE [STRANAPRIHODIDSTRANA] = @STRANAPRIHODIDSTRANA ", False)
-		If cmIRASPRANCASelect1.IDbCommand.Parameters.Count = 0 Then
-			cmIRASPRANCASelect1.IDbCommand.Parameters.Add(New SqlParameter("@STRANAPRIHODIDSTRANA", SqlDbType.Int))
-		End If
-		cmIRASPRANCASelect1.SetParameter(0, sTRANAPRIHODIDSTRANA)
-		IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData()
 		Dim recordCount As Integer
-		If IRASPRANCASelect1.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = IRASPRANCASelect1.GetInt32(0)
-		End If
-		IRASPRANCASelect1.Close()
-		dsDefault.CloseConnection(connIRASPRANCASelect1)
+		IRASPRANCASelect1 = Nothing
+		Try
+			cmIRASPRANCASelect1 = connIRASPRANCASelect1.GetCommand("SELECT COUNT(*) FROM [IRASPRANCA] (NOLOCK) WHERE [STRANAPRIHODIDSTRANA] = @STRANAPRIHODIDSTRANA ", False)
+			If cmIRASPRANCASelect1.IDbCommand.Parameters.Count = 0 Then
+				cmIRASPRANCASelect1.IDbCommand.Parameters.Add(New SqlParameter("@STRANAPRIHODIDSTRANA", SqlDbType.Int))
+			End If
+			cmIRASPRANCASelect1.SetParameter(0, sTRANAPRIHODIDSTRANA)
+			IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData()
+			If IRASPRANCASelect1.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = IRASPRANCASelect1.GetInt32(0)
+			End If
+		Finally
+			If Not IRASPRANCASelect1 Is Nothing Then IRASPRANCASelect1.Close()
+			dsDefault.CloseConnection(connIRASPRANCASelect1)
+		End Try
 		Return recordCount
 	End Function
 
@@ -230,25 +254,33 @@ Partial Public Class IRASPRANCADataAdapter
 
 	Public Overridable Function GetRecordCountBySTRANAPOTRAZIVANJEIDSTRANA(ByVal sTRANAPOTRAZIVANJEIDSTRANA As Integer) As Integer Implements IIRASPRANCADataAdapter.GetRecordCountBySTRANAPOTRAZIVANJEIDSTRANA
 		InitializeMembers()
-		Return GetInternalRecordCountBySTRANAPOTRAZIVANJEIDSTRANA(sTRANAPOTRAZIVANJEIDSTRANA)
+		Try
+			Return GetInternalRecordCountBySTRANAPOTRAZIVANJEIDSTRANA(sTRANAPOTRAZIVANJEIDSTRANA)
+		Finally
+			Cleanup()
+		End Try
 	End Function
 
 	Private Function GetInternalRecordCountBySTRANAPOTRAZIVANJEIDSTRANA(ByVal sTRANAPOTRAZIVANJEIDSTRANA As Integer) As Integer
 		connIRASPRANCASelect1 = dsDefault.GetReadOnlyConnection()
-		cmIRASPRANCASelect1 = connIRASPRANCASelect1.GetCommand("SELECT COUNT(*) FROM [IRASPRANCA] (NOLOCK) WHERE [STRANAPOTRAZIVANJEIDSTRANA] = @STRANAPOTRAZIVANJEIDSTRANA ", False)
-		If cmIRASPRANCASelect1.IDbCommand.Parameters.Count = 0 Then
-			cmIRASPRANCASelect1.IDbCommand.Parameters.Add(New SqlParameter("@STRANAPOTRAZIVANJEIDSTRANA", SqlDbType.Int))
-		End If
-		cmIRASPRANCASelect1.SetParameter(0, sTRANAPOTRAZIVANJEIDSTRANA)
-		IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData()
 		Dim recordCount As Integer
-		If IRASPRANCASelect1.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = IRASPRANCASelect1.GetInt32(0)
-		End If
-		IRASPRANCASelect1.Close()
-		dsDefault.CloseConnection(connIRASPRANCASelect1)
+		IRASPRANCASelect1 = Nothing
+		Try
+			cmIRASPRANCASelect1 = connIRASPRANCASelect1.GetCommand("SELECT COUNT(*) FROM [IRASPRANCA] (NOLOCK) WHERE [STRANAPOTRAZIVANJEIDSTRANA] = @STRANAPOTRAZIVANJEIDSTRANA ", False)
+			If cmIRASPRANCASelect1.IDbCommand.Parameters.Count = 0 Then
+				cmIRASPRANCASelect1.IDbCommand.Parameters.Add(New SqlParameter("@STRANAPOTRAZIVANJEIDSTRANA", SqlDbType.Int))
+			End If
+			cmIRASPRANCASelect1.SetParameter(0, sTRANAPOTRAZIVANJEIDSTRANA)
+			IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData()
+			If IRASPRANCASelect1.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = IRASPRANCASelect1.GetInt32(0)
+			End If
+		Finally
+			If Not IRASPRANCASelect1 Is Nothing Then IRASPRANCASelect1.Close()
+			dsDefault.CloseConnection(connIRASPRANCASelect1)
+		End Try
 		Return recordCount
 	End Function
 
@@ -288,25 +320,33 @@ Partial Public Class IRASPRANCADataAdapter
 
 	Public Overridable Function GetRecordCountBySTRANAPDVIDSTRANA(ByVal sTRANAPDVIDSTRANA As Integer) As Integer Implements IIRASPRANCADataAdapter.GetRecordCountBySTRANAPDVIDSTRANA
 		InitializeMembers()
-		Return GetInternalRecordCountBySTRANAPDVIDSTRANA(sTRANAPDVIDSTRANA)
+		Try
+			Return GetInternalRecordCountBySTRANAPDVIDSTRANA(sTRANAPDVIDSTRANA)
+		Finally
+			Cleanup()
+		End Try
 	End Function
 
 	Private Function GetInternalRecordCountBySTRANAPDVIDSTRANA(ByVal sTRANAPDVIDSTRANA As Integer) As Integer
 		connIRASPRANCASelect1 = dsDefault.GetReadOnlyConnection()
-		cmIRASPRANCASelect1 = connIRASPRANCASelect1.GetCommand("SELECT COUNT(*) FROM [IRASPRANCA] (NOLOCK) WHERE [STRANAPDVIDSTRANA] = @STRANAPDVIDSTRANA ", False)
-		If cmIRASPRANCASelect1.IDbCommand.Parameters.Count = 0 Then
-			cmIRASPRANCASelect1.IDbCommand.Parameters.Add(New SqlParameter("@STRANAPDVIDSTRANA", SqlDbType.Int))
-		End If
-		cmIRASPRANCASelect1.SetParameter(0, sTRANAPDVIDSTRANA)
-		IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData()
 		Dim recordCount As Integer
-		If IRASPRANCASelect1.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = IRASPRANCASelect1.GetInt32(0)
-		End If
-		IRASPRANCASelect1.Close()
-		dsDefault.CloseConnection(connIRASPRANCASelect1)
+		IRASPRANCASelect1 = Nothing
+		Try
+			cmIRASPRANCASelect1 = connIRASPRANCASelect1.GetCommand("SELECT COUNT(*) FROM [IRASPRANCA] (NOLOCK) WHERE [STRANAPDVIDSTRANA] = @STRANAPDVIDSTRANA ", False)
+			If cmIRASPRANCASelect1.IDbCommand.Parameters.Count = 0 Then
+				cmIRASPRANCASelect1.IDbCommand.Parameters.Add(New SqlParameter("@STRANAPDVIDSTRANA", SqlDbType.Int))
+			End If
+			cmIRASPRANCASelect1.SetParameter(0, sTRANAPDVIDSTRANA)
+			IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData()
+			If IRASPRANCASelect1.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = IRASPRANCASelect1.GetInt32(0)
+			End If
+		Finally
+			If Not IRASPRANCASelect1 Is Nothing Then IRASPRANCASelect1.Close()
+			dsDefault.CloseConnection(connIRASPRANCASelect1)
+		End Try
 		Return recordCount
 	End Function
 
@@ -345,21 +385,29 @@ Partial Public Class IRASPRANCADataAdapter
 
 	Public Overridable Function GetRecordCount() As Integer Implements IIRASPRANCADataAdapter.GetRecordCount
 		InitializeMembers()
-		Return GetInternalRecordCount()
+		Try
+			Return GetInternalRecordCount()
+		Finally
+			Cleanup()
+		End Try
 	End Function
 
 	Private Function GetInternalRecordCount() As Integer
 		connIRASPRANCASelect2 = dsDefault.GetReadOnlyConnection()
-		cmIRASPRANCASelect2 = connIRASPRANCASelect2.GetCommand("SELECT COUNT(*) FROM [IRASPRANCA] (NOLOCK) ", False)
-		IRASPRANCASelect2 = cmIRASPRANCASelect2.FetchData()
 		Dim recordCount As Integer
-		If IRASPRANCASelect2.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = IRASPRANCASelect2.GetInt32(0)
-		End If
-		IRASPRANCASelect2.Close()
-		dsDefault.CloseConnection(connIRASPRANCASelect2)
+		IRASPRANCASelect2 = Nothing
+		Try
+			cmIRASPRANCASelect2 = connIRASPRANCASelect2.GetCommand("SELECT COUNT(*) FROM [IRASPRANCA] (NOLOCK) ", False)
+			IRASPRANCASelect2 = cmIRASPRANCASelect2.FetchData()
+			If IRASPRANCASelect2.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = IRASPRANCASelect2.GetInt32(0)
+			End If
+		Finally
+			If Not IRASPRANCASelect2 Is Nothing Then IRASPRANCASelect2.Close()
+			dsDefault.CloseConnection(connIRASPRANCASelect2)
+		End Try
 		Return recordCount
 	End Function
 
@@ -375,9 +423,9 @@ Partial Public Class IRASPRANCADataAdapter
 
 	Public Overridable Function Update(ByVal dataSet As DataSet) As Integer Implements IDataAdapter.Update, IIRASPRANCADataAdapter.Update
 		InitializeMembers()
-		connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
 		IRASPRANCASet = TryCast(dataSet, IRASPRANCADataSet)
 		If Not IRASPRANCASet Is Nothing Then
+			connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
 			Try
 				connDefault.BeginTransaction()
 				' Every changed row is written inside the one transaction begun above, so a
@@ -400,12 +448,11 @@ Partial Public Class IRASPRANCADataAdapter
 						End If
 					End If
 				Next
-				' The cache is refreshed with the saved set before AcceptChanges and Commit, so
-				' the cached copy is replaced inside the same Try whose Catch rolls the
-				' transaction back.
+				connDefault.Commit()
+				' The cache is refreshed with the saved set after Commit and before AcceptChanges,
+				' while the rows still carry their change states.
 				EnterpriseLibrary.Instance.GetCache().Update(IRASPRANCASet, Configuration.Cache.PrettyOften)
 				dataSet.AcceptChanges()
-				connDefault.Commit()
 			Catch ex As Exception
 				connDefault.Rollback()
 				Throw ex
