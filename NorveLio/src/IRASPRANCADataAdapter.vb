@@ -117,9 +117,9 @@ Partial Public Class IRASPRANCADataAdapter
     End Property
 
     Public Overridable Function FillSchema(ByVal dataSet As DataSet, ByVal schemaType As SchemaType) As DataTable() Implements System.Data.IDataAdapter.FillSchema
-        Dim dataTable(dataSet.Tables.Count) As DataTable
+        Dim dataTable(dataSet.Tables.Count - 1) As DataTable
 
-        dataSet.Tables.CopyTo(dataTable, dataSet.Tables.Count)
+        dataSet.Tables.CopyTo(dataTable, 0)
 
         Return dataTable
     End Function
@@ -191,7 +191,7 @@ Partial Public Class IRASPRANCADataAdapter
     End Function
 
     Public Overridable Function Fill(ByVal dataSet As IRASPRANCADataSet) As Integer Implements IIRASPRANCADataAdapter.Fill
-        If Not Me.fillDataParameters Is Nothing Then
+        If Not Me.fillDataParameters Is Nothing AndAlso Not Me.fillDataParameters(0).Value Is Nothing Then
             ' Only the first fill parameter is used: its value is turned to text and parsed as
             ' an Integer key, so non-numeric text throws FormatException and an unknown key
             ' throws IRASPRANCANotFoundException. While fillDataParameters is set, the
@@ -282,7 +282,11 @@ Partial Public Class IRASPRANCADataAdapter
         ' from.
         InitializeMembers()
 
-        Return GetInternalRecordCountByIDORGJED(iDORGJED)
+        Try
+            Return GetInternalRecordCountByIDORGJED(iDORGJED)
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCountByIDORGJED(ByVal iDORGJED As Integer) As Integer
@@ -300,18 +304,21 @@ Partial Public Class IRASPRANCADataAdapter
 
         cmIRASPRANCASelect1.SetParameter(0, iDORGJED)
 
-        IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData
-
         Dim RecordCount As Integer
 
-        If IRASPRANCASelect1.IsDBNull(0) Then
-            RecordCount = 0
-        Else
-            RecordCount = IRASPRANCASelect1.GetInt32(0)
-        End If
+        IRASPRANCASelect1 = Nothing
+        Try
+            IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData
 
-        IRASPRANCASelect1.Close()
-        dsDefault.CloseConnection(connIRASPRANCASelect1)
+            If IRASPRANCASelect1.IsDBNull(0) Then
+                RecordCount = 0
+            Else
+                RecordCount = IRASPRANCASelect1.GetInt32(0)
+            End If
+        Finally
+            If Not IRASPRANCASelect1 Is Nothing Then IRASPRANCASelect1.Close()
+            dsDefault.CloseConnection(connIRASPRANCASelect1)
+        End Try
 
         Return RecordCount
     End Function
@@ -367,7 +374,11 @@ Partial Public Class IRASPRANCADataAdapter
     Public Overridable Function GetRecordCountByIDKONTAPRIHODAIDKONTO(ByVal iDKONTAPRIHODAIDKONTO As String) As Integer Implements IIRASPRANCADataAdapter.GetRecordCountByIDKONTAPRIHODAIDKONTO
         InitializeMembers()
 
-        Return GetInternalRecordCountByIDKONTAPRIHODAIDKONTO(iDKONTAPRIHODAIDKONTO)
+        Try
+            Return GetInternalRecordCountByIDKONTAPRIHODAIDKONTO(iDKONTAPRIHODAIDKONTO)
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCountByIDKONTAPRIHODAIDKONTO(ByVal iDKONTAPRIHODAIDKONTO As String) As Integer
@@ -382,18 +393,21 @@ Partial Public Class IRASPRANCADataAdapter
 
         cmIRASPRANCASelect1.SetParameter(0, iDKONTAPRIHODAIDKONTO)
 
-        IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData
-
         Dim RecordCount As Integer
 
-        If IRASPRANCASelect1.IsDBNull(0) Then
-            RecordCount = 0
-        Else
-            RecordCount = IRASPRANCASelect1.GetInt32(0)
-        End If
+        IRASPRANCASelect1 = Nothing
+        Try
+            IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData
 
-        IRASPRANCASelect1.Close()
-        dsDefault.CloseConnection(connIRASPRANCASelect1)
+            If IRASPRANCASelect1.IsDBNull(0) Then
+                RecordCount = 0
+            Else
+                RecordCount = IRASPRANCASelect1.GetInt32(0)
+            End If
+        Finally
+            If Not IRASPRANCASelect1 Is Nothing Then IRASPRANCASelect1.Close()
+            dsDefault.CloseConnection(connIRASPRANCASelect1)
+        End Try
 
         Return RecordCount
     End Function
@@ -449,7 +463,11 @@ Partial Public Class IRASPRANCADataAdapter
     Public Overridable Function GetRecordCountByIDKONTAPOTRAZIVANJAIDKONTO(ByVal iDKONTAPOTRAZIVANJAIDKONTO As String) As Integer Implements IIRASPRANCADataAdapter.GetRecordCountByIDKONTAPOTRAZIVANJAIDKONTO
         InitializeMembers()
 
-        Return GetInternalRecordCountByIDKONTAPOTRAZIVANJAIDKONTO(iDKONTAPOTRAZIVANJAIDKONTO)
+        Try
+            Return GetInternalRecordCountByIDKONTAPOTRAZIVANJAIDKONTO(iDKONTAPOTRAZIVANJAIDKONTO)
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCountByIDKONTAPOTRAZIVANJAIDKONTO(ByVal iDKONTAPOTRAZIVANJAIDKONTO As String) As Integer
@@ -462,18 +480,21 @@ Partial Public Class IRASPRANCADataAdapter
 
         cmIRASPRANCASelect1.SetParameter(0, iDKONTAPOTRAZIVANJAIDKONTO)
 
-        IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData
-
         Dim RecordCount As Integer
 
-        If IRASPRANCASelect1.IsDBNull(0) Then
-            RecordCount = 0
-        Else
-            RecordCount = IRASPRANCASelect1.GetInt32(0)
-        End If
+        IRASPRANCASelect1 = Nothing
+        Try
+            IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData
 
-        IRASPRANCASelect1.Close()
-        dsDefault.CloseConnection(connIRASPRANCASelect1)
+            If IRASPRANCASelect1.IsDBNull(0) Then
+                RecordCount = 0
+            Else
+                RecordCount = IRASPRANCASelect1.GetInt32(0)
+            End If
+        Finally
+            If Not IRASPRANCASelect1 Is Nothing Then IRASPRANCASelect1.Close()
+            dsDefault.CloseConnection(connIRASPRANCASelect1)
+        End Try
 
         Return RecordCount
     End Function
@@ -529,7 +550,11 @@ Partial Public Class IRASPRANCADataAdapter
     Public Overridable Function GetRecordCountByIDKONTAPDVIDKONTO(ByVal iDKONTAPDVIDKONTO As String) As Integer Implements IIRASPRANCADataAdapter.GetRecordCountByIDKONTAPDVIDKONTO
         InitializeMembers()
 
-        Return GetInternalRecordCountByIDKONTAPDVIDKONTO(iDKONTAPDVIDKONTO)
+        Try
+            Return GetInternalRecordCountByIDKONTAPDVIDKONTO(iDKONTAPDVIDKONTO)
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCountByIDKONTAPDVIDKONTO(ByVal iDKONTAPDVIDKONTO As String) As Integer
@@ -542,18 +567,21 @@ Partial Public Class IRASPRANCADataAdapter
 
         cmIRASPRANCASelect1.SetParameter(0, iDKONTAPDVIDKONTO)
 
-        IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData
-
         Dim RecordCount As Integer
 
-        If IRASPRANCASelect1.IsDBNull(0) Then
-            RecordCount = 0
-        Else
-            RecordCount = IRASPRANCASelect1.GetInt32(0)
-        End If
+        IRASPRANCASelect1 = Nothing
+        Try
+            IRASPRANCASelect1 = cmIRASPRANCASelect1.FetchData
 
-        IRASPRANCASelect1.Close()
-        dsDefault.CloseConnection(connIRASPRANCASelect1)
+            If IRASPRANCASelect1.IsDBNull(0) Then
+                RecordCount = 0
+            Else
+                RecordCount = IRASPRANCASelect1.GetInt32(0)
+            End If
+        Finally
+            If Not IRASPRANCASelect1 Is Nothing Then IRASPRANCASelect1.Close()
+            dsDefault.CloseConnection(connIRASPRANCASelect1)
+        End Try
 
         Return RecordCount
     End Function
