@@ -8,8 +8,8 @@ Imports Vallevan
 
 ''' <summary>
 ''' Forward-only reader over IRASPRANCA rows, each joined to the names of its linked records. Every
-''' Open method overwrites the same fields, so Dispose reaches only the reader, connection and
-''' DataStore from the latest Open.
+''' Open method first releases the reader, connection and DataStore of the previous Open, and
+''' Dispose releases those of the latest Open.
 ''' </summary>
 Public Class IRASPRANCADataReader
     Implements IDisposable
@@ -34,6 +34,7 @@ Public Class IRASPRANCADataReader
  ''' back to False, so an instance that was disposed can be opened again.
  ''' </summary>
  Private Sub init_reader()
+        Dispose()
         Initialize()
         ' Commands run through the SQL Server handler, which matches the SqlClient parameters the
         ' Open methods add.
@@ -328,14 +329,20 @@ Public Class IRASPRANCADataReader
             ' The nested Finally blocks make each step run even if the one before throws. The
             ' reader closes first, then the connection, and the DataStore is released last.
             Try
-                IRASPRANCASelect6.Close()
+                If IRASPRANCASelect6 IsNot Nothing Then
+                    IRASPRANCASelect6.Close()
+                End If
 
             Finally
                 Try
-                    connDefault.Close()
+                    If connDefault IsNot Nothing Then
+                        connDefault.Close()
+                    End If
 
                 Finally
-                    Cleanup()
+                    If dsDefault IsNot Nothing Then
+                        Cleanup()
+                    End If
 
                 End Try
             End Try
