@@ -98,8 +98,8 @@ Public ReadOnly Property TableMappings() As System.Data.ITableMappingCollection 
 End Property
 
 Public Overridable Overloads Function FillSchema(ByVal dataSet As System.Data.DataSet, ByVal schemaType As System.Data.SchemaType) As System.Data.DataTable() Implements System.Data.IDataAdapter.FillSchema
-    Dim dataTable(dataSet.Tables.Count) As System.Data.DataTable
-    dataSet.Tables.CopyTo(dataTable, dataSet.Tables.Count)
+    Dim dataTable(dataSet.Tables.Count - 1) As System.Data.DataTable
+    dataSet.Tables.CopyTo(dataTable, 0)
     Return (dataTable)
 End Function
 #End Region
@@ -152,10 +152,9 @@ Public Overridable Overloads Function [Fill](ByVal dataSet As KONTODataSet, ByVa
 End Function
 
 Public Overridable Overloads Function [Fill](ByVal dataSet As KONTODataSet) As Integer
-    ' After GetFillParameters has been called, this overload loads only the account whose key
-    ' is in the first parameter instead of the whole table. That parameter's Value must be set
-    ' first, since ToString is called on it.
-    If (Not (fillDataParameters) Is Nothing) Then
+    ' After GetFillParameters has been called and the first parameter's Value is set, this
+    ' overload loads only the account whose key is in it instead of the whole table.
+    If (Not (fillDataParameters) Is Nothing) AndAlso (Not (fillDataParameters(0).Value) Is Nothing) Then
         Fill(dataSet, fillDataParameters(0).Value.ToString)
     Else
         If EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {}, New Object() {}) = False Then
@@ -218,29 +217,36 @@ End Function
 ''' </summary>
 Public Overridable Overloads Function GetRecordCountByIDAKTIVNOST(ByVal iDAKTIVNOST As Integer) As Integer
     InitializeMembers()
-    Return (GetInternalRecordCountByIDAKTIVNOST(iDAKTIVNOST))
+    Try
+        Return (GetInternalRecordCountByIDAKTIVNOST(iDAKTIVNOST))
+    Finally
+        Cleanup()
+    End Try
 End Function
 
 Private Overloads Function GetInternalRecordCountByIDAKTIVNOST(ByVal iDAKTIVNOST As Integer) As Integer
     Dim count As Integer
     connKONTOSelect1 = dsDefault.GetReadOnlyConnection
+    KONTOSelect1 = Nothing
+    Try
+        cmKONTOSelect1 = connKONTOSelect1.GetCommand("SELECT COUNT(*) FROM [KONTO] (NOLOCK) WHERE [IDAKTIVNOST] = @IDAKTIVNOST ", False)
+        ' Parameters are added only when the command has none, so a command handed back with its
+        ' parameter already in place does not get a second one.
+        If cmKONTOSelect1.IDbCommand.Parameters.Count = 0 Then
+            cmKONTOSelect1.IDbCommand.Parameters.Add(New SqlParameter("@IDAKTIVNOST", SqlDbType.Int))
 
-    cmKONTOSelect1 = connKONTOSelect1.GetCommand("SELECT COUNT(*) FROM [KONTO] (NOLOCK) WHERE [IDAKTIVNOST] = @IDAKTIVNOST ", False)
-    ' Parameters are added only when the command has none, so a command handed back with its
-    ' parameter already in place does not get a second one.
-    If cmKONTOSelect1.IDbCommand.Parameters.Count = 0 Then
-        cmKONTOSelect1.IDbCommand.Parameters.Add(New SqlParameter("@IDAKTIVNOST", SqlDbType.Int))
-
-    End If
-    cmKONTOSelect1.SetParameter(0, iDAKTIVNOST)
-    KONTOSelect1 = cmKONTOSelect1.FetchData
-    If (KONTOSelect1.IsDBNull(0)) Then
-        count = 0
-    Else
-        count = KONTOSelect1.GetInt32(0)
-    End If
-    KONTOSelect1.Close()
-    dsDefault.CloseConnection(connKONTOSelect1)
+        End If
+        cmKONTOSelect1.SetParameter(0, iDAKTIVNOST)
+        KONTOSelect1 = cmKONTOSelect1.FetchData
+        If (KONTOSelect1.IsDBNull(0)) Then
+            count = 0
+        Else
+            count = KONTOSelect1.GetInt32(0)
+        End If
+    Finally
+        If Not KONTOSelect1 Is Nothing Then KONTOSelect1.Close()
+        dsDefault.CloseConnection(connKONTOSelect1)
+    End Try
 
     Return (count)
 End Function
@@ -285,22 +291,30 @@ End Function
 ''' </summary>
 Public Overridable Overloads Function GetRecordCount() As Integer
     InitializeMembers()
-    Return (GetInternalRecordCount)
+    Try
+        Return (GetInternalRecordCount)
+    Finally
+        Cleanup()
+    End Try
 End Function
 
 Private Overloads Function GetInternalRecordCount() As Integer
     Dim count As Integer
     connKONTOSelect2 = dsDefault.GetReadOnlyConnection
-    cmKONTOSelect2 = connKONTOSelect2.GetCommand("SELECT COUNT(*) FROM [KONTO] (NOLOCK) ", False)
+    KONTOSelect2 = Nothing
+    Try
+        cmKONTOSelect2 = connKONTOSelect2.GetCommand("SELECT COUNT(*) FROM [KONTO] (NOLOCK) ", False)
 
-    KONTOSelect2 = cmKONTOSelect2.FetchData
-    If (KONTOSelect2.IsDBNull(0)) Then
-        count = 0
-    Else
-        count = KONTOSelect2.GetInt32(0)
-    End If
-    KONTOSelect2.Close()
-    dsDefault.CloseConnection(connKONTOSelect2)
+        KONTOSelect2 = cmKONTOSelect2.FetchData
+        If (KONTOSelect2.IsDBNull(0)) Then
+            count = 0
+        Else
+            count = KONTOSelect2.GetInt32(0)
+        End If
+    Finally
+        If Not KONTOSelect2 Is Nothing Then KONTOSelect2.Close()
+        dsDefault.CloseConnection(connKONTOSelect2)
+    End Try
 
     Return (count)
 End Function
@@ -320,8 +334,6 @@ Public Overridable Overloads Function Update(ByVal dataSet As System.Data.DataSe
 
     InitializeMembers()
 
-    connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
-
 
     ' DirectCast throws InvalidCastException for a DataSet of another type. Only a Nothing
     ' argument reaches the ArgumentException at the end.
@@ -329,6 +341,7 @@ Public Overridable Overloads Function Update(ByVal dataSet As System.Data.DataSe
 
     If Not KONTOSet Is Nothing Then
 
+        connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
         Try
             ' All changed rows are written in this one transaction. An exception from any row,
             ' whether a foreign-key, concurrency, duplicate-key or event-handler error, rolls
@@ -356,12 +369,12 @@ Public Overridable Overloads Function Update(ByVal dataSet As System.Data.DataSe
                     UpdateKonto()
                 End If
             Next
+            connDefault.Commit()
 
             ' Runs before AcceptChanges, while the rows still carry their pending states.
             EnterpriseLibrary.Instance.GetCache.Update(Me.KONTOSet, Configuration.Cache.HardlyEver)
 
             dataSet.AcceptChanges()
-            connDefault.Commit()
         Catch exc As Exception
             connDefault.Rollback()
             Throw exc
