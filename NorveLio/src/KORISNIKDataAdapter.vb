@@ -144,8 +144,8 @@ Public Class KORISNIKDataAdapter
 	' Gets IDataAdapter.FillSchema
 	' *************************************************************************
 	Public Overridable Function FillSchema(dataSet As DataSet, schemaType As SchemaType) As DataTable() Implements IDataAdapter.FillSchema
-		Dim tables As DataTable() = New DataTable(dataSet.Tables.Count) {}
-		dataSet.Tables.CopyTo(tables, dataSet.Tables.Count)
+		Dim tables As DataTable() = New DataTable(dataSet.Tables.Count - 1) {}
+		dataSet.Tables.CopyTo(tables, 0)
 		Return tables
 	End Function
 
@@ -302,7 +302,11 @@ Public Class KORISNIKDataAdapter
 		' default constructors recreate statements to make it thread-safe
 		InitializeMembers()
 		
-		Return GetInternalRecordCount()
+		Try
+			Return GetInternalRecordCount()
+		Finally
+			Cleanup()
+		End Try
 	End Function
 
 	' *************************************************************************
@@ -312,19 +316,23 @@ Public Class KORISNIKDataAdapter
 		Dim rows As Integer
 		
 		connKORISNIKSelect1 = dsDefault.GetReadOnlyConnection()
-		' NOLOCK reads without taking shared locks, so the count can include rows that are not
-		' yet committed.
-		cmKORISNIKSelect1 = connKORISNIKSelect1.GetCommand("SELECT COUNT(*) FROM [KORISNIK] (NOLOCK) ", False)
+		KORISNIKSelect1 = Nothing
+		Try
+			' NOLOCK reads without taking shared locks, so the count can include rows that are not
+			' yet committed.
+			cmKORISNIKSelect1 = connKORISNIKSelect1.GetCommand("SELECT COUNT(*) FROM [KORISNIK] (NOLOCK) ", False)
 	
-		KORISNIKSelect1 = cmKORISNIKSelect1.FetchData()
-		' A NULL count is reported as 0.
-		If KORISNIKSelect1.IsDBNull(0) Then
-			rows = 0
-		Else
-			rows = KORISNIKSelect1.GetInt32(0)
-		End If
-		KORISNIKSelect1.Close()
-		dsDefault.CloseConnection(connKORISNIKSelect1)
+			KORISNIKSelect1 = cmKORISNIKSelect1.FetchData()
+			' A NULL count is reported as 0.
+			If KORISNIKSelect1.IsDBNull(0) Then
+				rows = 0
+			Else
+				rows = KORISNIKSelect1.GetInt32(0)
+			End If
+		Finally
+			If Not KORISNIKSelect1 Is Nothing Then KORISNIKSelect1.Close()
+			dsDefault.CloseConnection(connKORISNIKSelect1)
+		End Try
 		
 		Return rows
 	End Function
@@ -354,14 +362,14 @@ Public Class KORISNIKDataAdapter
 		' default constructors recreate statements to make Update thread-safe
 		' *****************************************************************
 		InitializeMembers()
-		' The connection joins daCurrentTransaction when one is set, either explicitly or from
-		' the thread slot read in Initialize.
-		connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
 		' A non-null dataset that is not a KORISNIKDataSet throws InvalidCastException here.
 		' Only a null dataset reaches the ArgumentException below.
 		KORISNIKset = CType(dataSet, KORISNIKDataSet)
 		
 		If Not KORISNIKset Is Nothing Then
+			' The connection joins daCurrentTransaction when one is set, either explicitly or from
+			' the thread slot read in Initialize.
+			connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
 			Try
 				' *****************************************************************
 				' call BeginTransaction to prevent data update on multiple DBMS's
@@ -392,12 +400,12 @@ Public Class KORISNIKDataAdapter
 						End If
 					End If
 				Next rowKORISNIK
+				connDefault.Commit()
 	
-				' The cache is refreshed while rows still carry their change states, before
-				' AcceptChanges clears them and before the commit.
+				' The cache is refreshed after the commit, while rows still carry their change
+				' states, before AcceptChanges clears them.
 				EnterpriseLibrary.Instance.GetCache().Update(KORISNIKset, Configuration.Cache.PrettyOften)
 				dataSet.AcceptChanges()
-				connDefault.Commit()
 			Catch ex As Exception
 				' Any failure rolls back every statement issued in this call and rethrows, so
 				' a partial batch is never committed.
