@@ -19,6 +19,7 @@ Implements IDisposable
 
 	Private Sub init_reader() 
 
+		Dispose()
 		Initialize()
 		dsDefault = New DataStore(New SqlServerHandler , _
 			Configuration.ConnectionString)
@@ -98,10 +99,14 @@ Implements IDisposable
 		' Nested Finally blocks close the connection and dispose the data store even if closing
 		' the reader throws.
 		Try		
+		If (KORISNIKSelect5 IsNot Nothing) Then
 		KORISNIKSelect5.Close()
+		End If
 		Finally
 		Try		
+			If (connDefault IsNot Nothing) Then
 			connDefault.Close()
+			End If
 		Finally
 			Cleanup()
 		End Try
@@ -116,7 +121,9 @@ Implements IDisposable
 
 	' SI_DOC_START_CU
 	Protected Overloads Sub Cleanup() 
+		If (dsDefault IsNot Nothing) Then
 		dsDefault.Dispose()
+		End If
 	End Sub
 	' SI_DOC_END
 
