@@ -97,10 +97,10 @@ Public Class PARTNERDataAdapter
 
     ' TYPED interface Fill that accepts a typed PARTNERDataSet
     Public Overridable Function Fill(ByVal dataSet As PARTNERDataSet) As Integer
-        ' After GetFillParameters has been called, Fill loads only the partner whose id is that
-        ' parameter's Value. The Value must already be set to an integer. This path uses the
+        ' After GetFillParameters has been called and its parameter's Value is set, Fill loads only
+        ' the partner whose id is that Value, which must be an integer. This path uses the
         ' FillByIDPARTNER cache entry, not the "Fill" entry.
-        If Not (fillDataParameters Is Nothing) Then
+        If Not (fillDataParameters Is Nothing) AndAlso Not (fillDataParameters(0).Value Is Nothing) Then
             Me.Fill(dataSet, Int32.Parse(fillDataParameters(0).Value.ToString()))
         ElseIf EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}) Then
             Return 0
@@ -215,7 +215,11 @@ Public Class PARTNERDataAdapter
 
     Public Overridable Function GetRecordCountByIDTIPPARTNERA(ByVal iDTIPPARTNERA As Integer) As Integer
         Me.InitializeMembers()
-        Return Me.GetInternalRecordCountByIDTIPPARTNERA(iDTIPPARTNERA)
+        Try
+            Return Me.GetInternalRecordCountByIDTIPPARTNERA(iDTIPPARTNERA)
+        Finally
+            Me.Cleanup()
+        End Try
     End Function
 
     ''' <summary>
@@ -224,27 +228,31 @@ Public Class PARTNERDataAdapter
     ''' </summary>
     Private Function GetInternalRecordCountByIDTIPPARTNERA(ByVal iDTIPPARTNERA As Integer) As Integer
         connPARTNERSelect1 = dsDefault.GetReadOnlyConnection()
-        cmPARTNERSelect1 = connPARTNERSelect1.GetCommand("SELECT COUNT(*) FROM [PARTNER] (NOLOCK) WHERE [IDTIPPARTNERA] = @IDTIPPARTNERA ", False)
-        If cmPARTNERSelect1.IDbCommand.Parameters.Count = 0 Then cmPARTNERSelect1.IDbCommand.Parameters.Add(New SqlParameter("@IDTIPPARTNERA", System.Data.SqlDbType.Int))
-        cmPARTNERSelect1.SetParameter(0, iDTIPPARTNERA)
-
-        PARTNERSelect1 = cmPARTNERSelect1.FetchData()
         Dim iReturnValue As Integer
-        ' COUNT(*) does not return NULL, so zero comes back only for an empty match.
-        If PARTNERSelect1.IsDBNull(0) Then
-            iReturnValue = 0
-        Else
-            iReturnValue = PARTNERSelect1.GetInt32(0)
-        End If
-        PARTNERSelect1.Close()
-        dsDefault.CloseConnection(connPARTNERSelect1)
+        PARTNERSelect1 = Nothing
+        Try
+            cmPARTNERSelect1 = connPARTNERSelect1.GetCommand("SELECT COUNT(*) FROM [PARTNER] (NOLOCK) WHERE [IDTIPPARTNERA] = @IDTIPPARTNERA ", False)
+            If cmPARTNERSelect1.IDbCommand.Parameters.Count = 0 Then cmPARTNERSelect1.IDbCommand.Parameters.Add(New SqlParameter("@IDTIPPARTNERA", System.Data.SqlDbType.Int))
+            cmPARTNERSelect1.SetParameter(0, iDTIPPARTNERA)
+
+            PARTNERSelect1 = cmPARTNERSelect1.FetchData()
+            ' COUNT(*) does not return NULL, so zero comes back only for an empty match.
+            If PARTNERSelect1.IsDBNull(0) Then
+                iReturnValue = 0
+            Else
+                iReturnValue = PARTNERSelect1.GetInt32(0)
+            End If
+        Finally
+            If Not PARTNERSelect1 Is Nothing Then PARTNERSelect1.Close()
+            dsDefault.CloseConnection(connPARTNERSelect1)
+        End Try
 
         Return iReturnValue
     End Function
 
     Public Overridable Function Fill(ByVal dataSet As System.Data.DataSet) As Integer Implements System.Data.IDataAdapter.Fill, IPARTNERDataAdapter.Fill
-        ' CType throws InvalidCastException for a DataSet that is not a PARTNERDataSet.
-        PARTNERSet = CType(dataSet, PARTNERDataSet)
+        ' Any other DataSet gives Nothing here and is filled through a new PARTNERDataSet below.
+        PARTNERSet = TryCast(dataSet, PARTNERDataSet)
 
         ' Retrieve PARTNERSet
         If Not PARTNERSet Is Nothing Then
@@ -284,24 +292,32 @@ Public Class PARTNERDataAdapter
     ' interface GetRecordCount
     Public Overridable Function GetRecordCount() As Integer
         Me.InitializeMembers()
-        Return Me.GetInternalRecordCount()
+        Try
+            Return Me.GetInternalRecordCount()
+        Finally
+            Me.Cleanup()
+        End Try
     End Function
 
     ' interface GetRecordCount
     Private Function GetInternalRecordCount() As Integer
         ' Same rules as the filtered count: no cache, and NOLOCK reads.
         connPARTNERSelect2 = dsDefault.GetReadOnlyConnection()
-        cmPARTNERSelect2 = connPARTNERSelect2.GetCommand("SELECT COUNT(*) FROM [PARTNER] (NOLOCK) ", False)
-
-        PARTNERSelect2 = cmPARTNERSelect2.FetchData()
         Dim iReturnValue As Integer
-        If PARTNERSelect2.IsDBNull(0) Then
-            iReturnValue = 0
-        Else
-            iReturnValue = PARTNERSelect2.GetInt32(0)
-        End If
-        PARTNERSelect2.Close()
-        dsDefault.CloseConnection(connPARTNERSelect2)
+        PARTNERSelect2 = Nothing
+        Try
+            cmPARTNERSelect2 = connPARTNERSelect2.GetCommand("SELECT COUNT(*) FROM [PARTNER] (NOLOCK) ", False)
+
+            PARTNERSelect2 = cmPARTNERSelect2.FetchData()
+            If PARTNERSelect2.IsDBNull(0) Then
+                iReturnValue = 0
+            Else
+                iReturnValue = PARTNERSelect2.GetInt32(0)
+            End If
+        Finally
+            If Not PARTNERSelect2 Is Nothing Then PARTNERSelect2.Close()
+            dsDefault.CloseConnection(connPARTNERSelect2)
+        End Try
 
         Return iReturnValue
     End Function
@@ -321,12 +337,11 @@ Public Class PARTNERDataAdapter
     Public Overridable Function Update(ByVal dataSet As System.Data.DataSet) As Integer Implements System.Data.IDataAdapter.Update, IPARTNERDataAdapter.Update
         Me.InitializeMembers()
 
-        Me.connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
-
         ' CType throws InvalidCastException for a DataSet that is not a PARTNERDataSet.
         PARTNERSet = CType(dataSet, PARTNERDataSet)
 
         If Not PARTNERSet Is Nothing Then
+            Me.connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
             Try
                 ' All partner and address statements of one Update call share this transaction. An
                 ' exception from any row, check or event handler rolls back every row written so
@@ -356,13 +371,13 @@ Public Class PARTNERDataAdapter
                         End If
                     End If
                 Next
+                connDefault.Commit()
 
                 ' Runs before AcceptChanges clears the row states of the DataSet.
                 EnterpriseLibrary.Instance.GetCache().Update(PARTNERSet, Configuration.Cache.HardlyEver)
-                ' Reached only when every row succeeded. On failure the DataSet keeps its pending
-                ' changes, so it can be submitted again after the rollback.
+                ' Reached only when every row and the Commit succeeded. On failure the DataSet keeps
+                ' its pending changes, so it can be submitted again after the rollback.
                 dataSet.AcceptChanges()
-                connDefault.Commit()
                 Return 0
             Catch e As System.Exception
                 connDefault.Rollback()
@@ -710,7 +725,7 @@ Public Class PARTNERDataAdapter
                 End If
             End If
 
-            rowPARTNER("NAZIVTIPPARTNERA") = dsDefault.Db.GetString(TIPPARTNERACT_TIPPARTNERA, 0)
+            If cmTIPPARTNERACT_TIPPARTNERA.HasMoreRows Then rowPARTNER("NAZIVTIPPARTNERA") = dsDefault.Db.GetString(TIPPARTNERACT_TIPPARTNERA, 0)
             TIPPARTNERACT_TIPPARTNERA.Close()
             dsDefault.CloseConnection(connTIPPARTNERACT_TIPPARTNERA)
         Else
