@@ -17,6 +17,7 @@ Public Class PARTNERDataReader
     End Sub
 
     Private Sub init_reader()
+		Dispose()
 		Initialize()
 		' Every Open call builds a new data store from the configured connection string.
 		dsDefault = New DataStore(New SqlServerHandler(), Configuration.ConnectionString)
@@ -66,10 +67,10 @@ Public Class PARTNERDataReader
 			' The nested Finally blocks still close the connection and dispose the data store if
 			' closing the reader throws.
 			Try
-				PARTNERSelect6.Close()
+				If PARTNERSelect6 IsNot Nothing Then PARTNERSelect6.Close()
 			Finally
 				Try
-					connDefault.Close()
+					If connDefault IsNot Nothing Then connDefault.Close()
 				Finally
 					Cleanup()
 				End Try
@@ -83,7 +84,7 @@ Public Class PARTNERDataReader
     End Sub
 
 	Protected Sub Cleanup()
-		dsDefault.Dispose()
+		If dsDefault IsNot Nothing Then dsDefault.Dispose()
 	End Sub
 
 	Private Sub Initialize()
