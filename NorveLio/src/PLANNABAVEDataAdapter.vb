@@ -230,8 +230,8 @@ Public Class PLANNABAVEDataAdapter
 	End Sub
 
 	Public Overloads Overridable Function FillSchema(ByVal dataSet As System.Data.DataSet, ByVal schemaType As System.Data.SchemaType) As System.Data.DataTable() Implements System.Data.IDataAdapter.FillSchema
-		Dim tables(dataSet.Tables.Count) As DataTable
-		dataSet.Tables.CopyTo(tables, dataSet.Tables.Count)
+		Dim tables(dataSet.Tables.Count - 1) As DataTable
+		dataSet.Tables.CopyTo(tables, 0)
 		Return tables
 	End Function
 
@@ -294,9 +294,9 @@ Public Class PLANNABAVEDataAdapter
 		Return 0
 	End Function
 	Public Overloads Overridable Function Fill(ByVal dataSet As PLANNABAVEDataSet) As Integer Implements IPLANNABAVEDataAdapter.Fill
-		' Set when a caller filled in the parameter from GetFillParameters. Its Value text is
+		' Used when a caller filled in the parameter from GetFillParameters. Its Value text is
 		' parsed as the key, so it must hold an integer.
-		If Not fillDataParameters Is Nothing Then
+		If Not fillDataParameters Is Nothing AndAlso Not fillDataParameters(0).Value Is Nothing Then
 			Fill(dataSet, Integer.Parse(fillDataParameters(0).Value.ToString))
 		Else
 			Dim cache As Vallevan.Caching.Cache = EnterpriseLibrary.Instance.GetCache()
@@ -367,22 +367,30 @@ Public Class PLANNABAVEDataAdapter
 
 	Public Overridable Function GetRecordCount() As Integer Implements IPLANNABAVEDataAdapter.GetRecordCount
 		InitializeMembers()
-		Return GetInternalRecordCount()
+		Try
+			Return GetInternalRecordCount()
+		Finally
+			Cleanup()
+		End Try
 	End Function
 
 	Private Function GetInternalRecordCount() As Integer
 		connPLANNABAVESelect1 = dsDefault.GetReadOnlyConnection
-		' NOLOCK means the count can include rows that other transactions have not yet committed.
-		cmPLANNABAVESelect1 = connPLANNABAVESelect1.GetCommand("SELECT COUNT(*) FROM [PLANNABAVE] (NOLOCK) ", False)
-		PLANNABAVESelect1 = cmPLANNABAVESelect1.FetchData
 		Dim recordCount As Integer
-		If PLANNABAVESelect1.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = PLANNABAVESelect1.GetInt32(0)
-		End If
-		PLANNABAVESelect1.Close()
-		dsDefault.CloseConnection(connPLANNABAVESelect1)
+		PLANNABAVESelect1 = Nothing
+		Try
+			' NOLOCK means the count can include rows that other transactions have not yet committed.
+			cmPLANNABAVESelect1 = connPLANNABAVESelect1.GetCommand("SELECT COUNT(*) FROM [PLANNABAVE] (NOLOCK) ", False)
+			PLANNABAVESelect1 = cmPLANNABAVESelect1.FetchData
+			If PLANNABAVESelect1.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = PLANNABAVESelect1.GetInt32(0)
+			End If
+		Finally
+			If Not PLANNABAVESelect1 Is Nothing Then PLANNABAVESelect1.Close()
+			dsDefault.CloseConnection(connPLANNABAVESelect1)
+		End Try
 		Return recordCount
 	End Function
 	''' <summary>
@@ -404,13 +412,13 @@ Public Class PLANNABAVEDataAdapter
 	''' </summary>
 	Public Overloads Overridable Function Update(ByVal dataSet As System.Data.DataSet) As Integer Implements System.Data.IDataAdapter.Update, IPLANNABAVEDataAdapter.Update
 		InitializeMembers()
-		' Uses the transaction from the Transaction property, or from the thread slot read in
-		' Initialize, when one is present.
-		connDefault = dsDefault.GetReadWriteConnection(Me.daCurrentTransaction)
 		Me.PLANNABAVESet = CType(dataSet, PLANNABAVEDataSet)
 		If Not (Me.PLANNABAVESet Is Nothing) Then
 			Dim plannabaveRow As PlannabaveDataSet.PlannabaveRow
 
+			' Uses the transaction from the Transaction property, or from the thread slot read in
+			' Initialize, when one is present.
+			connDefault = dsDefault.GetReadWriteConnection(Me.daCurrentTransaction)
 			Try
 				connDefault.BeginTransaction()
 				For Each plannabaveRow In Me.PLANNABAVESet.Plannabave
@@ -430,12 +438,11 @@ Public Class PLANNABAVEDataAdapter
 						End If
 					End If
 				Next
-				' This runs inside the try, so a cache failure also rolls back the database
-				' writes.
+				connDefault.Commit()
+				' This runs only after the Commit, while the rows still carry their change states.
 				EnterpriseLibrary.Instance.GetCache().Update(PLANNABAVESet, Configuration.Cache.PrettyOften)
 				' Clears the row states, so the same rows are not sent again by a later Update.
 				dataSet.AcceptChanges()
-				connDefault.Commit()
 			Catch e As Exception
 				connDefault.Rollback()
 				Throw e
