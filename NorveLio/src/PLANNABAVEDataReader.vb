@@ -28,6 +28,7 @@ Public Class PLANNABAVEDataReader
     Private PLANNABAVESelect5 As IDataReader
 
     Private Sub init_reader()
+        Dispose()
         Initialize()
         dsDefault = New DataStore(New SqlServerHandler(), Configuration.ConnectionString)
         m_Disposed = False
@@ -71,10 +72,10 @@ Public Class PLANNABAVEDataReader
         If Not m_Disposed Then
             m_Disposed = True
             Try
-                PLANNABAVESelect5.Close()
+                If PLANNABAVESelect5 IsNot Nothing Then PLANNABAVESelect5.Close()
             Finally
                 Try
-                    connDefault.Close()
+                    If connDefault IsNot Nothing Then connDefault.Close()
                 Finally
                     Cleanup()
                 End Try
@@ -88,7 +89,7 @@ Public Class PLANNABAVEDataReader
     End Sub
 
     Protected Sub Cleanup()
-        dsDefault.Dispose()
+        If dsDefault IsNot Nothing Then dsDefault.Dispose()
     End Sub
 
     Private Sub Initialize()
