@@ -122,8 +122,8 @@ Public Class POREZDataAdapter
 
     Public Overridable Function FillSchema(ByVal dataSet As DataSet, _
              ByVal schemaType As System.Data.SchemaType) As System.Data.DataTable() Implements System.Data.IDataAdapter.FillSchema
-        Dim dataTables As DataTable() = New DataTable(dataSet.Tables.Count) {}
-        dataSet.Tables.CopyTo(dataTables, dataSet.Tables.Count)
+        Dim dataTables As DataTable() = New DataTable(dataSet.Tables.Count - 1) {}
+        dataSet.Tables.CopyTo(dataTables, 0)
         Return dataTables
     End Function
 
@@ -210,7 +210,7 @@ Public Class POREZDataAdapter
 
         ' When fill parameters are set, only the row whose key is the first parameter's value is
         ' loaded. That value's text must parse as an Integer.
-        If Not fillDataParameters Is Nothing Then
+        If Not fillDataParameters Is Nothing AndAlso Not fillDataParameters(0).Value Is Nothing Then
             Fill(dataSet, Integer.Parse(fillDataParameters(0).Value.ToString()))
         Else
 
@@ -251,7 +251,7 @@ Public Class POREZDataAdapter
     Public Overridable Overloads Function Fill(ByVal dataSet As DataSet) As Integer Implements _
           System.Data.IDataAdapter.Fill, IPOREZDataAdapter.Fill
 
-        POREZSet = CType(dataSet, POREZDataSet)
+        POREZSet = TryCast(dataSet, POREZDataSet)
 
         If Not POREZSet Is Nothing Then
             Return Fill(POREZSet)
@@ -308,7 +308,11 @@ Public Class POREZDataAdapter
     Public Overridable Function GetRecordCount() As Integer Implements IPOREZDataAdapter.GetRecordCount
         InitializeMembers()
 
-        Return GetInternalRecordCount()
+        Try
+            Return GetInternalRecordCount()
+        Finally
+            Cleanup()
+        End Try
     End Function
 
 
@@ -317,21 +321,24 @@ Public Class POREZDataAdapter
         Dim result As Integer
 
         connPOREZSelect1 = dsDefault.GetReadOnlyConnection
+        POREZSelect1 = Nothing
+        Try
+            ' NOLOCK reads without shared locks, so the count can include uncommitted rows.
+            cmPOREZSelect1 = connPOREZSelect1.GetCommand("SELECT COUNT(*) FROM [POREZ] (NOLOCK) ", False)
 
-        ' NOLOCK reads without shared locks, so the count can include uncommitted rows.
-        cmPOREZSelect1 = connPOREZSelect1.GetCommand("SELECT COUNT(*) FROM [POREZ] (NOLOCK) ", False)
-
-        POREZSelect1 = cmPOREZSelect1.FetchData()
+            POREZSelect1 = cmPOREZSelect1.FetchData()
 
 
-        If POREZSelect1.IsDBNull(0) Then
-            result = Nothing
-        Else
-            result = POREZSelect1.GetInt32(0)
-        End If
-        POREZSelect1.Close()
+            If POREZSelect1.IsDBNull(0) Then
+                result = Nothing
+            Else
+                result = POREZSelect1.GetInt32(0)
+            End If
+        Finally
+            If Not POREZSelect1 Is Nothing Then POREZSelect1.Close()
 
-        dsDefault.CloseConnection(connPOREZSelect1)
+            dsDefault.CloseConnection(connPOREZSelect1)
+        End Try
 
         Return result
     End Function
@@ -361,11 +368,10 @@ Public Class POREZDataAdapter
         '-----------------------------
         InitializeMembers()
 
-        connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
-
         POREZSet = CType(dataSet, POREZDataSet)
 
         If Not POREZSet Is Nothing Then
+            connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
             Try
                 ' All changed rows are written in one transaction. Any exception, including one
                 ' raised by an event handler, rolls them all back and is rethrown.
@@ -400,12 +406,12 @@ Public Class POREZDataAdapter
                     End If
                 End Try
 
+                connDefault.Commit()
+
                 EnterpriseLibrary.Instance.GetCache().Update( _
                     CType(POREZSet, System.Data.DataSet), Configuration.Cache.PrettyOften)
 
                 dataSet.AcceptChanges()
-
-                connDefault.Commit()
             Catch ex As Exception
                 connDefault.Rollback()
                 Throw ex
