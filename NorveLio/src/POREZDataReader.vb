@@ -3,7 +3,7 @@ Imports Vallevan.Data
 
 ''' <summary>
 ''' Opens a forward-only reader over POREZ. Each Open must be followed by Dispose or Close, and each
-''' Open overwrites the reader fields left by the previous one.
+''' Open first releases the reader left by the previous one.
 ''' </summary>
 Public Class POREZDataReader
     Implements IDisposable
@@ -25,6 +25,7 @@ Private POREZSelect5 As IDataReader
     ''' Initialize the environment.
     ''' </summary>
     Private Sub Init_reader() 
+        Dispose()
         Initialize()
         ' A new data store is created on every open. Cleanup disposes it.
         dsDefault = New DataStore(New SqlServerHandler, Configuration.ConnectionString)
@@ -96,10 +97,12 @@ Private POREZSelect5 As IDataReader
             ' The nested Finally blocks still close the connection and dispose the store when an
             ' earlier close throws.
             Try
-                POREZSelect5.Close()
+                If POREZSelect5 IsNot Nothing Then
+                    POREZSelect5.Close()
+                End If
             Finally
                 Try
-                    connDefault.Close()
+                    If connDefault IsNot Nothing Then connDefault.Close()
                 Finally
                     Cleanup()
                 End Try
@@ -124,7 +127,7 @@ Private POREZSelect5 As IDataReader
     ''' Cleans-up the object.  
     ''' </remarks>
     Protected Sub Cleanup()
-        dsDefault.Dispose()
+        If dsDefault IsNot Nothing Then dsDefault.Dispose()
     End Sub
 
     ''' <summary>
