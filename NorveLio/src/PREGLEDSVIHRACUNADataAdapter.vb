@@ -342,8 +342,8 @@ Public Class PREGLEDSVIHRACUNADataAdapter
 
     Public Overridable Function FillSchema(ByVal dataSet As DataSet, ByVal schemaType As SchemaType) As DataTable() Implements IDataAdapter.FillSchema
 
-        Dim arr(dataSet.Tables.Count) As DataTable
-        dataSet.Tables.CopyTo(arr, dataSet.Tables.Count)
+        Dim arr(dataSet.Tables.Count - 1) As DataTable
+        dataSet.Tables.CopyTo(arr, 0)
         Return arr
 
     End Function
@@ -371,7 +371,7 @@ Public Class PREGLEDSVIHRACUNADataAdapter
     ''' </summary>
     Public Overridable Function Fill(ByVal dataSet As DataSet) As Integer
 
-        Me.PREGLEDSVIHRACUNASet = CType(dataSet, RACUNDataSet)
+        Me.PREGLEDSVIHRACUNASet = TryCast(dataSet, RACUNDataSet)
 
         If Not Me.PREGLEDSVIHRACUNASet Is Nothing Then
             Return Me.Fill(Me.PREGLEDSVIHRACUNASet)
@@ -410,9 +410,8 @@ Public Class PREGLEDSVIHRACUNADataAdapter
     Public Overridable Function Fill(ByVal dataSet As RACUNDataSet) As Integer Implements IPREGLEDSVIHRACUNADataAdapter.Fill
 
         ' A hit in the cache fills the data set from the cache and skips the database
-        ' entirely. The key is the method name "Fill" with no parameters, so Filter and Order
-        ' are not part of it.
-        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {}, New Object() {}) Then
+        ' entirely. The key is the method name "Fill" with the Filter and the Order.
+        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {"Filter", "Order"}, New Object() {If(filterCondition, String.Empty), GetOrderString(Me.Order)}) Then
             Return 0
         End If
 
@@ -432,7 +431,7 @@ Public Class PREGLEDSVIHRACUNADataAdapter
 
             ' The result goes into the cache only after executePrivate has finished. If an
             ' exception is thrown, nothing is cached, but Cleanup still runs.
-            EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
+            EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {"Filter", "Order"}, New Object() {If(filterCondition, String.Empty), Me.orderString}, Configuration.Cache.PrettyOften)
         Finally
             ' Disposes dsDefault, which is created only in the constructor. executePrivate
             ' also calls Cleanup when it ends.
@@ -445,9 +444,9 @@ Public Class PREGLEDSVIHRACUNADataAdapter
 
     Public Overridable Function FillPage(ByVal dataSet As RACUNDataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IPREGLEDSVIHRACUNADataAdapter.FillPage
 
-        ' A page is cached under "FillPage" together with startRow and maxRows, so each page
-        ' is cached on its own.
-        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", Vallevan.Caching.FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows) Then
+        ' A page is cached under "FillPage" together with the Filter, the Order, startRow and
+        ' maxRows, so each page is cached on its own.
+        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", Vallevan.Caching.FillMethod.FillPage, New String() {"Filter", "Order"}, New Object() {If(filterCondition, String.Empty), GetOrderString(Me.Order)}, startRow, maxRows) Then
             Return 0
         End If
 
@@ -464,7 +463,7 @@ Public Class PREGLEDSVIHRACUNADataAdapter
             ' execute
             Me.executePrivate(startRow, maxRows)
 
-            EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", Vallevan.Caching.FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.PrettyOften)
+            EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", Vallevan.Caching.FillMethod.FillPage, New String() {"Filter", "Order"}, New Object() {If(filterCondition, String.Empty), Me.orderString}, startRow, maxRows, Configuration.Cache.PrettyOften)
         Finally
             Me.Cleanup()
         End Try
@@ -482,23 +481,26 @@ Public Class PREGLEDSVIHRACUNADataAdapter
 
 
         Me.connRACUNSelect1 = Me.dsDefault.GetReadOnlyConnection()
+        Me.RACUNSelect1 = Nothing
+        Try
+            ' Counts the rows of the same RACUN, IRASPRANCA and PARTNER join that the invoice
+            ' query reads. Because PARTNER is inner-joined, invoices without a partner are not
+            ' counted.
+            Me.cmRACUNSelect1 = Me.connRACUNSelect1.GetCommand("SELECT COUNT(*) FROM (([RACUN] T1 LEFT JOIN [IRASPRANCA] T2 ON T2.[IDIRASPRANCA] = T1.[IDIRASPRANCA]) INNER JOIN [PARTNER] T3 ON T3.[IDPARTNER] = T1.[PARTNERRACUNIDPARTNER])" + filterString + " ", False)
+            cmRACUNSelect1.ErrorMask = Vallevan.Data.ErrorMask.ReturnNull
+            Me.RACUNSelect1 = Me.cmRACUNSelect1.FetchData()
 
-        ' Counts the rows of the same RACUN, IRASPRANCA and PARTNER join that the invoice
-        ' query reads. Because PARTNER is inner-joined, invoices without a partner are not
-        ' counted.
-        Me.cmRACUNSelect1 = Me.connRACUNSelect1.GetCommand("SELECT COUNT(*) FROM (([RACUN] T1 LEFT JOIN [IRASPRANCA] T2 ON T2.[IDIRASPRANCA] = T1.[IDIRASPRANCA]) INNER JOIN [PARTNER] T3 ON T3.[IDPARTNER] = T1.[PARTNERRACUNIDPARTNER]) ", False)
-        cmRACUNSelect1.ErrorMask = Vallevan.Data.ErrorMask.ReturnNull
-        Me.RACUNSelect1 = Me.cmRACUNSelect1.FetchData()
+            ' A DBNull count, as left by ErrorMask.ReturnNull, is reported as 0.
+            If RACUNSelect1.IsDBNull(0) Then
+                m_RecordCount = 0
+            Else
+                m_RecordCount = RACUNSelect1.GetInt32(0)
+            End If
 
-        ' A DBNull count, as left by ErrorMask.ReturnNull, is reported as 0.
-        If RACUNSelect1.IsDBNull(0) Then
-            m_RecordCount = 0
-        Else
-            m_RecordCount = RACUNSelect1.GetInt32(0)
-        End If
-
-        Me.RACUNSelect1.Close()
-        Me.dsDefault.CloseConnection(connRACUNSelect1)
+        Finally
+            If Not Me.RACUNSelect1 Is Nothing Then Me.RACUNSelect1.Close()
+            Me.dsDefault.CloseConnection(connRACUNSelect1)
+        End Try
 
         Return Me.m_RecordCount
     End Function
@@ -527,14 +529,15 @@ Public Class PREGLEDSVIHRACUNADataAdapter
                 ' Works out how many rows the requested page really holds. With 25 rows in the
                 ' count, startRow 20 and maxRows 10, it gives 5. With 15 rows and startRow 20,
                 ' it gives 0, and the method returns without adding anything.
-                selectCount = CType(IIf(recordCount >= startRow + maxRows, maxRows, CType(IIf(recordCount >= startRow, recordCount - startRow, 0), Int16)), Int16)
+                selectCount = CInt(IIf(recordCount >= startRow + maxRows, maxRows, CInt(IIf(recordCount >= startRow, recordCount - startRow, 0))))
 
                 If selectCount = 0 Then
+                    Me.dsDefault.CloseConnection(connRACUNSelect2)
                     Return
                 End If
 
                 ' slice off the top rows using inner select
-                Me.scmdbuf = "SELECT * FROM (SELECT TOP " + selectCount.ToString + " * FROM ( SELECT TOP " + (startRow + maxRows).ToString + "  T1.[IDRACUN], T1.[RACUNGODINA], T1.[DATUMRACUN], T1.[VALUTARACUN], T1.[PARTNERRACUNIDPARTNER] AS PARTNERRACUNIDPARTNER, T3.[NAZIVPARTNER] AS PARTNERRACUNNAZIVPARTNER, T3.[partnermjesto] AS PARTNERRACUNmjesto, T1.[ODDATUMA], T1.[DODATUMA], T1.[NAPOMENARACUN], T1.[poziv], T3.[partnerulica] AS PARTNERRACUNulica, T3.[MB] AS PARTNERRACUNMB, T1.[MODEL], T1.[osobamjestobroj], T1.[slovima], T1.[IDIRASPRANCA], T2.[IDKONTAPDVIDKONTO], T2.[IDKONTAPOTRAZIVANJAIDKONTO], T2.[IDKONTAPRIHODAIDKONTO], T2.[IDORGJED], T2.[IDMJESTOTROSKA], T2.[IDTIPIRA], T2.[STRANAPDVIDSTRANA], T2.[STRANAPOTRAZIVANJEIDSTRANA], T2.[STRANAPRIHODIDSTRANA], T3.[partnerwww] AS PARTNERRACUNwww, T3.[RacunPostom] AS PARTNERRACUNRacunPostom FROM (([RACUN] T1 LEFT JOIN [IRASPRANCA] T2 ON T2.[IDIRASPRANCA] = T1.[IDIRASPRANCA]) INNER JOIN [PARTNER] T3 ON T3.[IDPARTNER] = T1.[PARTNERRACUNIDPARTNER])" + filterString + " " + Me.orderString + ") DK_A1  ORDER BY T1.[IDRACUN] DESC) DK_A2" + Me.orderString + ""
+                Me.scmdbuf = "SELECT * FROM (SELECT TOP " + selectCount.ToString + " * FROM ( SELECT TOP " + (startRow + maxRows).ToString + "  T1.[IDRACUN], T1.[RACUNGODINA], T1.[DATUMRACUN], T1.[VALUTARACUN], T1.[PARTNERRACUNIDPARTNER] AS PARTNERRACUNIDPARTNER, T3.[NAZIVPARTNER] AS PARTNERRACUNNAZIVPARTNER, T3.[partnermjesto] AS PARTNERRACUNmjesto, T1.[ODDATUMA], T1.[DODATUMA], T1.[NAPOMENARACUN], T1.[poziv], T3.[partnerulica] AS PARTNERRACUNulica, T3.[MB] AS PARTNERRACUNMB, T1.[MODEL], T1.[osobamjestobroj], T1.[slovima], T1.[IDIRASPRANCA], T2.[IDKONTAPDVIDKONTO], T2.[IDKONTAPOTRAZIVANJAIDKONTO], T2.[IDKONTAPRIHODAIDKONTO], T2.[IDORGJED], T2.[IDMJESTOTROSKA], T2.[IDTIPIRA], T2.[STRANAPDVIDSTRANA], T2.[STRANAPOTRAZIVANJEIDSTRANA], T2.[STRANAPRIHODIDSTRANA], T3.[partnerwww] AS PARTNERRACUNwww, T3.[RacunPostom] AS PARTNERRACUNRacunPostom FROM (([RACUN] T1 LEFT JOIN [IRASPRANCA] T2 ON T2.[IDIRASPRANCA] = T1.[IDIRASPRANCA]) INNER JOIN [PARTNER] T3 ON T3.[IDPARTNER] = T1.[PARTNERRACUNIDPARTNER])" + filterString + " " + Me.orderString + ") DK_A1  ORDER BY [IDRACUN] DESC) DK_A2" + Me.orderString.Replace("T1.", "") + ""
             End If
         Else
             Me.scmdbuf = "SELECT T1.[IDRACUN], T1.[RACUNGODINA], T1.[DATUMRACUN], T1.[VALUTARACUN], T1.[PARTNERRACUNIDPARTNER] AS PARTNERRACUNIDPARTNER, T3.[NAZIVPARTNER] AS PARTNERRACUNNAZIVPARTNER, T3.[partnermjesto] AS PARTNERRACUNmjesto, T1.[ODDATUMA], T1.[DODATUMA], T1.[NAPOMENARACUN], T1.[poziv], T3.[partnerulica] AS PARTNERRACUNulica, T3.[MB] AS PARTNERRACUNMB, T1.[MODEL], T1.[osobamjestobroj], T1.[slovima], T1.[IDIRASPRANCA], T2.[IDKONTAPDVIDKONTO], T2.[IDKONTAPOTRAZIVANJAIDKONTO], T2.[IDKONTAPRIHODAIDKONTO], T2.[IDORGJED], T2.[IDMJESTOTROSKA], T2.[IDTIPIRA], T2.[STRANAPDVIDSTRANA], T2.[STRANAPOTRAZIVANJEIDSTRANA], T2.[STRANAPRIHODIDSTRANA], T3.[partnerwww] AS PARTNERRACUNwww, T3.[RacunPostom] AS PARTNERRACUNRacunPostom FROM (([RACUN] T1 LEFT JOIN [IRASPRANCA] T2 ON T2.[IDIRASPRANCA] = T1.[IDIRASPRANCA]) INNER JOIN [PARTNER] T3 ON T3.[IDPARTNER] = T1.[PARTNERRACUNIDPARTNER])" + filterString + " " + Me.orderString + " "
