@@ -74,8 +74,8 @@ Public Class PROIZVODDataAdapter
     ' Summary:
     '     Does not provide fill schema capability.
     Public Overridable Function FillSchema(ByVal dataSet As DataSet, ByVal schemaType As SchemaType) As DataTable() Implements IDataAdapter.FillSchema
-        Dim tables(dataSet.Tables.Count) As DataTable
-        dataSet.Tables.CopyTo(tables, dataSet.Tables.Count)
+        Dim tables(dataSet.Tables.Count - 1) As DataTable
+        dataSet.Tables.CopyTo(tables, 0)
         Return tables
     End Function
 
@@ -103,10 +103,10 @@ Public Class PROIZVODDataAdapter
     End Function
 
     ''' <summary>
-    ''' CType throws InvalidCastException for any DataSet that is not a PROIZVODDataSet.
+    ''' A DataSet that is not a PROIZVODDataSet is filled through a new PROIZVODDataSet and merged.
     ''' </summary>
     Public Overridable Function Fill(ByVal dataSet As DataSet) As Integer Implements IDataAdapter.Fill, IPROIZVODDataAdapter.Fill
-        PROIZVODSet = CType(dataSet, PROIZVODDataSet)
+        PROIZVODSet = TryCast(dataSet, PROIZVODDataSet)
         If Not (PROIZVODSet Is Nothing) Then
             Fill = Fill(PROIZVODSet)
         Else
@@ -117,10 +117,10 @@ Public Class PROIZVODDataAdapter
     End Function
 
     Public Overridable Function Fill(ByVal dataSet As PROIZVODDataSet) As Integer Implements IPROIZVODDataAdapter.Fill
-        If Not (fillDataParameters Is Nothing) Then
-            ' When fill parameters exist, this overload loads a single product by key instead of
-            ' the whole table. The parameter's Value must be set to a number before the call,
-            ' because it is parsed from its string form.
+        If Not (fillDataParameters Is Nothing) AndAlso Not (fillDataParameters(0).Value Is Nothing) Then
+            ' When fill parameters exist and the Value is set, this overload loads a single product
+            ' by key instead of the whole table. The Value must be a number, because it is parsed
+            ' from its string form.
             Fill = Fill(dataSet, Integer.Parse(fillDataParameters(0).Value.ToString()))
         ElseIf Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", Vallevan.Caching.FillMethod.Fill, New String() {}, New Object() {}) Then
             Try
@@ -163,21 +163,29 @@ Public Class PROIZVODDataAdapter
     ''' </summary>
     Public Overridable Function GetRecordCount() As Integer Implements IPROIZVODDataAdapter.GetRecordCount
         InitializeMembers()
-        Return GetInternalRecordCount()
+        Try
+            Return GetInternalRecordCount()
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCount() As Integer
         Dim result As Integer
         connPROIZVODSelect2 = dsDefault.GetReadOnlyConnection
-        cmPROIZVODSelect2 = connPROIZVODSelect2.GetCommand("SELECT COUNT(*) FROM [PROIZVOD] (NOLOCK) ", False)
-        PROIZVODSelect2 = cmPROIZVODSelect2.FetchData
-        If PROIZVODSelect2.IsDBNull(0) Then
-            result = 0
-        Else
-            result = PROIZVODSelect2.GetInt32(0)
-        End If
-        PROIZVODSelect2.Close()
-        dsDefault.CloseConnection(connPROIZVODSelect2)
+        PROIZVODSelect2 = Nothing
+        Try
+            cmPROIZVODSelect2 = connPROIZVODSelect2.GetCommand("SELECT COUNT(*) FROM [PROIZVOD] (NOLOCK) ", False)
+            PROIZVODSelect2 = cmPROIZVODSelect2.FetchData
+            If PROIZVODSelect2.IsDBNull(0) Then
+                result = 0
+            Else
+                result = PROIZVODSelect2.GetInt32(0)
+            End If
+        Finally
+            If Not PROIZVODSelect2 Is Nothing Then PROIZVODSelect2.Close()
+            dsDefault.CloseConnection(connPROIZVODSelect2)
+        End Try
         GetInternalRecordCount = result
     End Function
 
@@ -261,27 +269,35 @@ Public Class PROIZVODDataAdapter
     End Function
     Public Overridable Function GetRecordCountByIDPOREZ(ByVal iDPOREZ As Integer) As Integer Implements IPROIZVODDataAdapter.GetRecordCountByIDPOREZ
         InitializeMembers()
-        Return GetInternalRecordCountByIDPOREZ(iDPOREZ)
+        Try
+            Return GetInternalRecordCountByIDPOREZ(iDPOREZ)
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCountByIDPOREZ(ByVal iDPOREZ As Integer) As Integer
         Dim result As Integer
         connPROIZVODSelect1 = dsDefault.GetReadOnlyConnection
-        cmPROIZVODSelect1 = connPROIZVODSelect1.GetCommand("SELECT COUNT(*) FROM [PROIZVOD] (NOLOCK) WHERE [IDPOREZ] = @IDPOREZ ", False)
-        ' Parameters are added only when the command has none, so a command handed back with its
-        ' parameters already in place does not get duplicates.
-        If cmPROIZVODSelect1.IDbCommand.Parameters.Count = 0 Then
-            cmPROIZVODSelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDPOREZ", SqlDbType.Int))
-        End If
-        cmPROIZVODSelect1.SetParameter(0, iDPOREZ)
-        PROIZVODSelect1 = cmPROIZVODSelect1.FetchData
-        If PROIZVODSelect1.IsDBNull(0) Then
-            result = 0
-        Else
-            result = PROIZVODSelect1.GetInt32(0)
-        End If
-        PROIZVODSelect1.Close()
-        dsDefault.CloseConnection(connPROIZVODSelect1)
+        PROIZVODSelect1 = Nothing
+        Try
+            cmPROIZVODSelect1 = connPROIZVODSelect1.GetCommand("SELECT COUNT(*) FROM [PROIZVOD] (NOLOCK) WHERE [IDPOREZ] = @IDPOREZ ", False)
+            ' Parameters are added only when the command has none, so a command handed back with its
+            ' parameters already in place does not get duplicates.
+            If cmPROIZVODSelect1.IDbCommand.Parameters.Count = 0 Then
+                cmPROIZVODSelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDPOREZ", SqlDbType.Int))
+            End If
+            cmPROIZVODSelect1.SetParameter(0, iDPOREZ)
+            PROIZVODSelect1 = cmPROIZVODSelect1.FetchData
+            If PROIZVODSelect1.IsDBNull(0) Then
+                result = 0
+            Else
+                result = PROIZVODSelect1.GetInt32(0)
+            End If
+        Finally
+            If Not PROIZVODSelect1 Is Nothing Then PROIZVODSelect1.Close()
+            dsDefault.CloseConnection(connPROIZVODSelect1)
+        End Try
         GetInternalRecordCountByIDPOREZ = result
     End Function
 
@@ -323,25 +339,33 @@ Public Class PROIZVODDataAdapter
 
     Public Overridable Function GetRecordCountByIDTIPPROIZVODA(ByVal iDTIPPROIZVODA As Integer) As Integer Implements IPROIZVODDataAdapter.GetRecordCountByIDTIPPROIZVODA
         InitializeMembers()
-        Return GetInternalRecordCountByIDTIPPROIZVODA(iDTIPPROIZVODA)
+        Try
+            Return GetInternalRecordCountByIDTIPPROIZVODA(iDTIPPROIZVODA)
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCountByIDTIPPROIZVODA(ByVal iDTIPPROIZVODA As Integer) As Integer
         Dim result As Integer
         connPROIZVODSelect1 = dsDefault.GetReadOnlyConnection
-        cmPROIZVODSelect1 = connPROIZVODSelect1.GetCommand("SELECT COUNT(*) FROM [PROIZVOD] (NOLOCK) WHERE [IDTIPPROIZVODA] = @IDTIPPROIZVODA ", False)
-        If cmPROIZVODSelect1.IDbCommand.Parameters.Count = 0 Then
-            cmPROIZVODSelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDTIPPROIZVODA", SqlDbType.Int))
-        End If
-        cmPROIZVODSelect1.SetParameter(0, iDTIPPROIZVODA)
-        PROIZVODSelect1 = cmPROIZVODSelect1.FetchData
-        If PROIZVODSelect1.IsDBNull(0) Then
-            result = 0
-        Else
-            result = PROIZVODSelect1.GetInt32(0)
-        End If
-        PROIZVODSelect1.Close()
-        dsDefault.CloseConnection(connPROIZVODSelect1)
+        PROIZVODSelect1 = Nothing
+        Try
+            cmPROIZVODSelect1 = connPROIZVODSelect1.GetCommand("SELECT COUNT(*) FROM [PROIZVOD] (NOLOCK) WHERE [IDTIPPROIZVODA] = @IDTIPPROIZVODA ", False)
+            If cmPROIZVODSelect1.IDbCommand.Parameters.Count = 0 Then
+                cmPROIZVODSelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDTIPPROIZVODA", SqlDbType.Int))
+            End If
+            cmPROIZVODSelect1.SetParameter(0, iDTIPPROIZVODA)
+            PROIZVODSelect1 = cmPROIZVODSelect1.FetchData
+            If PROIZVODSelect1.IsDBNull(0) Then
+                result = 0
+            Else
+                result = PROIZVODSelect1.GetInt32(0)
+            End If
+        Finally
+            If Not PROIZVODSelect1 Is Nothing Then PROIZVODSelect1.Close()
+            dsDefault.CloseConnection(connPROIZVODSelect1)
+        End Try
         GetInternalRecordCountByIDTIPPROIZVODA = result
     End Function
 
@@ -356,11 +380,11 @@ Public Class PROIZVODDataAdapter
     ''' </summary>
     Public Overridable Function Update(ByVal dataSet As DataSet) As Integer Implements IDataAdapter.Update, IPROIZVODDataAdapter.Update
         InitializeMembers()
-		' Uses daCurrentTransaction when one was set, either directly or taken from the thread
-		' slot in Initialize.
-		connDefault = dsDefault.GetReadWriteConnection(Me.daCurrentTransaction)
         PROIZVODSet = CType(dataSet, PROIZVODDataSet)
         If Not (PROIZVODSet Is Nothing) Then
+            ' Uses daCurrentTransaction when one was set, either directly or taken from the thread
+            ' slot in Initialize.
+            connDefault = dsDefault.GetReadWriteConnection(Me.daCurrentTransaction)
             Try
                 connDefault.BeginTransaction()
                 ' The loop variable is the rowPROIZVOD field itself, so every helper called below
@@ -378,9 +402,9 @@ Public Class PROIZVODDataAdapter
                         End If
                     End If
                 Next
+                connDefault.Commit()
                 EnterpriseLibrary.Instance.GetCache.Update(PROIZVODSet, Configuration.Cache.PrettyOften)
                 dataSet.AcceptChanges()
-                connDefault.Commit()
             Catch e As Exception
                 connDefault.Rollback()
                 Throw e
