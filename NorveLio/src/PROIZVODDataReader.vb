@@ -32,7 +32,7 @@ Public Class PROIZVODDataReader
 	'Also, this function can be called if you accidentally close 
 	'	the DataReader created.
 	Private Sub init_reader()
-
+		Dispose()
 		Initialize()
 		dsDefault = New Vallevan.Data.DataStore(New Vallevan.Data.SqlServerHandler, Configuration.ConnectionString)
 
@@ -40,8 +40,8 @@ Public Class PROIZVODDataReader
 		m_Disposed = False
 	End Sub
 	Public Function Open() As IDataReader
-		' Each Open call replaces the store, connection and reader fields, so Dispose releases
-		' only the most recently opened ones.
+		' Each Open call releases the store, connection and reader of the previous Open before it
+		' replaces them.
 		init_reader()
 		connDefault = dsDefault.GetReadWriteConnection()
 		'Create the command objects and data readers, and return them
@@ -102,10 +102,10 @@ Public Class PROIZVODDataReader
 			' The nested Try/Finally blocks still close the connection and dispose the DataStore
 			' when closing the reader throws.
 			Try
-				PROIZVODSelect6.Close()
+				If Not PROIZVODSelect6 Is Nothing Then PROIZVODSelect6.Close()
 		Finally
 			Try
-				connDefault.Close()
+				If Not connDefault Is Nothing Then connDefault.Close()
 		Finally
 			Cleanup()
 		End Try
@@ -122,7 +122,7 @@ Public Class PROIZVODDataReader
  
 #Region " Support Code " 
 	Protected Sub Cleanup()
-		dsDefault.Dispose()
+		If Not dsDefault Is Nothing Then dsDefault.Dispose()
 	End Sub
 
 	Private Sub Initialize()
