@@ -142,16 +142,18 @@ Partial Public Class RACUNDataAdapter
             dsDefault.CloseConnection(conn3)
             Throw New IRASPRANCAForeignKeyNotFoundException(String.Format(CultureInfo.InvariantCulture, Me.resourceManager.GetString("inex"), New Object() {"IRASPRANCA"}))
          End If
-         Me.rowRACUN("OPISIRASPRANCA") = dsDefault.Db.GetString(rdrBuffer3, 0)
-         Me.rowRACUN("IDORGJED") = dsDefault.Db.GetInt32(rdrBuffer3, 1)
-         Me.rowRACUN("IDMJESTOTROSKA") = dsDefault.Db.GetInt32(rdrBuffer3, 2)
-         Me.rowRACUN("IDTIPIRA") = dsDefault.Db.GetInt32(rdrBuffer3, 3)
-         Me.rowRACUN("IDKONTAPDVIDKONTO") = dsDefault.Db.GetString(rdrBuffer3, 4)
-         Me.rowRACUN("IDKONTAPOTRAZIVANJAIDKONTO") = dsDefault.Db.GetString(rdrBuffer3, 5)
-         Me.rowRACUN("IDKONTAPRIHODAIDKONTO") = dsDefault.Db.GetString(rdrBuffer3, 6)
-         Me.rowRACUN("STRANAPDVIDSTRANA") = dsDefault.Db.GetInt32(rdrBuffer3, 7)
-         Me.rowRACUN("STRANAPOTRAZIVANJEIDSTRANA") = dsDefault.Db.GetInt32(rdrBuffer3, 8)
-         Me.rowRACUN("STRANAPRIHODIDSTRANA") = dsDefault.Db.GetInt32(rdrBuffer3, 9)
+         If cmdBuffer3.HasMoreRows Then
+            Me.rowRACUN("OPISIRASPRANCA") = dsDefault.Db.GetString(rdrBuffer3, 0)
+            Me.rowRACUN("IDORGJED") = dsDefault.Db.GetInt32(rdrBuffer3, 1)
+            Me.rowRACUN("IDMJESTOTROSKA") = dsDefault.Db.GetInt32(rdrBuffer3, 2)
+            Me.rowRACUN("IDTIPIRA") = dsDefault.Db.GetInt32(rdrBuffer3, 3)
+            Me.rowRACUN("IDKONTAPDVIDKONTO") = dsDefault.Db.GetString(rdrBuffer3, 4)
+            Me.rowRACUN("IDKONTAPOTRAZIVANJAIDKONTO") = dsDefault.Db.GetString(rdrBuffer3, 5)
+            Me.rowRACUN("IDKONTAPRIHODAIDKONTO") = dsDefault.Db.GetString(rdrBuffer3, 6)
+            Me.rowRACUN("STRANAPDVIDSTRANA") = dsDefault.Db.GetInt32(rdrBuffer3, 7)
+            Me.rowRACUN("STRANAPOTRAZIVANJEIDSTRANA") = dsDefault.Db.GetInt32(rdrBuffer3, 8)
+            Me.rowRACUN("STRANAPRIHODIDSTRANA") = dsDefault.Db.GetInt32(rdrBuffer3, 9)
+         End If
          rdrBuffer3.Close()
          dsDefault.CloseConnection(conn3)
       Else
