@@ -74,8 +74,12 @@ Partial Public Class RACUNDataAdapter
         End Sub
 
         Private Sub ScanEndRacun()
-            ' The reader is closed before its connection is handed back.
-            RACUNSelect5.Close()
+            ' The reader is closed before its connection is handed back. It is Nothing when the
+            ' page started past the last row and no query ran.
+            If RACUNSelect5 IsNot Nothing Then
+                RACUNSelect5.Close()
+                RACUNSelect5 = Nothing
+            End If
             dsDefault.CloseConnection(connRACUNSelect5)
         End Sub
 
@@ -235,7 +239,9 @@ Partial Public Class RACUNDataAdapter
             rcmd1.SetParameter(0, IDRACUN) 'Set the PARAMETER value FOR the command
             rcmd1.SetParameter(1, RACUNGODINA) 'Set the PARAMETER value FOR the command
 
-            Dim dr1 As IDataReader = rcmd1.FetchData()
+            Dim dr1 As IDataReader = Nothing
+            Try
+            dr1 = rcmd1.FetchData()
             ' The loop stops at the first row whose key differs from the requested invoice, even
             ' though the query already filters on that key. The year is compared case-sensitively
             ' after trimming trailing spaces.
@@ -245,20 +251,24 @@ Partial Public Class RACUNDataAdapter
                 ' Each line opens two more read-only connections: one to find the product's tax id
                 ' and one to find that tax's rate.
                 Dim rcPOREZ As ReadOnlyConnection = dsDefault.GetReadOnlyConnection()
+                Dim rcNOvaPOREZ As ReadOnlyConnection = Nothing
+                Dim dr3 As IDataReader = Nothing
+                Dim dr As IDataReader = Nothing
+                Try
                 Dim rcmd3 As ReadOnlyCommand = rcPOREZ.GetCommand("SELECT [IDPOREZ] FROM [PROIZVOD] (NOLOCK) WHERE [IDPROIZVOD] = @IDPROIZVOD ", False)
                 If rcmd3.IDbCommand.Parameters.Count = 0 Then
                     rcmd3.IDbCommand.Parameters.Add(New SqlParameter("@IDPROIZVOD", SqlDbType.Int))
                 End If
                 rcmd3.SetParameter(0, dr1.GetInt32(3)) 'Set the PARAMETER value FOR the command
-                Dim dr3 As IDataReader = rcmd3.FetchData()
+                dr3 = rcmd3.FetchData()
 
-                Dim rcNOvaPOREZ As ReadOnlyConnection = dsDefault.GetReadOnlyConnection()
+                rcNOvaPOREZ = dsDefault.GetReadOnlyConnection()
                 Dim rcmd As ReadOnlyCommand = rcNOvaPOREZ.GetCommand("SELECT [STOPA] FROM [POREZ] (NOLOCK) WHERE [IDPOREZ] = @IDPOREZ ", False)
                 If rcmd.IDbCommand.Parameters.Count = 0 Then
                     rcmd.IDbCommand.Parameters.Add(New SqlParameter("@IDPOREZ", SqlDbType.Int))
                 End If
                 rcmd.SetParameter(0, dr3.GetInt32(0)) 'Set the PARAMETER value FOR the command
-                Dim dr As IDataReader = rcmd.FetchData()
+                dr = rcmd.FetchData()
 
                 ' Net line amount is the discounted unit price times quantity. Column 6 is the
                 ' unit price, column 5 the discount percent and column 4 the quantity. The
@@ -279,16 +289,20 @@ Partial Public Class RACUNDataAdapter
 
                 ' Readers are closed before their connections are released, and this happens on
                 ' every pass, so no connection stays open across lines.
-                dr3.Close()
+                Finally
+                If dr3 IsNot Nothing Then dr3.Close()
                 dsDefault.CloseConnection(rcPOREZ)
-                dr.Close()
-                dsDefault.CloseConnection(rcNOvaPOREZ)
+                If dr IsNot Nothing Then dr.Close()
+                If rcNOvaPOREZ IsNot Nothing Then dsDefault.CloseConnection(rcNOvaPOREZ)
+                End Try
                 ' The next row is read only after this line's lookups are released.
                 rcmd1.HasMoreRows = dr1.Read()
             Loop
 
-            dr1.Close()
+            Finally
+            If dr1 IsNot Nothing Then dr1.Close()
             dsDefault.CloseConnection(rcRACUN1)
+            End Try
         End Sub
 #End Region
 
