@@ -156,6 +156,7 @@ Public Class RACUNDataReader
 
 	'*** open reader
 	Private Sub init_reader()
+		Dispose()
 		Initialize()
 		' A new store is built on every open from the configured connection string; Cleanup
 		' disposes it.
@@ -267,12 +268,12 @@ Public Class RACUNDataReader
 			' when closing the reader throws.
 			Try
 				'*** close readers
-				RACUNSelect6.Close()
+				If Not RACUNSelect6 Is Nothing Then RACUNSelect6.Close()
 
 			Finally
 				Try
 					'*** close connections
-					connDefault.Close()
+					If Not connDefault Is Nothing Then connDefault.Close()
 
 				Finally
 					'*** finalize
@@ -291,7 +292,7 @@ Public Class RACUNDataReader
 	End Sub
 
 	Protected Sub Cleanup()
-		dsDefault.Dispose()
+		If Not dsDefault Is Nothing Then dsDefault.Dispose()
 	End Sub
 
 	Private Sub Initialize()
