@@ -192,10 +192,10 @@ Partial Public Class RACUNDataAdapter
 	
 	Public Overridable Function Fill(ByVal dataSet As RACUNDataSet) As Integer Implements IRACUNDataAdapter.Fill
 	
-		' Once GetFillParameters has been called, this overload loads the single invoice those
-		' parameters name. Parameter 0 must hold an integer IDRACUN and parameter 1 the
-		' RACUNGODINA.
-		If Not fillDataParameters Is Nothing Then
+		' Once GetFillParameters has been called and parameter 0 is set, this overload loads the
+		' single invoice those parameters name. Parameter 0 must hold an integer IDRACUN and
+		' parameter 1 the RACUNGODINA.
+		If Not fillDataParameters Is Nothing AndAlso Not fillDataParameters(0).Value Is Nothing Then
 			Fill(dataSet, Integer.Parse(fillDataParameters(0).Value.ToString), fillDataParameters(1).Value.ToString)	
 		ElseIf Not EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}) Then		
 			Try	
@@ -269,32 +269,39 @@ Partial Public Class RACUNDataAdapter
 	Public Overridable Function GetRecordCountByPARTNERRACUNIDPARTNER(ByVal pARTNERRACUNIDPARTNER As Integer) As Integer Implements IRACUNDataAdapter.GetRecordCountByPARTNERRACUNIDPARTNER
 		InitializeMembers()
 		
-		Return GetInternalRecordCountByPARTNERRACUNIDPARTNER(pARTNERRACUNIDPARTNER)
+		Try
+			Return GetInternalRecordCountByPARTNERRACUNIDPARTNER(pARTNERRACUNIDPARTNER)
+		Finally
+			Cleanup()
+		End Try
 	End Function
 	
 	Private Function GetInternalRecordCountByPARTNERRACUNIDPARTNER(ByVal pARTNERRACUNIDPARTNER As Integer) As Integer
 			connRACUNSelect1 = dsDefault.GetReadOnlyConnection()
-		
-			' NOLOCK reads without shared locks, so the count can include uncommitted rows and may
-			' differ from a page filled just after it.
-			cmRACUNSelect1 = connRACUNSelect1.GetCommand("SELECT COUNT(*) FROM [RACUN] (NOLOCK) WHERE [PARTNERRACUNIDPARTNER] = @PARTNERRACUNIDPARTNER ", false)
+			RACUNSelect1 = Nothing
+			Try
+				' NOLOCK reads without shared locks, so the count can include uncommitted rows and may
+				' differ from a page filled just after it.
+				cmRACUNSelect1 = connRACUNSelect1.GetCommand("SELECT COUNT(*) FROM [RACUN] (NOLOCK) WHERE [PARTNERRACUNIDPARTNER] = @PARTNERRACUNIDPARTNER ", false)
 			
-			' The parameter is added only when the command has none, so a command that already
-			' carries it does not get a duplicate.
-			If cmRACUNSelect1.IDbCommand.Parameters.Count = 0 Then
-				cmRACUNSelect1.IDbCommand.Parameters.Add(new SqlParameter("@PARTNERRACUNIDPARTNER", SqlDbType.Int))
-			End If			
-			cmRACUNSelect1.SetParameter(0, pARTNERRACUNIDPARTNER)
+				' The parameter is added only when the command has none, so a command that already
+				' carries it does not get a duplicate.
+				If cmRACUNSelect1.IDbCommand.Parameters.Count = 0 Then
+					cmRACUNSelect1.IDbCommand.Parameters.Add(new SqlParameter("@PARTNERRACUNIDPARTNER", SqlDbType.Int))
+				End If			
+				cmRACUNSelect1.SetParameter(0, pARTNERRACUNIDPARTNER)
 		
-			RACUNSelect1 = cmRACUNSelect1.FetchData()
-			If RACUNSelect1.IsDBNull(0) Then
-				GetInternalRecordCountByPARTNERRACUNIDPARTNER = 0
-			Else
-				GetInternalRecordCountByPARTNERRACUNIDPARTNER = RACUNSelect1.GetInt32(0)
-			End If
-			RACUNSelect1.Close()
+				RACUNSelect1 = cmRACUNSelect1.FetchData()
+				If RACUNSelect1.IsDBNull(0) Then
+					GetInternalRecordCountByPARTNERRACUNIDPARTNER = 0
+				Else
+					GetInternalRecordCountByPARTNERRACUNIDPARTNER = RACUNSelect1.GetInt32(0)
+				End If
+			Finally
+				If Not RACUNSelect1 Is Nothing Then RACUNSelect1.Close()
 			
-			dsDefault.CloseConnection(connRACUNSelect1)
+				dsDefault.CloseConnection(connRACUNSelect1)
+			End Try
 	End Function
 		
 	Public Overridable Function FillByIDIRASPRANCA(ByVal dataSet As RACUNDataSet, ByVal iDIRASPRANCA As Integer) As Integer Implements IRACUNDataAdapter.FillByIDIRASPRANCA
@@ -346,28 +353,35 @@ Partial Public Class RACUNDataAdapter
 	Public Overridable Function GetRecordCountByIDIRASPRANCA(ByVal iDIRASPRANCA As Integer) As Integer Implements IRACUNDataAdapter.GetRecordCountByIDIRASPRANCA
 		InitializeMembers()
 		
-		Return GetInternalRecordCountByIDIRASPRANCA(iDIRASPRANCA)
+		Try
+			Return GetInternalRecordCountByIDIRASPRANCA(iDIRASPRANCA)
+		Finally
+			Cleanup()
+		End Try
 	End Function
 	
 	Private Function GetInternalRecordCountByIDIRASPRANCA(ByVal iDIRASPRANCA As Integer) As Integer
 			connRACUNSelect1 = dsDefault.GetReadOnlyConnection()
-		
-			cmRACUNSelect1 = connRACUNSelect1.GetCommand("SELECT COUNT(*) FROM [RACUN] (NOLOCK) WHERE [IDIRASPRANCA] = @IDIRASPRANCA ", false)
+			RACUNSelect1 = Nothing
+			Try
+				cmRACUNSelect1 = connRACUNSelect1.GetCommand("SELECT COUNT(*) FROM [RACUN] (NOLOCK) WHERE [IDIRASPRANCA] = @IDIRASPRANCA ", false)
 			
-			If cmRACUNSelect1.IDbCommand.Parameters.Count = 0 Then
-				cmRACUNSelect1.IDbCommand.Parameters.Add(new SqlParameter("@IDIRASPRANCA", SqlDbType.Int))
-			End If			
-			cmRACUNSelect1.SetParameter(0, iDIRASPRANCA)
+				If cmRACUNSelect1.IDbCommand.Parameters.Count = 0 Then
+					cmRACUNSelect1.IDbCommand.Parameters.Add(new SqlParameter("@IDIRASPRANCA", SqlDbType.Int))
+				End If			
+				cmRACUNSelect1.SetParameter(0, iDIRASPRANCA)
 		
-			RACUNSelect1 = cmRACUNSelect1.FetchData()
-			If RACUNSelect1.IsDBNull(0) Then
-				GetInternalRecordCountByIDIRASPRANCA = 0
-			Else
-				GetInternalRecordCountByIDIRASPRANCA = RACUNSelect1.GetInt32(0)
-			End If
-			RACUNSelect1.Close()
+				RACUNSelect1 = cmRACUNSelect1.FetchData()
+				If RACUNSelect1.IsDBNull(0) Then
+					GetInternalRecordCountByIDIRASPRANCA = 0
+				Else
+					GetInternalRecordCountByIDIRASPRANCA = RACUNSelect1.GetInt32(0)
+				End If
+			Finally
+				If Not RACUNSelect1 Is Nothing Then RACUNSelect1.Close()
 			
-			dsDefault.CloseConnection(connRACUNSelect1)
+				dsDefault.CloseConnection(connRACUNSelect1)
+			End Try
 	End Function
 		
 	Public Overridable Function FillByIDRACUN(ByVal dataSet As RACUNDataSet, ByVal iDRACUN As Integer) As Integer Implements IRACUNDataAdapter.FillByIDRACUN
@@ -419,28 +433,35 @@ Partial Public Class RACUNDataAdapter
 	Public Overridable Function GetRecordCountByIDRACUN(ByVal iDRACUN As Integer) As Integer Implements IRACUNDataAdapter.GetRecordCountByIDRACUN
 		InitializeMembers()
 		
-		Return GetInternalRecordCountByIDRACUN(iDRACUN)
+		Try
+			Return GetInternalRecordCountByIDRACUN(iDRACUN)
+		Finally
+			Cleanup()
+		End Try
 	End Function
 	
 	Private Function GetInternalRecordCountByIDRACUN(ByVal iDRACUN As Integer) As Integer
 			connRACUNSelect1 = dsDefault.GetReadOnlyConnection()
-		
-			cmRACUNSelect1 = connRACUNSelect1.GetCommand("SELECT COUNT(*) FROM [RACUN] (NOLOCK) WHERE [IDRACUN] = @IDRACUN ", false)
+			RACUNSelect1 = Nothing
+			Try
+				cmRACUNSelect1 = connRACUNSelect1.GetCommand("SELECT COUNT(*) FROM [RACUN] (NOLOCK) WHERE [IDRACUN] = @IDRACUN ", false)
 			
-			If cmRACUNSelect1.IDbCommand.Parameters.Count = 0 Then
-				cmRACUNSelect1.IDbCommand.Parameters.Add(new SqlParameter("@IDRACUN", SqlDbType.Int))
-			End If			
-			cmRACUNSelect1.SetParameter(0, iDRACUN)
+				If cmRACUNSelect1.IDbCommand.Parameters.Count = 0 Then
+					cmRACUNSelect1.IDbCommand.Parameters.Add(new SqlParameter("@IDRACUN", SqlDbType.Int))
+				End If			
+				cmRACUNSelect1.SetParameter(0, iDRACUN)
 		
-			RACUNSelect1 = cmRACUNSelect1.FetchData()
-			If RACUNSelect1.IsDBNull(0) Then
-				GetInternalRecordCountByIDRACUN = 0
-			Else
-				GetInternalRecordCountByIDRACUN = RACUNSelect1.GetInt32(0)
-			End If
-			RACUNSelect1.Close()
+				RACUNSelect1 = cmRACUNSelect1.FetchData()
+				If RACUNSelect1.IsDBNull(0) Then
+					GetInternalRecordCountByIDRACUN = 0
+				Else
+					GetInternalRecordCountByIDRACUN = RACUNSelect1.GetInt32(0)
+				End If
+			Finally
+				If Not RACUNSelect1 Is Nothing Then RACUNSelect1.Close()
 			
-			dsDefault.CloseConnection(connRACUNSelect1)
+				dsDefault.CloseConnection(connRACUNSelect1)
+			End Try
 	End Function
 		
 		
@@ -483,23 +504,30 @@ Partial Public Class RACUNDataAdapter
 	Public Overridable Function GetRecordCount() As Integer Implements IRACUNDataAdapter.GetRecordCount
 		InitializeMembers()
 		
-		Return GetInternalRecordCount()
+		Try
+			Return GetInternalRecordCount()
+		Finally
+			Cleanup()
+		End Try
 	End Function
 	
 	Private Function GetInternalRecordCount() As Integer
 			connRACUNSelect2 = dsDefault.GetReadOnlyConnection()
+			RACUNSelect2 = Nothing
+			Try
+				cmRACUNSelect2 = connRACUNSelect2.GetCommand("SELECT COUNT(*) FROM [RACUN] (NOLOCK) ", false)
 		
-			cmRACUNSelect2 = connRACUNSelect2.GetCommand("SELECT COUNT(*) FROM [RACUN] (NOLOCK) ", false)
-		
-			RACUNSelect2 = cmRACUNSelect2.FetchData()
-			If RACUNSelect2.IsDBNull(0) Then
-				GetInternalRecordCount = 0
-			Else
-				GetInternalRecordCount = RACUNSelect2.GetInt32(0)
-			End If
-			RACUNSelect2.Close()
+				RACUNSelect2 = cmRACUNSelect2.FetchData()
+				If RACUNSelect2.IsDBNull(0) Then
+					GetInternalRecordCount = 0
+				Else
+					GetInternalRecordCount = RACUNSelect2.GetInt32(0)
+				End If
+			Finally
+				If Not RACUNSelect2 Is Nothing Then RACUNSelect2.Close()
 			
-			dsDefault.CloseConnection(connRACUNSelect2)
+				dsDefault.CloseConnection(connRACUNSelect2)
+			End Try
 	End Function
 
 
@@ -518,7 +546,7 @@ Partial Public Class RACUNDataAdapter
 	
 		connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
 		
-		RACUNSet = DirectCast(dataSet, RACUNDataSet)
+		RACUNSet = TryCast(dataSet, RACUNDataSet)
 		
 		If Not RACUNSet Is Nothing Then
 			Try
@@ -546,12 +574,11 @@ Partial Public Class RACUNDataAdapter
 			    	End If
 				    
 				Next
-				' The cache is updated before AcceptChanges and Commit, while the row states still
-				' show what changed.
+				connDefault.Commit()
+				' The cache is updated after Commit and before AcceptChanges, while the row states
+				' still show what changed.
 				EnterpriseLibrary.Instance.GetCache().Update(RACUNSet, Configuration.Cache.PrettyOften)
 				dataSet.AcceptChanges()
-				
-				connDefault.Commit()
 			Catch ex As Exception
 				' Any failure in the loop rolls back every row saved so far, so the invoices in
 				' one Update are stored together or not at all.
@@ -562,7 +589,8 @@ Partial Public Class RACUNDataAdapter
 				Cleanup()
 			End Try
 		Else
-			' A Nothing dataSet ends here, before any transaction is opened.
+			' A Nothing or untyped dataSet ends here, before any transaction is opened.
+			Cleanup()
 			Throw new ArgumentException(resourceManager.GetString("nulldset"))
 		End If
 		
