@@ -17,6 +17,7 @@ Public Class TIPPARTNERADataReader
   End Sub
 
   Private Sub init_reader()
+    Dispose()
     Initialize()
 
     dsDefault = New Vallevan.Data.DataStore(New Vallevan.Data.SqlServerHandler(), Configuration.ConnectionString)
@@ -74,10 +75,10 @@ Public Class TIPPARTNERADataReader
       ' The nested Finally blocks still close the connection and the data store when an earlier
       ' close throws.
       Try
-        TIPPARTNERASelect5.Close()
+        If TIPPARTNERASelect5 IsNot Nothing Then TIPPARTNERASelect5.Close()
       Finally
         Try
-          connDefault.Close()
+          If connDefault IsNot Nothing Then connDefault.Close()
         Finally
           Me.Cleanup()
         End Try
@@ -91,7 +92,7 @@ Public Class TIPPARTNERADataReader
   End Sub
 
   Protected Sub Cleanup()
-    dsDefault.Dispose()
+    If dsDefault IsNot Nothing Then dsDefault.Dispose()
   End Sub
 
   Private Sub Initialize()
