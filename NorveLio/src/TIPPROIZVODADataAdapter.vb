@@ -129,22 +129,30 @@ Public Class TIPPROIZVODADataAdapter
 
    Public Overridable Function GetRecordCount() As Int32 Implements ITIPPROIZVODADataAdapter.GetRecordCount
       InitializeMembers()
-      Return GetInternalRecordCount()
+      Try
+         Return GetInternalRecordCount()
+      Finally
+         Cleanup()
+      End Try
    End Function
 
    Private Function GetInternalRecordCount() As Int32
       Dim recordCount As Int32
       connTIPPROIZVODASelect1 = dsDefault.GetReadOnlyConnection()
-      cmTIPPROIZVODASelect1 = connTIPPROIZVODASelect1.GetCommand("SELECT COUNT(*) FROM [TIPPROIZVODA] (NOLOCK) ", False)
-      TIPPROIZVODASelect1 = cmTIPPROIZVODASelect1.FetchData()
-      ' A NULL count is treated as zero.
-      If TIPPROIZVODASelect1.IsDBNull(0) Then
-         recordCount = 0
-      Else
-         recordCount = TIPPROIZVODASelect1.GetInt32(0)
-      End If
-      TIPPROIZVODASelect1.Close()
-      dsDefault.CloseConnection(connTIPPROIZVODASelect1)
+      TIPPROIZVODASelect1 = Nothing
+      Try
+         cmTIPPROIZVODASelect1 = connTIPPROIZVODASelect1.GetCommand("SELECT COUNT(*) FROM [TIPPROIZVODA] (NOLOCK) ", False)
+         TIPPROIZVODASelect1 = cmTIPPROIZVODASelect1.FetchData()
+         ' A NULL count is treated as zero.
+         If TIPPROIZVODASelect1.IsDBNull(0) Then
+            recordCount = 0
+         Else
+            recordCount = TIPPROIZVODASelect1.GetInt32(0)
+         End If
+      Finally
+         If Not TIPPROIZVODASelect1 Is Nothing Then TIPPROIZVODASelect1.Close()
+         dsDefault.CloseConnection(connTIPPROIZVODASelect1)
+      End Try
       Return recordCount
    End Function
 
@@ -203,9 +211,9 @@ Public Class TIPPROIZVODADataAdapter
    End Function
 
    Public Overridable Function Fill(ByVal dataSet As TIPPROIZVODADataSet) As Int32 Implements ITIPPROIZVODADataAdapter.Fill
-      ' Once GetFillParameters has created the parameter array, this overload loads the single
-      ' record keyed by its first value instead of all rows.
-      If Not fillDataParameters Is Nothing Then
+      ' Once GetFillParameters has created the parameter array and its first value is set, this
+      ' overload loads the single record keyed by that value instead of all rows.
+      If Not fillDataParameters Is Nothing AndAlso Not fillDataParameters(0).Value Is Nothing Then
          Fill(dataSet, Integer.Parse(fillDataParameters(0).Value.ToString()))
       Else
          If Not EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}) Then
@@ -264,12 +272,12 @@ Public Class TIPPROIZVODADataAdapter
    Public Overridable Function Update(ByVal dataSet As System.Data.DataSet) As Int32 Implements System.Data.IDataAdapter.Update, ITIPPROIZVODADataAdapter.Update
       Dim row As TIPPROIZVODADataSet.TIPPROIZVODARow
       InitializeMembers()
-      connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
 
       ' A null dataset reaches the Else branch below. A dataset of another type fails in CType
       ' instead.
       TIPPROIZVODASet = CType(dataSet, TIPPROIZVODADataSet)
       If Not TIPPROIZVODASet Is Nothing Then
+         connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
          Try
             connDefault.BeginTransaction()
             For Each row In TIPPROIZVODASet.TIPPROIZVODA
@@ -291,11 +299,11 @@ Public Class TIPPROIZVODADataAdapter
                   End If
                End If
             Next
-            EnterpriseLibrary.Instance.GetCache.Update(TIPPROIZVODASet, NorveLio.Configuration.Cache.PrettyOften)
-            ' Reached only when every row succeeded. On an earlier failure the dataset keeps its
-            ' pending changes.
-            dataSet.AcceptChanges()
             connDefault.Commit()
+            EnterpriseLibrary.Instance.GetCache.Update(TIPPROIZVODASet, NorveLio.Configuration.Cache.PrettyOften)
+            ' Reached only when every row and the Commit succeeded. On an earlier failure the
+            ' dataset keeps its pending changes.
+            dataSet.AcceptChanges()
          Catch ex As System.Exception
             connDefault.Rollback()
             Throw ex
