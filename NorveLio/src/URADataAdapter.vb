@@ -130,8 +130,8 @@ Public Class URADataAdapter
 
 	Public Overridable Function FillSchema(ByVal dataSet As System.Data.DataSet, ByVal schemaType As SchemaType) As DataTable() Implements IDataAdapter.FillSchema
 
-		Dim mappings(dataSet.Tables.Count) As DataTable
-		dataSet.Tables.CopyTo(mappings, dataSet.Tables.Count)
+		Dim mappings(dataSet.Tables.Count - 1) As DataTable
+		dataSet.Tables.CopyTo(mappings, 0)
 		Return mappings
 	End Function
 
@@ -203,7 +203,7 @@ Public Class URADataAdapter
 
 	Public Overridable Function [Fill](ByVal dataSet As URADataSet) As Integer Implements IURADataAdapter.Fill
 
-		If fillDataParameters IsNot Nothing Then
+		If fillDataParameters IsNot Nothing AndAlso fillDataParameters(0).Value IsNot Nothing Then
 			' fillDataParameters must hold IDURA, URAGODINA and IDDOKUMENT in that order, as
 			' GetFillParameters creates them, with a Value set on each. Integer.Parse fails when
 			' either number value is not a whole number.
@@ -313,7 +313,11 @@ Public Class URADataAdapter
 	Public Overridable Function GetRecordCountByIDDOKUMENT(ByVal iDDOKUMENT As Integer) As Integer Implements IURADataAdapter.GetRecordCountByIDDOKUMENT
 
  		InitializeMembers
-		Return GetInternalRecordCountByIDDOKUMENT(iDDOKUMENT)
+		Try
+			Return GetInternalRecordCountByIDDOKUMENT(iDDOKUMENT)
+		Finally
+			Cleanup
+		End Try
 
 	End Function
 
@@ -323,24 +327,28 @@ Public Class URADataAdapter
 	Private Function GetInternalRecordCountByIDDOKUMENT(ByVal iDDOKUMENT As Integer) As Integer
 
 		connURASelect1 = dsDefault.GetReadOnlyConnection
-		' NOLOCK reads uncommitted rows, so the count can include rows other sessions have not
-		' committed. The count is taken on URA alone, while the scans inner-join DOKUMENT, TIPURA
-		' and PARTNER.
-		cmURASelect1 = connURASelect1.GetCommand("SELECT COUNT(*) FROM [URA] (NOLOCK) WHERE [IDDOKUMENT] = @IDDOKUMENT ", False)
-		If cmURASelect1.IDbCommand.Parameters.Count = 0 Then
-			cmURASelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDDOKUMENT", SqlDbType.Int)) 
-		End If
-		cmURASelect1.SetParameter(0, iDDOKUMENT)
-
-		URASelect1 = cmURASelect1.FetchData
 		Dim recordCount As Integer
-		If URASelect1.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = URASelect1.GetInt32(0)
-		End If
-		URASelect1.Close
-		dsDefault.CloseConnection(connURASelect1)
+		URASelect1 = Nothing
+		Try
+			' NOLOCK reads uncommitted rows, so the count can include rows other sessions have not
+			' committed. The count is taken on URA alone, while the scans inner-join DOKUMENT, TIPURA
+			' and PARTNER.
+			cmURASelect1 = connURASelect1.GetCommand("SELECT COUNT(*) FROM [URA] (NOLOCK) WHERE [IDDOKUMENT] = @IDDOKUMENT ", False)
+			If cmURASelect1.IDbCommand.Parameters.Count = 0 Then
+				cmURASelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDDOKUMENT", SqlDbType.Int)) 
+			End If
+			cmURASelect1.SetParameter(0, iDDOKUMENT)
+
+			URASelect1 = cmURASelect1.FetchData
+			If URASelect1.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = URASelect1.GetInt32(0)
+			End If
+		Finally
+			If Not URASelect1 Is Nothing Then URASelect1.Close
+			dsDefault.CloseConnection(connURASelect1)
+		End Try
 		Return recordCount
 
 	End Function
@@ -420,28 +428,36 @@ Public Class URADataAdapter
 	Public Overridable Function GetRecordCountByIDTIPURA(ByVal iDTIPURA As Integer) As Integer Implements IURADataAdapter.GetRecordCountByIDTIPURA
 
  		InitializeMembers
-		Return GetInternalRecordCountByIDTIPURA(iDTIPURA)
+		Try
+			Return GetInternalRecordCountByIDTIPURA(iDTIPURA)
+		Finally
+			Cleanup
+		End Try
 
 	End Function
 
 	Private Function GetInternalRecordCountByIDTIPURA(ByVal iDTIPURA As Integer) As Integer
 
 		connURASelect1 = dsDefault.GetReadOnlyConnection
-		cmURASelect1 = connURASelect1.GetCommand("SELECT COUNT(*) FROM [URA] (NOLOCK) WHERE [IDTIPURA] = @IDTIPURA ", False)
-		If cmURASelect1.IDbCommand.Parameters.Count = 0 Then
-			cmURASelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDTIPURA", SqlDbType.Int)) 
-		End If
-		cmURASelect1.SetParameter(0, iDTIPURA)
-
-		URASelect1 = cmURASelect1.FetchData
 		Dim recordCount As Integer
-		If URASelect1.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = URASelect1.GetInt32(0)
-		End If
-		URASelect1.Close
-		dsDefault.CloseConnection(connURASelect1)
+		URASelect1 = Nothing
+		Try
+			cmURASelect1 = connURASelect1.GetCommand("SELECT COUNT(*) FROM [URA] (NOLOCK) WHERE [IDTIPURA] = @IDTIPURA ", False)
+			If cmURASelect1.IDbCommand.Parameters.Count = 0 Then
+				cmURASelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDTIPURA", SqlDbType.Int)) 
+			End If
+			cmURASelect1.SetParameter(0, iDTIPURA)
+
+			URASelect1 = cmURASelect1.FetchData
+			If URASelect1.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = URASelect1.GetInt32(0)
+			End If
+		Finally
+			If Not URASelect1 Is Nothing Then URASelect1.Close
+			dsDefault.CloseConnection(connURASelect1)
+		End Try
 		Return recordCount
 
 	End Function
@@ -521,28 +537,36 @@ Public Class URADataAdapter
 	Public Overridable Function GetRecordCountByIDPARTNER(ByVal iDPARTNER As Integer) As Integer Implements IURADataAdapter.GetRecordCountByIDPARTNER
 
  		InitializeMembers
-		Return GetInternalRecordCountByIDPARTNER(iDPARTNER)
+		Try
+			Return GetInternalRecordCountByIDPARTNER(iDPARTNER)
+		Finally
+			Cleanup
+		End Try
 
 	End Function
 
 	Private Function GetInternalRecordCountByIDPARTNER(ByVal iDPARTNER As Integer) As Integer
 
 		connURASelect1 = dsDefault.GetReadOnlyConnection
-		cmURASelect1 = connURASelect1.GetCommand("SELECT COUNT(*) FROM [URA] (NOLOCK) WHERE [IDPARTNER] = @IDPARTNER ", False)
-		If cmURASelect1.IDbCommand.Parameters.Count = 0 Then
-			cmURASelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDPARTNER", SqlDbType.Int)) 
-		End If
-		cmURASelect1.SetParameter(0, iDPARTNER)
-
-		URASelect1 = cmURASelect1.FetchData
 		Dim recordCount As Integer
-		If URASelect1.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = URASelect1.GetInt32(0)
-		End If
-		URASelect1.Close
-		dsDefault.CloseConnection(connURASelect1)
+		URASelect1 = Nothing
+		Try
+			cmURASelect1 = connURASelect1.GetCommand("SELECT COUNT(*) FROM [URA] (NOLOCK) WHERE [IDPARTNER] = @IDPARTNER ", False)
+			If cmURASelect1.IDbCommand.Parameters.Count = 0 Then
+				cmURASelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDPARTNER", SqlDbType.Int)) 
+			End If
+			cmURASelect1.SetParameter(0, iDPARTNER)
+
+			URASelect1 = cmURASelect1.FetchData
+			If URASelect1.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = URASelect1.GetInt32(0)
+			End If
+		Finally
+			If Not URASelect1 Is Nothing Then URASelect1.Close
+			dsDefault.CloseConnection(connURASelect1)
+		End Try
 		Return recordCount
 
 	End Function
@@ -622,28 +646,36 @@ Public Class URADataAdapter
 	Public Overridable Function GetRecordCountByIDURA(ByVal iDURA As Integer) As Integer Implements IURADataAdapter.GetRecordCountByIDURA
 
  		InitializeMembers
-		Return GetInternalRecordCountByIDURA(iDURA)
+		Try
+			Return GetInternalRecordCountByIDURA(iDURA)
+		Finally
+			Cleanup
+		End Try
 
 	End Function
 
 	Private Function GetInternalRecordCountByIDURA(ByVal iDURA As Integer) As Integer
 
 		connURASelect1 = dsDefault.GetReadOnlyConnection
-		cmURASelect1 = connURASelect1.GetCommand("SELECT COUNT(*) FROM [URA] (NOLOCK) WHERE [IDURA] = @IDURA ", False)
-		If cmURASelect1.IDbCommand.Parameters.Count = 0 Then
-			cmURASelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDURA", SqlDbType.Int)) 
-		End If
-		cmURASelect1.SetParameter(0, iDURA)
-
-		URASelect1 = cmURASelect1.FetchData
 		Dim recordCount As Integer
-		If URASelect1.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = URASelect1.GetInt32(0)
-		End If
-		URASelect1.Close
-		dsDefault.CloseConnection(connURASelect1)
+		URASelect1 = Nothing
+		Try
+			cmURASelect1 = connURASelect1.GetCommand("SELECT COUNT(*) FROM [URA] (NOLOCK) WHERE [IDURA] = @IDURA ", False)
+			If cmURASelect1.IDbCommand.Parameters.Count = 0 Then
+				cmURASelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDURA", SqlDbType.Int)) 
+			End If
+			cmURASelect1.SetParameter(0, iDURA)
+
+			URASelect1 = cmURASelect1.FetchData
+			If URASelect1.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = URASelect1.GetInt32(0)
+			End If
+		Finally
+			If Not URASelect1 Is Nothing Then URASelect1.Close
+			dsDefault.CloseConnection(connURASelect1)
+		End Try
 		Return recordCount
 
 	End Function
@@ -727,30 +759,38 @@ Public Class URADataAdapter
 	Public Overridable Function GetRecordCountByIDURAURAGODINA(ByVal iDURA As Integer, ByVal uRAGODINA As String) As Integer Implements IURADataAdapter.GetRecordCountByIDURAURAGODINA
 
  		InitializeMembers
-		Return GetInternalRecordCountByIDURAURAGODINA(iDURA, uRAGODINA)
+		Try
+			Return GetInternalRecordCountByIDURAURAGODINA(iDURA, uRAGODINA)
+		Finally
+			Cleanup
+		End Try
 
 	End Function
 
 	Private Function GetInternalRecordCountByIDURAURAGODINA(ByVal iDURA As Integer, ByVal uRAGODINA As String) As Integer
 
 		connURASelect1 = dsDefault.GetReadOnlyConnection
-		cmURASelect1 = connURASelect1.GetCommand("SELECT COUNT(*) FROM [URA] (NOLOCK) WHERE [IDURA] = @IDURA and [URAGODINA] = @URAGODINA ", False)
-		If cmURASelect1.IDbCommand.Parameters.Count = 0 Then
-			cmURASelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDURA", SqlDbType.Int)) 
-			cmURASelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@URAGODINA", SqlDbType.NVarChar, 4)) 
-		End If
-		cmURASelect1.SetParameter(0, iDURA)
-		cmURASelect1.SetParameter(1, uRAGODINA)
-
-		URASelect1 = cmURASelect1.FetchData
 		Dim recordCount As Integer
-		If URASelect1.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = URASelect1.GetInt32(0)
-		End If
-		URASelect1.Close
-		dsDefault.CloseConnection(connURASelect1)
+		URASelect1 = Nothing
+		Try
+			cmURASelect1 = connURASelect1.GetCommand("SELECT COUNT(*) FROM [URA] (NOLOCK) WHERE [IDURA] = @IDURA and [URAGODINA] = @URAGODINA ", False)
+			If cmURASelect1.IDbCommand.Parameters.Count = 0 Then
+				cmURASelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDURA", SqlDbType.Int)) 
+				cmURASelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@URAGODINA", SqlDbType.NVarChar, 4)) 
+			End If
+			cmURASelect1.SetParameter(0, iDURA)
+			cmURASelect1.SetParameter(1, uRAGODINA)
+
+			URASelect1 = cmURASelect1.FetchData
+			If URASelect1.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = URASelect1.GetInt32(0)
+			End If
+		Finally
+			If Not URASelect1 Is Nothing Then URASelect1.Close
+			dsDefault.CloseConnection(connURASelect1)
+		End Try
 		Return recordCount
 
 	End Function
@@ -814,24 +854,32 @@ Public Class URADataAdapter
 	Public Overridable Function GetRecordCount() As Integer Implements IURADataAdapter.GetRecordCount
 
  		InitializeMembers
-		Return GetInternalRecordCount()
+		Try
+			Return GetInternalRecordCount()
+		Finally
+			Cleanup
+		End Try
 
 	End Function
 
 	Private Function GetInternalRecordCount() As Integer
 
 		connURASelect2 = dsDefault.GetReadOnlyConnection
-		' Used for the paging arithmetic in ScanStartUra as well as by GetRecordCount.
-		cmURASelect2 = connURASelect2.GetCommand("SELECT COUNT(*) FROM [URA] (NOLOCK) ", False)
-		URASelect2 = cmURASelect2.FetchData
 		Dim recordCount As Integer
-		If URASelect2.IsDBNull(0) Then
-			recordCount = 0
-		Else
-			recordCount = URASelect2.GetInt32(0)
-		End If
-		URASelect2.Close
-		dsDefault.CloseConnection(connURASelect2)
+		URASelect2 = Nothing
+		Try
+			' Used for the paging arithmetic in ScanStartUra as well as by GetRecordCount.
+			cmURASelect2 = connURASelect2.GetCommand("SELECT COUNT(*) FROM [URA] (NOLOCK) ", False)
+			URASelect2 = cmURASelect2.FetchData
+			If URASelect2.IsDBNull(0) Then
+				recordCount = 0
+			Else
+				recordCount = URASelect2.GetInt32(0)
+			End If
+		Finally
+			If Not URASelect2 Is Nothing Then URASelect2.Close
+			dsDefault.CloseConnection(connURASelect2)
+		End Try
 		Return recordCount
 
 	End Function
@@ -854,14 +902,13 @@ Public Class URADataAdapter
 
 		InitializeMembers
 
-		' The outer transaction, if one is set, is handed to the connection so these writes can
-		' join it.
-		connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
-
 		' CType throws InvalidCastException for a DataSet that is not a URADataSet. Only Nothing
 		' reaches the ArgumentException below.
 		URASet = CType(dataSet, URADataSet)
 		If Not (URASet Is Nothing) Then
+			' The outer transaction, if one is set, is handed to the connection so these writes can
+			' join it.
+			connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
 			Try
 				connDefault.BeginTransaction
 				Dim row As URADataSet.URARow
@@ -888,10 +935,10 @@ Public Class URADataAdapter
 						End If
 					End If
 				Next
-				' The cache is refreshed only after every row was written without an exception.
+				connDefault.Commit
+				' The cache is refreshed only after every row was written and committed.
 				EnterpriseLibrary.Instance.GetCache.Update(URASet, Configuration.Cache.PrettyOften)
 				dataSet.AcceptChanges
-				connDefault.Commit
 			Catch e As Exception
 				connDefault.Rollback
 				Throw e
@@ -1458,7 +1505,7 @@ Public Class URADataAdapter
 		' Clamps the page to what the count says lies past startRow. With 25 rows, startRow 20 and
 		' maxRows 10, 25 is below 30, so rowsToLoad is 25 - 20 = 5. With startRow 30 it is 0, and
 		' the method returns before any query runs.
-		Dim rowsToLoad As Integer = CShort(IIf(recordCount >= startRow + maxRows, maxRows, CShort(IIf(recordCount >= startRow, recordCount - startRow, 0))))
+		Dim rowsToLoad As Integer = CInt(IIf(recordCount >= startRow + maxRows, maxRows, CInt(IIf(recordCount >= startRow, recordCount - startRow, 0))))
 		If rowsToLoad = 0 Then
 			Return
 		End If
@@ -1471,7 +1518,7 @@ Public Class URADataAdapter
 			' three ORDER BY clauses must name the same columns, or the page boundaries shift.
 			scmdbuf = "SELECT * FROM (SELECT TOP " & rowsToLoad.ToString() & " * FROM ( SELECT TOP " & (startRow+maxRows).ToString() & "  T1.[IDURA], T1.[URAGODINA], T3.[NAZIVTIPURA], T1.[BROJRACUNADOBAVLJACA], T1.[NAPOMENA], T1.[DVO], T1.[VALUTA], T1.[UKUPNO], T1.[OSNOVICa], T1.[osnovicaneodbija], T1.[PDVMOZE], T1.[PDVNEMOZE], T4.[NAZIVPARTNER], T1.[datumura], T1.[OSNOVICA10], T1.[OSNOVICA0], T1.[odbija10], T1.[neodbija10], T1.[neoporezivo], T1.[IDDOKUMENT], T2.[IDTIPDOKUMENTA], T1.[IDTIPURA], T1.[IDPARTNER] " & _ 
 			"FROM ((([URA] T1 (NOLOCK) INNER JOIN [DOKUMENT] T2 (NOLOCK) ON T2.[IDDOKUMENT] = T1.[IDDOKUMENT]) INNER JOIN [TIPURA] T3 (NOLOCK) ON T3.[IDTIPURA] = T1.[IDTIPURA]) INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER]) " & _ 
-			"WHERE T1.[IDDOKUMENT] = @IDDOKUMENT ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]) DK_A1  ORDER BY T1.[IDURA] DESC, T1.[URAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2 ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]"
+			"WHERE T1.[IDDOKUMENT] = @IDDOKUMENT ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]) DK_A1  ORDER BY [IDURA] DESC, [URAGODINA] DESC, [IDDOKUMENT] DESC) DK_A2 ORDER BY [IDURA], [URAGODINA], [IDDOKUMENT]"
 		End If
 	Else
 		' A negative maxRows selects every matching row without TOP. The non-paged Fill methods
@@ -1504,14 +1551,14 @@ Public Class URADataAdapter
 
 		Dim recordCount As Integer = GetInternalRecordCountByIDTIPURA(rowURA.IDTIPURA)
 		' Same clamping as in ScanByIDDOKUMENT, with the count taken by IDTIPURA.
-		Dim rowsToLoad As Integer = CShort(IIf(recordCount >= startRow + maxRows, maxRows, CShort(IIf(recordCount >= startRow, recordCount - startRow, 0))))
+		Dim rowsToLoad As Integer = CInt(IIf(recordCount >= startRow + maxRows, maxRows, CInt(IIf(recordCount >= startRow, recordCount - startRow, 0))))
 		If rowsToLoad = 0 Then
 			Return
 		End If
 
 			scmdbuf = "SELECT * FROM (SELECT TOP " & rowsToLoad.ToString() & " * FROM ( SELECT TOP " & (startRow+maxRows).ToString() & "  T1.[IDURA], T1.[URAGODINA], T3.[NAZIVTIPURA], T1.[BROJRACUNADOBAVLJACA], T1.[NAPOMENA], T1.[DVO], T1.[VALUTA], T1.[UKUPNO], T1.[OSNOVICa], T1.[osnovicaneodbija], T1.[PDVMOZE], T1.[PDVNEMOZE], T4.[NAZIVPARTNER], T1.[datumura], T1.[OSNOVICA10], T1.[OSNOVICA0], T1.[odbija10], T1.[neodbija10], T1.[neoporezivo], T1.[IDDOKUMENT], T2.[IDTIPDOKUMENTA], T1.[IDTIPURA], T1.[IDPARTNER] " & _ 
 			"FROM ((([URA] T1 (NOLOCK) INNER JOIN [DOKUMENT] T2 (NOLOCK) ON T2.[IDDOKUMENT] = T1.[IDDOKUMENT]) INNER JOIN [TIPURA] T3 (NOLOCK) ON T3.[IDTIPURA] = T1.[IDTIPURA]) INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER]) " & _ 
-			"WHERE T1.[IDTIPURA] = @IDTIPURA ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]) DK_A1  ORDER BY T1.[IDURA] DESC, T1.[URAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2 ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]"
+			"WHERE T1.[IDTIPURA] = @IDTIPURA ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]) DK_A1  ORDER BY [IDURA] DESC, [URAGODINA] DESC, [IDDOKUMENT] DESC) DK_A2 ORDER BY [IDURA], [URAGODINA], [IDDOKUMENT]"
 		End If
 	Else
 		scmdbuf = "SELECT T1.[IDURA], T1.[URAGODINA], T3.[NAZIVTIPURA], T1.[BROJRACUNADOBAVLJACA], T1.[NAPOMENA], T1.[DVO], T1.[VALUTA], T1.[UKUPNO], T1.[OSNOVICa], T1.[osnovicaneodbija], T1.[PDVMOZE], T1.[PDVNEMOZE], T4.[NAZIVPARTNER], T1.[datumura], T1.[OSNOVICA10], T1.[OSNOVICA0], T1.[odbija10], T1.[neodbija10], T1.[neoporezivo], T1.[IDDOKUMENT], T2.[IDTIPDOKUMENTA], T1.[IDTIPURA], T1.[IDPARTNER] " & _ 
@@ -1542,14 +1589,14 @@ Public Class URADataAdapter
 
 		Dim recordCount As Integer = GetInternalRecordCountByIDPARTNER(rowURA.IDPARTNER)
 		' Same clamping as in ScanByIDDOKUMENT, with the count taken by IDPARTNER.
-		Dim rowsToLoad As Integer = CShort(IIf(recordCount >= startRow + maxRows, maxRows, CShort(IIf(recordCount >= startRow, recordCount - startRow, 0))))
+		Dim rowsToLoad As Integer = CInt(IIf(recordCount >= startRow + maxRows, maxRows, CInt(IIf(recordCount >= startRow, recordCount - startRow, 0))))
 		If rowsToLoad = 0 Then
 			Return
 		End If
 
 			scmdbuf = "SELECT * FROM (SELECT TOP " & rowsToLoad.ToString() & " * FROM ( SELECT TOP " & (startRow+maxRows).ToString() & "  T1.[IDURA], T1.[URAGODINA], T3.[NAZIVTIPURA], T1.[BROJRACUNADOBAVLJACA], T1.[NAPOMENA], T1.[DVO], T1.[VALUTA], T1.[UKUPNO], T1.[OSNOVICa], T1.[osnovicaneodbija], T1.[PDVMOZE], T1.[PDVNEMOZE], T4.[NAZIVPARTNER], T1.[datumura], T1.[OSNOVICA10], T1.[OSNOVICA0], T1.[odbija10], T1.[neodbija10], T1.[neoporezivo], T1.[IDDOKUMENT], T2.[IDTIPDOKUMENTA], T1.[IDTIPURA], T1.[IDPARTNER] " & _ 
 			"FROM ((([URA] T1 (NOLOCK) INNER JOIN [DOKUMENT] T2 (NOLOCK) ON T2.[IDDOKUMENT] = T1.[IDDOKUMENT]) INNER JOIN [TIPURA] T3 (NOLOCK) ON T3.[IDTIPURA] = T1.[IDTIPURA]) INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER]) " & _ 
-			"WHERE T1.[IDPARTNER] = @IDPARTNER ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]) DK_A1  ORDER BY T1.[IDURA] DESC, T1.[URAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2 ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]"
+			"WHERE T1.[IDPARTNER] = @IDPARTNER ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]) DK_A1  ORDER BY [IDURA] DESC, [URAGODINA] DESC, [IDDOKUMENT] DESC) DK_A2 ORDER BY [IDURA], [URAGODINA], [IDDOKUMENT]"
 		End If
 	Else
 		scmdbuf = "SELECT T1.[IDURA], T1.[URAGODINA], T3.[NAZIVTIPURA], T1.[BROJRACUNADOBAVLJACA], T1.[NAPOMENA], T1.[DVO], T1.[VALUTA], T1.[UKUPNO], T1.[OSNOVICa], T1.[osnovicaneodbija], T1.[PDVMOZE], T1.[PDVNEMOZE], T4.[NAZIVPARTNER], T1.[datumura], T1.[OSNOVICA10], T1.[OSNOVICA0], T1.[odbija10], T1.[neodbija10], T1.[neoporezivo], T1.[IDDOKUMENT], T2.[IDTIPDOKUMENTA], T1.[IDTIPURA], T1.[IDPARTNER] " & _ 
@@ -1580,14 +1627,14 @@ Public Class URADataAdapter
 
 		Dim recordCount As Integer = GetInternalRecordCountByIDURA(rowURA.IDURA)
 		' Same clamping as in ScanByIDDOKUMENT, with the count taken by IDURA.
-		Dim rowsToLoad As Integer = CShort(IIf(recordCount >= startRow + maxRows, maxRows, CShort(IIf(recordCount >= startRow, recordCount - startRow, 0))))
+		Dim rowsToLoad As Integer = CInt(IIf(recordCount >= startRow + maxRows, maxRows, CInt(IIf(recordCount >= startRow, recordCount - startRow, 0))))
 		If rowsToLoad = 0 Then
 			Return
 		End If
 
 			scmdbuf = "SELECT * FROM (SELECT TOP " & rowsToLoad.ToString() & " * FROM ( SELECT TOP " & (startRow+maxRows).ToString() & "  T1.[IDURA], T1.[URAGODINA], T3.[NAZIVTIPURA], T1.[BROJRACUNADOBAVLJACA], T1.[NAPOMENA], T1.[DVO], T1.[VALUTA], T1.[UKUPNO], T1.[OSNOVICa], T1.[osnovicaneodbija], T1.[PDVMOZE], T1.[PDVNEMOZE], T4.[NAZIVPARTNER], T1.[datumura], T1.[OSNOVICA10], T1.[OSNOVICA0], T1.[odbija10], T1.[neodbija10], T1.[neoporezivo], T1.[IDDOKUMENT], T2.[IDTIPDOKUMENTA], T1.[IDTIPURA], T1.[IDPARTNER] " & _ 
 			"FROM ((([URA] T1 (NOLOCK) INNER JOIN [DOKUMENT] T2 (NOLOCK) ON T2.[IDDOKUMENT] = T1.[IDDOKUMENT]) INNER JOIN [TIPURA] T3 (NOLOCK) ON T3.[IDTIPURA] = T1.[IDTIPURA]) INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER]) " & _ 
-			"WHERE T1.[IDURA] = @IDURA ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]) DK_A1  ORDER BY T1.[IDURA] DESC, T1.[URAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2 ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]"
+			"WHERE T1.[IDURA] = @IDURA ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]) DK_A1  ORDER BY [IDURA] DESC, [URAGODINA] DESC, [IDDOKUMENT] DESC) DK_A2 ORDER BY [IDURA], [URAGODINA], [IDDOKUMENT]"
 		End If
 	Else
 		scmdbuf = "SELECT T1.[IDURA], T1.[URAGODINA], T3.[NAZIVTIPURA], T1.[BROJRACUNADOBAVLJACA], T1.[NAPOMENA], T1.[DVO], T1.[VALUTA], T1.[UKUPNO], T1.[OSNOVICa], T1.[osnovicaneodbija], T1.[PDVMOZE], T1.[PDVNEMOZE], T4.[NAZIVPARTNER], T1.[datumura], T1.[OSNOVICA10], T1.[OSNOVICA0], T1.[odbija10], T1.[neodbija10], T1.[neoporezivo], T1.[IDDOKUMENT], T2.[IDTIPDOKUMENTA], T1.[IDTIPURA], T1.[IDPARTNER] " & _ 
@@ -1619,14 +1666,14 @@ Public Class URADataAdapter
 		Dim recordCount As Integer = GetInternalRecordCountByIDURAURAGODINA(rowURA.IDURA, rowURA.URAGODINA)
 		' Same clamping as in ScanByIDDOKUMENT, with the count taken by IDURA and URAGODINA
 		' together.
-		Dim rowsToLoad As Integer = CShort(IIf(recordCount >= startRow + maxRows, maxRows, CShort(IIf(recordCount >= startRow, recordCount - startRow, 0))))
+		Dim rowsToLoad As Integer = CInt(IIf(recordCount >= startRow + maxRows, maxRows, CInt(IIf(recordCount >= startRow, recordCount - startRow, 0))))
 		If rowsToLoad = 0 Then
 			Return
 		End If
 
 			scmdbuf = "SELECT * FROM (SELECT TOP " & rowsToLoad.ToString() & " * FROM ( SELECT TOP " & (startRow+maxRows).ToString() & "  T1.[IDURA], T1.[URAGODINA], T3.[NAZIVTIPURA], T1.[BROJRACUNADOBAVLJACA], T1.[NAPOMENA], T1.[DVO], T1.[VALUTA], T1.[UKUPNO], T1.[OSNOVICa], T1.[osnovicaneodbija], T1.[PDVMOZE], T1.[PDVNEMOZE], T4.[NAZIVPARTNER], T1.[datumura], T1.[OSNOVICA10], T1.[OSNOVICA0], T1.[odbija10], T1.[neodbija10], T1.[neoporezivo], T1.[IDDOKUMENT], T2.[IDTIPDOKUMENTA], T1.[IDTIPURA], T1.[IDPARTNER] " & _ 
 			"FROM ((([URA] T1 (NOLOCK) INNER JOIN [DOKUMENT] T2 (NOLOCK) ON T2.[IDDOKUMENT] = T1.[IDDOKUMENT]) INNER JOIN [TIPURA] T3 (NOLOCK) ON T3.[IDTIPURA] = T1.[IDTIPURA]) INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER]) " & _ 
-			"WHERE T1.[IDURA] = @IDURA and T1.[URAGODINA] = @URAGODINA ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]) DK_A1  ORDER BY T1.[IDURA] DESC, T1.[URAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2 ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]"
+			"WHERE T1.[IDURA] = @IDURA and T1.[URAGODINA] = @URAGODINA ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]) DK_A1  ORDER BY [IDURA] DESC, [URAGODINA] DESC, [IDDOKUMENT] DESC) DK_A2 ORDER BY [IDURA], [URAGODINA], [IDDOKUMENT]"
 		End If
 	Else
 		scmdbuf = "SELECT T1.[IDURA], T1.[URAGODINA], T3.[NAZIVTIPURA], T1.[BROJRACUNADOBAVLJACA], T1.[NAPOMENA], T1.[DVO], T1.[VALUTA], T1.[UKUPNO], T1.[OSNOVICa], T1.[osnovicaneodbija], T1.[PDVMOZE], T1.[PDVNEMOZE], T4.[NAZIVPARTNER], T1.[datumura], T1.[OSNOVICA10], T1.[OSNOVICA0], T1.[odbija10], T1.[neodbija10], T1.[neoporezivo], T1.[IDDOKUMENT], T2.[IDTIPDOKUMENTA], T1.[IDTIPURA], T1.[IDPARTNER] " & _ 
@@ -1659,14 +1706,14 @@ Public Class URADataAdapter
 
 		Dim recordCount As Integer = GetInternalRecordCount
 		' Same clamping as in ScanByIDDOKUMENT, with the count taken over the whole table.
-		Dim rowsToLoad As Integer = CShort(IIf(recordCount >= startRow + maxRows, maxRows, CShort(IIf(recordCount >= startRow, recordCount - startRow, 0))))
+		Dim rowsToLoad As Integer = CInt(IIf(recordCount >= startRow + maxRows, maxRows, CInt(IIf(recordCount >= startRow, recordCount - startRow, 0))))
 		If rowsToLoad = 0 Then
 			Return
 		End If
 
 			scmdbuf = "SELECT * FROM (SELECT TOP " & rowsToLoad.ToString() & " * FROM ( SELECT TOP " & (startRow+maxRows).ToString() & "  T1.[IDURA], T1.[URAGODINA], T3.[NAZIVTIPURA], T1.[BROJRACUNADOBAVLJACA], T1.[NAPOMENA], T1.[DVO], T1.[VALUTA], T1.[UKUPNO], T1.[OSNOVICa], T1.[osnovicaneodbija], T1.[PDVMOZE], T1.[PDVNEMOZE], T4.[NAZIVPARTNER], T1.[datumura], T1.[OSNOVICA10], T1.[OSNOVICA0], T1.[odbija10], T1.[neodbija10], T1.[neoporezivo], T1.[IDDOKUMENT], T2.[IDTIPDOKUMENTA], T1.[IDTIPURA], T1.[IDPARTNER] " & _ 
 			"FROM ((([URA] T1 (NOLOCK) INNER JOIN [DOKUMENT] T2 (NOLOCK) ON T2.[IDDOKUMENT] = T1.[IDDOKUMENT]) INNER JOIN [TIPURA] T3 (NOLOCK) ON T3.[IDTIPURA] = T1.[IDTIPURA]) INNER JOIN [PARTNER] T4 (NOLOCK) ON T4.[IDPARTNER] = T1.[IDPARTNER]) " & _ 
-			"ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]) DK_A1  ORDER BY T1.[IDURA] DESC, T1.[URAGODINA] DESC, T1.[IDDOKUMENT] DESC) DK_A2 ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]"
+			"ORDER BY T1.[IDURA], T1.[URAGODINA], T1.[IDDOKUMENT]) DK_A1  ORDER BY [IDURA] DESC, [URAGODINA] DESC, [IDDOKUMENT] DESC) DK_A2 ORDER BY [IDURA], [URAGODINA], [IDDOKUMENT]"
 		End If
 	Else
 		scmdbuf = "SELECT T1.[IDURA], T1.[URAGODINA], T3.[NAZIVTIPURA], T1.[BROJRACUNADOBAVLJACA], T1.[NAPOMENA], T1.[DVO], T1.[VALUTA], T1.[UKUPNO], T1.[OSNOVICa], T1.[osnovicaneodbija], T1.[PDVMOZE], T1.[PDVNEMOZE], T4.[NAZIVPARTNER], T1.[datumura], T1.[OSNOVICA10], T1.[OSNOVICA0], T1.[odbija10], T1.[neodbija10], T1.[neoporezivo], T1.[IDDOKUMENT], T2.[IDTIPDOKUMENTA], T1.[IDTIPURA], T1.[IDPARTNER] " & _ 
@@ -1732,7 +1779,10 @@ Public Class URADataAdapter
 
 	Private Sub ScanEndUra()
 
-	URASelect5.Close
+	If URASelect5 IsNot Nothing Then
+		URASelect5.Close
+		URASelect5 = Nothing
+	End If
 	dsDefault.CloseConnection(connURASelect5)
 
 	End Sub
