@@ -138,8 +138,8 @@ Public Class brojzaduzenihDataAdapter
     End Property
 
     Public Overridable Function FillSchema(ByVal dataSet As DataSet, ByVal schemaType As SchemaType) As DataTable() Implements IDataAdapter.FillSchema
-        Dim dummyArray(dataSet.Tables.Count) As DataTable
-        dataSet.Tables.CopyTo(dummyArray, dataSet.Tables.Count)
+        Dim dummyArray(dataSet.Tables.Count - 1) As DataTable
+        dataSet.Tables.CopyTo(dummyArray, 0)
         Return dummyArray
     End Function
 
@@ -193,7 +193,7 @@ Public Class brojzaduzenihDataAdapter
     Public Overridable Function Fill(ByVal dataSet As brojzaduzenihDataSet) As Integer Implements IbrojzaduzenihDataAdapter.Fill
 
         'If the data is in the cache, the result is returned from the cache
-        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}) = True Then
+        If EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {"Filter", "Order"}, New Object() {If(filterCondition, String.Empty), GetOrderString(Order)}) = True Then
             ' On a cache hit the cache has already filled dataSet, and no query runs.
             Return 0
         End If
@@ -215,7 +215,7 @@ Public Class brojzaduzenihDataAdapter
             executePrivate(0, -1)
 
             'Add this filled dataset into the cache
-            EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
+            EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", FillMethod.Fill, New String() {"Filter", "Order"}, New Object() {If(filterCondition, String.Empty), orderString}, Configuration.Cache.PrettyOften)
         Finally
             ' The DataStore is disposed even if the query throws.
             Cleanup()
@@ -233,7 +233,7 @@ Public Class brojzaduzenihDataAdapter
     Public Overridable Function FillPage(ByVal dataSet As brojzaduzenihDataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IbrojzaduzenihDataAdapter.FillPage
 
         'If the data is in the cache, the result is returned from the cache
-        If (EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows)) Then
+        If (EnterpriseLibrary.Instance.GetCache().Retrieve(dataSet, "FillPage", FillMethod.FillPage, New String() {"Filter", "Order"}, New Object() {If(filterCondition, String.Empty), GetOrderString(Order)}, startRow, maxRows)) Then
             Return 0
         End If
 
@@ -249,7 +249,7 @@ Public Class brojzaduzenihDataAdapter
             executePrivate(startRow, maxRows)
 
             'Add this filled dataset into the cache
-            EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.PrettyOften)
+            EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", FillMethod.FillPage, New String() {"Filter", "Order"}, New Object() {If(filterCondition, String.Empty), orderString}, startRow, maxRows, Configuration.Cache.PrettyOften)
         Finally
             Cleanup()
         End Try
@@ -269,18 +269,22 @@ Public Class brojzaduzenihDataAdapter
     Private Function GetInternalRecordCount() As Integer
 
         connINSTALACIJASelect1 = dsDefault.GetReadOnlyConnection
-        ' Counts the distinct partner ids over the whole INSTALACIJA table.
-        cmINSTALACIJASelect1 = connINSTALACIJASelect1.GetCommand("SELECT COUNT( DISTINCT [PARTNERZADUZENJEIDPARTNER]) FROM [INSTALACIJA] ", False)
-        cmINSTALACIJASelect1.ErrorMask = ErrorMask.RecordNotFound
-        INSTALACIJASelect1 = cmINSTALACIJASelect1.FetchData
-        ' A NULL count is reported as 0.
-        If INSTALACIJASelect1.IsDBNull(0) Then
-            m_RecordCount = 0
-        Else
-            m_RecordCount = INSTALACIJASelect1.GetInt32(0)
-        End If
-        INSTALACIJASelect1.Close()
-        dsDefault.CloseConnection(connINSTALACIJASelect1)
+        INSTALACIJASelect1 = Nothing
+        Try
+            ' Counts the distinct partner ids over the whole INSTALACIJA table.
+            cmINSTALACIJASelect1 = connINSTALACIJASelect1.GetCommand("SELECT COUNT( DISTINCT [PARTNERZADUZENJEIDPARTNER]) FROM [INSTALACIJA] ", False)
+            cmINSTALACIJASelect1.ErrorMask = ErrorMask.RecordNotFound
+            INSTALACIJASelect1 = cmINSTALACIJASelect1.FetchData
+            ' A NULL count is reported as 0.
+            If INSTALACIJASelect1.IsDBNull(0) Then
+                m_RecordCount = 0
+            Else
+                m_RecordCount = INSTALACIJASelect1.GetInt32(0)
+            End If
+        Finally
+            If Not INSTALACIJASelect1 Is Nothing Then INSTALACIJASelect1.Close()
+            dsDefault.CloseConnection(connINSTALACIJASelect1)
+        End Try
 
         Return m_RecordCount
 
