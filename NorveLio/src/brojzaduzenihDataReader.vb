@@ -47,6 +47,7 @@ Public Class brojzaduzenihDataReader
 
     ' --------- Open reader ---------------------------------------------- --
     Private Sub init_reader()
+        Dispose()
         Initialize()
         orderString = GetOrderString(Order)
         ' Each Open creates its own DataStore, which Dispose releases.
@@ -81,10 +82,10 @@ Public Class brojzaduzenihDataReader
             ' The nested Finally blocks make sure the connection is closed and the DataStore
             ' disposed even if closing the reader throws.
             Try
-                INSTALACIJASelect3.Close()
+                If INSTALACIJASelect3 IsNot Nothing Then INSTALACIJASelect3.Close()
             Finally
                 Try
-                    connDefault.Close()
+                    If connDefault IsNot Nothing Then connDefault.Close()
                 Finally
                     Cleanup()
                 End Try
@@ -157,7 +158,7 @@ Public Class brojzaduzenihDataReader
 
     Protected Sub Cleanup()
         ' ----- Release any resources held by DataStore ----- --
-        dsDefault.Dispose()
+        If dsDefault IsNot Nothing Then dsDefault.Dispose()
     End Sub
 
     Private Sub Initialize()
