@@ -119,8 +119,8 @@ Public Class dpPartnerDataAdapter
     End Property
 
     Public Overridable Function FillSchema(ByVal dataSet As DataSet, ByVal schemaType As SchemaType) As DataTable() Implements System.Data.IDataAdapter.FillSchema
-        Dim arr(dataSet.Tables.Count) As DataTable
-        dataSet.Tables.CopyTo(arr, dataSet.Tables.Count)
+        Dim arr(dataSet.Tables.Count - 1) As DataTable
+        dataSet.Tables.CopyTo(arr, 0)
         Return arr
     End Function
 
@@ -164,9 +164,9 @@ Public Class dpPartnerDataAdapter
     Public Overridable Overloads Function Fill(ByVal dataSet As dpPartnerDataSet) As Integer Implements IdpPartnerDataAdapter.Fill
 
         ' Check in the cache if the dataset is in cache
-        If EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}) Then
-            ' On a cache hit no query runs. The cached entry is keyed on the method name with
-            ' empty key arrays.
+        If EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {"Filter", "Order"}, New Object() {"" & filterCondition, GetOrderString(Order)}) Then
+            ' On a cache hit no query runs. The cached entry is keyed on the method name, the
+            ' filter and the order.
             Return 0	'If it's in cache return
         End If
 
@@ -185,7 +185,7 @@ Public Class dpPartnerDataAdapter
             ' A startRow of 0 with a maxRows of -1 reads every row with no TOP clause.
             executePrivate(0, -1)
             ' Puts the dataset in cache for a configured period of time
-            EnterpriseLibrary.Instance.GetCache.Add(dataSet, "Fill", FillMethod.Fill, New String() {}, New Object() {}, Configuration.Cache.PrettyOften)
+            EnterpriseLibrary.Instance.GetCache.Add(dataSet, "Fill", FillMethod.Fill, New String() {"Filter", "Order"}, New Object() {"" & filterCondition, orderString}, Configuration.Cache.PrettyOften)
         Finally
             Cleanup()
         End Try
@@ -220,7 +220,7 @@ Public Class dpPartnerDataAdapter
     Public Overridable Overloads Function FillPage(ByVal dataSet As dpPartnerDataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IdpPartnerDataAdapter.FillPage
 
         ' Check in the cache if the dataset is in cache
-        If EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows) Then
+        If EnterpriseLibrary.Instance.GetCache.Retrieve(dataSet, "FillPage", FillMethod.FillPage, New String() {"Filter", "Order"}, New Object() {"" & filterCondition, GetOrderString(Order)}, startRow, maxRows) Then
             ' startRow and maxRows are part of the cache key, so each page is cached separately.
             Return 0	'If it's in cache return
         End If
@@ -237,7 +237,7 @@ Public Class dpPartnerDataAdapter
         Try
             executePrivate(startRow, maxRows)
             ' Puts the dataset in cache for a configured period of time
-            EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPage", FillMethod.FillPage, New String() {}, New Object() {}, startRow, maxRows, Configuration.Cache.PrettyOften)
+            EnterpriseLibrary.Instance.GetCache.Add(dataSet, "FillPage", FillMethod.FillPage, New String() {"Filter", "Order"}, New Object() {"" & filterCondition, orderString}, startRow, maxRows, Configuration.Cache.PrettyOften)
         Finally
             Cleanup()
         End Try
@@ -258,19 +258,23 @@ Public Class dpPartnerDataAdapter
     Private Function GetInternalRecordCount() As Integer
 
         connPARTNERSelect1 = dsDefault.GetReadOnlyConnection
-        cmPARTNERSelect1 = connPARTNERSelect1.GetCommand("SELECT COUNT(*) FROM [PARTNER] ", False)
-        cmPARTNERSelect1.ErrorMask = ErrorMask.Command
-        PARTNERSelect1 = cmPARTNERSelect1.FetchData
+        PARTNERSelect1 = Nothing
+        Try
+            cmPARTNERSelect1 = connPARTNERSelect1.GetCommand("SELECT COUNT(*) FROM [PARTNER] ", False)
+            cmPARTNERSelect1.ErrorMask = ErrorMask.Command
+            PARTNERSelect1 = cmPARTNERSelect1.FetchData
 
-        ' A NULL count is read as 0.
-        If PARTNERSelect1.IsDBNull(0) Then
-            m_RecordCount = 0
-        Else
-            m_RecordCount = CType(PARTNERSelect1.GetInt32(0), Integer)
-        End If
+            ' A NULL count is read as 0.
+            If PARTNERSelect1.IsDBNull(0) Then
+                m_RecordCount = 0
+            Else
+                m_RecordCount = CType(PARTNERSelect1.GetInt32(0), Integer)
+            End If
 
-        PARTNERSelect1.Close()
-        dsDefault.CloseConnection(connPARTNERSelect1)
+        Finally
+            If Not PARTNERSelect1 Is Nothing Then PARTNERSelect1.Close()
+            dsDefault.CloseConnection(connPARTNERSelect1)
+        End Try
 
         Return m_RecordCount
 
@@ -432,9 +436,9 @@ Public Class dpPartnerDataAdapter
         m_NAZIVPARTNER = ""
 
         'Check if a transaction is active in this thread
-        If Transaction Is Nothing Then
+        If Transaction Is Nothing OrElse Transaction.Connection Is Nothing Then
             ' A transaction set explicitly takes precedence. Once copied from the thread slot, it
-            ' stays for later fills.
+            ' stays for later fills until it has finished.
             Transaction = CType(Thread.GetData(Thread.GetNamedDataSlot("_Vallevan_Transaction")), IDbTransaction)
         End If
     End Sub
