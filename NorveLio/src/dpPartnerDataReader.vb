@@ -43,6 +43,8 @@ Public Class dpPartnerDataReader
     ''' A new DataStore is created on every Open, and Cleanup disposes it again.
     ''' </summary>
     Private Sub init_reader()
+        ' Release the reader, connection and store left from an earlier Open.
+        Dispose()
         Initialize()
         ' Set the Order property for the select order by the attributes
         orderString = GetOrderString(Order)
@@ -76,10 +78,10 @@ Public Class dpPartnerDataReader
             ' The nested Finally blocks close the connection and dispose the store even if closing
             ' the reader throws.
             Try
-                PARTNERSelect3.Close()
+                If PARTNERSelect3 IsNot Nothing Then PARTNERSelect3.Close()
             Finally
                 Try
-                    connDefault.Close()
+                    If connDefault IsNot Nothing Then connDefault.Close()
                 Finally
                     Cleanup()
                 End Try
@@ -182,7 +184,7 @@ Public Class dpPartnerDataReader
 #Region "Attributes and variables"
     ' Dispose the data store
     Protected Sub Cleanup()
-        dsDefault.Dispose()
+        If dsDefault IsNot Nothing Then dsDefault.Dispose()
     End Sub
 
     ''' <summary>
