@@ -21,6 +21,7 @@ Public Class GKSTAVKADataReader
     ''' disposed flag, so an instance can be opened again after Dispose.
     ''' </summary>
     Private Sub init_reader()
+        Dispose()
         Initialize()
         dsDefault = New Vallevan.Data.DataStore(New Vallevan.Data.SqlServerHandler(), Configuration.ConnectionString)
         m_Disposed = False
@@ -196,8 +197,8 @@ Public Class GKSTAVKADataReader
         Return GKSTAVKASelect6
     End Function
     ''' <summary>
-    ''' Dispose expects one of the Open methods to have run first, since it closes the reader and
-    ''' connection those methods set. The nested Try/Finally blocks make the connection close and
+    ''' Dispose closes the reader and connection that an Open method set, skipping those never
+    ''' set. The nested Try/Finally blocks make the connection close and
     ''' the data store cleanup run even when closing the reader throws, and make the cleanup run
     ''' even when closing the connection throws.
     ''' </summary>
@@ -208,12 +209,12 @@ Public Class GKSTAVKADataReader
             m_Disposed = True
 
             Try
-                GKSTAVKASelect6.Close()
+                If GKSTAVKASelect6 IsNot Nothing Then GKSTAVKASelect6.Close()
             Finally
                 Try
                     ' The reader was opened with CloseConnection. This explicit close still runs
                     ' when the reader close throws.
-                    connDefault.Close()
+                    If connDefault IsNot Nothing Then connDefault.Close()
                 Finally
                     Cleanup()
                 End Try
@@ -231,7 +232,7 @@ Public Class GKSTAVKADataReader
     ''' connection.
     ''' </summary>
     Protected Sub Cleanup()
-        dsDefault.Dispose()
+        If dsDefault IsNot Nothing Then dsDefault.Dispose()
     End Sub
     Private Sub Initialize()
         m_Disposed = False
