@@ -30,7 +30,9 @@ Public Class INSTALACIJAUserDataGrid
             Return INSTALACIJADataGrid1
         End Get
         Set(ByVal Value As INSTALACIJADataGrid)
+            Me.Controls.Remove(Me.INSTALACIJADataGrid1)
             Me.INSTALACIJADataGrid1 = Value
+            Me.Controls.Add(Value)
         End Set
     End Property
 
@@ -61,7 +63,7 @@ Public Class INSTALACIJAUserDataGrid
     '''<Summary>
     ''' Gets or set if the object fills gradually. True fill is gradually. False fills a simple block 
     '''</Summary>
-    <Category("Vallevan Work With "), DefaultValue(True)> Public Overridable Property FillByPage() As Boolean
+    <Category("Vallevan Work With "), DefaultValue(False)> Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage
         End Get
