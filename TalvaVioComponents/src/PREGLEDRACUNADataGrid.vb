@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.RACUNDataSet)
             dsRACUNDataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.RACUN
         End Set
     End Property
 
@@ -50,7 +51,7 @@ Inherits VallevanDataGrid
 #End Region
 
     Private m_FillByPage As Boolean = False
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -182,6 +183,7 @@ Inherits VallevanDataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub
@@ -272,6 +274,7 @@ Inherits VallevanDataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub
@@ -287,7 +290,7 @@ Inherits VallevanDataGrid
             ' Requests the next page when the last visible row reaches the end of the loaded rows.
             ' For example, with PageSize 60, 120 rows loaded, first row 100 and 20 visible, 100 +
             ' 20 = 120 >= 120, so loading resumes from row 180.
-            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count Then
+            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count AndAlso Me.dsRACUNDataSet1.RACUN.Rows.Count >= m_StartRow + m_PageSize Then
                 m_StartRow += m_PageSize
                 Refill(m_StartRow)
             End If
