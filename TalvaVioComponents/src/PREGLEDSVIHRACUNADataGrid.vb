@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.RACUNDataSet)
             dsRACUNDataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.RACUN
         End Set
     End Property
 
@@ -50,7 +51,7 @@ Inherits VallevanDataGrid
 #End Region
 
     Private m_FillByPage As Boolean = False
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -140,6 +141,11 @@ Inherits VallevanDataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then
+                Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread))
+            Else
+                ResumeBindingPostThread()
+            End If
             ShowMessage(de.Message)
         End Try
     End Sub
@@ -225,6 +231,11 @@ Inherits VallevanDataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then
+                Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread))
+            Else
+                ResumeBindingPostThread()
+            End If
             ShowMessage(de.Message)
         End Try
     End Sub
@@ -239,7 +250,7 @@ Inherits VallevanDataGrid
             End If
             ' For example, with PageSize 60, first row 50 and 10 rows visible, 50 + 10 = 60 >= 60,
             ' so loading resumes from row 60.
-            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count Then
+            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count AndAlso Me.dsRACUNDataSet1.RACUN.Rows.Count >= m_StartRow + m_PageSize Then
                 m_StartRow += m_PageSize
                 Refill(m_StartRow)
             End If
