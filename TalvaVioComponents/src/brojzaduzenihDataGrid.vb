@@ -40,6 +40,9 @@ Public Class brojzaduzenihDataGrid
         End Get
         Set(ByVal Value As brojzaduzenihDataSet)
             Me.dsbrojzaduzenihDataSet1 = Value
+            If Not Value Is Nothing Then
+                Me.dv1.Table = Value.INSTALACIJA
+            End If
         End Set
     End Property
 
@@ -63,7 +66,7 @@ Public Class brojzaduzenihDataGrid
         End Get
     End Property
 
-    <CategoryAttribute("Vallevan Work With "), DefaultValue(True)> _
+    <CategoryAttribute("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.m_FillByPage
@@ -138,7 +141,11 @@ Public Class brojzaduzenihDataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
-            ShowMessage(ex.Message)
+            If Me.InvokeRequired Then
+                Invoke(New Action(Of String)(AddressOf Me.ResumeAfterLoadError), ex.Message)
+            Else
+                ResumeAfterLoadError(ex.Message)
+            End If
         End Try
     End Sub
 
@@ -213,8 +220,17 @@ Public Class brojzaduzenihDataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
-            ShowMessage(ex.Message)
+            If Me.InvokeRequired Then
+                Invoke(New Action(Of String)(AddressOf Me.ResumeAfterLoadError), ex.Message)
+            Else
+                ResumeAfterLoadError(ex.Message)
+            End If
         End Try
+    End Sub
+
+    Private Sub ResumeAfterLoadError(ByVal message As String)
+        ResumeBindingPostThread()
+        ShowMessage(message)
     End Sub
 
     Private Sub Grid_AfterRowRegionScroll(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowScrollRegionEventArgs) Handles Me.AfterRowRegionScroll
@@ -228,7 +244,7 @@ Public Class brojzaduzenihDataGrid
         If Me.GridLoading Then Exit Sub
         ' With 60 rows loaded, first visible index 48 and 12 visible rows, 48 + 12 >= 60, so the
         ' page from row 60 is requested.
-        If (arow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count) Then
+        If (arow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count) AndAlso Me.dsbrojzaduzenihDataSet1.INSTALACIJA.Rows.Count >= m_StartRow + m_PageSize Then
             m_StartRow += m_PageSize
             Refill(m_StartRow)
         End If
