@@ -209,10 +209,10 @@ Public Class BANKEWorkWith
             ' The file path depends only on Application.StartupPath, so every run from this folder
             ' reads and writes the same BANKE.lyt.
             If File.Exists(Application.StartupPath & "\BANKE.lyt") Then
-                Dim fs As New FileStream(Application.StartupPath & "\BANKE.lyt", FileMode.Open)
-                fs.Seek(0, SeekOrigin.Begin)
-                userControlDataGridBANKE.DataGrid.DisplayLayout.Load(fs)
-                fs.Close()
+                Using fs As New FileStream(Application.StartupPath & "\BANKE.lyt", FileMode.Open, FileAccess.Read)
+                    fs.Seek(0, SeekOrigin.Begin)
+                    userControlDataGridBANKE.DataGrid.DisplayLayout.Load(fs)
+                End Using
             Else
                 ' With no saved layout, only band 0 columns are auto-sized, matching the single
                 ' visible band.
@@ -232,10 +232,13 @@ Public Class BANKEWorkWith
     ''' Snima layout grida
     ''' </summary>
     Private Sub SnimiGridLayout()
-        Dim fs As New FileStream(Application.StartupPath & "\BANKE.lyt", FileMode.OpenOrCreate)
-        fs.Seek(0, SeekOrigin.Begin)
-        userControlDataGridBANKE.DataGrid.DisplayLayout.Save(fs, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        fs.Close()
+        Try
+            Using fs As New FileStream(Application.StartupPath & "\BANKE.lyt", FileMode.Create)
+                fs.Seek(0, SeekOrigin.Begin)
+                userControlDataGridBANKE.DataGrid.DisplayLayout.Save(fs, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     ''' <summary>
@@ -495,6 +498,7 @@ Public Class BANKEWorkWith
             ' The exported file is opened with whatever program Windows associates with .xls.
             System.Diagnostics.Process.Start(fileDialog.FileName)
         End If
+        fileDialog.Dispose()
     End Sub
 
 
@@ -562,12 +566,12 @@ Public Class BANKEWorkWith
 
                             If Not Me.MdiParent Is Nothing Then
                                 linkedForm.MdiParent = Me.MdiParent
-                                ' This requires the MDI parent to have a Site.
-                                Me.MdiParent.Site.Container.Add(linkedForm)
+                                If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(linkedForm)
                                 linkedForm.Show()
                             Else
                                 linkedForm.WorkWithController.AddTasks = True
                                 linkedForm.ShowDialog()
+                                linkedForm.Dispose()
                             End If
                         End If
 
