@@ -161,6 +161,8 @@ Public Class BENEFICIRANIForm
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.BENEFICIRANIController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             ' Delete only acts in Delete mode, so the key still works normally in editors
             ' otherwise.
