@@ -221,11 +221,10 @@ Public Class BENEFICIRANIWorkWith
             ' The layout file lives next to the executable and is shared by every instance of this
             ' window. Any read error is swallowed and the default layout stays.
             If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\BENEFICIRANI.lyt") Then
-                Dim fsInput As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\BENEFICIRANI.lyt", System.IO.FileMode.Open)
-
-                fsInput.Seek(0, System.IO.SeekOrigin.Begin)
-                Me.userControlDataGridBENEFICIRANI.DataGrid.DisplayLayout.Load(fsInput)
-                fsInput.Close()
+                Using fsInput As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\BENEFICIRANI.lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    fsInput.Seek(0, System.IO.SeekOrigin.Begin)
+                    Me.userControlDataGridBENEFICIRANI.DataGrid.DisplayLayout.Load(fsInput)
+                End Using
             Else
                 Dim c As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 For Each c In Me.userControlDataGridBENEFICIRANI.DataGrid.DisplayLayout.Bands(0).Columns
@@ -239,14 +238,14 @@ Public Class BENEFICIRANIWorkWith
 
     Private Sub SnimiGridLayout()
 
-        ' Read back by UcitajGridLayout on the next Load. This runs outside any Try, so an I/O
-        ' error here comes out of Closing.
-        Dim fsInput As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\BENEFICIRANI.lyt", System.IO.FileMode.OpenOrCreate)
-
-        fsInput.Seek(0, System.IO.SeekOrigin.Begin)
-
-        Me.userControlDataGridBENEFICIRANI.DataGrid.DisplayLayout.Save(fsInput, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        fsInput.Close()
+        ' Read back by UcitajGridLayout on the next Load.
+        Try
+            Using fsInput As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\BENEFICIRANI.lyt", System.IO.FileMode.Create)
+                fsInput.Seek(0, System.IO.SeekOrigin.Begin)
+                Me.userControlDataGridBENEFICIRANI.DataGrid.DisplayLayout.Save(fsInput, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
 
     End Sub
 
@@ -497,6 +496,7 @@ Public Class BENEFICIRANIWorkWith
             ' Opens the exported file with whatever program Windows associates with .xls.
             System.Diagnostics.Process.Start(dlg.FileName)
         End If
+        dlg.Dispose()
 
     End Sub
     Private Sub ShowMessage(ByVal msg As String)
@@ -585,13 +585,13 @@ Public Class BENEFICIRANIWorkWith
 
                 If Not Me.MdiParent Is Nothing Then
                     objWorkWithChild.MdiParent = Me.MdiParent
-                    ' Assumes the MDI parent is sited; with a Nothing Site this line throws.
-                    Me.MdiParent.Site.Container.Add(objWorkWithChild)
+                    If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(objWorkWithChild)
                     objWorkWithChild.Show()
                 Else
                     ' Shown modally with AddTasks on, so the child window docks its own task pane.
                     objWorkWithChild.WorkWithController.AddTasks = True
                     objWorkWithChild.ShowDialog()
+                    objWorkWithChild.Dispose()
                 End If
             Case Else
                 'do nothing
