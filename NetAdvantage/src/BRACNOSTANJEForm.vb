@@ -164,6 +164,8 @@ Public Class BRACNOSTANJEForm
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.BRACNOSTANJEController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             ' The Delete key only confirms in Delete mode. In other modes it is left to the
             ' editors.
