@@ -189,10 +189,10 @@ Public Class BRACNOSTANJEWorkWith
             ' The layout file sits next to the executable. Without it, band 0 columns are sized to
             ' the loaded rows. Any load error leaves the default layout in place.
             If IO.File.Exists(Application.StartupPath & "\BRACNOSTANJE.lyt") Then
-                Dim fs As New IO.FileStream(Application.StartupPath & "\BRACNOSTANJE.lyt", IO.FileMode.Open)
-                fs.Seek(0, IO.SeekOrigin.Begin)
-                Me.userControlDataGridBRACNOSTANJE.DataGrid.DisplayLayout.Load(fs)
-                fs.Close()
+                Using fs As New IO.FileStream(Application.StartupPath & "\BRACNOSTANJE.lyt", IO.FileMode.Open, IO.FileAccess.Read)
+                    fs.Seek(0, IO.SeekOrigin.Begin)
+                    Me.userControlDataGridBRACNOSTANJE.DataGrid.DisplayLayout.Load(fs)
+                End Using
             Else
                 Dim col As UltraGridColumn
                 For Each col In Me.userControlDataGridBRACNOSTANJE.DataGrid.DisplayLayout.Bands(0).Columns
@@ -208,12 +208,13 @@ Public Class BRACNOSTANJEWorkWith
 
     Private Sub SnimiGridLayout()
 
-        ' The save is not wrapped in a Try, so an IO error here surfaces while the form is
-        ' closing.
-        Dim fs As New IO.FileStream(Application.StartupPath & "\BRACNOSTANJE.lyt", IO.FileMode.OpenOrCreate)
-        fs.Seek(0, IO.SeekOrigin.Begin)
-        Me.userControlDataGridBRACNOSTANJE.DataGrid.DisplayLayout.Save(fs, PropertyCategories.All)
-        fs.Close()
+        Try
+            Using fs As New IO.FileStream(Application.StartupPath & "\BRACNOSTANJE.lyt", IO.FileMode.Create)
+                fs.Seek(0, IO.SeekOrigin.Begin)
+                Me.userControlDataGridBRACNOSTANJE.DataGrid.DisplayLayout.Save(fs, PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
 
     End Sub
 
@@ -454,6 +455,7 @@ Public Class BRACNOSTANJEWorkWith
             ' dialog exports nothing.
             System.Diagnostics.Process.Start(saveFileDialog1.FileName)
         End If
+        saveFileDialog1.Dispose()
 
     End Sub
 
@@ -523,11 +525,12 @@ Public Class BRACNOSTANJEWorkWith
                         newForm.WorkWithController.FillByRow = Me.m_KeysRow
                         If Me.MdiParent IsNot Nothing Then
                             newForm.MdiParent = Me.MdiParent
-                            Me.MdiParent.Site.Container.Add(newForm)
+                            If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(newForm)
                             newForm.Show()
                         Else
                             newForm.WorkWithController.AddTasks = True
                             newForm.ShowDialog()
+                            newForm.Dispose()
                         End If
                     End If
             End Select
