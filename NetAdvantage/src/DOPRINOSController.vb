@@ -39,5 +39,6 @@ Public Class DOPRINOSController
         myForm.WorkWithController.FillByMethod = fillMethod
         myForm.ShowDialog()
         Me.FormState.KeysRow = myForm.WorkWithController.KeysRow
+        myForm.Dispose()
     End Sub
 End Class
