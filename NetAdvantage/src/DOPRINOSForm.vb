@@ -66,7 +66,8 @@ Public Partial Class DOPRINOSForm
                 DOPRINOSController.Fill(CType(DOPRINOSController.KeysRow("IDDOPRINOS"), Integer))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         ' The user control must get the controller before LoadComponent binds to it.
@@ -134,6 +135,8 @@ Public Partial Class DOPRINOSForm
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.DOPRINOSController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             Case Keys.Delete
                 If Me.DOPRINOSController.Mode = VallevanMode.Delete Then
