@@ -204,10 +204,10 @@ Partial Public Class DOPRINOSWorkWith
             ' shares one layout. Any failure while loading it is ignored, and the grid keeps its
             ' current layout.
             If System.IO.File.Exists(Application.StartupPath & "\DOPRINOS.lyt") Then
-                Dim Fs As New System.IO.FileStream(Application.StartupPath & "\DOPRINOS.lyt", System.IO.FileMode.Open)
-                Fs.Seek(0, System.IO.SeekOrigin.Begin)
-                userControlDataGridDOPRINOS.DataGrid.DisplayLayout.Load(Fs)
-                Fs.Close()
+                Using Fs As New System.IO.FileStream(Application.StartupPath & "\DOPRINOS.lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    Fs.Seek(0, System.IO.SeekOrigin.Begin)
+                    userControlDataGridDOPRINOS.DataGrid.DisplayLayout.Load(Fs)
+                End Using
             Else
                 Dim i As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 For Each i In userControlDataGridDOPRINOS.DataGrid.DisplayLayout.Bands(0).Columns
@@ -224,10 +224,14 @@ Partial Public Class DOPRINOSWorkWith
     Private Sub SnimiGridLayout()
 
         ' FileMode.Create overwrites the previous layout file.
-        Dim Fs As New System.IO.FileStream(Application.StartupPath & "\DOPRINOS.lyt", System.IO.FileMode.Create)
-        Fs.Seek(0, System.IO.SeekOrigin.Begin)
-        userControlDataGridDOPRINOS.DataGrid.DisplayLayout.Save(Fs, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        Fs.Close()
+        Try
+            Using Fs As New System.IO.FileStream(Application.StartupPath & "\DOPRINOS.lyt", System.IO.FileMode.Create)
+                Fs.Seek(0, System.IO.SeekOrigin.Begin)
+                userControlDataGridDOPRINOS.DataGrid.DisplayLayout.Save(Fs, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+
+        End Try
 
     End Sub
 
@@ -463,6 +467,7 @@ Partial Public Class DOPRINOSWorkWith
             ' The exported file is opened with whatever program Windows associates with .xls.
             System.Diagnostics.Process.Start(saveFileDialog2.FileName)
         End If
+        saveFileDialog2.Dispose()
 
     End Sub
 
