@@ -40,6 +40,7 @@ Public Class ELEMENTController
         myForm.WorkWithController.FillByMethod = fillMethod
         myForm.ShowDialog()
         Me.FormState.KeysRow = myForm.WorkWithController.KeysRow
+        myForm.Dispose()
     End Sub
 
 
@@ -55,5 +56,6 @@ Public Class ELEMENTController
         myForm.WorkWithController.FillByMethod = fillMethod
         myForm.ShowDialog()
         Me.FormState.KeysRow = myForm.WorkWithController.KeysRow
+        myForm.Dispose()
     End Sub
 End Class
