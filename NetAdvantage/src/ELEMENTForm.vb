@@ -184,6 +184,8 @@ Public Class ELEMENTForm
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.ELEMENTController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             ' In other modes the Delete key is left to the focused control.
             Case Keys.Delete
