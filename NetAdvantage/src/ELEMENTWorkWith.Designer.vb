@@ -17,11 +17,11 @@ Partial Public Class ELEMENTWorkWith
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
-            Dim ultraExplorerBarLeft As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-            ultraExplorerBarLeft = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-            RemoveHandler ultraExplorerBarLeft.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
-            RemoveHandler ultraExplorerBarLeft.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
-            RemoveHandler ultraExplorerBarLeft.KeyDown, AddressOf Me.ultraExplorerBar1_KeyDown
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf Me.ultraExplorerBar1_KeyDown
+            End If
         End If
         MyBase.Dispose(disposing)
     End Sub
