@@ -173,11 +173,10 @@ Partial Public Class ELEMENTWorkWith
             ' Load and save share one file, ELEMENT.lyt, in the program's startup folder. Any read
             ' error is swallowed and the grid keeps its default layout.
             If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath + "\" + "ELEMENT" + ".lyt") Then
-                Dim fstream As System.IO.FileStream
-                fstream = New System.IO.FileStream(System.Windows.Forms.Application.StartupPath + "\" + "ELEMENT" + ".lyt", System.IO.FileMode.Open)
-                fstream.Seek(0, System.IO.SeekOrigin.Begin)
-                userControlDataGridELEMENT.DataGrid.DisplayLayout.Load(fstream)
-                fstream.Close()
+                Using fstream As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath + "\" + "ELEMENT" + ".lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    fstream.Seek(0, System.IO.SeekOrigin.Begin)
+                    userControlDataGridELEMENT.DataGrid.DisplayLayout.Load(fstream)
+                End Using
             Else
                 Dim column As UltraGridColumn
                 For Each column In userControlDataGridELEMENT.DataGrid.DisplayLayout.Bands(0).Columns
@@ -189,11 +188,13 @@ Partial Public Class ELEMENTWorkWith
     End Sub
 
     Private Sub SnimiGridLayout() ' 2005.09.12
-        Dim fstream As System.IO.FileStream
-        fstream = New System.IO.FileStream(System.Windows.Forms.Application.StartupPath + "\" + "ELEMENT" + ".lyt", System.IO.FileMode.OpenOrCreate)
-        fstream.Seek(0, System.IO.SeekOrigin.Begin)
-        userControlDataGridELEMENT.DataGrid.DisplayLayout.Save(fstream, PropertyCategories.All)
-        fstream.Close()
+        Try
+            Using fstream As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath + "\" + "ELEMENT" + ".lyt", System.IO.FileMode.Create)
+                fstream.Seek(0, System.IO.SeekOrigin.Begin)
+                userControlDataGridELEMENT.DataGrid.DisplayLayout.Save(fstream, PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
     Private Sub MakniFilter() ' 2005.09.05
         Dim ultraGridBnd As Infragistics.Win.UltraWinGrid.UltraGridBand
@@ -369,12 +370,14 @@ Partial Public Class ELEMENTWorkWith
         End With
         ' Cancelling the dialog exports nothing.
         If saveExcelDialog.ShowDialog() <> DialogResult.OK Then
+            saveExcelDialog.Dispose()
             Exit Sub
         End If
         Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
         excelExporter.Export(userControlDataGridELEMENT.DataGrid, saveExcelDialog.FileName)
         ' Opens the exported file in whatever program is associated with .xls files.
         System.Diagnostics.Process.Start(saveExcelDialog.FileName)
+        saveExcelDialog.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)
