@@ -202,6 +202,7 @@ Public Class GRUPEOLAKSICAForm
                 frm.WorkWithController.FillByRow = Me.GRUPEOLAKSICAController.GRUPEOLAKSICADataSet.GRUPEOLAKSICA(0)
                 frm.WorkWithController.AddTasks = True
                 frm.ShowDialog()
+                frm.Dispose()
         End Select
     End Sub
 
