@@ -17,10 +17,11 @@ Partial Public Class GRUPEOLAKSICAWorkWith
 				components.Dispose()
 			End If
 
-			Dim explorerBar1 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar()
-			RemoveHandler explorerBar1.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
-			RemoveHandler explorerBar1.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
-			RemoveHandler explorerBar1.KeyDown, AddressOf Me.ultraExplorerBar1_KeyDown
+			If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+				RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
+				RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
+				RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf Me.ultraExplorerBar1_KeyDown
+			End If
 		End If
 		MyBase.Dispose(disposing)
 	End Sub
