@@ -221,10 +221,10 @@ Partial Public Class GRUPEOLAKSICAWorkWith
 			' The file shares its name and folder with SnimiGridLayout. Any read or load error
 			' is swallowed and the grid keeps its default layout.
 			If System.IO.File.Exists(Application.StartupPath & "\GRUPEOLAKSICA.lyt") Then
-				Dim f As New System.IO.FileStream(Application.StartupPath & "\GRUPEOLAKSICA.lyt", System.IO.FileMode.Open)
-				f.Seek(0, System.IO.SeekOrigin.Begin)
-				Me.userControlDataGridGRUPEOLAKSICA.DataGrid.DisplayLayout.Load(f)
-				f.Close()
+				Using f As New System.IO.FileStream(Application.StartupPath & "\GRUPEOLAKSICA.lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+					f.Seek(0, System.IO.SeekOrigin.Begin)
+					Me.userControlDataGridGRUPEOLAKSICA.DataGrid.DisplayLayout.Load(f)
+				End Using
 			Else
 				Dim columnEnumerator As Infragistics.Win.UltraWinGrid.ColumnEnumerator
 				Dim column As Infragistics.Win.UltraWinGrid.UltraGridColumn
@@ -240,11 +240,13 @@ Partial Public Class GRUPEOLAKSICAWorkWith
 	End Sub
 
 	Private Sub SnimiGridLayout()
-		' Nothing here catches errors, so a failed write is raised out of the Closing handler.
-		Dim f As New System.IO.FileStream(Application.StartupPath & "\GRUPEOLAKSICA.lyt", System.IO.FileMode.OpenOrCreate)
-		f.Seek(0, System.IO.SeekOrigin.Begin)
-		Me.userControlDataGridGRUPEOLAKSICA.DataGrid.DisplayLayout.Save(f, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-		f.Close()
+		Try
+			Using f As New System.IO.FileStream(Application.StartupPath & "\GRUPEOLAKSICA.lyt", System.IO.FileMode.Create)
+				f.Seek(0, System.IO.SeekOrigin.Begin)
+				Me.userControlDataGridGRUPEOLAKSICA.DataGrid.DisplayLayout.Save(f, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+			End Using
+		Catch ex As Exception
+		End Try
 	End Sub
 
 	Private Sub MakniFilter()
@@ -459,6 +461,7 @@ Partial Public Class GRUPEOLAKSICAWorkWith
 			' .xls.
 			System.Diagnostics.Process.Start(sfd.FileName)
 		End If
+		sfd.Dispose()
 	End Sub
 
 	Private Sub ShowMessage(ByVal msg As String)
@@ -536,14 +539,14 @@ Partial Public Class GRUPEOLAKSICAWorkWith
 
 						If Not Me.MdiParent Is Nothing Then
 							OLAKSICEWorkWith.MdiParent = Me.MdiParent
-							' Opening it as an MDI child needs the MDI parent to have a Site.
 							' Without an MDI parent it opens as a dialog.
-							Me.MdiParent.Site.Container.Add(OLAKSICEWorkWith)
+							If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(OLAKSICEWorkWith)
 							OLAKSICEWorkWith.Show()
 
 						Else
 							OLAKSICEWorkWith.WorkWithController.AddTasks = True
 							OLAKSICEWorkWith.ShowDialog()
+							OLAKSICEWorkWith.Dispose()
 						End If
 					End If
 			End Select
