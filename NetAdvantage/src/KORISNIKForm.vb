@@ -85,7 +85,8 @@ Public Class KORISNIKForm
                 Me.KORISNIKController.Fill(CInt(Me.KORISNIKController.KeysRow("IDKORISNIK")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 
@@ -168,9 +169,11 @@ Public Class KORISNIKForm
 
         Select Case e.KeyCode
             Case Keys.F3
-                ' F3 only acts with no modifier, so Shift+F3 is not handled here.
+                ' F3 with no modifier saves and closes; Shift+F3 saves and starts a new record in Insert mode.
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.KORISNIKController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' The Delete key confirms only in Delete mode. In other modes it reaches the
