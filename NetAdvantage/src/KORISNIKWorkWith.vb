@@ -184,10 +184,10 @@ Public Class KORISNIKWorkWith
             ' autosized to the visible rows. Any read or parse error is swallowed, leaving the
             ' default layout.
             If IO.File.Exists(Application.StartupPath & "\KORISNIK.lyt") Then
-                Dim fs As New IO.FileStream(Application.StartupPath & "\KORISNIK.lyt", IO.FileMode.Open)
-                fs.Seek(0, IO.SeekOrigin.Begin)
-                userControlDataGridKORISNIK.DataGrid.DisplayLayout.Load(fs)
-                fs.Close()
+                Using fs As New IO.FileStream(Application.StartupPath & "\KORISNIK.lyt", IO.FileMode.Open, IO.FileAccess.Read)
+                    fs.Seek(0, IO.SeekOrigin.Begin)
+                    userControlDataGridKORISNIK.DataGrid.DisplayLayout.Load(fs)
+                End Using
             Else
                 For Each oColumn As Infragistics.Win.UltraWinGrid.UltraGridColumn In userControlDataGridKORISNIK.DataGrid.DisplayLayout.Bands(0).Columns
                     oColumn.PerformAutoResize(Infragistics.Win.UltraWinGrid.PerformAutoSizeType.VisibleRows, True)
@@ -199,12 +199,13 @@ Public Class KORISNIKWorkWith
     End Sub
 
     Private Sub SnimiGridLayout()
-        ' Unlike loading, saving is not wrapped in Try, so an IO error propagates out of the
-        ' Closing handler.
-        Dim fs As New IO.FileStream(Application.StartupPath & "\KORISNIK.lyt", IO.FileMode.OpenOrCreate)
-        fs.Seek(0, IO.SeekOrigin.Begin)
-        userControlDataGridKORISNIK.DataGrid.DisplayLayout.Save(fs, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        fs.Close()
+        Try
+            Using fs As New IO.FileStream(Application.StartupPath & "\KORISNIK.lyt", IO.FileMode.Create)
+                fs.Seek(0, IO.SeekOrigin.Begin)
+                userControlDataGridKORISNIK.DataGrid.DisplayLayout.Save(fs, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     ''' <summary>
@@ -466,6 +467,7 @@ Public Class KORISNIKWorkWith
             Process.Start(dlgSaveToExcel.FileName)
 
         End If
+        dlgSaveToExcel.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)
