@@ -15,8 +15,11 @@ Public Class MenuItemsWinLoader
         Dim serializer As XmlSerializer = Nothing
         serializer = New XmlSerializer(GetType(MenuItemWin))
         file = New StreamWriter(fileName, False)
-        serializer.Serialize(file, items)
-        file.Close()
+        Try
+            serializer.Serialize(file, items)
+        Finally
+            file.Close()
+        End Try
         Return True
     End Function
 
@@ -31,18 +34,23 @@ Public Class MenuItemsWinLoader
         menuItems = Nothing
         serializer = New XmlSerializer(GetType(MenuItemWin))
         f = New FileInfo(fileName)
-        If f.Exists Then
-            file = f.OpenRead()
-            Dim settings As New XmlReaderSettings()
-            ' DTDs are ignored and no resolver is set, so the file cannot pull in external
-            ' entities or documents.
-            settings.DtdProcessing = DtdProcessing.Ignore
-            settings.XmlResolver = Nothing
-            menuItems = CType(serializer.Deserialize(XmlReader.Create(file, settings)), NetAdvantage.MenuItemWin)
-        End If
-        If file IsNot Nothing Then
-            file.Close()
-        End If
+        Try
+            If f.Exists Then
+                file = f.OpenRead()
+                Dim settings As New XmlReaderSettings()
+                ' DTDs are ignored and no resolver is set, so the file cannot pull in external
+                ' entities or documents.
+                settings.DtdProcessing = DtdProcessing.Ignore
+                settings.XmlResolver = Nothing
+                Using reader As XmlReader = XmlReader.Create(file, settings)
+                    menuItems = CType(serializer.Deserialize(reader), NetAdvantage.MenuItemWin)
+                End Using
+            End If
+        Finally
+            If file IsNot Nothing Then
+                file.Close()
+            End If
+        End Try
         Return menuItems
     End Function
 End Class
