@@ -71,6 +71,7 @@ Public Partial Class OBRACUNController
         ' KeysRow is overwritten without a check, so a key left by any earlier Select call on this
         ' controller is lost here.
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -87,6 +88,7 @@ Public Partial Class OBRACUNController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -103,6 +105,7 @@ Public Partial Class OBRACUNController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -119,6 +122,7 @@ Public Partial Class OBRACUNController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -135,6 +139,7 @@ Public Partial Class OBRACUNController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -151,6 +156,7 @@ Public Partial Class OBRACUNController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -167,6 +173,7 @@ Public Partial Class OBRACUNController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 End Class
