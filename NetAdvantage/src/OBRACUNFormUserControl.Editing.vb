@@ -461,7 +461,7 @@ End Sub
     ''' row as its key row. Without this, the next Confirm would insert the same run again.
     ''' </summary>
     Public Sub ResumeBindingPostUpdate()
-        If Not (OBRACUNController.OBRACUNDataSet.OBRACUN.Rows(0)) Is Nothing Then
+        If OBRACUNController.OBRACUNDataSet.OBRACUN.Rows.Count > 0 Then
             If Me.m_BaseMethods.IsInsert Then
                 m_Mode = VallevanMode.Update
                 m_BaseMethods.Mode = m_Mode
