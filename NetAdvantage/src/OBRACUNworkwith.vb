@@ -160,12 +160,11 @@ Public Class OBRACUNWorkWith
     ''' </summary>
     Private Sub UcitajGridLayout()
         Try
-            Dim xmlInput As FileStream
             If File.Exists(Application.StartupPath & "\OBRACUN.lyt") Then
-                xmlInput = New FileStream(Application.StartupPath & "\OBRACUN.lyt", FileMode.Open)
-                xmlInput.Seek(0, SeekOrigin.Begin)
-                Me.userControlDataGridOBRACUN.DataGrid.DisplayLayout.Load(xmlInput)
-                xmlInput.Close()
+                Using xmlInput As New FileStream(Application.StartupPath & "\OBRACUN.lyt", FileMode.Open, FileAccess.Read)
+                    xmlInput.Seek(0, SeekOrigin.Begin)
+                    Me.userControlDataGridOBRACUN.DataGrid.DisplayLayout.Load(xmlInput)
+                End Using
             Else
                 For Each column As UltraGridColumn In Me.userControlDataGridOBRACUN.DataGrid.DisplayLayout.Bands(0).Columns
                     column.PerformAutoResize(PerformAutoSizeType.VisibleRows, True)
@@ -176,10 +175,13 @@ Public Class OBRACUNWorkWith
     End Sub
 
     Private Sub SnimiGridLayout()
-        Dim xmlOutput As New FileStream(Application.StartupPath & "\OBRACUN.lyt", FileMode.OpenOrCreate)
-        xmlOutput.Seek(0, SeekOrigin.Begin)
-        Me.userControlDataGridOBRACUN.DataGrid.DisplayLayout.Save(xmlOutput, PropertyCategories.All)
-        xmlOutput.Close()
+        Try
+            Using xmlOutput As New FileStream(Application.StartupPath & "\OBRACUN.lyt", FileMode.Create)
+                xmlOutput.Seek(0, SeekOrigin.Begin)
+                Me.userControlDataGridOBRACUN.DataGrid.DisplayLayout.Save(xmlOutput, PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -409,6 +411,7 @@ Public Class OBRACUNWorkWith
             excelExporter.Export(userControlDataGridOBRACUN.DataGrid, fd.FileName)
             Process.Start(fd.FileName)
         End If
+        fd.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)
