@@ -69,6 +69,7 @@ Public Partial Class OBUSTAVAController
         f.ShowDialog()
         ' KeysRow is replaced on every call, whatever the dialog left in it.
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 End Class
