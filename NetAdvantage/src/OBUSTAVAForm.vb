@@ -84,7 +84,8 @@ Partial Public Class OBUSTAVAForm
                 Me.OBUSTAVAController.Fill(CInt(Me.OBUSTAVAController.KeysRow("IDOBUSTAVA")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         Me.OBUSTAVAFormUserControl1.OBUSTAVAController = Me.OBUSTAVAController
