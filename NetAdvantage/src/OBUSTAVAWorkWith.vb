@@ -209,11 +209,10 @@ Partial Public Class OBUSTAVAWorkWith
 
         Try
             If File.Exists(Application.StartupPath & "\OBUSTAVA.lyt") Then
-                Dim stream As FileStream
-                stream = New FileStream(Application.StartupPath & "\OBUSTAVA.lyt", FileMode.Open)
-                stream.Seek(0, SeekOrigin.Begin)
-                userControlDataGridOBUSTAVA.DataGrid.DisplayLayout.Load(stream)
-                stream.Close()
+                Using stream As New FileStream(Application.StartupPath & "\OBUSTAVA.lyt", FileMode.Open, FileAccess.Read)
+                    stream.Seek(0, SeekOrigin.Begin)
+                    userControlDataGridOBUSTAVA.DataGrid.DisplayLayout.Load(stream)
+                End Using
             Else
                 Dim column As UltraGridColumn
                 For Each column In userControlDataGridOBUSTAVA.DataGrid.DisplayLayout.Bands(0).Columns
@@ -230,13 +229,15 @@ Partial Public Class OBUSTAVAWorkWith
     End Sub
 
     Private Sub SnimiGridLayout()
-        Dim stream As FileStream
         ' The layout is always written to OBUSTAVA.lyt in the application folder, the same file
         ' UcitajGridLayout reads.
-        stream = New FileStream(Application.StartupPath & "\OBUSTAVA.lyt", FileMode.OpenOrCreate)
-        stream.Seek(0, SeekOrigin.Begin)
-        userControlDataGridOBUSTAVA.DataGrid.DisplayLayout.Save(stream, PropertyCategories.All)
-        stream.Close()
+        Try
+            Using stream As New FileStream(Application.StartupPath & "\OBUSTAVA.lyt", FileMode.Create)
+                stream.Seek(0, SeekOrigin.Begin)
+                userControlDataGridOBUSTAVA.DataGrid.DisplayLayout.Save(stream, PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -541,6 +542,7 @@ Partial Public Class OBUSTAVAWorkWith
             ' Opens the exported file in whatever application is associated with .xls.
             System.Diagnostics.Process.Start(sfdExportToExcel.FileName)
         End If
+        sfdExportToExcel.Dispose()
 
     End Sub
 
