@@ -70,6 +70,7 @@ Public Partial Class OLAKSICEController
         ' KeysRow is overwritten without a check, so a key from the other Select method on this
         ' controller is lost.
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -86,6 +87,7 @@ Public Partial Class OLAKSICEController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 End Class
