@@ -90,7 +90,8 @@ Partial Public Class OLAKSICEForm
                     ' A load failure is reported and the form is closed rather than left open
                     ' without a record.
                     ShowMessage(ex.Message)
-                    Me.Close()
+                    Me.DialogResult = DialogResult.Cancel
+                    Return
 
                 End Try
 
@@ -168,6 +169,8 @@ Partial Public Class OLAKSICEForm
             Case Keys.F3
                     If e.Modifiers = Keys.None Then 'F3
                         Me.Confirm(True)
+                    ElseIf e.Modifiers = Keys.Shift AndAlso Me.OLAKSICEController.Mode = VallevanMode.Insert Then 'Shift+F3
+                        Me.ConfirmAndNew()
                     Else
                         Exit Sub
                     End If
