@@ -195,10 +195,10 @@ Public Class OLAKSICEWorkWith
             ' One layout file beside the executable serves every user of that install; any error,
             ' such as an unreadable file, is swallowed and the grid keeps its default layout.
             If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\" & "OLAKSICE" & ".lyt") Then
-                Dim stream As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\" & "OLAKSICE" & ".lyt", System.IO.FileMode.Open)
-                stream.Seek(0, System.IO.SeekOrigin.Begin)
-                Me.userControlDataGridOLAKSICE.DataGrid.DisplayLayout.Load(stream)
-                stream.Close()
+                Using stream As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\" & "OLAKSICE" & ".lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    stream.Seek(0, System.IO.SeekOrigin.Begin)
+                    Me.userControlDataGridOLAKSICE.DataGrid.DisplayLayout.Load(stream)
+                End Using
             Else
                 Dim column As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 For Each column In Me.userControlDataGridOLAKSICE.DataGrid.DisplayLayout.Bands(0).Columns
@@ -212,13 +212,15 @@ Public Class OLAKSICEWorkWith
     Private Sub SnimiGridLayout()
 
         ' Must use the same path as UcitajGridLayout or the saved layout is never read back.
-        Dim stream As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\" & "OLAKSICE" & ".lyt", System.IO.FileMode.OpenOrCreate)
+        Try
+            Using stream As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\" & "OLAKSICE" & ".lyt", System.IO.FileMode.Create)
 
-        stream.Seek(0, System.IO.SeekOrigin.Begin)
+                stream.Seek(0, System.IO.SeekOrigin.Begin)
 
-        Me.userControlDataGridOLAKSICE.DataGrid.DisplayLayout.Save(stream, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-
-        stream.Close()
+                Me.userControlDataGridOLAKSICE.DataGrid.DisplayLayout.Save(stream, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     'Reset the Filte in the grid
@@ -496,6 +498,7 @@ Public Class OLAKSICEWorkWith
             objUGEE.Export(Me.userControlDataGridOLAKSICE.DataGrid, saveFileDialog1.FileName)
             System.Diagnostics.Process.Start(saveFileDialog1.FileName)
         End If
+        saveFileDialog1.Dispose()
 
     End Sub
 
