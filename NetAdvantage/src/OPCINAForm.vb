@@ -87,7 +87,8 @@ Partial Public Class OPCINAForm
 				OPCINAController.Fill(CType(OPCINAController.KeysRow("IDOPCINE"), String))
 			Catch ex As Vallevan.Exception
 				ShowMessage(ex.Message)
-				Close()
+				DialogResult = DialogResult.Cancel
+				Return
 			End Try
 		End If
 
@@ -157,6 +158,7 @@ Partial Public Class OPCINAForm
                 ' Only a bare F3 reaches Confirm here; KeyPreview on the form lets this handler
                 ' see keys before the focused control does.
                 If e.Modifiers = Keys.None Then Confirm(True, False)
+                If e.Modifiers = Keys.Shift AndAlso OPCINAController.Mode = VallevanMode.Insert Then ConfirmAndNew()
             Case Keys.Delete
                 If OPCINAController.Mode = VallevanMode.Delete Then
                     ' Deleting skips the mandatory field check, since the record is removed rather
@@ -205,12 +207,14 @@ Partial Public Class OPCINAForm
                 frmWorkWith.WorkWithController.FillByRow = OPCINAController.OPCINADataSet.OPCINA(0)
                 frmWorkWith.WorkWithController.AddTasks = True
                 frmWorkWith.ShowDialog()
+                frmWorkWith.Dispose()
             Case "ViewRADNIK1"
                 Dim frmWorkWith As New RADNIKWorkWith
                 frmWorkWith.WorkWithController.FillByMethod = "FillByOPCINARADAIDOPCINE"
                 frmWorkWith.WorkWithController.FillByRow = OPCINAController.OPCINADataSet.OPCINA(0)
                 frmWorkWith.WorkWithController.AddTasks = True
                 frmWorkWith.ShowDialog()
+                frmWorkWith.Dispose()
         End Select
     End Sub
 
