@@ -7,10 +7,11 @@ Partial Class OPCINAWorkWith
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
-            Dim ultraExplorerBar1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-            RemoveHandler ultraExplorerBar1.ItemClick, New Infragistics.Win.UltraWinExplorerBar.ItemClickEventHandler(AddressOf ultraExplorerBar1_ItemClick)
-            RemoveHandler ultraExplorerBar1.MouseDown, New System.Windows.Forms.MouseEventHandler(AddressOf ultraExplorerBar1_MouseDown)
-            RemoveHandler ultraExplorerBar1.KeyDown, New System.Windows.Forms.KeyEventHandler(AddressOf ultraExplorerBar1_KeyDown)
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, New Infragistics.Win.UltraWinExplorerBar.ItemClickEventHandler(AddressOf ultraExplorerBar1_ItemClick)
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, New System.Windows.Forms.MouseEventHandler(AddressOf ultraExplorerBar1_MouseDown)
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, New System.Windows.Forms.KeyEventHandler(AddressOf ultraExplorerBar1_KeyDown)
+            End If
         End If
         MyBase.Dispose(disposing)
     End Sub
