@@ -227,10 +227,10 @@ Public Class OPCINAWorkWith
             ' layout file exists yet. Any failure while reading or loading is ignored, and the
             ' grid keeps its current layout.
             If File.Exists(Application.StartupPath + "\OPCINA.lyt") Then
-                Dim oReader As New System.IO.FileStream(Application.StartupPath + "\OPCINA.lyt", FileMode.Open)
-                oReader.Seek(0, SeekOrigin.Begin)
-                Me.userControlDataGridOPCINA.DataGrid.DisplayLayout.Load(oReader)
-                oReader.Close()
+                Using oReader As New System.IO.FileStream(Application.StartupPath + "\OPCINA.lyt", FileMode.Open, FileAccess.Read)
+                    oReader.Seek(0, SeekOrigin.Begin)
+                    Me.userControlDataGridOPCINA.DataGrid.DisplayLayout.Load(oReader)
+                End Using
                 Exit Sub
             End If
 
@@ -252,10 +252,13 @@ Public Class OPCINAWorkWith
     End Sub
 
     Private Sub SnimiGridLayout()
-        Dim oWriter As New System.IO.FileStream(Application.StartupPath + "\OPCINA.lyt", FileMode.OpenOrCreate)
-        oWriter.Seek(0, SeekOrigin.Begin)
-        Me.userControlDataGridOPCINA.DataGrid.DisplayLayout.Save(oWriter, PropertyCategories.All)
-        oWriter.Close()
+        Try
+            Using oWriter As New System.IO.FileStream(Application.StartupPath + "\OPCINA.lyt", FileMode.Create)
+                oWriter.Seek(0, SeekOrigin.Begin)
+                Me.userControlDataGridOPCINA.DataGrid.DisplayLayout.Save(oWriter, PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -502,6 +505,7 @@ Public Class OPCINAWorkWith
             'OPEN EXCEL APPLICATION
             Diagnostics.Process.Start(SaveFileDialog1.FileName)
         End If
+        SaveFileDialog1.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)
@@ -564,13 +568,14 @@ Public Class OPCINAWorkWith
                         If Not MdiParent Is Nothing Then
                             oRADNIKWorkWith1.MdiParent = Me.MdiParent
                             ' A modeless employee screen is added to the MDI parent's Site
-                            ' container, which requires the parent to be sited. Without a parent,
+                            ' container if the parent is sited. Without a parent,
                             ' the screen opens modal with its own task pane.
-                            Me.MdiParent.Site.Container.Add(oRADNIKWorkWith1)
+                            If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(oRADNIKWorkWith1)
                             oRADNIKWorkWith1.Show()
                         Else
                             oRADNIKWorkWith1.WorkWithController.AddTasks = True
                             oRADNIKWorkWith1.ShowDialog()
+                            oRADNIKWorkWith1.Dispose()
                         End If
 
                     End If
@@ -585,14 +590,18 @@ Public Class OPCINAWorkWith
                         ' TU SE SET DESCRIPTION TOLLTIP OVOG WW-a
                         If m_KeysRow.Table.Columns.Contains("IDOPCINE") Then m_KeysRow.Table.Columns("IDOPCINE").ExtendedProperties.Item("AddColumnName") = "OPCINARADAIDOPCINE"
                         If m_KeysRow.Table.Columns.Contains("NAZIVOPCINE") Then m_KeysRow.Table.Columns("NAZIVOPCINE").ExtendedProperties.Item("AddColumnName") = "OPCINARADANAZIVOPCINE"
+                        If m_KeysRow.Table.Columns.Contains("PRIREZ") Then m_KeysRow.Table.Columns("PRIREZ").ExtendedProperties.Remove("AddColumnName")
+                        If m_KeysRow.Table.Columns.Contains("VBDIOPCINA") Then m_KeysRow.Table.Columns("VBDIOPCINA").ExtendedProperties.Remove("AddColumnName")
+                        If m_KeysRow.Table.Columns.Contains("ZRNOPCINA") Then m_KeysRow.Table.Columns("ZRNOPCINA").ExtendedProperties.Remove("AddColumnName")
 
                         If Not MdiParent Is Nothing Then
                             oRADNIKWorkWith1.MdiParent = Me.MdiParent
-                            Me.MdiParent.Site.Container.Add(oRADNIKWorkWith1)
+                            If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(oRADNIKWorkWith1)
                             oRADNIKWorkWith1.Show()
                         Else
                             oRADNIKWorkWith1.WorkWithController.AddTasks = True
                             oRADNIKWorkWith1.ShowDialog()
+                            oRADNIKWorkWith1.Dispose()
                         End If
                     End If
 
