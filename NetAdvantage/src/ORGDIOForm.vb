@@ -160,6 +160,8 @@ Partial Public Class ORGDIOForm
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.ORGDIOController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
 
             ' The Delete key acts only in Delete mode and without modifiers. In other modes it
@@ -226,6 +228,7 @@ Partial Public Class ORGDIOForm
                 frm.WorkWithController.FillByRow = Me.ORGDIOController.ORGDIODataSet.ORGDIO(0)
                 frm.WorkWithController.AddTasks = True
                 frm.ShowDialog()
+                frm.Dispose()
 
         End Select
 
