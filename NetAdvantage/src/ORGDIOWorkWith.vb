@@ -226,11 +226,10 @@ Public Class ORGDIOWorkWith
     Private Sub UcitajGridLayout()
         Try
             If File.Exists(Application.StartupPath & "\ORGDIO.lyt") Then
-                Dim filestrea As System.IO.FileStream
-                filestrea = New FileStream(Application.StartupPath & "\ORGDIO.lyt", FileMode.Open)
-                filestrea.Seek(0, System.IO.SeekOrigin.Begin)
-                userControlDataGridORGDIO.DataGrid.DisplayLayout.Load(filestrea)
-                filestrea.Close()
+                Using filestrea As New FileStream(Application.StartupPath & "\ORGDIO.lyt", FileMode.Open, FileAccess.Read)
+                    filestrea.Seek(0, System.IO.SeekOrigin.Begin)
+                    userControlDataGridORGDIO.DataGrid.DisplayLayout.Load(filestrea)
+                End Using
             Else
                 Dim colum As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 For Each colum In Me.userControlDataGridORGDIO.DataGrid.DisplayLayout.Bands(0).Columns
@@ -243,11 +242,13 @@ Public Class ORGDIOWorkWith
     End Sub
 
     Private Sub SnimiGridLayout()
-        Dim filestrea As System.IO.FileStream
-        filestrea = New System.IO.FileStream(Application.StartupPath & "\ORGDIO.lyt", FileMode.OpenOrCreate)
-        filestrea.Seek(0, System.IO.SeekOrigin.Begin)
-        userControlDataGridORGDIO.DataGrid.DisplayLayout.Save(filestrea, PropertyCategories.All)
-        filestrea.Close()
+        Try
+            Using filestrea As New System.IO.FileStream(Application.StartupPath & "\ORGDIO.lyt", FileMode.Create)
+                filestrea.Seek(0, System.IO.SeekOrigin.Begin)
+                userControlDataGridORGDIO.DataGrid.DisplayLayout.Save(filestrea, PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -471,6 +472,7 @@ Public Class ORGDIOWorkWith
             excelExportator.Export(userControlDataGridORGDIO.DataGrid, saveFileDialog.FileName)
             Process.Start(saveFileDialog.FileName)
         End If
+        saveFileDialog.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)
@@ -531,11 +533,12 @@ Public Class ORGDIOWorkWith
                             frmWorkWith.WorkWithController.FillByRow = m_KeysRow
                             If Me.MdiParent IsNot Nothing Then
                                 frmWorkWith.MdiParent = Me.MdiParent
-                                CType(Me.MdiParent, Form).Site.Container.Add(frmWorkWith)
+                                If CType(Me.MdiParent, Form).Site IsNot Nothing Then CType(Me.MdiParent, Form).Site.Container.Add(frmWorkWith)
                                 frmWorkWith.Show()
                             Else
                                 frmWorkWith.WorkWithController.AddTasks = True
                                 frmWorkWith.ShowDialog()
+                                frmWorkWith.Dispose()
                             End If
                         End If
                 End Select
