@@ -91,6 +91,7 @@ Public Partial Class OSNOVAOSIGURANJAController
         f.ShowDialog()
         ' KeysRow is replaced on every call, whatever the dialog left in it.
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 End Class
