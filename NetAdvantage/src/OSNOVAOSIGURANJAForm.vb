@@ -145,9 +145,12 @@ Public Class OSNOVAOSIGURANJAForm
 
     Select Case (e.KeyCode)
       Case Keys.F3
-        ' Only plain F3 saves. Any modifier, including Shift, is ignored here.
+        ' Plain F3 saves and closes. Shift+F3 saves and starts a new record in Insert mode.
+        ' Any other modifier is ignored here.
         If e.Modifiers = Keys.None Then
           Confirm(True)
+        ElseIf e.Modifiers = Keys.Shift AndAlso OSNOVAOSIGURANJAController.Mode = VallevanMode.Insert Then
+          ConfirmAndNew()
         End If
       Case Keys.Delete
         ' KeyPreview lets the form see Delete first. It acts only in Delete mode, so in other
