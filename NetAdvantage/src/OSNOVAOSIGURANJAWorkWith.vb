@@ -199,10 +199,10 @@ Public Class OSNOVAOSIGURANJAWorkWith
     Private Sub UcitajGridLayout()
         Try
             If System.IO.File.Exists(Application.StartupPath + "\" + "OSNOVAOSIGURANJA.lyt") Then
-                Dim pStream As New System.IO.FileStream(Application.StartupPath + "\" + "OSNOVAOSIGURANJA.lyt", System.IO.FileMode.Open)
-                pStream.Seek(0, System.IO.SeekOrigin.Begin)
-                userControlDataGridOSNOVAOSIGURANJA.DataGrid.DisplayLayout.Load(pStream)
-                pStream.Close()
+                Using pStream As New System.IO.FileStream(Application.StartupPath + "\" + "OSNOVAOSIGURANJA.lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    pStream.Seek(0, System.IO.SeekOrigin.Begin)
+                    userControlDataGridOSNOVAOSIGURANJA.DataGrid.DisplayLayout.Load(pStream)
+                End Using
             Else
                 For Each clm As Infragistics.Win.UltraWinGrid.UltraGridColumn In userControlDataGridOSNOVAOSIGURANJA.DataGrid.DisplayLayout.Bands(0).Columns
                     clm.PerformAutoResize(Infragistics.Win.UltraWinGrid.PerformAutoSizeType.VisibleRows, True)
@@ -212,14 +212,14 @@ Public Class OSNOVAOSIGURANJAWorkWith
         End Try
     End Sub
 
-    ''' <summary>
-    ''' No Try here, so a write failure propagates out of the Closing handler.
-    ''' </summary>
     Private Sub SnimiGridLayout()
-        Dim pStream As New System.IO.FileStream(Application.StartupPath + "\" + "OSNOVAOSIGURANJA.lyt", System.IO.FileMode.OpenOrCreate)
-        pStream.Seek(0, System.IO.SeekOrigin.Begin)
-        userControlDataGridOSNOVAOSIGURANJA.DataGrid.DisplayLayout.Save(pStream, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        pStream.Close()
+        Try
+            Using pStream As New System.IO.FileStream(Application.StartupPath + "\" + "OSNOVAOSIGURANJA.lyt", System.IO.FileMode.Create)
+                pStream.Seek(0, System.IO.SeekOrigin.Begin)
+                userControlDataGridOSNOVAOSIGURANJA.DataGrid.DisplayLayout.Save(pStream, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -448,6 +448,7 @@ Public Class OSNOVAOSIGURANJAWorkWith
             exporter.Export(userControlDataGridOSNOVAOSIGURANJA.DataGrid, fd.FileName)
             Process.Start(fd.FileName)
         End If
+        fd.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)
@@ -504,7 +505,7 @@ Public Class OSNOVAOSIGURANJAWorkWith
                     Case "SAX"
                         Call SaveToExcel(sender, e)
                     ' Opens the element list filtered by this record. As an MDI child it is added
-                    ' to the parent's Site.Container, which needs a sited parent. Without a parent
+                    ' to the parent's Site.Container if the parent is sited. Without a parent
                     ' it opens modal with its own task pane.
                     Case "ELEMENT"
                         If GetSelectedRow() Then
@@ -513,11 +514,12 @@ Public Class OSNOVAOSIGURANJAWorkWith
                             oWorkWithForm.WorkWithController.FillByRow = m_KeysRow
                             If Not Me.MdiParent Is Nothing Then
                                 oWorkWithForm.MdiParent = Me.MdiParent
-                                Me.MdiParent.Site.Container.Add(oWorkWithForm)
+                                If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(oWorkWithForm)
                                 oWorkWithForm.Show()
                             Else
                                 oWorkWithForm.WorkWithController.AddTasks = True
                                 oWorkWithForm.ShowDialog()
+                                oWorkWithForm.Dispose()
                             End If
                         End If
 
