@@ -82,7 +82,8 @@ Partial Public Class OSOBNIODBITAKForm
                 Me.OSOBNIODBITAKController.Fill(Me.OSOBNIODBITAKController.KeysRow("IDOSOBNIODBITAK"))
             Catch de As Vallevan.Exception
                 ShowMessage(de.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 
@@ -151,9 +152,11 @@ Partial Public Class OSOBNIODBITAKForm
     Private Sub OSOBNIODBITAKForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Select Case e.KeyCode
             Case System.Windows.Forms.Keys.F3
-                ' Only plain F3 saves. Any modifier with F3 falls through and does nothing here.
+                ' Plain F3 saves and closes. Shift+F3 in insert mode saves and starts a new record.
                 If e.Modifiers = 0 Then
                     Confirm(True)
+                ElseIf e.Modifiers = System.Windows.Forms.Keys.Shift AndAlso Me.OSOBNIODBITAKController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             Case System.Windows.Forms.Keys.Delete
                 If Me.OSOBNIODBITAKController.Mode = VallevanMode.Delete Then
