@@ -243,17 +243,15 @@ Public Class OSOBNIODBITAKWorkWith
     ''' are sized to the visible rows instead. Any error leaves the default layout in place.
     ''' </summary>
     Private Sub UcitajGridLayout()
-        Dim LayoutStream As System.IO.FileStream
         Dim Column As Infragistics.Win.UltraWinGrid.UltraGridColumn
 
         Try
             If System.IO.File.Exists(Application.StartupPath & "\OSOBNIODBITAK.lyt") = True Then
-                LayoutStream = New System.IO.FileStream(Application.StartupPath & "\OSOBNIODBITAK.lyt", IO.FileMode.Open)
+                Using LayoutStream As New System.IO.FileStream(Application.StartupPath & "\OSOBNIODBITAK.lyt", IO.FileMode.Open, IO.FileAccess.Read)
+                    LayoutStream.Seek(0, IO.SeekOrigin.Begin)
 
-                LayoutStream.Seek(0, IO.SeekOrigin.Begin)
-
-                Me.userControlDataGridOSOBNIODBITAK.DataGrid.DisplayLayout.Load(LayoutStream)
-                LayoutStream.Close()
+                    Me.userControlDataGridOSOBNIODBITAK.DataGrid.DisplayLayout.Load(LayoutStream)
+                End Using
             Else
                 For Each Column In Me.userControlDataGridOSOBNIODBITAK.DataGrid.DisplayLayout.Bands(0).Columns
                     Column.PerformAutoResize(Infragistics.Win.UltraWinGrid.PerformAutoSizeType.VisibleRows, True)
@@ -268,11 +266,13 @@ Public Class OSOBNIODBITAKWorkWith
     ''' Writes from the start of the same file that UcitajGridLayout reads.
     ''' </summary>
     Private Sub SnimiGridLayout()
-        Dim LayoutStream As New System.IO.FileStream(Application.StartupPath & "\OSOBNIODBITAK.lyt", IO.FileMode.OpenOrCreate)
-        LayoutStream.Seek(0, IO.SeekOrigin.Begin)
-
-        Me.userControlDataGridOSOBNIODBITAK.DataGrid.DisplayLayout.Save(LayoutStream, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        LayoutStream.Close()
+        Try
+            Using LayoutStream As New System.IO.FileStream(Application.StartupPath & "\OSOBNIODBITAK.lyt", IO.FileMode.Create)
+                LayoutStream.Seek(0, IO.SeekOrigin.Begin)
+                Me.userControlDataGridOSOBNIODBITAK.DataGrid.DisplayLayout.Save(LayoutStream, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -545,6 +545,7 @@ Public Class OSOBNIODBITAKWorkWith
             Process.Start(m_SaveFileDialog.FileName)
 
         End If
+        m_SaveFileDialog.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)
