@@ -236,10 +236,10 @@ Public Class POREZWorkWith
             ' install shares one layout. Any read error is swallowed and the grid keeps its
             ' current layout.
             If File.Exists(System.Windows.Forms.Application.StartupPath + "\POREZ.lyt") Then
-                Dim m_FileStream As FileStream = New FileStream(System.Windows.Forms.Application.StartupPath + "\POREZ.lyt", FileMode.Open)
-                m_FileStream.Seek(0, SeekOrigin.Begin)
-                Me.userControlDataGridPOREZ.DataGrid.DisplayLayout.Load(m_FileStream)
-                m_FileStream.Close()
+                Using m_FileStream As FileStream = New FileStream(System.Windows.Forms.Application.StartupPath + "\POREZ.lyt", FileMode.Open, FileAccess.Read)
+                    m_FileStream.Seek(0, SeekOrigin.Begin)
+                    Me.userControlDataGridPOREZ.DataGrid.DisplayLayout.Load(m_FileStream)
+                End Using
             Else
                 Dim col As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 For Each col In Me.userControlDataGridPOREZ.DataGrid.DisplayLayout.Bands(0).Columns
@@ -255,13 +255,17 @@ Public Class POREZWorkWith
     End Sub
 
     ''' <summary>
-    ''' There is no Try here, so a write failure propagates out of the Closing handler.
+    ''' A write failure is swallowed, so the Closing handler still completes.
     ''' </summary>
     Private Sub SnimiGridLayout()
-        Dim m_FileStream2 As FileStream = New FileStream(System.Windows.Forms.Application.StartupPath + "\POREZ.lyt", FileMode.OpenOrCreate)
-        m_FileStream2.Seek(0, SeekOrigin.Begin)
-        Me.userControlDataGridPOREZ.DataGrid.DisplayLayout.Save(m_FileStream2, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        m_FileStream2.Close()
+        Try
+            Using m_FileStream2 As FileStream = New FileStream(System.Windows.Forms.Application.StartupPath + "\POREZ.lyt", FileMode.Create)
+                m_FileStream2.Seek(0, SeekOrigin.Begin)
+                Me.userControlDataGridPOREZ.DataGrid.DisplayLayout.Save(m_FileStream2, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -480,6 +484,7 @@ Public Class POREZWorkWith
             ultraGridExcelExporter.Export(Me.userControlDataGridPOREZ.DataGrid, _saveFileDialog.FileName)
             Process.Start(_saveFileDialog.FileName)
         End If
+        _saveFileDialog.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)
