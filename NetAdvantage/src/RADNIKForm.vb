@@ -77,7 +77,8 @@ Partial Public Class RADNIKForm
 				Me.RADNIKController.Fill(CInt(Me.RADNIKController.KeysRow("IDRADNIK")))
 			Catch excp As Vallevan.Exception
 				ShowMessage(excp.Message)
-				Me.Close()
+				Me.DialogResult = DialogResult.Cancel
+				Return
 			End Try
         End If
 
@@ -149,6 +150,8 @@ Partial Public Class RADNIKForm
 			Case Keys.F3
 				If e.Modifiers = Keys.None Then
 					Confirm(True)
+				ElseIf e.Modifiers = Keys.Shift AndAlso Me.RADNIKController.Mode = VallevanMode.Insert Then
+					ConfirmAndNew()
 				End If
 			Case Keys.Delete
 				If Me.RADNIKController.Mode = VallevanMode.Delete Then
