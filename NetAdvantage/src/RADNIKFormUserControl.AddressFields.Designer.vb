@@ -422,6 +422,7 @@ Partial Public Class RADNIKFormUserControl
         appearance224.TextVAlignAsString = "Middle"
         Me.labelOPCINASTANOVANJAPRIREZ.Appearance = appearance224
         Me.labelOPCINASTANOVANJAPRIREZ.BackColorInternal = System.Drawing.Color.Transparent
+        Me.labelOPCINASTANOVANJAPRIREZ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.dsRADNIKDataSet1, "RADNIK.OPCINASTANOVANJAPRIREZ"))
         Me.errorProviderValidator1.SetDisplayName(Me.labelOPCINASTANOVANJAPRIREZ, "")
         Me.labelOPCINASTANOVANJAPRIREZ.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!)
         Me.labelOPCINASTANOVANJAPRIREZ.ForeColor = System.Drawing.Color.MidnightBlue
