@@ -466,9 +466,9 @@ Partial Public Class RADNIKFormUserControl
       GridBagConstraint378.Insets.Right = 3
       GridBagConstraint378.Insets.Top = 1
       GridBagConstraint378.OriginX = 1
-      GridBagConstraint378.OriginY = 65
+      GridBagConstraint378.OriginY = 24
       Me.layoutManagerformRADNIK.SetGridBagConstraint(CType(Me.labelZRNBANKE, System.Windows.Forms.Control), GridBagConstraint378)
-      Me.labelZRNBANKE.Location = New System.Drawing.Point(271, 1604)
+      Me.labelZRNBANKE.Location = New System.Drawing.Point(271, 602)
       Me.layoutManagerformRADNIK.SetMinimumSize(CType(Me.labelZRNBANKE, System.Windows.Forms.Control), New System.Drawing.Size(90, 20))
       Me.labelZRNBANKE.Name = "labelZRNBANKE"
       Me.layoutManagerformRADNIK.SetPreferredSize(CType(Me.labelZRNBANKE, System.Windows.Forms.Control), New System.Drawing.Size(90, 20))
