@@ -412,7 +412,7 @@ Partial Public Class RADNIKFormUserControl
 
 #Region "Resume Binding Post Update"
   Public Sub ResumeBindingPostUpdate()
-    If Not Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0) Is Nothing Then
+    If Me.RADNIKController.RADNIKDataSet.RADNIK.Rows.Count > 0 Then
       ' This applies only after an insert. The form switches to update mode and row 0 becomes the
       ' keys row, so the next save updates this record instead of inserting it again.
       If m_BaseMethods.IsInsert Then
@@ -525,6 +525,7 @@ Partial Public Class RADNIKFormUserControl
     ' Changes made there, or a municipality picked there, reach this record. If that dataset is
     ' empty, the record is left as it was.
     If ofrmDetail.OPCINAController.OPCINADataSet.OPCINA.Rows.Count > 0 Then UpdateValuesOPCINAOPCINARADAIDOPCINE(CType(ofrmDetail.OPCINAController.OPCINADataSet.OPCINA.Rows(0), DataRow))
+    ofrmDetail.Dispose()
 
   End Sub
 #End Region
