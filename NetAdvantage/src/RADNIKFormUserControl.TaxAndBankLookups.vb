@@ -113,6 +113,7 @@ Partial Public Class RADNIKFormUserControl
             Dim result As DataRow = newForm.OPCINAController.OPCINADataSet.OPCINA.Rows(0)
             UpdateValuesOPCINAOPCINASTANOVANJAIDOPCINE(result)
         End If
+        newForm.Dispose()
     End Sub
 
 
@@ -235,6 +236,7 @@ Partial Public Class RADNIKFormUserControl
             Dim result As DataRow = newForm.SKUPPOREZAIDOPRINOSAController.SKUPPOREZAIDOPRINOSADataSet.SKUPPOREZAIDOPRINOSA.Rows(0)
             UpdateValuesSKUPPOREZAIDOPRINOSARADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA(result)
         End If
+        newForm.Dispose()
     End Sub
 
 
@@ -255,6 +257,7 @@ Partial Public Class RADNIKFormUserControl
 
             End If
         Catch e1 As DataNotFoundException
+        Catch e2 As InvalidCastException
         End Try
         If lookupData.SKUPPOREZAIDOPRINOSA.Rows.Count > 0 Then
             result = lookupData.SKUPPOREZAIDOPRINOSA.Rows(0)
@@ -277,8 +280,9 @@ Partial Public Class RADNIKFormUserControl
             Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
         Else
             Try
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA") = ""
-                m_BaseMethods.SetValue("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA", "")
+                ' The key takes no null: 0, the editor's empty value, stands for none.
+                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA") = 0
+                m_BaseMethods.SetValue("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA", "0")
                 CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA") = DBNull.Value
                 m_BaseMethods.SetValue("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA", "")
 
@@ -341,6 +345,7 @@ Partial Public Class RADNIKFormUserControl
             Dim result As DataRow = newForm.BANKEController.BANKEDataSet.BANKE.Rows(0)
             UpdateValuesBANKEIDBANKE(result)
         End If
+        newForm.Dispose()
     End Sub
 
 
@@ -360,6 +365,7 @@ Partial Public Class RADNIKFormUserControl
 
             End If
         Catch e1 As DataNotFoundException
+        Catch e2 As InvalidCastException
         End Try
         If lookupData.BANKE.Rows.Count > 0 Then
             result = lookupData.BANKE.Rows(0)
@@ -391,8 +397,9 @@ Partial Public Class RADNIKFormUserControl
             Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
         Else
             Try
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("IDBANKE") = ""
-                m_BaseMethods.SetValue("IDBANKE", "")
+                ' The key takes no null: 0, the editor's empty value, stands for none.
+                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("IDBANKE") = 0
+                m_BaseMethods.SetValue("IDBANKE", "0")
                 CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("NAZIVBANKE1") = DBNull.Value
                 m_BaseMethods.SetValue("NAZIVBANKE1", "")
                 CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("NAZIVBANKE2") = DBNull.Value
@@ -463,6 +470,7 @@ Partial Public Class RADNIKFormUserControl
             Dim result As DataRow = newForm.BENEFICIRANIController.BENEFICIRANIDataSet.BENEFICIRANI.Rows(0)
             UpdateValuesBENEFICIRANIIDBENEFICIRANI(result)
         End If
+        newForm.Dispose()
     End Sub
 
 
