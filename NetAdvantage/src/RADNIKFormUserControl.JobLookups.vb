@@ -36,6 +36,7 @@ Partial Public Class RADNIKFormUserControl
     If form.TITULAController.TITULADataSet.TITULA.Rows.Count > 0 Then
       UpdateValuesTITULAIDTITULA(form.TITULAController.TITULADataSet.TITULA.Rows(0))
     End If
+    form.Dispose()
   End Sub
 
   ''' <summary>
@@ -55,6 +56,7 @@ Partial Public Class RADNIKFormUserControl
         ZalbeNex.DataAdapterFactory.GetTITULADataAdapter().Fill(dataSet, CInt(textIDTITULA.Text.Trim()))
       End If
     Catch ex As Vallevan.DataNotFoundException
+    Catch ex As System.InvalidCastException
     End Try
     If dataSet.TITULA.Rows.Count > 0 Then
       foundRow = dataSet.TITULA.Rows(0)
@@ -130,6 +132,7 @@ Partial Public Class RADNIKFormUserControl
     If form.RADNOMJESTOController.RADNOMJESTODataSet.RADNOMJESTO.Rows.Count > 0 Then
       UpdateValuesRADNOMJESTOIDRADNOMJESTO(form.RADNOMJESTOController.RADNOMJESTODataSet.RADNOMJESTO.Rows(0))
     End If
+    form.Dispose()
   End Sub
 
   ''' <summary>
@@ -145,6 +148,7 @@ Partial Public Class RADNIKFormUserControl
         ZalbeNex.DataAdapterFactory.GetRADNOMJESTODataAdapter().Fill(dataSet, CInt(textIDRADNOMJESTO.Text.Trim()))
       End If
     Catch ex As Vallevan.DataNotFoundException
+    Catch ex As System.InvalidCastException
     End Try
     If dataSet.RADNOMJESTO.Rows.Count > 0 Then
       foundRow = dataSet.RADNOMJESTO.Rows(0)
@@ -215,6 +219,7 @@ Partial Public Class RADNIKFormUserControl
     If form.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Rows.Count > 0 Then
       UpdateValuesSTRUCNASPREMAPOTREBNASTRUCNASPREMAIDSTRUCNASPREMA(form.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Rows(0))
     End If
+    form.Dispose()
   End Sub
 
   ''' <summary>
@@ -229,6 +234,7 @@ Partial Public Class RADNIKFormUserControl
         ZalbeNex.DataAdapterFactory.GetSTRUCNASPREMADataAdapter().Fill(dataSet, CInt(textPOTREBNASTRUCNASPREMAIDSTRUCNASPREMA.Text.Trim()))
       End If
     Catch ex As Vallevan.DataNotFoundException
+    Catch ex As System.InvalidCastException
     End Try
     If dataSet.STRUCNASPREMA.Rows.Count > 0 Then
       foundRow = dataSet.STRUCNASPREMA.Rows(0)
@@ -301,6 +307,7 @@ Partial Public Class RADNIKFormUserControl
     If form.STRUKAController.STRUKADataSet.STRUKA.Rows.Count > 0 Then
       UpdateValuesSTRUKAIDSTRUKA(form.STRUKAController.STRUKADataSet.STRUKA.Rows(0))
     End If
+    form.Dispose()
   End Sub
 
   ''' <summary>
@@ -316,6 +323,7 @@ Partial Public Class RADNIKFormUserControl
         ZalbeNex.DataAdapterFactory.GetSTRUKADataAdapter().Fill(dataSet, CInt(textIDSTRUKA.Text.Trim()))
       End If
     Catch ex As Vallevan.DataNotFoundException
+    Catch ex As System.InvalidCastException
     End Try
     If dataSet.STRUKA.Rows.Count > 0 Then
       foundRow = dataSet.STRUKA.Rows(0)
@@ -383,6 +391,7 @@ Partial Public Class RADNIKFormUserControl
     If form.BRACNOSTANJEController.BRACNOSTANJEDataSet.BRACNOSTANJE.Rows.Count > 0 Then
       UpdateValuesBRACNOSTANJEIDBRACNOSTANJE(form.BRACNOSTANJEController.BRACNOSTANJEDataSet.BRACNOSTANJE.Rows(0))
     End If
+    form.Dispose()
   End Sub
 
   ''' <summary>
@@ -397,6 +406,7 @@ Partial Public Class RADNIKFormUserControl
         ZalbeNex.DataAdapterFactory.GetBRACNOSTANJEDataAdapter().Fill(dataSet, CInt(textIDBRACNOSTANJE.Text.Trim()))
       End If
     Catch ex As Vallevan.DataNotFoundException
+    Catch ex As System.InvalidCastException
     End Try
     If dataSet.BRACNOSTANJE.Rows.Count > 0 Then
       foundRow = dataSet.BRACNOSTANJE.Rows(0)
@@ -466,6 +476,7 @@ Partial Public Class RADNIKFormUserControl
     If form.ORGDIOController.ORGDIODataSet.ORGDIO.Rows.Count > 0 Then
       UpdateValuesORGDIOIDORGDIO(form.ORGDIOController.ORGDIODataSet.ORGDIO.Rows(0))
     End If
+    form.Dispose()
   End Sub
 
   ''' <summary>
@@ -480,6 +491,7 @@ Partial Public Class RADNIKFormUserControl
         ZalbeNex.DataAdapterFactory.GetORGDIODataAdapter().Fill(dataSet, CInt(textIDORGDIO.Text.Trim()))
       End If
     Catch ex As Vallevan.DataNotFoundException
+    Catch ex As System.InvalidCastException
     End Try
     If dataSet.ORGDIO.Rows.Count > 0 Then
       foundRow = dataSet.ORGDIO.Rows(0)
