@@ -12,10 +12,11 @@ Partial Class RADNIKWorkWith
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
-            Dim ultraExplorerBarWorkWith As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar()
-            RemoveHandler ultraExplorerBarWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
-            RemoveHandler ultraExplorerBarWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
-            RemoveHandler ultraExplorerBarWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            End If
         End If
         MyBase.Dispose(disposing)
     End Sub
