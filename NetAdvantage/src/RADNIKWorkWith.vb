@@ -249,12 +249,11 @@ Public Class RADNIKWorkWith
     ''' </summary>
     Private Sub UcitajGridLayout()
         Try
-            Dim fileStream As System.IO.FileStream
             If (System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\" & "RADNIK.lyt")) Then
-                fileStream = New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\" & "RADNIK.lyt", System.IO.FileMode.Open)
-                fileStream.Seek(0, System.IO.SeekOrigin.Begin)
-                userControlDataGridRADNIK.DataGrid.DisplayLayout.Load(fileStream)
-                fileStream.Close()
+                Using fileStream As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\" & "RADNIK.lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    fileStream.Seek(0, System.IO.SeekOrigin.Begin)
+                    userControlDataGridRADNIK.DataGrid.DisplayLayout.Load(fileStream)
+                End Using
             Else
                 Dim column As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 ' Only band 0 is autosized, because all other bands are hidden in Load.
@@ -266,15 +265,14 @@ Public Class RADNIKWorkWith
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Unlike the load, a failure to write the layout file is not caught here and propagates out of
-    ''' the Closing handler.
-    ''' </summary>
     Private Sub SnimiGridLayout()
-        Dim fileStream As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\" & "RADNIK.lyt", System.IO.FileMode.OpenOrCreate)
-        fileStream.Seek(0, System.IO.SeekOrigin.Begin)
-        userControlDataGridRADNIK.DataGrid.DisplayLayout.Save(fileStream, PropertyCategories.All)
-        fileStream.Close()
+        Try
+            Using fileStream As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\" & "RADNIK.lyt", System.IO.FileMode.Create)
+                fileStream.Seek(0, System.IO.SeekOrigin.Begin)
+                userControlDataGridRADNIK.DataGrid.DisplayLayout.Save(fileStream, PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
     '-------------------------------------
 
@@ -877,6 +875,7 @@ Public Class RADNIKWorkWith
             myExporter.Export(userControlDataGridRADNIK.DataGrid, sfd.FileName)
             Process.Start(sfd.FileName)
         End If
+        sfd.Dispose()
 
     End Sub
 
