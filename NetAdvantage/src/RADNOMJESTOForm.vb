@@ -75,7 +75,8 @@ Public Class RADNOMJESTOForm
 				Me.RADNOMJESTOController.Fill(CType(Me.RADNOMJESTOController.KeysRow("IDRADNOMJESTO"), Integer))
 			Catch ex As Vallevan.Exception
 				Me.ShowMessage(ex.Message)
-				Me.Close()
+				Me.DialogResult = DialogResult.Cancel
+				Return
 			End Try
 		End If
 
@@ -138,6 +139,8 @@ Public Class RADNOMJESTOForm
 			Case System.Windows.Forms.Keys.F3
 				If e.Modifiers = Keys.None Then
 					Me.Confirm(True)
+				ElseIf e.Modifiers = Keys.Shift AndAlso Me.RADNOMJESTOController.Mode = VallevanMode.Insert Then
+					Me.ConfirmAndNew()
 				End If
 
 			Case System.Windows.Forms.Keys.Delete
@@ -192,6 +195,7 @@ Public Class RADNOMJESTOForm
 				childFormToLoad.WorkWithController.FillByRow = Me.RADNOMJESTOController.RADNOMJESTODataSet.RADNOMJESTO(0)
 				childFormToLoad.WorkWithController.AddTasks = True
 				childFormToLoad.ShowDialog()
+				childFormToLoad.Dispose()
 
 		End Select
 
