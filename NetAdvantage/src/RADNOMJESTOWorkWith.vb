@@ -164,10 +164,10 @@ Public Class RADNOMJESTOWorkWith
     Private Sub UcitajGridLayout()
         Try
             If File.Exists(Application.StartupPath & "\RADNOMJESTO.lyt") Then
-                Dim myFileStream As New FileStream(Application.StartupPath & "\RADNOMJESTO.lyt", FileMode.Open)
-                myFileStream.Seek(0, SeekOrigin.Begin)
-                userControlDataGridRADNOMJESTO.DataGrid.DisplayLayout.Load(myFileStream)
-                myFileStream.Close()
+                Using myFileStream As New FileStream(Application.StartupPath & "\RADNOMJESTO.lyt", FileMode.Open, FileAccess.Read)
+                    myFileStream.Seek(0, SeekOrigin.Begin)
+                    userControlDataGridRADNOMJESTO.DataGrid.DisplayLayout.Load(myFileStream)
+                End Using
             Else
                 Dim oColumn As UltraGridColumn
                 For Each oColumn In userControlDataGridRADNOMJESTO.DataGrid.DisplayLayout.Bands(0).Columns
@@ -180,10 +180,13 @@ Public Class RADNOMJESTOWorkWith
         End Try
     End Sub
     Private Sub SnimiGridLayout()
-        Dim myFileStream As New FileStream(Application.StartupPath & "\RADNOMJESTO.lyt", FileMode.OpenOrCreate)
-        myFileStream.Seek(0, SeekOrigin.Begin)
-        userControlDataGridRADNOMJESTO.DataGrid.DisplayLayout.Save(myFileStream)
-        myFileStream.Close()
+        Try
+            Using myFileStream As New FileStream(Application.StartupPath & "\RADNOMJESTO.lyt", FileMode.Create)
+                myFileStream.Seek(0, SeekOrigin.Begin)
+                userControlDataGridRADNOMJESTO.DataGrid.DisplayLayout.Save(myFileStream)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
     Private Sub MakniFilter()
         Dim oBand As UltraGridBand
@@ -386,6 +389,7 @@ Public Class RADNOMJESTOWorkWith
             ' Cancelling the dialog exports nothing.
             Process.Start(SaveFileDialog.FileName)
         End If
+        SaveFileDialog.Dispose()
     End Sub
 
 #End Region 'Metode
@@ -454,15 +458,14 @@ Public Class RADNOMJESTOWorkWith
                         RADNIKWorkWith.WorkWithController.FillByRow = m_KeysRow
                         If Not Me.MdiParent Is Nothing Then
                             RADNIKWorkWith.MdiParent = Me.MdiParent
-                            ' Adding the child to the parent's Site.Container requires the MDI
-                            ' parent to be sited.
-                            Me.MdiParent.Site.Container.Add(RADNIKWorkWith)
+                            If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(RADNIKWorkWith)
                             RADNIKWorkWith.Show()
                         Else
                             ' Without an MDI parent, the employee list opens modally with its own
                             ' task pane.
                             RADNIKWorkWith.WorkWithController.AddTasks = True
                             RADNIKWorkWith.ShowDialog()
+                            RADNIKWorkWith.Dispose()
                         End If
                     End If
             End Select
