@@ -70,6 +70,7 @@ Public Partial Class RSMAController
         ' KeysRow is overwritten without a check, so a key from the other Select method on this
         ' controller is lost.
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -87,6 +88,7 @@ Public Partial Class RSMAController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 End Class
