@@ -159,6 +159,7 @@ Public Class RSMAForm
         Select Case e.KeyCode
             Case Keys.F3
                 If e.Modifiers = Keys.None Then Me.Confirm(True)
+                If e.Modifiers = Keys.Shift AndAlso Me.RSMAController.Mode = VallevanMode.Insert Then Me.ConfirmAndNew()
             Case Keys.Delete
                 ' Outside Delete mode the Delete key is left to the editors.
                 If (Me.RSMAController.Mode = VallevanMode.Delete) Then
