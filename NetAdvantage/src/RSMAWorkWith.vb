@@ -177,10 +177,10 @@ Public Class RSMAWorkWith
             ' is missing, columns are sized to their content instead. Any read error is swallowed
             ' and the grid keeps its default layout.
             If System.IO.File.Exists(Application.StartupPath & "\" & "RSMA.lyt") Then
-                Dim MyStream As New System.IO.FileStream(Application.StartupPath & "\" & "RSMA.lyt", IO.FileMode.Open)
-                MyStream.Seek(0, System.IO.SeekOrigin.Begin)
-                userControlDataGridRSMA.DataGrid.DisplayLayout.Load(MyStream)
-                MyStream.Close()
+                Using MyStream As New System.IO.FileStream(Application.StartupPath & "\" & "RSMA.lyt", IO.FileMode.Open, IO.FileAccess.Read)
+                    MyStream.Seek(0, System.IO.SeekOrigin.Begin)
+                    userControlDataGridRSMA.DataGrid.DisplayLayout.Load(MyStream)
+                End Using
             Else
                 Dim column As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 For Each column In userControlDataGridRSMA.DataGrid.DisplayLayout.Bands(0).Columns()
@@ -192,10 +192,13 @@ Public Class RSMAWorkWith
     End Sub
 
     Private Sub SnimiGridLayout()
-        Dim MyStream As New System.IO.FileStream(Application.StartupPath & "\" & "RSMA.lyt", IO.FileMode.OpenOrCreate)
-        MyStream.Seek(0, System.IO.SeekOrigin.Begin)
-        Me.userControlDataGridRSMA.DataGrid.DisplayLayout.Save(MyStream, PropertyCategories.All)
-        MyStream.Close()
+        Try
+            Using MyStream As New System.IO.FileStream(Application.StartupPath & "\" & "RSMA.lyt", IO.FileMode.Create)
+                MyStream.Seek(0, System.IO.SeekOrigin.Begin)
+                Me.userControlDataGridRSMA.DataGrid.DisplayLayout.Save(MyStream, PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -446,6 +449,7 @@ Public Class RSMAWorkWith
             ' not caught here.
             System.Diagnostics.Process.Start(fileDialog.FileName)
         End If
+        fileDialog.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)
