@@ -89,7 +89,8 @@ Public Class RSVRSTEOBRACUNAForm
                 Me.RSVRSTEOBRACUNAController.Fill(CStr(Me.RSVRSTEOBRACUNAController.KeysRow("IDRSVRSTEOBRACUNA")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                MyBase.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 
@@ -184,6 +185,8 @@ Public Class RSVRSTEOBRACUNAForm
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.RSVRSTEOBRACUNAController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' The Delete key only confirms in Delete mode. It skips the mandatory-field check,
