@@ -197,10 +197,10 @@ Public Class RSVRSTEOBRACUNAWorkWith
     Private Sub UcitajGridLayout()
         Try
             If System.IO.File.Exists(Application.StartupPath & "\" & "RSVRSTEOBRACUNA" & ".lyt") Then
-                Dim file As New System.IO.FileStream(Application.StartupPath & "\" & "RSVRSTEOBRACUNA" & ".lyt", System.IO.FileMode.Open)
-                file.Seek(0, IO.SeekOrigin.Begin)
-                userControlDataGridRSVRSTEOBRACUNA.DataGrid.DisplayLayout.Load(file)
-                file.Close()
+                Using file As New System.IO.FileStream(Application.StartupPath & "\" & "RSVRSTEOBRACUNA" & ".lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    file.Seek(0, IO.SeekOrigin.Begin)
+                    userControlDataGridRSVRSTEOBRACUNA.DataGrid.DisplayLayout.Load(file)
+                End Using
 
             Else
                 Dim ColumnEnum As Infragistics.Win.UltraWinGrid.ColumnEnumerator
@@ -215,15 +215,14 @@ Public Class RSVRSTEOBRACUNAWorkWith
         End Try
     End Sub
 
-    ''' <summary>
-    ''' This method has no Try. An I/O error, such as a folder that cannot be written, propagates
-    ''' out of the Closing handler.
-    ''' </summary>
     Private Sub SnimiGridLayout()
-        Dim file As New System.IO.FileStream(Application.StartupPath & "\" & "RSVRSTEOBRACUNA" & ".lyt", System.IO.FileMode.OpenOrCreate)
-        file.Seek(0, IO.SeekOrigin.Begin)
-        userControlDataGridRSVRSTEOBRACUNA.DataGrid.DisplayLayout.Save(file, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        file.Close()
+        Try
+            Using file As New System.IO.FileStream(Application.StartupPath & "\" & "RSVRSTEOBRACUNA" & ".lyt", System.IO.FileMode.Create)
+                file.Seek(0, IO.SeekOrigin.Begin)
+                userControlDataGridRSVRSTEOBRACUNA.DataGrid.DisplayLayout.Save(file, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     ''' <summary>
@@ -459,6 +458,7 @@ Public Class RSVRSTEOBRACUNAWorkWith
             ' throws if there is none.
             System.Diagnostics.Process.Start(SaveDialog.FileName)
         End If
+        SaveDialog.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)
@@ -520,11 +520,12 @@ Public Class RSVRSTEOBRACUNAWorkWith
                             rsma.WorkWithController.FillByRow = m_KeysRow
                             If Not Me.MdiParent Is Nothing Then
                                 rsma.MdiParent = Me.MdiParent
-                                Me.MdiParent.Site.Container.Add(rsma)
+                                If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(rsma)
                                 rsma.Show()
                             Else
                                 rsma.WorkWithController.AddTasks = True
                                 rsma.ShowDialog()
+                                rsma.Dispose()
                             End If
                         End If
                     Case Else
