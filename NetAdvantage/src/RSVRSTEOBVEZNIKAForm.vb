@@ -163,6 +163,8 @@ Partial Public Class RSVRSTEOBVEZNIKAForm
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso RSVRSTEOBVEZNIKAController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
 
             Case Keys.Delete
