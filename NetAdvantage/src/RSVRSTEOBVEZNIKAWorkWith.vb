@@ -203,10 +203,10 @@ Public Class RSVRSTEOBVEZNIKAWorkWith
             ' layout. If it is missing, columns are sized to the visible rows instead; any failure
             ' while reading is ignored and the current layout stays.
             If System.IO.File.Exists(Application.StartupPath & "\RSVRSTEOBVEZNIKA.lyt") Then
-                Dim stream As New System.IO.FileStream(Application.StartupPath & "\RSVRSTEOBVEZNIKA.lyt", IO.FileMode.Open)
-                stream.Seek(0, System.IO.SeekOrigin.Begin)
-                Me.userControlDataGridRSVRSTEOBVEZNIKA.DataGrid.DisplayLayout.Load(stream)
-                stream.Close()
+                Using stream As New System.IO.FileStream(Application.StartupPath & "\RSVRSTEOBVEZNIKA.lyt", IO.FileMode.Open, IO.FileAccess.Read)
+                    stream.Seek(0, System.IO.SeekOrigin.Begin)
+                    Me.userControlDataGridRSVRSTEOBVEZNIKA.DataGrid.DisplayLayout.Load(stream)
+                End Using
             Else
                 Dim oCol As UltraGridColumn
                 For Each oCol In Me.userControlDataGridRSVRSTEOBVEZNIKA.DataGrid.DisplayLayout.Bands(0).Columns
@@ -218,11 +218,13 @@ Public Class RSVRSTEOBVEZNIKAWorkWith
     End Sub
 
     Private Sub SnimiGridLayout()
-        ' An I/O error here is not caught and escapes from Closing.
-        Dim stream As New System.IO.FileStream(Application.StartupPath & "\RSVRSTEOBVEZNIKA.lyt", IO.FileMode.OpenOrCreate)
-        stream.Seek(0, System.IO.SeekOrigin.Begin)
-        Me.userControlDataGridRSVRSTEOBVEZNIKA.DataGrid.DisplayLayout.Save(stream, PropertyCategories.All)
-        stream.Close()
+        Try
+            Using stream As New System.IO.FileStream(Application.StartupPath & "\RSVRSTEOBVEZNIKA.lyt", IO.FileMode.Create)
+                stream.Seek(0, System.IO.SeekOrigin.Begin)
+                Me.userControlDataGridRSVRSTEOBVEZNIKA.DataGrid.DisplayLayout.Save(stream, PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -440,6 +442,7 @@ Public Class RSVRSTEOBVEZNIKAWorkWith
             excelEx.Export(Me.userControlDataGridRSVRSTEOBVEZNIKA.DataGrid, sf.FileName)
             System.Diagnostics.Process.Start(sf.FileName)
         End If
+        sf.Dispose()
     End Sub
 
 #End Region
@@ -514,11 +517,12 @@ Public Class RSVRSTEOBVEZNIKAWorkWith
                         f.WorkWithController.FillByRow = Me.m_KeysRow
                         If (Not (Me.MdiParent Is Nothing)) Then
                             f.MdiParent = Me.MdiParent
-                            Me.MdiParent.Site.Container.Add(f)
+                            If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(f)
                             f.Show()
                         Else
                             f.WorkWithController.AddTasks = True
                             f.ShowDialog()
+                            f.Dispose()
                         End If
                     End If
 
