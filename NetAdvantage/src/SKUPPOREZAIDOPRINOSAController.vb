@@ -104,6 +104,7 @@ Public Class SKUPPOREZAIDOPRINOSAController
         ' Whatever KeysRow the selection form holds when it closes replaces this controller's
         ' KeysRow.
         Me.FormState.KeysRow = newForm.WorkWithController.KeysRow
+        newForm.Dispose()
     End Sub
 
     ''' <summary>
@@ -119,6 +120,7 @@ Public Class SKUPPOREZAIDOPRINOSAController
         newForm.WorkWithController.FillByMethod = fillMethod
         newForm.ShowDialog()
         Me.FormState.KeysRow = newForm.WorkWithController.KeysRow
+        newForm.Dispose()
     End Sub
 
 #End Region
