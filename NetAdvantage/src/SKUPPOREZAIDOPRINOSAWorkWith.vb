@@ -184,10 +184,10 @@ Public Class SKUPPOREZAIDOPRINOSAWorkWith
    Private Sub UcitajGridLayout()
       Try
          If System.IO.File.Exists(Application.StartupPath & "\" & "SKUPPOREZAIDOPRINOSA.lyt") Then
-            Dim storage As New System.IO.FileStream(Application.StartupPath & "\" & "SKUPPOREZAIDOPRINOSA.lyt", System.IO.FileMode.Open)
-            storage.Seek(0, System.IO.SeekOrigin.Begin)
-            Me.userControlDataGridSKUPPOREZAIDOPRINOSA.DataGrid.DisplayLayout.Load(storage)
-            storage.Close()
+            Using storage As New System.IO.FileStream(Application.StartupPath & "\" & "SKUPPOREZAIDOPRINOSA.lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+               storage.Seek(0, System.IO.SeekOrigin.Begin)
+               Me.userControlDataGridSKUPPOREZAIDOPRINOSA.DataGrid.DisplayLayout.Load(storage)
+            End Using
          Else    ' AutoSize columns
             Dim column As Infragistics.Win.UltraWinGrid.UltraGridColumn
             For Each column In Me.userControlDataGridSKUPPOREZAIDOPRINOSA.DataGrid.DisplayLayout.Bands(0).Columns
@@ -201,10 +201,13 @@ Public Class SKUPPOREZAIDOPRINOSAWorkWith
 
    Private Sub SnimiGridLayout()
       ' Writes to the same file in the startup folder that UcitajGridLayout reads back.
-      Dim storage As New System.IO.FileStream(Application.StartupPath & "\" & "SKUPPOREZAIDOPRINOSA.lyt", System.IO.FileMode.OpenOrCreate)
-      storage.Seek(0, System.IO.SeekOrigin.Begin)
-      Me.userControlDataGridSKUPPOREZAIDOPRINOSA.DataGrid.DisplayLayout.Save(storage, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-      storage.Close()
+      Try
+         Using storage As New System.IO.FileStream(Application.StartupPath & "\" & "SKUPPOREZAIDOPRINOSA.lyt", System.IO.FileMode.Create)
+            storage.Seek(0, System.IO.SeekOrigin.Begin)
+            Me.userControlDataGridSKUPPOREZAIDOPRINOSA.DataGrid.DisplayLayout.Save(storage, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+         End Using
+      Catch ex As Exception
+      End Try
    End Sub
 
    Private Sub MakniFilter()

@@ -186,10 +186,10 @@ Partial Public Class STRUCNASPREMAWorkWith
         Try
             ' The layout file lives next to the executable, not per user.
             If System.IO.File.Exists(Application.StartupPath + "\STRUCNASPREMA.lyt") = True Then
-                Dim writer As New System.IO.FileStream(Application.StartupPath + "\STRUCNASPREMA.lyt", System.IO.FileMode.Open)
-                writer.Seek(0, System.IO.SeekOrigin.Begin)
-                userControlDataGridSTRUCNASPREMA.DataGrid.DisplayLayout.Load(writer)
-                writer.Close()
+                Using writer As New System.IO.FileStream(Application.StartupPath + "\STRUCNASPREMA.lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    writer.Seek(0, System.IO.SeekOrigin.Begin)
+                    userControlDataGridSTRUCNASPREMA.DataGrid.DisplayLayout.Load(writer)
+                End Using
             Else
                 ' Without a saved layout, band 0 columns are sized to the rows currently visible.
                 Dim enumCol As Infragistics.Win.UltraWinGrid.ColumnEnumerator = userControlDataGridSTRUCNASPREMA.DataGrid.DisplayLayout.Bands(0).Columns.GetEnumerator
@@ -205,10 +205,13 @@ Partial Public Class STRUCNASPREMAWorkWith
         End Try
     End Sub
     Private Sub SnimiGridLayout()
-        Dim writer As New System.IO.FileStream(Application.StartupPath + "\STRUCNASPREMA.lyt", System.IO.FileMode.OpenOrCreate)
-        writer.Seek(0, System.IO.SeekOrigin.Begin)
-        userControlDataGridSTRUCNASPREMA.DataGrid.DisplayLayout.Save(writer, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        writer.Close()
+        Try
+            Using writer As New System.IO.FileStream(Application.StartupPath + "\STRUCNASPREMA.lyt", System.IO.FileMode.Create)
+                writer.Seek(0, System.IO.SeekOrigin.Begin)
+                userControlDataGridSTRUCNASPREMA.DataGrid.DisplayLayout.Save(writer, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
     Private Sub MakniFilter()
         Dim band As Infragistics.Win.UltraWinGrid.UltraGridBand

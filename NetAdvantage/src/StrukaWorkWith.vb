@@ -192,10 +192,10 @@ Public Class STRUKAWorkWith
             ' One layout file in the startup folder is shared by every instance run from that
             ' folder.
             If File.Exists(Application.StartupPath & "\" & "STRUKA" & ".lyt") Then
-                Dim fsInFile As FileStream = New FileStream(Application.StartupPath & "\" & "STRUKA" & ".lyt", FileMode.Open)
-                fsInFile.Seek(0, SeekOrigin.Begin)
-                userControlDataGridSTRUKA.DataGrid.DisplayLayout.Load(fsInFile)
-                fsInFile.Close()
+                Using fsInFile As New FileStream(Application.StartupPath & "\" & "STRUKA" & ".lyt", FileMode.Open, FileAccess.Read)
+                    fsInFile.Seek(0, SeekOrigin.Begin)
+                    userControlDataGridSTRUKA.DataGrid.DisplayLayout.Load(fsInFile)
+                End Using
             Else
                 ' Without a saved layout, columns are sized to the rows visible at this point.
                 For Each column As Infragistics.Win.UltraWinGrid.UltraGridColumn In userControlDataGridSTRUKA.DataGrid.DisplayLayout.Bands(0).Columns
@@ -206,14 +206,14 @@ Public Class STRUKAWorkWith
         End Try
     End Sub
 
-    ''' <summary>
-    ''' This runs inside Closing with no Try, so an I/O error here propagates out of the close.
-    ''' </summary>
     Private Sub SnimiGridLayout()
-        Dim fsOutFile As FileStream = New FileStream(Application.StartupPath & "\" & "STRUKA" & ".lyt", FileMode.OpenOrCreate)
-        fsOutFile.Seek(0, SeekOrigin.Begin)
-        userControlDataGridSTRUKA.DataGrid.DisplayLayout.Save(fsOutFile, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        fsOutFile.Close()
+        Try
+            Using fsOutFile As New FileStream(Application.StartupPath & "\" & "STRUKA" & ".lyt", FileMode.Create)
+                fsOutFile.Seek(0, SeekOrigin.Begin)
+                userControlDataGridSTRUKA.DataGrid.DisplayLayout.Save(fsOutFile, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()

@@ -194,10 +194,10 @@ Public Class TIPIZNOSAWorkWith
     Private Sub UcitajGridLayout()
         Try
             If IO.File.Exists(Application.StartupPath & "\TIPIZNOSA.lyt") Then
-                Dim fs As New IO.FileStream(Application.StartupPath & "\TIPIZNOSA.lyt", IO.FileMode.Open)
-                fs.Seek(0, IO.SeekOrigin.Begin)
-                userControlDataGridTIPIZNOSA.DataGrid.DisplayLayout.Load(CType(fs, IO.Stream))
-                fs.Close()
+                Using fs As New IO.FileStream(Application.StartupPath & "\TIPIZNOSA.lyt", IO.FileMode.Open, IO.FileAccess.Read)
+                    fs.Seek(0, IO.SeekOrigin.Begin)
+                    userControlDataGridTIPIZNOSA.DataGrid.DisplayLayout.Load(CType(fs, IO.Stream))
+                End Using
             Else
                 For Each ugc As UltraGridColumn In userControlDataGridTIPIZNOSA.DataGrid.DisplayLayout.Bands(0).Columns
                     ugc.PerformAutoResize(PerformAutoSizeType.VisibleRows, True)
@@ -208,10 +208,13 @@ Public Class TIPIZNOSAWorkWith
     End Sub
 
     Private Sub SnimiGridLayout()
-        Dim fs As New IO.FileStream(Application.StartupPath & "\TIPIZNOSA.lyt", IO.FileMode.OpenOrCreate)
-        fs.Seek(0, IO.SeekOrigin.Begin)
-        userControlDataGridTIPIZNOSA.DataGrid.DisplayLayout.Save(CType(fs, IO.Stream), Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        fs.Close()
+        Try
+            Using fs As New IO.FileStream(Application.StartupPath & "\TIPIZNOSA.lyt", IO.FileMode.Create)
+                fs.Seek(0, IO.SeekOrigin.Begin)
+                userControlDataGridTIPIZNOSA.DataGrid.DisplayLayout.Save(CType(fs, IO.Stream), Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()

@@ -234,10 +234,10 @@ Public Class TIPOLAKSICEWorkWith
         Try
             ' Opens layout stream.
             If IO.File.Exists(Application.StartupPath & "\TIPOLAKSICE.lyt") Then
-                Dim str As New IO.FileStream(Application.StartupPath & "\TIPOLAKSICE.lyt", IO.FileMode.Open)
-                str.Seek(0, IO.SeekOrigin.Begin)
-                userControlDataGridTIPOLAKSICE.DataGrid.DisplayLayout.Load(str)
-                str.Close()
+                Using str As New IO.FileStream(Application.StartupPath & "\TIPOLAKSICE.lyt", IO.FileMode.Open, IO.FileAccess.Read)
+                    str.Seek(0, IO.SeekOrigin.Begin)
+                    userControlDataGridTIPOLAKSICE.DataGrid.DisplayLayout.Load(str)
+                End Using
             Else
                 Dim myColumn As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 For Each myColumn In userControlDataGridTIPOLAKSICE.DataGrid.DisplayLayout.Bands(0).Columns
@@ -252,10 +252,13 @@ Public Class TIPOLAKSICEWorkWith
     Private Sub SnimiGridLayout()
         ' Layout is written next to the executable, so every user of this install shares one
         ' layout. UcitajGridLayout reads the same file back on the next Load.
-        Dim str As New IO.FileStream(Application.StartupPath & "\TIPOLAKSICE.lyt", IO.FileMode.OpenOrCreate)
-        str.Seek(0, IO.SeekOrigin.Begin)
-        userControlDataGridTIPOLAKSICE.DataGrid.DisplayLayout.Save(str, PropertyCategories.All)
-        str.Close()
+        Try
+            Using str As New IO.FileStream(Application.StartupPath & "\TIPOLAKSICE.lyt", IO.FileMode.Create)
+                str.Seek(0, IO.SeekOrigin.Begin)
+                userControlDataGridTIPOLAKSICE.DataGrid.DisplayLayout.Save(str, PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()

@@ -181,10 +181,10 @@ Public Class TITULAWorkWith
         ' saved file, band 0 columns are sized to the visible rows.
         Try
             If System.IO.File.Exists(Application.StartupPath & "\TITULA.lyt") Then
-                Dim stream As New System.IO.FileStream(Application.StartupPath & "\TITULA.lyt", System.IO.FileMode.Open)
-                stream.Seek(0, System.IO.SeekOrigin.Begin)
-                userControlDataGridTITULA.DataGrid.DisplayLayout.Load(stream)
-                stream.Close()
+                Using stream As New System.IO.FileStream(Application.StartupPath & "\TITULA.lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    stream.Seek(0, System.IO.SeekOrigin.Begin)
+                    userControlDataGridTITULA.DataGrid.DisplayLayout.Load(stream)
+                End Using
             Else
                 Dim column As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 For Each column In userControlDataGridTITULA.DataGrid.DisplayLayout.Bands(0).Columns
@@ -196,12 +196,14 @@ Public Class TITULAWorkWith
     End Sub
 
     Private Sub SnimiGridLayout()
-        ' Written on every close. An I/O failure here is not caught and propagates out of the
-        ' Closing handler.
-        Dim stream As New System.IO.FileStream(Application.StartupPath & "\TITULA.lyt", System.IO.FileMode.OpenOrCreate)
-        stream.Seek(0, System.IO.SeekOrigin.Begin)
-        userControlDataGridTITULA.DataGrid.DisplayLayout.Save(stream, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        stream.Close()
+        ' Written on every close.
+        Try
+            Using stream As New System.IO.FileStream(Application.StartupPath & "\TITULA.lyt", System.IO.FileMode.Create)
+                stream.Seek(0, System.IO.SeekOrigin.Begin)
+                userControlDataGridTITULA.DataGrid.DisplayLayout.Save(stream, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()

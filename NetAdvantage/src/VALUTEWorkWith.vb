@@ -206,7 +206,7 @@ Partial Public Class VALUTEWorkWith
             If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\VALUTE.lyt") Then
 
                 ' Declare the FileStream for Read operations.
-                Using fsRead As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\VALUTE.lyt", System.IO.FileMode.Open)
+                Using fsRead As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\VALUTE.lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
 
                     ' Position the file stream at the first byte of data
                     fsRead.Seek(0, System.IO.SeekOrigin.Begin)
@@ -237,15 +237,14 @@ Partial Public Class VALUTEWorkWith
     ''' </summary>
     Private Sub SnimiGridLayout()
         ' Declare the FileStream for writing operations
-        Dim fsWrite As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\VALUTE.lyt", System.IO.FileMode.OpenOrCreate)
-
-        ' Position the file stream at the first byte of data
-        fsWrite.Seek(0, System.IO.SeekOrigin.Begin)
-
-        userControlDataGridVALUTE.DataGrid.DisplayLayout.Save(fsWrite, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-
-        ' Close the FileStream when we're done.
-        fsWrite.Close()
+        Try
+            Using fsWrite As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\VALUTE.lyt", System.IO.FileMode.Create)
+                ' Position the file stream at the first byte of data
+                fsWrite.Seek(0, System.IO.SeekOrigin.Begin)
+                userControlDataGridVALUTE.DataGrid.DisplayLayout.Save(fsWrite, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()

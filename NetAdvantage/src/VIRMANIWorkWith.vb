@@ -219,10 +219,10 @@ Partial Public Class VIRMANIWorkWith
             ' form. Without it, columns are auto-sized to the visible rows. Any read error is
             ' swallowed and the current layout stays.
             If System.IO.File.Exists(Application.StartupPath & "\VIRMANI.lyt") Then
-                Dim fs2 As New FileStream(Application.StartupPath & "\VIRMANI.lyt", FileMode.Open)
-                fs2.Seek(0, SeekOrigin.Begin)
-                userControlDataGridVIRMANI.DataGrid.DisplayLayout.Load(fs2)
-                fs2.Close()
+                Using fs2 As New FileStream(Application.StartupPath & "\VIRMANI.lyt", FileMode.Open, FileAccess.Read)
+                    fs2.Seek(0, SeekOrigin.Begin)
+                    userControlDataGridVIRMANI.DataGrid.DisplayLayout.Load(fs2)
+                End Using
             Else
                 For Each col As UltraGridColumn In userControlDataGridVIRMANI.DataGrid.DisplayLayout.Bands(0).Columns
                     col.PerformAutoResize(PerformAutoSizeType.VisibleRows, True)
@@ -235,10 +235,13 @@ Partial Public Class VIRMANIWorkWith
 
     Private Sub SnimiGridLayout()
         ' Runs on every close and writes the same path UcitajGridLayout reads.
-        Dim fs2 As New FileStream(Application.StartupPath & "\VIRMANI.lyt", FileMode.OpenOrCreate)
-        fs2.Seek(0, SeekOrigin.Begin)
-        userControlDataGridVIRMANI.DataGrid.DisplayLayout.Save(fs2, PropertyCategories.All)
-        fs2.Close()
+        Try
+            Using fs2 As New FileStream(Application.StartupPath & "\VIRMANI.lyt", FileMode.Create)
+                fs2.Seek(0, SeekOrigin.Begin)
+                userControlDataGridVIRMANI.DataGrid.DisplayLayout.Save(fs2, PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
 
     End Sub
     Private Sub MakniFilter()

@@ -209,10 +209,10 @@ Public Class VRSTADOPRINOSWorkWith
   Private Sub UcitajGridLayout()
     Try
       If IO.File.Exists(Application.StartupPath & "\" & "VRSTADOPRINOS.lyt") Then
-        Dim strreamGridLayout As New IO.FileStream(Application.StartupPath & "\" & "VRSTADOPRINOS.lyt", IO.FileMode.Open)
-        strreamGridLayout.Seek(0, IO.SeekOrigin.Begin)
-        Me.userControlDataGridVRSTADOPRINOS.DataGrid.DisplayLayout.Load(strreamGridLayout)
-        strreamGridLayout.Close()
+        Using strreamGridLayout As New IO.FileStream(Application.StartupPath & "\" & "VRSTADOPRINOS.lyt", IO.FileMode.Open, IO.FileAccess.Read)
+          strreamGridLayout.Seek(0, IO.SeekOrigin.Begin)
+          Me.userControlDataGridVRSTADOPRINOS.DataGrid.DisplayLayout.Load(strreamGridLayout)
+        End Using
       Else
         Dim uColumn As UltraGridColumn
         For Each uColumn In Me.userControlDataGridVRSTADOPRINOS.DataGrid.DisplayLayout.Bands(0).Columns
@@ -224,10 +224,13 @@ Public Class VRSTADOPRINOSWorkWith
   End Sub
 
   Private Sub SnimiGridLayout()
-    Dim strreamGridLayout As New IO.FileStream(Application.StartupPath & "\" & "VRSTADOPRINOS.lyt", IO.FileMode.OpenOrCreate)
-    strreamGridLayout.Seek(0, IO.SeekOrigin.Begin)
-    Me.userControlDataGridVRSTADOPRINOS.DataGrid.DisplayLayout.Save(strreamGridLayout, PropertyCategories.All)
-    strreamGridLayout.Close()
+    Try
+      Using strreamGridLayout As New IO.FileStream(Application.StartupPath & "\" & "VRSTADOPRINOS.lyt", IO.FileMode.Create)
+        strreamGridLayout.Seek(0, IO.SeekOrigin.Begin)
+        Me.userControlDataGridVRSTADOPRINOS.DataGrid.DisplayLayout.Save(strreamGridLayout, PropertyCategories.All)
+      End Using
+    Catch ex As Exception
+    End Try
   End Sub
 
   Private Sub MakniFilter()

@@ -228,10 +228,10 @@ Public Class VRSTAELEMENTWorkWith
             If File.Exists(Application.StartupPath & "\VRSTAELEMENT.lyt") Then
                 ' Any exception while reading is swallowed, and the grid keeps the layout it
                 ' already has.
-                Dim reader As FileStream = New FileStream(Application.StartupPath & "\VRSTAELEMENT.lyt", FileMode.Open)
-                reader.Seek(0, SeekOrigin.Begin)
-                Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Load(reader)
-                reader.Close()
+                Using reader As New FileStream(Application.StartupPath & "\VRSTAELEMENT.lyt", FileMode.Open, FileAccess.Read)
+                    reader.Seek(0, SeekOrigin.Begin)
+                    Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Load(reader)
+                End Using
             Else
                 Dim column As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 For Each column In Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Bands(0).Columns
@@ -243,10 +243,13 @@ Public Class VRSTAELEMENTWorkWith
     End Sub
 
     Private Sub SnimiGridLayout()
-        Dim writer As FileStream = New FileStream(Application.StartupPath & "\VRSTAELEMENT.lyt", FileMode.OpenOrCreate)
-        writer.Seek(0, SeekOrigin.Begin)
-        Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Save(writer, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        writer.Close()
+        Try
+            Using writer As New FileStream(Application.StartupPath & "\VRSTAELEMENT.lyt", FileMode.Create)
+                writer.Seek(0, SeekOrigin.Begin)
+                Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Save(writer, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()

@@ -222,10 +222,10 @@ Public Class VRSTAOBUSTAVEWorkWith
        Private Sub UcitajGridLayout()
            Try
                If File.Exists(Application.StartupPath & "\VRSTAOBUSTAVE.lyt") Then
-                   Dim fs As New FileStream((Application.StartupPath & "\VRSTAOBUSTAVE.lyt"), FileMode.Open)
-                   fs.Seek(0, SeekOrigin.Begin)
-				userControlDataGridVRSTAOBUSTAVE.DataGrid.DisplayLayout.Load(fs)
-				fs.Close()
+                   Using fs As New FileStream((Application.StartupPath & "\VRSTAOBUSTAVE.lyt"), FileMode.Open, FileAccess.Read)
+                       fs.Seek(0, SeekOrigin.Begin)
+                       userControlDataGridVRSTAOBUSTAVE.DataGrid.DisplayLayout.Load(fs)
+                   End Using
 			Else
 				Dim c As Infragistics.Win.UltraWinGrid.UltraGridColumn
 				For Each c In userControlDataGridVRSTAOBUSTAVE.DataGrid.DisplayLayout.Bands(0).Columns
@@ -237,15 +237,14 @@ Public Class VRSTAOBUSTAVEWorkWith
 			'Ignore Exception - Vratit ce ponovo Default-ni Gird Layout
 		End Try
 	End Sub
-	''' <summary>
-	''' This has no Try, so an IO error here leaves the Closing handler. OpenOrCreate makes the
-	''' file on first close.
-	''' </summary>
 	Private Sub SnimiGridLayout()
-		Dim fs As New FileStream(Application.StartupPath & "\VRSTAOBUSTAVE.lyt", FileMode.OpenOrCreate)
-		fs.Seek(0, SeekOrigin.Begin)
-		userControlDataGridVRSTAOBUSTAVE.DataGrid.DisplayLayout.Save(fs, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-		fs.Close()
+		Try
+			Using fs As New FileStream(Application.StartupPath & "\VRSTAOBUSTAVE.lyt", FileMode.Create)
+				fs.Seek(0, SeekOrigin.Begin)
+				userControlDataGridVRSTAOBUSTAVE.DataGrid.DisplayLayout.Save(fs, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+			End Using
+		Catch ex As Exception
+		End Try
 	End Sub
 	Private Sub MakniFilter()
 		Dim band As Infragistics.Win.UltraWinGrid.UltraGridBand
