@@ -544,11 +544,12 @@ Public Class SKUPPOREZAIDOPRINOSAWorkWith
                         ' Without a parent it opens as a modal dialog with its tasks turned on.
                         If Not Me.MdiParent Is Nothing Then
                             RADNIKWorkWith.MdiParent = Me.MdiParent
-                            Me.MdiParent.Site.Container.Add(RADNIKWorkWith)
+                            If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(RADNIKWorkWith)
                             RADNIKWorkWith.Show()
                         Else
                             RADNIKWorkWith.WorkWithController.AddTasks = True
                             RADNIKWorkWith.ShowDialog()
+                            RADNIKWorkWith.Dispose()
                         End If
                     End If
 

@@ -520,11 +520,12 @@ Partial Public Class STRUCNASPREMAWorkWith
                             ' bar.
                             If Not Me.MdiParent Is Nothing Then
                                 formWithWithforeignKey.MdiParent = Me.MdiParent
-                                Me.MdiParent.Site.Container.Add(formWithWithforeignKey)
+                                If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(formWithWithforeignKey)
                                 formWithWithforeignKey.Show()
                             Else
                                 formWithWithforeignKey.WorkWithController.AddTasks = True
                                 formWithWithforeignKey.ShowDialog()
+                                formWithWithforeignKey.Dispose()
                             End If
 
                         End If
@@ -537,11 +538,12 @@ Partial Public Class STRUCNASPREMAWorkWith
                             formWithWithforeignKey.WorkWithController.FillByRow = m_KeysRow
                             If Not Me.MdiParent Is Nothing Then
                                 formWithWithforeignKey.MdiParent = Me.MdiParent
-                                Me.MdiParent.Site.Container.Add(formWithWithforeignKey)
+                                If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(formWithWithforeignKey)
                                 formWithWithforeignKey.Show()
                             Else
                                 formWithWithforeignKey.WorkWithController.AddTasks = True
                                 formWithWithforeignKey.ShowDialog()
+                                formWithWithforeignKey.Dispose()
                             End If
                         End If
                 End Select

@@ -496,11 +496,12 @@ Public Class STRUKAWorkWith
 						frmRADNIKWorkWith.WorkWithController.FillByRow = m_KeysRow
 						If Not Me.MdiParent Is Nothing Then
 						    frmRADNIKWorkWith.MdiParent = Me.MdiParent
-						    Me.MdiParent.Site.Container.Add(frmRADNIKWorkWith)
+						    If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(frmRADNIKWorkWith)
 						    frmRADNIKWorkWith.Show()
 						Else
 							frmRADNIKWorkWith.WorkWithController.AddTasks = True
 							frmRADNIKWorkWith.ShowDialog()
+							frmRADNIKWorkWith.Dispose()
 						End If
 				End Select
 		End If

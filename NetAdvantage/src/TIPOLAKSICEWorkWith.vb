@@ -596,8 +596,8 @@ Public Class TIPOLAKSICEWorkWith
                     Case "SAX"
                         SaveToExcel(sender, e)
                     ' Opens the related reliefs filtered by this record's key. Under an MDI
-                    ' parent the child is added to the parent's site container, which requires
-                    ' that parent to be sited. Without a parent it opens modally with its own
+                    ' parent the child is added to the parent's site container when that parent
+                    ' is sited. Without a parent it opens modally with its own
                     ' task pane.
                     Case "OLAKSICE"
                         If GetSelectedRow() Then
@@ -609,11 +609,12 @@ Public Class TIPOLAKSICEWorkWith
                                 WorkWith12.MdiParent = Me.MdiParent
                                 ' Adding the child to the container ties its disposal to that
                                 ' container.
-                                Me.MdiParent.Site.Container.Add(WorkWith12)
+                                If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(WorkWith12)
                                 WorkWith12.Show()
                             Else
                                 WorkWith12.WorkWithController.AddTasks = True
                                 WorkWith12.ShowDialog()
+                                WorkWith12.Dispose()
                             End If
                         End If
                 End Select

@@ -500,18 +500,19 @@ Public Class TITULAWorkWith
                     Exit Sub
                 End If
                 ' Opens the employees filtered by the selected title's key row. Inside MDI it is
-                ' shown non-modal and added to the parent's site container, which must exist;
+                ' shown non-modal and added to the parent's site container, if it has one;
                 ' otherwise it is modal with its own task bar.
                 Dim RADNIKForm As New RADNIKWorkWith()
                 RADNIKForm.WorkWithController.FillByMethod = "FillByIDTITULA"
                 RADNIKForm.WorkWithController.FillByRow = m_KeysRow
                 If Not MdiParent Is Nothing Then
                     RADNIKForm.MdiParent = MdiParent
-                    MdiParent.Site.Container.Add(RADNIKForm)
+                    If MdiParent.Site IsNot Nothing Then MdiParent.Site.Container.Add(RADNIKForm)
                     RADNIKForm.Show()
                 Else
                     RADNIKForm.WorkWithController.AddTasks = True
                     RADNIKForm.ShowDialog()
+                    RADNIKForm.Dispose()
                 End If
         End Select
     End Sub

@@ -551,11 +551,12 @@ Public Class VRSTADOPRINOSWorkWith
             newForm.WorkWithController.FillByRow = m_KeysRow
             If Me.MdiParent IsNot Nothing Then
               newForm.MdiParent = Me.MdiParent
-              Me.MdiParent.Site.Container.Add(newForm)
+              If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(newForm)
               newForm.Show()
             Else
               newForm.WorkWithController.AddTasks = True
               newForm.ShowDialog()
+              newForm.Dispose()
             End If
           End If
       End Select

@@ -548,7 +548,7 @@ Public Class VRSTAELEMENTWorkWith
                 Case "ELEMENT"
                     ' This opens the elements of the selected type, filtered by its row. Inside an
                     ' MDI parent it opens as a modeless child and is added to the parent's
-                    ' Site.Container, which requires the parent to be sited. Otherwise it opens
+                    ' Site.Container if the parent is sited. Otherwise it opens
                     ' modally with AddTasks set.
                     If Me.GetSelectedRow Then
                         Dim frmForm As New ELEMENTWorkWith()
@@ -557,11 +557,12 @@ Public Class VRSTAELEMENTWorkWith
 
                         If Not Me.MdiParent Is Nothing Then
                             frmForm.MdiParent = Me.MdiParent
-                            Me.MdiParent.Site.Container.Add(frmForm)
+                            If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(frmForm)
                             frmForm.Show()
                         Else
                             frmForm.WorkWithController.AddTasks = True
                             frmForm.ShowDialog()
+                            frmForm.Dispose()
                         End If
 
 

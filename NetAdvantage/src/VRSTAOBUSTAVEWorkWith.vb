@@ -524,11 +524,12 @@ Public Class VRSTAOBUSTAVEWorkWith
                                frmTool.WorkWithController.FillByRow = m_KeysRow
                                If Not Me.MdiParent Is Nothing Then
                                    frmTool.MdiParent = Me.MdiParent
-                                   Me.MdiParent.Site.Container.Add(frmTool)
+                                   If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(frmTool)
                                    frmTool.Show()
                                Else
                                    frmTool.WorkWithController.AddTasks = True
                                    frmTool.ShowDialog()
+                                   frmTool.Dispose()
                                End If
                            End If
                    End Select
