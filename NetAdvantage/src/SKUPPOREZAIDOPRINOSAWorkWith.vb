@@ -463,6 +463,7 @@ Public Class SKUPPOREZAIDOPRINOSAWorkWith
          ' Cancelling the dialog exports nothing.
          System.Diagnostics.Process.Start(SFD.FileName)
       End If
+      SFD.Dispose()
 
    End Sub
 #End Region

@@ -446,6 +446,7 @@ Partial Public Class STRUCNASPREMAWorkWith
             ' The saved file is opened with the program registered for .xls.
             System.Diagnostics.Process.Start(saveFileDialog1.FileName)
         End If
+        saveFileDialog1.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)

@@ -435,6 +435,7 @@ Public Class STRUKAWorkWith
 			ultraGridExcelExporter1.Export(Me.userControlDataGridSTRUKA.DataGrid, saveFileDialog1.FileName)
 			Process.Start(saveFileDialog1.FileName)
 		End If
+		saveFileDialog1.Dispose()
 	End Sub
     Private Sub ShowMessage(ByVal msg As String)
         System.Windows.Forms.MessageBox.Show(msg, m_FrameworkDescription, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -427,6 +427,7 @@ Public Class TIPIZNOSAWorkWith
             ' .xls.
             System.Diagnostics.Process.Start(saveFileDialog1.FileName)
         End If
+        saveFileDialog1.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)

@@ -521,6 +521,7 @@ Public Class TIPOLAKSICEWorkWith
             System.Diagnostics.Process.Start(fd.FileName)
 
         End If
+        fd.Dispose()
 
     End Sub
 

@@ -436,6 +436,7 @@ Public Class TITULAWorkWith
             System.Diagnostics.Process.Start(saveDialog.FileName)
 
         End If
+        saveDialog.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)

@@ -486,6 +486,7 @@ Partial Public Class VALUTEWorkWith
             gridExcelExporter.Export(Me.userControlDataGridVALUTE.DataGrid, saveFileDialog.FileName)
             System.Diagnostics.Process.Start(saveFileDialog.FileName)
         End If
+        saveFileDialog.Dispose()
 
     End Sub
 

@@ -546,6 +546,7 @@ Partial Public Class VIRMANIWorkWith
             ' Opens the exported file with whatever application the system associates with .xls.
             System.Diagnostics.Process.Start(saveFileDialog.FileName)
         End If
+        saveFileDialog.Dispose()
 
     End Sub
 

@@ -471,6 +471,7 @@ Public Class VRSTADOPRINOSWorkWith
       ' Launch the generated workbook
       System.Diagnostics.Process.Start(dlg.FileName)
     End If
+    dlg.Dispose()
 
   End Sub
 #End Region

@@ -482,6 +482,7 @@ Public Class VRSTAELEMENTWorkWith
             ' .xls.
             System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
         End If
+        SaveFileDialog1.Dispose()
 
     End Sub
 

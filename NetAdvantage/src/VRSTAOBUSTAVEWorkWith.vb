@@ -456,6 +456,7 @@ Public Class VRSTAOBUSTAVEWorkWith
                excelExporter.Export(userControlDataGridVRSTAOBUSTAVE.DataGrid, saveFile.FileName)
                System.Diagnostics.Process.Start(saveFile.FileName)
            End If
+           saveFile.Dispose()
        End Sub
        Private Sub ShowMessage(ByVal msg As String)
            MessageBox.Show(msg, m_FrameworkDescription, MessageBoxButtons.OK, MessageBoxIcon.Information)
