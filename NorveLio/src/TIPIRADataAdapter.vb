@@ -141,9 +141,9 @@ Public Class TIPIRADataAdapter
 					WriteRow(connDefault, row)
 				End If
 			Next
+			connDefault.Commit()
 			EnterpriseLibrary.Instance.GetCache.Update(typedSet, Configuration.Cache.HardlyEver)
 			dataSet.AcceptChanges()
-			connDefault.Commit()
 		Catch
 			connDefault.Rollback()
 			Throw
@@ -197,19 +197,21 @@ Public Class TIPIRADataAdapter
 
 	Private Function GetCount(ByVal names As String(), ByVal values As Object()) As Integer
 		InitializeMembers()
+		Dim connection As ReadOnlyConnection = Nothing
+		Dim reader As IDataReader = Nothing
 		Try
 			Dim sql As String = "SELECT COUNT(*) FROM [TIPIRA] T1 (NOLOCK)"
 			If names.Length > 0 Then sql &= " WHERE " & Condition(names)
-			Dim connection As ReadOnlyConnection = dsDefault.GetReadOnlyConnection()
+			connection = dsDefault.GetReadOnlyConnection()
 			Dim command As ReadOnlyCommand = connection.GetCommand(sql, False)
 			AddParameters(command, names, values)
-			Dim reader As IDataReader = command.FetchData()
+			reader = command.FetchData()
 			Dim recordCount As Integer = 0
 			If command.HasMoreRows AndAlso Not reader.IsDBNull(0) Then recordCount = Convert.ToInt32(reader.GetValue(0))
-			reader.Close()
-			dsDefault.CloseConnection(connection)
 			Return recordCount
 		Finally
+			If reader IsNot Nothing Then reader.Close()
+			dsDefault.CloseConnection(connection)
 			Cleanup()
 		End Try
 	End Function
