@@ -284,8 +284,8 @@ Public Class INSTALACIJADataAdapter
     End Property
 
     Public Overridable Function FillSchema(ByVal dataSet As System.Data.DataSet, ByVal schemaType As System.Data.SchemaType) As System.Data.DataTable() Implements System.Data.IDataAdapter.FillSchema
-        Dim dataTables(dataSet.Tables.Count) As DataTable
-        dataSet.Tables.CopyTo(dataTables, dataSet.Tables.Count)
+        Dim dataTables(dataSet.Tables.Count - 1) As DataTable
+        dataSet.Tables.CopyTo(dataTables, 0)
         Return dataTables
     End Function
 
@@ -363,9 +363,9 @@ Public Class INSTALACIJADataAdapter
     End Function
 
     Public Overloads Overridable Function Fill(ByVal dataSet As INSTALACIJADataSet) As Integer Implements IINSTALACIJADataAdapter.Fill
-        ' Once GetFillParameters has created the parameter array, this overload fetches the single
-        ' record the parameters name and never the whole table.
-        If Not fillDataParameters Is Nothing Then
+        ' Once GetFillParameters has created the parameter array and its first Value is set, this
+        ' overload fetches the single record the parameters name and never the whole table.
+        If Not fillDataParameters Is Nothing AndAlso Not fillDataParameters(0).Value Is Nothing Then
             ' Each Value must be set to something whose text parses as Int32; an unset Value makes
             ' this call throw. If no record matches, INSTALACIJANotFoundException is raised.
             Me.Fill( _
@@ -460,9 +460,13 @@ Public Class INSTALACIJADataAdapter
         ByVal pARTNERZADUZENJEIDPARTNER As Int32 _
     ) As Integer Implements IINSTALACIJADataAdapter.GetRecordCountByPARTNERZADUZENJEIDPARTNER
         InitializeMembers()
-        Return GetInternalRecordCountByPARTNERZADUZENJEIDPARTNER( _
-            pARTNERZADUZENJEIDPARTNER _
-        )
+        Try
+            Return GetInternalRecordCountByPARTNERZADUZENJEIDPARTNER( _
+                pARTNERZADUZENJEIDPARTNER _
+            )
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCountByPARTNERZADUZENJEIDPARTNER( _
@@ -471,25 +475,29 @@ Public Class INSTALACIJADataAdapter
         ' NOLOCK reads uncommitted rows, so the count can include records that another transaction
         ' has not committed or will roll back.
         connINSTALACIJASelect1 = dsDefault.GetReadOnlyConnection()
-        cmINSTALACIJASelect1 = connINSTALACIJASelect1.GetCommand( _
-            "SELECT COUNT(*) FROM [INSTALACIJA] (NOLOCK) WHERE [PARTNERZADUZENJEIDPARTNER] = @PARTNERZADUZENJEIDPARTNER ", _
-            False _
-        )
-        ' Parameters are added only when the command has none, so a command handed back with its
-        ' parameters already in place does not get duplicates.
-        If cmINSTALACIJASelect1.IDbCommand.Parameters.Count = 0 Then _
-            cmINSTALACIJASelect1.IDbCommand.Parameters.Add( _
-                New SqlParameter("@PARTNERZADUZENJEIDPARTNER", SqlDbType.Int) _
+        INSTALACIJASelect1 = Nothing
+        Try
+            cmINSTALACIJASelect1 = connINSTALACIJASelect1.GetCommand( _
+                "SELECT COUNT(*) FROM [INSTALACIJA] (NOLOCK) WHERE [PARTNERZADUZENJEIDPARTNER] = @PARTNERZADUZENJEIDPARTNER ", _
+                False _
             )
-        cmINSTALACIJASelect1.SetParameter(0, pARTNERZADUZENJEIDPARTNER)
-        INSTALACIJASelect1 = cmINSTALACIJASelect1.FetchData()
-        If (INSTALACIJASelect1.IsDBNull(0)) Then
-            GetInternalRecordCountByPARTNERZADUZENJEIDPARTNER = 0
-        Else
-            GetInternalRecordCountByPARTNERZADUZENJEIDPARTNER = INSTALACIJASelect1.GetInt32(0)
-        End If
-        INSTALACIJASelect1.Close()
-        dsDefault.CloseConnection(connINSTALACIJASelect1)
+            ' Parameters are added only when the command has none, so a command handed back with its
+            ' parameters already in place does not get duplicates.
+            If cmINSTALACIJASelect1.IDbCommand.Parameters.Count = 0 Then _
+                cmINSTALACIJASelect1.IDbCommand.Parameters.Add( _
+                    New SqlParameter("@PARTNERZADUZENJEIDPARTNER", SqlDbType.Int) _
+                )
+            cmINSTALACIJASelect1.SetParameter(0, pARTNERZADUZENJEIDPARTNER)
+            INSTALACIJASelect1 = cmINSTALACIJASelect1.FetchData()
+            If (INSTALACIJASelect1.IsDBNull(0)) Then
+                GetInternalRecordCountByPARTNERZADUZENJEIDPARTNER = 0
+            Else
+                GetInternalRecordCountByPARTNERZADUZENJEIDPARTNER = INSTALACIJASelect1.GetInt32(0)
+            End If
+        Finally
+            If Not INSTALACIJASelect1 Is Nothing Then INSTALACIJASelect1.Close()
+            dsDefault.CloseConnection(connINSTALACIJASelect1)
+        End Try
         Return GetInternalRecordCountByPARTNERZADUZENJEIDPARTNER
     End Function
 
@@ -545,32 +553,40 @@ Public Class INSTALACIJADataAdapter
         ByVal pROIZVODZADUZENJEIDPROIZVOD As Int32 _
     ) As Integer Implements IINSTALACIJADataAdapter.GetRecordCountByPROIZVODZADUZENJEIDPROIZVOD
         InitializeMembers()
-        Return GetInternalRecordCountByPROIZVODZADUZENJEIDPROIZVOD( _
-            pROIZVODZADUZENJEIDPROIZVOD _
-        )
+        Try
+            Return GetInternalRecordCountByPROIZVODZADUZENJEIDPROIZVOD( _
+                pROIZVODZADUZENJEIDPROIZVOD _
+            )
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCountByPROIZVODZADUZENJEIDPROIZVOD( _
         ByVal pROIZVODZADUZENJEIDPROIZVOD As Int32 _
     ) As Integer
         connINSTALACIJASelect1 = dsDefault.GetReadOnlyConnection()
-        cmINSTALACIJASelect1 = connINSTALACIJASelect1.GetCommand( _
-            "SELECT COUNT(*) FROM [INSTALACIJA] (NOLOCK) WHERE [PROIZVODZADUZENJEIDPROIZVOD] = @PROIZVODZADUZENJEIDPROIZVOD ", _
-            False _
-        )
-        If cmINSTALACIJASelect1.IDbCommand.Parameters.Count = 0 Then _
-            cmINSTALACIJASelect1.IDbCommand.Parameters.Add( _
-                New SqlParameter("@PROIZVODZADUZENJEIDPROIZVOD", SqlDbType.Int) _
+        INSTALACIJASelect1 = Nothing
+        Try
+            cmINSTALACIJASelect1 = connINSTALACIJASelect1.GetCommand( _
+                "SELECT COUNT(*) FROM [INSTALACIJA] (NOLOCK) WHERE [PROIZVODZADUZENJEIDPROIZVOD] = @PROIZVODZADUZENJEIDPROIZVOD ", _
+                False _
             )
-        cmINSTALACIJASelect1.SetParameter(0, pROIZVODZADUZENJEIDPROIZVOD)
-        INSTALACIJASelect1 = cmINSTALACIJASelect1.FetchData()
-        If (INSTALACIJASelect1.IsDBNull(0)) Then
-            GetInternalRecordCountByPROIZVODZADUZENJEIDPROIZVOD = 0
-        Else
-            GetInternalRecordCountByPROIZVODZADUZENJEIDPROIZVOD = INSTALACIJASelect1.GetInt32(0)
-        End If
-        INSTALACIJASelect1.Close()
-        dsDefault.CloseConnection(connINSTALACIJASelect1)
+            If cmINSTALACIJASelect1.IDbCommand.Parameters.Count = 0 Then _
+                cmINSTALACIJASelect1.IDbCommand.Parameters.Add( _
+                    New SqlParameter("@PROIZVODZADUZENJEIDPROIZVOD", SqlDbType.Int) _
+                )
+            cmINSTALACIJASelect1.SetParameter(0, pROIZVODZADUZENJEIDPROIZVOD)
+            INSTALACIJASelect1 = cmINSTALACIJASelect1.FetchData()
+            If (INSTALACIJASelect1.IsDBNull(0)) Then
+                GetInternalRecordCountByPROIZVODZADUZENJEIDPROIZVOD = 0
+            Else
+                GetInternalRecordCountByPROIZVODZADUZENJEIDPROIZVOD = INSTALACIJASelect1.GetInt32(0)
+            End If
+        Finally
+            If Not INSTALACIJASelect1 Is Nothing Then INSTALACIJASelect1.Close()
+            dsDefault.CloseConnection(connINSTALACIJASelect1)
+        End Try
         Return GetInternalRecordCountByPROIZVODZADUZENJEIDPROIZVOD
     End Function
 
@@ -626,32 +642,40 @@ Public Class INSTALACIJADataAdapter
         ByVal tKODOBIVAPAUSALIDDJELATNIK As Int32 _
     ) As Integer Implements IINSTALACIJADataAdapter.GetRecordCountByTKODOBIVAPAUSALIDDJELATNIK
         InitializeMembers()
-        Return GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIK( _
-            tKODOBIVAPAUSALIDDJELATNIK _
-        )
+        Try
+            Return GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIK( _
+                tKODOBIVAPAUSALIDDJELATNIK _
+            )
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIK( _
         ByVal tKODOBIVAPAUSALIDDJELATNIK As Int32 _
     ) As Integer
         connINSTALACIJASelect1 = dsDefault.GetReadOnlyConnection()
-        cmINSTALACIJASelect1 = connINSTALACIJASelect1.GetCommand( _
-            "SELECT COUNT(*) FROM [INSTALACIJA] (NOLOCK) WHERE [TKODOBIVAPAUSALIDDJELATNIK] = @TKODOBIVAPAUSALIDDJELATNIK ", _
-            False _
-        )
-        If cmINSTALACIJASelect1.IDbCommand.Parameters.Count = 0 Then _
-            cmINSTALACIJASelect1.IDbCommand.Parameters.Add( _
-                New SqlParameter("@TKODOBIVAPAUSALIDDJELATNIK", SqlDbType.Int) _
+        INSTALACIJASelect1 = Nothing
+        Try
+            cmINSTALACIJASelect1 = connINSTALACIJASelect1.GetCommand( _
+                "SELECT COUNT(*) FROM [INSTALACIJA] (NOLOCK) WHERE [TKODOBIVAPAUSALIDDJELATNIK] = @TKODOBIVAPAUSALIDDJELATNIK ", _
+                False _
             )
-        cmINSTALACIJASelect1.SetParameter(0, tKODOBIVAPAUSALIDDJELATNIK)
-        INSTALACIJASelect1 = cmINSTALACIJASelect1.FetchData()
-        If (INSTALACIJASelect1.IsDBNull(0)) Then
-            GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIK = 0
-        Else
-            GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIK = INSTALACIJASelect1.GetInt32(0)
-        End If
-        INSTALACIJASelect1.Close()
-        dsDefault.CloseConnection(connINSTALACIJASelect1)
+            If cmINSTALACIJASelect1.IDbCommand.Parameters.Count = 0 Then _
+                cmINSTALACIJASelect1.IDbCommand.Parameters.Add( _
+                    New SqlParameter("@TKODOBIVAPAUSALIDDJELATNIK", SqlDbType.Int) _
+                )
+            cmINSTALACIJASelect1.SetParameter(0, tKODOBIVAPAUSALIDDJELATNIK)
+            INSTALACIJASelect1 = cmINSTALACIJASelect1.FetchData()
+            If (INSTALACIJASelect1.IsDBNull(0)) Then
+                GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIK = 0
+            Else
+                GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIK = INSTALACIJASelect1.GetInt32(0)
+            End If
+        Finally
+            If Not INSTALACIJASelect1 Is Nothing Then INSTALACIJASelect1.Close()
+            dsDefault.CloseConnection(connINSTALACIJASelect1)
+        End Try
         Return GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIK
     End Function
 
@@ -710,10 +734,14 @@ Public Class INSTALACIJADataAdapter
         ByVal pARTNERZADUZENJEIDPARTNER As Int32 _
     ) As Integer Implements IINSTALACIJADataAdapter.GetRecordCountByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER
         InitializeMembers()
-        Return GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER( _
-            tKODOBIVAPAUSALIDDJELATNIK, _
-            pARTNERZADUZENJEIDPARTNER _
-        )
+        Try
+            Return GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER( _
+                tKODOBIVAPAUSALIDDJELATNIK, _
+                pARTNERZADUZENJEIDPARTNER _
+            )
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER( _
@@ -721,36 +749,40 @@ Public Class INSTALACIJADataAdapter
         ByVal pARTNERZADUZENJEIDPARTNER As Int32 _
     ) As Integer
         connINSTALACIJASelect1 = dsDefault.GetReadOnlyConnection()
-        cmINSTALACIJASelect1 = connINSTALACIJASelect1.GetCommand( _
-            "SELECT COUNT(*) FROM [INSTALACIJA] (NOLOCK) WHERE [TKODOBIVAPAUSALIDDJELATNIK] = @TKODOBIVAPAUSALIDDJELATNIK and [PARTNERZADUZENJEIDPARTNER] = @PARTNERZADUZENJEIDPARTNER ", _
-            False _
-        )
-        If cmINSTALACIJASelect1.IDbCommand.Parameters.Count = 0 Then
-            cmINSTALACIJASelect1.IDbCommand.Parameters.Add( _
-                New SqlParameter("@TKODOBIVAPAUSALIDDJELATNIK", SqlDbType.Int) _
+        INSTALACIJASelect1 = Nothing
+        Try
+            cmINSTALACIJASelect1 = connINSTALACIJASelect1.GetCommand( _
+                "SELECT COUNT(*) FROM [INSTALACIJA] (NOLOCK) WHERE [TKODOBIVAPAUSALIDDJELATNIK] = @TKODOBIVAPAUSALIDDJELATNIK and [PARTNERZADUZENJEIDPARTNER] = @PARTNERZADUZENJEIDPARTNER ", _
+                False _
             )
-            cmINSTALACIJASelect1.IDbCommand.Parameters.Add( _
-                New SqlParameter("@PARTNERZADUZENJEIDPARTNER", SqlDbType.Int) _
-            )
-        End If
-        cmINSTALACIJASelect1.SetParameter(0, tKODOBIVAPAUSALIDDJELATNIK)
-        cmINSTALACIJASelect1.SetParameter(1, pARTNERZADUZENJEIDPARTNER)
-        INSTALACIJASelect1 = cmINSTALACIJASelect1.FetchData()
-        If (INSTALACIJASelect1.IsDBNull(0)) Then
-            GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER = 0
-        Else
-            GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER = INSTALACIJASelect1.GetInt32(0)
-        End If
-        INSTALACIJASelect1.Close()
-        dsDefault.CloseConnection(connINSTALACIJASelect1)
+            If cmINSTALACIJASelect1.IDbCommand.Parameters.Count = 0 Then
+                cmINSTALACIJASelect1.IDbCommand.Parameters.Add( _
+                    New SqlParameter("@TKODOBIVAPAUSALIDDJELATNIK", SqlDbType.Int) _
+                )
+                cmINSTALACIJASelect1.IDbCommand.Parameters.Add( _
+                    New SqlParameter("@PARTNERZADUZENJEIDPARTNER", SqlDbType.Int) _
+                )
+            End If
+            cmINSTALACIJASelect1.SetParameter(0, tKODOBIVAPAUSALIDDJELATNIK)
+            cmINSTALACIJASelect1.SetParameter(1, pARTNERZADUZENJEIDPARTNER)
+            INSTALACIJASelect1 = cmINSTALACIJASelect1.FetchData()
+            If (INSTALACIJASelect1.IsDBNull(0)) Then
+                GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER = 0
+            Else
+                GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER = INSTALACIJASelect1.GetInt32(0)
+            End If
+        Finally
+            If Not INSTALACIJASelect1 Is Nothing Then INSTALACIJASelect1.Close()
+            dsDefault.CloseConnection(connINSTALACIJASelect1)
+        End Try
         Return GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER
     End Function
 
     ''' <summary>
-    ''' A DataSet that is not an INSTALACIJADataSet fails in CType with InvalidCastException.
+    ''' A DataSet that is not an INSTALACIJADataSet is filled through a new INSTALACIJADataSet and merged.
     ''' </summary>
     Public Overridable Overloads Function Fill(ByVal dataSet As DataSet) As Integer Implements System.Data.IDataAdapter.Fill, IINSTALACIJADataAdapter.Fill
-        INSTALACIJASet = CType(dataSet, INSTALACIJADataSet)
+        INSTALACIJASet = TryCast(dataSet, INSTALACIJADataSet)
         'Test correct setting of dataset t type variable
         If Not (INSTALACIJASet Is Nothing) Then
             Return Fill(INSTALACIJASet)
@@ -791,24 +823,32 @@ Public Class INSTALACIJADataAdapter
 
     Public Overridable Function GetRecordCount() As Integer Implements IINSTALACIJADataAdapter.GetRecordCount
         InitializeMembers()
-        Return GetInternalRecordCount( _
-        )
+        Try
+            Return GetInternalRecordCount( _
+            )
+        Finally
+            Cleanup()
+        End Try
     End Function
 
     Private Function GetInternalRecordCount() As Integer
         connINSTALACIJASelect2 = dsDefault.GetReadOnlyConnection()
-        cmINSTALACIJASelect2 = connINSTALACIJASelect2.GetCommand( _
-            "SELECT COUNT(*) FROM [INSTALACIJA] (NOLOCK) ", _
-            False _
-        )
-        INSTALACIJASelect2 = cmINSTALACIJASelect2.FetchData()
-        If (INSTALACIJASelect2.IsDBNull(0)) Then
-            GetInternalRecordCount = 0
-        Else
-            GetInternalRecordCount = INSTALACIJASelect2.GetInt32(0)
-        End If
-        INSTALACIJASelect2.Close()
-        dsDefault.CloseConnection(connINSTALACIJASelect2)
+        INSTALACIJASelect2 = Nothing
+        Try
+            cmINSTALACIJASelect2 = connINSTALACIJASelect2.GetCommand( _
+                "SELECT COUNT(*) FROM [INSTALACIJA] (NOLOCK) ", _
+                False _
+            )
+            INSTALACIJASelect2 = cmINSTALACIJASelect2.FetchData()
+            If (INSTALACIJASelect2.IsDBNull(0)) Then
+                GetInternalRecordCount = 0
+            Else
+                GetInternalRecordCount = INSTALACIJASelect2.GetInt32(0)
+            End If
+        Finally
+            If Not INSTALACIJASelect2 Is Nothing Then INSTALACIJASelect2.Close()
+            dsDefault.CloseConnection(connINSTALACIJASelect2)
+        End Try
         Return GetInternalRecordCount
     End Function
 
@@ -837,12 +877,12 @@ Public Class INSTALACIJADataAdapter
     ''' </summary>
     Public Overridable Overloads Function Update(ByVal dataSet As System.Data.DataSet) As Integer Implements System.Data.IDataAdapter.Update, IINSTALACIJADataAdapter.Update
         InitializeMembers()
-        ' daCurrentTransaction is handed to the connection. It is set either through Transaction
-        ' or from the thread data slot read in Initialize.
-        connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
         INSTALACIJASet = CType(dataSet, INSTALACIJADataSet)
         'Test correct setting of dataset t type variable
         If Not (INSTALACIJASet Is Nothing) Then
+            ' daCurrentTransaction is handed to the connection. It is set either through Transaction
+            ' or from the thread data slot read in Initialize.
+            connDefault = dsDefault.GetReadWriteConnection(daCurrentTransaction)
             Try
                 connDefault.BeginTransaction()
                 ' The loop variable is the rowINSTALACIJA field, so every helper below works on
@@ -863,6 +903,7 @@ Public Class INSTALACIJADataAdapter
                         End If
                     End If
                 Next
+                connDefault.Commit()
 
                 Dim cache As Cache
 
@@ -870,10 +911,9 @@ Public Class INSTALACIJADataAdapter
                 ' Cached fill results are updated with the saved dataset while the rows still
                 ' carry their change states.
                 cache.Update(INSTALACIJASet, Configuration.Cache.PrettyOften)
-                ' AcceptChanges runs before Commit and clears the row states, so the dataset shows
+                ' AcceptChanges runs after Commit and clears the row states, so the dataset shows
                 ' no pending changes once Update returns.
                 dataSet.AcceptChanges()
-                connDefault.Commit()
             Catch e As Exception
                 ' When the failure comes before AcceptChanges, the dataset keeps its pending
                 ' changes and can be saved again.
@@ -1469,9 +1509,8 @@ Public Class INSTALACIJADataAdapter
                 recordCount = GetInternalRecordCountByPARTNERZADUZENJEIDPARTNER(rowINSTALACIJA.PARTNERZADUZENJEIDPARTNER)
                 ' Rows left after skipping startRow, capped at maxRows. Example: with 25 matching
                 ' records, startRow 20 and maxRows 10, the result is 5. With 50 records it is 10,
-                ' and with 15 records it is 0. Both branches pass through Short, so a page length
-                ' above 32767 raises OverflowException.
-                pageLength = CType(IIf(recordCount >= startRow + maxRows, maxRows, CType(IIf(recordCount >= startRow, recordCount - startRow, 0), Short)), Short)
+                ' and with 15 records it is 0.
+                pageLength = CInt(IIf(recordCount >= startRow + maxRows, maxRows, CInt(IIf(recordCount >= startRow, recordCount - startRow, 0))))
                 ' A page starting past the last record returns here, before any page query is
                 ' built or run.
                 If (pageLength = 0) Then
@@ -1484,7 +1523,7 @@ Public Class INSTALACIJADataAdapter
                 ' middle one keeps records 21 to 25, and the outer one returns them ascending. The
                 ' middle TOP must use the trimmed pageLength; with maxRows there it would return
                 ' records 16 to 25 and repeat part of the previous page.
-                scmdbuf = "SELECT * FROM (SELECT TOP " + pageLength.ToString() + " * FROM ( SELECT TOP " + (startRow + maxRows).ToString() + "  T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) WHERE T1.[PARTNERZADUZENJEIDPARTNER] = @PARTNERZADUZENJEIDPARTNER ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]) DK_A1  ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK] DESC, T1.[PARTNERZADUZENJEIDPARTNER] DESC, T1.[PROIZVODZADUZENJEIDPROIZVOD] DESC) DK_A2 ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]"
+                scmdbuf = "SELECT * FROM (SELECT TOP " + pageLength.ToString() + " * FROM ( SELECT TOP " + (startRow + maxRows).ToString() + "  T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) WHERE T1.[PARTNERZADUZENJEIDPARTNER] = @PARTNERZADUZENJEIDPARTNER ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]) DK_A1  ORDER BY [TKODOBIVAPAUSALIDDJELATNIK] DESC, [PARTNERZADUZENJEIDPARTNER] DESC, [PROIZVODZADUZENJEIDPROIZVOD] DESC) DK_A2 ORDER BY [TKODOBIVAPAUSALIDDJELATNIK], [PARTNERZADUZENJEIDPARTNER], [PROIZVODZADUZENJEIDPROIZVOD]"
             End If
         Else
             scmdbuf = "SELECT T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) WHERE T1.[PARTNERZADUZENJEIDPARTNER] = @PARTNERZADUZENJEIDPARTNER ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD] "
@@ -1519,12 +1558,12 @@ Public Class INSTALACIJADataAdapter
                 Dim pageLength As Integer
                 recordCount = GetInternalRecordCountByPROIZVODZADUZENJEIDPROIZVOD(rowINSTALACIJA.PROIZVODZADUZENJEIDPROIZVOD)
                 ' Same page-length rule as the partner scan: records left after startRow, capped
-                ' at maxRows, through Short.
-                pageLength = CType(IIf(recordCount >= startRow + maxRows, maxRows, CType(IIf(recordCount >= startRow, recordCount - startRow, 0), Short)), Short)
+                ' at maxRows.
+                pageLength = CInt(IIf(recordCount >= startRow + maxRows, maxRows, CInt(IIf(recordCount >= startRow, recordCount - startRow, 0))))
                 If (pageLength = 0) Then
                     Return
                 End If
-                scmdbuf = "SELECT * FROM (SELECT TOP " + pageLength.ToString() + " * FROM ( SELECT TOP " + (startRow + maxRows).ToString() + "  T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) WHERE T1.[PROIZVODZADUZENJEIDPROIZVOD] = @PROIZVODZADUZENJEIDPROIZVOD ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]) DK_A1  ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK] DESC, T1.[PARTNERZADUZENJEIDPARTNER] DESC, T1.[PROIZVODZADUZENJEIDPROIZVOD] DESC) DK_A2 ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]"
+                scmdbuf = "SELECT * FROM (SELECT TOP " + pageLength.ToString() + " * FROM ( SELECT TOP " + (startRow + maxRows).ToString() + "  T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) WHERE T1.[PROIZVODZADUZENJEIDPROIZVOD] = @PROIZVODZADUZENJEIDPROIZVOD ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]) DK_A1  ORDER BY [TKODOBIVAPAUSALIDDJELATNIK] DESC, [PARTNERZADUZENJEIDPARTNER] DESC, [PROIZVODZADUZENJEIDPROIZVOD] DESC) DK_A2 ORDER BY [TKODOBIVAPAUSALIDDJELATNIK], [PARTNERZADUZENJEIDPARTNER], [PROIZVODZADUZENJEIDPROIZVOD]"
             End If
         Else
             scmdbuf = "SELECT T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) WHERE T1.[PROIZVODZADUZENJEIDPROIZVOD] = @PROIZVODZADUZENJEIDPROIZVOD ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD] "
@@ -1559,12 +1598,12 @@ Public Class INSTALACIJADataAdapter
                 Dim pageLength As Integer
                 recordCount = GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIK(rowINSTALACIJA.TKODOBIVAPAUSALIDDJELATNIK)
                 ' Same page-length rule as the partner scan: records left after startRow, capped
-                ' at maxRows, through Short.
-                pageLength = CType(IIf(recordCount >= startRow + maxRows, maxRows, CType(IIf(recordCount >= startRow, recordCount - startRow, 0), Short)), Short)
+                ' at maxRows.
+                pageLength = CInt(IIf(recordCount >= startRow + maxRows, maxRows, CInt(IIf(recordCount >= startRow, recordCount - startRow, 0))))
                 If (pageLength = 0) Then
                     Return
                 End If
-                scmdbuf = "SELECT * FROM (SELECT TOP " + pageLength.ToString() + " * FROM ( SELECT TOP " + (startRow + maxRows).ToString() + "  T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) WHERE T1.[TKODOBIVAPAUSALIDDJELATNIK] = @TKODOBIVAPAUSALIDDJELATNIK ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]) DK_A1  ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK] DESC, T1.[PARTNERZADUZENJEIDPARTNER] DESC, T1.[PROIZVODZADUZENJEIDPROIZVOD] DESC) DK_A2 ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]"
+                scmdbuf = "SELECT * FROM (SELECT TOP " + pageLength.ToString() + " * FROM ( SELECT TOP " + (startRow + maxRows).ToString() + "  T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) WHERE T1.[TKODOBIVAPAUSALIDDJELATNIK] = @TKODOBIVAPAUSALIDDJELATNIK ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]) DK_A1  ORDER BY [TKODOBIVAPAUSALIDDJELATNIK] DESC, [PARTNERZADUZENJEIDPARTNER] DESC, [PROIZVODZADUZENJEIDPROIZVOD] DESC) DK_A2 ORDER BY [TKODOBIVAPAUSALIDDJELATNIK], [PARTNERZADUZENJEIDPARTNER], [PROIZVODZADUZENJEIDPROIZVOD]"
             End If
         Else
             scmdbuf = "SELECT T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) WHERE T1.[TKODOBIVAPAUSALIDDJELATNIK] = @TKODOBIVAPAUSALIDDJELATNIK ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD] "
@@ -1600,11 +1639,11 @@ Public Class INSTALACIJADataAdapter
                 recordCount = GetInternalRecordCountByTKODOBIVAPAUSALIDDJELATNIKPARTNERZADUZENJEIDPARTNER(rowINSTALACIJA.TKODOBIVAPAUSALIDDJELATNIK, rowINSTALACIJA.PARTNERZADUZENJEIDPARTNER)
                 ' Same page-length rule as the partner scan, counted on both the employee and the
                 ' partner key.
-                pageLength = CType(IIf(recordCount >= startRow + maxRows, maxRows, CType(IIf(recordCount >= startRow, recordCount - startRow, 0), Short)), Short)
+                pageLength = CInt(IIf(recordCount >= startRow + maxRows, maxRows, CInt(IIf(recordCount >= startRow, recordCount - startRow, 0))))
                 If (pageLength = 0) Then
                     Return
                 End If
-                scmdbuf = "SELECT * FROM (SELECT TOP " + pageLength.ToString() + " * FROM ( SELECT TOP " + (startRow + maxRows).ToString() + "  T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) WHERE T1.[TKODOBIVAPAUSALIDDJELATNIK] = @TKODOBIVAPAUSALIDDJELATNIK and T1.[PARTNERZADUZENJEIDPARTNER] = @PARTNERZADUZENJEIDPARTNER ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]) DK_A1  ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK] DESC, T1.[PARTNERZADUZENJEIDPARTNER] DESC, T1.[PROIZVODZADUZENJEIDPROIZVOD] DESC) DK_A2 ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]"
+                scmdbuf = "SELECT * FROM (SELECT TOP " + pageLength.ToString() + " * FROM ( SELECT TOP " + (startRow + maxRows).ToString() + "  T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) WHERE T1.[TKODOBIVAPAUSALIDDJELATNIK] = @TKODOBIVAPAUSALIDDJELATNIK and T1.[PARTNERZADUZENJEIDPARTNER] = @PARTNERZADUZENJEIDPARTNER ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]) DK_A1  ORDER BY [TKODOBIVAPAUSALIDDJELATNIK] DESC, [PARTNERZADUZENJEIDPARTNER] DESC, [PROIZVODZADUZENJEIDPROIZVOD] DESC) DK_A2 ORDER BY [TKODOBIVAPAUSALIDDJELATNIK], [PARTNERZADUZENJEIDPARTNER], [PROIZVODZADUZENJEIDPROIZVOD]"
             End If
         Else
             scmdbuf = "SELECT T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) WHERE T1.[TKODOBIVAPAUSALIDDJELATNIK] = @TKODOBIVAPAUSALIDDJELATNIK and T1.[PARTNERZADUZENJEIDPARTNER] = @PARTNERZADUZENJEIDPARTNER ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD] "
@@ -1648,11 +1687,11 @@ Public Class INSTALACIJADataAdapter
                 ' Counts the whole table without joins, while the page query joins all three
                 ' referenced tables.
                 recordCount = GetInternalRecordCount()
-                pageLength = CType(IIf(recordCount >= startRow + maxRows, maxRows, CType(IIf(recordCount >= startRow, recordCount - startRow, 0), Short)), Short)
+                pageLength = CInt(IIf(recordCount >= startRow + maxRows, maxRows, CInt(IIf(recordCount >= startRow, recordCount - startRow, 0))))
                 If (pageLength = 0) Then
                     Return
                 End If
-                scmdbuf = "SELECT * FROM (SELECT TOP " + pageLength.ToString() + " * FROM ( SELECT TOP " + (startRow + maxRows).ToString() + "  T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]) DK_A1  ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK] DESC, T1.[PARTNERZADUZENJEIDPARTNER] DESC, T1.[PROIZVODZADUZENJEIDPROIZVOD] DESC) DK_A2 ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]"
+                scmdbuf = "SELECT * FROM (SELECT TOP " + pageLength.ToString() + " * FROM ( SELECT TOP " + (startRow + maxRows).ToString() + "  T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD]) DK_A1  ORDER BY [TKODOBIVAPAUSALIDDJELATNIK] DESC, [PARTNERZADUZENJEIDPARTNER] DESC, [PROIZVODZADUZENJEIDPROIZVOD] DESC) DK_A2 ORDER BY [TKODOBIVAPAUSALIDDJELATNIK], [PARTNERZADUZENJEIDPARTNER], [PROIZVODZADUZENJEIDPROIZVOD]"
             End If
         Else
             scmdbuf = "SELECT T2.[IME] AS TKODOBIVAPAUSALIME, T3.[NAZIVPARTNER] AS PARTNERZADUZENJENAZIVPARTNER, T4.[NAZIVPROIZVOD] AS PROIZVODZADUZENJENAZIVPROIZVOD, T1.[KOLICINAZADUZENJA], T1.[TKODOBIVAPAUSALIDDJELATNIK] AS TKODOBIVAPAUSALIDDJELATNIK, T1.[PARTNERZADUZENJEIDPARTNER] AS PARTNERZADUZENJEIDPARTNER, T1.[PROIZVODZADUZENJEIDPROIZVOD] AS PROIZVODZADUZENJEIDPROIZVOD FROM ((([INSTALACIJA] T1 (NOLOCK) INNER JOIN [DJELATNIK] T2 (NOLOCK) ON T2.[IDDJELATNIK] = T1.[TKODOBIVAPAUSALIDDJELATNIK]) INNER JOIN [PARTNER] T3 (NOLOCK) ON T3.[IDPARTNER] = T1.[PARTNERZADUZENJEIDPARTNER]) INNER JOIN [PROIZVOD] T4 (NOLOCK) ON T4.[IDPROIZVOD] = T1.[PROIZVODZADUZENJEIDPROIZVOD]) ORDER BY T1.[TKODOBIVAPAUSALIDDJELATNIK], T1.[PARTNERZADUZENJEIDPARTNER], T1.[PROIZVODZADUZENJEIDPROIZVOD] "
@@ -1696,7 +1735,11 @@ Public Class INSTALACIJADataAdapter
     End Sub
 
     Private Sub ScanEndInstalacija()
-        INSTALACIJASelect5.Close()
+        ' INSTALACIJASelect5 is Nothing when the page started past the last row and no query ran.
+        If INSTALACIJASelect5 IsNot Nothing Then
+            INSTALACIJASelect5.Close()
+            INSTALACIJASelect5 = Nothing
+        End If
         dsDefault.CloseConnection(connINSTALACIJASelect5)
     End Sub
 
