@@ -154,7 +154,7 @@ Public Class PREGLEDRACUNADataAdapter
 
     Public Overridable Function Fill(ByVal dataSet As RACUNDataSet, ByVal oDBROJA As Integer, ByVal dOBROJA As Integer, ByVal zakojugodinu As String) As Integer Implements IPREGLEDRACUNADataAdapter.Fill
         Dim dataCache As Vallevan.Caching.Cache = EnterpriseLibrary.Instance.GetCache()
-        If Not dataCache.Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {"ODBROJA", "DOBROJA", "zakojugodinu"}, New Object() {oDBROJA, dOBROJA, zakojugodinu}) Then
+        If Not dataCache.Retrieve(dataSet, "Fill", FillMethod.Fill, New String() {"ODBROJA", "DOBROJA", "zakojugodinu", "Filter", "Order"}, New Object() {oDBROJA, dOBROJA, zakojugodinu, If(filterCondition, String.Empty), GetOrderString(Me.Order)}) Then
 
             PREGLEDRACUNASet = dataSet
 
@@ -168,7 +168,7 @@ Public Class PREGLEDRACUNADataAdapter
                 ' If executePrivate fires an exception, we're safe because 
                 ' Cleanup will be called.	
                 executePrivate(0, -1)
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", FillMethod.Fill, New String() {"ODBROJA", "DOBROJA", "zakojugodinu"}, New Object() {oDBROJA, dOBROJA, zakojugodinu}, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "Fill", FillMethod.Fill, New String() {"ODBROJA", "DOBROJA", "zakojugodinu", "Filter", "Order"}, New Object() {oDBROJA, dOBROJA, zakojugodinu, If(filterCondition, String.Empty), orderString}, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -179,7 +179,7 @@ Public Class PREGLEDRACUNADataAdapter
 
     Public Overridable Function FillPage(ByVal dataSet As RACUNDataSet, ByVal oDBROJA As Integer, ByVal dOBROJA As Integer, ByVal zakojugodinu As String, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IPREGLEDRACUNADataAdapter.FillPage
         Dim dataCache As Vallevan.Caching.Cache = EnterpriseLibrary.Instance.GetCache()
-        If Not dataCache.Retrieve(dataSet, "FillPage", FillMethod.FillPage, New String() {"ODBROJA", "DOBROJA", "zakojugodinu"}, New Object() {oDBROJA, dOBROJA, zakojugodinu}, startRow, maxRows) Then
+        If Not dataCache.Retrieve(dataSet, "FillPage", FillMethod.FillPage, New String() {"ODBROJA", "DOBROJA", "zakojugodinu", "Filter", "Order"}, New Object() {oDBROJA, dOBROJA, zakojugodinu, If(filterCondition, String.Empty), GetOrderString(Me.Order)}, startRow, maxRows) Then
 
             PREGLEDRACUNASet = dataSet
 
@@ -193,7 +193,7 @@ Public Class PREGLEDRACUNADataAdapter
                 ' If executePrivate fires an exception, we're safe because 
                 ' Cleanup will be called.	
                 executePrivate(startRow, maxRows)
-                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", FillMethod.FillPage, New String() {"ODBROJA", "DOBROJA", "zakojugodinu"}, New Object() {oDBROJA, dOBROJA, zakojugodinu}, startRow, maxRows, Configuration.Cache.PrettyOften)
+                EnterpriseLibrary.Instance.GetCache().Add(dataSet, "FillPage", FillMethod.FillPage, New String() {"ODBROJA", "DOBROJA", "zakojugodinu", "Filter", "Order"}, New Object() {oDBROJA, dOBROJA, zakojugodinu, If(filterCondition, String.Empty), orderString}, startRow, maxRows, Configuration.Cache.PrettyOften)
             Finally
                 Cleanup()
             End Try
@@ -210,28 +210,32 @@ Public Class PREGLEDRACUNADataAdapter
     Private Function GetInternalRecordCount(ByVal oDBROJA As Integer, ByVal dOBROJA As Integer, ByVal zakojugodinu As String) As Integer
 
         connRACUNSelect1 = dsDefault.GetReadOnlyConnection()
-        cmRACUNSelect1 = connRACUNSelect1.GetCommand("SELECT COUNT(*) FROM (([RACUN] T1 LEFT JOIN [IRASPRANCA] T2 ON T2.[IDIRASPRANCA] = T1.[IDIRASPRANCA]) INNER JOIN [PARTNER] T3 ON T3.[IDPARTNER] = T1.[PARTNERRACUNIDPARTNER]) WHERE (T1.[IDRACUN] >= @ODBROJA and T1.[RACUNGODINA] = @zakojugodinu) AND (T1.[IDRACUN] <= @DOBROJA) ", False)
-        If cmRACUNSelect1.IDbCommand.Parameters.Count = 0 Then
-            cmRACUNSelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@ODBROJA", SqlDbType.Int))
-            cmRACUNSelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@zakojugodinu", SqlDbType.NVarChar, 4))
-            cmRACUNSelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@DOBROJA", SqlDbType.Int))
-        End If
-        cmRACUNSelect1.SetParameter(0, oDBROJA)
-        cmRACUNSelect1.SetParameter(1, zakojugodinu)
-        cmRACUNSelect1.SetParameter(2, dOBROJA)
-        cmRACUNSelect1.ErrorMask = ErrorMask.UseDefault Or ErrorMask.UseException
-        RACUNSelect1 = cmRACUNSelect1.FetchData()
+        RACUNSelect1 = Nothing
+        Try
+            cmRACUNSelect1 = connRACUNSelect1.GetCommand("SELECT COUNT(*) FROM (([RACUN] T1 LEFT JOIN [IRASPRANCA] T2 ON T2.[IDIRASPRANCA] = T1.[IDIRASPRANCA]) INNER JOIN [PARTNER] T3 ON T3.[IDPARTNER] = T1.[PARTNERRACUNIDPARTNER]) WHERE " & filterString & " (T1.[IDRACUN] >= @ODBROJA and T1.[RACUNGODINA] = @zakojugodinu) AND (T1.[IDRACUN] <= @DOBROJA) ", False)
+            If cmRACUNSelect1.IDbCommand.Parameters.Count = 0 Then
+                cmRACUNSelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@ODBROJA", SqlDbType.Int))
+                cmRACUNSelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@zakojugodinu", SqlDbType.NVarChar, 4))
+                cmRACUNSelect1.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@DOBROJA", SqlDbType.Int))
+            End If
+            cmRACUNSelect1.SetParameter(0, oDBROJA)
+            cmRACUNSelect1.SetParameter(1, zakojugodinu)
+            cmRACUNSelect1.SetParameter(2, dOBROJA)
+            cmRACUNSelect1.ErrorMask = ErrorMask.UseDefault Or ErrorMask.UseException
+            RACUNSelect1 = cmRACUNSelect1.FetchData()
 
 
 
-        If RACUNSelect1.IsDBNull(0) Then
-            m_RecordCount = 0
-        Else
-            m_RecordCount = RACUNSelect1.GetInt32(0)
-        End If
+            If RACUNSelect1.IsDBNull(0) Then
+                m_RecordCount = 0
+            Else
+                m_RecordCount = RACUNSelect1.GetInt32(0)
+            End If
 
-        RACUNSelect1.Close()
-        dsDefault.CloseConnection(connRACUNSelect1)
+        Finally
+            If Not RACUNSelect1 Is Nothing Then RACUNSelect1.Close()
+            dsDefault.CloseConnection(connRACUNSelect1)
+        End Try
 
         Return m_RecordCount
     End Function
@@ -261,7 +265,7 @@ Public Class PREGLEDRACUNADataAdapter
     End Function
 
     Public Overridable Function Fill(ByVal dataSet As RACUNDataSet) As Integer Implements IPREGLEDRACUNADataAdapter.Fill
-        If (Not (fillDataParameters) Is Nothing) Then
+        If (Not (fillDataParameters) Is Nothing) AndAlso (Not (fillDataParameters(0).Value) Is Nothing) Then
             Fill(dataSet, System.Int32.Parse(fillDataParameters(0).Value.ToString), System.Int32.Parse(fillDataParameters(1).Value.ToString), fillDataParameters(2).Value.ToString)
         Else
             Throw New ArgumentException
@@ -270,7 +274,7 @@ Public Class PREGLEDRACUNADataAdapter
     End Function
 
     Public Overridable Function FillPage(ByVal dataSet As RACUNDataSet, ByVal startRow As Integer, ByVal maxRows As Integer) As Integer Implements IPREGLEDRACUNADataAdapter.FillPage
-        If (Not (fillDataParameters) Is Nothing) Then
+        If (Not (fillDataParameters) Is Nothing) AndAlso (Not (fillDataParameters(0).Value) Is Nothing) Then
             FillPage(dataSet, System.Int32.Parse(fillDataParameters(0).Value.ToString), System.Int32.Parse(fillDataParameters(1).Value.ToString), fillDataParameters(2).Value.ToString, startRow, maxRows)
         Else
             Throw New ArgumentException
@@ -291,9 +295,12 @@ Public Class PREGLEDRACUNADataAdapter
                 scmdbuf = "SELECT TOP " & maxRows.ToString & "  T1.[IDRACUN], T1.[RACUNGODINA], T1.[DATUMRACUN], T1.[VALUTARACUN], T1.[PARTNERRACUNIDPARTNER] AS PARTNERRACUNIDPARTNER, T3.[NAZIVPARTNER] AS PARTNERRACUNNAZIVPARTNER, T3.[partnermjesto] AS PARTNERRACUNmjesto, T1.[ODDATUMA], T1.[DODATUMA], T1.[NAPOMENARACUN], T1.[poziv], T3.[partnerulica] AS PARTNERRACUNulica, T3.[MB] AS PARTNERRACUNMB, T1.[MODEL], T1.[osobamjestobroj], T1.[slovima], T1.[IDIRASPRANCA], T2.[IDKONTAPDVIDKONTO], T2.[IDKONTAPOTRAZIVANJAIDKONTO], T2.[IDKONTAPRIHODAIDKONTO], T2.[IDORGJED], T2.[IDMJESTOTROSKA], T2.[IDTIPIRA], T2.[STRANAPDVIDSTRANA], T2.[STRANAPOTRAZIVANJEIDSTRANA], T2.[STRANAPRIHODIDSTRANA], T3.[partnerwww] AS PARTNERRACUNwww, T3.[RacunPostom] AS PARTNERRACUNRacunPostom, T3.[OIB] AS PARTNERRACUNOIB FROM (([RACUN] T1 LEFT JOIN [IRASPRANCA] T2 ON T2.[IDIRASPRANCA] = T1.[IDIRASPRANCA]) INNER JOIN [PARTNER] T3 ON T3.[IDPARTNER] = T1.[PARTNERRACUNIDPARTNER]) WHERE " & filterString & " (T1.[IDRACUN] >= @ODBROJA and T1.[RACUNGODINA] = @zakojugodinu) AND (T1.[IDRACUN] <= @DOBROJA)" & orderString & ""
             Else
                 Dim recordCount As Integer = GetInternalRecordCount(AV8ODBROJA, AV9DOBROJA, AV10zakoju)
-                Dim newRowNum As Int16 = CShort(IIf((recordCount >= (startRow + maxRows)), maxRows, CShort(IIf(recordCount >= (startRow), (recordCount - startRow), 0))))
-                If newRowNum = 0 Then Return
-                scmdbuf = "SELECT * FROM (SELECT TOP " + newRowNum.ToString & " * FROM ( SELECT TOP " + (startRow + maxRows).ToString & "  T1.[IDRACUN], T1.[RACUNGODINA], T1.[DATUMRACUN], T1.[VALUTARACUN], T1.[PARTNERRACUNIDPARTNER] AS PARTNERRACUNIDPARTNER, T3.[NAZIVPARTNER] AS PARTNERRACUNNAZIVPARTNER, T3.[partnermjesto] AS PARTNERRACUNmjesto, T1.[ODDATUMA], T1.[DODATUMA], T1.[NAPOMENARACUN], T1.[poziv], T3.[partnerulica] AS PARTNERRACUNulica, T3.[MB] AS PARTNERRACUNMB, T1.[MODEL], T1.[osobamjestobroj], T1.[slovima], T1.[IDIRASPRANCA], T2.[IDKONTAPDVIDKONTO], T2.[IDKONTAPOTRAZIVANJAIDKONTO], T2.[IDKONTAPRIHODAIDKONTO], T2.[IDORGJED], T2.[IDMJESTOTROSKA], T2.[IDTIPIRA], T2.[STRANAPDVIDSTRANA], T2.[STRANAPOTRAZIVANJEIDSTRANA], T2.[STRANAPRIHODIDSTRANA], T3.[partnerwww] AS PARTNERRACUNwww, T3.[RacunPostom] AS PARTNERRACUNRacunPostom, T3.[OIB] AS PARTNERRACUNOIB FROM (([RACUN] T1 LEFT JOIN [IRASPRANCA] T2 ON T2.[IDIRASPRANCA] = T1.[IDIRASPRANCA]) INNER JOIN [PARTNER] T3 ON T3.[IDPARTNER] = T1.[PARTNERRACUNIDPARTNER]) WHERE " & filterString & " (T1.[IDRACUN] >= @ODBROJA and T1.[RACUNGODINA] = @zakojugodinu) AND (T1.[IDRACUN] <= @DOBROJA)" & orderString & ") DK_A1  ORDER BY T1.[IDRACUN] DESC) DK_A2" & orderString & ""
+                Dim newRowNum As Integer = CInt(IIf((recordCount >= (startRow + maxRows)), maxRows, CInt(IIf(recordCount >= (startRow), (recordCount - startRow), 0))))
+                If newRowNum = 0 Then
+                    dsDefault.CloseConnection(connRACUNSelect2)
+                    Return
+                End If
+                scmdbuf = "SELECT * FROM (SELECT TOP " + newRowNum.ToString & " * FROM ( SELECT TOP " + (startRow + maxRows).ToString & "  T1.[IDRACUN], T1.[RACUNGODINA], T1.[DATUMRACUN], T1.[VALUTARACUN], T1.[PARTNERRACUNIDPARTNER] AS PARTNERRACUNIDPARTNER, T3.[NAZIVPARTNER] AS PARTNERRACUNNAZIVPARTNER, T3.[partnermjesto] AS PARTNERRACUNmjesto, T1.[ODDATUMA], T1.[DODATUMA], T1.[NAPOMENARACUN], T1.[poziv], T3.[partnerulica] AS PARTNERRACUNulica, T3.[MB] AS PARTNERRACUNMB, T1.[MODEL], T1.[osobamjestobroj], T1.[slovima], T1.[IDIRASPRANCA], T2.[IDKONTAPDVIDKONTO], T2.[IDKONTAPOTRAZIVANJAIDKONTO], T2.[IDKONTAPRIHODAIDKONTO], T2.[IDORGJED], T2.[IDMJESTOTROSKA], T2.[IDTIPIRA], T2.[STRANAPDVIDSTRANA], T2.[STRANAPOTRAZIVANJEIDSTRANA], T2.[STRANAPRIHODIDSTRANA], T3.[partnerwww] AS PARTNERRACUNwww, T3.[RacunPostom] AS PARTNERRACUNRacunPostom, T3.[OIB] AS PARTNERRACUNOIB FROM (([RACUN] T1 LEFT JOIN [IRASPRANCA] T2 ON T2.[IDIRASPRANCA] = T1.[IDIRASPRANCA]) INNER JOIN [PARTNER] T3 ON T3.[IDPARTNER] = T1.[PARTNERRACUNIDPARTNER]) WHERE " & filterString & " (T1.[IDRACUN] >= @ODBROJA and T1.[RACUNGODINA] = @zakojugodinu) AND (T1.[IDRACUN] <= @DOBROJA)" & orderString & ") DK_A1  ORDER BY [IDRACUN] DESC) DK_A2" & orderString.Replace("T1.", "") & ""
             End If
         Else
             scmdbuf = "SELECT T1.[IDRACUN], T1.[RACUNGODINA], T1.[DATUMRACUN], T1.[VALUTARACUN], T1.[PARTNERRACUNIDPARTNER] AS PARTNERRACUNIDPARTNER, T3.[NAZIVPARTNER] AS PARTNERRACUNNAZIVPARTNER, T3.[partnermjesto] AS PARTNERRACUNmjesto, T1.[ODDATUMA], T1.[DODATUMA], T1.[NAPOMENARACUN], T1.[poziv], T3.[partnerulica] AS PARTNERRACUNulica, T3.[MB] AS PARTNERRACUNMB, T1.[MODEL], T1.[osobamjestobroj], T1.[slovima], T1.[IDIRASPRANCA], T2.[IDKONTAPDVIDKONTO], T2.[IDKONTAPOTRAZIVANJAIDKONTO], T2.[IDKONTAPRIHODAIDKONTO], T2.[IDORGJED], T2.[IDMJESTOTROSKA], T2.[IDTIPIRA], T2.[STRANAPDVIDSTRANA], T2.[STRANAPOTRAZIVANJEIDSTRANA], T2.[STRANAPRIHODIDSTRANA], T3.[partnerwww] AS PARTNERRACUNwww, T3.[RacunPostom] AS PARTNERRACUNRacunPostom, T3.[OIB] AS PARTNERRACUNOIB FROM (([RACUN] T1 LEFT JOIN [IRASPRANCA] T2 ON T2.[IDIRASPRANCA] = T1.[IDIRASPRANCA]) INNER JOIN [PARTNER] T3 ON T3.[IDPARTNER] = T1.[PARTNERRACUNIDPARTNER]) WHERE " + filterString & " (T1.[IDRACUN] >= @ODBROJA and T1.[RACUNGODINA] = @zakojugodinu) AND (T1.[IDRACUN] <= @DOBROJA)" & orderString & " "
