@@ -156,9 +156,11 @@ Partial Public Class RACUNDataAdapter
                 dsDefault.CloseConnection(sParentConn)
                 Throw New DJELATNIKForeignKeyNotFoundException(String.Format(System.Globalization.CultureInfo.InvariantCulture, resourceManager.GetString("inex"), "DJELATNIK"))
             End If
-            rowRACUN1("TKOJEODRADIOIME") = Vallevan.Utils.StringUtil.ObjectStringRightTrim(dsDefault.Db.GetString(reader1, 0))
-            rowRACUN1("TKOJEODRADIOADRESA") = dsDefault.Db.GetString(reader1, 1)
-            rowRACUN1("TKOJEODRADIOMOBITEL") = dsDefault.Db.GetString(reader1, 2)
+            If sSelectCmd.HasMoreRows Then
+                rowRACUN1("TKOJEODRADIOIME") = Vallevan.Utils.StringUtil.ObjectStringRightTrim(dsDefault.Db.GetString(reader1, 0))
+                rowRACUN1("TKOJEODRADIOADRESA") = dsDefault.Db.GetString(reader1, 1)
+                rowRACUN1("TKOJEODRADIOMOBITEL") = dsDefault.Db.GetString(reader1, 2)
+            End If
             reader1.Close()
             dsDefault.CloseConnection(sParentConn)
         Else
