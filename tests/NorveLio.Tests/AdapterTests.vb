@@ -104,4 +104,26 @@ Public Class AdapterTests
         Assert.Equal(New Object() {4, 5, 6}, ds.PARTNER.Select("", "IDPARTNER").Select(Function(r) r("IDPARTNER")).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub StranicaIzlaznihRačunaIzaPrveIShemaSkupa()
+        Using cn As New SqlConnection(Baza)
+            cn.Open()
+            Call New SqlCommand("INSERT INTO TIPDOKUMENTA (IDTIPDOKUMENTA, NAZIVTIPDOKUMENTA) VALUES (1, 'Knjiga')", cn).ExecuteNonQuery()
+            Call New SqlCommand("INSERT INTO DOKUMENT (IDDOKUMENT, IDTIPDOKUMENTA, NAZIVDOKUMENT, PS, SKRACENIDOKUMENT) VALUES (1, 1, 'IRA', 0, 'IRA')", cn).ExecuteNonQuery()
+            For id As Integer = 1 To 3
+                Call New SqlCommand("INSERT INTO IRA (IDDOKUMENT, IRAGODINA, IDIRA, DATUMIRA, DVOIRA, IDPARTNER, IDTIPIRA, IZVOZ, KRAJNJAOSNOVICA, KRAJNJAPOREZ, NEPODLEZE, OSNOVICAZA0, OSTALO, POREZNIOSNOVICA, POREZNIPOREZ, UKUPNOIRA, VALUTAIRA) VALUES (1, '2026', " & id & ", '2026-01-01', '2026-01-01', 1, 1, 0, 0, 0, 0, 0, 0, 100, 25, 125, '2026-02-01')", cn).ExecuteNonQuery()
+            Next
+        End Using
+        ' The second page goes through the nested TOP query; a page past the last row loads nothing.
+        Dim adapter As IIRADataAdapter = New SimpleDataAdapterFactory().GetIRADataAdapter()
+        Dim ds As New IRADataSet
+        adapter.FillPage(ds, 1, 1)
+        Assert.Equal(New Object() {2}, ds.IRA.Select().Select(Function(r) r("IDIRA")).ToArray())
+        Dim ura As New URADataSet
+        Call New SimpleDataAdapterFactory().GetURADataAdapter().FillPage(ura, 5, 1)
+        Assert.Equal(0, ura.URA.Rows.Count)
+        ' FillSchema gives the set's tables, each once.
+        Assert.Equal(New DataTable() {ds.IRA}, CType(adapter, IDataAdapter).FillSchema(ds, SchemaType.Source))
+    End Sub
+
 End Class
