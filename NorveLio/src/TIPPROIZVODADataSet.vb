@@ -21,6 +21,7 @@ Public Class TIPPROIZVODADataReader
    	End Sub
 
 	Private Sub init_reader()
+		Dispose()
 		Initialize()
 		dsDefault = New DataStore(New SqlServerHandler(), Configuration.ConnectionString)
 		m_Disposed = False
@@ -75,10 +76,10 @@ Public Class TIPPROIZVODADataReader
 			' The nested Finally blocks make the connection close and the store dispose even
 			' if closing the reader throws.
 			Try
-				TIPPROIZVODASelect5.Close()
+				If TIPPROIZVODASelect5 IsNot Nothing Then TIPPROIZVODASelect5.Close()
 			Finally
 				Try
-					connDefault.Close()
+					If connDefault IsNot Nothing Then connDefault.Close()
 					
 				Finally
 					Cleanup()
@@ -93,7 +94,7 @@ Public Class TIPPROIZVODADataReader
 	
 	 Protected Sub Cleanup()
 		
-   		dsDefault.Dispose
+   		If dsDefault IsNot Nothing Then dsDefault.Dispose
     		
 	End Sub
 

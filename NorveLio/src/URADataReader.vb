@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Reads supplier invoice rows joined with document, invoice type and partner. Each Open method
-''' replaces the data store, connection, command and reader held in the fields, and Dispose releases
-''' whichever set was stored last.
+''' releases, then replaces the data store, connection, command and reader held in the fields, and
+''' Dispose releases whichever set was stored last.
 ''' </summary>
 Public Class URADataReader
     Implements IDisposable
@@ -22,6 +22,7 @@ Public Class URADataReader
     ''' a new SQL Server data store from the configured connection string.
     ''' </summary>
     Private Sub init_reader()
+        Dispose()
         Initialize()
         dsDefault = New Vallevan.Data.DataStore(New Vallevan.Data.SqlServerHandler, NorveLio.Configuration.ConnectionString)
         m_Disposed = False
@@ -199,10 +200,10 @@ Public Class URADataReader
             ' The nested Finally blocks make the connection close and the data store dispose run
             ' even when closing the reader throws.
             Try
-                URASelect6.Close()
+                If URASelect6 IsNot Nothing Then URASelect6.Close()
             Finally
                 Try
-                    connDefault.Close()
+                    If connDefault IsNot Nothing Then connDefault.Close()
                 Finally
                     Cleanup()
                 End Try
@@ -223,7 +224,7 @@ Public Class URADataReader
     ''' connection are closed.
     ''' </summary>
     Protected Sub Cleanup()
-        dsDefault.Dispose()
+        If dsDefault IsNot Nothing Then dsDefault.Dispose()
     End Sub
 
     Private Sub Initialize()
