@@ -126,4 +126,20 @@ Public Class AdapterTests
         Assert.Equal(New DataTable() {ds.IRA}, CType(adapter, IDataAdapter).FillSchema(ds, SchemaType.Source))
     End Sub
 
+    <Fact>
+    Public Sub ČitačZatvaraPrethodnoOtvaranjeINeSkrivaGreškuBaze()
+        ' A second Open closes the first reader, and Dispose after a failed Open keeps the error.
+        Using citac As New POREZDataReader
+            Dim prvi As IDataReader = citac.Open()
+            Assert.True(citac.OpenByIDPOREZ(1).Read())
+            Assert.True(prvi.IsClosed)
+        End Using
+        NorveLio.Configuration.ConnectionString = Baza.Replace("NorveLioTests", "NemaTeBaze") & ";ConnectRetryCount=0"
+        Assert.Throws(Of SqlException)(Sub()
+                                           Using citac As New POREZDataReader
+                                               citac.Open()
+                                           End Using
+                                       End Sub)
+    End Sub
+
 End Class
