@@ -60,4 +60,18 @@ Public Class HostTests
         WaitFor(Function() host.DataGrid.Rows.Count > 10 AndAlso Not host.DataGrid.GridLoading)
         Assert.Equal(20, host.DataGrid.Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub HostShowsTheGridAndDataSetItIsGiven()
+        Dim host As New INSTALACIJAUserDataGrid With {.FillAtStartup = False}
+        Dim grid As New INSTALACIJADataGrid With {.FillAtStartup = False}
+        host.DataGrid = grid
+        Assert.Same(host, grid.Parent)
+        Assert.Equal(1, host.Controls.Count)
+
+        Dim counts As New brojzaduzenihUserDataGrid With {.FillAtStartup = False}
+        Dim data As New NorveLio.brojzaduzenihDataSet
+        counts.DataGrid.DataSet = data
+        Assert.Same(data.INSTALACIJA, counts.DataView.Table)
+    End Sub
 End Class
