@@ -42,7 +42,7 @@ Partial Public Class AKTIVNEGODINEUserDataGrid
 		End Get
   End Property
 
-  <DefaultValue(true), Category("Vallevan Work With ")> _
+  <DefaultValue(False), Category("Vallevan Work With ")> _
   Public Overridable Property FillByPage() As Boolean
     Get
 			Return Me.DataGrid.FillByPage      

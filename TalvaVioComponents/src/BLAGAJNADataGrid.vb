@@ -72,7 +72,7 @@ Public Class BLAGAJNADataGrid
         End Get
     End Property
 
-    <CategoryAttribute("Vallevan Work With "), DefaultValue(True)> _
+    <CategoryAttribute("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.m_FillByPage

@@ -68,7 +68,7 @@ Public Class BLGVRSTEDOKDataGrid
         End Get
     End Property
 
-    <CategoryAttribute("Vallevan Work With "), DefaultValue(True)> _
+    <CategoryAttribute("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.m_FillByPage

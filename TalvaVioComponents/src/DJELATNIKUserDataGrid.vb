@@ -46,7 +46,7 @@ Partial Public Class DJELATNIKUserDataGrid
     ''' Kept only on the inner grid; DefaultValue just marks which value the designer leaves
     ''' unsaved.
     ''' </summary>
-    <DefaultValue(True), CategoryAttribute("Vallevan Work With ")> _
+    <DefaultValue(False), CategoryAttribute("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.DataGrid.FillByPage

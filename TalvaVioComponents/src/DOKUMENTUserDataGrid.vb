@@ -56,7 +56,7 @@ Public Class DOKUMENTUserDataGrid
         End Get
     End Property
     <Category("Vallevan Work With ")> _
-    <DefaultValue(True)> _
+    <DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.DataGrid.FillByPage

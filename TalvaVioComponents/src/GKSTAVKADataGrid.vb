@@ -58,7 +58,7 @@ Public Class GKSTAVKADataGrid
         End Get
     End Property
 
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.m_FillByPage
@@ -522,7 +522,7 @@ Public Class INSTALACIJADataGrid
         End Get
     End Property
 
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.m_FillByPage

@@ -51,7 +51,7 @@ Partial Public Class GKSTAVKAUserDataGrid
     ''' These properties keep no state of their own; every read and write goes to DataGrid. Setting
     ''' them before DataGrid is replaced therefore does not carry over to the new grid.
     ''' </summary>
-    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(True)> _
+    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return (DataGrid.FillByPage)

@@ -62,7 +62,7 @@ Partial Public Class IRASPRANCAUserDataGrid
     ''' always comes from the inner grid.
     ''' </summary>
     <System.ComponentModel.Category("Vallevan Work With ")> _
-    <System.ComponentModel.DefaultValue(True)> _
+    <System.ComponentModel.DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         ' delegujem logiku u datagrid
         Get

@@ -46,7 +46,7 @@ Public Class IRAUserDataGrid
     End Property
 
     <System.ComponentModel.Category("Vallevan Work With "), _
-    System.ComponentModel.DefaultValueAttribute(True)> _
+    System.ComponentModel.DefaultValueAttribute(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

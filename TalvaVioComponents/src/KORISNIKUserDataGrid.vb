@@ -46,7 +46,7 @@ Public Class KORISNIKUserDataGrid
 	''' <summary>
 	''' DefaultValue only steers designer serialization; the value itself lives on the inner grid.
 	''' </summary>
-	<System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(True)> _
+	<System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(False)> _
 	Public Overridable Property FillByPage() As Boolean
 		Get
 			FillByPage = DataGrid.FillByPage

@@ -63,7 +63,7 @@ Partial Public Class PARTNERUserDataGrid
     ''' <summary>
     ''' These properties keep no state; each goes to whatever grid DataGrid returns at that moment.
     ''' </summary>
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

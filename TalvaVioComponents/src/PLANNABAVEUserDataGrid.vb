@@ -49,7 +49,7 @@ Public Class PLANNABAVEUserDataGrid
     ''' DefaultValue attributes here only guide designer serialization; the real values live on the
     ''' inner grid.
     ''' </summary>
-    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(True)> _
+    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

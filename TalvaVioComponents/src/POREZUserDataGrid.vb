@@ -45,7 +45,7 @@ Public Class POREZUserDataGrid
     End Property
 
 
-    <System.ComponentModel.DefaultValue(True), System.ComponentModel.Category("Vallevan Work With ")> _
+    <System.ComponentModel.DefaultValue(False), System.ComponentModel.Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

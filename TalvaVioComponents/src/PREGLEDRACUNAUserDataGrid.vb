@@ -57,7 +57,7 @@ Public Class PREGLEDRACUNAUserDataGrid
     End Property
 
     <System.ComponentModel.Category("Vallevan Work With ")> _
-    <System.ComponentModel.DefaultValue(True)> _
+    <System.ComponentModel.DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

@@ -44,7 +44,7 @@ Partial Public Class PREGLEDSVIHRACUNAUserDataGrid
 		End Get
 	End Property
 
-	<System.ComponentModel.DefaultValue(True)> _
+	<System.ComponentModel.DefaultValue(False)> _
 	<System.ComponentModel.Category("Vallevan Work With ")> _
 	Public Overridable Property FillByPage() As Boolean
 		Get

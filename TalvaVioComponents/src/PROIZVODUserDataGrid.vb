@@ -79,7 +79,7 @@ Public Class PROIZVODUserDataGrid
     ''' These properties store nothing themselves and read and write the inner grid directly.
     ''' </summary>
     <Category("Vallevan Work With "), _
-    DefaultValue(True)> _
+    DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
     Get
       Return DataGrid.FillByPage

@@ -144,7 +144,7 @@ Public Class RACUNDataGrid
 '''<summary>
 '''  Gets or sets the FillByPage property. If true, the data will be filled page by page.
 '''</summary>
-<System.ComponentModel.DefaultValue(True)> _
+<System.ComponentModel.DefaultValue(False)> _
 <System.ComponentModel.Category("Vallevan Work With ")> _
 Public Overridable Property FillByPage() As Boolean
     Get

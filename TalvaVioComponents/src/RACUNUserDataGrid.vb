@@ -58,7 +58,7 @@ Public Class RACUNUserDataGrid
     End Property
 
     <Category("Vallevan Work With "), _
-     DefaultValue(True)> _
+     DefaultValue(False)> _
     Overridable Property FillByPage() As Boolean
         Get
             Return Me.DataGrid.FillByPage

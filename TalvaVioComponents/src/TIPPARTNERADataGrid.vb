@@ -50,7 +50,7 @@ Inherits VallevanDataGrid
 #End Region
 
     Private m_FillByPage As Boolean = False
-    <DefaultValue(True), Category("Vallevan Work With ")> _
+    <DefaultValue(False), Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage

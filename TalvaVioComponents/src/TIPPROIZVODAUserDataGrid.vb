@@ -51,7 +51,7 @@ Public Class TIPPROIZVODAUserDataGrid
 	''' <summary>
 	''' Stored only on the inner grid, so it follows whatever DataGrid returns.
 	''' </summary>
-	<Category("Vallevan Work With "), DefaultValue(True)> _
+	<Category("Vallevan Work With "), DefaultValue(False)> _
 	Public Overridable Property FillByPage() As Boolean
 		Get
 			Return DataGrid.FillByPage

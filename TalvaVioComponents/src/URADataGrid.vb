@@ -62,7 +62,7 @@ Public Class URADataGrid
 	  End Get
   End Property
 
-	<Category("Vallevan Work With "), DefaultValue(true)> _
+	<Category("Vallevan Work With "), DefaultValue(False)> _
 	Public Overridable Property FillByPage() As Boolean
 		Get
 			Return m_FillByPage

@@ -61,7 +61,7 @@ Partial Public Class URAUserDataGrid
     End Property
 
     <Category("Vallevan Work With "), _
-    DefaultValue(True)> _
+    DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             FillByPage = DataGrid.FillByPage

@@ -48,7 +48,7 @@ Public Class brojzaduzenihUserDataGrid
     ''' drops their earlier values.
     ''' </summary>
     <System.ComponentModel.Category("Vallevan Work With ")> _
-    <System.ComponentModel.DefaultValue(True)> _
+    <System.ComponentModel.DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage
