@@ -175,6 +175,7 @@ Public Class BLAGAJNADataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub
@@ -273,6 +274,7 @@ Public Class BLAGAJNADataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub

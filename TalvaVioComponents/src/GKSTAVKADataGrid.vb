@@ -305,6 +305,7 @@ Public Class GKSTAVKADataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(ex.Message)
         End Try
     End Sub
@@ -410,6 +411,7 @@ Public Class GKSTAVKADataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(ex.Message)
         End Try
     End Sub
@@ -672,6 +674,7 @@ Public Overridable ReadOnly Property GridLoading() As Boolean
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(ex.Message)
         End Try
     End Sub
@@ -758,6 +761,7 @@ Public Overridable ReadOnly Property GridLoading() As Boolean
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(ex.Message)
         End Try
     End Sub

@@ -313,9 +313,9 @@ Private Sub FillDataThread(ByVal state As Object)
             ResumeBindingPostThread()
         End If
     Catch ex As Vallevan.Exception
-        ' Only Vallevan.Exception is caught. On that path ResumeBindingPostThread is not
-        ' reached, so the cursor and GridLoading keep the values set before the load. Other
-        ' exceptions leave the method.
+        ' Only Vallevan.Exception is caught. On that path the grid is resumed before the message
+        ' shows. Other exceptions leave the method.
+        If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
         Me.ShowMessage(ex.Message)
     End Try
 End Sub
@@ -414,6 +414,7 @@ Private Sub ReFillDataThread(ByVal state As Object)
             ResumeBindingPostThread()
         End If
     Catch ex As Vallevan.Exception
+        If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
         Me.ShowMessage(ex.Message)
     End Try
 End Sub

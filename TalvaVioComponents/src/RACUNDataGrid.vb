@@ -329,9 +329,9 @@ Private Sub FillDataThread(ByVal state As Object)
             ResumeBindingPostThread()
         End If
     Catch ex As Vallevan.Exception
-        ' Only Vallevan.Exception is handled. When it is shown, ResumeBindingPostThread does
-        ' not run, and GridLoading and the wait cursor keep the values set before the load.
-        ' Any other exception propagates.
+        ' Only Vallevan.Exception is handled. The grid is resumed before it is shown. Any other
+        ' exception propagates.
+        If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
         Me.ShowMessage(ex.Message)
     End Try
 End Sub
@@ -431,6 +431,7 @@ Private Sub ReFillDataThread(ByVal state As Object)
             ResumeBindingPostThread()
         End If
     Catch ex As Vallevan.Exception
+        If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
         Me.ShowMessage(ex.Message)
     End Try
 End Sub

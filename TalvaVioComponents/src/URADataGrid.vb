@@ -228,6 +228,7 @@ Public Class URADataGrid
         ResumeBindingPostThread()
       End If
     Catch ex As Vallevan.Exception
+      If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
       ShowMessage(ex.Message)
     End Try
   End Sub
@@ -317,6 +318,7 @@ Public Class URADataGrid
 				ResumeBindingPostThread()
 			End If
     Catch ex As Vallevan.Exception
+      If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
       ShowMessage(ex.Message)
     End Try
 	End Sub
