@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.AKTIVNEGODINEDataSet)
             dsAKTIVNEGODINEDataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.AKTIVNEGODINE
         End Set
     End Property
 

@@ -49,6 +49,7 @@ Public Class BLAGAJNADataGrid
         End Get
         Set(ByVal Value As BLAGAJNADataSet)
             Me.dsBLAGAJNADataSet1 = Value
+            If Not Value Is Nothing Then Me.dv1.Table = Value.BLAGAJNA
         End Set
     End Property
 

@@ -45,6 +45,7 @@ Public Class BLGVRSTEDOKDataGrid
         End Get
         Set(ByVal Value As BLGVRSTEDOKDataSet)
             Me.dsBLGVRSTEDOKDataSet1 = Value
+            If Not Value Is Nothing Then Me.dv1.Table = Value.BLGVRSTEDOK
         End Set
     End Property
 

@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.DOKUMENTDataSet)
             dsDOKUMENTDataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.DOKUMENT
         End Set
     End Property
 

@@ -33,6 +33,7 @@ Public Class GKSTAVKADataGrid
         End Get
         Set(ByVal Value As NorveLio.GKSTAVKADataSet)
             Me.dsGKSTAVKADataSet1 = Value
+            If Not Value Is Nothing Then Me.dv1.Table = Value.GKSTAVKA
         End Set
     End Property
 
@@ -501,6 +502,7 @@ Public Class INSTALACIJADataGrid
         End Get
         Set(ByVal Value As NorveLio.INSTALACIJADataSet)
             Me.dsINSTALACIJADataSet1 = Value
+            If Not Value Is Nothing Then Me.dv1.Table = Value.INSTALACIJA
         End Set
     End Property
 

@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.IRADataSet)
             dsIRADataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.IRA
         End Set
     End Property
 

@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.IRASPRANCADataSet)
             dsIRASPRANCADataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.IRASPRANCA
         End Set
     End Property
 

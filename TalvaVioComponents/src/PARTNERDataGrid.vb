@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.PARTNERDataSet)
             dsPARTNERDataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.PARTNER
         End Set
     End Property
 

@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.POREZDataSet)
             dsPOREZDataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.POREZ
         End Set
     End Property
 

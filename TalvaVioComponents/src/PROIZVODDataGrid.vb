@@ -106,6 +106,7 @@ Public Class PROIZVODDataGrid
         End Get
         Set(ByVal Value As NorveLio.PROIZVODDataSet)
             dsPROIZVODDataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.PROIZVOD
         End Set
     End Property
 

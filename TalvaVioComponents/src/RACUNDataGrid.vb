@@ -110,6 +110,7 @@ Public Class RACUNDataGrid
         End Get
         Set(ByVal Value As NorveLio.RACUNDataSet)
             dsRACUNDataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.RACUN
         End Set
     End Property
 

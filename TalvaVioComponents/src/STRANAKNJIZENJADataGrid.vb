@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.STRANAKNJIZENJADataSet)
             dsSTRANAKNJIZENJADataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.STRANAKNJIZENJA
         End Set
     End Property
 

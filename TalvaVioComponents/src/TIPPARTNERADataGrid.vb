@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.TIPPARTNERADataSet)
             dsTIPPARTNERADataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.TIPPARTNERA
         End Set
     End Property
 

@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.TIPURADataSet)
             dsTIPURADataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.TIPURA
         End Set
     End Property
 

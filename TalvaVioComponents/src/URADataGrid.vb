@@ -37,6 +37,7 @@ Public Class URADataGrid
     End Get
     Set(ByVal Value As NorveLio.URADataSet)
       Me.dsURADataSet1 = Value
+      If Not Value Is Nothing Then Me.dv1.Table = Value.URA
     End Set
   End Property
 
