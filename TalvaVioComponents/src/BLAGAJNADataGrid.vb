@@ -292,7 +292,7 @@ Public Class BLAGAJNADataGrid
         If Me.GridLoading Then Exit Sub
         ' Bottom reached. With 60 rows loaded, first visible index 45 and 15 visible rows, 45 + 15
         ' >= 60, so the page starting at row 60 is requested.
-        If (arow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count) Then
+        If (arow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count) AndAlso Me.dsBLAGAJNADataSet1.BLAGAJNA.Rows.Count >= m_StartRow + m_PageSize Then
             m_StartRow += m_PageSize
             Refill(m_StartRow)
         End If

@@ -269,7 +269,7 @@ Public Class BLGVRSTEDOKDataGrid
         If Me.GridLoading Then Exit Sub
         ' With 60 rows loaded, first visible index 50 and 10 visible rows, 50 + 10 >= 60, so the
         ' page from row 60 is requested.
-        If (arow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count) Then
+        If (arow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count) AndAlso Me.dsBLGVRSTEDOKDataSet1.BLGVRSTEDOK.Rows.Count >= m_StartRow + m_PageSize Then
             m_StartRow += m_PageSize
             Refill(m_StartRow)
         End If

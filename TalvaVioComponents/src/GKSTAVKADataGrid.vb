@@ -433,7 +433,7 @@ Public Class GKSTAVKADataGrid
         ' This is true once the last loaded row is in view. For example, with 60 rows loaded,
         ' the first visible row at index 45 and 15 rows visible, 45 + 15 >= 60, so m_StartRow
         ' moves from 0 to 60 and the next page starts at row 60.
-        If FirstVisibleRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count Then
+        If FirstVisibleRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count AndAlso Me.dsGKSTAVKADataSet1.GKSTAVKA.Rows.Count >= m_StartRow + m_PageSize Then
             ' m_StartRow only grows while scrolling. Fill is the only place that resets it to
             ' 0.
             m_StartRow += m_PageSize
@@ -779,7 +779,7 @@ Public Overridable ReadOnly Property GridLoading() As Boolean
         If GridLoading Then Exit Sub
         ' This is true once the last loaded row is visible. With 60 rows, a first visible
         ' index of 50 and 10 visible rows, the next page starts at row 60.
-        If FirstVisibleRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count Then
+        If FirstVisibleRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count AndAlso Me.dsINSTALACIJADataSet1.INSTALACIJA.Rows.Count >= m_StartRow + m_PageSize Then
             m_StartRow += m_PageSize
             Me.Refill(m_StartRow)
         End If

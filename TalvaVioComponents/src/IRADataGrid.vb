@@ -324,7 +324,7 @@ Inherits VallevanDataGrid
             If GridLoading Then
                 Return
             End If
-            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count Then
+            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count AndAlso Me.dsIRADataSet1.IRA.Rows.Count >= m_StartRow + m_PageSize Then
                 m_StartRow += m_PageSize
                 Refill(m_StartRow)
             End If

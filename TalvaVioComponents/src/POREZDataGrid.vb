@@ -279,7 +279,7 @@ Inherits VallevanDataGrid
             ' Requests the next page once the last visible row reaches the end of the loaded rows.
             ' For example, with PageSize 60, first row 45 and 15 rows visible, 45 + 15 = 60 >= 60,
             ' so loading resumes from row 60.
-            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count Then
+            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count AndAlso Me.dsPOREZDataSet1.POREZ.Rows.Count >= m_StartRow + m_PageSize Then
                 m_StartRow += m_PageSize
                 Refill(m_StartRow)
             End If

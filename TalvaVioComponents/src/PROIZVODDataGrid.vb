@@ -439,7 +439,7 @@ Private Sub Grid_AfterRowRegionScroll(ByVal sender As Object, ByVal e As Infragi
     ' The next page loads when the last visible row reaches the end. With 60 rows loaded,
     ' first visible index 45 and 15 visible rows, 45 + 15 >= 60, so m_StartRow goes from 0 to
     ' 60 and Refill(60) requests 60 rows starting at row 60.
-    If firstActiveRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count Then
+    If firstActiveRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count AndAlso Me.dsPROIZVODDataSet1.PROIZVOD.Rows.Count >= m_StartRow + m_PageSize Then
         m_StartRow += m_PageSize
         Me.Refill(m_StartRow)
     End If

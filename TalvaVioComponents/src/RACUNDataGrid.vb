@@ -454,7 +454,7 @@ Private Sub Grid_AfterRowRegionScroll(ByVal sender As Object, ByVal e As Infragi
     ' Fires when the visible rows reach the last loaded row. With 120 rows loaded, first
     ' visible index 100 and 20 visible rows, 100 + 20 >= 120, so m_StartRow moves from 60 to
     ' 120 and Refill(120) asks for the next 60 rows.
-    If firstActiveRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count Then
+    If firstActiveRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count AndAlso Me.dsRACUNDataSet1.RACUN.Rows.Count >= m_StartRow + m_PageSize Then
         m_StartRow += m_PageSize
         Me.Refill(m_StartRow)
     End If

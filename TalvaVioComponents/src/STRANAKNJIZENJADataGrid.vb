@@ -246,7 +246,7 @@ Inherits VallevanDataGrid
             If GridLoading Then
                 Return
             End If
-            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count Then
+            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count AndAlso Me.dsSTRANAKNJIZENJADataSet1.STRANAKNJIZENJA.Rows.Count >= m_StartRow + m_PageSize Then
                 m_StartRow += m_PageSize
                 Refill(m_StartRow)
             End If

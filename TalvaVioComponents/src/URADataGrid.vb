@@ -337,7 +337,7 @@ Public Class URADataGrid
     If GridLoading Then Return
     ' Fires when the last loaded row is in view. With PageSize 60, 60 rows loaded, first visible
     ' row 45 and 15 visible rows, 45 + 15 >= 60 requests rows from 60.
-    If row.Index + ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count Then
+    If row.Index + ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count AndAlso Me.dsURADataSet1.URA.Rows.Count >= m_StartRow + m_PageSize Then
       m_StartRow = m_StartRow + m_PageSize
       Refill(m_StartRow)
     End If
