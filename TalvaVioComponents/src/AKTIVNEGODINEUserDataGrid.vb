@@ -21,7 +21,9 @@ Partial Public Class AKTIVNEGODINEUserDataGrid
 			Return Me.AKTIVNEGODINEDataGrid1
 		End Get
 		Set(ByVal Value As AKTIVNEGODINEDataGrid)
+			Me.Controls.Remove(Me.AKTIVNEGODINEDataGrid1)
 			Me.AKTIVNEGODINEDataGrid1 = Value
+			Me.Controls.Add(Value)
 		End Set
 	End Property
 

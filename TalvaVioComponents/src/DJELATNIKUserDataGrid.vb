@@ -21,7 +21,9 @@ Partial Public Class DJELATNIKUserDataGrid
             Return Me.DJELATNIKDataGrid1
         End Get
         Set(ByVal Value As DJELATNIKDataGrid)
+            Me.Controls.Remove(Me.DJELATNIKDataGrid1)
             Me.DJELATNIKDataGrid1 = Value
+            Me.Controls.Add(Value)
         End Set
     End Property
     Private m_FillAtStartup As Boolean = True

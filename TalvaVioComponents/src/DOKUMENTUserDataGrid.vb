@@ -34,7 +34,9 @@ Public Class DOKUMENTUserDataGrid
             Return Me.DOKUMENTDataGrid1
         End Get
         Set(ByVal Value As DOKUMENTDataGrid)
+            Me.Controls.Remove(Me.DOKUMENTDataGrid1)
             Me.DOKUMENTDataGrid1 = Value
+            Me.Controls.Add(Value)
         End Set
     End Property
     <DefaultValue(True)> _

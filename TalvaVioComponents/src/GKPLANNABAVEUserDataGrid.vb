@@ -31,7 +31,9 @@ Public Class GKPLANNABAVEUserDataGrid
             Return Me.GKPLANNABAVEDataGrid1
         End Get
         Set(ByVal Value As GKPLANNABAVEDataGrid)
+            Me.Controls.Remove(Me.GKPLANNABAVEDataGrid1)
             Me.GKPLANNABAVEDataGrid1 = Value
+            Me.Controls.Add(Value)
         End Set
     End Property
     <DefaultValue(True)> _

@@ -22,7 +22,9 @@ Partial Public Class GKSTAVKAUserDataGrid
             Return GKSTAVKADataGrid1
         End Get
         Set(ByVal Value As TalvaVio.Components.GKSTAVKADataGrid)
+            Controls.Remove(GKSTAVKADataGrid1)
             GKSTAVKADataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
 

@@ -20,10 +20,11 @@ Partial Public Class IRASPRANCAUserDataGrid
             Return Me.IRASPRANCADataGrid1
         End Get
         Set(ByVal Value As IRASPRANCADataGrid)
-            ' Replacing the grid only swaps the reference that the delegating properties use. The
-            ' control in Controls and the Load wiring stay with the grid built in
-            ' InitializeComponent.
+            ' Replacing the grid swaps the shown control and the reference that the delegating
+            ' properties use.
+            Me.Controls.Remove(Me.IRASPRANCADataGrid1)
             Me.IRASPRANCADataGrid1 = Value
+            Me.Controls.Add(Value)
         End Set
     End Property
     ''' <summary>

@@ -17,7 +17,9 @@ Public Class IRAUserDataGrid
             Return IRADataGrid1
         End Get
         Set(ByVal Value As TalvaVio.Components.IRADataGrid)
+            Controls.Remove(IRADataGrid1)
             IRADataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
 

@@ -25,7 +25,9 @@ Public Class KORISNIKUserDataGrid
 			DataGrid = KORISNIKDataGrid1
 		End Get
 		Set(ByVal Value As TalvaVio.Components.KORISNIKDataGrid)
+			Controls.Remove(KORISNIKDataGrid1)
 			KORISNIKDataGrid1 = Value
+			Controls.Add(Value)
 		End Set
 	End Property
 	<System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.Description("True= Fill at Startup. False= Not Fill"), System.ComponentModel.DefaultValue(True)> _

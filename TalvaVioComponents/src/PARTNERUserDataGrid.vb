@@ -29,7 +29,9 @@ Partial Public Class PARTNERUserDataGrid
             Return Me.PARTNERDataGrid1
         End Get
         Set(ByVal Value As TalvaVio.Components.PARTNERDataGrid)
+            Me.Controls.Remove(Me.PARTNERDataGrid1)
             Me.PARTNERDataGrid1 = Value
+            Me.Controls.Add(Value)
         End Set
     End Property
 

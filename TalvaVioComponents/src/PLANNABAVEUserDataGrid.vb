@@ -16,7 +16,9 @@ Public Class PLANNABAVEUserDataGrid
             Return PLANNABAVEDataGrid1
         End Get
         Set(ByVal Value As TalvaVio.Components.PLANNABAVEDataGrid)
+            Controls.Remove(PLANNABAVEDataGrid1)
             PLANNABAVEDataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
 

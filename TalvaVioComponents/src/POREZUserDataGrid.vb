@@ -16,7 +16,9 @@ Public Class POREZUserDataGrid
             Return POREZDataGrid1
         End Get
         Set(ByVal Value As TalvaVio.Components.POREZDataGrid)
+            Controls.Remove(POREZDataGrid1)
             POREZDataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
 

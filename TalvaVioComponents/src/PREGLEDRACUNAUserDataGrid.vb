@@ -27,7 +27,9 @@ Public Class PREGLEDRACUNAUserDataGrid
             Return PREGLEDRACUNADataGrid1
         End Get
         Set(ByVal Value As PREGLEDRACUNADataGrid)
+            Controls.Remove(PREGLEDRACUNADataGrid1)
             PREGLEDRACUNADataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
 

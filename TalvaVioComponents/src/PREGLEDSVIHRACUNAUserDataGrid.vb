@@ -21,7 +21,9 @@ Partial Public Class PREGLEDSVIHRACUNAUserDataGrid
 			Return Me.PREGLEDSVIHRACUNADataGrid1
 		End Get
 		Set(ByVal Value As PREGLEDSVIHRACUNADataGrid)
+			Me.Controls.Remove(Me.PREGLEDSVIHRACUNADataGrid1)
 			Me.PREGLEDSVIHRACUNADataGrid1 = Value
+			Me.Controls.Add(Value)
 		End Set
 	End Property
 	<System.ComponentModel.DefaultValue(True)> _

@@ -34,8 +34,8 @@ Public Class PROIZVODUserDataGrid
 
 #Region " Public Get Set properties "
     ''' <summary>
-    ''' Assigning here only swaps the field. The docked child added in InitializeComponent stays in
-    ''' Controls, while every forwarding property then uses the new grid.
+    ''' Assigning here swaps the child control in Controls, and every forwarding property then uses
+    ''' the new grid.
     ''' </summary>
     <Browsable(False)> _
     Public Overridable Property DataGrid() As PROIZVODDataGrid
@@ -43,7 +43,9 @@ Public Class PROIZVODUserDataGrid
       Return PROIZVODDataGrid1
     End Get
     Set(ByVal Value As PROIZVODDataGrid)
+      Controls.Remove(PROIZVODDataGrid1)
       PROIZVODDataGrid1 = Value
+      Controls.Add(Value)
     End Set
 
   End Property

@@ -28,7 +28,9 @@ Public Class RACUNUserDataGrid
             Return RACUNDataGrid1
         End Get
         Set(ByVal value As RACUNDataGrid)
+            Controls.Remove(RACUNDataGrid1)
             RACUNDataGrid1 = value
+            Controls.Add(value)
         End Set
     End Property
 

@@ -21,7 +21,9 @@ Public Class STRANAKNJIZENJAUserDataGrid
             Return STRANAKNJIZENJADataGrid1
         End Get
         Set(ByVal Value As STRANAKNJIZENJADataGrid)
+            Controls.Remove(STRANAKNJIZENJADataGrid1)
             STRANAKNJIZENJADataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
     <Category("Vallevan Work With ")> _

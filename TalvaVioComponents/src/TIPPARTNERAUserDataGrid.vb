@@ -27,7 +27,9 @@ Public Class TIPPARTNERAUserDataGrid
 			Return Me.TIPPARTNERADataGrid1
 		End Get
 		Set(ByVal Value As TalvaVio.Components.TIPPARTNERADataGrid)
+			Me.Controls.Remove(Me.TIPPARTNERADataGrid1)
 			Me.TIPPARTNERADataGrid1 = Value
+			Me.Controls.Add(Value)
 		End Set
 	End Property
 

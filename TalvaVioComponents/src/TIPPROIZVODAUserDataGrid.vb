@@ -27,7 +27,9 @@ Public Class TIPPROIZVODAUserDataGrid
 			Return Me.TIPPROIZVODADataGrid1
 		End Get
 		Set(ByVal Value As TalvaVio.Components.TIPPROIZVODADataGrid)
+			Me.Controls.Remove(Me.TIPPROIZVODADataGrid1)
 			Me.TIPPROIZVODADataGrid1 = Value
+			Me.Controls.Add(Value)
 		End Set
 	End Property
 

@@ -27,7 +27,9 @@ Public Class TIPURAUserDataGrid
 			Return Me.TIPURADataGrid1
 		End Get
 		Set(ByVal Value As TalvaVio.Components.TIPURADataGrid)
+			Me.Controls.Remove(Me.TIPURADataGrid1)
 			Me.TIPURADataGrid1 = Value
+			Me.Controls.Add(Value)
 		End Set
 	End Property
 

@@ -26,8 +26,8 @@ Partial Public Class URAUserDataGrid
 #Region " URADataGrid properties  "
 
     ''' <summary>
-    ''' The setter only swaps the field that the other properties forward to. The grid already
-    ''' added to Controls stays in place.
+    ''' The setter swaps the grid in Controls and the field that the other properties forward
+    ''' to.
     ''' </summary>
     <Browsable(False)> _
     Public Overridable Property DataGrid() As URADataGrid
@@ -35,7 +35,9 @@ Partial Public Class URAUserDataGrid
             Return Me.URADataGrid1
         End Get
         Set(ByVal Value As URADataGrid)
+            Me.Controls.Remove(Me.URADataGrid1)
             Me.URADataGrid1 = Value
+            Me.Controls.Add(Value)
         End Set
 
     End Property

@@ -18,7 +18,9 @@ Public Class brojzaduzenihUserDataGrid
             Return brojzaduzenihDataGrid1
         End Get
         Set(ByVal Value As brojzaduzenihDataGrid)
+            Controls.Remove(brojzaduzenihDataGrid1)
             brojzaduzenihDataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
 
