@@ -19,11 +19,11 @@ Partial Class BENEFICIRANIWorkWith
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
-            Dim ultraExplorerBar1 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-
-            RemoveHandler ultraExplorerBar1.ItemClick, AddressOf ultraExplorerBar1_ItemClick
-            RemoveHandler ultraExplorerBar1.MouseDown, AddressOf ultraExplorerBar1_MouseDown
-            RemoveHandler ultraExplorerBar1.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            End If
         End If
         MyBase.Dispose(disposing)
     End Sub

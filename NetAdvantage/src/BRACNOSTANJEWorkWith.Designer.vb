@@ -7,10 +7,11 @@ Partial Class BRACNOSTANJEWorkWith
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
-            Dim vgExp As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-            RemoveHandler vgExp.ItemClick, AddressOf ultraExplorerBar1_ItemClick
-            RemoveHandler vgExp.MouseDown, AddressOf ultraExplorerBar1_MouseDown
-            RemoveHandler vgExp.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            End If
         End If
         MyBase.Dispose(disposing)
     End Sub

@@ -12,10 +12,11 @@ Partial Class KORISNIKWorkWith
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
-            Dim ulw As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar()
-            RemoveHandler ulw.ItemClick, AddressOf ultraExplorerBar1_ItemClick
-            RemoveHandler ulw.MouseDown, AddressOf ultraExplorerBar1_MouseDown
-            RemoveHandler ulw.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            End If
         End If
 
         MyBase.Dispose(disposing)

@@ -10,10 +10,11 @@ Option Explicit On
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
-            Dim explorerBar As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-            RemoveHandler explorerBar.ItemClick, AddressOf ultraExplorerBar1_ItemClick
-            RemoveHandler explorerBar.MouseDown, AddressOf ultraExplorerBar1_MouseDown
-            RemoveHandler explorerBar.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            End If
         End If
         MyBase.Dispose(disposing)
     End Sub

@@ -21,10 +21,11 @@ Partial Class OBUSTAVAWorkWith
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
-            Dim ultraExplorerBarOBUSTAVA As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-            RemoveHandler ultraExplorerBarOBUSTAVA.ItemClick, AddressOf ultraExplorerBar1_ItemClick
-            RemoveHandler ultraExplorerBarOBUSTAVA.MouseDown, AddressOf ultraExplorerBar1_MouseDown
-            RemoveHandler ultraExplorerBarOBUSTAVA.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            End If
         End If
         MyBase.Dispose(disposing)
     End Sub

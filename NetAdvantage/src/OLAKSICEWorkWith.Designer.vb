@@ -9,11 +9,11 @@ Partial Class OLAKSICEWorkWith
             End If
 
             'Dispose of user controls added to toolbar
-            Dim x As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar()
-
-            RemoveHandler x.ItemClick, AddressOf ultraExplorerBar1_ItemClick
-            RemoveHandler x.MouseDown, AddressOf ultraExplorerBar1_MouseDown
-            RemoveHandler x.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            End If
 
         End If
         MyBase.Dispose(disposing)

@@ -9,10 +9,11 @@ Partial Class ORGDIOWorkWith
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
-            Dim ultraExxplorerBar1 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-            RemoveHandler ultraExxplorerBar1.ItemClick, AddressOf ultraExplorerBar1_ItemClick
-            RemoveHandler ultraExxplorerBar1.MouseDown, AddressOf ultraExplorerBar1_MouseDown
-            RemoveHandler ultraExxplorerBar1.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            End If
         End If
 
         MyBase.Dispose(disposing)

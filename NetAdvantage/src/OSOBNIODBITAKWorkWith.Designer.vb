@@ -19,10 +19,11 @@ Partial Class OSOBNIODBITAKWorkWith
                 components.Dispose()
             End If
 
-            Dim ultraExplorerBar As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-            RemoveHandler ultraExplorerBar.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
-            RemoveHandler ultraExplorerBar.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
-            RemoveHandler ultraExplorerBar.KeyDown, AddressOf Me.ultraExplorerBar1_KeyDown
+            If Me.ultraExplorerWorkWith IsNot Nothing Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf Me.ultraExplorerBar1_KeyDown
+            End If
         End If
         MyBase.Dispose(disposing)
     End Sub

@@ -20,10 +20,11 @@ Partial Class POREZWorkWith
 
             ' Now deattach handlers.
 
-            Dim uc As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-            RemoveHandler uc.ItemClick, AddressOf ultraExplorerBar1_ItemClick
-            RemoveHandler uc.MouseDown, AddressOf ultraExplorerBar1_MouseDown
-            RemoveHandler uc.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            End If
         End If
         MyBase.Dispose(disposing)
     End Sub

@@ -12,10 +12,11 @@ Partial Public Class RSVRSTEOBVEZNIKAWorkWith
                 components.Dispose()
             End If
 
-            Dim tp As New UltraExplorerBar
-            RemoveHandler tp.ItemClick, AddressOf ultraExplorerBar1_ItemClick
-            RemoveHandler tp.MouseDown, AddressOf ultraExplorerBar1_MouseDown
-            RemoveHandler tp.KeyDown, New KeyEventHandler(AddressOf ultraExplorerBar1_KeyDown)
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, New KeyEventHandler(AddressOf ultraExplorerBar1_KeyDown)
+            End If
         End If
 
         MyBase.Dispose(disposing)

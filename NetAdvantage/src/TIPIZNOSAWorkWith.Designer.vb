@@ -20,10 +20,11 @@ Partial Class TIPIZNOSAWorkWith
                 components.Dispose()
             End If
 
-            Dim ultraExplorerBar1 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar()
-            RemoveHandler ultraExplorerBar1.ItemClick, New Infragistics.Win.UltraWinExplorerBar.ItemClickEventHandler(AddressOf Me.ultraExplorerBar1_ItemClick)
-            RemoveHandler ultraExplorerBar1.MouseDown, New System.Windows.Forms.MouseEventHandler(AddressOf Me.ultraExplorerBar1_MouseDown)
-            RemoveHandler ultraExplorerBar1.KeyDown, New System.Windows.Forms.KeyEventHandler(AddressOf Me.ultraExplorerBar1_KeyDown)
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, New Infragistics.Win.UltraWinExplorerBar.ItemClickEventHandler(AddressOf Me.ultraExplorerBar1_ItemClick)
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, New System.Windows.Forms.MouseEventHandler(AddressOf Me.ultraExplorerBar1_MouseDown)
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, New System.Windows.Forms.KeyEventHandler(AddressOf Me.ultraExplorerBar1_KeyDown)
+            End If
         End If
         MyBase.Dispose(disposing)
 

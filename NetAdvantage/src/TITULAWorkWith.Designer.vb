@@ -12,11 +12,11 @@ Partial Class TITULAWorkWith
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
-            With New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar()
-                RemoveHandler .ItemClick, AddressOf ultraExplorerBar1_ItemClick
-                RemoveHandler .MouseDown, AddressOf ultraExplorerBar1_MouseDown
-                RemoveHandler .KeyDown, AddressOf ultraExplorerBar1_KeyDown
-            End With
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            End If
         End If
         MyBase.Dispose(disposing)
 

@@ -7,11 +7,11 @@ Partial Class VIRMANIWorkWith
 			If Not (components Is Nothing) Then
 				components.Dispose()
             End If
-            Dim ultraExplorerWorkWith As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-
-            RemoveHandler ultraExplorerWorkWith.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
-            RemoveHandler ultraExplorerWorkWith.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
-            RemoveHandler ultraExplorerWorkWith.KeyDown, AddressOf Me.ultraExplorerBar1_KeyDown
+            If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
+                RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
+                RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf Me.ultraExplorerBar1_KeyDown
+            End If
 
         End If
 		MyBase.Dispose(disposing)

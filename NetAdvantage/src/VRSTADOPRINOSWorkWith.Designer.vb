@@ -8,10 +8,11 @@ Partial Class VRSTADOPRINOSWorkWith
       If Not (components Is Nothing) Then
         components.Dispose()
       End If
-      Dim temp As New UltraExplorerBar()
-      RemoveHandler temp.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
-      RemoveHandler temp.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
-      RemoveHandler temp.KeyDown, AddressOf Me.ultraExplorerBar1_KeyDown
+      If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+        RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
+        RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
+        RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf Me.ultraExplorerBar1_KeyDown
+      End If
     End If
     MyBase.Dispose(disposing)
   End Sub

@@ -10,10 +10,11 @@ Partial Public Class VRSTAOBUSTAVEWorkWith
                    components.Dispose()
                End If
 
-               Dim ubar As New UltraExplorerBar
-               RemoveHandler ubar.ItemClick, AddressOf ultraExplorerBar1_ItemClick
-               RemoveHandler ubar.MouseDown, AddressOf ultraExplorerBar1_MouseDown
-               RemoveHandler ubar.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+               If Not (Me.ultraExplorerWorkWith Is Nothing) Then
+                   RemoveHandler Me.ultraExplorerWorkWith.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+                   RemoveHandler Me.ultraExplorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+                   RemoveHandler Me.ultraExplorerWorkWith.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+               End If
 
            End If
            MyBase.Dispose(disposing)
