@@ -178,6 +178,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetTITULADataAdapter.Fill(oDataSet, CInt(textIDTITULA.Text.Trim()))
             End If
         Catch exc As Vallevan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
 
         If (oDataSet.TITULA.Rows.Count > 0) Then
@@ -273,6 +274,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetORGDIODataAdapter.Fill(oDataSet, CInt(textIDORGDIO.Text.Trim()))
             End If
         Catch exc As Vallevan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
 
         If (oDataSet.ORGDIO.Rows.Count > 0) Then
@@ -367,6 +369,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetRADNOMJESTODataAdapter.Fill(oDataSet, CInt(textIDRADNOMJESTO.Text.Trim()))
             End If
         Catch exc As Vallevan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
 
         If (oDataSet.RADNOMJESTO.Rows.Count > 0) Then
@@ -467,6 +470,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetSTRUCNASPREMADataAdapter.Fill(oDataSet, CInt(textPOTREBNASTRUCNASPREMAIDSTRUCNASPREMA.Text.Trim()))
             End If
         Catch exc As Vallevan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
 
         If (oDataSet.STRUCNASPREMA.Rows.Count > 0) Then

@@ -77,6 +77,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetSTRUKADataAdapter.Fill(tmp, CInt(textIDSTRUKA.Text.Trim))
             End If
         Catch exc As Global.ValleVan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
         If tmp.STRUKA.Rows.Count > 0 Then
             selectedRow = tmp.STRUKA.Rows(0)
@@ -176,6 +177,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetBRACNOSTANJEDataAdapter.Fill(tmp, CInt(textIDBRACNOSTANJE.Text.Trim))
             End If
         Catch exc As Global.ValleVan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
         If tmp.BRACNOSTANJE.Rows.Count > 0 Then
             selectedRow = tmp.BRACNOSTANJE.Rows(0)
@@ -358,6 +360,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetSTRUCNASPREMADataAdapter.Fill(tmp, CInt(textIDSTRUCNASPREMA.Text.Trim))
             End If
         Catch exc As Global.ValleVan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
         If tmp.STRUCNASPREMA.Rows.Count > 0 Then
             selectedRow = tmp.STRUCNASPREMA.Rows(0)

@@ -177,11 +177,11 @@ Partial Public Class cctlRADNIKFormUserControl
         Dim theSet As New SKUPPOREZAIDOPRINOSADataSet
 
         Try
-            ' Only DataNotFoundException is caught, so text that CType cannot turn into an Integer
-            ' raises an exception out of this Validating handler.
+            ' Text that CType cannot turn into an Integer (a lone "-") is taken as an unknown code.
             If Me.textRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA.Text.Trim <> "" Then DataAdapterFactory.GetSKUPPOREZAIDOPRINOSADataAdapter.Fill(theSet, CType(textRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA.Text.Trim, Integer))
         Catch ex As DataNotFoundException
             'Do nothing
+        Catch ex As InvalidCastException
         End Try
 
         If theSet.SKUPPOREZAIDOPRINOSA.Rows.Count > 0 Then
@@ -308,6 +308,7 @@ Partial Public Class cctlRADNIKFormUserControl
             If Me.textIDBANKE.Text.Trim <> "" Then DataAdapterFactory.GetBANKEDataAdapter.Fill(theSet, CType(textIDBANKE.Text.Trim, Integer))
         Catch ex As DataNotFoundException
             'Do nothing
+        Catch ex As InvalidCastException
         End Try
 
         If theSet.BANKE.Rows.Count > 0 Then
@@ -327,6 +328,7 @@ Partial Public Class cctlRADNIKFormUserControl
             If Me.textIDBANKE2.Text.Trim <> "" Then DataAdapterFactory.GetBANKEDataAdapter.Fill(theSet, CType(textIDBANKE2.Text.Trim, Integer))
         Catch ex As DataNotFoundException
             'Do nothing
+        Catch ex As InvalidCastException
         End Try
 
         If theSet.BANKE.Rows.Count > 0 Then
