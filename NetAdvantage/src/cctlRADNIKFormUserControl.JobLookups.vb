@@ -202,9 +202,8 @@ Partial Public Class cctlRADNIKFormUserControl
 
             Try
 
-                ' Same clearing rule as for IDBENEFICIRANI. An exception on the code assignment
-                ' also skips clearing the name.
-                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDTITULA") = ""
+                ' Same clearing rule as for IDBENEFICIRANI.
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDTITULA") = DBNull.Value
                 m_BaseMethods.SetValue("IDTITULA", "")
 
                 Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVTITULA") = ""
@@ -300,7 +299,7 @@ Partial Public Class cctlRADNIKFormUserControl
 
             Try
 
-                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDORGDIO") = ""
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDORGDIO") = DBNull.Value
                 m_BaseMethods.SetValue("IDORGDIO", "")
 
                 Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("ORGANIZACIJSKIDIO") = ""
@@ -393,7 +392,7 @@ Partial Public Class cctlRADNIKFormUserControl
 
             Try
 
-                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDRADNOMJESTO") = ""
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDRADNOMJESTO") = DBNull.Value
                 m_BaseMethods.SetValue("IDRADNOMJESTO", "")
 
                 Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVRADNOMJESTO") = ""
@@ -497,7 +496,7 @@ Partial Public Class cctlRADNIKFormUserControl
 
             Try
 
-                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("POTREBNASTRUCNASPREMAIDSTRUCNASPREMA") = ""
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("POTREBNASTRUCNASPREMAIDSTRUCNASPREMA") = DBNull.Value
                 m_BaseMethods.SetValue("POTREBNASTRUCNASPREMAIDSTRUCNASPREMA", "")
 
 
@@ -529,7 +528,7 @@ Partial Public Class cctlRADNIKFormUserControl
 
             Try
 
-                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDSTRUCNASPREMA") = ""
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDSTRUCNASPREMA") = DBNull.Value
                 m_BaseMethods.SetValue("IDSTRUCNASPREMA", "")
 
 

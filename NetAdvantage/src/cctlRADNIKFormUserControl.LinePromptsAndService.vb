@@ -102,7 +102,7 @@ Partial Public Class cctlRADNIKFormUserControl
         Else
             ' Clearing is best effort: a failed assignment is only logged.
             Try
-                RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDSTRUKA") = ""
+                RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDSTRUKA") = DBNull.Value
                 m_BaseMethods.SetValue("IDSTRUKA", "")
                 RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVSTRUKA") = ""
                 m_BaseMethods.SetValue("NAZIVSTRUKA", "")
@@ -194,7 +194,7 @@ Partial Public Class cctlRADNIKFormUserControl
             RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
         Else
             Try
-                RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDBRACNOSTANJE") = ""
+                RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDBRACNOSTANJE") = DBNull.Value
                 m_BaseMethods.SetValue("IDBRACNOSTANJE", "")
                 RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVBRACNOSTANJE") = ""
                 m_BaseMethods.SetValue("NAZIVBRACNOSTANJE", "")

@@ -204,8 +204,9 @@ Partial Public Class cctlRADNIKFormUserControl
             RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
         Else
             Try
-                RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA") = ""
-                m_BaseMethods.SetValue("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA", "")
+                ' The key takes no null: 0, the editor's empty value, stands for none.
+                RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA") = 0
+                m_BaseMethods.SetValue("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA", "0")
                 RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA") = ""
                 m_BaseMethods.SetValue("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA", "")
             Catch ex As System.Exception
@@ -339,7 +340,7 @@ Partial Public Class cctlRADNIKFormUserControl
 
     End Sub
     ''' <summary>
-    ''' Copies six bank columns into the first-account fields, or sets all six to "" when the row is
+    ''' Copies six bank columns into the first-account fields, or clears all six when the row is
     ''' Nothing.
     ''' </summary>
     Private Sub UpdateValuesBANKEIDBANKE(ByVal result As DataRow)
@@ -359,8 +360,9 @@ Partial Public Class cctlRADNIKFormUserControl
             RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
         Else
             Try
-                RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("IDBANKE") = ""
-                m_BaseMethods.SetValue("IDBANKE", "")
+                ' The key takes no null: 0, the editor's empty value, stands for none.
+                RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("IDBANKE") = 0
+                m_BaseMethods.SetValue("IDBANKE", "0")
                 RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("NAZIVBANKE1") = ""
                 m_BaseMethods.SetValue("NAZIVBANKE1", "")
                 RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("NAZIVBANKE2") = ""
@@ -397,7 +399,7 @@ Partial Public Class cctlRADNIKFormUserControl
             RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
         Else
             Try
-                RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("IDBANKE2") = ""
+                RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("IDBANKE2") = DBNull.Value
                 m_BaseMethods.SetValue("IDBANKE2", "")
                 RADNIKController.RADNIKDataSet.RADNIK.Rows(0).Item("NAZIVBANKE12") = ""
                 m_BaseMethods.SetValue("NAZIVBANKE12", "")
