@@ -191,4 +191,26 @@ Public Class EmployeeDialogTests
         Assert.Equal("15|37,55", CDbl(Stored("KOEFICIJENT")) & "|" & CDbl(Stored("TJEDNIFONDSATI")))
     End Sub
 
+    <Fact>
+    Public Sub UnknownOrUnreadableBankCodeClearsTheBankWithoutFailing()
+        AddEmployee(connection, 7)
+        Dim shown As String = ""
+        Using screen As New cfrmRADNIKWorkWith
+            screen.Show()
+            Application.DoEvents()
+            Descendants(screen).OfType(Of Components.RADNIKUserDataGrid)().First().DataGrid.Rows(0).Activate()
+            WhileDialogIsOpen(Sub(d As cfrmRADNIKForm)
+                                  ' A lone "-" passes the code's mask but is no number; 9 is no bank.
+                                  For Each code In {"-", "9"}
+                                      Editor(d, "textIDBANKE").Focus()
+                                      Editor(d, "textIDBANKE").Text = code
+                                      Editor(d, "textTEKUCI").Focus()
+                                      shown &= Editor(d, "textIDBANKE").Text & Editor(d, "labelNAZIVBANKE1").Text & "|"
+                                  Next
+                                  d.Close()
+                              End Sub, Sub() Task(screen, "UPD"))
+        End Using
+        Assert.Equal("0|0|", shown)
+    End Sub
+
 End Class
