@@ -340,7 +340,7 @@ Public Class SKUPPOREZAIDOPRINOSAFormUserControl
     Public Sub ResumeBindingPostUpdate()
         ' if transaction is made insert - after insert go to update state
         ' at this moment primary key is known and copy rows can be used
-        If Not Me.SKUPPOREZAIDOPRINOSAController.SKUPPOREZAIDOPRINOSADataSet.SKUPPOREZAIDOPRINOSA.Rows(0) Is Nothing Then
+        If Me.SKUPPOREZAIDOPRINOSAController.SKUPPOREZAIDOPRINOSADataSet.SKUPPOREZAIDOPRINOSA.Rows.Count > 0 Then
             If m_BaseMethods.IsInsert Then
                 m_Mode = VallevanMode.Update
                 ' The mode is set on both the form and GenericFormClass so that their IsInsert and

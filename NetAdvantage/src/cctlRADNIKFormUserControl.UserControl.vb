@@ -398,7 +398,7 @@ Partial Public Class cctlRADNIKFormUserControl
     Public Sub ResumeBindingPostUpdate()
         ' After a successful insert, the control switches to update mode with the saved row as its
         ' key. Later saves then update that record instead of inserting it again.
-        If RADNIKController.RADNIKDataSet.RADNIK.Rows(0) IsNot Nothing AndAlso m_BaseMethods.IsInsert Then
+        If RADNIKController.RADNIKDataSet.RADNIK.Rows.Count > 0 AndAlso m_BaseMethods.IsInsert Then
             m_Mode = VallevanMode.Update
             m_BaseMethods.Mode = m_Mode
             m_KeysRow = RADNIKController.RADNIKDataSet.RADNIK.Rows(0)
