@@ -441,8 +441,11 @@ Partial Public Class frmObrazacIP
                 ' rewritten as text. The .tmp is deleted only after the final file is written, so
                 ' a failure in between leaves it on disk.
                 Dim XmlSerializer As New System.Xml.Serialization.XmlSerializer(GetType(IpObrazac.Ip), "dd")
-                XmlSerializer.Serialize(StreamWriter1, DbIP)
-                StreamWriter1.Close()
+                Try
+                    XmlSerializer.Serialize(StreamWriter1, DbIP)
+                Finally
+                    StreamWriter1.Close()
+                End Try
                 StreamWriter1 = Nothing
                 Dim StreamReader1 As New System.IO.StreamReader(fDlg.SelectedPath & "\" & nazivdat & ".tmp")
                 Dim sbBuffer As String = StreamReader1.ReadToEnd
@@ -462,8 +465,11 @@ Partial Public Class frmObrazacIP
                 StreamReader1 = Nothing
                 ' An existing file with the same name is overwritten.
                 Dim StreamWriter2 As New System.IO.StreamWriter(fDlg.SelectedPath & "\" & nazivdat)
-                StreamWriter2.Write(sbBuffer)
-                StreamWriter2.Close()
+                Try
+                    StreamWriter2.Write(sbBuffer)
+                Finally
+                    StreamWriter2.Close()
+                End Try
 
                 System.IO.File.Delete(fDlg.SelectedPath & "\" & nazivdat & ".tmp")
 
