@@ -38,19 +38,29 @@ namespace Vallevan.Data
 
 		public VallevanTransaction(IsolationLevel il)
 		{
-			m_Transaction = Connection.BeginTransaction(il);
+			try {
+				m_Transaction = Connection.BeginTransaction(il);
+			} catch {
+				if (m_Connection != null) m_Connection.Dispose();
+				throw;
+			}
 			Thread.SetData(Thread.GetNamedDataSlot("_Vallevan_Transaction"), m_Transaction);
 		}
 
 		public VallevanTransaction()
 		{
-			m_Transaction = Connection.BeginTransaction();
+			try {
+				m_Transaction = Connection.BeginTransaction();
+			} catch {
+				if (m_Connection != null) m_Connection.Dispose();
+				throw;
+			}
 			Thread.SetData(Thread.GetNamedDataSlot("_Vallevan_Transaction"), m_Transaction);
 		}
 
 		public void Dispose()
 		{
-			Thread.FreeNamedDataSlot("_Vallevan_Transaction");
+			Thread.SetData(Thread.GetNamedDataSlot("_Vallevan_Transaction"), null);
 			m_Transaction.Dispose();
 			m_Connection.Dispose();
 		}
