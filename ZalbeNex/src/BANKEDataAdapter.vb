@@ -167,8 +167,8 @@ Public Class BANKEDataAdapter
 						End If
 					End If
 				Next
-				dataSet.AcceptChanges()
 				connDefault.Commit()
+				dataSet.AcceptChanges()
 			Catch ex As Exception
 				connDefault.Rollback()
 				Throw

@@ -209,8 +209,8 @@ Public Class DOPRINOSDataAdapter
 						End If
 					End If
 				Next
-				dataSet.AcceptChanges()
 				connDefault.Commit()
+				dataSet.AcceptChanges()
 			Catch ex As Exception
 				connDefault.Rollback()
 				Throw

@@ -305,8 +305,8 @@ Public Class DRUGIDOHODAKDataAdapter
           End If
         Next
 
-        dataSet.AcceptChanges()
         connDefault.Commit()
+        dataSet.AcceptChanges()
       Catch e As Exception
         connDefault.Rollback()
         Throw e

@@ -203,8 +203,8 @@ Public Class ELEMENTDataAdapter
 						End If
 					End If
 				Next
-				dataSet.AcceptChanges()
 				connDefault.Commit()
+				dataSet.AcceptChanges()
 			Catch ex As Exception
 				connDefault.Rollback()
 				Throw

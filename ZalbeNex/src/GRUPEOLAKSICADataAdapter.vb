@@ -160,8 +160,8 @@ Public Class GRUPEOLAKSICADataAdapter
 						End If
 					End If
 				Next
-				dataSet.AcceptChanges()
 				connDefault.Commit()
+				dataSet.AcceptChanges()
 			Catch ex As Exception
 				connDefault.Rollback()
 				Throw

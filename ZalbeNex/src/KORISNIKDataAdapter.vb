@@ -179,8 +179,8 @@ Public Class KORISNIKDataAdapter
 						End If
 					End If
 				Next
-				dataSet.AcceptChanges()
 				connDefault.Commit()
+				dataSet.AcceptChanges()
 			Catch ex As Exception
 				connDefault.Rollback()
 				Throw

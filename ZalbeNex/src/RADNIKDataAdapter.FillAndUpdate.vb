@@ -503,8 +503,8 @@ startRow As Integer, maxRows As Integer) As Integer
 						End If
 					End If
 				Next
-				dataSet.AcceptChanges
 				connDefault.Commit
+				dataSet.AcceptChanges
 
 			Catch ex As Exception
 				connDefault.Rollback

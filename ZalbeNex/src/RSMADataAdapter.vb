@@ -219,8 +219,8 @@ Public Class RSMADataAdapter
 						UpdateRSMA1()
 					End If
 				Next
-				dataSet.AcceptChanges()
 				connDefault.Commit()
+				dataSet.AcceptChanges()
 			Catch ex As Exception
 				connDefault.Rollback()
 				Throw

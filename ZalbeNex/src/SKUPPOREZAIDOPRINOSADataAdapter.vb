@@ -203,8 +203,8 @@ Public Class SKUPPOREZAIDOPRINOSADataAdapter
 						InsertSKUPPOREZAIDOPRINOSA2()
 					End If
 				Next
-				dataSet.AcceptChanges()
 				connDefault.Commit()
+				dataSet.AcceptChanges()
 			Catch ex As Exception
 				connDefault.Rollback()
 				Throw
