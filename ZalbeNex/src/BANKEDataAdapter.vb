@@ -176,6 +176,7 @@ Public Class BANKEDataAdapter
 				Me.Cleanup()
 			End Try
 		Else
+			Me.Cleanup()
 			Throw New ArgumentException(resourceManager.GetString("nulldset"))
 		End If
 		Return 0

@@ -218,6 +218,7 @@ Public Class DOPRINOSDataAdapter
 				Me.Cleanup()
 			End Try
 		Else
+			Me.Cleanup()
 			Throw New ArgumentException(resourceManager.GetString("nulldset"))
 		End If
 		Return 0

@@ -274,6 +274,7 @@ Public Class DRUGIDOHODAKODBITAKDataAdapter
 				Me.Cleanup()
 			End Try
 		Else
+			Me.Cleanup()
 			Throw New ArgumentException(resourceManager.GetString("nulldset"))
 		End If
 		Return 0

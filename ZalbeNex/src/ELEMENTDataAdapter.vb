@@ -212,6 +212,7 @@ Public Class ELEMENTDataAdapter
 				Me.Cleanup()
 			End Try
 		Else
+			Me.Cleanup()
 			Throw New ArgumentException(resourceManager.GetString("nulldset"))
 		End If
 		Return 0

@@ -374,6 +374,7 @@ Partial Public Class OBRACUNDataAdapter
                 Cleanup()
             End Try
         Else
+            Cleanup()
             Throw New ArgumentException(resourceManager.GetString("nulldset"))
         End If
         Return 0

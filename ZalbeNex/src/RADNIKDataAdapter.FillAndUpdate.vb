@@ -514,6 +514,7 @@ startRow As Integer, maxRows As Integer) As Integer
 			End Try
 		Else
 			' A Nothing dataset is rejected with the "nulldset" resource message.
+			Cleanup
 			Throw new ArgumentException(resourceManager.GetString("nulldset"))
 		End If
 
