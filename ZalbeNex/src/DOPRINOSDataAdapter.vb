@@ -156,8 +156,9 @@ Public Class DOPRINOSDataAdapter
 
 	Public Overridable Function GetRecordCount() As Integer Implements IDOPRINOSDataAdapter.GetRecordCount
 		InitializeMembers()
+		Dim connCount As ReadOnlyConnection = Nothing
 		Try
-			Dim connCount As ReadOnlyConnection = dsDefault.GetReadOnlyConnection()
+			connCount = dsDefault.GetReadOnlyConnection()
 			Dim condition As String = ConditionDOPRINOS(Nothing, "")
 			If condition.Length > 0 Then condition = " WHERE " & condition
 			Dim command As ReadOnlyCommand = connCount.GetCommand("SELECT COUNT(*) FROM [DOPRINOS] (NOLOCK)" & condition, False)
@@ -166,9 +167,9 @@ Public Class DOPRINOSDataAdapter
 			Dim recordCount As Integer = 0
 			If command.HasMoreRows AndAlso Not reader.IsDBNull(0) Then recordCount = dsDefault.Db.GetInt32(reader, 0)
 			reader.Close()
-			dsDefault.CloseConnection(connCount)
 			Return recordCount
 		Finally
+			dsDefault.CloseConnection(connCount)
 			Cleanup()
 		End Try
 	End Function

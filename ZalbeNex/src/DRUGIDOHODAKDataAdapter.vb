@@ -244,6 +244,7 @@ Public Class DRUGIDOHODAKDataAdapter
     Try
       Return GetInternalRecordCount()
     Finally
+      dsDefault.CloseConnection(connDRUGIDOHODAKSelect1)
       Cleanup()
     End Try
   End Function

@@ -195,6 +195,7 @@ Public Class DRUGIDOHODAKODBITAKDataAdapter
 		Try
 			Return GetInternalRecordCount()
 		Finally
+			dsDefault.CloseConnection(connDRUGIDOHODAKODBITAKSelect1)
 			Cleanup()
 		End Try
 

@@ -71,7 +71,12 @@ startRow As Integer, maxRows As Integer) As Integer
 	''' </summary>
 	Public Overridable Function GetRecordCountByIDBRACNOSTANJE(ByVal iDBRACNOSTANJE As Integer) As Integer
 		InitializeMembers()		
-		Return GetInternalRecordCountByIDBRACNOSTANJE(iDBRACNOSTANJE)
+		Try
+			Return GetInternalRecordCountByIDBRACNOSTANJE(iDBRACNOSTANJE)
+		Finally
+			dsDefault.CloseConnection(connRADNIKSelect1)
+			Cleanup
+		End Try
 	End Function
 	
 	Private Function GetInternalRecordCountByIDBRACNOSTANJE(ByVal iDBRACNOSTANJE As Integer) As Integer
@@ -165,7 +170,12 @@ startRow As Integer, maxRows As Integer) As Integer
 	
 	Public Overridable Function GetRecordCountByOPCINASTANOVANJAIDOPCINE(ByVal oPCINASTANOVANJAIDOPCINE As String) As Integer
 		InitializeMembers()		
-		Return GetInternalRecordCountByOPCINASTANOVANJAIDOPCINE(oPCINASTANOVANJAIDOPCINE)
+		Try
+			Return GetInternalRecordCountByOPCINASTANOVANJAIDOPCINE(oPCINASTANOVANJAIDOPCINE)
+		Finally
+			dsDefault.CloseConnection(connRADNIKSelect1)
+			Cleanup
+		End Try
 	End Function
 	
 	Private Function GetInternalRecordCountByOPCINASTANOVANJAIDOPCINE(ByVal oPCINASTANOVANJAIDOPCINE As String) As Integer
@@ -257,7 +267,12 @@ startRow As Integer, maxRows As Integer) As Integer
 	
 	Public Overridable Function GetRecordCountByOPCINARADAIDOPCINE(ByVal oPCINARADAIDOPCINE As String) As Integer
 		InitializeMembers()		
-		Return GetInternalRecordCountByOPCINARADAIDOPCINE(oPCINARADAIDOPCINE)
+		Try
+			Return GetInternalRecordCountByOPCINARADAIDOPCINE(oPCINARADAIDOPCINE)
+		Finally
+			dsDefault.CloseConnection(connRADNIKSelect1)
+			Cleanup
+		End Try
 	End Function
 	
 	Private Function GetInternalRecordCountByOPCINARADAIDOPCINE(ByVal oPCINARADAIDOPCINE As String) As Integer
@@ -347,7 +362,12 @@ startRow As Integer, maxRows As Integer) As Integer
 	
 	Public Overridable Function GetRecordCountByRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA(ByVal rADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA As Integer) As Integer
 		InitializeMembers()		
-		Return GetInternalRecordCountByRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA(rADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA)
+		Try
+			Return GetInternalRecordCountByRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA(rADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA)
+		Finally
+			dsDefault.CloseConnection(connRADNIKSelect1)
+			Cleanup
+		End Try
 	End Function
 	
 	Private Function GetInternalRecordCountByRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA(ByVal rADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA As Integer) As Integer
@@ -423,7 +443,12 @@ startRow As Integer, maxRows As Integer) As Integer
 	
 	Public Overridable Function GetRecordCount() As Integer
 		InitializeMembers()		
-		Return GetInternalRecordCount()
+		Try
+			Return GetInternalRecordCount()
+		Finally
+			dsDefault.CloseConnection(connRADNIKSelect2)
+			Cleanup
+		End Try
 
 
 	End Function

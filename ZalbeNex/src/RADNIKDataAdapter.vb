@@ -392,7 +392,12 @@ Partial Public Class RADNIKDataAdapter
 
 		InitializeMembers()
 
-		Return GetInternalRecordCountByIDBANKE(iDBANKE)
+		Try
+			Return GetInternalRecordCountByIDBANKE(iDBANKE)
+		Finally
+			Me.dsDefault.CloseConnection(connRADNIKSelect1)
+			Cleanup()
+		End Try
 
 	End Function
 
@@ -470,7 +475,12 @@ Partial Public Class RADNIKDataAdapter
 
 		InitializeMembers()
 
-		Return GetInternalRecordCountByIDBENEFICIRANI(iDBENEFICIRANI)
+		Try
+			Return GetInternalRecordCountByIDBENEFICIRANI(iDBENEFICIRANI)
+		Finally
+			Me.dsDefault.CloseConnection(connRADNIKSelect1)
+			Cleanup()
+		End Try
 
 	End Function
 
@@ -546,7 +556,12 @@ Partial Public Class RADNIKDataAdapter
 
 		InitializeMembers()
 
-		Return GetInternalRecordCountByIDTITULA(iDTITULA)
+		Try
+			Return GetInternalRecordCountByIDTITULA(iDTITULA)
+		Finally
+			Me.dsDefault.CloseConnection(connRADNIKSelect1)
+			Cleanup()
+		End Try
 
 	End Function
 
@@ -620,7 +635,12 @@ Partial Public Class RADNIKDataAdapter
 
 		InitializeMembers()
 
-		Return GetInternalRecordCountByIDRADNOMJESTO(iDRADNOMJESTO)
+		Try
+			Return GetInternalRecordCountByIDRADNOMJESTO(iDRADNOMJESTO)
+		Finally
+			Me.dsDefault.CloseConnection(connRADNIKSelect1)
+			Cleanup()
+		End Try
 
 	End Function
 
@@ -698,7 +718,12 @@ Partial Public Class RADNIKDataAdapter
 
 		InitializeMembers()
 
-		Return GetInternalRecordCountByPOTREBNASTRUCNASPREMAIDSTRUCNASPREMA(pOTREBNASTRUCNASPREMAIDSTRUCNASPREMA)
+		Try
+			Return GetInternalRecordCountByPOTREBNASTRUCNASPREMAIDSTRUCNASPREMA(pOTREBNASTRUCNASPREMAIDSTRUCNASPREMA)
+		Finally
+			Me.dsDefault.CloseConnection(connRADNIKSelect1)
+			Cleanup()
+		End Try
 
 	End Function
 
@@ -776,7 +801,12 @@ Partial Public Class RADNIKDataAdapter
 
 		InitializeMembers()
 
-		Return GetInternalRecordCountByIDSTRUCNASPREMA(iDSTRUCNASPREMA)
+		Try
+			Return GetInternalRecordCountByIDSTRUCNASPREMA(iDSTRUCNASPREMA)
+		Finally
+			Me.dsDefault.CloseConnection(connRADNIKSelect1)
+			Cleanup()
+		End Try
 
 	End Function
 
@@ -850,7 +880,12 @@ Partial Public Class RADNIKDataAdapter
 
 		InitializeMembers()
 
-		Return GetInternalRecordCountByIDSTRUKA(iDSTRUKA)
+		Try
+			Return GetInternalRecordCountByIDSTRUKA(iDSTRUKA)
+		Finally
+			Me.dsDefault.CloseConnection(connRADNIKSelect1)
+			Cleanup()
+		End Try
 
 	End Function
 

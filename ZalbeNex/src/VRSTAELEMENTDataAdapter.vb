@@ -122,16 +122,17 @@ Public Class VRSTAELEMENTDataAdapter
 
 	Public Overridable Function GetRecordCount() As Integer Implements IVRSTAELEMENTDataAdapter.GetRecordCount
 		InitializeMembers()
+		Dim connCount As ReadOnlyConnection = Nothing
 		Try
-			Dim connCount As ReadOnlyConnection = dsDefault.GetReadOnlyConnection()
+			connCount = dsDefault.GetReadOnlyConnection()
 			Dim command As ReadOnlyCommand = connCount.GetCommand("SELECT COUNT(*) FROM [VRSTAELEMENT] (NOLOCK)", False)
 			Dim reader As IDataReader = command.FetchData()
 			Dim recordCount As Integer = 0
 			If command.HasMoreRows AndAlso Not reader.IsDBNull(0) Then recordCount = dsDefault.Db.GetInt32(reader, 0)
 			reader.Close()
-			dsDefault.CloseConnection(connCount)
 			Return recordCount
 		Finally
+			dsDefault.CloseConnection(connCount)
 			Cleanup()
 		End Try
 	End Function
