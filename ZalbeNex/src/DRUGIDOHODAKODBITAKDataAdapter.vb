@@ -159,11 +159,11 @@ Public Class DRUGIDOHODAKODBITAKDataAdapter
 	End Function
 
 	''' <summary>
-	''' The dataset must be a DRUGIDOHODAKODBITAKDataSet, otherwise CType throws before the
-	''' branch is reached.
+	''' A dataset that is not a DRUGIDOHODAKODBITAKDataSet is filled through a new typed one, which
+	''' is then merged into it.
 	''' </summary>
 	Public Overridable Overloads Function Fill(ByVal dataSet As DataSet) As Integer Implements IDataAdapter.Fill, IDRUGIDOHODAKODBITAKDataAdapter.Fill
-		DRUGIDOHODAKODBITAKSet = CType(dataSet, DRUGIDOHODAKODBITAKDataSet)
+		DRUGIDOHODAKODBITAKSet = TryCast(dataSet, DRUGIDOHODAKODBITAKDataSet)
 		If (Not (DRUGIDOHODAKODBITAKSet) Is Nothing) Then
 			Return Fill(DRUGIDOHODAKODBITAKSet)
 		Else
