@@ -123,8 +123,13 @@ If Not rowRADNIK2.IsIDVALUTANull() Then
         dsDefault.CloseConnection(connCheckFK1)
         Throw New VALUTEForeignKeyNotFoundException(String.Format(CultureInfo.InvariantCulture, resourceManager.GetString("inex"), "VALUTE"))
     End If
-    rowRADNIK2("NAZIVVALUTA") = dsDefault.Db.GetString(cCheckFK31, 0)
-    rowRADNIK2("TECAJ") = dsDefault.Db.GetDecimal(cCheckFK31, 1)
+    If cmdCheckFK3.HasMoreRows Then
+        rowRADNIK2("NAZIVVALUTA") = dsDefault.Db.GetString(cCheckFK31, 0)
+        rowRADNIK2("TECAJ") = dsDefault.Db.GetDecimal(cCheckFK31, 1)
+    Else
+        rowRADNIK2("NAZIVVALUTA") = ""
+        rowRADNIK2("TECAJ") = 0
+    End If
     cCheckFK31.Close()
     dsDefault.CloseConnection(connCheckFK1)
 Else
