@@ -46,6 +46,7 @@ Public Class bankeupdateredundancy
         cmBANKEUpdat2.SetParameter(0, m_IDBANKE)
         cmBANKEUpdat2.ErrorMask = ErrorMask.WARNING_ON_NO_DATA
         BANKEUpdat2 = cmBANKEUpdat2.FetchData
+        Try
         Do While cmBANKEUpdat2.HasMoreRows
             m_NAZIVBANKE2 = dsDefault.Db.GetString(BANKEUpdat2, 1, m__NAZIVBANKE2IsNull)
             savedIDBANKE = m_IDBANKE
@@ -66,8 +67,10 @@ Public Class bankeupdateredundancy
             ' empty-result case is raised as a warning rather than an error.
             Exit Do
         Loop
+        Finally
         BANKEUpdat2.Close()
         dsDefault.CloseConnection(connBANKEUpdat2)
+        End Try
         Cleanup()
     End Sub
 

@@ -60,6 +60,7 @@ Public Class drugidohodakupdateredundancy
         cmDRUGIDOHOD2.SetParameter(0, m_IDDRUGIDOHODAK)
         cmDRUGIDOHOD2.ErrorMask = Vallevan.Data.ErrorMask.MASK_NOTFOUND
         DRUGIDOHOD2 = cmDRUGIDOHOD2.FetchData()
+        Try
         Do While cmDRUGIDOHOD2.HasMoreRows
             m_KOLONAIDDOBRASCA = dsDefault.Db.GetInt16(DRUGIDOHOD2, 1, m__KOLONAIDDOBRASCAIsNull)
             m_STOPAPDVA = dsDefault.Db.GetInt32(DRUGIDOHOD2, 2, m__STOPAPDVAIsNull)
@@ -80,8 +81,10 @@ Public Class drugidohodakupdateredundancy
             ' OBRACUN1 rows.
             Exit Do
         Loop
+        Finally
         DRUGIDOHOD2.Close()
         dsDefault.CloseConnection(connDRUGIDOHOD2)
+        End Try
         Cleanup()
     End Sub
 

@@ -85,6 +85,7 @@ Public Class elementupdateredundancy
         cmELEMENTUpd2.ErrorMask = ErrorMask.ErrMaskNoRecord
 
         ELEMENTUpd2 = cmELEMENTUpd2.FetchData()
+        Try
 
         ' If no element has this key, the loop body never runs and no calculation row is changed.
         Do While cmELEMENTUpd2.HasMoreRows
@@ -117,8 +118,10 @@ Public Class elementupdateredundancy
             ' loop body runs at most once.
             Exit Do
         Loop
+        Finally
         ELEMENTUpd2.Close()
         dsDefault.CloseConnection(connELEMENTUpd2)
+        End Try
 
         Call Me.Cleanup()
     End Sub

@@ -109,6 +109,7 @@ Public Class olaksiceupdateredundancy
         ' Database errors on this read are set to continue rather than stop execution.
         cmOLAKSICEUp2.ErrorMask = ErrorMask.ON_GXDBERR_CONTINUE
         OLAKSICEUp2 = cmOLAKSICEUp2.FetchData
+        Try
         ' When no OLAKSICE row matches, the loop body never runs and OBRACUN6 is left untouched.
         While (cmOLAKSICEUp2.HasMoreRows)
             ' Ordinals follow the SELECT list. Column 0, IDOLAKSICE, is skipped because the
@@ -231,8 +232,10 @@ Public Class olaksiceupdateredundancy
         End While
         ' The reader is closed before its connection is released. connDefault stays open because
         ' it belongs to the caller's DataStore.
+        Finally
         OLAKSICEUp2.Close()
         dsDefault.CloseConnection(connOLAKSICEUp2)
+        End Try
         Cleanup()
     End Sub
 

@@ -67,6 +67,7 @@ Public Class radnikupdateredundancy
           cmRADNIKUpda2.SetParameter(0, m_IDRADNIK)
           cmRADNIKUpda2.ErrorMask = Vallevan.Data.ErrorMask.CONTINUE_ON_ERROR
           RADNIKUpda2 = cmRADNIKUpda2.FetchData()
+          Try
           ' If the employee is not found, the body never runs and no payroll row changes.
           Do While ((cmRADNIKUpda2.HasMoreRows()))
 			m_KOEFICIJENT = dsDefault.Db.GetDecimal(RADNIKUpda2, 1, m__KOEFICIJENTIsNull)
@@ -98,9 +99,11 @@ Public Class radnikupdateredundancy
 			' rows are expected.
 			Exit Do
 		  Loop
+          Finally
 		  ' Only the read-only connection is returned here; the read-write one stays open.
 		  RADNIKUpda2.Close()
           dsDefault.CloseConnection(connRADNIKUpda2)
+          End Try
 		Call Cleanup()
 	End Sub
 

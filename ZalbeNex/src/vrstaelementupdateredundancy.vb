@@ -61,6 +61,7 @@ Public Class vrstaelementupdateredundancy
         Me.cmVRSTAELEME2.SetParameter(0, Me.m_IDVRSTAELEMENTA)
         Me.cmVRSTAELEME2.ErrorMask = Vallevan.Data.ErrorMask.Ignore
         VRSTAELEME2 = Me.cmVRSTAELEME2.FetchData()
+        Try
         ' Runs at most once, because of the Exit While below. If the code is not in VRSTAELEMENT,
         ' nothing in OBRACUN2 changes.
         While Me.cmVRSTAELEME2.HasMoreRows
@@ -78,8 +79,10 @@ Public Class vrstaelementupdateredundancy
             Me.cmVRSTAELEME3.ExecuteStmt()
             Exit While
         End While
+        Finally
         Me.VRSTAELEME2.Close()
         Me.dsDefault.CloseConnection(Me.connVRSTAELEME2)
+        End Try
         Me.Cleanup()
     End Sub
 
