@@ -111,4 +111,33 @@ Public Class AdapterTests
         Assert.Throws(Of ZalbeNex.RADNIKDataAdapter.RADNIKDataChangedException)(Sub() da.Update(ds))
     End Sub
 
+    <Fact>
+    Public Sub DrugiDohodakSDoprinosomBezVrsteINetipiziraniSkup()
+        Using cn As New SqlConnection(Baza)
+            cn.Open()
+            Call New SqlCommand("INSERT INTO DOPRINOS (IDDOPRINOS, NAZIVDOPRINOS, STOPA) VALUES (90, 'Bez vrste', 5)", cn).ExecuteNonQuery()
+        End Using
+        Dim ds As New ZalbeNex.DRUGIDOHODAKDataSet
+        Dim d As ZalbeNex.DRUGIDOHODAKDataSet.DRUGIDOHODAKRow = ds.DRUGIDOHODAK.NewDRUGIDOHODAKRow()
+        d.IDDRUGIDOHODAK = 1 : d.NAZIVDRUGIDOHODAK = "Ugovor o djelu" : d.KOLONAIDDOBRASCA = 1 : d.STOPAPDVA = 0
+        ds.DRUGIDOHODAK.AddDRUGIDOHODAKRow(d)
+        Dim d3 As ZalbeNex.DRUGIDOHODAKDataSet.DRUGIDOHODAK3Row = ds.DRUGIDOHODAK3.NewDRUGIDOHODAK3Row()
+        d3.IDDRUGIDOHODAK = 1 : d3.IDDOPRINOS = 90
+        ds.DRUGIDOHODAK3.AddDRUGIDOHODAK3Row(d3)
+        Call New ZalbeNex.DRUGIDOHODAKDataAdapter().Update(ds)
+
+        ' A contribution with no type (IDVRSTADOPRINOS is nullable) still comes back with its other income.
+        Dim procitano As New ZalbeNex.DRUGIDOHODAKDataSet
+        Assert.True(New ZalbeNex.DRUGIDOHODAKDataAdapter().FillByIDDRUGIDOHODAK(procitano, 1))
+        Assert.Equal(1, procitano.DRUGIDOHODAK3.Count)
+        Assert.Equal(5D, procitano.DRUGIDOHODAK3(0).STOPA)
+
+        ' An untyped set is filled through the typed one and merged; FillSchema gives one entry a table.
+        Dim netipizirani As New DataSet
+        Dim da As IDataAdapter = New ZalbeNex.RADNIKDataAdapter()
+        da.Fill(netipizirani)
+        Assert.True(netipizirani.Tables.Contains("RADNIK"))
+        Assert.Equal(netipizirani.Tables.Count, da.FillSchema(netipizirani, SchemaType.Source).Length)
+    End Sub
+
 End Class
