@@ -86,7 +86,8 @@ Public Class BANKEForm
                 Me.BANKEController.Fill(CInt(Me.BANKEController.KeysRow("IDBANKE")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         ' The user control must get the controller before LoadComponent, which reads from it.

@@ -79,7 +79,8 @@ Public Class BENEFICIRANIForm
                 Me.BENEFICIRANIController.Fill(CType(Me.BENEFICIRANIController.KeysRow("IDBENEFICIRANI"), String))
             Catch _ex As Vallevan.Exception
                 ShowMessage(_ex.Message)
-                Close()
+                DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 

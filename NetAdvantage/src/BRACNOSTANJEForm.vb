@@ -76,7 +76,8 @@ Public Class BRACNOSTANJEForm
                 Me.BRACNOSTANJEController.Fill(Me.BRACNOSTANJEController.KeysRow("IDBRACNOSTANJE"))
             Catch ex2 As Vallevan.Exception
                 ShowMessage(ex2.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         ' The controller must be set on the user control before LoadComponent binds to it.

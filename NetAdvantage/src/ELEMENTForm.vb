@@ -91,14 +91,15 @@ Public Class ELEMENTForm
 
         If (Me.ELEMENTController.Mode = VallevanMode.Update Or Me.ELEMENTController.Mode = VallevanMode.Delete) Then
             Try
-                ' IDELEMENT must convert to Integer. On a Vallevan.Exception the form is closed,
-                ' but Load still runs the user-control setup below.
+                ' IDELEMENT must convert to Integer. On a Vallevan.Exception the form is closed
+                ' and Load stops here.
                 Me.ELEMENTController.Fill(CInt(Me.ELEMENTController.KeysRow!IDELEMENT))
 
             Catch de As Vallevan.Exception
 
                 ShowMessage(de.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 

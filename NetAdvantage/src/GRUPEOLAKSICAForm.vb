@@ -79,7 +79,8 @@ Public Class GRUPEOLAKSICAForm
                 Me.GRUPEOLAKSICAController.Fill(CInt(Me.GRUPEOLAKSICAController.KeysRow("IDGRUPEOLAKSICA")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         ' The user control must get the controller before LoadComponent binds to it.

@@ -114,7 +114,8 @@ Partial Public Class OBRACUNForm
                 OBRACUNController.Fill(CStr(OBRACUNController.KeysRow.Item("IDOBRACUN")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 

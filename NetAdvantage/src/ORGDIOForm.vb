@@ -70,12 +70,12 @@ Partial Public Class ORGDIOForm
         ' Only Update and Delete load an existing row. Insert keeps the empty dataset.
         If Me.ORGDIOController.Mode = VallevanMode.Update OrElse Me.ORGDIOController.Mode = VallevanMode.Delete Then
             Try
-                ' Only Vallevan exceptions are caught here; other exceptions propagate. Close does
-                ' not leave this method, so the control below is still bound and loaded.
+                ' Only Vallevan exceptions are caught here; other exceptions propagate.
                 Me.ORGDIOController.Fill(CType(Me.ORGDIOController.KeysRow("IDORGDIO"), Integer))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         ' The control is bound after Fill so that LoadComponent sees the loaded row.

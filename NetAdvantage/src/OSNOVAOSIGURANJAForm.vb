@@ -83,7 +83,8 @@ Public Class OSNOVAOSIGURANJAForm
         OSNOVAOSIGURANJAController.Fill(CType(OSNOVAOSIGURANJAController.KeysRow("IDOSNOVAOSIGURANJA"), String))
       Catch ex As Vallevan.Exception
         ShowMessage(ex.Message)
-        Close()
+        DialogResult = DialogResult.Cancel
+        Return
       End Try
     End If
 

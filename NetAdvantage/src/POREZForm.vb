@@ -84,7 +84,7 @@ Public Class POREZForm
             Try
                 Me.POREZController.Fill(CInt(Me.POREZController.KeysRow("IDPOREZ")))
             Catch ex As Vallevan.Exception
-                ShowMessage(ex.Message) : Me.Close()
+                ShowMessage(ex.Message) : Me.DialogResult = DialogResult.Cancel : Return
             End Try
         End If
 

@@ -88,7 +88,8 @@ Public Class RSMAForm
                 Me.RSMAController.Fill(CStr(Me.RSMAController.KeysRow.Item("IDENTIFIKATOROBRASCA")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 

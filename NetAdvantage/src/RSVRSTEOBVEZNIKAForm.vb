@@ -81,7 +81,8 @@ Partial Public Class RSVRSTEOBVEZNIKAForm
                 RSVRSTEOBVEZNIKAController.Fill(CType(RSVRSTEOBVEZNIKAController.KeysRow("IDRSVRSTEOBVEZNIKA"), String))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 

@@ -78,12 +78,12 @@ Public Class SKUPPOREZAIDOPRINOSAForm
         If Me.SKUPPOREZAIDOPRINOSAController.Mode = VallevanMode.Update OrElse Me.SKUPPOREZAIDOPRINOSAController.Mode = VallevanMode.Delete Then
             Try
                 ' The key comes from KeysRow, so the caller must set it before showing the form in
-                ' Update or Delete mode. If the fill fails, Close does not end this method, and
-                ' the user control below is still bound and loaded.
+                ' Update or Delete mode.
                 Me.SKUPPOREZAIDOPRINOSAController.Fill(CInt(Me.SKUPPOREZAIDOPRINOSAController.KeysRow("IDSKUPPOREZAIDOPRINOSA")))
             Catch ex As Vallevan.Exception
                 Me.ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 

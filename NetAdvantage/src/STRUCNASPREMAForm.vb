@@ -77,7 +77,8 @@ Partial Class STRUCNASPREMAForm
                 Me.STRUCNASPREMAController.Fill(CInt(Me.STRUCNASPREMAController.KeysRow.Item("IDSTRUCNASPREMA")))
             Catch ex As Vallevan.Exception
                 Me.ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 

@@ -84,11 +84,12 @@ Public Class STRUKAForm
             (Me.STRUKAController.Mode = VallevanMode.Delete)) Then
             Try
                 ' KeysRow must hold an IDSTRUKA that converts to Integer. On a Vallevan.Exception
-                ' the message is shown and Close is requested, but the lines below still run.
+                ' the message is shown and the form closes.
                 Me.STRUKAController.Fill(CType(Me.STRUKAController.KeysRow("IDSTRUKA"), Integer))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 

@@ -81,7 +81,8 @@ Partial Public Class TIPIZNOSAForm
                 Me.TIPIZNOSAController.Fill(CInt(Me.TIPIZNOSAController.KeysRow("IDTIPAIZNOSA")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 

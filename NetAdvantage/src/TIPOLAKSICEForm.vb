@@ -98,7 +98,8 @@ Public Class TIPOLAKSICEForm
                 Me.TIPOLAKSICEController.Fill(CInt(Me.TIPOLAKSICEController.KeysRow.Item("IDTIPOLAKSICE")))
             Catch exp As Vallevan.Exception
                 ShowMessage(exp.Message)
-                Close()
+                DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         ' The user control is bound to the controller only after any Fill, so it loads the fetched

@@ -74,7 +74,8 @@ Partial Public Class TITULAForm
                 Me.TITULAController.Fill(Me.TITULAController.KeysRow("IDTITULA"))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
 
             End Try
         End If

@@ -64,7 +64,8 @@ Public Class VALUTEForm
                 Me.VALUTEController.Fill(CInt(Me.VALUTEController.KeysRow.Item("IDVALUTA")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 

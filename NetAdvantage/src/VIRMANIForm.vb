@@ -85,7 +85,8 @@ Public Class VIRMANIForm
                 Me.VIRMANIController.Fill(CInt(Me.VIRMANIController.KeysRow("IDVIRMAN")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         ' The user control edits the same controller that ConfirmForm later saves with Update.

@@ -75,7 +75,8 @@ Partial Public Class VRSTADOPRINOSForm
 
             Catch dex As Vallevan.Exception
                 ShowMessage(dex.Message)
-                Close()
+                DialogResult = DialogResult.Cancel
+                Return
 
             End Try
         End If

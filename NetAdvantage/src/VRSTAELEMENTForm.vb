@@ -81,7 +81,8 @@ Public Class VRSTAELEMENTForm
                 Me.VRSTAELEMENTController.Fill(CInt(Me.VRSTAELEMENTController.KeysRow("IDVRSTAELEMENTA")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
 
             End Try
         End If

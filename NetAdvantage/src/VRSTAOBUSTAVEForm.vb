@@ -79,7 +79,8 @@ Public Class VRSTAOBUSTAVEForm
                 Me.VRSTAOBUSTAVEController.Fill(CType(Me.VRSTAOBUSTAVEController.KeysRow.Item("VRSTAOBUSTAVE"), Int16))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Close()
+                DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         VRSTAOBUSTAVEFormUserControl1.VRSTAOBUSTAVEController = Me.VRSTAOBUSTAVEController

@@ -77,7 +77,8 @@ Partial Public Class cfrmRADNIKForm
                 Me.RADNIKController.Fill(CInt(Me.RADNIKController.KeysRow.Item("IDRADNIK")))
             Catch dex As Vallevan.Exception
                 ShowMessage(dex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         ' The user control shares this controller. It is loaded after Fill so it sees the fetched
