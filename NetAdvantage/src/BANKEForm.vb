@@ -167,9 +167,11 @@ Public Class BANKEForm
 
         Select Case e.KeyCode
             Case Keys.F3
-                ' F3 with any modifier held does nothing here.
+                ' F3 saves and closes; Shift+F3 saves and starts a new record in Insert mode.
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.BANKEController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' The Delete key acts only in Delete mode and skips the required-field check.

@@ -155,6 +155,8 @@ Public Class GRUPEOLAKSICAForm
             Case Keys.F3
                 If e.Modifiers = 0 Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.GRUPEOLAKSICAController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' In other modes the Delete key is left to the focused control.

@@ -205,6 +205,8 @@ Partial Public Class OBRACUNForm
             Case Keys.F3 'The status of ALT,CTRL and Shift keys are significant  
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso OBRACUNController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
 
             ' The Delete key acts only in Delete mode and without modifiers.

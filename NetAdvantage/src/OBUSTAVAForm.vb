@@ -148,13 +148,16 @@ Partial Public Class OBUSTAVAForm
 
     ''' <summary>
     ''' Designer sets KeyPreview, so these keys reach the form even while a child control has focus.
-    ''' F3 and Delete act only without modifiers, and Delete only in Delete mode.
+    ''' F3 saves and closes, Shift+F3 in Insert mode saves and starts a new record, and Delete acts
+    ''' only without modifiers and only in Delete mode.
     ''' </summary>
     Private Sub OBUSTAVAForm_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.OBUSTAVAController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             Case Keys.Delete
                 If Me.OBUSTAVAController.Mode = VallevanMode.Delete Then

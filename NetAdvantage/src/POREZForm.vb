@@ -158,14 +158,15 @@ Public Class POREZForm
     End Function
 
     ''' <summary>
-    ''' KeyPreview lets the form see these keys before the focused control. Shift+F3 is not handled
-    ''' here, only through the SaveAndNew tool.
+    ''' KeyPreview lets the form see these keys before the focused control.
     ''' </summary>
     Private Sub POREZForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True, False)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.POREZController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 If Me.POREZController.Mode = VallevanMode.Delete Then

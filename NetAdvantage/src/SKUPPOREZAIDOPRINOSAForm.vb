@@ -151,14 +151,15 @@ Public Class SKUPPOREZAIDOPRINOSAForm
     End Function
 
     ''' <summary>
-    ''' KeyPreview is set, so these keys reach the form before the focused control. F3 acts only
-    ''' without modifiers.
+    ''' KeyPreview is set, so these keys reach the form before the focused control.
     ''' </summary>
     Private Sub SKUPPOREZAIDOPRINOSAForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Select Case e.KeyCode
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.SKUPPOREZAIDOPRINOSAController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' Delete saves only in Delete mode. In any other mode the key is left to the

@@ -184,9 +184,11 @@ Partial Class STRUCNASPREMAForm
 
         Select Case e.KeyCode
             Case Keys.F3
-                ' Only a plain F3 saves and closes. F3 with any modifier is ignored here.
+                ' A plain F3 saves and closes; Shift+F3 saves and starts a new record in Insert mode.
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.STRUCNASPREMAController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' The Delete key confirms only in Delete mode, and the second True skips the

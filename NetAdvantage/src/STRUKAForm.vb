@@ -183,10 +183,13 @@ Public Class STRUKAForm
         'moze se hendlat i u PreMessageFilter
         Select Case e.KeyCode
             Case Keys.F3
-                ' Only plain F3 saves and closes. KeyPreview, set in the designer, lets the form
+                ' Plain F3 saves and closes, Shift+F3 in Insert mode saves and starts a new record.
+                ' KeyPreview, set in the designer, lets the form
                 ' see keys before the focused control.
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.STRUKAController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 If Me.STRUKAController.Mode = VallevanMode.Delete Then

@@ -158,9 +158,11 @@ Partial Public Class TIPIZNOSAForm
     Private Sub TIPIZNOSAForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Select Case e.KeyCode
             Case Keys.F3
-                ' Only F3 with no modifier key saves and closes.
+                ' F3 with no modifier key saves and closes; Shift+F3 saves and starts a new record.
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.TIPIZNOSAController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' The Delete key works only in Delete mode. It skips the required-field check

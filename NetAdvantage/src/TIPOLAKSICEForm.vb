@@ -176,15 +176,17 @@ Public Class TIPOLAKSICEForm
     End Function
 
     ''' <summary>
-    ''' KeyPreview is on, so these keys reach the form before the focused control. F3 acts only
-    ''' without modifiers. Delete acts only in Delete mode and skips the required-field check, since
-    ''' nothing is being entered.
+    ''' KeyPreview is on, so these keys reach the form before the focused control. F3 saves and
+    ''' closes, Shift+F3 in Insert mode saves and starts a new record. Delete acts only in Delete
+    ''' mode and skips the required-field check, since nothing is being entered.
     ''' </summary>
     Private Sub TIPOLAKSICEForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Select Case e.KeyCode
             Case Keys.F3
                 If (e.Modifiers = Keys.None) Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.TIPOLAKSICEController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             Case Keys.Delete
                 If (Me.TIPOLAKSICEController.Mode = VallevanMode.Delete) Then

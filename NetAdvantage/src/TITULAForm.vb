@@ -168,9 +168,11 @@ Partial Public Class TITULAForm
 
             Case Keys.F3
 
-                ' F3 acts only when no modifier key is held.
+                ' F3 saves and closes; Shift+F3 in Insert mode saves and starts a new record.
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.TITULAController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
 
             Case Keys.Delete

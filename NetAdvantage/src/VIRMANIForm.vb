@@ -178,9 +178,11 @@ Public Class VIRMANIForm
     Private Sub VIRMANIForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.F3
-                ' Only a plain F3 saves and closes; F3 with a modifier key is ignored here.
+                ' A plain F3 saves and closes; Shift+F3 saves and starts a new record in Insert mode.
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.VIRMANIController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' KeyPreview sends every key to the form first, so Delete acts only in Delete mode

@@ -157,12 +157,13 @@ Partial Public Class VRSTADOPRINOSForm
         Select Case e.KeyCode
 
             Case Keys.F3 'save and close
-                ' F3 acts only with no modifier keys, so any combination such as Shift+F3 does
-                ' nothing here.
+                ' F3 saves and closes; Shift+F3 in Insert mode saves and starts a new record.
                 If e.Modifiers = Keys.None Then
 
                     Confirm(True)
 
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.VRSTADOPRINOSController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
 
             Case Keys.Delete

@@ -159,13 +159,15 @@ Public Class VRSTAELEMENTForm
 
     ''' <summary>
     ''' KeyPreview is set in the designer, so these keys reach the form before the focused child
-    ''' control. F3 and Delete act only with no modifier held.
+    ''' control. F3 and Delete act with no modifier held, Shift+F3 saves and starts a new record.
     ''' </summary>
     Private Sub VRSTAELEMENTForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Select Case e.KeyCode
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.VRSTAELEMENTController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' The Delete key saves only in Delete mode, so in other modes it still edits text

@@ -144,10 +144,12 @@ Public Class VRSTAOBUSTAVEForm
         Dim keyCode As Keys = e.KeyCode
         Select Case keyCode
             Case Keys.F3
-                ' F3 with a modifier is ignored here. KeyPreview is set in the designer, so these
+                ' Shift+F3 saves and starts a new record. KeyPreview is set in the designer, so these
                 ' keys reach the form even while a child control has focus.
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.VRSTAOBUSTAVEController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' In other modes the Delete key is left to the focused control.

@@ -144,13 +144,15 @@ Partial Public Class cfrmRADNIKForm
 
     ''' <summary>
     ''' KeyPreview is set in the designer, so these keys reach the form before the focused control.
-    ''' F3 with any modifier is ignored here.
+    ''' Shift+F3 saves and starts a new record in Insert mode.
     ''' </summary>
     Private Sub cfrmRADNIKForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.RADNIKController.Mode = Vallevan.VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 If Me.RADNIKController.Mode = Vallevan.VallevanMode.Delete Then
