@@ -231,6 +231,7 @@ Public Class BANKEForm
                 ObjektWorkWith.WorkWithController.FillByRow = Me.BANKEController.BANKEDataSet.BANKE(0)
                 ObjektWorkWith.WorkWithController.AddTasks = True
                 ObjektWorkWith.ShowDialog()
+                ObjektWorkWith.Dispose()
 
         End Select
     End Sub

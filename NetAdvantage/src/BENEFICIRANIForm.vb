@@ -218,6 +218,7 @@ Public Class BENEFICIRANIForm
                 _workWith.WorkWithController.AddTasks = True
 
                 _workWith.ShowDialog()
+                _workWith.Dispose()
 
         End Select
 

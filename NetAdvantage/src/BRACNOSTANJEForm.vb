@@ -220,6 +220,7 @@ Public Class BRACNOSTANJEForm
                 frm.WorkWithController.FillByRow = BRACNOSTANJEController.BRACNOSTANJEDataSet.BRACNOSTANJE(0)
                 frm.WorkWithController.AddTasks = True
                 frm.ShowDialog()
+                frm.Dispose()
         End Select
     End Sub
 

@@ -199,6 +199,7 @@ Public Class OSNOVAOSIGURANJAForm
         ELEMENTWorkWith.WorkWithController.FillByRow = OSNOVAOSIGURANJAController.OSNOVAOSIGURANJADataSet.OSNOVAOSIGURANJA(0)
         ELEMENTWorkWith.WorkWithController.AddTasks = True
         ELEMENTWorkWith.ShowDialog()
+        ELEMENTWorkWith.Dispose()
     End Select
   End Sub
 

@@ -73,6 +73,7 @@ Public Partial Class RADNIKController
         ' KeysRow is overwritten without a check. Every Select method here writes the same
         ' FormState.KeysRow, so only the most recent pick survives.
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -90,6 +91,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -107,6 +109,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -123,6 +126,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -139,6 +143,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -155,6 +160,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -171,6 +177,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -187,6 +194,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -203,6 +211,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -219,6 +228,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -235,6 +245,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -252,6 +263,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -269,6 +281,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -285,6 +298,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -301,6 +315,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 
@@ -318,6 +333,7 @@ Public Partial Class RADNIKController
         f.WorkWithController.FillByMethod = fillMethod
         f.ShowDialog()
         Me.FormState.KeysRow = f.WorkWithController.KeysRow
+        f.Dispose()
 
     End Sub
 End Class

@@ -238,6 +238,7 @@ Public Class RSVRSTEOBRACUNAForm
                 oForm.WorkWithController.FillByRow = Me.RSVRSTEOBRACUNAController.RSVRSTEOBRACUNADataSet.RSVRSTEOBRACUNA(0)
                 oForm.WorkWithController.AddTasks = True
                 oForm.ShowDialog()
+                oForm.Dispose()
         End Select
     End Sub
 

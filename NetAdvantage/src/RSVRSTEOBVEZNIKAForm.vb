@@ -227,6 +227,7 @@ Partial Public Class RSVRSTEOBVEZNIKAForm
                  Me.RSVRSTEOBVEZNIKAController.RSVRSTEOBVEZNIKADataSet.RSVRSTEOBVEZNIKA(0)
                 workWith.WorkWithController.AddTasks = True
                 workWith.ShowDialog()
+                workWith.Dispose()
         End Select
     End Sub
 

@@ -208,6 +208,7 @@ Public Class SKUPPOREZAIDOPRINOSAForm
                 radnikworkwith.WorkWithController.FillByRow = Me.SKUPPOREZAIDOPRINOSAController.SKUPPOREZAIDOPRINOSADataSet.SKUPPOREZAIDOPRINOSA(0)
                 radnikworkwith.WorkWithController.AddTasks = True
                 radnikworkwith.ShowDialog()
+                radnikworkwith.Dispose()
         End Select
     End Sub
 

@@ -252,12 +252,14 @@ Partial Class STRUCNASPREMAForm
                 frm.WorkWithController.FillByRow = Me.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Item(0)
                 frm.WorkWithController.AddTasks = True
                 frm.ShowDialog()
+                frm.Dispose()
             Case "ViewRADNIK1"
                 Dim frm As New RADNIKWorkWith
                 frm.WorkWithController.FillByMethod = "FillByIDSTRUCNASPREMA"
                 frm.WorkWithController.FillByRow = Me.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Item(0)
                 frm.WorkWithController.AddTasks = True
                 frm.ShowDialog()
+                frm.Dispose()
 
         End Select
     End Sub

@@ -243,6 +243,7 @@ Public Class STRUKAForm
                 workWithRADNIK.WorkWithController.AddTasks = True
 
                 workWithRADNIK.ShowDialog()
+                workWithRADNIK.Dispose()
 
         End Select
 

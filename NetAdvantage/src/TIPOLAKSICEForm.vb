@@ -236,6 +236,7 @@ Public Class TIPOLAKSICEForm
                 olaksicelist.WorkWithController.FillByRow = Me.TIPOLAKSICEController.TIPOLAKSICEDataSet.TIPOLAKSICE.Item(0)
                 olaksicelist.WorkWithController.AddTasks = True
                 olaksicelist.ShowDialog()
+                olaksicelist.Dispose()
         End Select
     End Sub
 

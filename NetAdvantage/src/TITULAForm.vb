@@ -225,6 +225,7 @@ Partial Public Class TITULAForm
                 WW.WorkWithController.AddTasks = True
 
                 WW.ShowDialog()
+                WW.Dispose()
 
         End Select
     End Sub

@@ -235,6 +235,7 @@ Partial Public Class VRSTADOPRINOSForm
                 wi.WorkWithController.FillByRow = Me.VRSTADOPRINOSController.VRSTADOPRINOSDataSet.VRSTADOPRINOS(0)
                 wi.WorkWithController.AddTasks = True
                 wi.ShowDialog()
+                wi.Dispose()
 
 
         End Select

@@ -225,6 +225,7 @@ Public Class VRSTAELEMENTForm
                 Form.WorkWithController.FillByRow = Me.VRSTAELEMENTController.VRSTAELEMENTDataSet.VRSTAELEMENT(0)
                 Form.WorkWithController.AddTasks = True
                 Form.ShowDialog()
+                Form.Dispose()
         End Select
 
     End Sub

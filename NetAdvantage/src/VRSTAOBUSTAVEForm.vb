@@ -206,6 +206,7 @@ Public Class VRSTAOBUSTAVEForm
                     .WorkWithController.AddTasks = True
                 End With
                 tmpOBUSTAVAWorkWith.ShowDialog()
+                tmpOBUSTAVAWorkWith.Dispose()
         End Select
     End Sub
 
