@@ -79,6 +79,49 @@ Public Class BankDialogTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ShiftF3SavesAndStartsTheNextBankAndABankGoneMeanwhileClosesItsDialog()
+        Using screen As New NetAdvantage.BANKEWorkWith
+            screen.Show()
+            Application.DoEvents()
+            ' Shift+F3, as the "Shift+F3 - Spremi i novi" tool says, saves the bank and starts the next one.
+            Dim proposed As String = Nothing
+            WhileDialogIsOpen(Sub(d As NetAdvantage.BANKEForm)
+                                  Editor(d, "textNAZIVBANKE1").Text = "Nova banka"
+                                  Editor(d, "textVBDIBANKE").Text = "2360000"
+                                  Raise(d, "OnKeyDown", New KeyEventArgs(Keys.F3 Or Keys.Shift))
+                                  proposed = Editor(d, "textIDBANKE").Text
+                                  d.Close()
+                              End Sub, Sub() Task(screen, "INS"))
+            Assert.Equal("Nova banka|2360000", Bank(1))
+            Assert.Equal("2", proposed)
+            ' Update of a bank deleted meanwhile says so, and the dialog closes (stuck: it stayed open).
+            Dim grid = Descendants(screen).OfType(Of NetAdvantage.Components.BANKEUserDataGrid)().Single().DataGrid
+            grid.ActiveRow = grid.GetRow(Infragistics.Win.UltraWinGrid.ChildRow.First)
+            Using cn As New SqlConnection(connection)
+                cn.Open()
+                Call New SqlCommand("DELETE FROM BANKE", cn).ExecuteNonQuery()
+            End Using
+            Dim texts As New List(Of String), stuck As Boolean
+            Using timer As New Timer With {.Interval = 100}
+                AddHandler timer.Tick, Sub()
+                                           Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                           For Each f In open
+                                               If Not TypeOf f Is NetAdvantage.BANKEForm Then
+                                                   texts.Add(BoxText(f)) : f.DialogResult = DialogResult.OK
+                                               ElseIf open.Count = 1 AndAlso f.DialogResult = DialogResult.None Then
+                                                   stuck = True : f.DialogResult = DialogResult.Cancel
+                                               End If
+                                           Next
+                                       End Sub
+                timer.Start()
+                Task(screen, "UPD")
+            End Using
+            Assert.False(stuck)
+            Assert.Contains("Ne postoji odgovarajući zapis u tablici BANKE", String.Join(" ", texts))
+        End Using
+    End Sub
+
     ''' <summary>Name and VBDI of the stored bank, Nothing when there is none.</summary>
     Private Function Bank(id As Integer) As String
         Using cn As New SqlConnection(connection)
