@@ -86,7 +86,8 @@ Public Class BANKEForm
                 Me.BANKEController.Fill(CInt(Me.BANKEController.KeysRow("IDBANKE")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         ' The user control must get the controller before LoadComponent, which reads from it.
@@ -166,9 +167,11 @@ Public Class BANKEForm
 
         Select Case e.KeyCode
             Case Keys.F3
-                ' F3 with any modifier held does nothing here.
+                ' F3 saves and closes; Shift+F3 saves and starts a new record in Insert mode.
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.BANKEController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' The Delete key acts only in Delete mode and skips the required-field check.
@@ -228,6 +231,7 @@ Public Class BANKEForm
                 ObjektWorkWith.WorkWithController.FillByRow = Me.BANKEController.BANKEDataSet.BANKE(0)
                 ObjektWorkWith.WorkWithController.AddTasks = True
                 ObjektWorkWith.ShowDialog()
+                ObjektWorkWith.Dispose()
 
         End Select
     End Sub

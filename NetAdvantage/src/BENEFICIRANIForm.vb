@@ -79,7 +79,8 @@ Public Class BENEFICIRANIForm
                 Me.BENEFICIRANIController.Fill(CType(Me.BENEFICIRANIController.KeysRow("IDBENEFICIRANI"), String))
             Catch _ex As Vallevan.Exception
                 ShowMessage(_ex.Message)
-                Close()
+                DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 
@@ -161,6 +162,8 @@ Public Class BENEFICIRANIForm
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.BENEFICIRANIController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             ' Delete only acts in Delete mode, so the key still works normally in editors
             ' otherwise.
@@ -215,6 +218,7 @@ Public Class BENEFICIRANIForm
                 _workWith.WorkWithController.AddTasks = True
 
                 _workWith.ShowDialog()
+                _workWith.Dispose()
 
         End Select
 

@@ -76,7 +76,8 @@ Public Class BRACNOSTANJEForm
                 Me.BRACNOSTANJEController.Fill(Me.BRACNOSTANJEController.KeysRow("IDBRACNOSTANJE"))
             Catch ex2 As Vallevan.Exception
                 ShowMessage(ex2.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         ' The controller must be set on the user control before LoadComponent binds to it.
@@ -164,6 +165,8 @@ Public Class BRACNOSTANJEForm
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.BRACNOSTANJEController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             ' The Delete key only confirms in Delete mode. In other modes it is left to the
             ' editors.
@@ -217,6 +220,7 @@ Public Class BRACNOSTANJEForm
                 frm.WorkWithController.FillByRow = BRACNOSTANJEController.BRACNOSTANJEDataSet.BRACNOSTANJE(0)
                 frm.WorkWithController.AddTasks = True
                 frm.ShowDialog()
+                frm.Dispose()
         End Select
     End Sub
 

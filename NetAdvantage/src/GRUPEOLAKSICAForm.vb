@@ -79,7 +79,8 @@ Public Class GRUPEOLAKSICAForm
                 Me.GRUPEOLAKSICAController.Fill(CInt(Me.GRUPEOLAKSICAController.KeysRow("IDGRUPEOLAKSICA")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         ' The user control must get the controller before LoadComponent binds to it.
@@ -154,6 +155,8 @@ Public Class GRUPEOLAKSICAForm
             Case Keys.F3
                 If e.Modifiers = 0 Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.GRUPEOLAKSICAController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' In other modes the Delete key is left to the focused control.
@@ -202,6 +205,7 @@ Public Class GRUPEOLAKSICAForm
                 frm.WorkWithController.FillByRow = Me.GRUPEOLAKSICAController.GRUPEOLAKSICADataSet.GRUPEOLAKSICA(0)
                 frm.WorkWithController.AddTasks = True
                 frm.ShowDialog()
+                frm.Dispose()
         End Select
     End Sub
 

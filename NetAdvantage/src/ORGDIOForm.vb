@@ -70,12 +70,12 @@ Partial Public Class ORGDIOForm
         ' Only Update and Delete load an existing row. Insert keeps the empty dataset.
         If Me.ORGDIOController.Mode = VallevanMode.Update OrElse Me.ORGDIOController.Mode = VallevanMode.Delete Then
             Try
-                ' Only Vallevan exceptions are caught here; other exceptions propagate. Close does
-                ' not leave this method, so the control below is still bound and loaded.
+                ' Only Vallevan exceptions are caught here; other exceptions propagate.
                 Me.ORGDIOController.Fill(CType(Me.ORGDIOController.KeysRow("IDORGDIO"), Integer))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
         ' The control is bound after Fill so that LoadComponent sees the loaded row.
@@ -160,6 +160,8 @@ Partial Public Class ORGDIOForm
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.ORGDIOController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
 
             ' The Delete key acts only in Delete mode and without modifiers. In other modes it
@@ -226,6 +228,7 @@ Partial Public Class ORGDIOForm
                 frm.WorkWithController.FillByRow = Me.ORGDIOController.ORGDIODataSet.ORGDIO(0)
                 frm.WorkWithController.AddTasks = True
                 frm.ShowDialog()
+                frm.Dispose()
 
         End Select
 

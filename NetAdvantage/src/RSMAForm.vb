@@ -88,7 +88,8 @@ Public Class RSMAForm
                 Me.RSMAController.Fill(CStr(Me.RSMAController.KeysRow.Item("IDENTIFIKATOROBRASCA")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 
@@ -159,6 +160,7 @@ Public Class RSMAForm
         Select Case e.KeyCode
             Case Keys.F3
                 If e.Modifiers = Keys.None Then Me.Confirm(True)
+                If e.Modifiers = Keys.Shift AndAlso Me.RSMAController.Mode = VallevanMode.Insert Then Me.ConfirmAndNew()
             Case Keys.Delete
                 ' Outside Delete mode the Delete key is left to the editors.
                 If (Me.RSMAController.Mode = VallevanMode.Delete) Then

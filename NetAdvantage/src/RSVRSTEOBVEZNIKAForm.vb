@@ -81,7 +81,8 @@ Partial Public Class RSVRSTEOBVEZNIKAForm
                 RSVRSTEOBVEZNIKAController.Fill(CType(RSVRSTEOBVEZNIKAController.KeysRow("IDRSVRSTEOBVEZNIKA"), String))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 
@@ -163,6 +164,8 @@ Partial Public Class RSVRSTEOBVEZNIKAForm
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso RSVRSTEOBVEZNIKAController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
 
             Case Keys.Delete
@@ -224,6 +227,7 @@ Partial Public Class RSVRSTEOBVEZNIKAForm
                  Me.RSVRSTEOBVEZNIKAController.RSVRSTEOBVEZNIKADataSet.RSVRSTEOBVEZNIKA(0)
                 workWith.WorkWithController.AddTasks = True
                 workWith.ShowDialog()
+                workWith.Dispose()
         End Select
     End Sub
 

@@ -78,12 +78,12 @@ Public Class SKUPPOREZAIDOPRINOSAForm
         If Me.SKUPPOREZAIDOPRINOSAController.Mode = VallevanMode.Update OrElse Me.SKUPPOREZAIDOPRINOSAController.Mode = VallevanMode.Delete Then
             Try
                 ' The key comes from KeysRow, so the caller must set it before showing the form in
-                ' Update or Delete mode. If the fill fails, Close does not end this method, and
-                ' the user control below is still bound and loaded.
+                ' Update or Delete mode.
                 Me.SKUPPOREZAIDOPRINOSAController.Fill(CInt(Me.SKUPPOREZAIDOPRINOSAController.KeysRow("IDSKUPPOREZAIDOPRINOSA")))
             Catch ex As Vallevan.Exception
                 Me.ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 
@@ -151,14 +151,15 @@ Public Class SKUPPOREZAIDOPRINOSAForm
     End Function
 
     ''' <summary>
-    ''' KeyPreview is set, so these keys reach the form before the focused control. F3 acts only
-    ''' without modifiers.
+    ''' KeyPreview is set, so these keys reach the form before the focused control.
     ''' </summary>
     Private Sub SKUPPOREZAIDOPRINOSAForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Select Case e.KeyCode
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.SKUPPOREZAIDOPRINOSAController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' Delete saves only in Delete mode. In any other mode the key is left to the
@@ -207,6 +208,7 @@ Public Class SKUPPOREZAIDOPRINOSAForm
                 radnikworkwith.WorkWithController.FillByRow = Me.SKUPPOREZAIDOPRINOSAController.SKUPPOREZAIDOPRINOSADataSet.SKUPPOREZAIDOPRINOSA(0)
                 radnikworkwith.WorkWithController.AddTasks = True
                 radnikworkwith.ShowDialog()
+                radnikworkwith.Dispose()
         End Select
     End Sub
 

@@ -77,7 +77,8 @@ Partial Class STRUCNASPREMAForm
                 Me.STRUCNASPREMAController.Fill(CInt(Me.STRUCNASPREMAController.KeysRow.Item("IDSTRUCNASPREMA")))
             Catch ex As Vallevan.Exception
                 Me.ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 
@@ -183,9 +184,11 @@ Partial Class STRUCNASPREMAForm
 
         Select Case e.KeyCode
             Case Keys.F3
-                ' Only a plain F3 saves and closes. F3 with any modifier is ignored here.
+                ' A plain F3 saves and closes; Shift+F3 saves and starts a new record in Insert mode.
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.STRUCNASPREMAController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' The Delete key confirms only in Delete mode, and the second True skips the
@@ -249,12 +252,14 @@ Partial Class STRUCNASPREMAForm
                 frm.WorkWithController.FillByRow = Me.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Item(0)
                 frm.WorkWithController.AddTasks = True
                 frm.ShowDialog()
+                frm.Dispose()
             Case "ViewRADNIK1"
                 Dim frm As New RADNIKWorkWith
                 frm.WorkWithController.FillByMethod = "FillByIDSTRUCNASPREMA"
                 frm.WorkWithController.FillByRow = Me.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Item(0)
                 frm.WorkWithController.AddTasks = True
                 frm.ShowDialog()
+                frm.Dispose()
 
         End Select
     End Sub

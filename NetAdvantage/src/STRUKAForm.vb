@@ -84,11 +84,12 @@ Public Class STRUKAForm
             (Me.STRUKAController.Mode = VallevanMode.Delete)) Then
             Try
                 ' KeysRow must hold an IDSTRUKA that converts to Integer. On a Vallevan.Exception
-                ' the message is shown and Close is requested, but the lines below still run.
+                ' the message is shown and the form closes.
                 Me.STRUKAController.Fill(CType(Me.STRUKAController.KeysRow("IDSTRUKA"), Integer))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 
@@ -182,10 +183,13 @@ Public Class STRUKAForm
         'moze se hendlat i u PreMessageFilter
         Select Case e.KeyCode
             Case Keys.F3
-                ' Only plain F3 saves and closes. KeyPreview, set in the designer, lets the form
+                ' Plain F3 saves and closes, Shift+F3 in Insert mode saves and starts a new record.
+                ' KeyPreview, set in the designer, lets the form
                 ' see keys before the focused control.
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.STRUKAController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 If Me.STRUKAController.Mode = VallevanMode.Delete Then
@@ -239,6 +243,7 @@ Public Class STRUKAForm
                 workWithRADNIK.WorkWithController.AddTasks = True
 
                 workWithRADNIK.ShowDialog()
+                workWithRADNIK.Dispose()
 
         End Select
 

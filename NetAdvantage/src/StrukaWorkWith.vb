@@ -192,10 +192,10 @@ Public Class STRUKAWorkWith
             ' One layout file in the startup folder is shared by every instance run from that
             ' folder.
             If File.Exists(Application.StartupPath & "\" & "STRUKA" & ".lyt") Then
-                Dim fsInFile As FileStream = New FileStream(Application.StartupPath & "\" & "STRUKA" & ".lyt", FileMode.Open)
-                fsInFile.Seek(0, SeekOrigin.Begin)
-                userControlDataGridSTRUKA.DataGrid.DisplayLayout.Load(fsInFile)
-                fsInFile.Close()
+                Using fsInFile As New FileStream(Application.StartupPath & "\" & "STRUKA" & ".lyt", FileMode.Open, FileAccess.Read)
+                    fsInFile.Seek(0, SeekOrigin.Begin)
+                    userControlDataGridSTRUKA.DataGrid.DisplayLayout.Load(fsInFile)
+                End Using
             Else
                 ' Without a saved layout, columns are sized to the rows visible at this point.
                 For Each column As Infragistics.Win.UltraWinGrid.UltraGridColumn In userControlDataGridSTRUKA.DataGrid.DisplayLayout.Bands(0).Columns
@@ -206,14 +206,14 @@ Public Class STRUKAWorkWith
         End Try
     End Sub
 
-    ''' <summary>
-    ''' This runs inside Closing with no Try, so an I/O error here propagates out of the close.
-    ''' </summary>
     Private Sub SnimiGridLayout()
-        Dim fsOutFile As FileStream = New FileStream(Application.StartupPath & "\" & "STRUKA" & ".lyt", FileMode.OpenOrCreate)
-        fsOutFile.Seek(0, SeekOrigin.Begin)
-        userControlDataGridSTRUKA.DataGrid.DisplayLayout.Save(fsOutFile, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        fsOutFile.Close()
+        Try
+            Using fsOutFile As New FileStream(Application.StartupPath & "\" & "STRUKA" & ".lyt", FileMode.Create)
+                fsOutFile.Seek(0, SeekOrigin.Begin)
+                userControlDataGridSTRUKA.DataGrid.DisplayLayout.Save(fsOutFile, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -435,6 +435,7 @@ Public Class STRUKAWorkWith
 			ultraGridExcelExporter1.Export(Me.userControlDataGridSTRUKA.DataGrid, saveFileDialog1.FileName)
 			Process.Start(saveFileDialog1.FileName)
 		End If
+		saveFileDialog1.Dispose()
 	End Sub
     Private Sub ShowMessage(ByVal msg As String)
         System.Windows.Forms.MessageBox.Show(msg, m_FrameworkDescription, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -496,11 +497,12 @@ Public Class STRUKAWorkWith
 						frmRADNIKWorkWith.WorkWithController.FillByRow = m_KeysRow
 						If Not Me.MdiParent Is Nothing Then
 						    frmRADNIKWorkWith.MdiParent = Me.MdiParent
-						    Me.MdiParent.Site.Container.Add(frmRADNIKWorkWith)
+						    If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(frmRADNIKWorkWith)
 						    frmRADNIKWorkWith.Show()
 						Else
 							frmRADNIKWorkWith.WorkWithController.AddTasks = True
 							frmRADNIKWorkWith.ShowDialog()
+							frmRADNIKWorkWith.Dispose()
 						End If
 				End Select
 		End If

@@ -234,10 +234,10 @@ Public Class TIPOLAKSICEWorkWith
         Try
             ' Opens layout stream.
             If IO.File.Exists(Application.StartupPath & "\TIPOLAKSICE.lyt") Then
-                Dim str As New IO.FileStream(Application.StartupPath & "\TIPOLAKSICE.lyt", IO.FileMode.Open)
-                str.Seek(0, IO.SeekOrigin.Begin)
-                userControlDataGridTIPOLAKSICE.DataGrid.DisplayLayout.Load(str)
-                str.Close()
+                Using str As New IO.FileStream(Application.StartupPath & "\TIPOLAKSICE.lyt", IO.FileMode.Open, IO.FileAccess.Read)
+                    str.Seek(0, IO.SeekOrigin.Begin)
+                    userControlDataGridTIPOLAKSICE.DataGrid.DisplayLayout.Load(str)
+                End Using
             Else
                 Dim myColumn As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 For Each myColumn In userControlDataGridTIPOLAKSICE.DataGrid.DisplayLayout.Bands(0).Columns
@@ -252,10 +252,13 @@ Public Class TIPOLAKSICEWorkWith
     Private Sub SnimiGridLayout()
         ' Layout is written next to the executable, so every user of this install shares one
         ' layout. UcitajGridLayout reads the same file back on the next Load.
-        Dim str As New IO.FileStream(Application.StartupPath & "\TIPOLAKSICE.lyt", IO.FileMode.OpenOrCreate)
-        str.Seek(0, IO.SeekOrigin.Begin)
-        userControlDataGridTIPOLAKSICE.DataGrid.DisplayLayout.Save(str, PropertyCategories.All)
-        str.Close()
+        Try
+            Using str As New IO.FileStream(Application.StartupPath & "\TIPOLAKSICE.lyt", IO.FileMode.Create)
+                str.Seek(0, IO.SeekOrigin.Begin)
+                userControlDataGridTIPOLAKSICE.DataGrid.DisplayLayout.Save(str, PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -518,6 +521,7 @@ Public Class TIPOLAKSICEWorkWith
             System.Diagnostics.Process.Start(fd.FileName)
 
         End If
+        fd.Dispose()
 
     End Sub
 
@@ -593,8 +597,8 @@ Public Class TIPOLAKSICEWorkWith
                     Case "SAX"
                         SaveToExcel(sender, e)
                     ' Opens the related reliefs filtered by this record's key. Under an MDI
-                    ' parent the child is added to the parent's site container, which requires
-                    ' that parent to be sited. Without a parent it opens modally with its own
+                    ' parent the child is added to the parent's site container when that parent
+                    ' is sited. Without a parent it opens modally with its own
                     ' task pane.
                     Case "OLAKSICE"
                         If GetSelectedRow() Then
@@ -606,11 +610,12 @@ Public Class TIPOLAKSICEWorkWith
                                 WorkWith12.MdiParent = Me.MdiParent
                                 ' Adding the child to the container ties its disposal to that
                                 ' container.
-                                Me.MdiParent.Site.Container.Add(WorkWith12)
+                                If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(WorkWith12)
                                 WorkWith12.Show()
                             Else
                                 WorkWith12.WorkWithController.AddTasks = True
                                 WorkWith12.ShowDialog()
+                                WorkWith12.Dispose()
                             End If
                         End If
                 End Select

@@ -74,7 +74,8 @@ Partial Public Class TITULAForm
                 Me.TITULAController.Fill(Me.TITULAController.KeysRow("IDTITULA"))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
 
             End Try
         End If
@@ -167,9 +168,11 @@ Partial Public Class TITULAForm
 
             Case Keys.F3
 
-                ' F3 acts only when no modifier key is held.
+                ' F3 saves and closes; Shift+F3 in Insert mode saves and starts a new record.
                 If e.Modifiers = Keys.None Then
                     Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.TITULAController.Mode = VallevanMode.Insert Then
+                    ConfirmAndNew()
                 End If
 
             Case Keys.Delete
@@ -222,6 +225,7 @@ Partial Public Class TITULAForm
                 WW.WorkWithController.AddTasks = True
 
                 WW.ShowDialog()
+                WW.Dispose()
 
         End Select
     End Sub

@@ -181,10 +181,10 @@ Public Class TITULAWorkWith
         ' saved file, band 0 columns are sized to the visible rows.
         Try
             If System.IO.File.Exists(Application.StartupPath & "\TITULA.lyt") Then
-                Dim stream As New System.IO.FileStream(Application.StartupPath & "\TITULA.lyt", System.IO.FileMode.Open)
-                stream.Seek(0, System.IO.SeekOrigin.Begin)
-                userControlDataGridTITULA.DataGrid.DisplayLayout.Load(stream)
-                stream.Close()
+                Using stream As New System.IO.FileStream(Application.StartupPath & "\TITULA.lyt", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    stream.Seek(0, System.IO.SeekOrigin.Begin)
+                    userControlDataGridTITULA.DataGrid.DisplayLayout.Load(stream)
+                End Using
             Else
                 Dim column As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 For Each column In userControlDataGridTITULA.DataGrid.DisplayLayout.Bands(0).Columns
@@ -196,12 +196,14 @@ Public Class TITULAWorkWith
     End Sub
 
     Private Sub SnimiGridLayout()
-        ' Written on every close. An I/O failure here is not caught and propagates out of the
-        ' Closing handler.
-        Dim stream As New System.IO.FileStream(Application.StartupPath & "\TITULA.lyt", System.IO.FileMode.OpenOrCreate)
-        stream.Seek(0, System.IO.SeekOrigin.Begin)
-        userControlDataGridTITULA.DataGrid.DisplayLayout.Save(stream, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        stream.Close()
+        ' Written on every close.
+        Try
+            Using stream As New System.IO.FileStream(Application.StartupPath & "\TITULA.lyt", System.IO.FileMode.Create)
+                stream.Seek(0, System.IO.SeekOrigin.Begin)
+                userControlDataGridTITULA.DataGrid.DisplayLayout.Save(stream, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -434,6 +436,7 @@ Public Class TITULAWorkWith
             System.Diagnostics.Process.Start(saveDialog.FileName)
 
         End If
+        saveDialog.Dispose()
     End Sub
 
     Private Sub ShowMessage(ByVal msg As String)
@@ -498,18 +501,19 @@ Public Class TITULAWorkWith
                     Exit Sub
                 End If
                 ' Opens the employees filtered by the selected title's key row. Inside MDI it is
-                ' shown non-modal and added to the parent's site container, which must exist;
+                ' shown non-modal and added to the parent's site container, if it has one;
                 ' otherwise it is modal with its own task bar.
                 Dim RADNIKForm As New RADNIKWorkWith()
                 RADNIKForm.WorkWithController.FillByMethod = "FillByIDTITULA"
                 RADNIKForm.WorkWithController.FillByRow = m_KeysRow
                 If Not MdiParent Is Nothing Then
                     RADNIKForm.MdiParent = MdiParent
-                    MdiParent.Site.Container.Add(RADNIKForm)
+                    If MdiParent.Site IsNot Nothing Then MdiParent.Site.Container.Add(RADNIKForm)
                     RADNIKForm.Show()
                 Else
                     RADNIKForm.WorkWithController.AddTasks = True
                     RADNIKForm.ShowDialog()
+                    RADNIKForm.Dispose()
                 End If
         End Select
     End Sub

@@ -64,7 +64,8 @@ Public Class VALUTEForm
                 Me.VALUTEController.Fill(CInt(Me.VALUTEController.KeysRow.Item("IDVALUTA")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
             End Try
         End If
 
@@ -140,6 +141,8 @@ Public Class VALUTEForm
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.VALUTEController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' The Delete key acts only in Delete mode and skips the required-field check.

@@ -81,7 +81,8 @@ Public Class VRSTAELEMENTForm
                 Me.VRSTAELEMENTController.Fill(CInt(Me.VRSTAELEMENTController.KeysRow("IDVRSTAELEMENTA")))
             Catch ex As Vallevan.Exception
                 ShowMessage(ex.Message)
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
+                Return
 
             End Try
         End If
@@ -158,13 +159,15 @@ Public Class VRSTAELEMENTForm
 
     ''' <summary>
     ''' KeyPreview is set in the designer, so these keys reach the form before the focused child
-    ''' control. F3 and Delete act only with no modifier held.
+    ''' control. F3 and Delete act with no modifier held, Shift+F3 saves and starts a new record.
     ''' </summary>
     Private Sub VRSTAELEMENTForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Select Case e.KeyCode
             Case Keys.F3
                 If e.Modifiers = Keys.None Then
                     Me.Confirm(True)
+                ElseIf e.Modifiers = Keys.Shift AndAlso Me.VRSTAELEMENTController.Mode = VallevanMode.Insert Then
+                    Me.ConfirmAndNew()
                 End If
             Case Keys.Delete
                 ' The Delete key saves only in Delete mode, so in other modes it still edits text
@@ -222,6 +225,7 @@ Public Class VRSTAELEMENTForm
                 Form.WorkWithController.FillByRow = Me.VRSTAELEMENTController.VRSTAELEMENTDataSet.VRSTAELEMENT(0)
                 Form.WorkWithController.AddTasks = True
                 Form.ShowDialog()
+                Form.Dispose()
         End Select
 
     End Sub

@@ -228,10 +228,10 @@ Public Class VRSTAELEMENTWorkWith
             If File.Exists(Application.StartupPath & "\VRSTAELEMENT.lyt") Then
                 ' Any exception while reading is swallowed, and the grid keeps the layout it
                 ' already has.
-                Dim reader As FileStream = New FileStream(Application.StartupPath & "\VRSTAELEMENT.lyt", FileMode.Open)
-                reader.Seek(0, SeekOrigin.Begin)
-                Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Load(reader)
-                reader.Close()
+                Using reader As New FileStream(Application.StartupPath & "\VRSTAELEMENT.lyt", FileMode.Open, FileAccess.Read)
+                    reader.Seek(0, SeekOrigin.Begin)
+                    Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Load(reader)
+                End Using
             Else
                 Dim column As Infragistics.Win.UltraWinGrid.UltraGridColumn
                 For Each column In Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Bands(0).Columns
@@ -243,10 +243,13 @@ Public Class VRSTAELEMENTWorkWith
     End Sub
 
     Private Sub SnimiGridLayout()
-        Dim writer As FileStream = New FileStream(Application.StartupPath & "\VRSTAELEMENT.lyt", FileMode.OpenOrCreate)
-        writer.Seek(0, SeekOrigin.Begin)
-        Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Save(writer, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
-        writer.Close()
+        Try
+            Using writer As New FileStream(Application.StartupPath & "\VRSTAELEMENT.lyt", FileMode.Create)
+                writer.Seek(0, SeekOrigin.Begin)
+                Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Save(writer, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+            End Using
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub MakniFilter()
@@ -479,6 +482,7 @@ Public Class VRSTAELEMENTWorkWith
             ' .xls.
             System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
         End If
+        SaveFileDialog1.Dispose()
 
     End Sub
 
@@ -545,7 +549,7 @@ Public Class VRSTAELEMENTWorkWith
                 Case "ELEMENT"
                     ' This opens the elements of the selected type, filtered by its row. Inside an
                     ' MDI parent it opens as a modeless child and is added to the parent's
-                    ' Site.Container, which requires the parent to be sited. Otherwise it opens
+                    ' Site.Container if the parent is sited. Otherwise it opens
                     ' modally with AddTasks set.
                     If Me.GetSelectedRow Then
                         Dim frmForm As New ELEMENTWorkWith()
@@ -554,11 +558,12 @@ Public Class VRSTAELEMENTWorkWith
 
                         If Not Me.MdiParent Is Nothing Then
                             frmForm.MdiParent = Me.MdiParent
-                            Me.MdiParent.Site.Container.Add(frmForm)
+                            If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(frmForm)
                             frmForm.Show()
                         Else
                             frmForm.WorkWithController.AddTasks = True
                             frmForm.ShowDialog()
+                            frmForm.Dispose()
                         End If
 
 

@@ -178,6 +178,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetTITULADataAdapter.Fill(oDataSet, CInt(textIDTITULA.Text.Trim()))
             End If
         Catch exc As Vallevan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
 
         If (oDataSet.TITULA.Rows.Count > 0) Then
@@ -201,9 +202,8 @@ Partial Public Class cctlRADNIKFormUserControl
 
             Try
 
-                ' Same clearing rule as for IDBENEFICIRANI. An exception on the code assignment
-                ' also skips clearing the name.
-                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDTITULA") = ""
+                ' Same clearing rule as for IDBENEFICIRANI.
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDTITULA") = DBNull.Value
                 m_BaseMethods.SetValue("IDTITULA", "")
 
                 Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVTITULA") = ""
@@ -273,6 +273,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetORGDIODataAdapter.Fill(oDataSet, CInt(textIDORGDIO.Text.Trim()))
             End If
         Catch exc As Vallevan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
 
         If (oDataSet.ORGDIO.Rows.Count > 0) Then
@@ -298,7 +299,7 @@ Partial Public Class cctlRADNIKFormUserControl
 
             Try
 
-                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDORGDIO") = ""
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDORGDIO") = DBNull.Value
                 m_BaseMethods.SetValue("IDORGDIO", "")
 
                 Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("ORGANIZACIJSKIDIO") = ""
@@ -367,6 +368,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetRADNOMJESTODataAdapter.Fill(oDataSet, CInt(textIDRADNOMJESTO.Text.Trim()))
             End If
         Catch exc As Vallevan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
 
         If (oDataSet.RADNOMJESTO.Rows.Count > 0) Then
@@ -390,7 +392,7 @@ Partial Public Class cctlRADNIKFormUserControl
 
             Try
 
-                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDRADNOMJESTO") = ""
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDRADNOMJESTO") = DBNull.Value
                 m_BaseMethods.SetValue("IDRADNOMJESTO", "")
 
                 Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVRADNOMJESTO") = ""
@@ -467,6 +469,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetSTRUCNASPREMADataAdapter.Fill(oDataSet, CInt(textPOTREBNASTRUCNASPREMAIDSTRUCNASPREMA.Text.Trim()))
             End If
         Catch exc As Vallevan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
 
         If (oDataSet.STRUCNASPREMA.Rows.Count > 0) Then
@@ -493,7 +496,7 @@ Partial Public Class cctlRADNIKFormUserControl
 
             Try
 
-                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("POTREBNASTRUCNASPREMAIDSTRUCNASPREMA") = ""
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("POTREBNASTRUCNASPREMAIDSTRUCNASPREMA") = DBNull.Value
                 m_BaseMethods.SetValue("POTREBNASTRUCNASPREMAIDSTRUCNASPREMA", "")
 
 
@@ -525,7 +528,7 @@ Partial Public Class cctlRADNIKFormUserControl
 
             Try
 
-                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDSTRUCNASPREMA") = ""
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDSTRUCNASPREMA") = DBNull.Value
                 m_BaseMethods.SetValue("IDSTRUCNASPREMA", "")
 
 

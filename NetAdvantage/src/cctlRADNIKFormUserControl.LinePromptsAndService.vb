@@ -77,6 +77,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetSTRUKADataAdapter.Fill(tmp, CInt(textIDSTRUKA.Text.Trim))
             End If
         Catch exc As Global.ValleVan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
         If tmp.STRUKA.Rows.Count > 0 Then
             selectedRow = tmp.STRUKA.Rows(0)
@@ -101,7 +102,7 @@ Partial Public Class cctlRADNIKFormUserControl
         Else
             ' Clearing is best effort: a failed assignment is only logged.
             Try
-                RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDSTRUKA") = ""
+                RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDSTRUKA") = DBNull.Value
                 m_BaseMethods.SetValue("IDSTRUKA", "")
                 RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVSTRUKA") = ""
                 m_BaseMethods.SetValue("NAZIVSTRUKA", "")
@@ -176,6 +177,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetBRACNOSTANJEDataAdapter.Fill(tmp, CInt(textIDBRACNOSTANJE.Text.Trim))
             End If
         Catch exc As Global.ValleVan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
         If tmp.BRACNOSTANJE.Rows.Count > 0 Then
             selectedRow = tmp.BRACNOSTANJE.Rows(0)
@@ -192,7 +194,7 @@ Partial Public Class cctlRADNIKFormUserControl
             RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
         Else
             Try
-                RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDBRACNOSTANJE") = ""
+                RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDBRACNOSTANJE") = DBNull.Value
                 m_BaseMethods.SetValue("IDBRACNOSTANJE", "")
                 RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVBRACNOSTANJE") = ""
                 m_BaseMethods.SetValue("NAZIVBRACNOSTANJE", "")
@@ -358,6 +360,7 @@ Partial Public Class cctlRADNIKFormUserControl
                 ZalbeNex.DataAdapterFactory.GetSTRUCNASPREMADataAdapter.Fill(tmp, CInt(textIDSTRUCNASPREMA.Text.Trim))
             End If
         Catch exc As Global.ValleVan.DataNotFoundException
+        Catch exc As InvalidCastException
         End Try
         If tmp.STRUCNASPREMA.Rows.Count > 0 Then
             selectedRow = tmp.STRUCNASPREMA.Rows(0)

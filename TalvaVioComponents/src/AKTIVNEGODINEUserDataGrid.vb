@@ -21,7 +21,9 @@ Partial Public Class AKTIVNEGODINEUserDataGrid
 			Return Me.AKTIVNEGODINEDataGrid1
 		End Get
 		Set(ByVal Value As AKTIVNEGODINEDataGrid)
+			Me.Controls.Remove(Me.AKTIVNEGODINEDataGrid1)
 			Me.AKTIVNEGODINEDataGrid1 = Value
+			Me.Controls.Add(Value)
 		End Set
 	End Property
 
@@ -42,7 +44,7 @@ Partial Public Class AKTIVNEGODINEUserDataGrid
 		End Get
   End Property
 
-  <DefaultValue(true), Category("Vallevan Work With ")> _
+  <DefaultValue(False), Category("Vallevan Work With ")> _
   Public Overridable Property FillByPage() As Boolean
     Get
 			Return Me.DataGrid.FillByPage      

@@ -49,6 +49,7 @@ Public Class BLAGAJNADataGrid
         End Get
         Set(ByVal Value As BLAGAJNADataSet)
             Me.dsBLAGAJNADataSet1 = Value
+            If Not Value Is Nothing Then Me.dv1.Table = Value.BLAGAJNA
         End Set
     End Property
 
@@ -72,7 +73,7 @@ Public Class BLAGAJNADataGrid
         End Get
     End Property
 
-    <CategoryAttribute("Vallevan Work With "), DefaultValue(True)> _
+    <CategoryAttribute("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.m_FillByPage
@@ -175,6 +176,7 @@ Public Class BLAGAJNADataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub
@@ -273,6 +275,7 @@ Public Class BLAGAJNADataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub
@@ -289,7 +292,7 @@ Public Class BLAGAJNADataGrid
         If Me.GridLoading Then Exit Sub
         ' Bottom reached. With 60 rows loaded, first visible index 45 and 15 visible rows, 45 + 15
         ' >= 60, so the page starting at row 60 is requested.
-        If (arow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count) Then
+        If (arow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count) AndAlso Me.dsBLAGAJNADataSet1.BLAGAJNA.Rows.Count >= m_StartRow + m_PageSize Then
             m_StartRow += m_PageSize
             Refill(m_StartRow)
         End If

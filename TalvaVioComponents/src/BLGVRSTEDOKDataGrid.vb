@@ -45,6 +45,7 @@ Public Class BLGVRSTEDOKDataGrid
         End Get
         Set(ByVal Value As BLGVRSTEDOKDataSet)
             Me.dsBLGVRSTEDOKDataSet1 = Value
+            If Not Value Is Nothing Then Me.dv1.Table = Value.BLGVRSTEDOK
         End Set
     End Property
 
@@ -68,7 +69,7 @@ Public Class BLGVRSTEDOKDataGrid
         End Get
     End Property
 
-    <CategoryAttribute("Vallevan Work With "), DefaultValue(True)> _
+    <CategoryAttribute("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.m_FillByPage
@@ -158,6 +159,7 @@ Public Class BLGVRSTEDOKDataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub
@@ -251,6 +253,7 @@ Public Class BLGVRSTEDOKDataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub
@@ -266,7 +269,7 @@ Public Class BLGVRSTEDOKDataGrid
         If Me.GridLoading Then Exit Sub
         ' With 60 rows loaded, first visible index 50 and 10 visible rows, 50 + 10 >= 60, so the
         ' page from row 60 is requested.
-        If (arow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count) Then
+        If (arow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count) AndAlso Me.dsBLGVRSTEDOKDataSet1.BLGVRSTEDOK.Rows.Count >= m_StartRow + m_PageSize Then
             m_StartRow += m_PageSize
             Refill(m_StartRow)
         End If

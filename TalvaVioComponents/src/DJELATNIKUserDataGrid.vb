@@ -21,7 +21,9 @@ Partial Public Class DJELATNIKUserDataGrid
             Return Me.DJELATNIKDataGrid1
         End Get
         Set(ByVal Value As DJELATNIKDataGrid)
+            Me.Controls.Remove(Me.DJELATNIKDataGrid1)
             Me.DJELATNIKDataGrid1 = Value
+            Me.Controls.Add(Value)
         End Set
     End Property
     Private m_FillAtStartup As Boolean = True
@@ -46,7 +48,7 @@ Partial Public Class DJELATNIKUserDataGrid
     ''' Kept only on the inner grid; DefaultValue just marks which value the designer leaves
     ''' unsaved.
     ''' </summary>
-    <DefaultValue(True), CategoryAttribute("Vallevan Work With ")> _
+    <DefaultValue(False), CategoryAttribute("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.DataGrid.FillByPage

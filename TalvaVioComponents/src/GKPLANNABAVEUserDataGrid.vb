@@ -31,7 +31,9 @@ Public Class GKPLANNABAVEUserDataGrid
             Return Me.GKPLANNABAVEDataGrid1
         End Get
         Set(ByVal Value As GKPLANNABAVEDataGrid)
+            Me.Controls.Remove(Me.GKPLANNABAVEDataGrid1)
             Me.GKPLANNABAVEDataGrid1 = Value
+            Me.Controls.Add(Value)
         End Set
     End Property
     <DefaultValue(True)> _
@@ -53,7 +55,7 @@ Public Class GKPLANNABAVEUserDataGrid
         End Get
     End Property
     <Category("Vallevan Work With ")> _
-    <DefaultValue(True)> _
+    <DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.DataGrid.FillByPage

@@ -33,6 +33,7 @@ Public Class GKSTAVKADataGrid
         End Get
         Set(ByVal Value As NorveLio.GKSTAVKADataSet)
             Me.dsGKSTAVKADataSet1 = Value
+            If Not Value Is Nothing Then Me.dv1.Table = Value.GKSTAVKA
         End Set
     End Property
 
@@ -58,7 +59,7 @@ Public Class GKSTAVKADataGrid
         End Get
     End Property
 
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.m_FillByPage
@@ -305,6 +306,7 @@ Public Class GKSTAVKADataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(ex.Message)
         End Try
     End Sub
@@ -410,6 +412,7 @@ Public Class GKSTAVKADataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(ex.Message)
         End Try
     End Sub
@@ -430,7 +433,7 @@ Public Class GKSTAVKADataGrid
         ' This is true once the last loaded row is in view. For example, with 60 rows loaded,
         ' the first visible row at index 45 and 15 rows visible, 45 + 15 >= 60, so m_StartRow
         ' moves from 0 to 60 and the next page starts at row 60.
-        If FirstVisibleRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count Then
+        If FirstVisibleRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count AndAlso Me.dsGKSTAVKADataSet1.GKSTAVKA.Rows.Count >= m_StartRow + m_PageSize Then
             ' m_StartRow only grows while scrolling. Fill is the only place that resets it to
             ' 0.
             m_StartRow += m_PageSize
@@ -499,6 +502,7 @@ Public Class INSTALACIJADataGrid
         End Get
         Set(ByVal Value As NorveLio.INSTALACIJADataSet)
             Me.dsINSTALACIJADataSet1 = Value
+            If Not Value Is Nothing Then Me.dv1.Table = Value.INSTALACIJA
         End Set
     End Property
 
@@ -522,7 +526,7 @@ Public Class INSTALACIJADataGrid
         End Get
     End Property
 
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.m_FillByPage
@@ -672,6 +676,7 @@ Public Overridable ReadOnly Property GridLoading() As Boolean
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(ex.Message)
         End Try
     End Sub
@@ -758,6 +763,7 @@ Public Overridable ReadOnly Property GridLoading() As Boolean
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(ex.Message)
         End Try
     End Sub
@@ -773,7 +779,7 @@ Public Overridable ReadOnly Property GridLoading() As Boolean
         If GridLoading Then Exit Sub
         ' This is true once the last loaded row is visible. With 60 rows, a first visible
         ' index of 50 and 10 visible rows, the next page starts at row 60.
-        If FirstVisibleRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count Then
+        If FirstVisibleRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count AndAlso Me.dsINSTALACIJADataSet1.INSTALACIJA.Rows.Count >= m_StartRow + m_PageSize Then
             m_StartRow += m_PageSize
             Me.Refill(m_StartRow)
         End If

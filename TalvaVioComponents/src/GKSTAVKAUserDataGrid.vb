@@ -22,7 +22,9 @@ Partial Public Class GKSTAVKAUserDataGrid
             Return GKSTAVKADataGrid1
         End Get
         Set(ByVal Value As TalvaVio.Components.GKSTAVKADataGrid)
+            Controls.Remove(GKSTAVKADataGrid1)
             GKSTAVKADataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
 
@@ -51,7 +53,7 @@ Partial Public Class GKSTAVKAUserDataGrid
     ''' These properties keep no state of their own; every read and write goes to DataGrid. Setting
     ''' them before DataGrid is replaced therefore does not carry over to the new grid.
     ''' </summary>
-    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(True)> _
+    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return (DataGrid.FillByPage)

@@ -17,7 +17,9 @@ Public Class IRAUserDataGrid
             Return IRADataGrid1
         End Get
         Set(ByVal Value As TalvaVio.Components.IRADataGrid)
+            Controls.Remove(IRADataGrid1)
             IRADataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
 
@@ -46,7 +48,7 @@ Public Class IRAUserDataGrid
     End Property
 
     <System.ComponentModel.Category("Vallevan Work With "), _
-    System.ComponentModel.DefaultValueAttribute(True)> _
+    System.ComponentModel.DefaultValueAttribute(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

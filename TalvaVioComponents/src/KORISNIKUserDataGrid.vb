@@ -25,7 +25,9 @@ Public Class KORISNIKUserDataGrid
 			DataGrid = KORISNIKDataGrid1
 		End Get
 		Set(ByVal Value As TalvaVio.Components.KORISNIKDataGrid)
+			Controls.Remove(KORISNIKDataGrid1)
 			KORISNIKDataGrid1 = Value
+			Controls.Add(Value)
 		End Set
 	End Property
 	<System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.Description("True= Fill at Startup. False= Not Fill"), System.ComponentModel.DefaultValue(True)> _
@@ -46,7 +48,7 @@ Public Class KORISNIKUserDataGrid
 	''' <summary>
 	''' DefaultValue only steers designer serialization; the value itself lives on the inner grid.
 	''' </summary>
-	<System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(True)> _
+	<System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(False)> _
 	Public Overridable Property FillByPage() As Boolean
 		Get
 			FillByPage = DataGrid.FillByPage

@@ -29,7 +29,9 @@ Partial Public Class PARTNERUserDataGrid
             Return Me.PARTNERDataGrid1
         End Get
         Set(ByVal Value As TalvaVio.Components.PARTNERDataGrid)
+            Me.Controls.Remove(Me.PARTNERDataGrid1)
             Me.PARTNERDataGrid1 = Value
+            Me.Controls.Add(Value)
         End Set
     End Property
 
@@ -63,7 +65,7 @@ Partial Public Class PARTNERUserDataGrid
     ''' <summary>
     ''' These properties keep no state; each goes to whatever grid DataGrid returns at that moment.
     ''' </summary>
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

@@ -16,7 +16,9 @@ Public Class PLANNABAVEUserDataGrid
             Return PLANNABAVEDataGrid1
         End Get
         Set(ByVal Value As TalvaVio.Components.PLANNABAVEDataGrid)
+            Controls.Remove(PLANNABAVEDataGrid1)
             PLANNABAVEDataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
 
@@ -49,7 +51,7 @@ Public Class PLANNABAVEUserDataGrid
     ''' DefaultValue attributes here only guide designer serialization; the real values live on the
     ''' inner grid.
     ''' </summary>
-    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(True)> _
+    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

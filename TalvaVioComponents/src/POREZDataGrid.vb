@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.POREZDataSet)
             dsPOREZDataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.POREZ
         End Set
     End Property
 
@@ -52,7 +53,7 @@ Inherits VallevanDataGrid
 #End Region
 
     Private m_FillByPage As Boolean = False
-    <DefaultValue(True), Category("Vallevan Work With ")> _
+    <DefaultValue(False), Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -157,6 +158,7 @@ Inherits VallevanDataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub
@@ -261,6 +263,7 @@ Inherits VallevanDataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub
@@ -276,7 +279,7 @@ Inherits VallevanDataGrid
             ' Requests the next page once the last visible row reaches the end of the loaded rows.
             ' For example, with PageSize 60, first row 45 and 15 rows visible, 45 + 15 = 60 >= 60,
             ' so loading resumes from row 60.
-            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count Then
+            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count AndAlso Me.dsPOREZDataSet1.POREZ.Rows.Count >= m_StartRow + m_PageSize Then
                 m_StartRow += m_PageSize
                 Refill(m_StartRow)
             End If

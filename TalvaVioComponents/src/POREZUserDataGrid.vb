@@ -16,7 +16,9 @@ Public Class POREZUserDataGrid
             Return POREZDataGrid1
         End Get
         Set(ByVal Value As TalvaVio.Components.POREZDataGrid)
+            Controls.Remove(POREZDataGrid1)
             POREZDataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
 
@@ -45,7 +47,7 @@ Public Class POREZUserDataGrid
     End Property
 
 
-    <System.ComponentModel.DefaultValue(True), System.ComponentModel.Category("Vallevan Work With ")> _
+    <System.ComponentModel.DefaultValue(False), System.ComponentModel.Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

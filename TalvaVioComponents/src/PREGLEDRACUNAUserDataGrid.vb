@@ -27,7 +27,9 @@ Public Class PREGLEDRACUNAUserDataGrid
             Return PREGLEDRACUNADataGrid1
         End Get
         Set(ByVal Value As PREGLEDRACUNADataGrid)
+            Controls.Remove(PREGLEDRACUNADataGrid1)
             PREGLEDRACUNADataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
 
@@ -57,7 +59,7 @@ Public Class PREGLEDRACUNAUserDataGrid
     End Property
 
     <System.ComponentModel.Category("Vallevan Work With ")> _
-    <System.ComponentModel.DefaultValue(True)> _
+    <System.ComponentModel.DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

@@ -21,7 +21,9 @@ Partial Public Class PREGLEDSVIHRACUNAUserDataGrid
 			Return Me.PREGLEDSVIHRACUNADataGrid1
 		End Get
 		Set(ByVal Value As PREGLEDSVIHRACUNADataGrid)
+			Me.Controls.Remove(Me.PREGLEDSVIHRACUNADataGrid1)
 			Me.PREGLEDSVIHRACUNADataGrid1 = Value
+			Me.Controls.Add(Value)
 		End Set
 	End Property
 	<System.ComponentModel.DefaultValue(True)> _
@@ -44,7 +46,7 @@ Partial Public Class PREGLEDSVIHRACUNAUserDataGrid
 		End Get
 	End Property
 
-	<System.ComponentModel.DefaultValue(True)> _
+	<System.ComponentModel.DefaultValue(False)> _
 	<System.ComponentModel.Category("Vallevan Work With ")> _
 	Public Overridable Property FillByPage() As Boolean
 		Get

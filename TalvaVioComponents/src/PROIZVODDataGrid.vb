@@ -106,6 +106,7 @@ Public Class PROIZVODDataGrid
         End Get
         Set(ByVal Value As NorveLio.PROIZVODDataSet)
             dsPROIZVODDataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.PROIZVOD
         End Set
     End Property
 
@@ -140,7 +141,7 @@ Public Class PROIZVODDataGrid
 '''<summary>
 '''  Gets or sets the FillByPage property. If true, the data will be filled page by page.
 '''</summary>
-<System.ComponentModel.DefaultValue(True)> _
+<System.ComponentModel.DefaultValue(False)> _
 <System.ComponentModel.Category("Vallevan Work With ")> _
 Public Overridable Property FillByPage() As Boolean
     Get
@@ -313,9 +314,9 @@ Private Sub FillDataThread(ByVal state As Object)
             ResumeBindingPostThread()
         End If
     Catch ex As Vallevan.Exception
-        ' Only Vallevan.Exception is caught. On that path ResumeBindingPostThread is not
-        ' reached, so the cursor and GridLoading keep the values set before the load. Other
-        ' exceptions leave the method.
+        ' Only Vallevan.Exception is caught. On that path the grid is resumed before the message
+        ' shows. Other exceptions leave the method.
+        If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
         Me.ShowMessage(ex.Message)
     End Try
 End Sub
@@ -414,6 +415,7 @@ Private Sub ReFillDataThread(ByVal state As Object)
             ResumeBindingPostThread()
         End If
     Catch ex As Vallevan.Exception
+        If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
         Me.ShowMessage(ex.Message)
     End Try
 End Sub
@@ -437,7 +439,7 @@ Private Sub Grid_AfterRowRegionScroll(ByVal sender As Object, ByVal e As Infragi
     ' The next page loads when the last visible row reaches the end. With 60 rows loaded,
     ' first visible index 45 and 15 visible rows, 45 + 15 >= 60, so m_StartRow goes from 0 to
     ' 60 and Refill(60) requests 60 rows starting at row 60.
-    If firstActiveRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count Then
+    If firstActiveRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count AndAlso Me.dsPROIZVODDataSet1.PROIZVOD.Rows.Count >= m_StartRow + m_PageSize Then
         m_StartRow += m_PageSize
         Me.Refill(m_StartRow)
     End If

@@ -110,6 +110,7 @@ Public Class RACUNDataGrid
         End Get
         Set(ByVal Value As NorveLio.RACUNDataSet)
             dsRACUNDataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.RACUN
         End Set
     End Property
 
@@ -144,7 +145,7 @@ Public Class RACUNDataGrid
 '''<summary>
 '''  Gets or sets the FillByPage property. If true, the data will be filled page by page.
 '''</summary>
-<System.ComponentModel.DefaultValue(True)> _
+<System.ComponentModel.DefaultValue(False)> _
 <System.ComponentModel.Category("Vallevan Work With ")> _
 Public Overridable Property FillByPage() As Boolean
     Get
@@ -329,9 +330,9 @@ Private Sub FillDataThread(ByVal state As Object)
             ResumeBindingPostThread()
         End If
     Catch ex As Vallevan.Exception
-        ' Only Vallevan.Exception is handled. When it is shown, ResumeBindingPostThread does
-        ' not run, and GridLoading and the wait cursor keep the values set before the load.
-        ' Any other exception propagates.
+        ' Only Vallevan.Exception is handled. The grid is resumed before it is shown. Any other
+        ' exception propagates.
+        If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
         Me.ShowMessage(ex.Message)
     End Try
 End Sub
@@ -431,6 +432,7 @@ Private Sub ReFillDataThread(ByVal state As Object)
             ResumeBindingPostThread()
         End If
     Catch ex As Vallevan.Exception
+        If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
         Me.ShowMessage(ex.Message)
     End Try
 End Sub
@@ -452,7 +454,7 @@ Private Sub Grid_AfterRowRegionScroll(ByVal sender As Object, ByVal e As Infragi
     ' Fires when the visible rows reach the last loaded row. With 120 rows loaded, first
     ' visible index 100 and 20 visible rows, 100 + 20 >= 120, so m_StartRow moves from 60 to
     ' 120 and Refill(120) asks for the next 60 rows.
-    If firstActiveRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count Then
+    If firstActiveRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count AndAlso Me.dsRACUNDataSet1.RACUN.Rows.Count >= m_StartRow + m_PageSize Then
         m_StartRow += m_PageSize
         Me.Refill(m_StartRow)
     End If

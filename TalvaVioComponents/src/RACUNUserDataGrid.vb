@@ -28,7 +28,9 @@ Public Class RACUNUserDataGrid
             Return RACUNDataGrid1
         End Get
         Set(ByVal value As RACUNDataGrid)
+            Controls.Remove(RACUNDataGrid1)
             RACUNDataGrid1 = value
+            Controls.Add(value)
         End Set
     End Property
 
@@ -58,7 +60,7 @@ Public Class RACUNUserDataGrid
     End Property
 
     <Category("Vallevan Work With "), _
-     DefaultValue(True)> _
+     DefaultValue(False)> _
     Overridable Property FillByPage() As Boolean
         Get
             Return Me.DataGrid.FillByPage

@@ -27,7 +27,9 @@ Public Class TIPPARTNERAUserDataGrid
 			Return Me.TIPPARTNERADataGrid1
 		End Get
 		Set(ByVal Value As TalvaVio.Components.TIPPARTNERADataGrid)
+			Me.Controls.Remove(Me.TIPPARTNERADataGrid1)
 			Me.TIPPARTNERADataGrid1 = Value
+			Me.Controls.Add(Value)
 		End Set
 	End Property
 
@@ -51,7 +53,7 @@ Public Class TIPPARTNERAUserDataGrid
 	''' <summary>
 	''' Stored only on the inner grid, so it follows whatever DataGrid returns.
 	''' </summary>
-	<Category("Vallevan Work With "), DefaultValue(True)> _
+	<Category("Vallevan Work With "), DefaultValue(False)> _
 	Public Overridable Property FillByPage() As Boolean
 		Get
 			Return DataGrid.FillByPage

@@ -23,6 +23,7 @@ Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As NorveLio.TIPPROIZVODADataSet)
             dsTIPPROIZVODADataSet1 = Value
+            If Not Value Is Nothing Then dv1.Table = Value.TIPPROIZVODA
         End Set
     End Property
 
@@ -50,7 +51,7 @@ Inherits VallevanDataGrid
 #End Region
 
     Private m_FillByPage As Boolean = False
-    <DefaultValue(True), Category("Vallevan Work With ")> _
+    <DefaultValue(False), Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -150,6 +151,7 @@ Inherits VallevanDataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub
@@ -233,6 +235,7 @@ Inherits VallevanDataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub
@@ -243,7 +246,7 @@ Inherits VallevanDataGrid
             If GridLoading Then
                 Return
             End If
-            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count Then
+            If fRow.Index + Me.ActiveRowScrollRegion.VisibleRows.Count >= Rows.Count AndAlso Me.dsTIPPROIZVODADataSet1.TIPPROIZVODA.Rows.Count >= m_StartRow + m_PageSize Then
                 m_StartRow += m_PageSize
                 Refill(m_StartRow)
             End If

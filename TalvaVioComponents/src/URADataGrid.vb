@@ -37,6 +37,7 @@ Public Class URADataGrid
     End Get
     Set(ByVal Value As NorveLio.URADataSet)
       Me.dsURADataSet1 = Value
+      If Not Value Is Nothing Then Me.dv1.Table = Value.URA
     End Set
   End Property
 
@@ -62,7 +63,7 @@ Public Class URADataGrid
 	  End Get
   End Property
 
-	<Category("Vallevan Work With "), DefaultValue(true)> _
+	<Category("Vallevan Work With "), DefaultValue(False)> _
 	Public Overridable Property FillByPage() As Boolean
 		Get
 			Return m_FillByPage
@@ -228,6 +229,7 @@ Public Class URADataGrid
         ResumeBindingPostThread()
       End If
     Catch ex As Vallevan.Exception
+      If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
       ShowMessage(ex.Message)
     End Try
   End Sub
@@ -317,6 +319,7 @@ Public Class URADataGrid
 				ResumeBindingPostThread()
 			End If
     Catch ex As Vallevan.Exception
+      If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
       ShowMessage(ex.Message)
     End Try
 	End Sub
@@ -334,7 +337,7 @@ Public Class URADataGrid
     If GridLoading Then Return
     ' Fires when the last loaded row is in view. With PageSize 60, 60 rows loaded, first visible
     ' row 45 and 15 visible rows, 45 + 15 >= 60 requests rows from 60.
-    If row.Index + ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count Then
+    If row.Index + ActiveRowScrollRegion.VisibleRows.Count >= Me.Rows.Count AndAlso Me.dsURADataSet1.URA.Rows.Count >= m_StartRow + m_PageSize Then
       m_StartRow = m_StartRow + m_PageSize
       Refill(m_StartRow)
     End If

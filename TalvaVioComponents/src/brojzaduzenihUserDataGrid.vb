@@ -18,7 +18,9 @@ Public Class brojzaduzenihUserDataGrid
             Return brojzaduzenihDataGrid1
         End Get
         Set(ByVal Value As brojzaduzenihDataGrid)
+            Controls.Remove(brojzaduzenihDataGrid1)
             brojzaduzenihDataGrid1 = Value
+            Controls.Add(Value)
         End Set
     End Property
 
@@ -48,7 +50,7 @@ Public Class brojzaduzenihUserDataGrid
     ''' drops their earlier values.
     ''' </summary>
     <System.ComponentModel.Category("Vallevan Work With ")> _
-    <System.ComponentModel.DefaultValue(True)> _
+    <System.ComponentModel.DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

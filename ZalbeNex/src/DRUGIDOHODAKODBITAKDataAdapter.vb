@@ -91,8 +91,8 @@ Public Class DRUGIDOHODAKODBITAKDataAdapter
 	End Property
 
 	Public Overridable Function [FillSchema](ByVal dataSet As DataSet, ByVal schemaType As SchemaType) As DataTable() Implements IDataAdapter.FillSchema
-		Dim tables(dataSet.Tables.Count) As DataTable
-		dataSet.Tables.CopyTo(tables, dataSet.Tables.Count)
+		Dim tables(dataSet.Tables.Count - 1) As DataTable
+		dataSet.Tables.CopyTo(tables, 0)
 		Return tables
 	End Function
 
@@ -159,11 +159,11 @@ Public Class DRUGIDOHODAKODBITAKDataAdapter
 	End Function
 
 	''' <summary>
-	''' The dataset must be a DRUGIDOHODAKODBITAKDataSet, otherwise CType throws before the
-	''' branch is reached.
+	''' A dataset that is not a DRUGIDOHODAKODBITAKDataSet is filled through a new typed one, which
+	''' is then merged into it.
 	''' </summary>
 	Public Overridable Overloads Function Fill(ByVal dataSet As DataSet) As Integer Implements IDataAdapter.Fill, IDRUGIDOHODAKODBITAKDataAdapter.Fill
-		DRUGIDOHODAKODBITAKSet = CType(dataSet, DRUGIDOHODAKODBITAKDataSet)
+		DRUGIDOHODAKODBITAKSet = TryCast(dataSet, DRUGIDOHODAKODBITAKDataSet)
 		If (Not (DRUGIDOHODAKODBITAKSet) Is Nothing) Then
 			Return Fill(DRUGIDOHODAKODBITAKSet)
 		Else
@@ -192,7 +192,12 @@ Public Class DRUGIDOHODAKODBITAKDataAdapter
 	Public Overridable Function GetRecordCount() As Integer
 
 		InitializeMembers()
-		Return GetInternalRecordCount()
+		Try
+			Return GetInternalRecordCount()
+		Finally
+			dsDefault.CloseConnection(connDRUGIDOHODAKODBITAKSelect1)
+			Cleanup()
+		End Try
 
 	End Function
 
@@ -261,8 +266,8 @@ Public Class DRUGIDOHODAKODBITAKDataAdapter
 
 					End If
 				Next rowDRUGIDOHODAKODBITAK
-				dataSet.AcceptChanges()
 				connDefault.Commit()
+				dataSet.AcceptChanges()
 			Catch ex As Exception
 				connDefault.Rollback()
 				Throw ex
@@ -270,6 +275,7 @@ Public Class DRUGIDOHODAKODBITAKDataAdapter
 				Me.Cleanup()
 			End Try
 		Else
+			Me.Cleanup()
 			Throw New ArgumentException(resourceManager.GetString("nulldset"))
 		End If
 		Return 0

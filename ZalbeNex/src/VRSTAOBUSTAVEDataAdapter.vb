@@ -122,16 +122,17 @@ Public Class VRSTAOBUSTAVEDataAdapter
 
 	Public Overridable Function GetRecordCount() As Integer Implements IVRSTAOBUSTAVEDataAdapter.GetRecordCount
 		InitializeMembers()
+		Dim connCount As ReadOnlyConnection = Nothing
 		Try
-			Dim connCount As ReadOnlyConnection = dsDefault.GetReadOnlyConnection()
+			connCount = dsDefault.GetReadOnlyConnection()
 			Dim command As ReadOnlyCommand = connCount.GetCommand("SELECT COUNT(*) FROM [VRSTAOBUSTAVE] (NOLOCK)", False)
 			Dim reader As IDataReader = command.FetchData()
 			Dim recordCount As Integer = 0
 			If command.HasMoreRows AndAlso Not reader.IsDBNull(0) Then recordCount = dsDefault.Db.GetInt32(reader, 0)
 			reader.Close()
-			dsDefault.CloseConnection(connCount)
 			Return recordCount
 		Finally
+			dsDefault.CloseConnection(connCount)
 			Cleanup()
 		End Try
 	End Function
@@ -159,8 +160,8 @@ Public Class VRSTAOBUSTAVEDataAdapter
 						End If
 					End If
 				Next
-				dataSet.AcceptChanges()
 				connDefault.Commit()
+				dataSet.AcceptChanges()
 			Catch ex As Exception
 				connDefault.Rollback()
 				Throw
@@ -168,6 +169,7 @@ Public Class VRSTAOBUSTAVEDataAdapter
 				Me.Cleanup()
 			End Try
 		Else
+			Me.Cleanup()
 			Throw New ArgumentException(resourceManager.GetString("nulldset"))
 		End If
 		Return 0
