@@ -514,22 +514,25 @@ Public Class SKUPPOREZAIDOPRINOSAFormUserControl
 
 
     ''' <summary>
-    ''' Any period change clears the controller and reloads the same group for the picked date. That
-    ''' date is passed as both bounds of the period.
+    ''' A period change with a known group key clears the controller and reloads the same group for
+    ''' the picked date. That date is passed as both bounds of the period.
     ''' </summary>
     Private Sub dateCB_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dateCB.ValueChanged
-        ' Every exception is discarded. If Fill fails, the controller stays as Clear left it and
-        ' no message is shown.
+        ' A failure is reported in a message. If Fill fails, the controller stays as Clear left it.
         Try
-            SKUPPOREZAIDOPRINOSAController.Clear()
             ' This uses the cached key when CopyRowsFromKeys or an earlier change already set it.
-            ' Otherwise KeysRow must hold IDSKUPPOREZAIDOPRINOSA.
+            ' Otherwise the key is read from KeysRow; without one nothing is cleared or reloaded.
             If keyIndex < 0 Then
+                If SKUPPOREZAIDOPRINOSAController.KeysRow Is Nothing Then
+                    Return
+                End If
                 keyIndex = CInt(SKUPPOREZAIDOPRINOSAController.KeysRow.Item("IDSKUPPOREZAIDOPRINOSA"))
             End If
 
+            SKUPPOREZAIDOPRINOSAController.Clear()
             SKUPPOREZAIDOPRINOSAController.Fill(keyIndex, dateCB.Value, dateCB.Value)
         Catch ex As Exception
+            ShowMessage(ex.Message)
         End Try
     End Sub
 
