@@ -35,7 +35,14 @@ Partial Public Class frmObracun
                 Dim Poruka As String = "Nađeno " & NadjeniRadniciSaZLiOsiguranje.ToString & " radnika sa olakšicama Životnog i Zdravstvenog osiguranja. Prema izmjenama Zakona o porezu na dohodak od 1.7.2010. navedene olakšice više se ne priznaju i biti će obračunate samo kao obustave. Želite li svejedno obračunati olakšice?"
                 ' Any answer but Yes leaves before the icon refresh and the recalculation, so the
                 ' relief setting stays as it was.
-                If MsgBox(Poruka, MsgBoxStyle.YesNo, "Nedopuštene olakšice") <> MsgBoxResult.Yes Then Exit Sub
+                If MsgBox(Poruka, MsgBoxStyle.YesNo, "Nedopuštene olakšice") <> MsgBoxResult.Yes Then
+                    If Not suspend_checkbox2 Then
+                        RemoveHandler CheckBox2.CheckedChanged, AddressOf CheckBox2_CheckedChanged
+                        CheckBox2.Checked = Not CheckBox2.Checked
+                        AddHandler CheckBox2.CheckedChanged, AddressOf CheckBox2_CheckedChanged
+                    End If
+                    Exit Sub
+                End If
             End If
         End If
 
@@ -144,7 +151,7 @@ Partial Public Class frmObracun
         Dim selRow As System.Data.DataRowView
         'preko svih obračuna
         If moguceispravke Then
-            Dim RowCount As Integer = Me.BindingContext(ObracunDataSet1.OBRACUN1).Count - 1
+            Dim RowCount As Integer = Me.BindingContext(ObracunDataSet1.OBRACUN1).Count
             For tmp As Integer = 0 To Me.BindingContext(ObracunDataSet1.OBRACUN1).Count - 1
                 Me.BindingContext(ObracunDataSet1.OBRACUN1).Position = tmp
                 selRow = Me.BindingContext(ObracunDataSet1.OBRACUN1).Current
@@ -201,7 +208,7 @@ Partial Public Class frmObracun
 
         'ako je obračun godišnjeg obračuna već napravljen onda se tab Obračun godišnjeg obračuna
         'vidi bez obzira da li je zatvoren obračun ili ne. U svemu ostalom bit će disabled.
-        If (BrojGodisnjihObracuna = 0) Or Not Zaklj Then
+        If (BrojGodisnjihObracuna = 0) Then
             If Not GodisnjiObracunPorezaValue Then
                 utabRadnikZaduzenja.Tabs("obracunporeza").Visible = False
             End If
