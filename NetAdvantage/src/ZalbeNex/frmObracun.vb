@@ -52,7 +52,7 @@ Imports Vallevan.Data
                 Exit Sub
             End If
 
-            Me.Cursor = Cursors.Default
+            Me.Cursor = Cursors.WaitCursor
 
             moguceispravke = True
 
