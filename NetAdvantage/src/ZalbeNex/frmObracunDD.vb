@@ -26,8 +26,7 @@ Partial Public Class frmObracunDD
 
     ''' <summary>
     ''' Removes one worker's rows for a run from OBRACUN3, OBRACUN4 and OBRACUN8. One command and
-    ''' its parameters serve all three deletes. A failure part way leaves the earlier deletes in
-    ''' place.
+    ''' its parameters serve all three deletes. A failure part way undoes the earlier deletes.
     ''' </summary>
     Private Sub PocistiObracunatoNaRadniku(ByVal sifraobr As String, ByVal sifraradnika As Integer)
 
@@ -48,6 +47,8 @@ Partial Public Class frmObracunDD
         selectcmd.Parameters.AddWithValue("@IDRADNIK", sifraradnika)
 
         konekcija.Open()
+        Try
+        selectcmd.Transaction = konekcija.BeginTransaction()
         '
         'Brisanje pojedinaca na obracunu
         selectcmd.CommandText = "DELETE FROM OBRACUN3 WHERE IDOBRACUN = @IDOBRACUN AND IDRADNIK = @IDRADNIK"
@@ -58,8 +59,10 @@ Partial Public Class frmObracunDD
         'Brisanje djelomicnog ili prestanka radnog odnosa
         selectcmd.CommandText = "DELETE FROM OBRACUN8 WHERE IDOBRACUN = @IDOBRACUN AND IDRADNIK = @IDRADNIK"
         selectcmd.ExecuteNonQuery()
-
+        selectcmd.Transaction.Commit()
+        Finally
         konekcija.Close()
+        End Try
     End Sub
     Private Function ObracunataObustavaUMjesecu(ByVal IDOBRACUN As String, ByVal IDRADNIK As Integer, _
                                             ByVal IDOBUSTAVA As Integer, ByVal DATUMUGOVORA As Date) As Boolean
@@ -87,6 +90,7 @@ Partial Public Class frmObracunDD
         selectcmd.Connection = konekcija
 
         konekcija.Open()
+        Try
 
         reader = selectcmd.ExecuteReader()
         If reader.Read Then
@@ -95,8 +99,10 @@ Partial Public Class frmObracunDD
             ' Nothing sets the Integer to 0, so a missing row gives False.
             brojistih = Nothing
         End If
-        reader.Close()
+        Finally
+        If reader IsNot Nothing Then reader.Close()
         konekcija.Close()
+        End Try
         If brojistih > 0 Then
             Return True
         Else
@@ -128,6 +134,7 @@ Partial Public Class frmObracunDD
         selectcmd.Connection = konekcija
 
         konekcija.Open()
+        Try
 
         reader = selectcmd.ExecuteReader()
         If reader.Read Then
@@ -135,8 +142,10 @@ Partial Public Class frmObracunDD
         Else
             brojistih = Nothing
         End If
-        reader.Close()
+        Finally
+        If reader IsNot Nothing Then reader.Close()
         konekcija.Close()
+        End Try
         If brojistih > 0 Then
             Return True
         Else
@@ -164,11 +173,14 @@ Partial Public Class frmObracunDD
         selectcmd.Parameters.AddWithValue("@IDRADNIK", sifraradnika)
 
         konekcija.Open()
+        Try
         '
         'Brisanje pojedinaca na obracunu
         selectcmd.CommandText = "DELETE FROM OBRACUN3 WHERE IDOBRACUN = @IDOBRACUN AND IDRADNIK = @IDRADNIK"
         selectcmd.ExecuteNonQuery()
+        Finally
         konekcija.Close()
+        End Try
     End Sub
 
 #End Region
@@ -240,6 +252,7 @@ Partial Public Class frmObracunDD
         selectcmd.Parameters.AddWithValue("@IDOBRACUN", If(sifraobr, ""))
 
         konekcija.Open()
+        Try
         '
         'OBRACUN5
         selectcmd.CommandText = "DELETE FROM OBRACUN5 WHERE IDOBRACUN = @IDOBRACUN"
@@ -269,7 +282,9 @@ Partial Public Class frmObracunDD
         selectcmd.CommandText = "DELETE FROM OBRACUN WHERE IDOBRACUN = @IDOBRACUN"
         selectcmd.ExecuteNonQuery()
 
+        Finally
         konekcija.Close()
+        End Try
 
     End Sub
 
@@ -300,12 +315,12 @@ Partial Public Class frmObracunDD
 
         Dim ds As New DataSet
         Try
-            ' On failure the cursor is reset and the error shown, but printing still goes on with
-            ' whatever PRETHODNEISPLATE already holds.
+            ' On failure the cursor is reset, the error shown and printing stopped.
             SqlHelper.FillDataset(konekcija, CommandType.StoredProcedure, "S_OD_OBRACUN_PRETHODNE_ISPLATE_U_MJESECU", Prethodneisplate1, New String() {"PRETHODNEISPLATE"}, iparam)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         izvjestaj.Database.Tables("OBRACUN").SetDataSource(ObracunDataSet1.OBRACUN)
