@@ -127,7 +127,7 @@ Public Class frmObracunElementUnos
                 Case Keys.F12
                     ' Opens the averages dialog for the caller's calculation code and the employee
                     ' of its current row.
-                    Dim f As New frmProsjekElemenataDjelatnika(Me._CallerForm.sifraobracuna.Value, Me.BindingContext(Me._CallerForm.ObracunDataSet1.OBRACUN1).Current("idradnik"))
+                    Dim f As New frmProsjekElemenataDjelatnika(Me._CallerForm.sifraobracuna.Value, Me._CallerForm.BindingContext(Me._CallerForm.ObracunDataSet1, "OBRACUN1").Current("idradnik"))
                     f.ShowDialog()
 
             End Select
@@ -230,8 +230,9 @@ Public Class frmObracunElementUnos
 
         '###############################################################################################################
         '# KOD DDa, DATUM OD DO MORA BITI UPISAN NA DATUM OBRAČUNSKOG RAZDOBLJA pa kontrolu radimo samo na OBRAČUNU PLAĆE
-        If Val(Me.udteOdDatuma.Text.Split(".")(1)) <> Val(_CallerForm.mjesecobracuna.Value) Or _
-                Val(Me.udteOdDatuma.Text.Split(".")(2)) <> Val(_CallerForm.godinaobracuna.Value) Then
+        If Me.udteOdDatuma.Text.Split(".").Length > 2 AndAlso _
+                (Val(Me.udteOdDatuma.Text.Split(".")(1)) <> Val(_CallerForm.mjesecobracuna.Value) Or _
+                Val(Me.udteOdDatuma.Text.Split(".")(2)) <> Val(_CallerForm.godinaobracuna.Value)) Then
             ' The date text is split on "." and parts 1 and 2 are read as month and year. They
             ' must match the caller's payroll month and year.
             strPoruka += vbCrLf & "- polje 'od datuma' mora biti popunjeno datumom iz mjesecu obračuna (" & _CallerForm.mjesecobracuna.Value & "/" & _CallerForm.godinaobracuna.Value & ")"
@@ -240,8 +241,9 @@ Public Class frmObracunElementUnos
 
         ' Same month and year rule for the end date. The text needs at least three dot-separated
         ' parts.
-        If Val(Me.udteDoDatuma.Text.Split(".")(1)) <> Val(_CallerForm.mjesecobracuna.Value) Or _
-                Val(Me.udteDoDatuma.Text.Split(".")(2)) <> Val(_CallerForm.godinaobracuna.Value) Then
+        If Me.udteDoDatuma.Text.Split(".").Length > 2 AndAlso _
+                (Val(Me.udteDoDatuma.Text.Split(".")(1)) <> Val(_CallerForm.mjesecobracuna.Value) Or _
+                Val(Me.udteDoDatuma.Text.Split(".")(2)) <> Val(_CallerForm.godinaobracuna.Value)) Then
             strPoruka += vbCrLf & "- polje 'do datuma' mora biti popunjeno datumom iz mjesecu obračuna (" & _CallerForm.mjesecobracuna.Value & "/" & _CallerForm.godinaobracuna.Value & ")"
             blnGreska = True
         End If
