@@ -45,6 +45,7 @@ Partial Public Class frmVirmani
         ' The file path is relative to the working directory and is overwritten on each run. Both
         ' layouts share this file.
         Dim objWriter As New System.IO.StreamWriter("virmani.txt", False, kodnastr)
+        Try
         i = 0
         For Each drvirmana In VirmaniDataSet1.VIRMANI
             If drvirmana("oznacen") = True Then
@@ -77,9 +78,9 @@ Partial Public Class frmVirmani
                 m1 = N2T(drvirmana("brojracunapla"), Space(18))
                 sz = N2T(drvirmana("MODELZADUZENJA"), Space(2))
                 s_sz = N2T(drvirmana("POZIVZADUZENJA"), Space(21))
-                p1 = N2T(drvirmana("PRI1"), Space(21))
+                p1 = N2T(drvirmana("PRI1"), Space(21)).PadRight(21)
                 p2 = N2T(drvirmana("PRI2"), Space(21))
-                p3 = N2T(drvirmana("PRI3"), Space(21))
+                p3 = N2T(drvirmana("PRI3"), Space(21)).PadRight(21)
                 m2 = N2T(drvirmana("BROJRACUNAPRI"), Space(18))
                 mo = N2T(drvirmana("MODELODOBRENJA"), Space(2))
                 s_mo = N2T(drvirmana("POZIVODOBRENJA"), Space(21))
@@ -145,9 +146,11 @@ Partial Public Class frmVirmani
                 objWriter.WriteLine()
             End If
         Next
+        Finally
         ' The writer must be closed so all text is flushed before the file is handed to the
         ' printer.
         objWriter.Close()
+        End Try
 
         Dim dlg As New PrintDialog()
         dlg.PrinterSettings = New PrinterSettings()
@@ -211,6 +214,7 @@ Partial Public Class frmVirmani
             kodnastr = Encoding.GetEncoding(437)
         End If
         Dim objWriter As New System.IO.StreamWriter("virmani.txt", False, kodnastr)
+        Try
         i = 0
         For Each drvirmana In VirmaniDataSet1.VIRMANI
             If drvirmana("oznacen") = True Then
@@ -231,15 +235,15 @@ Partial Public Class frmVirmani
                 s_mo = N2T(drvirmana("POZIVODOBRENJA"), Space(21))
                 si = N2T(drvirmana("OPISPLACANJAVIRMAN"), Space(36))
                 sif = N2T(drvirmana("SIFRAOPISAPLACANJAVIRMAN"), Space(2))
-                s1 = N2T(drvirmana("pla1"), Space(21))
+                s1 = N2T(drvirmana("pla1"), Space(21)).PadRight(21)
                 s2 = N2T(drvirmana("pla2"), Space(21))
-                s = N2T(drvirmana("pla3"), Space(21))
+                s = N2T(drvirmana("pla3"), Space(21)).PadRight(21)
                 m1 = N2T(drvirmana("brojracunapla"), Space(18))
                 sz = N2T(drvirmana("MODELZADUZENJA"), Space(2))
                 s_sz = N2T(drvirmana("POZIVZADUZENJA"), Space(21))
-                p1 = N2T(drvirmana("PRI1"), Space(21))
+                p1 = N2T(drvirmana("PRI1"), Space(21)).PadRight(21)
                 p2 = N2T(drvirmana("PRI2"), Space(21))
-                p3 = N2T(drvirmana("PRI3"), Space(21))
+                p3 = N2T(drvirmana("PRI3"), Space(21)).PadRight(21)
                 m2 = N2T(drvirmana("BROJRACUNAPRI"), Space(18))
                 mo = N2T(drvirmana("MODELODOBRENJA"), Space(2))
                 s_mo = N2T(drvirmana("POZIVODOBRENJA"), Space(21))
@@ -276,7 +280,7 @@ Partial Public Class frmVirmani
                 objWriter.WriteLine()
                 ' The right-hand copy is trimmed so it starts directly after the fixed 20-space
                 ' gap.
-                objWriter.WriteLine(Space(2) & s1 & Space(2) & sz & Space(6) & m1 & Space(20) + Trim(s1))
+                objWriter.WriteLine(Space(2) & s1 & Space(2) & sz & Space(6) & m1 & Space(20) + Trim(m1))
                 objWriter.WriteLine(Space(2) & s2)
                 objWriter.WriteLine(Space(2) & s & Space(2) & s_sz & Space(25) & sz & Space(3) + Trim(s_sz))
                 objWriter.WriteLine()
@@ -297,7 +301,9 @@ Partial Public Class frmVirmani
                 objWriter.WriteLine()
             End If
         Next
+        Finally
         objWriter.Close()
+        End Try
 
         Dim dlg As New PrintDialog()
         dlg.PrinterSettings = New PrinterSettings()
