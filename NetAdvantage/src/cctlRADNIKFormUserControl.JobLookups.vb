@@ -48,6 +48,7 @@ Partial Public Class cctlRADNIKFormUserControl
         If (((oForm.BENEFICIRANIController.BENEFICIRANIDataSet.BENEFICIRANI.Rows.Count > 0))) Then
             UpdateValuesBENEFICIRANIIDBENEFICIRANI(oForm.BENEFICIRANIController.BENEFICIRANIDataSet.BENEFICIRANI.Rows(0))
         End If
+        oForm.Dispose()
 
     End Sub
 
@@ -163,6 +164,7 @@ Partial Public Class cctlRADNIKFormUserControl
         If (((oForm.TITULAController.TITULADataSet.TITULA.Rows.Count > 0))) Then
             UpdateValuesTITULAIDTITULA(oForm.TITULAController.TITULADataSet.TITULA.Rows(0))
         End If
+        oForm.Dispose()
 
     End Sub
 
@@ -259,6 +261,7 @@ Partial Public Class cctlRADNIKFormUserControl
         If (((oForm.ORGDIOController.ORGDIODataSet.ORGDIO.Rows.Count > 0))) Then
             UpdateValuesORGDIOIDORGDIO(oForm.ORGDIOController.ORGDIODataSet.ORGDIO.Rows(0))
         End If
+        oForm.Dispose()
 
     End Sub
 
@@ -351,6 +354,7 @@ Partial Public Class cctlRADNIKFormUserControl
         If (((oForm.RADNOMJESTOController.RADNOMJESTODataSet.RADNOMJESTO.Rows.Count > 0))) Then
             UpdateValuesRADNOMJESTOIDRADNOMJESTO(oForm.RADNOMJESTOController.RADNOMJESTODataSet.RADNOMJESTO.Rows(0))
         End If
+        oForm.Dispose()
 
     End Sub
 
@@ -455,6 +459,7 @@ Partial Public Class cctlRADNIKFormUserControl
         If (((oForm.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Rows.Count > 0))) Then
             UpdateValuesSTRUCNASPREMAPOTREBNASTRUCNASPREMAIDSTRUCNASPREMA(oForm.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Rows(0))
         End If
+        oForm.Dispose()
 
     End Sub
 
