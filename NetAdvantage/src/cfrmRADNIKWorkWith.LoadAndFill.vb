@@ -161,7 +161,7 @@ Partial Public Class cfrmRADNIKWorkWith
 
     Private Sub UcitajGridLayout()
 
-        Dim F As IO.FileStream
+        Dim F As IO.FileStream = Nothing
         Dim Column As Infragistics.Win.UltraWinGrid.UltraGridColumn
 
         Try
@@ -183,6 +183,8 @@ Partial Public Class cfrmRADNIKWorkWith
             End If
 
         Catch ex As Exception
+        Finally
+            If Not F Is Nothing Then F.Close()
         End Try
     End Sub
 
@@ -192,7 +194,7 @@ Partial Public Class cfrmRADNIKWorkWith
 
         ' Errors here are not caught, so a failure to write the layout propagates out of the
         ' Closing handler.
-        F = New System.IO.FileStream(Application.StartupPath & "\RADNIK.lyt", IO.FileMode.OpenOrCreate)
+        F = New System.IO.FileStream(Application.StartupPath & "\RADNIK.lyt", IO.FileMode.Create)
         F.Seek(0, IO.SeekOrigin.Begin)
         Me.userControlDataGridRADNIK.DataGrid.DisplayLayout.Save(F, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
         F.Close()
