@@ -80,6 +80,7 @@ Partial Public Class cfrmRADNIKWorkWith
     Private Sub Print(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim frm As New frmIspisRadnik
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
     Private Sub SaveToExcel(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim saveFileDialog As New SaveFileDialog
@@ -150,6 +151,7 @@ Partial Public Class cfrmRADNIKWorkWith
             Dim drv As DataRowView = CType(cm.Current, DataRowView)
             Dim f As New frmNetoUBruto(CType(drv("idradnik"), Integer))
             f.ShowDialog()
+            f.Dispose()
         End If
     End Sub
 
@@ -325,6 +327,7 @@ Partial Public Class cfrmRADNIKWorkWith
                     Else
                         ugrdNeto.Refresh()
                     End If
+                    cfrm.Dispose()
                 Case "ugrdOsobniOdbitak"
                     Dim cfrm As New frmRadnikOsobniOdbitakUnos
                     cfrm.Text = "Unesi novi osobni odbitak na trenutnom radniku" & _
@@ -339,6 +342,7 @@ Partial Public Class cfrmRADNIKWorkWith
 
                     cfrm.ShowDialog()
                     ugrdOsobniOdbitak.Refresh()
+                    cfrm.Dispose()
 
                 Case "ugrdOlaksice"
 
@@ -355,6 +359,7 @@ Partial Public Class cfrmRADNIKWorkWith
 
                     cfrm.ShowDialog()
                     ugrdOlaksice.Refresh()
+                    cfrm.Dispose()
 
                 Case "ugrdObustave"
 
@@ -371,6 +376,7 @@ Partial Public Class cfrmRADNIKWorkWith
 
                     cfrm.ShowDialog()
                     ugrdObustave.Refresh()
+                    cfrm.Dispose()
 
             End Select
         End If
