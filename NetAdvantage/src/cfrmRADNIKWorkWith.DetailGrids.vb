@@ -43,7 +43,9 @@ Partial Public Class cfrmRADNIKWorkWith
             ' Ends the pending edit on dvObustave so it is in its table before the data set is
             ' written.
             BindingContext.Item(dvObustave).EndCurrentEdit()
-            SpremiDonjeGridove()
+            If Not SpremiDonjeGridove() Then
+                MessageBox.Show("Spremanje nije uspjelo. Nespremljene promjene su poništene.", "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         End If
     End Sub
 
