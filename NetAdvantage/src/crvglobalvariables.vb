@@ -64,11 +64,14 @@ Public Class crvglobalvariables
     ''' </summary>
     Private Shared Function GetOSFriendlyName() As String
         Dim result As String = String.Empty
-        Dim searcher As New System.Management.ManagementObjectSearcher("SELECT Caption FROM Win32_OperatingSystem")
-        For Each os As System.Management.ManagementObject In searcher.Get()
-            result = os("Caption").ToString()
-            Exit For
-        Next
+        Using searcher As New System.Management.ManagementObjectSearcher("SELECT Caption FROM Win32_OperatingSystem")
+            Using results As System.Management.ManagementObjectCollection = searcher.Get()
+                For Each os As System.Management.ManagementObject In results
+                    result = os("Caption").ToString()
+                    Exit For
+                Next
+            End Using
+        End Using
         Return result
     End Function
 
@@ -89,9 +92,11 @@ Public Class crvglobalvariables
             Dim objWebReq As WebRequest = WebRequest.Create("http://checkip.dyndns.org/")
             ' Sends the request directly, not through the system proxy.
             objWebReq.Proxy = Nothing
-            Dim objResp As WebResponse = objWebReq.GetResponse()
-            Dim sr As New StreamReader(objResp.GetResponseStream())
-            Value = sr.ReadToEnd()
+            Using objResp As WebResponse = objWebReq.GetResponse()
+                Using sr As New StreamReader(objResp.GetResponseStream())
+                    Value = sr.ReadToEnd()
+                End Using
+            End Using
             ' Skips the 9 characters of "Address: ". The result is the text between that label and
             ' the last "</body>", untrimmed.
             Dim intIndexStart As Integer = Value.IndexOf("Address: ") + 9
