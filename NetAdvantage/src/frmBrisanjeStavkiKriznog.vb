@@ -30,8 +30,8 @@ Public Class frmBrisanjeStavkiKriznog
             Dim msvcBrisanje As String = "DELETE FROM KrizniPorezStavke WHERE ObracunID = @ObracunID"
             ' The local cn hides the designer's cn field, so this delete uses g_sCnnString, not
             ' the designer connection string.
-            Dim cn As SqlClient.SqlConnection = New System.Data.SqlClient.SqlConnection(g_sCnnString)
-            Dim cm As SqlClient.SqlCommand = New SqlClient.SqlCommand(msvcBrisanje, cn)
+            Using cn As SqlClient.SqlConnection = New System.Data.SqlClient.SqlConnection(g_sCnnString)
+            Using cm As SqlClient.SqlCommand = New SqlClient.SqlCommand(msvcBrisanje, cn)
             cm.Parameters.AddWithValue("@ObracunID", sifraobracuna.Text)
             Dim intBrisano As Integer
 
@@ -45,6 +45,8 @@ Public Class frmBrisanjeStavkiKriznog
 
             MessageBox.Show("Obrisano " & intBrisano & " stavki.", "BRISANJE", _
                                                  MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End Using
+            End Using
         End If
 
 
