@@ -140,7 +140,7 @@ Public Class frmDisketaHPB
 
             ' ZAGLAVLJE DATOTEKE BANKE
             sw.Write("98")
-            sw.Write(Space(119)) ' (119) slobodno polje za banku
+            sw.Write(Space(117)) ' (117) slobodno polje za banku
             sw.Write("0") ' (1) Tip sloga
             sw.Write(vbCrLf)  ' nova linija
 
@@ -177,7 +177,7 @@ Public Class frmDisketaHPB
 
             ' KRAJNJI SLOG
             sw.Write("99") ' vrsta sloga
-            sw.Write(Space(119)) ' (119) slobodno polje za banku
+            sw.Write(Space(117)) ' (117) slobodno polje za banku
             sw.Write("0") ' (1) Tip sloga
             sw.Write(vbCrLf)  ' nova linija
 
