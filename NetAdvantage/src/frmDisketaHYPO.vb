@@ -136,8 +136,8 @@ Public Class frmDisketaHYPO
 
                 sDatoteka = sDatoteka & DBFunkcije.BrojVodeceNule(s_sMbrkorisn, 8, 0, False, "")
                 ' File name is the folder, "P", the 8-character MBKORISNIK and the date with
-                ' ".dat". An entered date is written as yyMMdd, an empty one as today in ddMMyy.
-                sDatoteka = sDatoteka + (IIf(udteDatumUplate.Text.Trim = "", DateTime.Now.ToString("ddMMyy"), CDate(udteDatumUplate.Value).ToString("yyMMdd")) & ".dat")
+                ' ".dat". An entered date is written as yyMMdd, an empty one as today in yyMMdd.
+                sDatoteka = sDatoteka + (IIf(udteDatumUplate.Text.Trim = "", DateTime.Now.ToString("yyMMdd"), CDate(udteDatumUplate.Value).ToString("yyMMdd")) & ".dat")
             End If
 
 
@@ -154,7 +154,7 @@ Public Class frmDisketaHYPO
 
             ' Code page 852 holds the Central European letters in names; False overwrites an
             ' existing file of the same name.
-            Dim h As IO.StreamWriter = New IO.StreamWriter(sDatoteka, False, System.Text.Encoding.GetEncoding(852))
+            Using h As IO.StreamWriter = New IO.StreamWriter(sDatoteka, False, System.Text.Encoding.GetEncoding(852))
 
             '10                        naslov            naziv firme  (40)
             h.Write("10")
@@ -175,6 +175,7 @@ Public Class frmDisketaHYPO
             Next
 
             h.Close()
+            End Using
 
             Return True
 
