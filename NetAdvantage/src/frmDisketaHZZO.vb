@@ -40,12 +40,17 @@ Public Class frmDisketaHZZO
         If utxtModelZaPNBZaduzenja.Text <> "" Then
             ' An empty code never gets here because of the check above. With no matching rows, no
             ' file is written.
-            DV.RowFilter = "IDOBUSTAVA=" & utxtModelZaPNBZaduzenja.Value
-            If DV.Count = 0 Then
-                MsgBox("Nema obustava!")
-                Exit Sub
+            Try
+                DV.RowFilter = "IDOBUSTAVA=" & utxtModelZaPNBZaduzenja.Value
+                If DV.Count = 0 Then
+                    MsgBox("Nema obustava!")
+                    Exit Sub
 
-            End If
+                End If
+            Catch ex As System.Exception
+                MsgBox("Greška: " + ex.Message)
+                Exit Sub
+            End Try
             Dim MyCnn As New SqlClient.SqlConnection(g_sCnnString)
             Dim MyCmd As New SqlClient.SqlCommand
             Dim MyDA As New SqlClient.SqlDataAdapter(MyCmd)
@@ -117,6 +122,7 @@ Public Class frmDisketaHZZO
     ''' with fields separated by ':'. Errors are shown here and reported to the caller as False.
     ''' </summary>
     Private Function SnimiDisketuPBZ(ByVal sDatoteka As String) As Boolean
+        Dim sw As IO.StreamWriter = Nothing
         Try
 
             Dim RB As Integer = 0
@@ -126,7 +132,7 @@ Public Class frmDisketaHZZO
             Dim ukupanbrojradnika As Decimal = N20(DV.Table.Compute("count(idradnik)", "IDOBUSTAVA=" & utxtModelZaPNBZaduzenja.Value))
             ' Overwrites any existing file. ASCII encoding writes characters outside ASCII, such
             ' as Croatian letters in names, as '?'.
-            Dim sw As New IO.StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
+            sw = New IO.StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
             sw.Write("0:5924-")
             sw.Write(BrojVodeceNule(rkdp.Text, 5, 0, False, ""))
             ' This must stay the same as the suffix built for the file name in Generiraj, so the
@@ -163,11 +169,14 @@ Public Class frmDisketaHZZO
                     cmdRadnik.Parameters.AddWithValue("@IDRADNIK", dr("IDRADNIK"))
                     Dim str As String
 
-                    If myConnection.State <> ConnectionState.Open Then myConnection.Open()
-                    ' ISNULL turns a null column into an empty string. If no RADNIK2 row matches,
-                    ' ExecuteScalar returns Nothing and the reference field is written empty.
-                    str = cmdRadnik.ExecuteScalar()
-                    myConnection.Close()
+                    Try
+                        If myConnection.State <> ConnectionState.Open Then myConnection.Open()
+                        ' ISNULL turns a null column into an empty string. If no RADNIK2 row matches,
+                        ' ExecuteScalar returns Nothing and the reference field is written empty.
+                        str = cmdRadnik.ExecuteScalar()
+                    Finally
+                        myConnection.Close()
+                    End Try
 
                     sw.Write("1:5924-")
                     sw.Write(rkdp.Text + "-")
@@ -189,6 +198,7 @@ Public Class frmDisketaHZZO
             sw.Close()
             Return True
         Catch ex As System.Exception
+            If sw IsNot Nothing Then sw.Close()
             MsgBox("Greška: " + ex.Message + " " + ex.Source + " " + ex.StackTrace)
             Return False
         End Try
