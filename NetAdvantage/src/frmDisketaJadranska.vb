@@ -129,15 +129,22 @@ Public Class frmDisketaJadranska
             ' rows that the loop below writes.
             Dim dBlagajna As Decimal = N20(dt.Compute("Sum(UKUPNOZAISPLATU)", ""))
 
+            If utxtSifraPoduzeca.Text.Length <> 7 Then
+                MessageBox.Show("Šifra poduzeća mora imati 7 znakova!", "Generiraj", _
+                                Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
+                Return False
+            End If
+
             Dim sw As StreamWriter
             ' Overwrites any existing PLACA.TXT. With ASCII encoding, characters outside ASCII are
             ' written as '?'.
             sw = New StreamWriter(sDatoteka, False, Encoding.ASCII)
+            Try
 
             'Header
             sw.Write("00   ")    'Vrsta naloga
             ' The company ID is written exactly as typed and is not padded. MaxLength 7 caps its
-            ' length but does not fill it, so a shorter entry shifts every later header field.
+            ' length but does not fill it, so any other length is refused before the file is opened.
             sw.Write(utxtSifraPoduzeca.Text)    'MB
             sw.Write(BrojVodeceNule(N20(dBlagajna), 13, 2, False, ""))
             sw.Write(Space(10))
@@ -155,6 +162,14 @@ Public Class frmDisketaJadranska
             Next iz
 
             sw.Close()
+            Catch
+                Try
+                    sw.Close()
+                Catch
+                End Try
+                File.Delete(sDatoteka)
+                Throw
+            End Try
 
             Return True
         Catch ex As Exception
