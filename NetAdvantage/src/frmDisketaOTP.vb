@@ -116,6 +116,7 @@ Public Class frmDisketaOTP
 
     Private Function SnimiDisketuOTP(ByVal sDatoteka As String) As Boolean
         'Formira file za disketu i upisuje podatke u datoteku
+        Dim RedoviTxt As System.IO.StreamWriter = Nothing
         Try
             Dim IsplataRb As Integer = 0
 
@@ -124,7 +125,6 @@ Public Class frmDisketaOTP
             Dim Cmd As New SqlClient.SqlCommand
             Dim da As New SqlClient.SqlDataAdapter(Cmd)
             Dim decIznos As Decimal
-            Dim RedoviTxt As System.IO.StreamWriter
 
             Cmd.Connection = Cnn
             Cmd.CommandText = "S_OD_DISKETE_ZA_BANKE"
@@ -204,6 +204,7 @@ Public Class frmDisketaOTP
 
         Catch ex As Exception
             MsgBox("Greška: " & ex.Message & " " & ex.Source & " " & ex.StackTrace)
+            If RedoviTxt IsNot Nothing Then RedoviTxt.Close()
             Return False
         End Try
 
