@@ -43,7 +43,7 @@ Public Class frmDisketaOdaberiBanku
     Private Sub Odaberi()
 
         ' With no current row, no form opens and the user is told that no bank was chosen.
-        If Not (Me.BindingContext(UltraGrid1.DataSource).Current Is Nothing) Then
+        If Me.BindingContext(BankeDataSet1, "BANKE").Count > 0 Then
 
             ' Concatenating with "" turns a null VBDI into "", which matches no case. A code with
             ' no case here does nothing and leaves this dialog open. Every code accepted by
@@ -59,6 +59,7 @@ Public Class frmDisketaOdaberiBanku
                     ZABA.gm_sIDObracun = Me.gm_sIDObracun
                     ZABA.gm_sZiro = Me.gm_sZiro
                     ZABA.ShowDialog()
+                    ZABA.Dispose()
                     Close()
 
 
@@ -69,6 +70,7 @@ Public Class frmDisketaOdaberiBanku
                     PBZ.gm_sIDObracun = Me.gm_sIDObracun
                     PBZ.gm_sZiro = Me.gm_sZiro
                     PBZ.ShowDialog()
+                    PBZ.Dispose()
                     Close()
 
                 Case "2402006"
@@ -78,6 +80,7 @@ Public Class frmDisketaOdaberiBanku
                     ERSTE.gm_sIDObracun = Me.gm_sIDObracun
                     ERSTE.gm_sZiro = Me.gm_sZiro
                     ERSTE.ShowDialog()
+                    ERSTE.Dispose()
                     Close()
 
                 Case "2484008"
@@ -87,6 +90,7 @@ Public Class frmDisketaOdaberiBanku
                     RAIF.gm_sIDObracun = Me.gm_sIDObracun
                     RAIF.gm_sZiro = Me.gm_sZiro
                     RAIF.ShowDialog()
+                    RAIF.Dispose()
                     Close()
 
                 Case "2500009"
@@ -96,6 +100,7 @@ Public Class frmDisketaOdaberiBanku
                     Hypo.gm_sIDObracun = Me.gm_sIDObracun
                     Hypo.gm_sZiro = Me.gm_sZiro
                     Hypo.ShowDialog()
+                    Hypo.Dispose()
                     Close()
 
                 Case "2330003"
@@ -105,6 +110,7 @@ Public Class frmDisketaOdaberiBanku
                     Splitska.gm_sIDObracun = Me.gm_sIDObracun
                     Splitska.gm_sZiro = Me.gm_sZiro
                     Splitska.ShowDialog()
+                    Splitska.Dispose()
                     Close()
 
                 Case "2386002"
@@ -114,6 +120,7 @@ Public Class frmDisketaOdaberiBanku
                     Poba.gm_sIDObracun = Me.gm_sIDObracun
                     Poba.gm_sZiro = Me.gm_sZiro
                     Poba.ShowDialog()
+                    Poba.Dispose()
                     Close()
 
                 Case "2390001"
@@ -123,6 +130,7 @@ Public Class frmDisketaOdaberiBanku
                     HPB.gm_sIDObracun = Me.gm_sIDObracun
                     HPB.gm_sZiro = Me.gm_sZiro
                     HPB.ShowDialog()
+                    HPB.Dispose()
                     Close()
                 Case "2407000"
                     'OTP
@@ -142,6 +150,7 @@ Public Class frmDisketaOdaberiBanku
 
                     otp.gm_sZiro = gm_sZiro
                     otp.ShowDialog()
+                    otp.Dispose()
                     Close()
 
                 Case "2392007"
@@ -151,6 +160,7 @@ Public Class frmDisketaOdaberiBanku
                     frm.gm_sIDObracun = Me.gm_sIDObracun
                     frm.gm_sZiro = Me.gm_sZiro
                     frm.ShowDialog()
+                    frm.Dispose()
                     Close()
 
                 Case "2400008"
@@ -160,6 +170,7 @@ Public Class frmDisketaOdaberiBanku
                     frm.gm_sIDObracun = Me.gm_sIDObracun
                     frm.gm_sZiro = Me.gm_sZiro
                     frm.ShowDialog()
+                    frm.Dispose()
                     Close()
 
                 Case "2393000"
@@ -169,6 +180,7 @@ Public Class frmDisketaOdaberiBanku
                     frm.gm_sIDObracun = Me.gm_sIDObracun
                     frm.gm_sZiro = Me.gm_sZiro
                     frm.ShowDialog()
+                    frm.Dispose()
                     Close()
 
                 Case "2411006"
@@ -178,6 +190,7 @@ Public Class frmDisketaOdaberiBanku
                     Jadranska.gm_sIDObracun = Me.gm_sIDObracun
                     Jadranska.gm_sZiro = Me.gm_sZiro
                     Jadranska.ShowDialog()
+                    Jadranska.Dispose()
                     Close()
 
             End Select
@@ -196,7 +209,7 @@ Public Class frmDisketaOdaberiBanku
         ' the fill left unchanged. If a row were removed outright, the next row would move into
         ' slot i and be skipped.
         For i = 0 To Me.BankeDataSet1.BANKE.Rows.Count - 1
-            If AutoriziranaBanka(Me.BankeDataSet1.BANKE.Rows(i)("VBDIBANKE")) = False Then
+            If AutoriziranaBanka("" & Me.BankeDataSet1.BANKE.Rows(i)("VBDIBANKE")) = False Then
                 Me.BankeDataSet1.BANKE.Rows(i).Delete()
             End If
 
