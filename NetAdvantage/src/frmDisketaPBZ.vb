@@ -114,19 +114,18 @@ Public Class frmDisketaPBZ
             Dim vSum As Object = oDa.Fill(dtDataReport)
             If vSum = 0 Then
                 MessageBox.Show("Ne postoje isplate za " & m_sNazivBankeGenitiv & " u broju obračuna '" & gm_sIDObracun & "'!", "Generiraj", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Me.Close()
             Else
                 ' The total is taken from the same rows as the detail amounts, so the totals
                 ' record agrees with them.
                 Dim iDum As Decimal = N20(dtDataReport.Compute("Sum(UKUPNOZAISPLATU)", ""))
 
                 For Each dbRowObrRP As DataRow In dtDataReport.Rows
-                    nIsplataIznos = nIsplataIznos + dbRowObrRP("UKUPNOZAISPLATU")
+                    nIsplataIznos = nIsplataIznos + N20(dbRowObrRP("UKUPNOZAISPLATU"))
                 Next
                 '############# Dohvat podataka #################
 
                 '########################## Stvaranje datoteke
-                Dim sw As New IO.StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
+                Using sw As New IO.StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
                 'HEADER
 
                 sw.Write("0") 'Slog TIP-a 0
@@ -168,6 +167,7 @@ Public Class frmDisketaPBZ
                 Next
 
                 sw.Close()
+                End Using
                 Return True
                 'DATOTEKA JE NAPRAVLJENA.
                 '########################## Stvaranje datoteke
