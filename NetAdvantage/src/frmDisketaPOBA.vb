@@ -131,7 +131,7 @@ Public Class frmDisketaPOBA
 
             ' False overwrites an existing file of the same name. ASCII suits the fields, which
             ' are only digits, spaces and fixed text.
-            Dim MyFile As New StreamWriter(sDatoteka, False, Encoding.ASCII)
+            Using MyFile As New StreamWriter(sDatoteka, False, Encoding.ASCII)
             MyFile.Write("030")
             MyFile.Write("0000000")
             MyFile.Write("3234495")
@@ -169,7 +169,7 @@ Public Class frmDisketaPOBA
                 MyFile.Write(ControlChars.CrLf)
             Next iRow
 
-            MyFile.Close()
+            End Using
             Return True
         Catch ex As Exception
             MsgBox("Greška: " & ex.Message & " " & ex.Source & " " & ex.StackTrace)
