@@ -108,7 +108,7 @@ Public Class frmDisketaSlavonska
 
                 ' Encoding.ASCII writes any non-ASCII letter in a name as '?', and False
                 ' overwrites an existing file of the same name.
-                Dim oStreamWriter As StreamWriter = New StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
+                Using oStreamWriter As StreamWriter = New StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
 
                 Dim sImePrezime As String
 
@@ -146,7 +146,7 @@ Public Class frmDisketaSlavonska
 
                     oStreamWriter.Write(ControlChars.NewLine)
                 Next
-                oStreamWriter.Close()
+                End Using
 
                 SnimiDisketuSlavonska = True
             End If
