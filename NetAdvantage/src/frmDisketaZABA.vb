@@ -88,6 +88,7 @@ Public Class frmDisketaZABA
 
     'Snimi disketu za Zagrebačku banku
     Private Function SnimiDisketuZABA(ByVal sDatoteka As String) As Boolean
+        Dim MyStreamWriter As StreamWriter = Nothing
         Try
             Dim sSelect As String
 
@@ -134,7 +135,6 @@ Public Class frmDisketaZABA
             Dim iTotRow As Object = daRadniDataAdapter.Fill(daDataTable1)
             If iTotRow = 0 Then
                 MessageBox.Show("Ne postoje isplate za " & m_sNazivBankeGenitiv & " u broju obračuna '" & gm_sIDObracun & "'!", "Generiraj", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Me.Close()
                 Exit Function
             End If
 
@@ -142,8 +142,6 @@ Public Class frmDisketaZABA
             ' Sums every returned row, so the header total equals the sum of the amounts written
             ' on the payment lines below.
             Dim curUkupan As Decimal = N20(daDataTable1.Compute("Sum(UKUPNOZAISPLATU)", ""))
-
-            Dim MyStreamWriter As StreamWriter
 
             ' Append is False, so an existing file of the same name is overwritten. ASCII encoding
             ' writes characters outside ASCII as "?".
@@ -198,6 +196,7 @@ Public Class frmDisketaZABA
             SnimiDisketuZABA = True
 
         Catch ex As Exception
+            If MyStreamWriter IsNot Nothing Then MyStreamWriter.Close()
             MsgBox("Greška: " & ex.Message & " " & ex.Source & " " & ex.StackTrace)
             SnimiDisketuZABA = False
         End Try
