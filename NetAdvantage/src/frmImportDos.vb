@@ -69,6 +69,9 @@ Public Class frmImportDos
             OleDbDataAdapter1.Fill(ds1)
         Catch ex As Exception
             MsgBox(ex.Message)
+            statusForm.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         MsgBox("Broj djelatnika u DJELAT.DBF " & ds1.Tables(0).Rows.Count)
 
@@ -90,14 +93,13 @@ Public Class frmImportDos
             Try
                 ' The last space separates the two parts: ime is the text after it and prezime
                 ' everything before it, so "AAA BBB CCC" gives prezime "AAA BBB" and ime "CCC". A
-                ' name with no space makes LastIndexOf return -1 and Substring throw. The sub then
-                ' exits before Update, so no employee from this run is written and the status form
-                ' stays open.
+                ' name with no space makes LastIndexOf return -1 and Substring throw. That employee
+                ' is then reported and skipped.
                 ime$ = NazivRadnika.Substring(NazivRadnika.LastIndexOf(" "))
                 prezime$ = NazivRadnika.Substring(0, NazivRadnika.LastIndexOf(" "))
             Catch ex As Exception
                 MsgBox("Greška u prezimenu ili imenu na radniku: " & N2T(drow("naziv"), ""))
-                Exit Sub
+                Continue For
             End Try
             ime$ = VGHelper.DBFunkcije.Ko437to852(ime)
             prezime$ = VGHelper.DBFunkcije.Ko437to852(prezime)
@@ -120,12 +122,11 @@ Public Class frmImportDos
                 Dim datum As String = Strings.Left(maska$, 2) & "." & Mid(maska$, 3, 2) & ".1" & Mid(maska$, 5, 3)
                 Try
                     ' The string converts by the current culture's date format. If conversion
-                    ' fails, dat_rod is not assigned here. VB keeps a loop-body local's value
-                    ' between iterations, so it holds the previous employee's date, or the default
-                    ' date for the first employee.
+                    ' fails, the birth date becomes today, as without a JMBG.
                     dat_rod = datum
                 Catch ex As Exception
-                    MsgBox("Kod radnika sa šifrom:  " & CInt(drow("sifra")) & " neispravan JMBG i datum rođenja")
+                    MsgBox("Kod radnika sa šifrom:  " & N2T(drow("sifra"), "") & " neispravan JMBG i datum rođenja")
+                    dat_rod = Today
                 End Try
             End If
             Try
@@ -353,11 +354,12 @@ Public Class frmImportDos
             Try
                 ds11.RADNIK2.Rows.Add(dKRED)
                 Try
-                    ' Each row is written as soon as it is added; a failing Update is not
-                    ' reported.
+                    ' Each row is written as soon as it is added; a failing Update is reported
+                    ' and its row discarded.
                     da4.Update(ds11)
                 Catch ex As Exception
-
+                    MsgBox("b: " & ex.Message)
+                    ds11.RADNIK2.RejectChanges()
                 End Try
             Catch ex As Exception
                 MsgBox("a: " & ex.Message & vbNewLine & ex.StackTrace)
@@ -474,7 +476,8 @@ Public Class frmImportDos
                 Try
                     da4.Update(ds11)
                 Catch ex As Exception
-
+                    MsgBox("b: " & ex.Message)
+                    ds11.RADNIK2.RejectChanges()
                 End Try
             Catch ex As Exception
                 MsgBox(ex.Message)
@@ -588,7 +591,8 @@ Public Class frmImportDos
                 Try
                     da4.Update(ds11)
                 Catch ex As Exception
-
+                    MsgBox("b: " & ex.Message)
+                    ds11.RADNIK2.RejectChanges()
                 End Try
             Catch ex As Exception
                 MsgBox("a: " & ex.Message & vbNewLine & ex.StackTrace)
@@ -644,11 +648,10 @@ Public Class frmImportDos
         Next
 
         Try
-            ' Save errors are ignored, so the count below reports source rows even if nothing was
-            ' written.
+            ' Save errors are shown; the count below still reports source rows.
             daHHH.Update(dsOdbitak)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
         If statusForm Is Nothing = False Then
             ' Close the form.
@@ -736,12 +739,10 @@ Public Class frmImportDos
             Dim filename As String = openFileDialog1.FileName
             filename = filename.ToUpper
 
-            ' Upper-casing first lets the replace match any spelling of djelat.dbf. That leaves
-            ' the folder as Data Source, because the Jet dBase provider treats a folder as the
-            ' database and each .dbf in it as a table. Example: "C:\Place\djelat.dbf" becomes
-            ' "C:\PLACE". Any other chosen file keeps its full path, and the connection then names
-            ' a file instead of a folder.
-            Dim sFileName$ = filename.Replace("\DJELAT.DBF", "")
+            ' The folder of the chosen file becomes the Data Source, because the Jet dBase
+            ' provider treats a folder as the database and each .dbf in it as a table. Example:
+            ' "C:\Place\djelat.dbf" becomes "C:\PLACE".
+            Dim sFileName$ = System.IO.Path.GetDirectoryName(filename)
             Dim sConnect As String
             ' sConnect starts as Nothing, which VB concatenates as an empty string.
             sConnect = sConnect & "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sFileName & ";Extended Properties=dBase IV;"
@@ -918,6 +919,7 @@ Public Class frmImportDos
                     daR.Update(dsR)
                 Catch ex As Exception
                     MsgBox("b: " & ex.Message)
+                    dsR.RADNIK4.RejectChanges()
                 End Try
             Catch ex As Exception
                 MsgBox("a: " & ex.Message & vbNewLine & ex.StackTrace)
