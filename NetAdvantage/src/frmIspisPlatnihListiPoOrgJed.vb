@@ -150,19 +150,26 @@ Public Class frmIspisPlatnihListiPoOrgJed
             If Not dtrRow("ZasticeniIznos") Is System.DBNull.Value Then
                 If dtrRow("ZasticeniIznos") > 0 Then
                     Dim cnn As New SqlClient.SqlConnection(g_sCnnString)
-                    Dim cmdCount As New SqlClient.SqlCommand
-                    ' The bank name and account come back as one string joined by '#' and are
-                    ' split apart below. This assumes the bank name itself contains no '#'.
-                    cmdCount.CommandText = "SELECT NazivBanke1 + '#' + Tekuci2 " & _
-                    "FROM Radnik LEFT JOIN Banke ON Radnik.IdBanke2 = Banke.IDBanke " & _
-                    "WHERE Radnik.IdRadnik = @IdRadnik"
-                    cmdCount.Parameters.AddWithValue("@IdRadnik", dtrRow("IdRadnik"))
-                    cmdCount.Connection = cnn
-                    If cnn.State <> ConnectionState.Open Then cnn.Open()
-                    Dim sBankaiBrojRacuna As String = cmdCount.ExecuteScalar
-                    cnn.Close()
-                    dtrRow("NazivBanke1Zasticeni") = sBankaiBrojRacuna.Split(New Char() {"#"c})(0)
-                    dtrRow("TekuciZasticeni") = sBankaiBrojRacuna.Split(New Char() {"#"c})(1)
+                    Try
+                        Dim cmdCount As New SqlClient.SqlCommand
+                        ' The bank name and account come back as one string joined by '#' and are
+                        ' split apart below. This assumes the bank name itself contains no '#'.
+                        cmdCount.CommandText = "SELECT ISNULL(NazivBanke1, '') + '#' + ISNULL(Tekuci2, '') " & _
+                        "FROM Radnik LEFT JOIN Banke ON Radnik.IdBanke2 = Banke.IDBanke " & _
+                        "WHERE Radnik.IdRadnik = @IdRadnik"
+                        cmdCount.Parameters.AddWithValue("@IdRadnik", dtrRow("IdRadnik"))
+                        cmdCount.Connection = cnn
+                        If cnn.State <> ConnectionState.Open Then cnn.Open()
+                        Dim sBankaiBrojRacuna As String = cmdCount.ExecuteScalar
+                        cnn.Close()
+                        dtrRow("NazivBanke1Zasticeni") = sBankaiBrojRacuna.Split(New Char() {"#"c})(0)
+                        dtrRow("TekuciZasticeni") = sBankaiBrojRacuna.Split(New Char() {"#"c})(1)
+                    Catch
+                        Me.Cursor = Cursors.Default
+                        Throw
+                    Finally
+                        cnn.Dispose()
+                    End Try
                 End If
             End If
         Next
@@ -316,6 +323,9 @@ Public Class frmIspisPlatnihListiPoOrgJed
 
         ' ShowDialog blocks until the preview closes, and only then is the cursor reset.
         s.ShowDialog()
+        s.Dispose()
+        rptStavkeIzvjestaja.Close()
+        rptStavkeIzvjestaja.Dispose()
 
         Me.Cursor = Cursors.Default
 

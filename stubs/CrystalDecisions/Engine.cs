@@ -53,6 +53,9 @@ namespace CrystalDecisions.CrystalReports.Engine
             Database.Tables[dataTable.TableName].SetDataSource(dataTable);
         }
 
+        /// <summary>The stand-in opens no report file or engine job, so closing has nothing to release.</summary>
+        public void Close() { }
+
         /// <summary>Opens a subreport by its file name; the same name gives the same subreport.</summary>
         public ReportDocument OpenSubreport(string subreportName)
         {
