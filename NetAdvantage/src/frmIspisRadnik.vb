@@ -258,6 +258,9 @@ Public Class frmIspisRadnik
             frmPregled.koji_izvjestaj(rpt)
             ' ShowDialog blocks, so the Finally cleanup runs only after the preview is closed.
             frmPregled.ShowDialog()
+            frmPregled.Dispose()
+            rpt.Close()
+            rpt.Dispose()
         Catch ex As Exception
             MessageBox.Show("Neočekivana greška: " & ex.Message, "Greška", MessageBoxButtons.OK)
             Exit Sub
