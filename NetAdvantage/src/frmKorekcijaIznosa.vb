@@ -84,13 +84,16 @@ Public Class frmKorekcijaIznosa
 
             Try
 
-                Dim objSqlConnection As SqlConnection = New SqlConnection(ZalbeNex.Configuration.ConnectionString)
+                Using objSqlConnection As SqlConnection = New SqlConnection(ZalbeNex.Configuration.ConnectionString)
                 objSqlConnection.Open()
 
                 Dim j As Integer
                 For j = 0 To Me.UltraGrid1.Rows.Count - 1
+                    ' A DBNull in either cell means the worker has no crisis tax row, so it is skipped.
+                    If IsDBNull(UltraGrid1.Rows(j).Cells("KrizniPorez").Value) OrElse IsDBNull(UltraGrid1.Rows(j).Cells("KrizniPorezKorekcija").Value) Then
+                        Continue For
+                    End If
                     Dim krizniPorez As Double = CType(UltraGrid1.Rows(j).Cells("KrizniPorez").Value, Double)
-                    ' A DBNull in either cell makes its cast throw, which ends the loop.
                     Dim korekcija As Boolean = CType(UltraGrid1.Rows(j).Cells("KrizniPorezKorekcija").Value, Boolean)
                     Dim intKorekcija As Integer
                     If korekcija = True Then
@@ -119,6 +122,7 @@ Public Class frmKorekcijaIznosa
                 Next
 
                 objSqlConnection.Close()
+                End Using
 
             Catch ex As Exception
                 MsgBox("Greška pri zapisivanju Kriznog poreza: " & ex.Message + " - " + ex.StackTrace)
