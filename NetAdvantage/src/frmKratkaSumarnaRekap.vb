@@ -105,7 +105,11 @@ Public Class frmKratkaSumarnaRekap
         Dim dUkupnoKPP As Decimal
 
         kppDataConnection.Open()
-        oValUkupnoKPP = kppSelectCommand.ExecuteScalar
+        Try
+            oValUkupnoKPP = kppSelectCommand.ExecuteScalar
+        Finally
+            kppDataConnection.Dispose()
+        End Try
 
         ' SUM over zero rows yields DBNull rather than 0. That case is mapped to zero so the net
         ' pay addition below still works.
