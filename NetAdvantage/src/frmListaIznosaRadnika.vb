@@ -168,25 +168,35 @@ Partial Public Class frmListaIznosaRadnika
             cmd.Parameters.AddWithValue("@mjesecobracuna", CInt(N20(mjesecobracuna.Value)))
             cmd.Parameters.AddWithValue("@godinaobracuna", CInt(N20(godinaobracuna.Value)))
 
-            If cn.State <> ConnectionState.Open Then
-                cn.Open()
-            End If
-            Dim reader As SqlClient.SqlDataReader
-            reader = cmd.ExecuteReader
-            If reader.HasRows() Then
-                reader.Read()
-                ' In month mode the crisis tax rows are filtered by payout month, taken from the
-                ' first matching run, not by the payroll month.
-                WhereUslov = "MONTH(DatumIsplate) = @mjesecisplate AND YEAR(DatumIsplate) = @godinaisplate"
-                uslovMjesec = reader.Item("mjesecisplate")
-                uslovGodina = reader.Item("godinaisplate")
-            Else
-                ' If no run exists for that month, this condition makes the crisis tax query
-                ' return no rows instead of every row.
-                WhereUslov = "ObracunID = 'dummy'"
-            End If
+            Dim reader As SqlClient.SqlDataReader = Nothing
+            Try
+                If cn.State <> ConnectionState.Open Then
+                    cn.Open()
+                End If
+                reader = cmd.ExecuteReader
+                If reader.HasRows() Then
+                    reader.Read()
+                    ' In month mode the crisis tax rows are filtered by payout month, taken from the
+                    ' first matching run, not by the payroll month.
+                    WhereUslov = "MONTH(DatumIsplate) = @mjesecisplate AND YEAR(DatumIsplate) = @godinaisplate"
+                    uslovMjesec = reader.Item("mjesecisplate")
+                    uslovGodina = reader.Item("godinaisplate")
+                Else
+                    ' If no run exists for that month, this condition makes the crisis tax query
+                    ' return no rows instead of every row.
+                    WhereUslov = "ObracunID = 'dummy'"
+                End If
 
-            reader.Close()
+                reader.Close()
+            Catch ex As Exception
+                Me.Cursor = Cursors.Default
+                MessageBox.Show("Greška u pripremi izvješća!" & ControlChars.NewLine & ControlChars.NewLine & _
+                                "Opis greške: " & ex.Message, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                Exit Sub
+            Finally
+                If reader IsNot Nothing Then reader.Close()
+                cn.Close()
+            End Try
 
         Else
             da.SelectCommand.Parameters("@idobracun").Value = DBNull.Value
@@ -209,7 +219,10 @@ Partial Public Class frmListaIznosaRadnika
         Try
             da.Fill(DsListaIznosaRadnika1)
         Catch ex As Exception
-
+            Me.Cursor = Cursors.Default
+            MessageBox.Show("Greška u pripremi izvješća!" & ControlChars.NewLine & ControlChars.NewLine & _
+                            "Opis greške: " & ex.Message, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            Exit Sub
         End Try
 
         ' Only fixed text from this method is joined into the SQL; the user's values go in as
