@@ -158,9 +158,10 @@ Partial Public Class frmMain
             cmd.Connection = cnn
             cmd.CommandText = sSQL
             Dbn = cmd.ExecuteNonQuery()
-            cnn.Close()
         Catch ex As Exception
             MsgBox("Greška pri izvršavanju")
+        Finally
+            cnn.Close()
         End Try
         ' Status rows are cleared after the item rows. Both use the same rule: the payroll id no
         ' longer exists in obracun.
@@ -170,9 +171,10 @@ Partial Public Class frmMain
             cmd.Connection = cnn
             cmd.CommandText = sSQL
             DbnS = cmd.ExecuteNonQuery()
-            cnn.Close()
         Catch ex1 As Exception
             MsgBox("Greška pri izvršavanju")
+        Finally
+            cnn.Close()
         End Try
         If displayResult Then
             MsgBox("Obrisano " & Dbn & "/" & DbnS & " suvišnih zapisa.")
@@ -190,9 +192,7 @@ Partial Public Class frmMain
             MsgBox("Greška pri izvršavanju")
         End Try
         If displayResult Then
-            ' Dbn still holds the count from the first delete, while DbnS now holds this third
-            ' delete's count.
-            MsgBox("Obrisano " & Dbn & "/" & DbnS & " zapisa sa isplatom prije 8/2009.")
+            MsgBox("Obrisano " & DbnS & " zapisa sa isplatom prije 8/2009.")
         End If
     End Sub
     ''' <summary>
@@ -280,8 +280,8 @@ Partial Public Class frmMain
                     frmSt.Show("Izrada zaštitne kopije za " & ci.InitialCatalog & " u toku!")
                     ' The connection is opened only after the user agrees, so declining makes no
                     ' database call.
-                    cnn.Open()
                     Try
+                        cnn.Open()
                         cmd2.ExecuteNonQuery()
                         frmSt.Hide()
                         MsgBox("Zaštita uspješno izvršena!")
@@ -290,6 +290,8 @@ Partial Public Class frmMain
                         frmSt.Hide()
                         MsgBox("Greška prilikom zaštite podataka " & ex.Message)
 
+                    Finally
+                        cnn.Close()
                     End Try
                 End If
             End If
@@ -305,8 +307,8 @@ Partial Public Class frmMain
 
                 Dim frmSt As New frmStatus
                 frmSt.Show("Izrada zaštitne kopije za " & ci.InitialCatalog & " u toku!")
-                cnn.Open()
                 Try
+                    cnn.Open()
                     cmd2.ExecuteNonQuery()
                     frmSt.Hide()
                     MsgBox("Zaštita uspješno izvršena!")

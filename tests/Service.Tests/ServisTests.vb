@@ -51,7 +51,7 @@ Public Class ServisTests
             Using main As New frmMain
                 main.PocistiNepostojeceStavkeKP(True)
             End Using
-            Assert.Equal({"Obrisano 1/1 suvišnih zapisa.", "Obrisano 1/1 zapisa sa isplatom prije 8/2009."}, ekran.Poruke.Select(Function(p) p.Substring(p.IndexOf(": ") + 2)).ToArray())
+            Assert.Equal({"Obrisano 1/1 suvišnih zapisa.", "Obrisano 1 zapisa sa isplatom prije 8/2009."}, ekran.Poruke.Select(Function(p) p.Substring(p.IndexOf(": ") + 2)).ToArray())
             Dim ostale As New List(Of String)
             Using r = New SqlCommand("SELECT ObracunID FROM KrizniPorezStavke ORDER BY ObracunID", cn).ExecuteReader()
                 While r.Read() : ostale.Add(r.GetString(0)) : End While
