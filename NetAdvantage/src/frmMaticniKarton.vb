@@ -142,6 +142,7 @@ Public Class frmMaticniKarton
         AddHandler Me.chkOO.KeyPress, AddressOf VGHelper.InfraCustom.G_PretvoriEnterUTab_UltraKeyPress
         AddHandler Me.chkOlaksice.KeyPress, AddressOf VGHelper.InfraCustom.G_PretvoriEnterUTab_UltraKeyPress
         AddHandler Me.chkObustave.KeyPress, AddressOf VGHelper.InfraCustom.G_PretvoriEnterUTab_UltraKeyPress
+        AddHandler Me.chkNetoPlaca.KeyPress, AddressOf VGHelper.InfraCustom.G_PretvoriEnterUTab_UltraKeyPress
         AddHandler Me.chkNetoNaknade.KeyPress, AddressOf VGHelper.InfraCustom.G_PretvoriEnterUTab_UltraKeyPress
         AddHandler Me.chkZaIsplatu.KeyPress, AddressOf VGHelper.InfraCustom.G_PretvoriEnterUTab_UltraKeyPress
 
