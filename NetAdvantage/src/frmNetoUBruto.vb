@@ -128,24 +128,28 @@ Public Class frmNetoUBruto
               & "GROUP BY dbo.OBRACUN1.IDRADNIK, dbo.OBRACUN.MJESECISPLATE HAVING (dbo.OBRACUN.MJESECISPLATE = @mjesecisplate" _
               & ") AND (dbo.OBRACUN1.IDRADNIK = @idradnik)"
         ' A missing month is sent as an empty string.
-        sqlComm.Parameters.AddWithValue("@mjesecisplate", If(m_mjesecisplate, ""))
-        sqlComm.Parameters.AddWithValue("@idradnik", m_idradnik)
+        sqlComm.Parameters.AddWithValue("@mjesecisplate", If(mjisplate, ""))
+        sqlComm.Parameters.AddWithValue("@idradnik", sifraradnika)
 
         sqlComm.CommandType = CommandType.Text
         sqlComm.Connection = sqlConn
         sqlConn.Open()
         Try
-            sqlread = sqlComm.ExecuteReader
-        Catch ex As Exception
-            MsgBox(ex.Message)
-        End Try
+            Try
+                sqlread = sqlComm.ExecuteReader
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Return 0
+            End Try
 
-        If sqlread.Read Then
-            UkupnoOOuMjesecu = sqlread.GetValue(0)
-        Else
-            UkupnoOOuMjesecu = 0
-        End If
-        sqlConn.Close()
+            If sqlread.Read Then
+                UkupnoOOuMjesecu = sqlread.GetValue(0)
+            Else
+                UkupnoOOuMjesecu = 0
+            End If
+        Finally
+            sqlConn.Close()
+        End Try
     End Function
     ''' <summary>
     ''' True when another calculation in the same calculation month and year already holds this
@@ -251,9 +255,10 @@ Public Class frmNetoUBruto
         sqlConn = New SqlClient.SqlConnection()
         sqlConn.ConnectionString = ZalbeNex.Configuration.ConnectionString
 
-        sqlComm.CommandText = "SELECT SUM(OBRACUN6.OBRACUNATAOLAKSICA) AS UKUPNOOBRACUNATOIZNOSOLAKSICE FROM OBRACUN INNER JOIN OBRACUN6 ON OBRACUN.IDOBRACUN = OBRACUN6.IDOBRACUN INNER JOIN OLAKSICE ON OBRACUN6.IDOLAKSICE = OLAKSICE.IDOLAKSICE INNER JOIN GRUPEOLAKSICA ON OLAKSICE.IDGRUPEOLAKSICA = GRUPEOLAKSICA.IDGRUPEOLAKSICA INNER JOIN OBRACUN OBRACUN_1 ON OBRACUN.MJESECOBRACUNA = OBRACUN_1.MJESECOBRACUNA AND OBRACUN.GODINAOBRACUNA = OBRACUN_1.GODINAOBRACUNA WHERE (OBRACUN.IDOBRACUN <> @sifraobr) AND (OBRACUN_1.IDOBRACUN = @sifraobr) GROUP BY GRUPEOLAKSICA.MAXIMALNIIZNOSGRUPE, OBRACUN.MJESECISPLATE, OBRACUN.GODINAISPLATE, GRUPEOLAKSICA.IDGRUPEOLAKSICA HAVING GRUPEOLAKSICA.IDGRUPEOLAKSICA = @sifragrupeolaksice"
+        sqlComm.CommandText = "SELECT SUM(OBRACUN6.OBRACUNATAOLAKSICA) AS UKUPNOOBRACUNATOIZNOSOLAKSICE FROM OBRACUN INNER JOIN OBRACUN6 ON OBRACUN.IDOBRACUN = OBRACUN6.IDOBRACUN INNER JOIN OLAKSICE ON OBRACUN6.IDOLAKSICE = OLAKSICE.IDOLAKSICE INNER JOIN GRUPEOLAKSICA ON OLAKSICE.IDGRUPEOLAKSICA = GRUPEOLAKSICA.IDGRUPEOLAKSICA INNER JOIN OBRACUN OBRACUN_1 ON OBRACUN.MJESECOBRACUNA = OBRACUN_1.MJESECOBRACUNA AND OBRACUN.GODINAOBRACUNA = OBRACUN_1.GODINAOBRACUNA WHERE (OBRACUN.IDOBRACUN <> @sifraobr) AND (OBRACUN_1.IDOBRACUN = @sifraobr) AND (OBRACUN6.IDRADNIK = @sifraradnik) GROUP BY GRUPEOLAKSICA.MAXIMALNIIZNOSGRUPE, OBRACUN.MJESECISPLATE, OBRACUN.GODINAISPLATE, GRUPEOLAKSICA.IDGRUPEOLAKSICA HAVING GRUPEOLAKSICA.IDGRUPEOLAKSICA = @sifragrupeolaksice"
         sqlComm.Parameters.AddWithValue("@sifraobr", If(sifraobr, ""))
         sqlComm.Parameters.AddWithValue("@sifragrupeolaksice", sifragrupeolaksice)
+        sqlComm.Parameters.AddWithValue("@sifraradnik", sifraradnik)
 
         sqlComm.CommandType = CommandType.Text
         sqlComm.Connection = sqlConn
