@@ -16,7 +16,11 @@ Partial Public Class frmObracun
         ' A Nothing run code becomes an empty string, so the parameter always carries a value;
         ' this one parameter serves all seven deletes below.
         cmd.Parameters.AddWithValue("@IDOBRACUN", If(sifraobr, ""))
-        cn.Open()
+        Dim tx As SqlClient.SqlTransaction = Nothing
+        Try
+            cn.Open()
+            tx = cn.BeginTransaction()
+            cmd.Transaction = tx
         cmd.CommandText = "DELETE FROM OBRACUN5 WHERE IDOBRACUN = @IDOBRACUN"
         cmd.ExecuteNonQuery()
         cmd.CommandText = "DELETE FROM OBRACUN4 WHERE IDOBRACUN = @IDOBRACUN"
@@ -31,7 +35,13 @@ Partial Public Class frmObracun
         cmd.ExecuteNonQuery()
         cmd.CommandText = "DELETE FROM GodisnjiObracunPoreza WHERE IDOBRACUN = @IDOBRACUN"
         cmd.ExecuteNonQuery()
-        cn.Close()
+            tx.Commit()
+        Catch
+            If tx IsNot Nothing Then tx.Rollback()
+            Throw
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
 #Region "Ispravak obracuna"
