@@ -45,6 +45,7 @@ Partial Public Class frmObracun
 
         ' Held True for the whole loop and cleared only after the last employee. The
         ' position-changed handler is then called once explicitly.
+        Try
         m_bDisablePosCHange = True
         dv = New DataView()
         ' The view over RADNIK1 is reused for every employee. Its RowFilter is replaced per
@@ -465,9 +466,14 @@ Partial Public Class frmObracun
                 Catch ex As System.Exception
                     ' Any failure in the block above ends here, including a referenced row that is
                     ' missing. With bCorrect False the employee gets no pay items and no
-                    ' recalculation, no message is shown, and the loop moves on to the next ticked
-                    ' row.
+                    ' recalculation, the partly filled row is removed, a message is shown, and the
+                    ' loop moves on to the next ticked row. An employee already in the run (the row
+                    ' is refused by Add) is skipped without a message.
                     bCorrect = False
+                    If drObracun1.RowState <> DataRowState.Detached Then
+                        ObracunDataSet1.OBRACUN1.Rows.Remove(drObracun1)
+                        MessageBox.Show(ex.Message, "Dodaj označene radnike u obračun", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    End If
                 End Try
 
                 If bCorrect Then
@@ -558,7 +564,7 @@ Partial Public Class frmObracun
                                 ' These element lookups are outside the Try above. A missing
                                 ' ELEMENT, VRSTAELEMENT or OSNOVAOSIGURANJA row throws out of this
                                 ' method. The status window, wait cursor and m_bDisablePosCHange
-                                ' are then left as they were set at the start.
+                                ' are then reset by the Finally at the end of the method.
                                 cmElement = crElement.GetCommand("SELECT [NAZIVELEMENT], [IDVRSTAELEMENTA], [IDOSNOVAOSIGURANJA] FROM [ELEMENT] (NOLOCK) WHERE [IDELEMENT] = @IDELEMENT ", False)
 
                                 If cmElement.IDbCommand.Parameters.Count = 0 Then
@@ -648,10 +654,12 @@ Partial Public Class frmObracun
         m_cm_PositionChanged(Nothing, Nothing)
         ' Moves to the second tab, index 1.
         UltraTabControl1.SelectedTab = UltraTabControl1.Tabs(1)
-        ' Reached only when no exception escaped the loop; otherwise the status window and wait
-        ' cursor remain.
+        Finally
+        m_bDisablePosCHange = False
+        ' Reached on every exit, so the status window and wait cursor are always cleared.
         status.Close()
         Cursor = Cursors.Default
+        End Try
     End Sub
 
 End Class
