@@ -458,7 +458,7 @@ Partial Public Class frmObracun
         UltraGridColumn92.Hidden = True
         Appearance116.TextHAlignAsString = "Right"
         UltraGridColumn93.CellAppearance = Appearance116
-        UltraGridColumn93.Formula = "0.000#####"
+        UltraGridColumn93.Format = "0.000#####"
         UltraGridColumn93.Header.VisiblePosition = 12
         UltraGridColumn94.Header.Caption = "Obračunski koeficijent"
         UltraGridColumn94.Header.VisiblePosition = 38
