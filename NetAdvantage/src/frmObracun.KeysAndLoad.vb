@@ -306,6 +306,8 @@ Partial Public Class frmObracun
         Catch ex As Exception
             ' A failed update only shows a message, and the recalculation below still runs.
             MsgBox("Greška pri izvršavanju")
+        Finally
+            cn.Dispose()
         End Try
 
         ' The calculation is rerun with crisis tax, then every row is refreshed.
@@ -335,6 +337,8 @@ Partial Public Class frmObracun
             cn.Close()
         Catch ex As Exception
             MsgBox("Greška pri izvršavanju")
+        Finally
+            cn.Dispose()
         End Try
         ' The status update and the item delete use separate connections with no transaction, so a
         ' failure in one does not undo the other.
@@ -350,6 +354,8 @@ Partial Public Class frmObracun
             cn.Close()
         Catch ex As Exception
             MsgBox("Greška pri izvršavanju")
+        Finally
+            cn.Dispose()
         End Try
 
         ' The recalculation runs before the deleted count is reported.
@@ -364,16 +370,16 @@ Partial Public Class frmObracun
     Private Sub AzurirajDatumObracunaStaza(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim goPostaviNaPoslijedniDanMjeseca As Boolean = False
         ' DBNull and 1.1.1900 both count as no date entered.
-        If DATUMOBRACUNASTAZA.Value Is DBNull.Value Or DATUMOBRACUNASTAZA.Value = DateSerial(1900, 1, 1) Then
+        If DATUMOBRACUNASTAZA.Value Is DBNull.Value OrElse DATUMOBRACUNASTAZA.Value = DateSerial(1900, 1, 1) Then
             goPostaviNaPoslijedniDanMjeseca = True
         End If
         ' The range check runs only when both year and month are above zero.
         If VGHelper.DBFunkcije.N20(godinaobracuna.Value) > 0 And VGHelper.DBFunkcije.N20(mjesecobracuna.Value) > 0 Then
             ' The Text is split on '.' and read as day.month.year, with part 2 as the year and
             ' part 1 as the month. A date outside the chosen month resets it.
-            If DateSerial(CInt(DATUMOBRACUNASTAZA.Text.Split(CChar("."))(2)), CInt(DATUMOBRACUNASTAZA.Text.Split(CChar("."))(1)), CInt(DATUMOBRACUNASTAZA.Text.Split(CChar("."))(1))) < DateSerial(CInt(godinaobracuna.Value), CInt(mjesecobracuna.Value), Date.DaysInMonth(CInt(godinaobracuna.Value), 1)) _
+            If DateSerial(CInt(DATUMOBRACUNASTAZA.Text.Split(CChar("."))(2)), CInt(DATUMOBRACUNASTAZA.Text.Split(CChar("."))(1)), CInt(DATUMOBRACUNASTAZA.Text.Split(CChar("."))(0))) < DateSerial(CInt(godinaobracuna.Value), CInt(mjesecobracuna.Value), 1) _
             Or _
-            DateSerial(CInt(DATUMOBRACUNASTAZA.Text.Split(CChar("."))(2)), CInt(DATUMOBRACUNASTAZA.Text.Split(CChar("."))(1)), CInt(DATUMOBRACUNASTAZA.Text.Split(CChar("."))(1))) > DateSerial(CInt(godinaobracuna.Value), CInt(mjesecobracuna.Value), Date.DaysInMonth(CInt(godinaobracuna.Value), CInt(mjesecobracuna.Value))) _
+            DateSerial(CInt(DATUMOBRACUNASTAZA.Text.Split(CChar("."))(2)), CInt(DATUMOBRACUNASTAZA.Text.Split(CChar("."))(1)), CInt(DATUMOBRACUNASTAZA.Text.Split(CChar("."))(0))) > DateSerial(CInt(godinaobracuna.Value), CInt(mjesecobracuna.Value), Date.DaysInMonth(CInt(godinaobracuna.Value), CInt(mjesecobracuna.Value))) _
             Then
                 goPostaviNaPoslijedniDanMjeseca = True
             End If
@@ -383,7 +389,7 @@ Partial Public Class frmObracun
             ' Any conversion error, such as an empty or invalid month, is swallowed and leaves the
             ' date unchanged.
             Try
-                DATUMOBRACUNASTAZA.Value = DateSerial(CInt(godinaobracuna.Value), CInt(mjesecobracuna.Value), 1)
+                DATUMOBRACUNASTAZA.Value = DateSerial(CInt(godinaobracuna.Value), CInt(mjesecobracuna.Value) + 1, 1)
                 DATUMOBRACUNASTAZA.Value = DateAdd(DateInterval.Day, -1, CDate(DATUMOBRACUNASTAZA.Value))
             Catch ex As Exception
             End Try
