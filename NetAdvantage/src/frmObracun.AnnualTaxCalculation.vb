@@ -57,15 +57,17 @@ Partial Public Class frmObracun
         yearDiffPrirezText.Text = prirezDiff.ToString
         yearDiffNetoText.Text = netoDiff.ToString
 
-        ' The corrections start at the full difference. Their TextChanged handlers then clamp them
-        ' to the municipality totals.
-        ispravakPorezText.Text = yearDiffPorezText.Text
-        ispravakPrirezText.Text = yearDiffPrirezText.Text
+        ' On a recalculation the corrections start at the full difference. Their TextChanged
+        ' handlers then clamp them to the municipality totals.
+        If primjeniNaObracun = False Then
+            ispravakPorezText.Text = yearDiffPorezText.Text
+            ispravakPrirezText.Text = yearDiffPrirezText.Text
+        End If
 
         ' Only the post button passes True. A recalculation triggered by typing only refreshes the
         ' displayed figures.
         If primjeniNaObracun = True Then
-            GodisnjiObracunPoreza_IzmjeniObracunPlace(porezDiff, prirezDiff, False)
+            GodisnjiObracunPoreza_IzmjeniObracunPlace(Decimal.Parse(ispravakPorezText.Text), Decimal.Parse(ispravakPrirezText.Text), False)
         End If
     End Sub
 
