@@ -206,6 +206,7 @@ Partial Public Class frmObracun
 
         Dim iRow As Integer
         Dim gActive As UltraGrid = AktivniGrid()
+        If gActive Is Nothing Then Exit Sub
         gActive.Tag = ""
         If gActive.ActiveRow Is Nothing Then Exit Sub
         Select Case gActive.Name
@@ -271,14 +272,17 @@ Partial Public Class frmObracun
         If Not MoguciIzlaz Then
             e.Cancel = False
         Else
-            ' An exception from either save is discarded, and the form is still hidden. If the
+            ' An exception from either save is shown, and the user may keep the form open. If the
             ' first call fails, the second is skipped.
             Try
                 AzurirajObracunKriznog()
                 SnimiObracunNaBazu()
 
             Catch ex As Exception
-
+                If MessageBox.Show(ex.Message & vbNewLine & vbNewLine & "Zatvoriti obračun bez spremanja?", "Obračun plaće", Windows.Forms.MessageBoxButtons.YesNo, Windows.Forms.MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.No Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
             End Try
 
             ' This needs the screen to be shown inside frmMain, because the cast fails for any
@@ -335,6 +339,7 @@ Partial Public Class frmObracun
         cmUkupnoObracunatihPoreza.Parameters.AddWithValue("@sifraporeza", SIFRAPOREZA)
         cmUkupnoObracunatihPoreza.CommandType = CommandType.Text
         cmUkupnoObracunatihPoreza.Connection = cnUkupnoObracunatihPoreza
+        Try
         cnUkupnoObracunatihPoreza.Open()
         UkupnoObracunatihPoreza = cmUkupnoObracunatihPoreza.ExecuteReader()
         ' An aggregate without GROUP BY always returns one row, so Read succeeds even when nothing
@@ -346,7 +351,9 @@ Partial Public Class frmObracun
             decOsnovicaPoreza = 0
             decObracunatiPorez = 0
         End If
-        cnUkupnoObracunatihPoreza.Close()
+        Finally
+            cnUkupnoObracunatihPoreza.Close()
+        End Try
     End Sub
     Private Sub UkupnoDoprinosaUMjesecu(ByVal sifraradnika As Integer, ByVal sifraobr As String, ByVal sifradoprinosa As Int32, ByRef decOsnovicaDoprinosa As Decimal)
         Dim cmUkupnoOsnovicaDoprinosa As New SqlCommand
@@ -379,9 +386,8 @@ Partial Public Class frmObracun
         Dim decOlaksica As Decimal
         cnUkupnoObracunatihOlaksica.ConnectionString = ZalbeNex.Configuration.ConnectionString
         ' Tax reliefs match other runs of the same calculation month and year, while taxes and
-        ' contributions match on the payout month and year. The GROUP BY includes the payout month
-        ' and year, so runs in one calculation month with different payout months give separate
-        ' rows, and only the first row read is used.
+        ' contributions match on the payout month and year. The GROUP BY is by relief group only,
+        ' so all runs in one calculation month are summed into a single row.
         cmUkupnoObracunatihOlaksica.CommandText = "SELECT " & _
                 "SUM(OBRACUN6.OBRACUNATAOLAKSICA) AS UKUPNOOBRACUNATOIZNOSOLAKSICE " & _
 "FROM OBRACUN INNER JOIN OBRACUN6 ON OBRACUN.IDOBRACUN = OBRACUN6.IDOBRACUN " & _
@@ -393,7 +399,7 @@ Partial Public Class frmObracun
         "AND (OBRACUN_1.IDOBRACUN = @sifraobr) " & _
         "and obracun6.idradnik = @sifraradnik " & _
         "GROUP BY GRUPEOLAKSICA.MAXIMALNIIZNOSGRUPE, " & _
-        "OBRACUN.MJESECISPLATE, OBRACUN.GODINAISPLATE, GRUPEOLAKSICA.IDGRUPEOLAKSICA " & _
+        "GRUPEOLAKSICA.IDGRUPEOLAKSICA " & _
         "HAVING GRUPEOLAKSICA.IDGRUPEOLAKSICA = @sifragrupeolaksice"
         cmUkupnoObracunatihOlaksica.Parameters.AddWithValue("@sifraobr", If(sifraobr, ""))
         cmUkupnoObracunatihOlaksica.Parameters.AddWithValue("@sifraradnik", sifraradnik)
