@@ -36,15 +36,19 @@ Partial Public Class frmObracun
         cmd.CommandType = CommandType.Text
         cmd.Connection = conn
         conn.Open()
-        reader = cmd.ExecuteReader
-        If reader.Read Then
-            ' Column 2 is UKUPNOOBRACUNATOOO. The HAVING clause leaves at most one group per
-            ' payment month, so reading one row is enough.
-            dec = reader.GetValue(2)
-        Else
-            dec = 0
-        End If
-        conn.Close()
+        Try
+            reader = cmd.ExecuteReader
+            If reader.Read Then
+                ' Column 2 is UKUPNOOBRACUNATOOO. The HAVING clause leaves at most one group per
+                ' payment month, so reading one row is enough.
+                dec = reader.GetValue(2)
+            Else
+                dec = 0
+            End If
+            reader.Close()
+        Finally
+            conn.Close()
+        End Try
         Return dec
     End Function
 
@@ -280,12 +284,12 @@ Partial Public Class frmObracun
         cmd.CommandType = CommandType.Text
         cmd.Connection = conn
         conn.Open()
-        naziv = cmd.ExecuteScalar
+        naziv = Convert.ToString(cmd.ExecuteScalar)
         conn.Close()
 
         ' From payment month July 2010 on, reliefs whose type name contains "Životno" or
         ' "Zdravstveno" are not applied. The match is case-sensitive. And does not short-circuit,
-        ' so naziv must not be Nothing for any date. A missing relief or type gives Nothing.
+        ' so naziv must not be Nothing for any date. A missing relief or type gives an empty name.
         If (Val(godinaisplate.Text) > 2010 Or (Val(godinaisplate.Text) = 2010 And Val(mjesecisplate.Text) >= 7)) And (naziv.IndexOf("Životno") >= 0 Or naziv.IndexOf("Zdravstveno") >= 0) Then
             Return False
 
@@ -399,12 +403,14 @@ Partial Public Class frmObracun
 
         Dim sdelta As String
         Try
-            ' If loading earlier payments fails, only the cursor is reset and PrethodneIsplate is
-            ' left unset on the print form.
+            ' If loading earlier payments fails, the cursor is reset, the error is shown and
+            ' nothing is printed.
             SqlHelper.FillDataset(productConn, CommandType.StoredProcedure, "S_OD_OBRACUN_PRETHODNE_ISPLATE_U_MJESECU", Prethodneisplate1, New String() {"PRETHODNEISPLATE"}, spParam)
             iplispogrj.PrethodneIsplate = Prethodneisplate1
         Catch ex As Exception
             Cursor = Cursors.Default
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         If chkKrizniPorez.Checked Then
