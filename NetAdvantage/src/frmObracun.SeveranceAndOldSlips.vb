@@ -42,9 +42,11 @@ Partial Public Class frmObracun
                                   New String() {"PRETHODNEISPLATE"}, commandprethodneIsplateParams)
 
         Catch ex As Exception
-            ' A failure loading previous payments only resets the cursor. It is not reported, and
-            ' the report is still built with whatever the table holds.
+            ' A failure loading previous payments resets the cursor, is reported, and stops the
+            ' report from being built.
             Me.Cursor = Cursors.Default
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly)
+            Exit Sub
         End Try
 
         If chkKrizniPorez.Checked Then
@@ -61,8 +63,11 @@ Partial Public Class frmObracun
             daKrizniPorezStavke.Fill(dsTemp.KrizniPorezStavke)
             daKrizniPorezStavke.SelectCommand.CommandText = commandString
             daKrizniPorezStavke.SelectCommand.Parameters.RemoveAt("@ObracunID")
-            ' The table is added only while the dataset holds nine tables. After the first add the
-            ' count is ten, so later calls never try to add a second table with the same name.
+            ' A crisis-tax table from an earlier call is removed first, so the dataset is back to
+            ' nine tables and the table for this run is added in its place.
+            If ObracunDataSet1.Tables.Contains("KrizniPorezStavke") Then
+                ObracunDataSet1.Tables.Remove("KrizniPorezStavke")
+            End If
             If ObracunDataSet1.Tables.Count = 9 Then
                 ObracunDataSet1.Tables.Add(dsTemp.KrizniPorezStavke.Copy())
             End If
@@ -161,6 +166,9 @@ Partial Public Class frmObracun
         ReportForm.koji_izvjestaj(report)
 
         ReportForm.ShowDialog()
+        ReportForm.Dispose()
+        report.Close()
+        report.Dispose()
         ' The cursor is reset only after the modal preview closes.
         Me.Cursor = Cursors.Default
     End Sub
