@@ -102,7 +102,7 @@ Partial Public Class frmObracun
                 If (KoefUmanjDopraDec > maxolaksica) Then
                     KoefUmanjDopraDec = maxolaksica
                 Else
-                    KoefUmanjDopraDec = ukupnoolaksica
+                    KoefUmanjDopraDec = porezOsnivica
                 End If
             End If
 
