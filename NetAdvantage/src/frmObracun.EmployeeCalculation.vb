@@ -576,7 +576,7 @@ Partial Public Class frmObracun
 
                 ' Per group: if this run's reliefs minus what the month has already used is 0 or
                 ' less, nothing counts. If the remainder is above the group cap, the cap counts.
-                ' Otherwise the whole run's sum counts. Example: sum 500, used 100, cap 300 gives
+                ' Otherwise the remainder counts. Example: sum 500, used 100, cap 300 gives
                 ' 300; sum 200, used 0, cap 300 gives 200.
                 ostalo = obracunataolaksica - iskoriscenaolaksica
                 If ostalo <= 0 Then
@@ -587,7 +587,7 @@ Partial Public Class frmObracun
                     If olaksicauostalo > maxiznos Then
                         olaksicauostalo = maxiznos
                     Else
-                        olaksicauostalo = obracunataolaksica
+                        olaksicauostalo = ostalo
                     End If
 
                 End If
@@ -895,9 +895,14 @@ Partial Public Class frmObracun
                                 "VALUTE"))
                     End If
 
-                    RowObracun5("NAZIVVALUTA") = dstore.Db.GetString(DR1, 0)
+                    If CommandParent1.HasMoreRows Then
+                        RowObracun5("NAZIVVALUTA") = dstore.Db.GetString(DR1, 0)
 
-                    RowObracun5("TECAJ") = dstore.Db.GetDecimal(DR1, 1)
+                        RowObracun5("TECAJ") = dstore.Db.GetDecimal(DR1, 1)
+                    Else
+                        RowObracun5("NAZIVVALUTA") = ""
+                        RowObracun5("TECAJ") = 0
+                    End If
 
                     DR1.Close()
 
