@@ -193,12 +193,16 @@ Partial Public Class frmObracun
     cmd.Parameters.Add("@idobracun", SqlDbType.VarChar).Value = sIDObracun
     cn.Open()
 
-    dr = cmd.ExecuteReader
-    If dr.Read Then
-      Return dr.GetString(0)
-    Else
-      Return ""
-    End If
+    Try
+      dr = cmd.ExecuteReader
+      If dr.Read Then
+        Return dr.GetString(0)
+      Else
+        Return ""
+      End If
+    Finally
+      cn.Close()
+    End Try
 
   End Function
 
@@ -399,6 +403,7 @@ Partial Public Class frmObracun
     m_bDisablePosCHange = True
     Dim Radnik As DataRowView
     ' Rows are walked from the end because deleting a row shifts the indices of the rows after it.
+    Try
     For i As Integer = UltraGrid2.Rows.Count - 1 To 0 Step -1
       If UltraGrid2.Rows(i).Cells("oznacen").Value Then
         Dim radnikayuslu As String
@@ -421,7 +426,11 @@ Partial Public Class frmObracun
         End If
         cmd.Connection = Conn
 
-        cmd.ExecuteNonQuery()
+        Try
+          cmd.ExecuteNonQuery()
+        Finally
+          Conn.Close()
+        End Try
         ' Activating the grid row moves the binding position, so Current below is this employee's
         ' row.
         UltraGrid2.ActiveRow = UltraGrid2.Rows(i)
@@ -429,6 +438,11 @@ Partial Public Class frmObracun
         Radnik.Delete()
       End If
     Next
+    Catch
+      m_bDisablePosCHange = False
+      Me.Cursor = Cursors.Default
+      Throw
+    End Try
 
     Try
       Me.daObracun.Update(ObracunDataSet1)
