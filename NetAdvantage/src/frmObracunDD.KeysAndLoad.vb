@@ -93,8 +93,9 @@ Partial Public Class frmObracunDD
                 End Select
 #End Region
             ' F9 on the first tab starts the run only while the start button is enabled. The
-            ' button's click handler is called with a Nothing event argument.
-            Case Keys.F9
+            ' button's click handler is called with a Nothing event argument. On other tabs F9
+            ' is left to the later F9 case.
+            Case IIf(Me.UltraTabControl1.SelectedTab.Index = 0, Keys.F9, Keys.None)
                 If Me.UltraTabControl1.SelectedTab.Index = 0 And Me.ubtnZapocniObracun.Enabled = True Then
                     Me.ubtnZapocniObracun_Click(Me.ubtnZapocniObracun, Nothing)
                 End If
@@ -236,6 +237,7 @@ Partial Public Class frmObracunDD
         Me.SnimiObracunNaBazu()
         Dim fr As New frmKratkaSumarnaRekap(CStr(Me.sifraobracuna.Value))
         fr.ShowDialog()
+        fr.Dispose()
     End Sub
     Private Sub frmObracun_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dadruginacin As DRUGIDOHODAKDataAdapter
