@@ -33,7 +33,8 @@ Partial Public Class frmObracunDD
             Exit Sub
         End If
         Dim frmStatus As New frmStatus()
-        Cursor = Cursors.Default
+        Cursor = Cursors.WaitCursor
+        Try
         frmStatus.Show("Priprema i početni obračun u tijeku...")
         moguceispravke = True
         podesiparametreobracuna()
@@ -49,8 +50,8 @@ Partial Public Class frmObracunDD
         m_cm = Me.BindingContext(ObracunDataSet1, "OBRACUN1")
         m_cm_PositionChanged(Nothing, Nothing)
 
-        ' Set for the whole time rows are created and for Obracun_Za_Sve. It is cleared only after
-        ' both. An exception from the lookups below leaves it set.
+        ' Set for the whole time rows are created and for Obracun_Za_Sve. It is cleared after both,
+        ' and by the Finally when a lookup below throws.
         m_bDisablePosCHange = True
 
         ' Period fields on the header are text placeholders: two digits for months and hours, four
@@ -456,8 +457,11 @@ Partial Public Class frmObracunDD
         ' Tab 1 is enabled only after a run has been created here. It is then selected.
         UltraTabControl1.Tabs(1).Enabled = True
         UltraTabControl1.SelectedTab = UltraTabControl1.Tabs(1)
-        frmStatus.Close()
-        Cursor = Cursors.Default
+        Finally
+            m_bDisablePosCHange = False
+            frmStatus.Close()
+            Cursor = Cursors.Default
+        End Try
     End Sub
 
 End Class
