@@ -213,6 +213,7 @@ Partial Public Class frmObracunDD
         If MoguceMijenjatiObracun() = False Then Exit Sub 'Ne mogu stavke mijenjati na obračunu koji su zadnji u mjesecu (a trenutno su krenuti s rekalkulacijom)
 
         Dim _ActGrid As UltraWinGrid.UltraGrid = AktivniGrid()
+        If _ActGrid Is Nothing Then Exit Sub
         _ActGrid.Tag = ""
         If _ActGrid.ActiveRow Is Nothing Then Exit Sub
 
@@ -388,18 +389,19 @@ Partial Public Class frmObracunDD
         myCommand.CommandType = CommandType.Text
         myCommand.Connection = myConnection
         myConnection.Open()
-        myReader = myCommand.ExecuteReader()
-
         Dim decDa As Decimal
+        Try
+            myReader = myCommand.ExecuteReader()
 
-        If myReader.Read() Then
-            decDa = DBFunkcije.N20(myReader.GetDecimal(0))
-        Else
-            decDa = 0
-        End If
-
-        myReader.Close()
-        myConnection.Close()
+            If myReader.Read() Then
+                decDa = DBFunkcije.N20(myReader.GetDecimal(0))
+            Else
+                decDa = 0
+            End If
+        Finally
+            If myReader IsNot Nothing Then myReader.Close()
+            myConnection.Close()
+        End Try
 
         Return decDa
     End Function
