@@ -160,7 +160,7 @@ Partial Public Class frmObracunDD
                 If OLAKSICEUMJ > dvO Then
                     OLAKSICEUMJ = dvO
                 Else
-                    OLAKSICEUMJ = OLAKSICEUMAX
+                    OLAKSICEUMJ = iz
                 End If
             End If
 
