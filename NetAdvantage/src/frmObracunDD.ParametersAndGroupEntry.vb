@@ -25,7 +25,7 @@ Partial Public Class frmObracunDD
 
 
         mySQL.CommandText = "select max(idobracun) from obracun where VRSTAOBRACUNA = 'DD' AND idobracun like @uzorak"
-        mySQL.Parameters.Add("@uzorak", SqlDbType.VarChar).Value = godinaisplate.Value + "-" + mjesecisplate.Value + "-%"
+        mySQL.Parameters.Add("@uzorak", SqlDbType.VarChar).Value = "DD" + CType(godinaisplate.Value, String).Substring(2, 2) + "-" + mjesecisplate.Value + "-%"
 
         ' Open is outside the Try, so a connection failure reaches the caller instead of the
         ' message box.
@@ -115,6 +115,8 @@ Partial Public Class frmObracunDD
         Else
             zadnji_obracun = ""
         End If
+        reader.Close()
+        connection.Close()
     End Function
     Private Sub GrupnoUnesiBruto()
         If MoguceMijenjatiObracun() = False Then
