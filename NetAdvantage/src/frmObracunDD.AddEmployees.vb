@@ -435,10 +435,15 @@ Partial Public Class frmObracunDD
                     bOk = True
 
                 Catch ex As Exception
-                    ' Any failure while filling this employee, including a missing lookup row, is
-                    ' swallowed with no message; bOk stays False, so the loop only skips the
-                    ' positioning and moves on to the next grid row.
+                    ' Any failure while filling this employee, including a missing lookup row,
+                    ' removes the partly filled row and is reported; bOk stays False, so the loop
+                    ' skips the positioning and moves on to the next grid row. An employee already
+                    ' in the run (his key is taken, so Add fails) is skipped without a message.
                     bOk = False
+                    If nrObracun1.RowState <> DataRowState.Detached Then
+                        Me.ObracunDataSet1.OBRACUN1.Rows.Remove(nrObracun1)
+                        MessageBox.Show("Radnik " & Convert.ToString(UltraGrid1.Rows(iRow).Cells("idradnik").Value) & " nije dodan u obračun: " & ex.Message, "Dodaj označene radnike u obračun", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    End If
                 End Try
 
             End If
