@@ -17,6 +17,7 @@ Partial Public Class frmObracunDD
 
     Dim obracunavaolaksice As Boolean
     Dim obracunavaobustave As Boolean
+    Dim bObracunUTijeku As Boolean
 
     ' ====================================================== '
     ' 2008-05-13 - virtual varijable za primanje u obračun (osiguranje, olakšice)
@@ -43,7 +44,10 @@ Partial Public Class frmObracunDD
         ' ====================================================== '
         ' 2008-05-13 - dodately čitanju iz "Vidi dokumentaciju" objašnjenje!
         ' neće se dozvoliti promjene olakšica ako postoje aktivni nalozi na plaći
-        If Not MoguceMijenjatiObracun() Then
+        If bObracunUTijeku OrElse Not MoguceMijenjatiObracun() Then
+            suspend_checkbox2 = True
+            CheckBox2.Checked = Not CheckBox2.Checked
+            suspend_checkbox2 = False
             Exit Sub
         End If
 
@@ -51,7 +55,7 @@ Partial Public Class frmObracunDD
         Try
 
             ' The flag is toggled rather than copied from CheckBox2.Checked, and only after both
-            ' guards pass. When a guard exits early, the box has changed but the flag has not.
+            ' guards pass. When a guard exits early, the box is set back so it matches the flag.
             obracunavaolaksice = Not obracunavaolaksice
 
             Me.Cursor = Cursors.WaitCursor
@@ -101,7 +105,10 @@ Partial Public Class frmObracunDD
         ' ====================================================== '
         ' 2008-05-13 - dodano zbog čitanja iz "Vidi dokumentaciju" objašnjenje!
         ' neće se dozvoliti promjene olakšica ako postoje aktivni nalozi na plaći
-        If Not MoguceMijenjatiObracun() Then
+        If bObracunUTijeku OrElse Not MoguceMijenjatiObracun() Then
+            suspend_checkbox3 = True
+            CheckBox3.Checked = Not CheckBox3.Checked
+            suspend_checkbox3 = False
             Exit Sub
         End If
 
@@ -149,16 +156,23 @@ Partial Public Class frmObracunDD
 
 
             ' Moving Position makes each OBRACUN1 row current in turn for every control bound to
-            ' it, and the loop leaves the last row current. The upper bound is read once, at the
-            ' start.
-            For nCount As Integer = 0 To Me.BindingContext(ObracunDataSet1.OBRACUN1).Count - 1
-                Me.BindingContext(ObracunDataSet1.OBRACUN1).Position = nCount
-                myRow = CType(Me.BindingContext(ObracunDataSet1.OBRACUN1).Current, DataRowView)
-                novi_obracun(ObracunDataSet1, myRow)
-                ' Keeps the window painting during a long run. It also lets other queued events,
-                ' clicks included, run between employees.
-                Application.DoEvents()
-            Next
+            ' it, and the row current before the loop is made current again afterwards. The upper
+            ' bound is read once, at the start.
+            Dim nPozicija As Integer = Me.BindingContext(ObracunDataSet1.OBRACUN1).Position
+            bObracunUTijeku = True
+            Try
+                For nCount As Integer = 0 To Me.BindingContext(ObracunDataSet1.OBRACUN1).Count - 1
+                    Me.BindingContext(ObracunDataSet1.OBRACUN1).Position = nCount
+                    myRow = CType(Me.BindingContext(ObracunDataSet1.OBRACUN1).Current, DataRowView)
+                    novi_obracun(ObracunDataSet1, myRow)
+                    ' Keeps the window painting during a long run. It also lets other queued events,
+                    ' clicks included, run between employees.
+                    Application.DoEvents()
+                Next
+            Finally
+                Me.BindingContext(ObracunDataSet1.OBRACUN1).Position = nPozicija
+                bObracunUTijeku = False
+            End Try
 
             Try
                 ' One Update saves every table in the dataset. A failure is only shown, not
@@ -170,9 +184,11 @@ Partial Public Class frmObracunDD
 
         End If
 
-        ' m_cm must have a current row here; on an empty list Current throws.
-        Dim myRow1 As DataRowView = CType(m_cm.Current, DataRowView)
-        Rekapitulacija(myRow1)
+        ' Refreshed only when m_cm has a current row; on an empty list Current throws.
+        If m_cm.Count > 0 Then
+            Dim myRow1 As DataRowView = CType(m_cm.Current, DataRowView)
+            Rekapitulacija(myRow1)
+        End If
 
 
     End Sub
@@ -539,18 +555,22 @@ Partial Public Class frmObracunDD
         sqlCommand1.Parameters.AddWithValue("@IDOBUSTAVA", If(sIDObustave, ""))
         sqlCommand1.CommandType = CommandType.Text
         sqlCommand1.Connection = sqlCon
-        sqlCon.Open()
         Dim nBrojObracunanihRata As Integer
         Dim SqlReader As SqlClient.SqlDataReader
-        SqlReader = sqlCommand1.ExecuteReader
+        Try
+            sqlCon.Open()
+            SqlReader = sqlCommand1.ExecuteReader
 
-        If SqlReader.Read() = True Then
-            nBrojObracunanihRata = Convert.ToInt32(VGHelper.DBFunkcije.N20(SqlReader.GetInt32(0)))
-        Else
-            nBrojObracunanihRata = 0
-        End If
-        SqlReader.Close()
-        sqlCon.Close()
+            If SqlReader.Read() = True Then
+                nBrojObracunanihRata = Convert.ToInt32(VGHelper.DBFunkcije.N20(SqlReader.GetInt32(0)))
+            Else
+                nBrojObracunanihRata = 0
+            End If
+            SqlReader.Close()
+        Finally
+            sqlCon.Close()
+            sqlCon.Dispose()
+        End Try
         If nBrojObracunanihRata >= nBrojRata Then
             Return True
         Else
