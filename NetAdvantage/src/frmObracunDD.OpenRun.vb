@@ -14,7 +14,7 @@ Partial Public Class frmObracunDD
     ''' </summary>
     Public Sub PregledObracuna()
 
-        Dim d As New frmPregledObracuna("DD")
+        Using d As New frmPregledObracuna("DD")
         d.ShowDialog()
         If d.DialogResult = DialogResult.Cancel Then Exit Sub
 
@@ -38,10 +38,10 @@ Partial Public Class frmObracunDD
 
             ObracunDataSet1.Clear()
             daObracun.FillByIDOBRACUN(ObracunDataSet1, d.OdabraniObracun)
-            ' A box is ticked only when its table has rows. An empty table leaves the box and its
-            ' flag at their previous values.
-            If ObracunDataSet1.OBRACUN6.Rows.Count > 0 Then suspend_checkbox2 = True : obracunavaolaksice = True : CheckBox2.Checked = obracunavaolaksice : suspend_checkbox2 = False
-            If ObracunDataSet1.OBRACUN5.Rows.Count > 0 Then suspend_checkbox3 = True : obracunavaobustave = True : CheckBox3.Checked = obracunavaobustave : suspend_checkbox3 = False
+            ' A box is ticked only when its table has rows. An empty table clears the box and its
+            ' flag.
+            suspend_checkbox2 = True : obracunavaolaksice = (ObracunDataSet1.OBRACUN6.Rows.Count > 0) : CheckBox2.Checked = obracunavaolaksice : suspend_checkbox2 = False
+            suspend_checkbox3 = True : obracunavaobustave = (ObracunDataSet1.OBRACUN5.Rows.Count > 0) : CheckBox3.Checked = obracunavaobustave : suspend_checkbox3 = False
             ' Assumes FillByIDOBRACUN returned a header row. With none, OBRACUN(0) throws.
             mjesecisplate.Value = ObracunDataSet1.OBRACUN(0).Item("mjesecisplate")
             godinaisplate.Value = ObracunDataSet1.OBRACUN(0).Item("godinaisplate")
@@ -56,6 +56,7 @@ Partial Public Class frmObracunDD
             If UltraGrid2.Rows.Count > 0 Then UltraGrid2.Rows(0).Selected = True
             UltraGrid2.Select()
         End If
+        End Using
 
     End Sub
 
@@ -69,8 +70,9 @@ Partial Public Class frmObracunDD
     Private Sub ubtnRekapitulacija_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ubtnRekapitulacija.Click
         ' Saved first because the recap form receives only the run id, not the unsaved data.
         SnimiObracunNaBazu()
-        Dim d As New frmKratkaSumarnaRekap(sifraobracuna.Value)
-        d.ShowDialog()
+        Using d As New frmKratkaSumarnaRekap(sifraobracuna.Value)
+            d.ShowDialog()
+        End Using
     End Sub
 
     Private Sub DATUMOBRACUNASTAZA_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DATUMOBRACUNASTAZA.ValueChanged
