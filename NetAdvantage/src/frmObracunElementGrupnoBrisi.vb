@@ -114,6 +114,7 @@ Partial Public Class frmObracunElementGrupnoBrisi
         Dim i As Integer
         Dim imebrisano As String
         Dim ime As String
+        Dim stariFilter As String = _CallerForm.ObracunDataSet1.OBRACUN2.DefaultView.RowFilter
 
         For i = 0 To (_CallerForm.UltraGrid2.Rows.Count - 1)
             If _CallerForm.UltraGrid2.Rows(i).Cells("oznacen").Value = True Then
@@ -135,6 +136,8 @@ Partial Public Class frmObracunElementGrupnoBrisi
             If imebrisano <> "" Then imebrisano &= ", "
             imebrisano &= ime
         Next
+
+        _CallerForm.ObracunDataSet1.OBRACUN2.DefaultView.RowFilter = stariFilter
 
         Application.DoEvents()
 
@@ -222,6 +225,8 @@ Partial Public Class frmObracunElementGrupnoBrisi
         If _ELEMENTWorkWith.WorkWithController.KeysRow IsNot Nothing Then
             ucboSifra.Value = _ELEMENTWorkWith.WorkWithController.KeysRow("IDELEMENT")
         End If
+
+        _ELEMENTWorkWith.Dispose()
 
     End Sub
 
