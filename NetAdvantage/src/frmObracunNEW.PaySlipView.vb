@@ -264,7 +264,9 @@ Partial Public Class frmObracunNEW
     decDoprinosiIz = DBFunkcije.N20(dvDoprinosiIz.Table.Compute("SUM(OBRACUNATIDOPRINOS)", dvDoprinosiIz.RowFilter))
     ulblDoprinosiIz.Text = String.Format("{0:#,##0.00}", decDoprinosiIz)
 
-    decOsobniOdbitak = DBFunkcije.N20(Me.BindingContext(ObracunDataSet1.OBRACUN1).Current("ISKORISTENOOO"))
+    If Me.BindingContext(ObracunDataSet1.OBRACUN1).Count > 0 Then
+      decOsobniOdbitak = DBFunkcije.N20(Me.BindingContext(ObracunDataSet1.OBRACUN1).Current("ISKORISTENOOO"))
+    End If
     ulblOsobniOdbitak.Text = String.Format("{0:#,##0.00}", decOsobniOdbitak)
 
     decOlaksice = DBFunkcije.N20(dvOlaksice.Table.Compute("SUM(OBRACUNATAOLAKSICA)", dvOlaksice.RowFilter))
@@ -280,11 +282,15 @@ Partial Public Class frmObracunNEW
 
     decPorez = DBFunkcije.N20(dvPorez.Table.Compute("SUM(OBRACUNATIPOREZ)", dvPorez.RowFilter))
     ulblPorez.Text = String.Format("{0:#,##0.00}", decPorez)
-    decPrirez = DBFunkcije.N20(Me.BindingContext(ObracunDataSet1.OBRACUN1).Current("OBRACUNATIPRIREZ"))
+    If Me.BindingContext(ObracunDataSet1.OBRACUN1).Count > 0 Then
+      decPrirez = DBFunkcije.N20(Me.BindingContext(ObracunDataSet1.OBRACUN1).Current("OBRACUNATIPRIREZ"))
+    End If
     ulblPrirez.Text = String.Format("{0:#,##0.00}", decPrirez)
     ' The percentage in the header comes from the current calculation row and is formatted as
     ' "0.00".
-    ulblPrirezHeader.Text = "        7. Prirez (" & DBFunkcije.N20(Me.BindingContext(ObracunDataSet1.OBRACUN1).Current("OPCINASTANOVANJAPRIREZ")).ToString("0.00") & "%)"
+    If Me.BindingContext(ObracunDataSet1.OBRACUN1).Count > 0 Then
+      ulblPrirezHeader.Text = "        7. Prirez (" & DBFunkcije.N20(Me.BindingContext(ObracunDataSet1.OBRACUN1).Current("OPCINASTANOVANJAPRIREZ")).ToString("0.00") & "%)"
+    End If
 
     decPorezIPrirez = decPorez + decPrirez
     ulblPorezIPrirez.Text = String.Format("{0:#,##0.00}", decPorezIPrirez)
@@ -367,7 +373,7 @@ Partial Public Class frmObracunNEW
   End Sub
 
   Private Sub upicECBrutoPlaca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles upicECBrutoPlaca.Click
-    ExpandCollapsePlatnaListaSection(upicECBrutoPlaca, m_nMaxRowsBrutoPlaca, 4)
+    ExpandCollapsePlatnaListaSection(upicECBrutoPlaca, m_nMaxRowsBrutoPlaca, 5)
   End Sub
 
   Private Sub upicECDoprinosiIz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles upicECDoprinosiIz.Click
