@@ -149,24 +149,22 @@ Partial Public Class frmOdrzavanjeBazePodataka
 
     End Sub
     ''' <summary>
-    ''' Points a connection string at master by keeping everything up to "initial catalog=" and
-    ''' appending "master". The whole string is lowercased first, and everything after the old
-    ''' catalog value is dropped. Example: "Data Source=srv;Initial Catalog=vgod_a;User Id=x" gives
-    ''' i = 17 and keeps 32 characters, so the result is "data source=srv;initial catalog=master".
-    ''' The "=" must follow "catalog" directly. Without "initial catalog" the lowercased string is
+    ''' Points a connection string at master by keeping everything up to "initial catalog=",
+    ''' putting "master" in place of the old catalog value and keeping the rest of the string.
+    ''' The keyword is matched without regard to case. Example: "Data Source=srv;Initial Catalog=vgod_a;User Id=x" gives
+    ''' i = 17 and keeps 32 characters, so the result is "Data Source=srv;Initial Catalog=master;User Id=x".
+    ''' The "=" must follow "catalog" directly. Without "initial catalog" the string is
     ''' returned unchanged.
     ''' </summary>
     Function vratiglobalni(ByVal s As String) As String
-        s = s.ToLower
-
         Dim i As Int16
-        i = InStr(s, "initial catalog")
+        i = InStr(1, s, "initial catalog", CompareMethod.Text)
         Dim k As Int16
         If i > 0 Then
             k = InStr(i, s, ";")
             If k = 0 Then k = s.Length + 1
             If k > i Then
-                s = s.Substring(0, i + 15) & "master"
+                s = s.Substring(0, i + 15) & "master" & Mid(s, k)
             End If
         End If
 
@@ -277,6 +275,7 @@ Partial Public Class frmOdrzavanjeBazePodataka
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
+            connect.Close()
 
 
         End If
@@ -345,6 +344,7 @@ Partial Public Class frmOdrzavanjeBazePodataka
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
+            connect.Close()
         End If
     End Sub
 
@@ -361,7 +361,8 @@ Partial Public Class frmOdrzavanjeBazePodataka
             Dim i As Int16
             Dim j As Int16
             connectionString = CType(SettingsReader.GetValue("ConnectionString", GetType(System.String)), String)
-            connectionString = connectionString.ToLower
+            ' The keys are saved lowercase, as the config has them (CalneLio reads them only so); values keep their case.
+            connectionString = System.Text.RegularExpressions.Regex.Replace(connectionString, "(^|;)[^;=]*=", Function(m) m.Value.ToLower)
             i = InStr(connectionString, "initial catalog")
             If i > 0 Then
                 j = InStr(i, connectionString, ";")
@@ -369,8 +370,8 @@ Partial Public Class frmOdrzavanjeBazePodataka
                 If j > i Then
                     ' Same slice as vratiglobalni, but the selected database name goes where the
                     ' old catalog was, followed by ";". Any settings after the old catalog value
-                    ' are not kept in the saved string.
-                    connectionString = connectionString.Substring(0, i + 15) + drv("name") + ";"
+                    ' are kept in the saved string.
+                    connectionString = connectionString.Substring(0, i + 15) + drv("name") + ";" + Mid(connectionString, j + 1)
                 End If
             End If
             ' The new string is only written to the configuration. The message asks for a restart
@@ -472,6 +473,7 @@ Partial Public Class frmOdrzavanjeBazePodataka
             MsgBox(ex.Message)
 
         End Try
+        connect.Close()
     End Sub
 
     ''' <summary>
