@@ -138,7 +138,7 @@ Public Class frmProsjek
 
     Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim saveFileDialog1 As New SaveFileDialog
-        saveFileDialog1.InitialDirectory = "C:\Desktop"
+        saveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
         saveFileDialog1.Filter = "Excel datoteke (*.xls)|*.xls|All files (*.*)|*.*"
 
         If DsProsjek1.prosjek.Rows.Count > 0 Then
