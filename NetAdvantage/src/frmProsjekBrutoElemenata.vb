@@ -147,6 +147,7 @@ Public Class frmProsjekBrutoElemenata
             dateODchanged = True
             Dim datum As Date = dteOD.Value
             dteOD.Value = DateSerial(datum.Year, datum.Month, 1)
+            dateODchanged = False
         Else
             dateODchanged = False
         End If
@@ -157,6 +158,7 @@ Public Class frmProsjekBrutoElemenata
             dateDOchanged = True
             Dim datum As Date = dteDO.Value
             dteDO.Value = DateSerial(datum.Year, datum.Month, DateTime.DaysInMonth(datum.Year, datum.Month))
+            dateDOchanged = False
         Else
             dateDOchanged = False
         End If
