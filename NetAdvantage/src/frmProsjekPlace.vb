@@ -142,9 +142,11 @@ Public Class frmProsjekPlace
             izvjestaj.SetParameterValue("TELEFON", TELEFON)
             izvjestaj.SetParameterValue("FAX", FAX)
 
-            Dim frm As New frmPregledIzvjestaja
-            frm.koji_izvjestaj(izvjestaj)
-            frm.ShowDialog()
+            Using frm As New frmPregledIzvjestaja
+                frm.koji_izvjestaj(izvjestaj)
+                frm.ShowDialog()
+            End Using
+            izvjestaj.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Source)
