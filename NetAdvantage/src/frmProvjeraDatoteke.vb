@@ -20,10 +20,9 @@ Public Class frmProvjeraDatoteke
 
         Catch ex As Exception
             ' Let the user know what went wrong.
-            Console.WriteLine("The file could not be read:")
-            ' On failure the list keeps whatever lines were already read, and the window shows no
+            ' On failure the list keeps whatever lines were already read, and a message box shows the
             ' error.
-            Console.WriteLine(ex.Message)
+            System.Windows.Forms.MessageBox.Show("The file could not be read:" & Environment.NewLine & ex.Message)
         End Try
     End Sub
 End Class
