@@ -58,6 +58,7 @@ Partial Public Class frmRSMObrazac
             SqlHelper.FillDataset(cnn, CommandType.StoredProcedure, "s_od_rs_obrazac_za_obracun", ds, New String() {"osiguranici"}, SqlParams)
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
         Podaci_obracun(sifraobracuna.Value, mj_obra, god_obra, mj_iz, god_iz)
 
@@ -144,9 +145,9 @@ Partial Public Class frmRSMObrazac
             dr_rsma1("mbgosiguranika") = dr.Item("mbgosiguranika")
             dr_rsma1("sifragradarada") = dr.Item("sifragradarada")
 
-            dr_rsma1("oo") = Format("{0:00}", dr.Item("oo"))
+            dr_rsma1("oo") = String.Format("{0:00}", dr.Item("oo"))
 
-            dr_rsma1("b") = Format("{0:0}", dr.Item("b"))
+            dr_rsma1("b") = String.Format("{0:0}", dr.Item("b"))
 
             Dim o As Integer = dr.Item("od")
 
@@ -238,8 +239,9 @@ Partial Public Class frmRSMObrazac
         Dim cnnn As New SqlConnection
         cnnn.ConnectionString = ZalbeNex.Configuration.ConnectionString
         ' MAX compares identifiers as strings, and -1 is returned when none match. Only
-        ' identifiers longer than three characters with the given first character are considered.
-        ccmd.CommandText = "SELECT IsNull(MAX(IdentifikatorObrasca), -1) FROM RSMA WHERE IdentifikatorObrasca LIKE @prefiks AND Len(IdentifikatorObrasca) > 3"
+        ' identifiers longer than three characters, made only of digits, with the given first
+        ' character are considered.
+        ccmd.CommandText = "SELECT IsNull(MAX(IdentifikatorObrasca), -1) FROM RSMA WHERE IdentifikatorObrasca LIKE @prefiks AND Len(IdentifikatorObrasca) > 3 AND IdentifikatorObrasca NOT LIKE '%[^0-9]%'"
         ' mio1 holds the payment year returned by Podaci_obracun, so the prefix is its last digit.
         ccmd.Parameters.AddWithValue("@prefiks", mio1 Mod 10 & "%")
         ccmd.CommandType = CommandType.Text
@@ -277,8 +279,8 @@ Partial Public Class frmRSMObrazac
         End If
 
         Dim broj_stranica As Integer
-        ' The printed page count is 1 + insured \ 12. For example, 13 insured give 2.
-        broj_stranica = 1 + (CInt(RsmaDataSet1.RSMA.Rows(0).Item("brojosiguranika")) \ 12)
+        ' The printed page count is the row count over 12, rounded up. For example, 13 rows give 2.
+        broj_stranica = RsmaDataSet1.RSMA1.Rows.Count \ 12 + IIf(RsmaDataSet1.RSMA1.Rows.Count Mod 12 > 0, 1, 0)
 
         IzvjestajRSM.SetParameterValue("brojstranicab", broj_stranica.ToString("000;000;000"))
 
