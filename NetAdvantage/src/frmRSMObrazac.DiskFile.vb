@@ -53,6 +53,7 @@ Partial Public Class frmRSMObrazac
             FileClose(1)
             Exit Sub
         End Try
+        Try
         '0 stranica
         '''''''''''''''''''''''''''''''
         sOIBOsiguranika = Space(12)
@@ -159,6 +160,8 @@ Partial Public Class frmRSMObrazac
                 sMBOOsiguranika = "  " & sOsiguranikOIB
             ElseIf sMBGOsiguranika.Length = 13 Then
                 sMBOOsiguranika = sMBGOsiguranika
+            Else
+                sMBOOsiguranika = DUZINA(sMBGOsiguranika, 13)
             End If
 
             '''''B 
@@ -224,8 +227,10 @@ Partial Public Class frmRSMObrazac
         sKontrolniString = sKontrolniString + Space(128)
         sKontrolniString = sKontrolniString & "9" & vbCrLf
         Print(1, sKontrolniString)
+        Finally
         ' The file is closed before it is copied and hashed, so both see the complete content.
         FileClose(1)
+        End Try
 
 
         Dim replyOk As DialogResult
