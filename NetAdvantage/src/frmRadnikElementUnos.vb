@@ -47,6 +47,10 @@ Public Class frmRadnikElementUnos
         AddHandler unueSatnica.Validating, AddressOf AzurirajIznose
         AddHandler unuePostotak.Validating, AddressOf AzurirajIznose
 
+        AddHandler unueBrojSati.Enter, AddressOf PrijeAzuriranjaIznosa
+        AddHandler unueSatnica.Enter, AddressOf PrijeAzuriranjaIznosa
+        AddHandler unuePostotak.Enter, AddressOf PrijeAzuriranjaIznosa
+
         ucboSifra.Select()
 
     End Sub
