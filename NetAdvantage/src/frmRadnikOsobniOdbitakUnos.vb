@@ -181,6 +181,7 @@ Public Class frmRadnikOsobniOdbitakUnos
         If Not _frmOSOBNIODBITAKWorkWith.WorkWithController.KeysRow Is Nothing Then
             ucboSifra.Value = _frmOSOBNIODBITAKWorkWith.WorkWithController.KeysRow("IDOSOBNIODBITAK")
         End If
+        _frmOSOBNIODBITAKWorkWith.Dispose()
     End Sub
 
     Private Sub ucboSifra_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles ucboSifra.EditorButtonClick
