@@ -38,6 +38,7 @@ Partial Public Class frmVirmani
         fajl = "MM" + Format(DATUMPREDAJE.Value, "ddMMyy") + ".zap"
 
         dr = New System.IO.StreamWriter(fajl, False, win1250)
+        Try
 
         dr.Write(Space(18))                 ' strictno 0-18
 
@@ -126,7 +127,7 @@ Partial Public Class frmVirmani
                 st = N2T(red("BROJRACUNAPRI"), Space(7))
                 If Len(st) > 7 Then st = Strings.Left(st, 7) Else st = st.PadRight(7)
                 dr.Write(st)
-                st = N2T(Mid(red("BROJRACUNAPRI"), 9), Space(9))
+                st = Mid(N2T(red("BROJRACUNAPRI"), Space(9)), 9)
                 dr.Write(st.PadRight(18))
                 dr.Write(Space(2))                  '? 17 - vrsta djela
                 dr.Write(Space(41))
@@ -134,8 +135,10 @@ Partial Public Class frmVirmani
 
             End If
         Next
+        Finally
         ' Closing flushes the writer. Copying before this would copy an incomplete file.
         dr.Close()
+        End Try
 
         pat = ""
         dirDlg = New FolderBrowserDialog
