@@ -40,9 +40,11 @@ Partial Public Class frmVirmani
         myCommand.CommandType = CommandType.Text
         myCommand.Connection = myConnection
         myConnection.Open()
-        myCommand.ExecuteScalar()
-
-        myConnection.Close()
+        Try
+            myCommand.ExecuteScalar()
+        Finally
+            myConnection.Close()
+        End Try
 
     End Function
 
@@ -347,15 +349,26 @@ Partial Public Class frmVirmani
         ' da.Fill opens and closes the connection by itself. That is why it may be closed here and
         ' must be opened for the scalar query.
         If cn.State <> ConnectionState.Open Then cn.Open()
-        Dim strRKP As String = CStr(com.ExecuteScalar)
-        cn.Close()
+        Dim strRKP As String
+        Try
+            strRKP = CStr(com.ExecuteScalar)
+        Finally
+            cn.Close()
+        End Try
         rb.SetParameterValue("RKP", strRKP)
         rb.SetParameterValue("OBRACUN", odabrani)
 
-        rb.SetParameterValue("NAZIV_FIRME", VirmaniDataSet1.VIRMANI.Rows(0)("pla1"))
-        rb.SetParameterValue("ADRESA_FIRME", VirmaniDataSet1.VIRMANI.Rows(0)("pla2"))
-        rb.SetParameterValue("ADRESA_FIRME2", VirmaniDataSet1.VIRMANI.Rows(0)("pla3"))
-        rb.SetParameterValue("BROJRACUNA", VirmaniDataSet1.VIRMANI.Rows(0)("brojracunapla"))
+        If VirmaniDataSet1.VIRMANI.Rows.Count > 0 Then
+            rb.SetParameterValue("NAZIV_FIRME", VirmaniDataSet1.VIRMANI.Rows(0)("pla1"))
+            rb.SetParameterValue("ADRESA_FIRME", VirmaniDataSet1.VIRMANI.Rows(0)("pla2"))
+            rb.SetParameterValue("ADRESA_FIRME2", VirmaniDataSet1.VIRMANI.Rows(0)("pla3"))
+            rb.SetParameterValue("BROJRACUNA", VirmaniDataSet1.VIRMANI.Rows(0)("brojracunapla"))
+        Else
+            rb.SetParameterValue("NAZIV_FIRME", String.Empty)
+            rb.SetParameterValue("ADRESA_FIRME", String.Empty)
+            rb.SetParameterValue("ADRESA_FIRME2", String.Empty)
+            rb.SetParameterValue("BROJRACUNA", String.Empty)
+        End If
 
         ifrm.koji_izvjestaj(rb)
         ifrm.ShowDialog()
