@@ -39,6 +39,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         ' Code page 1250 writes each Central European letter as a single byte, so field widths in
         ' characters match widths in bytes.
         Dim stWriter As Object = New StreamWriter(nazivfajla, False, enc)
+        Try
         stWriter.Write(Space(18))
 
         ' Payer fields come from the first row of the table, whether or not that row is marked.
@@ -172,7 +173,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
                 End If
                 stWriter.Write(s)
 
-                s = DBFunkcije.N2T(Mid(red.Item("BROJRACUNAPRI"), 9), Space(9))
+                s = Mid(DBFunkcije.N2T(red.Item("BROJRACUNAPRI"), Space(17)), 9)
                 stWriter.Write(s.PadRight(18))
 
                 stWriter.Write(Space(2))
@@ -185,7 +186,9 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Next
 
         ' The writer is closed before the copy so the file is complete and no longer held open.
-        stWriter.Close()
+        Finally
+            stWriter.Close()
+        End Try
 
         Dim ime As String = ""
         Dim fbd As New FolderBrowserDialog()
