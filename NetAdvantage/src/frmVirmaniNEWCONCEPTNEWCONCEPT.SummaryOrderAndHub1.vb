@@ -102,6 +102,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Dim occurance As Integer
         occurance = 0
         Const SourseFile As String = "virmani.txt"
+        Try
 
 
         For Each z As DataRow In VirmaniDataSet1.VIRMANI
@@ -169,8 +170,8 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
             ' With the box cleared, the date lines are still written blank so the layout of the
             ' form stays the same.
             If CheckBox1.Checked Then
-                DatumValute_ = z.Item("DATUMVALUTE")
-                pd = z.Item("DATUMPODNOSENJA")
+                DatumValute_ = If(IsDBNull(z.Item("DATUMVALUTE")), "", z.Item("DATUMVALUTE"))
+                pd = If(IsDBNull(z.Item("DATUMPODNOSENJA")), "", z.Item("DATUMPODNOSENJA"))
             Else
                 DatumValute_ = ""
                 pd = ""
@@ -180,8 +181,10 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
             ' Cuts these fields to 21 characters so long names cannot shift the rest of the line.
             pri1 = Strings.Left(pri1, 21)
             pri2 = Strings.Left(pri2, 21)
+            pri3 = Strings.Left(pri3, 21)
             pla1 = Strings.Left(pla1, 21)
             pla2 = Strings.Left(pla2, 21)
+            pla3 = Strings.Left(pla3, 21)
 
             modzad = Strings.Left(modzad, 2)
             mododo = Strings.Left(mododo, 2)
@@ -228,8 +231,10 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
             sw.WriteLine()
             sw.WriteLine()
         Next
+        Finally
         ' Closing flushes the writer before the file is handed to the printer.
         sw.Close()
+        End Try
 
         Dim printDialog1 As New PrintDialog
         printDialog1.PrinterSettings = New System.Drawing.Printing.PrinterSettings()
@@ -256,7 +261,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Try
             Me.davirmani.Update(Me.VirmaniDataSet1)
         Catch Ex As Exception
-
+            MsgBox(Ex.Message)
         End Try
 
 
