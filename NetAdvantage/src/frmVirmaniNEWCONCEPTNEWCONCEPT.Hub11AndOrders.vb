@@ -34,6 +34,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         ' Relative path in the current working directory, overwritten on every print.
         Dim sw As StreamWriter = New StreamWriter("virmani.txt", False, enc)
         Dim brojac As Integer = 0
+        Try
 
         For Each red In VirmaniDataSet1.VIRMANI
             Dim valuta As String
@@ -121,7 +122,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
                 ' shifts text out of its field. The amount fills both amount fields.
                 sw.WriteLine(Space(52) + iznos + Space(15) + iznos)
                 sw.WriteLine()
-                sw.WriteLine(Space(2) + uplatitelj + Space(2) + model_zaduzenja + Space(6) + racun_platitelj + Space(20) + Trim(uplatitelj))
+                sw.WriteLine(Space(2) + uplatitelj + Space(2) + model_zaduzenja + Space(6) + racun_platitelj + Space(20) + Trim(racun_platitelj))
                 sw.WriteLine(Space(2) + salje_poziv)
                 sw.WriteLine(Space(2) + salje_model + Space(2) + poziv_zaduzenja + Space(25) + model_zaduzenja + Space(3) + Trim(poziv_zaduzenja))
                 sw.WriteLine()
@@ -148,8 +149,10 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 
             End If
         Next
-        ' The file is closed before printing so all text is flushed to disk.
-        sw.Close()
+        Finally
+            ' The file is closed before printing so all text is flushed to disk.
+            sw.Close()
+        End Try
 
         Dim pp As New PrintDialog()
         pp.PrinterSettings = New System.Drawing.Printing.PrinterSettings()
@@ -365,7 +368,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Try
             davirmani.Update(VirmaniDataSet1)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
