@@ -72,6 +72,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Dim valuta As String
         Dim iban1 As New IBAN
         Dim iznos20, iznos20bezsifara, sifranamjene, ibanprimatelja, ibanplatitelja As String
+        Try
         For Each dr In VirmaniDataSet1.VIRMANI
             If dr("oznacen") = True Then
 
@@ -137,7 +138,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 
                 valuta = DBFunkcije.N2T("HRK", Space(3))
 
-                If CheckBox1.Checked = True Then
+                If CheckBox1.Checked = True AndAlso Not IsDBNull(dr("DATUMVALUTE")) Then
                     datum = dr("DATUMVALUTE")
                 Else
                     datum = ""
@@ -205,8 +206,9 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
                 writer.WriteLine()
             End If
         Next
-
-        writer.Close()
+        Finally
+            writer.Close()
+        End Try
         Dim dlg As New PrintDialog
         dlg.PrinterSettings = New PrinterSettings
         ' The file is written even when printing is cancelled.
@@ -308,7 +310,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Try
             davirmani.Update(VirmaniDataSet1)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
