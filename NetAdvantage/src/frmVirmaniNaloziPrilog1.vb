@@ -46,6 +46,7 @@ Public Class frmVirmaniNaloziPrilog1
 		Me.Cursor = Cursors.WaitCursor
 		Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = New CrystalDecisions.CrystalReports.Engine.ReportDocument
 
+		rpt.Dispose()
 		rpt = New rptVirmaniNaloziPrilog1Novi
 		Dim da As New KORISNIKDataAdapter
 		Dim ds As New KORISNIKDataSet
@@ -67,6 +68,9 @@ Public Class frmVirmaniNaloziPrilog1
 		' The cursor is reset before ShowDialog, which blocks until the preview closes.
 		Me.Cursor = Cursors.Default
 		frm.ShowDialog()
+		frm.Dispose()
+		rpt.Close()
+		rpt.Dispose()
 		' Closing after the preview means each opening of this dialog prints once.
 		Me.Close()
 	End Sub
