@@ -33,6 +33,7 @@ Public Class BANKEDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.BANKEDataSet)
             dsBANKEDataSet1 = Value
+            dv1.Table = dsBANKEDataSet1.BANKE
         End Set
     End Property
 
@@ -58,7 +59,7 @@ Public Class BANKEDataGrid
     End Property
 
     Private m_FillByPage As Boolean = False
-    <DefaultValue(True)> _
+    <DefaultValue(False)> _
     <Category("Vallevan Work With ")> Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -195,8 +196,8 @@ Public Class BANKEDataGrid
     End Sub
 
     ''' <summary>
-    ''' Undoes PreFill and must run on the UI thread, which is why the worker threads marshal
-    ''' here through Invoke.
+    ''' Undoes PreFill and must run on the UI thread, which is why the load methods marshal
+    ''' here through Invoke when called off it.
     ''' </summary>
     Private Sub ResumeBindingPostThread()
 
@@ -250,13 +251,12 @@ Public Class BANKEDataGrid
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
 
-        ' QueueUserWorkItem passes only one state object, which is the principal, so the start
+        ' ReFillDataThread takes only one state object, which is the principal, so the start
         ' row goes through this field.
         startRowThread = startRow
 
-        ' The worker gets the caller's principal, so the adapter runs under the same identity
-        ' as the UI thread.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf Me.ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ' The page loads on the calling thread, so the bound table changes on the UI thread.
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 
@@ -288,6 +288,7 @@ Public Class BANKEDataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(ex.Message)
 
