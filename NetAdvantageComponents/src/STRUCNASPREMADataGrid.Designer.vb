@@ -43,7 +43,7 @@ Partial Public Class STRUCNASPREMADataGrid
 	End Property
 
 	Private m_FillByPage As Boolean = False
-	<System.ComponentModel.DefaultValue(True), System.ComponentModel.Category("Vallevan Work With ")> _
+	<System.ComponentModel.DefaultValue(False), System.ComponentModel.Category("Vallevan Work With ")> _
 		Public Overridable Property FillByPage() As Boolean
 		Get
 			Return m_FillByPage
