@@ -236,8 +236,8 @@ Public Class TIPIZNOSADataGrid
     End Property
 
     ''' <summary>
-    ''' Loads the page at startRow on a thread-pool thread without clearing the data set, unlike
-    ''' Fill. The worker reads the start row from startRowThread.
+    ''' Loads the page at startRow on the calling thread without clearing the data set, unlike
+    ''' Fill. ReFillDataThread reads the start row from startRowThread.
     ''' </summary>
     Public Overridable Sub Refill(ByVal startRow As Integer)
 
@@ -249,7 +249,7 @@ Public Class TIPIZNOSADataGrid
         m_GridLoading = True
 
         startRowThread = startRow
-        System.Threading.ThreadPool.QueueUserWorkItem(New WaitCallback(AddressOf ReFillDataThread), Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Private Sub ReFillDataThread(ByVal state As Object)
@@ -272,6 +272,11 @@ Public Class TIPIZNOSADataGrid
                 ResumeBindingPostThread()
             End If
         Catch VEx As Vallevan.Exception
+            If Me.InvokeRequired Then
+                Me.Invoke(New MethodInvoker(AddressOf ResumeBindingPostThread))
+            Else
+                ResumeBindingPostThread()
+            End If
             ShowMessage(VEx.Message)
         End Try
     End Sub
