@@ -73,6 +73,7 @@ Public Class VRSTAELEMENTDataGrid
         End Get
         Set(ByVal Value As VRSTAELEMENTDataSet)
             dsVRSTAELEMENTDataSet1 = Value
+            dv1.Table = dsVRSTAELEMENTDataSet1.VRSTAELEMENT
         End Set
     End Property
 
@@ -102,7 +103,7 @@ Public Class VRSTAELEMENTDataGrid
     End Property
 
 
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -317,6 +318,7 @@ Public Class VRSTAELEMENTDataGrid
             End If
         Catch vallevanException As Vallevan.Exception
             ShowMessage(vallevanException.Message)
+            Me.Invoke(New MethodInvoker(AddressOf ResumeBindingPostThread))
         End Try
     End Sub
 
