@@ -356,7 +356,8 @@ Partial Public Class frmObracunDD
         DATUMOBRACUNASTAZA.Value = DateSerial(1900, 1, 1)
         Application.DoEvents()
         ' The flags are true only while the two boxes are being unchecked and are lowered right
-        ' afterwards.
+        ' afterwards; the reliefs and deductions are switched off with the boxes.
+        obracunavaolaksice = False : obracunavaobustave = False
         suspend_checkbox2 = True
         suspend_checkbox3 = True
         CheckBox2.Checked = False
