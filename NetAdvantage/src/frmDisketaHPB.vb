@@ -126,7 +126,6 @@ Public Class frmDisketaHPB
             If nRezultat = 0 Then
                 'ukoliko ne postoje podaci za obradu
                 MessageBox.Show("Ne postoje isplate za " & m_sNazivBankeGenitiv & " u broju obračuna '" & Me.gm_sIDObracun & "'!", "Generiraj", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Me.Close()
                 Exit Try
             End If
 

@@ -122,7 +122,6 @@ Public Class frmDisketaHYPO
             ' bank.
             If iRezultat = 0 Then
                 MessageBox.Show("Ne postoje isplate za " + m_sNazivBankeGenitiv + " u broju obračuna '" + gm_sIDObracun + "'!", "Generiraj", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Me.Close()
                 Exit Function
             End If
 

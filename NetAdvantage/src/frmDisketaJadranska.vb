@@ -116,12 +116,11 @@ Public Class frmDisketaJadranska
             Dim dt As New DataTable
             Dim iRetCode = dbDataAdapter.Fill(dt)
 
-            ' Fill returns the number of rows loaded. With no payments the form closes and the
+            ' Fill returns the number of rows loaded. With no payments the form stays open and the
             ' function returns False, so the caller also shows its failure message.
             If iRetCode = 0 Then
                 MessageBox.Show("Ne postoje isplate za " & m_sNazivBankeGenitiv & " u broju obračuna '" & gm_sIDObracun & "'!", "Generiraj", _
                                 Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
-                Me.Close()
                 Exit Function
             End If
 

@@ -92,11 +92,10 @@ Public Class frmDisketaKARLOVACKA
       dtTabela = New DataTable
       nExec = adpAdapter.Fill(dtTabela)
 
-      ' Fill returns the number of rows added. On zero the form closes and Exit Function returns
+      ' Fill returns the number of rows added. On zero the form stays open and Exit Function returns
       ' False, so the caller also shows its failure message.
       If nExec = 0 Then
         MessageBox.Show("Ne postoje isplate za " & m_sNazivBankeGenitiv & " u broju obračuna '" & Me.gm_sIDObracun & "'!", "Generiraj", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-        Close()
         Exit Function
       End If
 

@@ -159,13 +159,12 @@ Public Class frmDisketaMEDJIMURSKA
 
             Dim oDataTable1 As New DataTable
             ' Fill returns the number of rows added. Zero means the payroll run has no payouts at
-            ' this bank, and the form closes before a file is created.
+            ' this bank, and no file is created.
             Dim g As Object = oDataAdapter.Fill(oDataTable1)
 
             If g = 0 Then
                 MessageBox.Show("Ne postoje isplate za " & m_sNazivBankeGenitiv & " u broju obračuna '" & gm_sIDObracun & "'!", "Generiraj", _
                         MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Me.Close()
                 Return False
             End If
 

@@ -139,11 +139,10 @@ Public Class frmDisketaOTP
             Dim BrojSlogova
             BrojSlogova = da.Fill(dt)
 
-            ' Exit Function returns False, the default, so after the form closes the caller still
+            ' Exit Function returns False, the default, so the caller, with the form still open,
             ' shows its failure message.
             If BrojSlogova = 0 Then
                 MessageBox.Show("Ne postoje isplate za " & m_sNazivBankeGenitiv & " u broju obračuna '" & gm_sIDObracun & "'!", "Generiraj", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Me.Close()
                 Exit Function
             End If
 

@@ -121,7 +121,6 @@ Public Class frmDisketaPOBA
             ' Exit Function returns False.
             If c = 0 Then
                 MessageBox.Show("Ne postoje isplate za " & Me.m_sNazivBankeGenitiv & " u broju obračuna '" & gm_sIDObracun & "'!", "Generiraj", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Me.Close()
                 Exit Function
             End If
 

@@ -103,7 +103,6 @@ Public Class frmDisketaSlavonska
             ' With no payments, no file is created.
             If nRows = 0 Then
                 MessageBox.Show("Ne postoje isplate za " & m_sNazivBankeGenitiv & " u broju obračuna '" & gm_sIDObracun & "'!", "Generiraj", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Me.Close()
             Else
 
                 ' Encoding.ASCII writes any non-ASCII letter in a name as '?', and False
