@@ -100,14 +100,14 @@ Public Class frmDisketaKARLOVACKA
       End If
 
       ' An existing file is overwritten, and ASCII turns any non-ASCII character into '?'.
-      Dim swWriter As New StreamWriter(sDatoteka, False, Encoding.ASCII)
+      Using swWriter As New StreamWriter(sDatoteka, False, Encoding.ASCII)
       For i = 0 To dtTabela.Rows.Count - 1
         ' Each record is two fixed-width fields, widths 10 and 8 with no separator, ended by CRLF.
         swWriter.Write(BrojVodeceNule(N20(dtTabela.Rows.Item(i).Item("TEKUCI")), 10, 0, False, ""))
         swWriter.Write(BrojVodeceNule(N20(dtTabela.Rows.Item(i).Item("UKUPNOZAISPLATU")), 8, 2, False, "")) 'Neto
         swWriter.Write(vbCrLf)
       Next
-      swWriter.Close()
+      End Using
 
       Return True
     Catch ex As Exception

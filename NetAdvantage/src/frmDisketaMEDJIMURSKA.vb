@@ -168,10 +168,9 @@ Public Class frmDisketaMEDJIMURSKA
                 Return False
             End If
 
-            Dim objKartice As StreamWriter
             ' False overwrites an existing PLACA.TXT. With ASCII encoding, characters such as č or
             ' š in the description are written as '?'.
-            objKartice = New StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
+            Using objKartice As New StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
 
             ' Each employee gets one CRLF-terminated line of thirteen fields, each ending in '*',
             ' including empty ones.
@@ -195,7 +194,7 @@ Public Class frmDisketaMEDJIMURSKA
                 objKartice.Write(Chr(13) & Chr(10))
             Next
 
-            objKartice.Close()
+            End Using
 
             Return True
         Catch ex As Exception
