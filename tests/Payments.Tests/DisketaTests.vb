@@ -181,6 +181,38 @@ Public Class DisketaTests
         Izvrsi("DELETE FROM BANKE WHERE NAZIVBANKE1 = 'Gotovina'")
     End Sub
 
+    ''' <summary>A bank stored without a VBDI (NULL) is left out of the chooser, which still opens (its Load failed on the NULL).</summary>
+    <Fact>
+    Public Sub BankaBezVBDINeRusiOdabirBanke()
+        Izvrsi("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, ZRNBANKE) VALUES (5, 'Gotovina', '1000000005')")
+        Try
+            Using ekran As New Ekran
+                ekran.OdaberiObracun()
+                Dim mapa = Disketa(ekran, "2360000", "btnGeneriraj")
+                Assert.DoesNotContain(ekran.Poruke, Function(p) p.StartsWith("Greška"))
+                Assert.Single(Directory.GetFiles(mapa))
+            End Using
+        Finally
+            Izvrsi("DELETE FROM BANKE WHERE IDBANKE = 5")
+        End Try
+    End Sub
+
+    ''' <summary>HPB: the opening (98) and closing (99) records are 120 characters, as the 94 and 07 records are (they were 122).</summary>
+    <Fact>
+    Public Sub DisketaZaHPBImaSveSlogoveOd120Znakova()
+        Izvrsi("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, VBDIBANKE, ZRNBANKE) VALUES (5, 'HPB', '2390001', '1000000005'); UPDATE RADNIK SET IDBANKE = 5 WHERE IDRADNIK = 2")
+        Try
+            Using ekran As New Ekran
+                ekran.OdaberiObracun()
+                Dim slogovi = File.ReadAllLines(Path.Combine(Disketa(ekran, "2390001", "btnGeneriraj"), "PLACA.TXT"))
+                Assert.Equal({"98", "94", "07", "99"}, slogovi.Select(Function(s) s.Substring(0, 2)))
+                Assert.All(slogovi, Sub(s) Assert.Equal(120, s.Length))
+            End Using
+        Finally
+            Izvrsi("UPDATE RADNIK SET IDBANKE = 2 WHERE IDRADNIK = 2; DELETE FROM BANKE WHERE IDBANKE = 5")
+        End Try
+    End Sub
+
     ''' <summary>The HZZO file: the run's fixed deductions of the code typed in, a header with their total and a line per employee.</summary>
     <Fact>
     Public Sub DisketaZaHZZONosiObustaveUpisaneSifre()
