@@ -84,8 +84,8 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
                 ' does not shift.
                 If Me.CheckBox1.Checked Then
 
-                    valuta = red("DATUMVALUTE")
-                    dospijece = red("DATUMPODNOSENJA")
+                    valuta = If(IsDBNull(red("DATUMVALUTE")), "", red("DATUMVALUTE"))
+                    dospijece = If(IsDBNull(red("DATUMPODNOSENJA")), "", red("DATUMPODNOSENJA"))
                 Else
                     valuta = ""
                     dospijece = ""

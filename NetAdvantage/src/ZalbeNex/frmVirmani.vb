@@ -89,8 +89,8 @@ Partial Public Class frmVirmani
                 ' The dates are printed only when CheckBox1 is ticked. Otherwise their lines are
                 ' still written blank, so the slip keeps the same height.
                 If (CheckBox1.Checked = True) Then
-                    datumv = drvirmana("DATUMVALUTE")
-                    datumn = drvirmana("DATUMPODNOSENJA")
+                    datumv = If(IsDBNull(drvirmana("DATUMVALUTE")), "", drvirmana("DATUMVALUTE"))
+                    datumn = If(IsDBNull(drvirmana("DATUMPODNOSENJA")), "", drvirmana("DATUMPODNOSENJA"))
                 Else
                     datumv = ""
                     datumn = ""
@@ -250,8 +250,8 @@ Partial Public Class frmVirmani
                 si = N2T(drvirmana("OPISPLACANJAVIRMAN"), Space(1))
                 sif = N2T(drvirmana("SIFRAOPISAPLACANJAVIRMAN"), Space(2))
                 If (CheckBox1.Checked = True) Then
-                    datumv = drvirmana("DATUMVALUTE")
-                    datumn = drvirmana("DATUMPODNOSENJA")
+                    datumv = If(IsDBNull(drvirmana("DATUMVALUTE")), "", drvirmana("DATUMVALUTE"))
+                    datumn = If(IsDBNull(drvirmana("DATUMPODNOSENJA")), "", drvirmana("DATUMPODNOSENJA"))
                 Else
                     datumv = ""
                     datumn = ""
