@@ -95,8 +95,10 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
                 ' form field and are cut to width here.
                 primatelj = Microsoft.VisualBasic.Left(primatelj, 21)
                 vbdi_primatelj = Microsoft.VisualBasic.Left(vbdi_primatelj, 21)
+                primatelj3 = Microsoft.VisualBasic.Left(primatelj3, 21)
                 uplatitelj = Microsoft.VisualBasic.Left(uplatitelj, 21)
                 salje_poziv = Microsoft.VisualBasic.Left(salje_poziv, 21)
+                salje_model = Microsoft.VisualBasic.Left(salje_model, 21)
                 model_zaduzenja = Microsoft.VisualBasic.Left(model_zaduzenja, 2)
                 prima_model = Microsoft.VisualBasic.Left(prima_model, 2)
 

@@ -146,9 +146,11 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 
                 pri1 = Microsoft.VisualBasic.Left(pri1, 21)
                 pri2 = Microsoft.VisualBasic.Left(pri2, 21)
+                pri3 = Microsoft.VisualBasic.Left(pri3, 21)
 
                 pla1 = Microsoft.VisualBasic.Left(pla1, 21)
                 pla2 = Microsoft.VisualBasic.Left(pla2, 21)
+                pla3 = Microsoft.VisualBasic.Left(pla3, 21)
 
                 ' "HR" is added only to a non-blank model. Left then keeps 4 characters: "01"
                 ' becomes "HR01", and a blank model stays 4 spaces.

@@ -99,8 +99,10 @@ Partial Public Class frmVirmani
                 ' printed after it on the same line.
                 p1 = Strings.Left(p1, 21)
                 p2 = Strings.Left(p2, 21)
+                p3 = Strings.Left(p3, 21)
                 s1 = Strings.Left(s1, 21)
                 s2 = Strings.Left(s2, 21)
+                s = Strings.Left(s, 21)
                 sz = Strings.Left(sz, 2)
                 mo = Strings.Left(mo, 2)
                 ' The text fields go through Ko852to437 only when the setting is exactly "437".
@@ -258,8 +260,10 @@ Partial Public Class frmVirmani
                 End If
                 p1 = Strings.Left(p1, 21)
                 p2 = Strings.Left(p2, 21)
+                p3 = Strings.Left(p3, 21)
                 s1 = Strings.Left(s1, 21)
                 s2 = Strings.Left(s2, 21)
+                s = Strings.Left(s, 21)
 
                 sz = Strings.Left(sz, 2)
                 mo = Strings.Left(mo, 2)
