@@ -174,7 +174,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 			Try
 				davirmani.Update(VirmaniDataSet1)
 			Catch ex As Exception
-
+				MsgBox(ex.Message)
 			End Try
 
 		End If
@@ -418,6 +418,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 		Try
 			davirmani.Update(Me.VirmaniDataSet1)
 		Catch ex As Exception
+			MsgBox(ex.Message)
 		End Try
 	End Sub
 

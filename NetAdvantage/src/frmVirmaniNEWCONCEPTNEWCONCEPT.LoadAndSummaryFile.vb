@@ -57,6 +57,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Try
             Me.davirmani.Update(VirmaniDataSet1)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -69,6 +70,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Try
             Me.davirmani.Update(VirmaniDataSet1)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -81,7 +83,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Try
             Me.davirmani.Update(VirmaniDataSet1)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
