@@ -110,6 +110,37 @@ Public Class VirmaniTests
         End Using
     End Sub
 
+    ''' <summary>Matrix HUB 1-1: the payer name fills its 21 columns and the right-hand copy of the payer line is the payer account, as on the recipient line.</summary>
+    <Fact>
+    Public Sub MatricniHUB11PoravnavaPlatiteljaIDesnoNosiNjegovRacun()
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            Dim redovi = File.ReadAllLines(Path.Combine(UMapi(ekran, "Matrični pisač - HUB 1-1"), "virmani.txt"), Text.Encoding.GetEncoding(852))
+            Dim platitelj = redovi.First(Function(r) r.StartsWith("  Firma d.o.o."))
+            Assert.StartsWith("  " & "Firma d.o.o.".PadRight(21) & "  ", platitelj)
+            Assert.EndsWith("2484008-1100000001" & Space(20) & "2484008-1100000001", platitelj)
+        End Using
+    End Sub
+
+    ''' <summary>With "Datum izvršenja" cleared (the orders' DATUMVALUTE becomes NULL) the matrix printouts still write every marked order.</summary>
+    <Fact>
+    Public Sub MatricniIspisiBezDatumaIzvrsenjaPisuVirmane()
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            Dim datum = CType(ekran.Kontrola("DATUMIZVRSENJA"), Infragistics.Win.UltraWinEditors.UltraDateTimeEditor)
+            datum.Value = Nothing
+            Try
+                Assert.True(IsDBNull(ekran.Virmani.Rows(0)("DATUMVALUTE")))
+                For Each akcija In {"Matrični pisač - HUB-1", "Matrični pisač - HUB 1-1", "Matrični pisač - HUB-3"}
+                    Dim tekst = File.ReadAllText(Path.Combine(UMapi(ekran, akcija), "virmani.txt"), Text.Encoding.GetEncoding(852))
+                    Assert.Equal(7, tekst.Split(ChrW(27)).Length - 1)
+                Next
+            Finally
+                datum.Value = Date.Today
+            End Try
+        End Using
+    End Sub
+
     <Fact>
     Public Sub MatricniHUB3PiseVirmaneUDatoteku()
         Using ekran As New Ekran
