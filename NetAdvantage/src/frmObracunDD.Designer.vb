@@ -1956,7 +1956,7 @@ Partial Public Class frmObracunDD
         UltraGridColumn175.Hidden = True
         Appearance106.TextHAlignAsString = "Right"
         UltraGridColumn176.CellAppearance = Appearance106
-        UltraGridColumn176.Formula = "0.000#####"
+        UltraGridColumn176.Format = "0.000#####"
         UltraGridColumn176.Header.VisiblePosition = 7
         UltraGridColumn176.Hidden = True
         UltraGridColumn177.Header.Caption = "Obračunski koeficijent"
