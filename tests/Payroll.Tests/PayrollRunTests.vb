@@ -273,6 +273,21 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>The staž date follows the run month: it is set to that month's last day (28.2.2027 for 02/2027),
+    ''' and a date typed within the month (15.2.2027, read as day.month.year) stays when the month is typed again.</summary>
+    <Fact>
+    Public Sub StazDateIsTheLastDayOfTheRunMonthAndADateWithinItStays()
+        Using screen As New PayrollScreen(PayrollScreen.CreateCatalog("PayrollStazMonth"))
+            Dim datum = screen.Field(Of Infragistics.Win.UltraWinEditors.UltraDateTimeEditor)("DATUMOBRACUNASTAZA")
+            screen.Field(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)("godinaobracuna").Value = "2027"
+            screen.Field(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)("mjesecobracuna").Value = "02"
+            Assert.Equal(New Date(2027, 2, 28), CDate(datum.Value))
+            datum.Value = New Date(2027, 2, 15)
+            screen.Field(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)("mjesecobracuna").Value = "2"
+            Assert.Equal(New Date(2027, 2, 15), CDate(datum.Value))
+        End Using
+    End Sub
+
     ''' <summary>A run picked has deductions taken only where it has them stored: Horvat's 500 fixed deduction,
     ''' taken in a later run, is not taken in the first run when its reliefs are recalculated (paid 6548).</summary>
     <Fact>
