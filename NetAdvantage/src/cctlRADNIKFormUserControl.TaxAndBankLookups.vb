@@ -65,6 +65,7 @@ Partial Public Class cctlRADNIKFormUserControl
             currentRow = frmEdit.OPCINAController.OPCINADataSet.OPCINA.Rows(0)
             UpdateValuesOPCINAOPCINASTANOVANJAIDOPCINE(currentRow)
         End If
+        frmEdit.Dispose()
     End Sub
     Private Sub CheckForeignKeyValueExistanceOPCINAOPCINASTANOVANJAIDOPCINE(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textOPCINASTANOVANJAIDOPCINE.Validating
         Dim tmpKeysRow As DataRow = Nothing
@@ -171,6 +172,7 @@ Partial Public Class cctlRADNIKFormUserControl
             currentRow = frmEdit.SKUPPOREZAIDOPRINOSAController.SKUPPOREZAIDOPRINOSADataSet.SKUPPOREZAIDOPRINOSA.Rows(0)
             UpdateValuesSKUPPOREZAIDOPRINOSARADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA(currentRow)
         End If
+        frmEdit.Dispose()
     End Sub
     Private Sub CheckForeignKeyValueExistanceSKUPPOREZAIDOPRINOSARADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA.Validating
         Dim tmpKeysRow As DataRow = Nothing
@@ -267,6 +269,7 @@ Partial Public Class cctlRADNIKFormUserControl
             currentRow = frmEdit.BANKEController.BANKEDataSet.BANKE.Rows(0)
             UpdateValuesBANKEIDBANKE(currentRow)
         End If
+        frmEdit.Dispose()
     End Sub
     Private Sub CallViewBANKEIDBANKE2(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim frmEdit As New BANKEForm
@@ -298,6 +301,7 @@ Partial Public Class cctlRADNIKFormUserControl
             currentRow = frmEdit.BANKEController.BANKEDataSet.BANKE.Rows(0)
             UpdateValuesBANKEIDBANKE2(currentRow)
         End If
+        frmEdit.Dispose()
     End Sub
     Private Sub CheckForeignKeyValueExistanceBANKEIDBANKE(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textIDBANKE.Validating
         Dim tmpKeysRow As DataRow = Nothing
