@@ -491,6 +491,7 @@ Partial Public Class cctlRADNIKFormUserControl
         If frmOPCINA.OPCINAController.OPCINADataSet.OPCINA.Rows.Count > 0 Then
             UpdateValuesOPCINAOPCINARADAIDOPCINE(frmOPCINA.OPCINAController.OPCINADataSet.OPCINA.Rows(0))
         End If
+        frmOPCINA.Dispose()
     End Sub
 
     Private Sub CheckForeignKeyValueExistanceOPCINAOPCINARADAIDOPCINE(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles textOPCINARADAIDOPCINE.Validating

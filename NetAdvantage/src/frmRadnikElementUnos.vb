@@ -235,6 +235,7 @@ Public Class frmRadnikElementUnos
         If Not frm.WorkWithController.KeysRow Is Nothing Then
             ucboSifra.Value = frm.WorkWithController.KeysRow.Item("IDELEMENT")
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub ucboSifra_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles ucboSifra.EditorButtonClick

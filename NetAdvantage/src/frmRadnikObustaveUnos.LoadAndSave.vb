@@ -255,6 +255,7 @@ Partial Public Class frmRadnikObustaveUnos
         If Not f.WorkWithController.KeysRow Is Nothing Then
             ucboSifra.Value = f.WorkWithController.KeysRow("IDOBUSTAVA")
         End If
+        f.Dispose()
 
     End Sub
 

@@ -199,6 +199,7 @@ Public Class frmRadnikOlaksiceUnos
         If Not fid.WorkWithController.KeysRow Is Nothing Then
             ucboSifra.Value = fid.WorkWithController.KeysRow("IDOLAKSICE")
         End If
+        fid.Dispose()
     End Sub
 
     Private Sub ucboSifra_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles ucboSifra.EditorButtonClick
