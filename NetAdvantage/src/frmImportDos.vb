@@ -272,6 +272,9 @@ Public Class frmImportDos
             daKrediti.Fill(ds1)
         Catch ex As Exception
             MsgBox(ex.Message)
+            statusForm.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         Dim dsRADNIK As New ZalbeNex.RADNIKDataSet
         For Each drow In ds1.Tables(0).Rows
@@ -402,6 +405,9 @@ Public Class frmImportDos
             daFiksne.Fill(ds1)
         Catch ex As Exception
             MsgBox(ex.Message)
+            statusForm.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         Dim dsRADNIK As New ZalbeNex.RADNIKDataSet
         dsOBUSTAVAData.EnforceConstraints = True
@@ -518,6 +524,9 @@ Public Class frmImportDos
             daPostotne.Fill(ds1)
         Catch ex As Exception
             MsgBox(ex.Message)
+            statusForm.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         Dim dsRADNIK As New ZalbeNex.RADNIKDataSet
         For Each drow In ds1.Tables(0).Rows
@@ -627,7 +636,14 @@ Public Class frmImportDos
         Dim dsOdbitak As New ZalbeNex.OSOBNIODBITAKDataSet
         Dim ds1 As New DataSet
 
-        daSifarnikOO.Fill(ds1)
+        Try
+            daSifarnikOO.Fill(ds1)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            statusForm.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End Try
 
         Dim dHir As DataRow
         Dim dsk As DataRow
@@ -685,7 +701,14 @@ Public Class frmImportDos
         da.Fill(ds)
         Dim dsKR As New DataSet
 
-        daOO.Fill(dsKR)
+        Try
+            daOO.Fill(dsKR)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            statusForm.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End Try
 
         ds.EnforceConstraints = True
 
@@ -865,6 +888,7 @@ Public Class frmImportDos
             daMirovinsko.Fill(ds1)
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
         Dim dsRADNIK As New ZalbeNex.RADNIKDataSet
 
@@ -950,6 +974,7 @@ Public Class frmImportDos
             daZdravstveno.Fill(dsRAD)
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         Dim dsRADNIK As New ZalbeNex.RADNIKDataSet
@@ -1029,6 +1054,7 @@ Public Class frmImportDos
             daZivotno.Fill(dsRAD)
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         Dim dsRADNIK As New ZalbeNex.RADNIKDataSet
