@@ -47,6 +47,20 @@ Public Class StandingItemsTests
     End Sub
 
     <Fact>
+    Public Sub TypedGrossAmountStaysWhenTheHoursAreLeftUnchanged()
+        Enter(Of frmRadnikElementUnos)("bruto", Sub(d)
+                                                   Type(d, "ucboSifra", "1")
+                                                   Type(d, "unueBrojSati", "160")
+                                                   Type(d, "unueSatnica", "10")
+                                                   Type(d, "unueIznos", "1700")
+                                                   ' Passing through the hours again without a change keeps the typed amount.
+                                                   Editor(d, "unueBrojSati").Focus()
+                                                   Editor(d, "unueIznos").Focus()
+                                               End Sub)
+        Assert.Equal(1700D, CDec(Scalar(connection, "SELECT ZADIZNOS FROM RADNIK1 WHERE IDRADNIK = 7 AND ELEMENTZADUZENJEIDELEMENT = 1")))
+    End Sub
+
+    <Fact>
     Public Sub PercentageDeductionIsAddedWithTheDeductionsPaymentDetails()
         Execute(connection, "INSERT INTO OBUSTAVA (IDOBUSTAVA, NAZIVOBUSTAVA, VRSTAOBUSTAVE, VBDIOBUSTAVA, ZRNOBUSTAVA, OPISPLACANJAOBUSTAVA, SIFRAOPISAPLACANJAOBUSTAVA) " &
                 "VALUES (2, 'Sindikat', 0, '2402006', '1234567891', 'Članarina', '99')")
