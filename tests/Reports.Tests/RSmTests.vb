@@ -53,6 +53,35 @@ Public Class RSmTests
         End Using
     End Sub
 
+    ''' <summary>"MB over OIB" ticked and the second insured without an MBG: his page-B record in the file has a blank
+    ''' MBO field, not the first one's MBG.</summary>
+    <Fact>
+    Public Sub OsiguranikBezMBGaUDatoteciNemaTudjiMBG()
+        Using cn As New SqlConnection(baza)
+            cn.Open()
+            Call New SqlCommand("UPDATE RADNIK SET JMBG = '' WHERE IDRADNIK = 2", cn).ExecuteNonQuery()
+        End Using
+        Try
+            Using d As New Dijalozi, f As New frmRSMObrazac
+                f.Show()
+                Dijalozi.Klikni(f.Controls.Find("sifraobracuna", True)(0), "Odaberi")
+                CType(f.Controls.Find("CheckBoxUseMBoverOIB", True)(0), CheckBox).Checked = True
+                d.Odgovor = DialogResult.Yes
+                d.Putanja = IO.Path.Combine(IO.Path.GetTempPath(), "ReportsRSmMBG")
+                IO.Directory.CreateDirectory(d.Putanja)
+                Dijalozi.Klikni(f, "Snimi datoteku i ispiši stranicu A (hash)")
+                Application.OpenForms.OfType(Of frmPregledIzvjestaja)().Single().Close()
+                Dim redovi = IO.File.ReadAllLines(IO.Path.Combine(d.Putanja, "REGOS.RM0"))
+                Assert.Equal({"0101980330001", Space(13)}, {redovi(2).Substring(5, 13), redovi(3).Substring(5, 13)})
+            End Using
+        Finally
+            Using cn As New SqlConnection(baza)
+                cn.Open()
+                Call New SqlCommand("UPDATE RADNIK SET JMBG = '0101980330002' WHERE IDRADNIK = 2", cn).ExecuteNonQuery()
+            End Using
+        End Try
+    End Sub
+
     ''' <summary>Page A's totals (section III) are the sums of page B's rows: on screen, in RSMA and in the file's A record.</summary>
     <Fact>
     Public Sub StranicaANosiZbrojeveRedovaStraniceB()
