@@ -38,7 +38,7 @@ Public Class VRSTAOBUSTAVEForm
         If Me.VRSTAOBUSTAVEController.Mode = VallevanMode.Delete Then
             ' Tools(0) is the designer's "Save and Close" button. Only its caption and image
             ' change, so its key stays "Save and Close" and a click still goes to Confirm(True),
-            ' with the mandatory-field check.
+            ' without the mandatory-field check, as with the Delete key.
             Dim btnDelete As Infragistics.Win.UltraWinToolbars.ButtonTool = _
                 Me.ultraToolbarsManager1.Toolbars("Main").Tools(0)
             btnDelete.SharedProps.AppearancesSmall.Appearance.Image = 1
@@ -174,7 +174,7 @@ Public Class VRSTAOBUSTAVEForm
             Case "Close"
                 Close()
             Case "Save and Close"
-                Me.Confirm(True)
+                Me.Confirm(True, Me.VRSTAOBUSTAVEController.Mode = VallevanMode.Delete)
             Case "Save"
                 Me.Confirm(False)
             Case "SaveAndNew"
