@@ -182,7 +182,7 @@ Public Class SKUPPOREZAIDOPRINOSAForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                Me.Confirm(True)
+                Me.Confirm(True, Me.SKUPPOREZAIDOPRINOSAController.Mode = VallevanMode.Delete)
             Case "Save"
                 Me.Confirm(False)
             Case "SaveAndNew"

@@ -219,7 +219,7 @@ Partial Class STRUCNASPREMAForm
                 Me.Close()
             Case "Save and Close"
                 'save the user information
-                Me.Confirm(True)
+                Me.Confirm(True, Me.STRUCNASPREMAController.Mode = VallevanMode.Delete)
             Case "Save"
                 'save the user information
                 Me.Confirm(False)

@@ -52,7 +52,7 @@ Public Class STRUKAForm
         'save and close
         Dim buttonToolSaveAndClose As ButtonTool = CType(Me.ultraToolbarsManager1.Toolbars("Main").Tools(0), ButtonTool)
         ' The first tool keeps its key "Save and Close", so in Delete mode the relabelled button
-        ' still reaches Confirm(True) in ToolClick, with the required-field check.
+        ' still reaches Confirm in ToolClick, without the required-field check, as with the Delete key.
         If Me.STRUKAController.Mode = VallevanMode.Delete Then
             buttonToolSaveAndClose.SharedProps.AppearancesSmall.Appearance.Image = 1
             buttonToolSaveAndClose.SharedProps.Caption = "Delete - " + Me.m_Resources.GetString("captiondelete")
@@ -211,7 +211,7 @@ Public Class STRUKAForm
 
         Select Case e.Tool.Key
             Case "Close" : Me.Close()
-            Case "Save and Close" : Me.Confirm(True)
+            Case "Save and Close" : Me.Confirm(True, Me.STRUKAController.Mode = VallevanMode.Delete)
             Case "Save" : Me.Confirm(False)
             Case "SaveAndNew" : Me.ConfirmAndNew()
 

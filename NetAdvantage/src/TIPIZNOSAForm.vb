@@ -43,8 +43,8 @@ Partial Public Class TIPIZNOSAForm
         m_FrameworkDescription = "Pregled uplatnih računa doprinosa"
 
         ' Tools(0) is the designer's tool keyed "Save and Close". Only its caption and image
-        ' change here, so in Delete mode a click still goes to Confirm(True), with the
-        ' required-field check.
+        ' change here, so in Delete mode a click still goes to Confirm(True), without the
+        ' required-field check, as with the Delete key.
         Dim btCommand As ButtonTool = CType(ultraToolbarsManager1.Toolbars("Main").Tools(0), ButtonTool)
         If Me.TIPIZNOSAController.Mode = VallevanMode.Delete Then
             btCommand.SharedProps.AppearancesSmall.Appearance.Image = 1
@@ -187,7 +187,7 @@ Partial Public Class TIPIZNOSAForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                Confirm(True)
+                Confirm(True, Me.TIPIZNOSAController.Mode = VallevanMode.Delete)
             Case "Save"
                 Confirm(False)
             Case "SaveAndNew"

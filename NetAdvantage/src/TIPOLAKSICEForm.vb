@@ -210,7 +210,7 @@ Public Class TIPOLAKSICEForm
             Case "Close"
                 Close()
             Case "Save and Close"
-                Confirm(True)
+                Confirm(True, Me.TIPOLAKSICEController.Mode = VallevanMode.Delete)
             Case "Save"
                 Confirm(False)
             Case "SaveAndNew"

@@ -162,7 +162,7 @@ Public Class VALUTEForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                Me.Confirm(True)
+                Me.Confirm(True, Me.VALUTEController.Mode = VallevanMode.Delete)
             Case "Save"
                 Me.Confirm(False)
             Case "SaveAndNew"

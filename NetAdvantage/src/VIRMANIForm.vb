@@ -205,7 +205,7 @@ Public Class VIRMANIForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                Me.Confirm(True)
+                Me.Confirm(True, Me.VIRMANIController.Mode = VallevanMode.Delete)
             Case "Save"
                 ' Save, Don't Close
                 Me.Confirm(False)

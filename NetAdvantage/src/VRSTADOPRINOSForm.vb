@@ -198,7 +198,7 @@ Partial Public Class VRSTADOPRINOSForm
                 Me.Close()
 
             Case "Save and Close"
-                Confirm(True)
+                Confirm(True, Me.VRSTADOPRINOSController.Mode = VallevanMode.Delete)
 
             Case "Save"
                 Confirm(False)

@@ -195,7 +195,7 @@ Public Class VRSTAELEMENTForm
                 Me.Close()
 
             Case "Save and Close"
-                Me.Confirm(True)
+                Me.Confirm(True, Me.VRSTAELEMENTController.Mode = VallevanMode.Delete)
 
             Case "Save"
                 Me.Confirm(False)
