@@ -33,6 +33,7 @@ Public Class BENEFICIRANIDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.BENEFICIRANIDataSet)
             dsBENEFICIRANIDataSet1 = Value
+            dv1.Table = dsBENEFICIRANIDataSet1.BENEFICIRANI
         End Set
     End Property
 

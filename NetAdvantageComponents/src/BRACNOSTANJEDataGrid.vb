@@ -27,6 +27,7 @@ Public Class BRACNOSTANJEDataGrid
         End Get
         Set(ByVal Value As BRACNOSTANJEDataSet)
             dsBRACNOSTANJEDataSet1 = Value
+            dv1.Table = dsBRACNOSTANJEDataSet1.BRACNOSTANJE
         End Set
     End Property
 

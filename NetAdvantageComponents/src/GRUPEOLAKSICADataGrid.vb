@@ -32,6 +32,7 @@ Public Class GRUPEOLAKSICADataGrid
         End Get
         Set(ByVal Value As ZalbeNex.GRUPEOLAKSICADataSet)
             dsGRUPEOLAKSICADataSet1 = Value
+            dv1.Table = dsGRUPEOLAKSICADataSet1.GRUPEOLAKSICA
         End Set
     End Property
 

@@ -56,6 +56,7 @@ Get
 End Get
 Set(ByVal Value As ZalbeNex.OBUSTAVADataSet)
  dsOBUSTAVADataSet1 = Value
+ dv1.Table = dsOBUSTAVADataSet1.OBUSTAVA
 End Set
 End Property
 

@@ -57,6 +57,7 @@ Get
 End Get
 Set(ByVal Value As ZalbeNex.OLAKSICEDataSet)
  dsOLAKSICEDataSet1 = Value
+ dv1.Table = dsOLAKSICEDataSet1.OLAKSICE
 End Set
 End Property
 

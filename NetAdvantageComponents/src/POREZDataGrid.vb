@@ -73,6 +73,7 @@ Public Class POREZDataGrid
 		End Get
 		Set(ByVal Value As POREZDataSet)
 			dsPOREZDataSet1 = Value
+			dv1.Table = dsPOREZDataSet1.POREZ
 		End Set
 	End Property
 

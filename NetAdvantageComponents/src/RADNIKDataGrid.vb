@@ -33,6 +33,7 @@ Public Class RADNIKDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.RADNIKDataSet)
             dsRADNIKDataSet1 = Value
+            dv1.Table = dsRADNIKDataSet1.RADNIK
         End Set
     End Property
 

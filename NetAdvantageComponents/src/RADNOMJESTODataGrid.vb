@@ -39,6 +39,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.RADNOMJESTODataSet)
             dsRADNOMJESTODataSet1 = Value
+            dv1.Table = dsRADNOMJESTODataSet1.RADNOMJESTO
         End Set
     End Property
 

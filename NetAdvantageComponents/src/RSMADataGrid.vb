@@ -44,6 +44,7 @@ Public Class RSMADataGrid : Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.RSMADataSet)
             dsRSMADataSet1 = Value
+            dv1.Table = dsRSMADataSet1.RSMA
         End Set
     End Property
 

@@ -59,6 +59,7 @@ Public Class RSVRSTEOBRACUNADataGrid
         End Get
         Set(ByVal Value As ZalbeNex.RSVRSTEOBRACUNADataSet)
             dsRSVRSTEOBRACUNADataSet1 = Value
+            dv1.Table = dsRSVRSTEOBRACUNADataSet1.RSVRSTEOBRACUNA
         End Set
     End Property
 

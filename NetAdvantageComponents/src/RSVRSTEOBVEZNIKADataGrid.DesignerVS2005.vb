@@ -58,6 +58,7 @@ Public Class RSVRSTEOBVEZNIKADataGrid
         End Get
         Set(ByVal Value As ZalbeNex.RSVRSTEOBVEZNIKADataSet)
             dsRSVRSTEOBVEZNIKADataSet1 = Value
+            dv1.Table = dsRSVRSTEOBVEZNIKADataSet1.RSVRSTEOBVEZNIKA
         End Set
     End Property
 

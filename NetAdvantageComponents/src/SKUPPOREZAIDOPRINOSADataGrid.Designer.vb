@@ -18,6 +18,7 @@ Partial Public Class SKUPPOREZAIDOPRINOSADataGrid
 		End Get
 		Set(ByVal Value As ZalbeNex.SKUPPOREZAIDOPRINOSADataSet)
 			dsSKUPPOREZAIDOPRINOSADataSet1 = Value
+			dv1.Table = dsSKUPPOREZAIDOPRINOSADataSet1.SKUPPOREZAIDOPRINOSA
 		End Set
 	End Property
 

@@ -18,6 +18,7 @@ Partial Public Class STRUCNASPREMADataGrid
 		End Get
 		Set(ByVal Value As ZalbeNex.STRUCNASPREMADataSet)
 			dsSTRUCNASPREMADataSet1 = Value
+			dv1.Table = dsSTRUCNASPREMADataSet1.STRUCNASPREMA
 		End Set
 	End Property
 

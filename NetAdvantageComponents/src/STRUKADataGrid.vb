@@ -45,6 +45,7 @@ Public Class STRUKADataGrid
         End Get
         Set(ByVal Value As ZalbeNex.STRUKADataSet)
             dsSTRUKADataSet1 = Value
+            dv1.Table = dsSTRUKADataSet1.STRUKA
         End Set
     End Property
 

@@ -45,6 +45,7 @@ Public Class TIPIZNOSADataGrid
         End Get
         Set(ByVal Value As ZalbeNex.TIPIZNOSADataSet)
             dsTIPIZNOSADataSet1 = Value
+            dv1.Table = dsTIPIZNOSADataSet1.TIPIZNOSA
         End Set
     End Property
 

@@ -45,6 +45,7 @@ Public Class TIPOLAKSICEDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.TIPOLAKSICEDataSet)
             dsTIPOLAKSICEDataSet1 = Value
+            dv1.Table = dsTIPOLAKSICEDataSet1.TIPOLAKSICE
         End Set
     End Property
 

@@ -53,6 +53,7 @@ Public Class TITULADataGrid
         End Get
         Set(ByVal Value As ZalbeNex.TITULADataSet)
             dsTITULADataSet1 = Value
+            dv1.Table = dsTITULADataSet1.TITULA
         End Set
     End Property
 

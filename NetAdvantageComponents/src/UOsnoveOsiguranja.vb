@@ -44,6 +44,7 @@ Public Class OSNOVAOSIGURANJADataGrid
         End Get
         Set(ByVal Value As OSNOVAOSIGURANJADataSet)
             dsOSNOVAOSIGURANJADataSet1 = Value
+            dv1.Table = dsOSNOVAOSIGURANJADataSet1.OSNOVAOSIGURANJA
         End Set
     End Property
 
@@ -326,6 +327,7 @@ Public Class OSOBNIODBITAKDataGrid
         End Get
         Set(ByVal Value As OSOBNIODBITAKDataSet)
             dsOSOBNIODBITAKDataSet1 = Value
+            dv1.Table = dsOSOBNIODBITAKDataSet1.OSOBNIODBITAK
         End Set
     End Property
 

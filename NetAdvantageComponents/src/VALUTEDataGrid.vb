@@ -36,6 +36,7 @@ Public Class VALUTEDataGrid
     End Get
     Set(ByVal Value As ZalbeNex.ValuteDataSet)
       dsValuteDataSet1 = Value
+      dv1.Table = dsValuteDataSet1.Valute
     End Set
   End Property
 

@@ -36,6 +36,7 @@ Public Class VIRMANIDataGrid
     End Get
     Set(ByVal Value As ZalbeNex.VirmaniDataSet)
       dsVirmaniDataSet1 = Value
+      dv1.Table = dsVirmaniDataSet1.Virmani
     End Set
   End Property
 

@@ -32,6 +32,7 @@ Public Class VRSTADOPRINOSDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.VRSTADOPRINOSDataSet)
             dsVRSTADOPRINOSDataSet1 = Value
+            dv1.Table = dsVRSTADOPRINOSDataSet1.VRSTADOPRINOS
         End Set
     End Property
 

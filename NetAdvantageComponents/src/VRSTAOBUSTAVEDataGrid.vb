@@ -74,6 +74,7 @@ Public Class VRSTAOBUSTAVEDataGrid
         End Get
         Set(ByVal Value As VRSTAOBUSTAVEDataSet)
             dsVRSTAOBUSTAVEDataSet1 = Value
+            dv1.Table = dsVRSTAOBUSTAVEDataSet1.VRSTEOBUSTAVA
         End Set
     End Property
 

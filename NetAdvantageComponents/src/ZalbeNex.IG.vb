@@ -42,6 +42,7 @@ Public Class KORISNIKDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.KORISNIKDataSet)
             dsKORISNIKDataSet1 = Value
+            dv1.Table = dsKORISNIKDataSet1.KORISNIK
         End Set
     End Property
 #End Region
@@ -370,6 +371,7 @@ Public Class OBRACUNDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.OBRACUNDataSet)
             dsOBRACUNDataSet1 = Value
+            dv1.Table = dsOBRACUNDataSet1.OBRACUN
         End Set
     End Property
 #End Region

@@ -35,6 +35,7 @@ Public Class OPCINADataGrid
         End Get
         Set(ByVal Value As ZalbeNex.OPCINADataSet)
             dsOPCINADataSet1 = Value
+            dv1.Table = dsOPCINADataSet1.OPCINA
         End Set
     End Property
 
@@ -451,6 +452,7 @@ Public Class ORGDIODataGrid
         End Get
         Set(ByVal Value As ZalbeNex.ORGDIODataSet)
             dsORGDIODataSet1 = Value
+            dv1.Table = dsORGDIODataSet1.ORGDIO
         End Set
     End Property
 
