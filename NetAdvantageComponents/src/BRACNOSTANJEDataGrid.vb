@@ -64,7 +64,7 @@ Public Class BRACNOSTANJEDataGrid
 
     Private m_FillByPage As Boolean = False
     'Paging
-    <Category("Vallevan Work With "), DefaultValue(True)> Public Overridable Property FillByPage() As Boolean
+    <Category("Vallevan Work With "), DefaultValue(False)> Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
         End Get

@@ -63,7 +63,7 @@ Partial Public Class BRACNOSTANJEUserDataGrid
     ''' These properties store nothing here and forward to the inner grid. DefaultValue only
     ''' tells the designer when to skip serializing; it does not set the grid's starting value.
     ''' </summary>
-    <DefaultValue(True), _
+    <DefaultValue(False), _
         Category("Vallevan Work With ")> Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

@@ -82,7 +82,7 @@ Public Class DOPRINOSDataGrid
     End Property
 
 
-    <DefaultValue(True), Category("Vallevan Work With ")> _
+    <DefaultValue(False), Category("Vallevan Work With ")> _
             Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage

@@ -53,7 +53,7 @@ Public Class DOPRINOSUserDataGrid
     ''' properties below.
     ''' </summary>
     <System.ComponentModel.Category("Vallevan Work With ") _
-    , System.ComponentModel.DefaultValue(True)> _
+    , System.ComponentModel.DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

@@ -56,7 +56,7 @@ Public Class GRUPEOLAKSICADataGrid
     End Property
 
     Private m_FillByPage As Boolean = False
-    <DefaultValue(True)> _
+    <DefaultValue(False)> _
     <Category("Vallevan Work With ")> Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage

@@ -41,7 +41,7 @@ Partial Public Class GRUPEOLAKSICAUserDataGrid
         End Get
     End Property
 
-    <DefaultValue(True), Category("Vallevan Work With ")> _
+    <DefaultValue(False), Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

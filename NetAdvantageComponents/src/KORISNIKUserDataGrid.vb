@@ -47,7 +47,7 @@ Public Class KORISNIKUserDataGrid
     End Property
 
     '************************************************************
-    <System.ComponentModel.DefaultValue(True), _
+    <System.ComponentModel.DefaultValue(False), _
         System.ComponentModel.Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get

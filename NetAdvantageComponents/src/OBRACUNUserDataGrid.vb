@@ -66,7 +66,7 @@ Partial Public Class OBRACUNUserDataGrid
         End Get
     End Property
 
-    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(True)> Public Overridable Property [FillByPage]() As Boolean
+    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(False)> Public Overridable Property [FillByPage]() As Boolean
         Get
             Return Me.DataGrid.FillByPage
         End Get

@@ -48,7 +48,7 @@ Partial Public Class OBUSTAVAUserDataGrid
     ''' DefaultValue only tells the designer when to skip serializing; it does not set the value.
     ''' </summary>
     <Category("Vallevan Work With "), _
-    DefaultValue(True)> _
+    DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return Me.DataGrid.FillByPage

@@ -82,7 +82,7 @@ Get
 End Get
 End Property
 
-<DefaultValue(True), _
+<DefaultValue(False), _
 Category("Vallevan Work With ")> _
 Public Overridable Property FillByPage() As Boolean
 Get

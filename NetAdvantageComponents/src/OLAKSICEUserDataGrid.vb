@@ -47,7 +47,7 @@ Partial Public Class OLAKSICEUserDataGrid
     ''' DefaultValue here only tells the designer when to skip saving the value. The actual
     ''' value lives in the inner grid.
     ''' </summary>
-    <System.ComponentModel.DefaultValue(True)> _
+    <System.ComponentModel.DefaultValue(False)> _
     <System.ComponentModel.Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get

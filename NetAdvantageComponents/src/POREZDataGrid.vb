@@ -110,7 +110,7 @@ Public Class POREZDataGrid
 	''' <summary>
 	''' 	Set Fill By Page Option
 	''' </summary>
-	<DefaultValue(True), Category("Vallevan Work With ")> _
+	<DefaultValue(False), Category("Vallevan Work With ")> _
 	Public Overridable Property FillByPage() As Boolean
 		Get
 			Return m_FillByPage

@@ -66,7 +66,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
     End Property
 
 
-    <System.ComponentModel.DefaultValue(True), System.ComponentModel.Category("Vallevan Work With ")> Public Overridable Property FillByPage() As Boolean
+    <System.ComponentModel.DefaultValue(False), System.ComponentModel.Category("Vallevan Work With ")> Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
         End Get

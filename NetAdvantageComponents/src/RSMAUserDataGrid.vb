@@ -56,7 +56,7 @@ Partial Public Class RSMAUserDataGrid
     ''' These properties keep no state of their own; they read and write the inner grid, so they
     ''' follow whichever grid DataGrid currently points to.
     ''' </summary>
-    <DefaultValue(True)> _
+    <DefaultValue(False)> _
      <Category("Vallevan Work With ")> _
      Public Overridable Property FillByPage() As Boolean
         Get

@@ -86,7 +86,7 @@ Public Class RSVRSTEOBVEZNIKADataGrid
         End Get
     End Property
 
-    <DefaultValue(True), Category("Vallevan Work With ")> _
+    <DefaultValue(False), Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage

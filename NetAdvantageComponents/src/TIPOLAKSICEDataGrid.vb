@@ -71,7 +71,7 @@ Public Class TIPOLAKSICEDataGrid
         End Get
     End Property
 
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage

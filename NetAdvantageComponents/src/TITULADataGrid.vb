@@ -83,7 +83,7 @@ Public Class TITULADataGrid
 
     End Property
     ' Begin paged datagrid
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
   Overridable Public Property FillByPage() As Boolean
 
         Get

@@ -70,7 +70,7 @@ Public Class OSNOVAOSIGURANJADataGrid
             Return dv1
         End Get
     End Property
-    <DefaultValue(True), _
+    <DefaultValue(False), _
         Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
@@ -352,7 +352,7 @@ Public Class OSOBNIODBITAKDataGrid
             Return dv1
         End Get
     End Property
-    <DefaultValue(True), _
+    <DefaultValue(False), _
         Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get

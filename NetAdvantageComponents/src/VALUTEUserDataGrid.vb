@@ -50,7 +50,7 @@ Public Class VALUTEUserDataGrid
         End Get
     End Property
 
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return DataGrid.FillByPage

@@ -67,7 +67,7 @@ Public Class VIRMANIDataGrid
   End Property
 
   <System.ComponentModel.Category("Vallevan Work With "), _
-      System.ComponentModel.DefaultValue(True)> _
+      System.ComponentModel.DefaultValue(False)> _
   Public Overridable Property FillByPage() As Boolean
     Get
       Return m_FillByPage

@@ -79,7 +79,7 @@ Public Class KORISNIKDataGrid
 
 #Region "--------=FillByPage ----------------------------------------------------------"
     <System.ComponentModel.Category("Vallevan Work With "), _
-     System.ComponentModel.DefaultValue(True)> _
+     System.ComponentModel.DefaultValue(False)> _
      Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -408,7 +408,7 @@ Public Class OBRACUNDataGrid
 
 #Region "--------=FillByPage ----------------------------------------------------------"
     <System.ComponentModel.Category("Vallevan Work With "), _
-     System.ComponentModel.DefaultValue(True)> _
+     System.ComponentModel.DefaultValue(False)> _
      Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage

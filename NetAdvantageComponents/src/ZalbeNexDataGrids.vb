@@ -67,7 +67,7 @@ Public Class OPCINADataGrid
     '''<summary>
     'Gets/Sets the boolean property that determines if the VallevanDataGrid will be filled by page or all rows
     '''</summary>
-    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(True)> Public Overridable Property FillByPage() As Boolean
+    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(False)> Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
         End Get
@@ -484,7 +484,7 @@ Public Class ORGDIODataGrid
     '''<summary>
     'Gets/Sets the boolean property that determines if the VallevanDataGrid will be filled by page or all rows
     '''</summary>
-    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(True)> Public Overridable Property FillByPage() As Boolean
+    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(False)> Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
         End Get
