@@ -176,6 +176,7 @@ Public Class BANKEDataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(ex.Message)
 

@@ -176,6 +176,7 @@ Public Class BENEFICIRANIDataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(ex.Message)
 
@@ -289,6 +290,7 @@ Public Class BENEFICIRANIDataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(ex.Message)
 

@@ -180,6 +180,7 @@ Public Class BRACNOSTANJEDataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(ex.Message)
         End Try
     End Sub
@@ -273,6 +274,7 @@ Public Class BRACNOSTANJEDataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(ex.Message)
         End Try
     End Sub

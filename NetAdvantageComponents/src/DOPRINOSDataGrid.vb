@@ -201,6 +201,7 @@ Public Class DOPRINOSDataGrid
                 ResumeBindingPostThread()
             End If
         Catch dexp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(dexp.Message)
         End Try
     End Sub
@@ -291,6 +292,7 @@ Public Class DOPRINOSDataGrid
                 ResumeBindingPostThread()
             End If
         Catch dexp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(dexp.Message)
         End Try
     End Sub

@@ -193,6 +193,7 @@ Public Class ELEMENTDataGrid
                 ResumeBindingPostThread()
             End If
         Catch dexp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(dexp.Message)
         End Try
     End Sub
@@ -281,6 +282,7 @@ Public Class ELEMENTDataGrid
                 ResumeBindingPostThread()
             End If
         Catch dexp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(dexp.Message)
         End Try
     End Sub

@@ -158,6 +158,7 @@ Public Class GRUPEOLAKSICADataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(ex.Message)
 
@@ -247,6 +248,7 @@ Public Class GRUPEOLAKSICADataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(ex.Message)
 

@@ -187,6 +187,7 @@ Private Sub FillDataThread(ByVal state As Object)
       ResumeBindingPostThread()
     End If
   Catch ex As Vallevan.Exception
+    If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
     ShowMessage(ex.Message)
   End Try
 
@@ -287,6 +288,7 @@ Private Sub ReFillDataThread(ByVal state As Object)
     End If
 
   Catch ex As Vallevan.Exception
+    If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
     ShowMessage(ex.Message)
   End Try
 End Sub

@@ -252,6 +252,7 @@ Public Class POREZDataGrid
                    ResumeBindingPostThread()
                End If
            Catch ex As Vallevan.Exception
+               If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
                ShowMessage(ex.Message)
            End Try
        End Sub
@@ -357,6 +358,7 @@ Public Class POREZDataGrid
                    ResumeBindingPostThread()
                End If
            Catch ex As Vallevan.Exception
+               If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
                ShowMessage(ex.Message)
            End Try
        End Sub

@@ -279,6 +279,7 @@ Public Class RADNIKDataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(ex.Message)
 
@@ -368,6 +369,7 @@ Public Class RADNIKDataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(ex.Message)
 

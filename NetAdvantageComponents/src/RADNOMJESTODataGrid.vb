@@ -161,6 +161,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
             End If
 
         Catch exp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(exp.Message)
         End Try
     End Sub
@@ -257,6 +258,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
             End If
 
         Catch exp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(exp.Message)
         End Try
 

@@ -185,6 +185,7 @@ Public Class RSMADataGrid : Inherits VallevanDataGrid
             End If
 
         Catch exp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(exp.Message)
         End Try
     End Sub
@@ -283,6 +284,7 @@ Public Class RSMADataGrid : Inherits VallevanDataGrid
             End If
 
         Catch exp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(exp.Message)
         End Try
 

@@ -197,6 +197,7 @@ Public Class RSVRSTEOBRACUNADataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub
@@ -280,6 +281,7 @@ Public Class RSVRSTEOBRACUNADataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub

@@ -195,6 +195,7 @@ Public Class RSVRSTEOBVEZNIKADataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ' Only Vallevan exceptions are reported to the user; other exceptions leave this
             ' method.
             ShowMessage(de.Message)
@@ -277,6 +278,7 @@ Public Class RSVRSTEOBVEZNIKADataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub

@@ -83,6 +83,7 @@ Partial Public Class SKUPPOREZAIDOPRINOSADataGrid
 				ResumeBindingPostThread()
 			End If
 		Catch e As Vallevan.Exception
+			If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 			ShowMessage(e.Message)
 		End Try
 	End Sub
@@ -172,6 +173,7 @@ Partial Public Class SKUPPOREZAIDOPRINOSADataGrid
 			End If
 
 		Catch e As Vallevan.Exception
+			If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 			ShowMessage(e.Message)
 		End Try
 	End Sub

@@ -83,6 +83,7 @@ Partial Public Class STRUCNASPREMADataGrid
 				ResumeBindingPostThread()
 			End If
 		Catch e As Vallevan.Exception
+			If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 			ShowMessage(e.Message)
 		End Try
 	End Sub
@@ -171,6 +172,7 @@ Partial Public Class STRUCNASPREMADataGrid
 			End If
 
 		Catch e As Vallevan.Exception
+			If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 			ShowMessage(e.Message)
 		End Try
 	End Sub

@@ -170,6 +170,7 @@ Public Class TIPIZNOSADataGrid
                 ResumeBindingPostThread()
             End If
         Catch VEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(VEx.Message)
         End Try
     End Sub

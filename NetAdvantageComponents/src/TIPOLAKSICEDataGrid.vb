@@ -170,6 +170,7 @@ Public Class TIPOLAKSICEDataGrid
                 ResumeBindingPostThread()
             End If
         Catch VEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(VEx.Message)
         End Try
     End Sub
@@ -273,6 +274,7 @@ Public Class TIPOLAKSICEDataGrid
                 ResumeBindingPostThread()
             End If
         Catch VEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(VEx.Message)
         End Try
     End Sub

@@ -191,6 +191,7 @@ Public Class TITULADataGrid
                 Me.ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
 
@@ -288,6 +289,7 @@ Public Class TITULADataGrid
                 Me.ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub

@@ -174,6 +174,7 @@ Public Class OSNOVAOSIGURANJADataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub
@@ -273,6 +274,7 @@ Public Class OSNOVAOSIGURANJADataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub
@@ -445,6 +447,7 @@ Public Class OSOBNIODBITAKDataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub
@@ -533,6 +536,7 @@ Public Class OSOBNIODBITAKDataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub

@@ -170,6 +170,7 @@ Public Class VIRMANIDataGrid
         ResumeBindingPostThread()
       End If
     Catch de As Vallevan.Exception
+      If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
       ShowMessage(de.Message)
     End Try
 
@@ -274,6 +275,7 @@ Public Class VIRMANIDataGrid
       End If
 
     Catch de As Vallevan.Exception
+      If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
       ShowMessage(de.Message)
     End Try
 

@@ -215,6 +215,7 @@ Public Class VRSTAELEMENTDataGrid
                 ResumeBindingPostThread()
             End If
         Catch vallevanException As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(vallevanException.Message)
         End Try
     End Sub

@@ -217,6 +217,7 @@ Public Class VRSTAOBUSTAVEDataGrid
                 ResumeBindingPostThread()
             End If
         Catch vallevanException As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(vallevanException.Message)
         End Try
     End Sub
@@ -317,6 +318,7 @@ Public Class VRSTAOBUSTAVEDataGrid
                 ResumeBindingPostThread()
             End If
         Catch vallevanException As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(vallevanException.Message)
         End Try
     End Sub

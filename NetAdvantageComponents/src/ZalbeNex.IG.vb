@@ -202,6 +202,7 @@ Public Class KORISNIKDataGrid
             End If
 
         Catch e As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(e.Message)
         End Try
     End Sub
@@ -305,8 +306,7 @@ Public Class KORISNIKDataGrid
             End If
 
         Catch e As Vallevan.Exception
-            ' After a Vallevan.Exception, ResumeBindingPostThread is not reached, so
-            ' GridLoading stays True and scrolling requests no more pages.
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(e.Message)
         End Try
 
@@ -527,6 +527,7 @@ Public Class OBRACUNDataGrid
             End If
 
         Catch e As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(e.Message)
         End Try
     End Sub
@@ -618,8 +619,7 @@ Public Class OBRACUNDataGrid
             End If
 
         Catch e As Vallevan.Exception
-            ' After this, ResumeBindingPostThread is not reached, so GridLoading stays True
-            ' and no further page is requested.
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(e.Message)
         End Try
 

@@ -205,6 +205,7 @@ Public Class OPCINADataGrid
             End If
 
         Catch oEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(oEx.Message)
 
@@ -367,6 +368,7 @@ Public Class OPCINADataGrid
             End If
 
         Catch oEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(oEx.Message)
 
@@ -615,6 +617,7 @@ Public Class ORGDIODataGrid
             End If
 
         Catch oEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(oEx.Message)
 
@@ -762,6 +765,7 @@ Public Class ORGDIODataGrid
             End If
 
         Catch oEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(oEx.Message)
 
