@@ -63,6 +63,23 @@ Public Class CodeListTests
     End Sub
 
     <Fact>
+    Public Sub NewGroupIsSavedAfterThePeriodIsChanged()
+        Using screen As New NetAdvantage.SKUPPOREZAIDOPRINOSAWorkWith
+            screen.Show()
+            Application.DoEvents()
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.SKUPPOREZAIDOPRINOSAForm)
+                                                  ' The user picks another period, then names the new group and saves it.
+                                                  Dim picker = CType(BankDialogTests.Editor(d, "dateCB"), DateTimePicker)
+                                                  picker.Value = picker.Value.AddDays(-1)
+                                                  BankDialogTests.Editor(d, "textNAZIVSKUPPOREZAIDOPRINOSA").Text = "Grupa B"
+                                                  d.ValidateChildren()
+                                                  d.Confirm(True)
+                                              End Sub, Sub() BankDialogTests.Task(screen, "INS"))
+        End Using
+        Assert.Equal("Grupa B", Scalar("SELECT NAZIVSKUPPOREZAIDOPRINOSA FROM SKUPPOREZAIDOPRINOSA WHERE IDSKUPPOREZAIDOPRINOSA = 1"))
+    End Sub
+
+    <Fact>
     Public Sub TaxCellOfTheAddRowTakesAClickAfterItsName()
         Sql("INSERT INTO POREZ (IDPOREZ, NAZIVPOREZ) VALUES (@p0, @p1)", 5, "Porez na dohodak")
         Using screen As New NetAdvantage.SKUPPOREZAIDOPRINOSAWorkWith
