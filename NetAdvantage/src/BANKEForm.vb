@@ -199,7 +199,7 @@ Public Class BANKEForm
                 Me.Close()
 
             Case "Save and Close"
-                Me.Confirm(True)
+                Me.Confirm(True, Me.BANKEController.Mode = VallevanMode.Delete)
 
             Case "Save"
                 Me.Confirm(False)

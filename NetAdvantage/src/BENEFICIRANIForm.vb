@@ -186,7 +186,7 @@ Public Class BENEFICIRANIForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                Me.Confirm(True)
+                Me.Confirm(True, Me.BENEFICIRANIController.Mode = VallevanMode.Delete)
             Case "Save"
                 Me.Confirm(False)
             Case "SaveAndNew"

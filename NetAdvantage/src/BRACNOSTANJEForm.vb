@@ -40,8 +40,7 @@ Public Class BRACNOSTANJEForm
 
         If Me.BRACNOSTANJEController.Mode = Vallevan.VallevanMode.Delete Then
             ' The tool keeps its "Save and Close" key, so in Delete mode a click still goes to
-            ' Confirm(True), which runs ProvjeraObveznihPolja. Only the Delete key skips that
-            ' check.
+            ' Confirm(True), which skips ProvjeraObveznihPolja, as the Delete key does.
             SaveandClose.SharedProps.AppearancesSmall.Appearance.Image = 1
             SaveandClose.SharedProps.Caption = "Delete - " & m_Resources.GetString("captiondelete")
             SaveandClose.SharedProps.CustomizerCaption = m_Resources.GetString("captiondelete")
@@ -191,7 +190,7 @@ Public Class BRACNOSTANJEForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                Confirm(True)
+                Confirm(True, Me.BRACNOSTANJEController.Mode = VallevanMode.Delete)
             Case "Save"
                 Confirm(False)
             Case "SaveAndNew"

@@ -156,7 +156,7 @@ Public Partial Class DOPRINOSForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                Confirm(True)
+                Confirm(True, Me.DOPRINOSController.Mode = VallevanMode.Delete)
             Case "Save"
                 Confirm(False)
             Case "SaveAndNew"

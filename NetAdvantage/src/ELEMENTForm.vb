@@ -45,8 +45,8 @@ Public Class ELEMENTForm
 
         If (Me.ELEMENTController.Mode = VallevanMode.Delete) Then
             ' Item(0) is the designer's "Save and Close" tool. Only its caption and image change
-            ' in Delete mode, so clicking it still runs Confirm(True) with the required-field
-            ' check.
+            ' in Delete mode, so clicking it still runs Confirm(True), without the required-field
+            ' check, as with the Delete key.
             With ultraToolbarsManager1.Toolbars("Main").Tools.Item(0)
                 CType(.SharedProps, Infragistics.Win.UltraWinToolbars.ToolPropsBase).AppearancesSmall.Appearance.Image = 1
                 CType(.SharedProps, Infragistics.Win.UltraWinToolbars.ToolPropsBase).Caption = "Delete - " & m_Resources.GetString("captiondelete")
@@ -213,7 +213,7 @@ Public Class ELEMENTForm
                 Me.Close()
 
             Case "Save and Close"
-                Me.Confirm(True)
+                Me.Confirm(True, Me.ELEMENTController.Mode = VallevanMode.Delete)
 
             Case "Save"
                 Me.Confirm(False)

@@ -179,7 +179,7 @@ Public Class GRUPEOLAKSICAForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                Confirm(True)
+                Confirm(True, Me.GRUPEOLAKSICAController.Mode = VallevanMode.Delete)
             Case "Save"
                 Confirm(False)
             Case "SaveAndNew"

@@ -198,7 +198,7 @@ Public Class KORISNIKForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                Confirm(True)
+                Confirm(True, Me.KORISNIKController.Mode = VallevanMode.Delete)
             Case "Save"
                 Confirm(False)
             Case "SaveAndNew"

@@ -231,7 +231,7 @@ Partial Public Class OBRACUNForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                Confirm(True)
+                Confirm(True, Me.OBRACUNController.Mode = VallevanMode.Delete)
             Case "Save"
                 Confirm(False)
             Case "SaveAndNew"

@@ -204,7 +204,7 @@ Partial Public Class OLAKSICEForm
                 Me.Close()
 
             Case "Save and Close"
-                Me.Confirm(True)
+                Me.Confirm(True, Me.OLAKSICEController.Mode = VallevanMode.Delete)
 
             Case "Save"
                 Me.Confirm(False)

@@ -49,8 +49,8 @@ Partial Public Class OPCINAForm
 		m_FrameworkDescription = "Općine"
 
 		' Tools(0) is the designer's "Save and Close" button. In Delete mode only its caption and
-		' image change; its key stays "Save and Close", so a click still runs Confirm(True, False)
-		' with the field check.
+		' image change; its key stays "Save and Close", so a click still runs Confirm(True, True)
+		' without the field check, as with the Delete key.
 		btnSaveAndClose = ultraToolbarsManager1.Toolbars("Main").Tools(0)
 		If OPCINAController.Mode = VallevanMode.Delete Then
 			btnSaveAndClose.SharedProps.AppearancesSmall.Appearance.Image = 1
@@ -178,7 +178,7 @@ Partial Public Class OPCINAForm
 			Case "Close"
 				Me.Close()
             Case "Save and Close"
-                Confirm(True, False)
+                Confirm(True, Me.OPCINAController.Mode = VallevanMode.Delete)
             Case "Save"
                 Confirm(False, False)
             Case "SaveAndNew"

@@ -193,7 +193,7 @@ Partial Public Class ORGDIOForm
 
 
             Case "Save and Close"
-                Confirm(True)
+                Confirm(True, Me.ORGDIOController.Mode = VallevanMode.Delete)
 
             Case "Save"
                 Confirm(False)

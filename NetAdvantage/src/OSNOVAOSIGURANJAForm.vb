@@ -175,7 +175,7 @@ Public Class OSNOVAOSIGURANJAForm
       Case "Close"
         Close()
       Case "Save and Close"
-        Confirm(True)
+        Confirm(True, Me.OSNOVAOSIGURANJAController.Mode = VallevanMode.Delete)
       Case "Save"
         Confirm(False)
       Case "SaveAndNew"

@@ -175,7 +175,7 @@ Partial Public Class OSOBNIODBITAKForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                confirm(True)
+                confirm(True, Me.OSOBNIODBITAKController.Mode = VallevanMode.Delete)
             Case "Save"
                 confirm(False)
             Case "SaveAndNew"

@@ -44,8 +44,8 @@ Public Class POREZForm
 
         Dim buttonTool As Infragistics.Win.UltraWinToolbars.ButtonTool
         ' Item(0) is the designer's tool keyed "Save and Close". Only its captions change here, so
-        ' in Delete mode a click still goes to Confirm(True, False) and runs the required-field
-        ' check, unlike the Delete key.
+        ' in Delete mode a click still goes to Confirm(True, True) and skips the required-field
+        ' check, as the Delete key does.
         buttonTool = DirectCast(Me.ultraToolbarsManager1.Toolbars("Main").Tools.Item(0), Infragistics.Win.UltraWinToolbars.ButtonTool)
 
         If Me.POREZController.Mode = VallevanMode.Delete Then
@@ -188,7 +188,7 @@ Public Class POREZForm
                 Me.Close()
 
             Case "Save and Close"
-                Me.Confirm(True, False)
+                Me.Confirm(True, Me.POREZController.Mode = VallevanMode.Delete)
 
             Case "Save"
                 Me.Confirm(False, False)

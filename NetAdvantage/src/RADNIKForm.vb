@@ -171,7 +171,7 @@ Partial Public Class RADNIKForm
 			Case "Close"
 				Me.Close()
 			Case "Save and Close"
-                Confirm(True)
+                Confirm(True, Me.RADNIKController.Mode = VallevanMode.Delete)
             Case "Save"
                 Confirm(False)
             Case "SaveAndNew"

@@ -163,7 +163,7 @@ Public Class RADNOMJESTOForm
 				Me.Close()
 
 			Case "Save and Close"
-				Me.Confirm(True)
+				Me.Confirm(True, Me.RADNOMJESTOController.Mode = VallevanMode.Delete)
 
 			Case "Save"
 				Me.Confirm(False)

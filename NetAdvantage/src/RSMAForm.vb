@@ -181,7 +181,7 @@ Public Class RSMAForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                Me.Confirm(True)
+                Me.Confirm(True, Me.RSMAController.Mode = VallevanMode.Delete)
             Case "Save"
                 Me.Confirm(False)
             Case "SaveAndNew"

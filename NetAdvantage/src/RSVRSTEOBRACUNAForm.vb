@@ -209,7 +209,7 @@ Public Class RSVRSTEOBRACUNAForm
                 Me.Close()
             ' This is the designer key of Tools(0), whichever caption Load gave it.
             Case "Save and Close"
-                Confirm(True)
+                Confirm(True, Me.RSVRSTEOBRACUNAController.Mode = VallevanMode.Delete)
             Case "Save"
                 Confirm(False)
             Case "SaveAndNew"

@@ -191,7 +191,7 @@ Partial Public Class RSVRSTEOBVEZNIKAForm
                 Me.Close()
 
             Case "Save and Close"
-                Confirm(True)
+                Confirm(True, Me.RSVRSTEOBVEZNIKAController.Mode = VallevanMode.Delete)
 
             Case "Save"
                 Confirm(False)

@@ -42,7 +42,7 @@ Partial Public Class cfrmRADNIKForm
         If Me.RADNIKController.Mode = Vallevan.VallevanMode.Delete Then
             ' Tools(0) is the designer's "Save and Close" button. In Delete mode only its caption
             ' and image change. Its key stays the same, so a click still runs Confirm(True), which
-            ' checks the required fields.
+            ' skips the required-field check, as the Delete key does.
             CType(Me.ultraToolbarsManager1.Toolbars("Main").Tools(0), Infragistics.Win.UltraWinToolbars.ButtonTool).SharedProps.AppearancesSmall.Appearance.Image = 1
             CType(Me.ultraToolbarsManager1.Toolbars("Main").Tools(0), Infragistics.Win.UltraWinToolbars.ButtonTool).SharedProps.Caption = "Delete - " & m_Resources.GetString("captiondelete")
             CType(Me.ultraToolbarsManager1.Toolbars("Main").Tools(0), Infragistics.Win.UltraWinToolbars.ButtonTool).SharedProps.CustomizerCaption = m_Resources.GetString("captiondelete")
@@ -173,7 +173,7 @@ Partial Public Class cfrmRADNIKForm
             Case "Close"
                 Me.Close()
             Case "Save and Close"
-                Me.Confirm(True)
+                Me.Confirm(True, Me.RADNIKController.Mode = Vallevan.VallevanMode.Delete)
             Case "Save"
                 Me.Confirm(False)
             Case "SaveAndNew"
