@@ -197,8 +197,8 @@ Public Class BENEFICIRANIDataGrid
     End Sub
 
     ''' <summary>
-    ''' Undoes PreFill and must run on the UI thread, which is why the worker threads marshal
-    ''' here through Invoke.
+    ''' Undoes PreFill and must run on the UI thread, which is why the load methods marshal
+    ''' here through Invoke when called off it.
     ''' </summary>
     Private Sub ResumeBindingPostThread()
 
@@ -252,13 +252,12 @@ Public Class BENEFICIRANIDataGrid
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
 
-        ' QueueUserWorkItem passes only one state object, which is the principal, so the start
+        ' ReFillDataThread takes only one state object, which is the principal, so the start
         ' row goes through this field.
         startRowThread = startRow
 
-        ' The worker gets the caller's principal, so the adapter runs under the same identity
-        ' as the UI thread.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf Me.ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ' The page loads on the calling thread, so the bound table changes on the UI thread.
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 

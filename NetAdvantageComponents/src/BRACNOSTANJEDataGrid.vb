@@ -8,7 +8,7 @@ Imports ZalbeNex
 
 ''' <summary>
 ''' Grid over the BRACNOSTANJE table. Fill reloads on the calling thread; Refill loads one
-''' page on a thread-pool thread and is triggered by scrolling to the end of the loaded rows.
+''' page on the calling thread too and is triggered by scrolling to the end of the loaded rows.
 ''' </summary>
 Public Class BRACNOSTANJEDataGrid
     Inherits NetAdvantage.Components.VallevanDataGrid
@@ -240,13 +240,12 @@ Public Class BRACNOSTANJEDataGrid
         ' The start row reaches the worker through a field; the scroll handler's GridLoading check
         ' keeps it from starting a second load while one runs.
         Me.startRowThread = startRow
-        ' The caller's principal is passed so the pool thread runs the data access under the same
-        ' identity.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ' The page loads on the calling thread, so the bound table changes on the UI thread.
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
     '
     ' Async Method ReFillDataThread
-    ' This procedure is called in a separate thread to fill the data set
+    ' This procedure is called on the calling thread of Refill to fill the data set
     '
     Private startRowThread As Integer
     Private Sub ReFillDataThread(ByVal state As Object)

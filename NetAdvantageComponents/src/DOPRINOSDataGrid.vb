@@ -9,8 +9,8 @@ Imports Vallevan.Resources
 
 ''' <summary>
 ''' Grid bound through dv1 to the DOPRINOS table of its own dataset. Fill loads by FillMethod on the
-''' calling thread. Scrolling near the end queues Refill, which loads the next page on a pool
-''' thread.
+''' calling thread. Scrolling near the end calls Refill, which loads the next page on the
+''' calling thread too.
 ''' </summary>
 Public Class DOPRINOSDataGrid
 
@@ -267,7 +267,7 @@ Public Class DOPRINOSDataGrid
 
         ' The worker reads this field, so it holds the start row of the latest Refill.
         startRowThread = startRow
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
 
     End Sub
 

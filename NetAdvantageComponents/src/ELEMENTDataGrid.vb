@@ -9,7 +9,7 @@ Imports Vallevan.Resources
 
 ''' <summary>
 ''' Grid bound through dv1 to the ELEMENT table of its own dataset. Fill loads by FillMethod on the
-''' calling thread. Scrolling near the end queues Refill for the next page on a pool thread.
+''' calling thread. Scrolling near the end calls Refill for the next page on the calling thread too.
 ''' </summary>
 Public Class ELEMENTDataGrid
 
@@ -257,7 +257,7 @@ Public Class ELEMENTDataGrid
 
         ' Passed to the worker through this field, so a later Refill replaces the value.
         startRowThread = startRow
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
 
     End Sub
 

@@ -220,7 +220,7 @@ Public Class GRUPEOLAKSICADataGrid
 
         startRowThread = startRow
 
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf Me.ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 

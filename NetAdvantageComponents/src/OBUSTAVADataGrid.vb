@@ -257,9 +257,9 @@ Public Overridable Sub Refill(ByVal startRow As Integer)
   Me.Cursor = Cursors.WaitCursor
 m_GridLoading = True
   startRowThread = startRow
-  ' The work item receives only the caller's principal, so the start row travels through
+  ' ReFillDataThread receives only the caller's principal, so the start row travels through
   ' startRowThread.
-  ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+  ReFillDataThread(Thread.CurrentPrincipal)
 End Sub
 
 Private Sub ReFillDataThread(ByVal state As Object)
@@ -279,8 +279,8 @@ Private Sub ReFillDataThread(ByVal state As Object)
 
     ' Do sync post thread binding processing
     Dim refreshDel As New MethodInvoker(AddressOf ResumeBindingPostThread)
-    ' ResumeBindingPostThread touches the control, so from a pool thread it has to run on the UI
-    ' thread. Invoke blocks the worker until it has finished.
+    ' ResumeBindingPostThread touches the control, so off the UI thread it has to run on the UI
+    ' thread. Invoke blocks the caller until it has finished.
     If Me.InvokeRequired Then
       Me.Invoke(refreshDel)
     Else

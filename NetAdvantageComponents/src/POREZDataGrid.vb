@@ -325,12 +325,11 @@ Public Class POREZDataGrid
 
            Cursor = Cursors.WaitCursor
            m_GridLoading = True
-           ' The start row reaches the worker through this field because the queued delegate
-           ' carries only the principal.
+           ' The start row reaches the worker through this field because ReFillDataThread
+           ' takes only the principal.
            startRowThread = startRow
-           ' The current principal is passed as state and set again on the pool thread, so the
-           ' adapter runs under the caller's identity.
-           ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+           ' The page loads on the calling thread, so the bound table changes on the UI thread.
+           ReFillDataThread(Thread.CurrentPrincipal)
        End Sub
 
        ''' <exclude/>
@@ -350,8 +349,8 @@ Public Class POREZDataGrid
                End If
 
                Dim updateGridMethod As New MethodInvoker(AddressOf ResumeBindingPostThread)
-               ' The worker thread cannot touch the control, so the rebinding is marshalled to
-               ' the UI thread.
+               ' Off the UI thread the control cannot be touched, so the rebinding is marshalled
+               ' to the UI thread.
                If Me.InvokeRequired Then
                    Me.Invoke(updateGridMethod)
                Else

@@ -341,7 +341,7 @@ Public Class RADNIKDataGrid
 
         startRowThread = startRow
 
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf Me.ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 

@@ -221,7 +221,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
     End Property
 
     ''' <summary>
-    ''' Loads the page that starts at startRow on a thread-pool thread, without clearing the
+    ''' Loads the page that starts at startRow on the calling thread, without clearing the
     ''' dataset first. startRowThread passes the offset to the worker. The scroll handler makes
     ''' no new call while GridLoading is True.
     ''' </summary>
@@ -230,7 +230,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
         Me.Cursor = Cursors.WaitCursor
         Me.m_GridLoading = True
         Me.startRowThread = startRow
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf Me.ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private startRowThread As Integer

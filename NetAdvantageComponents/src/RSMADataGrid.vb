@@ -245,7 +245,7 @@ Public Class RSMADataGrid : Inherits VallevanDataGrid
     End Property
 
     ''' <summary>
-    ''' Loads the page that starts at startRow on a thread-pool thread, without clearing the
+    ''' Loads the page that starts at startRow on the calling thread, without clearing the
     ''' dataset first. startRowThread passes the offset to the worker. The scroll handler makes
     ''' no new call while GridLoading is True.
     ''' </summary>
@@ -254,7 +254,7 @@ Public Class RSMADataGrid : Inherits VallevanDataGrid
         Me.Cursor = Cursors.WaitCursor
         Me.m_GridLoading = True
         Me.startRowThread = startRow
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf Me.ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private startRowThread As Integer

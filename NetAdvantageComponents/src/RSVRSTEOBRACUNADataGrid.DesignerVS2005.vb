@@ -254,12 +254,12 @@ Public Class RSVRSTEOBRACUNADataGrid
         PreFill()
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' The start row travels in a field because the queue state already carries the
+        ' The start row travels in a field because the state argument already carries the
         ' principal.
         startRowThread = startRow
-        ' Returns at once without clearing the dataset. Rows are fetched only when FillByPage
+        ' Loads on the calling thread without clearing the dataset. Rows are fetched only when FillByPage
         ' is set; otherwise the worker just resumes binding.
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
 
     End Sub
     Private Sub ReFillDataThread(ByVal state As Object)

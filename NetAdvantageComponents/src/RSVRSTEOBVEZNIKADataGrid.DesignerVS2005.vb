@@ -252,11 +252,11 @@ Public Class RSVRSTEOBVEZNIKADataGrid
         PreFill()
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' Held in a field, since the work item state is used for the principal.
+        ' Held in a field, since the state argument is used for the principal.
         startRowThread = startRow
-        ' Returns immediately and keeps existing rows. Without FillByPage the worker fetches
+        ' Loads on the calling thread and keeps existing rows. Without FillByPage the worker fetches
         ' nothing and only resumes binding.
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
 
     End Sub
     Private Sub ReFillDataThread(ByVal state As Object)

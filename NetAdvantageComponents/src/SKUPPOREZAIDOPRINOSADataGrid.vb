@@ -146,13 +146,12 @@ Partial Public Class SKUPPOREZAIDOPRINOSADataGrid
 		Me.Cursor = Cursors.WaitCursor
 		m_GridLoading = True
 		startRowThread = startRow
-		System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+		ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
        End Sub
 
 	Private startRowThread As Integer
 	Private Sub ReFillDataThread(ByVal state As Object)
-           ' The pool thread takes the caller's principal, so the data layer sees the same
-           ' identity as the UI thread.
+           ' The caller's principal is set again before any data access.
            System.Threading.Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
 
 		Try

@@ -145,12 +145,12 @@ Partial Public Class STRUCNASPREMADataGrid
 		Me.Cursor = Cursors.WaitCursor
 		m_GridLoading = True
 		startRowThread = startRow
-		System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+		ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
        End Sub
 
 	Private startRowThread As Integer
 	Private Sub ReFillDataThread(ByVal state As Object)
-           ' The pool thread takes over the caller's principal, passed as state, before any data
+           ' This takes over the caller's principal, passed as state, before any data
            ' access.
            System.Threading.Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
 
@@ -164,7 +164,7 @@ Partial Public Class STRUCNASPREMADataGrid
 				End If
 			End If
 			Dim dataThreadDelegate As New MethodInvoker(AddressOf ResumeBindingPostThread)
-			' This runs from the pool thread, so the UI update is run on the control's thread.
+			' Off the control's thread, the UI update is run on the control's thread.
 			If InvokeRequired Then
 				Me.Invoke(dataThreadDelegate)
 			Else

@@ -238,8 +238,8 @@ Public Class TIPOLAKSICEDataGrid
     End Property
 
     ''' <summary>
-    ''' Loads the page at startRow on a thread-pool thread without clearing the data set, unlike
-    ''' Fill. The worker reads the start row from startRowThread.
+    ''' Loads the page at startRow on the calling thread without clearing the data set, unlike
+    ''' Fill. ReFillDataThread reads the start row from startRowThread.
     ''' </summary>
     Public Overridable Sub Refill(ByVal startRow As Integer)
 
@@ -251,7 +251,7 @@ Public Class TIPOLAKSICEDataGrid
         m_GridLoading = True
 
         startRowThread = startRow
-        System.Threading.ThreadPool.QueueUserWorkItem(New WaitCallback(AddressOf ReFillDataThread), Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Private Sub ReFillDataThread(ByVal state As Object)

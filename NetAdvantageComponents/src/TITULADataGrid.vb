@@ -260,9 +260,9 @@ Public Class TITULADataGrid
 
         startRowThread = startRow
 
-        ' The one state slot carries the caller's principal, so the worker runs data access under
+        ' The one state slot carries the caller's principal, so ReFillDataThread runs data access under
         ' the same identity; the start row travels in startRowThread instead.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf Me.ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Private Sub ReFillDataThread(ByVal state As Object)

@@ -235,16 +235,15 @@ Public Class OSNOVAOSIGURANJADataGrid
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
         startRowThread = startRow
-        ' The page is loaded on a pool thread so the form stays responsive. The callback
-        ' receives only the principal, which is why the start row is handed over in
-        ' startRowThread.
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ' The page is loaded on the calling thread, so the bound table changes on the UI
+        ' thread. ReFillDataThread receives only the principal, which is why the start row
+        ' is handed over in startRowThread.
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Dim startRowThread As Integer
     Private Sub ReFillDataThread(ByVal state As Object)
-        ' Pool threads do not carry the caller's identity, so the principal passed in by
-        ' Refill is installed before any data access.
+        ' The principal passed in by Refill is installed before any data access.
         Thread.CurrentPrincipal = CType(state, Security.Principal.IPrincipal)
         Try
             Dim MI As MethodInvoker
@@ -266,7 +265,7 @@ Public Class OSNOVAOSIGURANJADataGrid
 
             End If
             MI = New MethodInvoker(AddressOf ResumeBindingPostThread)
-            ' ResumeBindingPostThread touches the control, so from a pool thread it is
+            ' ResumeBindingPostThread touches the control, so off the UI thread it is
             ' marshalled to the UI thread. Invoke waits until it has finished.
             If Me.InvokeRequired Then
                 Invoke(MI)
@@ -502,15 +501,14 @@ Public Class OSOBNIODBITAKDataGrid
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
         startRowThread = startRow
-        ' The callback receives only the principal, so the start row is handed over in
+        ' ReFillDataThread receives only the principal, so the start row is handed over in
         ' startRowThread.
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Dim startRowThread As Integer
     Private Sub ReFillDataThread(ByVal state As Object)
-        ' Installs the caller's principal, which pool threads do not carry, before any data
-        ' access.
+        ' Installs the caller's principal before any data access.
         Thread.CurrentPrincipal = CType(state, Security.Principal.IPrincipal)
         Try
             Dim MI As MethodInvoker

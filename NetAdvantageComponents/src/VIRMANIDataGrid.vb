@@ -1,8 +1,8 @@
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Grid of payment orders. It shows the Virmani table through dv1 and loads further pages in the
-''' background when the user scrolls to the end of the loaded rows.
+''' Grid of payment orders. It shows the Virmani table through dv1 and loads further pages
+''' when the user scrolls to the end of the loaded rows.
 ''' </summary>
 Public Class VIRMANIDataGrid
   Inherits VallevanDataGrid
@@ -230,8 +230,8 @@ Public Class VIRMANIDataGrid
   End Property
 
  ''' <summary>
- ''' The dataset is not cleared, so rows already loaded stay. The page from startRow is fetched on a
- ''' thread pool thread.
+ ''' The dataset is not cleared, so rows already loaded stay. The page from startRow is fetched on the
+ ''' calling thread.
  ''' </summary>
  Public Overridable Overloads Sub Refill(ByVal startRow As Integer)
     PreFill()
@@ -240,11 +240,11 @@ Public Class VIRMANIDataGrid
     Cursor = Cursors.WaitCursor
     m_GridLoading = True
 
-    ' The worker reads the start row from this field, so it is set before the work item is queued.
+    ' ReFillDataThread reads the start row from this field, so it is set before the call.
     startRowThread = startRow
 
-    ' The caller's principal is passed as state so the worker sets it before the fill.
-    System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+    ' The caller's principal is passed as state so ReFillDataThread sets it before the fill.
+    ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
   End Sub
 
   Private startRowThread As Integer
@@ -267,7 +267,7 @@ Public Class VIRMANIDataGrid
       End If
       'this always goes to the main thread
       Dim m As New MethodInvoker(AddressOf ResumeBindingPostThread)
-      ' Invoke blocks this worker until the UI thread has resumed binding.
+      ' Off the UI thread, Invoke blocks until the UI thread has resumed binding.
       If Me.InvokeRequired Then
         Me.Invoke(m)
       Else

@@ -288,10 +288,10 @@ Public Class VRSTAELEMENTDataGrid
         PreFill()
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' The page start reaches the pool thread through a field, so it is set before the work
-        ' item is queued.
+        ' The page start reaches ReFillDataThread through a field, so it is set before the
+        ' call.
         startRowThread = startRow
-        ThreadPool.QueueUserWorkItem(New WaitCallback(AddressOf ReFillDataThread), Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     ''' <summary>

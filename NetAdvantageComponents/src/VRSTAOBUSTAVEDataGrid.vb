@@ -289,9 +289,9 @@ Public Class VRSTAOBUSTAVEDataGrid
         PreFill()
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' The pool thread reads the page start from this field, so it is assigned before queuing.
+        ' ReFillDataThread reads the page start from this field, so it is assigned before the call.
         startRowThread = startRow
-        ThreadPool.QueueUserWorkItem(New WaitCallback(AddressOf ReFillDataThread), Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     ''' <summary>

@@ -273,12 +273,11 @@ Public Class KORISNIKDataGrid
         PreFill()
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' The start row goes through a field because the work item's state argument carries
+        ' The start row goes through a field because ReFillDataThread's state argument carries
         ' the principal.
         startRowThread = startRow
-        ' The caller's principal is passed along so the pool thread runs the query under the
-        ' same identity.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Threading.Thread.CurrentPrincipal)
+        ' The page loads on the calling thread, so the bound table changes on the UI thread.
+        ReFillDataThread(Threading.Thread.CurrentPrincipal)
     End Sub
 
     ''' <summary>
@@ -593,9 +592,9 @@ Public Class OBRACUNDataGrid
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
         startRowThread = startRow
-        ' The caller's principal is passed so the pool thread queries under the same identity.
+        ' The page loads on the calling thread, so the bound table changes on the UI thread.
         ' The start row travels through startRowThread.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub ReFillDataThread(ByVal state As Object)

@@ -321,17 +321,16 @@ Public Class OPCINADataGrid
 
         startRowThread = startRow
 
-        ' The worker thread gets the caller's principal so the data adapter runs under the
-        ' same identity. startRowThread is passed in a field because the single state argument
+        ' The page loads on the calling thread, so the bound table changes on the UI thread.
+        ' startRowThread is passed in a field because the single state argument
         ' carries the principal.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 
     Private Sub ReFillDataThread(ByVal state As Object)
 
-        ' Runs on a thread-pool thread; Invoke below returns the binding and caption work to
-        ' the UI thread.
+        ' Off the UI thread, Invoke below returns the binding and caption work to the UI thread.
         System.Threading.Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
 
         Try
@@ -723,9 +722,8 @@ Public Class ORGDIODataGrid
 
         startRowThread = startRow
 
-        ' Same as OPCINADataGrid.Refill: the caller's principal is passed so the worker runs
-        ' under the same identity.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ' Same as OPCINADataGrid.Refill: the page loads on the calling thread.
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 
