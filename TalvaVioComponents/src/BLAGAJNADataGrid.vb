@@ -242,12 +242,11 @@ Public Class BLAGAJNADataGrid
         PreFill()
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' Kept in a field for the worker. A second Refill before the first completes would
+        ' Kept in a field for ReFillDataThread. A second Refill before the first completes would
         ' overwrite it, and the scroll handler prevents that through GridLoading.
         startRowThread = startRow
-        ' The caller's principal is passed so the data layer runs under the same identity on the
-        ' pool thread.
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ' The page loads on the calling thread, so the bound table changes on the UI thread.
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Private startRowThread As Integer
@@ -267,7 +266,7 @@ Public Class BLAGAJNADataGrid
                 End If
             End If
             Dim method As MethodInvoker = New MethodInvoker(AddressOf Me.ResumeBindingPostThread)
-            ' On the pool thread InvokeRequired is True, and Invoke blocks until the UI thread has
+            ' Off the UI thread InvokeRequired is True, and Invoke blocks until the UI thread has
             ' resumed the grid.
             If Me.InvokeRequired Then
                 Invoke(method)

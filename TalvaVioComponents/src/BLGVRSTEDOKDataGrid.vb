@@ -223,11 +223,11 @@ Public Class BLGVRSTEDOKDataGrid
         PreFill()
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' Shared with the worker through a field. Only one refill should be in flight, which the
+        ' Shared with ReFillDataThread through a field. Only one refill should be in flight, which the
         ' scroll handler ensures through GridLoading.
         startRowThread = startRow
-        ' The principal travels as state so the pool thread queries under the caller's identity.
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ' The page loads on the calling thread, so the bound table changes on the UI thread.
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Private startRowThread As Integer
@@ -246,7 +246,7 @@ Public Class BLGVRSTEDOKDataGrid
                 End If
             End If
             Dim method As MethodInvoker = New MethodInvoker(AddressOf Me.ResumeBindingPostThread)
-            ' Invoke blocks the pool thread until the UI thread has resumed the grid.
+            ' Off the UI thread, Invoke blocks the caller until the UI thread has resumed the grid.
             If Me.InvokeRequired Then
                 Invoke(method)
             Else

@@ -327,8 +327,8 @@ Public Class GKSTAVKADataGrid
     End Sub
 
     ''' <summary>
-    ''' This undoes PreFill and must run on the UI thread, which is why the worker threads
-    ''' marshal to it with Invoke. Clearing m_GridLoading here is what lets scrolling request
+    ''' This undoes PreFill and must run on the UI thread, which is why loads off that
+    ''' thread marshal to it with Invoke. Clearing m_GridLoading here is what lets scrolling request
     ''' the next page again.
     ''' </summary>
     Private Sub ResumeBindingPostThread()
@@ -373,13 +373,12 @@ Public Class GKSTAVKADataGrid
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
 
-        ' The start row is passed to the worker through this field, not through the work item
+        ' The start row is passed to ReFillDataThread through this field, not through the
         ' state, because the state carries the principal. Only one refill runs at a time,
         ' because the scroll handler exits while GridLoading is True.
         startRowThread = startRow
-        ' The caller's principal is handed to the pool thread explicitly, so the adapter call
-        ' runs under the same identity as the UI thread that requested it.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ' The page loads on the calling thread, so the bound table changes on the UI thread.
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Dim startRowThread As Integer
@@ -426,8 +425,8 @@ Public Class GKSTAVKADataGrid
         ' The index of a group-by row is not a position in the loaded data, so it cannot be
         ' compared with Rows.Count.
         If TypeOf FirstVisibleRow Is Infragistics.Win.UltraWinGrid.UltraGridGroupByRow Then Exit Sub
-        ' Refill sets m_GridLoading before it queues its work, so scrolling during a load
-        ' never queues a second page request.
+        ' Refill sets m_GridLoading before it loads, so scrolling during a load never
+        ' requests a second page.
         If GridLoading Then Exit Sub
 
         ' This is true once the last loaded row is in view. For example, with 60 rows loaded,
@@ -728,17 +727,17 @@ Public Overridable ReadOnly Property GridLoading() As Boolean
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
 
-        ' The start row goes to the worker through this field. Scrolling is ignored while
+        ' The start row goes to ReFillDataThread through this field. Scrolling is ignored while
         ' GridLoading is True, so only one refill runs at a time.
         startRowThread = startRow
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Dim startRowThread As Integer
 
     Private Sub ReFillDataThread(ByVal state As Object)
 
-        ' The principal of the thread that queued the work is applied before the adapter is
+        ' The principal of the thread that called Refill is applied before the adapter is
         ' called.
         System.Threading.Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
 

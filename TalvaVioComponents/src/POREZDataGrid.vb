@@ -121,7 +121,7 @@ Inherits VallevanDataGrid
     End Sub
 
     ''' <summary>
-    ''' Loads on the calling thread, unlike Refill. The data set is cleared and paging restarts at
+    ''' Loads on the calling thread, like Refill. The data set is cleared and paging restarts at
     ''' row 0. PreFill must run first, because ResumeBindingPostThread undoes its suspends.
     ''' </summary>
     Public Overridable Sub Fill()
@@ -229,16 +229,16 @@ Inherits VallevanDataGrid
     Private m_GridLoading As Boolean
 
     ''' <summary>
-    ''' Unlike Fill, the data set is not cleared here and the load runs on a thread-pool thread. The
-    ''' caller's principal is handed over so the adapter runs under the same identity.
+    ''' Unlike Fill, the data set is not cleared here. The load runs on the calling thread, so the
+    ''' bound table changes on the UI thread.
     ''' </summary>
     Public Overridable Sub Refill(ByVal startRow As Integer)
         PreFill()
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' Kept in a field because the pool callback only receives the principal.
+        ' Kept in a field because ReFillDataThread only receives the principal.
         startRowThread = startRow
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
     Private Sub ReFillDataThread(ByVal state As Object)
         Thread.CurrentPrincipal = state

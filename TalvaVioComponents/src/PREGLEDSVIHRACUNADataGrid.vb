@@ -95,7 +95,7 @@ Inherits VallevanDataGrid
 #Region "Generated Fill Methods That Do Not Preserve Context And External Data Provider"
 
     'Fills the dsRACUNDataSet1 with data by calling the DataAdapter's Fill method 
-    ' asynchronously in a new thread
+    ' on the calling thread
     Protected Overrides Sub InitLayout()
         MyBase.InitLayout()
         ' Nothing is loaded at design time, so the designer never calls the data adapter.
@@ -110,7 +110,7 @@ Inherits VallevanDataGrid
     End Sub
 
     ''' <summary>
-    ''' Clears the data set, restarts paging at row 0 and returns before any rows arrive.
+    ''' Clears the data set, restarts paging at row 0 and loads on the calling thread.
     ''' GridLoading stays True until ResumeBindingPostThread runs.
     ''' </summary>
     Public Overridable Sub Fill()
@@ -119,9 +119,8 @@ Inherits VallevanDataGrid
         m_StartRow = 0
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' The caller's principal is handed to the pool thread so the adapter runs under the same
-        ' identity.
-        ThreadPool.QueueUserWorkItem(AddressOf FillDataThread, Thread.CurrentPrincipal)
+        ' The rows load on the calling thread, so the bound table changes on the UI thread.
+        FillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)
@@ -133,7 +132,7 @@ Inherits VallevanDataGrid
                 DataAdapter.Fill(Me.dsRACUNDataSet1)
             End If
             Dim updateAfterFillAsync As New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)
-            ' Control members must run on the UI thread. Invoke blocks this pool thread until the
+            ' Control members must run on the UI thread. Invoke blocks the caller until the
             ' grid has been updated.
             If Me.InvokeRequired Then
                 Me.Invoke(updateAfterFillAsync)
@@ -208,14 +207,14 @@ Inherits VallevanDataGrid
     Private m_GridLoading As Boolean
 
     ''' <summary>
-    ''' The data set is not cleared here, and the load runs on a thread-pool thread.
+    ''' The data set is not cleared here, and the load runs on the calling thread.
     ''' </summary>
     Public Overridable Sub Refill(ByVal startRow As Integer)
         PreFill()
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
         startRowThread = startRow
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
     Private Sub ReFillDataThread(ByVal state As Object)
         Thread.CurrentPrincipal = state

@@ -388,9 +388,9 @@ Public Overridable Sub Refill(ByVal startRow As Integer)
     ' The start row is handed over in a field because the single state object carries the
     ' principal.
     startRowThread = startRow
-    ' Refill returns at once. The page loads on a pool thread and binding resumes through
+    ' The page loads on the calling thread and binding resumes through
     ' ResumeBindingPostThread.
-    ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+    ReFillDataThread(Thread.CurrentPrincipal)
 End Sub
 
 Private Sub ReFillDataThread(ByVal state As Object)
@@ -431,7 +431,7 @@ Private Sub Grid_AfterRowRegionScroll(ByVal sender As Object, ByVal e As Infragi
     If TypeOf firstActiveRow Is Infragistics.Win.UltraWinGrid.UltraGridGroupByRow Then
         Return
     End If
-    ' Skipped while loading, so one scroll cannot queue a second page before the first is
+    ' Skipped while loading, so one scroll cannot request a second page before the first is
     ' bound.
     If Me.GridLoading Then
         Exit Sub

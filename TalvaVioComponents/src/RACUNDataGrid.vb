@@ -402,12 +402,12 @@ Public Overridable Sub Refill(ByVal startRow As Integer)
     Me.Cursor = Cursors.WaitCursor
     'Set the GridLoading property to true to avoid predecesor active row updates
     m_GridLoading = True
-    ' The worker reads the start row from this field, because the one state argument is used
+    ' ReFillDataThread reads the start row from this field, because the one state argument is used
     ' for the principal.
     startRowThread = startRow
-    ' The page is fetched on a pool thread and Refill returns immediately. GridLoading stays
-    ' true until ResumeBindingPostThread runs.
-    ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+    ' The page is fetched on the calling thread, so the bound table changes on the UI thread.
+    ' GridLoading stays true until ResumeBindingPostThread runs.
+    ReFillDataThread(Thread.CurrentPrincipal)
 End Sub
 
 Private Sub ReFillDataThread(ByVal state As Object)
@@ -447,7 +447,7 @@ Private Sub Grid_AfterRowRegionScroll(ByVal sender As Object, ByVal e As Infragi
     If TypeOf firstActiveRow Is Infragistics.Win.UltraWinGrid.UltraGridGroupByRow Then
         Return
     End If
-    ' Ignored during a load, so repeated scroll events do not queue overlapping pages.
+    ' Ignored during a load, so repeated scroll events do not request overlapping pages.
     If Me.GridLoading Then
         Exit Sub
     End If

@@ -215,7 +215,7 @@ Inherits VallevanDataGrid
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
         startRowThread = startRow
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
     Private Sub ReFillDataThread(ByVal state As Object)
         Thread.CurrentPrincipal = state

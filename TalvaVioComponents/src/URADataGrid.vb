@@ -291,10 +291,10 @@ Public Class URADataGrid
 
     Me.Cursor = Cursors.WaitCursor
     m_GridLoading = True
-    ' Handed to the pool thread through a field, because the work item gets only the principal as
+    ' Handed to ReFillDataThread through a field, because it gets only the principal as
     ' state.
     startRowThread = startRow
-    ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread,CurrentPrincipal)
+    ReFillDataThread(CurrentPrincipal)
   End Sub
 
   Private Sub ReFillDataThread(ByVal state As Object)

@@ -6,7 +6,7 @@ Imports NorveLio
 
 ''' <summary>
 ''' Grid bound to the INSTALACIJA table of brojzaduzenihDataSet. The first load and each further
-''' page run on a pool thread.
+''' page run on the calling thread.
 ''' </summary>
 Public Class brojzaduzenihDataGrid
     Inherits VallevanDataGrid
@@ -117,14 +117,13 @@ Public Class brojzaduzenihDataGrid
         m_GridLoading = True
 
 
-        ' Returns at once. The grid stays suspended and GridLoading stays True until the worker
-        ' has resumed it on the UI thread.
-        ThreadPool.QueueUserWorkItem(AddressOf FillDataThread, Thread.CurrentPrincipal)
+        ' Loads on the calling thread. The grid stays suspended and GridLoading stays True until
+        ' FillDataThread has resumed it on the UI thread.
+        FillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Private Sub FillDataThread(ByVal state As Object)
-        ' The caller's principal is passed in so the data layer sees the same identity on the pool
-        ' thread.
+        ' The caller's principal is passed in so the data layer sees the same identity.
         Thread.CurrentPrincipal = CType(state, Security.Principal.IPrincipal)
         Try
             If (Me.FillByPage) Then
@@ -134,7 +133,7 @@ Public Class brojzaduzenihDataGrid
                 DataAdapter.Fill(dsbrojzaduzenihDataSet1)
             End If
             Dim method As MethodInvoker = New MethodInvoker(AddressOf Me.ResumeBindingPostThread)
-            ' On the pool thread Invoke marshals to the UI thread and waits for it to finish.
+            ' Off the UI thread Invoke marshals to the UI thread and waits for it to finish.
             If Me.InvokeRequired Then
                 Invoke(method)
             Else
@@ -198,10 +197,10 @@ Public Class brojzaduzenihDataGrid
         PreFill()
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' Kept in a field for the worker. The GridLoading check in the scroll handler keeps a
+        ' Kept in a field for ReFillDataThread. The GridLoading check in the scroll handler keeps a
         ' second refill from overwriting it.
         startRowThread = startRow
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Private startRowThread As Integer

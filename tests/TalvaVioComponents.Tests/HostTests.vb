@@ -14,7 +14,7 @@ Public Class HostTests
         form.Dispose()
     End Sub
 
-    ''' <summary>The hosts load on a pool thread and hand back to the form's thread.</summary>
+    ''' <summary>Lets the form show and the hosts fill their grids before the grid is read.</summary>
     Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
         Dim until As DateTime = DateTime.Now.AddSeconds(20)
         Do Until done() OrElse DateTime.Now > until
