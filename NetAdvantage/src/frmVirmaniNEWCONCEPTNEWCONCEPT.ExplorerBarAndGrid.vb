@@ -242,8 +242,8 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 		Rpt.SetParameterValue("ADRESA_FIRME2", ds1.KORISNIK.Rows(0)("KORISNIK1MJESTO"))
 		Rpt.SetParameterValue("MB", ds1.KORISNIK.Rows(0)("MBKORISNIK"))
 
-		' Needs at least one loaded order for the payer account.
-		Rpt.SetParameterValue("BROJRACUNA", VirmaniDataSet1.VIRMANI.Rows(0)("brojracunapla"))
+		' The payer account comes from the first loaded order, and stays empty with none loaded.
+		Rpt.SetParameterValue("BROJRACUNA", If(VirmaniDataSet1.VIRMANI.Rows.Count > 0, VirmaniDataSet1.VIRMANI.Rows(0)("brojracunapla"), String.Empty))
 		Rpt.SetParameterValue("MODEL", "")
 		Rpt.SetParameterValue("POZIV", "")
 		Rpt.SetParameterValue("SIFRA", "")
