@@ -293,6 +293,8 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Next
 
         '**************** dodavanje redka za križ porez *********************
+        ' The crisis-tax order copies its payer from the first order, so a run without orders gets none.
+        If VirmaniDataSet1.VIRMANI.Rows.Count = 0 Then Exit Sub
 
         Dim rowKP As KrizniPorezDS.KrizniPorezRow
 
@@ -330,8 +332,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
             novi("OZNACEN") = False
         End If
         novi("sifraobracunavirman") = obrac
-        ' Payer data is copied from the first grid row. VIRMANI must hold at least one row
-        ' here, or this throws.
+        ' Payer data is copied from the first grid row; the check above makes sure it exists.
         novi("pla1") = VirmaniDataSet1.VIRMANI.Rows(0)("pla1")
         novi("pla2") = VirmaniDataSet1.VIRMANI.Rows(0)("pla2")
         novi("pla3") = VirmaniDataSet1.VIRMANI.Rows(0)("pla3")
