@@ -494,6 +494,8 @@ Partial Public Class frmObracun
             iplispogrj.PrethodneIsplate = Prethodneisplate1
         Catch ex As Exception
             Cursor = Cursors.Default
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         If chkKrizniPorez.Checked Then
