@@ -386,6 +386,69 @@ Public Class SubJobTests
         End Using
     End Sub
 
+    Private Shared Sub Execute(connection As String, ParamArray statements As String())
+        Using cn As New SqlConnection(connection)
+            cn.Open()
+            For Each statement In statements
+                Call New SqlCommand(statement, cn).ExecuteNonQuery()
+            Next
+        End Using
+    End Sub
+
+    Private Shared Function Relief(id As Integer, type As Integer, name As String, amount As Integer) As String
+        Return "INSERT INTO OLAKSICE (IDOLAKSICE, IDGRUPEOLAKSICA, IDTIPOLAKSICE, NAZIVOLAKSICE, IZNOSOLAKSICE, MOOLAKSICA, POOLAKSICA, MZOLAKSICA, PZOLAKSICA, VBDIOLAKSICA, RZRNOLAKSICA, PRIMATELJOLAKSICA1, PRIMATELJOLAKSICA2, PRIMATELJOLAKSICA3, SIFRAOPISAPLACANJAOLAKSICA, OPISPLACANJAOLAKSICA) VALUES (" &
+            id & ", 1, " & type & ", '" & name & "', " & amount & ", '', '', '', '', '2402006', '1234567892', 'Fond', '', '', '99', 'Uplata')"
+    End Function
+
+    ''' <summary>Kovač's relief of 50 (group cap 1000) is in the month's first run; a second run of the month with his new
+    ''' relief of 80 in the group counts what is left after the month's 50: 30, in the recap and in the taxed base
+    ''' (4800 - 30, his allowance used by the first run).</summary>
+    <Fact>
+    Public Sub SecondRunOfTheMonthCountsTheGroupsReliefLeftAfterTheMonthsUse()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollReliefLeft")
+        Execute(connection,
+            "INSERT INTO GRUPEOLAKSICA (IDGRUPEOLAKSICA, NAZIVGRUPEOLAKSICA, MAXIMALNIIZNOSGRUPE) VALUES (1, 'Dobrovoljno', 1000)",
+            "INSERT INTO TIPOLAKSICE (IDTIPOLAKSICE, NAZIVTIPOLAKSICE) VALUES (1, 'Dobrovoljno mirovinsko')",
+            Relief(1, 1, "Mirovinski fond", 50), Relief(2, 1, "Drugi fond", 80),
+            "INSERT INTO RADNIK4 (IDRADNIK, ZADOLAKSICEIDOLAKSICE) VALUES (2, 1)")
+        Using screen As New PayrollScreen(connection)
+            screen.StartRun()
+            screen.ClickItem("obracunajolaksice")
+            Execute(connection, "INSERT INTO RADNIK4 (IDRADNIK, ZADOLAKSICEIDOLAKSICE) VALUES (2, 2)")
+            screen.Run("ZapocniPonovo")
+            screen.StartRun()
+            screen.ClickItem("obracunajolaksice")
+            screen.SelectEmployee(1)
+            Assert.Equal("30,00", screen.Recap("Ukupno porezno priznate olakšice"))
+            Assert.Equal(4770D, CDec(Scalar(screen, "SELECT SUM(OSNOVICAPOREZ) FROM OBRACUN4 WHERE IDRADNIK = 2 AND IDOBRACUN LIKE '%-002'")))
+        End Using
+    End Sub
+
+    ''' <summary>"Obračunaj osiguranja-olakšice" answered No at the warning on Horvat's life insurance relief leaves the
+    ''' reliefs box off; answered Yes the next time, it is on and the relief is computed.</summary>
+    <Fact>
+    Public Sub ReliefsRefusedAtTheWarningKeepTheirBoxInStepWithTheRun()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollReliefRefused")
+        Execute(connection,
+            "INSERT INTO GRUPEOLAKSICA (IDGRUPEOLAKSICA, NAZIVGRUPEOLAKSICA, MAXIMALNIIZNOSGRUPE) VALUES (1, 'Osiguranje', 1000)",
+            "INSERT INTO TIPOLAKSICE (IDTIPOLAKSICE, NAZIVTIPOLAKSICE) VALUES (1, 'Životno osiguranje')",
+            Relief(1, 1, "Polica", 40), "INSERT INTO RADNIK4 (IDRADNIK, ZADOLAKSICEIDOLAKSICE) VALUES (1, 1)")
+        Using screen As New PayrollScreen(connection)
+            screen.StartRun()
+            Dim box = screen.Field(Of CheckBox)("CheckBox2")
+            screen.ClickItem("obracunajolaksice")
+            Assert.Single(screen.Dialogs)
+            Assert.False(box.Checked)
+            screen.OnDialog = Function(f)
+                                  f.DialogResult = DialogResult.Yes
+                                  Return True
+                              End Function
+            screen.ClickItem("obracunajolaksice")
+            Assert.True(box.Checked)
+            Assert.Equal(1, CInt(Scalar(screen, "SELECT COUNT(*) FROM OBRACUN6")))
+        End Using
+    End Sub
+
     ''' <summary>Leaving a run whose deductions were computed (Shift+Esc) starts the next run without them, as the
     ''' screen's first run: "Obračunaj obustave" then computes them (it took away those the start had put in).</summary>
     <Fact>
