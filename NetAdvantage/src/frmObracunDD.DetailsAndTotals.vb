@@ -374,15 +374,15 @@ Partial Public Class frmObracunDD
         myConnection.ConnectionString = ZalbeNex.Configuration.ConnectionString
 
         ' Unlike the tax and OO totals, this matches on calculation month and year
-        ' (MJESECOBRACUNA/GODINAOBRACUNA), not on payment month. The grouping can yield several
-        ' rows, and only the first one is read. When no row matches, the result is 0.
+        ' (MJESECOBRACUNA/GODINAOBRACUNA), not on payment month. All those runs are summed into one
+        ' row per relief group. When no row matches, the result is 0.
         myCommand.CommandText = "SELECT SUM(OBRACUN6.OBRACUNATAOLAKSICA) AS UKUPNOOBRACUNATOIZNOSOLAKSICE " & _
                                 "FROM OBRACUN INNER JOIN OBRACUN6 ON OBRACUN.IDOBRACUN = OBRACUN6.IDOBRACUN " & _
                                 "INNER JOIN OLAKSICE ON OBRACUN6.IDOLAKSICE = OLAKSICE.IDOLAKSICE " & _
                                 "INNER JOIN GRUPEOLAKSICA ON OLAKSICE.IDGRUPEOLAKSICA = GRUPEOLAKSICA.IDGRUPEOLAKSICA " & _
                                 "INNER JOIN OBRACUN OBRACUN_1 ON OBRACUN.MJESECOBRACUNA = OBRACUN_1.MJESECOBRACUNA AND OBRACUN.GODINAOBRACUNA = OBRACUN_1.GODINAOBRACUNA " & _
                                 "WHERE (OBRACUN.IDOBRACUN <> @sifraobr) AND (OBRACUN_1.IDOBRACUN = @sifraobr) and obracun6.idradnik = '" & sifraradnik & "' " & _
-                                "GROUP BY GRUPEOLAKSICA.MAXIMALNIIZNOSGRUPE, OBRACUN.MJESECISPLATE, OBRACUN.GODINAISPLATE, GRUPEOLAKSICA.IDGRUPEOLAKSICA " & _
+                                "GROUP BY GRUPEOLAKSICA.IDGRUPEOLAKSICA " & _
                                 "HAVING GRUPEOLAKSICA.IDGRUPEOLAKSICA = " & sifragrupeolaksice
         myCommand.Parameters.AddWithValue("@sifraobr", sifraobr)
 
