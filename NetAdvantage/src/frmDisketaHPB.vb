@@ -126,7 +126,6 @@ Public Class frmDisketaHPB
             If nRezultat = 0 Then
                 'ukoliko ne postoje podaci za obradu
                 MessageBox.Show("Ne postoje isplate za " & m_sNazivBankeGenitiv & " u broju obračuna '" & Me.gm_sIDObracun & "'!", "Generiraj", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Me.Close()
                 Exit Try
             End If
 
@@ -140,7 +139,7 @@ Public Class frmDisketaHPB
 
             ' ZAGLAVLJE DATOTEKE BANKE
             sw.Write("98")
-            sw.Write(Space(119)) ' (119) slobodno polje za banku
+            sw.Write(Space(117)) ' (117) slobodno polje za banku
             sw.Write("0") ' (1) Tip sloga
             sw.Write(vbCrLf)  ' nova linija
 
@@ -177,7 +176,7 @@ Public Class frmDisketaHPB
 
             ' KRAJNJI SLOG
             sw.Write("99") ' vrsta sloga
-            sw.Write(Space(119)) ' (119) slobodno polje za banku
+            sw.Write(Space(117)) ' (117) slobodno polje za banku
             sw.Write("0") ' (1) Tip sloga
             sw.Write(vbCrLf)  ' nova linija
 

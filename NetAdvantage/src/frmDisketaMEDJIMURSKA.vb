@@ -159,20 +159,18 @@ Public Class frmDisketaMEDJIMURSKA
 
             Dim oDataTable1 As New DataTable
             ' Fill returns the number of rows added. Zero means the payroll run has no payouts at
-            ' this bank, and the form closes before a file is created.
+            ' this bank, and no file is created.
             Dim g As Object = oDataAdapter.Fill(oDataTable1)
 
             If g = 0 Then
                 MessageBox.Show("Ne postoje isplate za " & m_sNazivBankeGenitiv & " u broju obračuna '" & gm_sIDObracun & "'!", "Generiraj", _
                         MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Me.Close()
                 Return False
             End If
 
-            Dim objKartice As StreamWriter
             ' False overwrites an existing PLACA.TXT. With ASCII encoding, characters such as č or
             ' š in the description are written as '?'.
-            objKartice = New StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
+            Using objKartice As New StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
 
             ' Each employee gets one CRLF-terminated line of thirteen fields, each ending in '*',
             ' including empty ones.
@@ -196,7 +194,7 @@ Public Class frmDisketaMEDJIMURSKA
                 objKartice.Write(Chr(13) & Chr(10))
             Next
 
-            objKartice.Close()
+            End Using
 
             Return True
         Catch ex As Exception

@@ -116,6 +116,7 @@ Public Class frmDisketaOTP
 
     Private Function SnimiDisketuOTP(ByVal sDatoteka As String) As Boolean
         'Formira file za disketu i upisuje podatke u datoteku
+        Dim RedoviTxt As System.IO.StreamWriter = Nothing
         Try
             Dim IsplataRb As Integer = 0
 
@@ -124,7 +125,6 @@ Public Class frmDisketaOTP
             Dim Cmd As New SqlClient.SqlCommand
             Dim da As New SqlClient.SqlDataAdapter(Cmd)
             Dim decIznos As Decimal
-            Dim RedoviTxt As System.IO.StreamWriter
 
             Cmd.Connection = Cnn
             Cmd.CommandText = "S_OD_DISKETE_ZA_BANKE"
@@ -139,11 +139,10 @@ Public Class frmDisketaOTP
             Dim BrojSlogova
             BrojSlogova = da.Fill(dt)
 
-            ' Exit Function returns False, the default, so after the form closes the caller still
+            ' Exit Function returns False, the default, so the caller, with the form still open,
             ' shows its failure message.
             If BrojSlogova = 0 Then
                 MessageBox.Show("Ne postoje isplate za " & m_sNazivBankeGenitiv & " u broju obračuna '" & gm_sIDObracun & "'!", "Generiraj", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Me.Close()
                 Exit Function
             End If
 
@@ -204,6 +203,7 @@ Public Class frmDisketaOTP
 
         Catch ex As Exception
             MsgBox("Greška: " & ex.Message & " " & ex.Source & " " & ex.StackTrace)
+            If RedoviTxt IsNot Nothing Then RedoviTxt.Close()
             Return False
         End Try
 

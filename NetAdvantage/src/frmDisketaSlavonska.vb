@@ -103,12 +103,11 @@ Public Class frmDisketaSlavonska
             ' With no payments, no file is created.
             If nRows = 0 Then
                 MessageBox.Show("Ne postoje isplate za " & m_sNazivBankeGenitiv & " u broju obračuna '" & gm_sIDObracun & "'!", "Generiraj", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Me.Close()
             Else
 
                 ' Encoding.ASCII writes any non-ASCII letter in a name as '?', and False
                 ' overwrites an existing file of the same name.
-                Dim oStreamWriter As StreamWriter = New StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
+                Using oStreamWriter As StreamWriter = New StreamWriter(sDatoteka, False, System.Text.Encoding.ASCII)
 
                 Dim sImePrezime As String
 
@@ -146,7 +145,7 @@ Public Class frmDisketaSlavonska
 
                     oStreamWriter.Write(ControlChars.NewLine)
                 Next
-                oStreamWriter.Close()
+                End Using
 
                 SnimiDisketuSlavonska = True
             End If

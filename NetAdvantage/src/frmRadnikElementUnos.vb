@@ -47,6 +47,10 @@ Public Class frmRadnikElementUnos
         AddHandler unueSatnica.Validating, AddressOf AzurirajIznose
         AddHandler unuePostotak.Validating, AddressOf AzurirajIznose
 
+        AddHandler unueBrojSati.Enter, AddressOf PrijeAzuriranjaIznosa
+        AddHandler unueSatnica.Enter, AddressOf PrijeAzuriranjaIznosa
+        AddHandler unuePostotak.Enter, AddressOf PrijeAzuriranjaIznosa
+
         ucboSifra.Select()
 
     End Sub
@@ -231,6 +235,7 @@ Public Class frmRadnikElementUnos
         If Not frm.WorkWithController.KeysRow Is Nothing Then
             ucboSifra.Value = frm.WorkWithController.KeysRow.Item("IDELEMENT")
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub ucboSifra_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles ucboSifra.EditorButtonClick

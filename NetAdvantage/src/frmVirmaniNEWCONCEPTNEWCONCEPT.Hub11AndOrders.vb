@@ -34,6 +34,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         ' Relative path in the current working directory, overwritten on every print.
         Dim sw As StreamWriter = New StreamWriter("virmani.txt", False, enc)
         Dim brojac As Integer = 0
+        Try
 
         For Each red In VirmaniDataSet1.VIRMANI
             Dim valuta As String
@@ -63,16 +64,16 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
                 svrha = VGHelper.DBFunkcije.N2T(red("OPISPLACANJAVIRMAN"), Space(36))
                 Dim SIFRAOPISAPLACANJAVIRMAN As String = VGHelper.DBFunkcije.N2T(red("SIFRAOPISAPLACANJAVIRMAN"), Space(2))
 
-                uplatitelj = VGHelper.DBFunkcije.N2T(red("pla1"), Space(21))
+                uplatitelj = VGHelper.DBFunkcije.N2T(red("pla1"), Space(21)).PadRight(21)
                 salje_poziv = VGHelper.DBFunkcije.N2T(red("pla2"), Space(21))
-                salje_model = VGHelper.DBFunkcije.N2T(red("pla3"), Space(21))
+                salje_model = VGHelper.DBFunkcije.N2T(red("pla3"), Space(21)).PadRight(21)
                 racun_platitelj = VGHelper.DBFunkcije.N2T(red("brojracunapla"), Space(18))
                 model_zaduzenja = VGHelper.DBFunkcije.N2T(red("MODELZADUZENJA"), Space(2))
                 poziv_zaduzenja = VGHelper.DBFunkcije.N2T(red("POZIVZADUZENJA"), Space(21))
 
-                primatelj = VGHelper.DBFunkcije.N2T(red("PRI1"), Space(21))
+                primatelj = VGHelper.DBFunkcije.N2T(red("PRI1"), Space(21)).PadRight(21)
                 vbdi_primatelj = VGHelper.DBFunkcije.N2T(red("PRI2"), Space(21))
-                primatelj3 = VGHelper.DBFunkcije.N2T(red("PRI3"), Space(21))
+                primatelj3 = VGHelper.DBFunkcije.N2T(red("PRI3"), Space(21)).PadRight(21)
                 racun = VGHelper.DBFunkcije.N2T(red("BROJRACUNAPRI"), Space(18))
                 prima_model = VGHelper.DBFunkcije.N2T(red("MODELODOBRENJA"), Space(2))
                 prima_poziv = VGHelper.DBFunkcije.N2T(red("POZIVODOBRENJA"), Space(21))
@@ -83,8 +84,8 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
                 ' does not shift.
                 If Me.CheckBox1.Checked Then
 
-                    valuta = red("DATUMVALUTE")
-                    dospijece = red("DATUMPODNOSENJA")
+                    valuta = If(IsDBNull(red("DATUMVALUTE")), "", red("DATUMVALUTE"))
+                    dospijece = If(IsDBNull(red("DATUMPODNOSENJA")), "", red("DATUMPODNOSENJA"))
                 Else
                     valuta = ""
                     dospijece = ""
@@ -94,8 +95,10 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
                 ' form field and are cut to width here.
                 primatelj = Microsoft.VisualBasic.Left(primatelj, 21)
                 vbdi_primatelj = Microsoft.VisualBasic.Left(vbdi_primatelj, 21)
+                primatelj3 = Microsoft.VisualBasic.Left(primatelj3, 21)
                 uplatitelj = Microsoft.VisualBasic.Left(uplatitelj, 21)
                 salje_poziv = Microsoft.VisualBasic.Left(salje_poziv, 21)
+                salje_model = Microsoft.VisualBasic.Left(salje_model, 21)
                 model_zaduzenja = Microsoft.VisualBasic.Left(model_zaduzenja, 2)
                 prima_model = Microsoft.VisualBasic.Left(prima_model, 2)
 
@@ -121,7 +124,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
                 ' shifts text out of its field. The amount fills both amount fields.
                 sw.WriteLine(Space(52) + iznos + Space(15) + iznos)
                 sw.WriteLine()
-                sw.WriteLine(Space(2) + uplatitelj + Space(2) + model_zaduzenja + Space(6) + racun_platitelj + Space(20) + Trim(uplatitelj))
+                sw.WriteLine(Space(2) + uplatitelj + Space(2) + model_zaduzenja + Space(6) + racun_platitelj + Space(20) + Trim(racun_platitelj))
                 sw.WriteLine(Space(2) + salje_poziv)
                 sw.WriteLine(Space(2) + salje_model + Space(2) + poziv_zaduzenja + Space(25) + model_zaduzenja + Space(3) + Trim(poziv_zaduzenja))
                 sw.WriteLine()
@@ -148,8 +151,10 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 
             End If
         Next
-        ' The file is closed before printing so all text is flushed to disk.
-        sw.Close()
+        Finally
+            ' The file is closed before printing so all text is flushed to disk.
+            sw.Close()
+        End Try
 
         Dim pp As New PrintDialog()
         pp.PrinterSettings = New System.Drawing.Printing.PrinterSettings()
@@ -288,6 +293,8 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Next
 
         '**************** dodavanje redka za križ porez *********************
+        ' The crisis-tax order copies its payer from the first order, so a run without orders gets none.
+        If VirmaniDataSet1.VIRMANI.Rows.Count = 0 Then Exit Sub
 
         Dim rowKP As KrizniPorezDS.KrizniPorezRow
 
@@ -325,8 +332,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
             novi("OZNACEN") = False
         End If
         novi("sifraobracunavirman") = obrac
-        ' Payer data is copied from the first grid row. VIRMANI must hold at least one row
-        ' here, or this throws.
+        ' Payer data is copied from the first grid row; the check above makes sure it exists.
         novi("pla1") = VirmaniDataSet1.VIRMANI.Rows(0)("pla1")
         novi("pla2") = VirmaniDataSet1.VIRMANI.Rows(0)("pla2")
         novi("pla3") = VirmaniDataSet1.VIRMANI.Rows(0)("pla3")
@@ -365,7 +371,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Try
             davirmani.Update(VirmaniDataSet1)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

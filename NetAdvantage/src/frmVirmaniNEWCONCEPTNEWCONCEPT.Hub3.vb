@@ -72,6 +72,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Dim valuta As String
         Dim iban1 As New IBAN
         Dim iznos20, iznos20bezsifara, sifranamjene, ibanprimatelja, ibanplatitelja As String
+        Try
         For Each dr In VirmaniDataSet1.VIRMANI
             If dr("oznacen") = True Then
 
@@ -137,7 +138,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 
                 valuta = DBFunkcije.N2T("HRK", Space(3))
 
-                If CheckBox1.Checked = True Then
+                If CheckBox1.Checked = True AndAlso Not IsDBNull(dr("DATUMVALUTE")) Then
                     datum = dr("DATUMVALUTE")
                 Else
                     datum = ""
@@ -145,9 +146,11 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 
                 pri1 = Microsoft.VisualBasic.Left(pri1, 21)
                 pri2 = Microsoft.VisualBasic.Left(pri2, 21)
+                pri3 = Microsoft.VisualBasic.Left(pri3, 21)
 
                 pla1 = Microsoft.VisualBasic.Left(pla1, 21)
                 pla2 = Microsoft.VisualBasic.Left(pla2, 21)
+                pla3 = Microsoft.VisualBasic.Left(pla3, 21)
 
                 ' "HR" is added only to a non-blank model. Left then keeps 4 characters: "01"
                 ' becomes "HR01", and a blank model stays 4 spaces.
@@ -205,8 +208,9 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
                 writer.WriteLine()
             End If
         Next
-
-        writer.Close()
+        Finally
+            writer.Close()
+        End Try
         Dim dlg As New PrintDialog
         dlg.PrinterSettings = New PrinterSettings
         ' The file is written even when printing is cancelled.
@@ -308,7 +312,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Try
             davirmani.Update(VirmaniDataSet1)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

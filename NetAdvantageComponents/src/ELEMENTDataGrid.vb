@@ -9,7 +9,7 @@ Imports Vallevan.Resources
 
 ''' <summary>
 ''' Grid bound through dv1 to the ELEMENT table of its own dataset. Fill loads by FillMethod on the
-''' calling thread. Scrolling near the end queues Refill for the next page on a pool thread.
+''' calling thread. Scrolling near the end calls Refill for the next page on the calling thread too.
 ''' </summary>
 Public Class ELEMENTDataGrid
 
@@ -79,7 +79,7 @@ Public Class ELEMENTDataGrid
     End Property
 
 
-    <DefaultValue(True), Category("Vallevan Work With ")> _
+    <DefaultValue(False), Category("Vallevan Work With ")> _
             Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -193,6 +193,7 @@ Public Class ELEMENTDataGrid
                 ResumeBindingPostThread()
             End If
         Catch dexp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(dexp.Message)
         End Try
     End Sub
@@ -256,7 +257,7 @@ Public Class ELEMENTDataGrid
 
         ' Passed to the worker through this field, so a later Refill replaces the value.
         startRowThread = startRow
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
 
     End Sub
 
@@ -281,6 +282,7 @@ Public Class ELEMENTDataGrid
                 ResumeBindingPostThread()
             End If
         Catch dexp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             Me.ShowMessage(dexp.Message)
         End Try
     End Sub

@@ -56,6 +56,7 @@ Get
 End Get
 Set(ByVal Value As ZalbeNex.OBUSTAVADataSet)
  dsOBUSTAVADataSet1 = Value
+ dv1.Table = dsOBUSTAVADataSet1.OBUSTAVA
 End Set
 End Property
 
@@ -80,7 +81,7 @@ Get
 End Get
 End Property
 
-<DefaultValue(True), _
+<DefaultValue(False), _
 Category("Vallevan Work With ")> _
 Public Overridable Property FillByPage() As Boolean
 Get
@@ -186,6 +187,7 @@ Private Sub FillDataThread(ByVal state As Object)
       ResumeBindingPostThread()
     End If
   Catch ex As Vallevan.Exception
+    If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
     ShowMessage(ex.Message)
   End Try
 
@@ -255,9 +257,9 @@ Public Overridable Sub Refill(ByVal startRow As Integer)
   Me.Cursor = Cursors.WaitCursor
 m_GridLoading = True
   startRowThread = startRow
-  ' The work item receives only the caller's principal, so the start row travels through
+  ' ReFillDataThread receives only the caller's principal, so the start row travels through
   ' startRowThread.
-  ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+  ReFillDataThread(Thread.CurrentPrincipal)
 End Sub
 
 Private Sub ReFillDataThread(ByVal state As Object)
@@ -277,8 +279,8 @@ Private Sub ReFillDataThread(ByVal state As Object)
 
     ' Do sync post thread binding processing
     Dim refreshDel As New MethodInvoker(AddressOf ResumeBindingPostThread)
-    ' ResumeBindingPostThread touches the control, so from a pool thread it has to run on the UI
-    ' thread. Invoke blocks the worker until it has finished.
+    ' ResumeBindingPostThread touches the control, so off the UI thread it has to run on the UI
+    ' thread. Invoke blocks the caller until it has finished.
     If Me.InvokeRequired Then
       Me.Invoke(refreshDel)
     Else
@@ -286,6 +288,7 @@ Private Sub ReFillDataThread(ByVal state As Object)
     End If
 
   Catch ex As Vallevan.Exception
+    If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
     ShowMessage(ex.Message)
   End Try
 End Sub

@@ -57,6 +57,7 @@ Get
 End Get
 Set(ByVal Value As ZalbeNex.OLAKSICEDataSet)
  dsOLAKSICEDataSet1 = Value
+ dv1.Table = dsOLAKSICEDataSet1.OLAKSICE
 End Set
 End Property
 
@@ -81,7 +82,7 @@ Get
 End Get
 End Property
 
-<DefaultValue(True), _
+<DefaultValue(False), _
 Category("Vallevan Work With ")> _
 Public Overridable Property FillByPage() As Boolean
 Get
@@ -196,6 +197,7 @@ Private Sub FillDataThread(ByVal state As Object)
       ResumeBindingPostThread()
     End If
   Catch ex As Vallevan.Exception
+    If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
     ShowMessage(ex.Message)
   End Try
 
@@ -265,9 +267,9 @@ Public Overridable Sub Refill(ByVal startRow As Integer)
   Me.Cursor = Cursors.WaitCursor
 m_GridLoading = True
   startRowThread = startRow
-  ' The work item receives only the caller's principal, so the start row travels through
+  ' ReFillDataThread receives only the caller's principal, so the start row travels through
   ' startRowThread.
-  ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+  ReFillDataThread(Thread.CurrentPrincipal)
 End Sub
 
 Private Sub ReFillDataThread(ByVal state As Object)
@@ -287,8 +289,8 @@ Private Sub ReFillDataThread(ByVal state As Object)
 
     ' Do sync post thread binding processing
     Dim refreshDel As New MethodInvoker(AddressOf ResumeBindingPostThread)
-    ' ResumeBindingPostThread touches the control, so from a pool thread it has to run on the UI
-    ' thread. Invoke blocks the worker until it has finished.
+    ' ResumeBindingPostThread touches the control, so off the UI thread it has to run on the UI
+    ' thread. Invoke blocks the caller until it has finished.
     If Me.InvokeRequired Then
       Me.Invoke(refreshDel)
     Else
@@ -296,6 +298,7 @@ Private Sub ReFillDataThread(ByVal state As Object)
     End If
 
   Catch ex As Vallevan.Exception
+    If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
     ShowMessage(ex.Message)
   End Try
 End Sub

@@ -73,6 +73,7 @@ Public Class POREZDataGrid
 		End Get
 		Set(ByVal Value As POREZDataSet)
 			dsPOREZDataSet1 = Value
+			dv1.Table = dsPOREZDataSet1.POREZ
 		End Set
 	End Property
 
@@ -109,7 +110,7 @@ Public Class POREZDataGrid
 	''' <summary>
 	''' 	Set Fill By Page Option
 	''' </summary>
-	<DefaultValue(True), Category("Vallevan Work With ")> _
+	<DefaultValue(False), Category("Vallevan Work With ")> _
 	Public Overridable Property FillByPage() As Boolean
 		Get
 			Return m_FillByPage
@@ -251,6 +252,7 @@ Public Class POREZDataGrid
                    ResumeBindingPostThread()
                End If
            Catch ex As Vallevan.Exception
+               If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
                ShowMessage(ex.Message)
            End Try
        End Sub
@@ -323,12 +325,11 @@ Public Class POREZDataGrid
 
            Cursor = Cursors.WaitCursor
            m_GridLoading = True
-           ' The start row reaches the worker through this field because the queued delegate
-           ' carries only the principal.
+           ' The start row reaches the worker through this field because ReFillDataThread
+           ' takes only the principal.
            startRowThread = startRow
-           ' The current principal is passed as state and set again on the pool thread, so the
-           ' adapter runs under the caller's identity.
-           ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+           ' The page loads on the calling thread, so the bound table changes on the UI thread.
+           ReFillDataThread(Thread.CurrentPrincipal)
        End Sub
 
        ''' <exclude/>
@@ -348,14 +349,15 @@ Public Class POREZDataGrid
                End If
 
                Dim updateGridMethod As New MethodInvoker(AddressOf ResumeBindingPostThread)
-               ' The worker thread cannot touch the control, so the rebinding is marshalled to
-               ' the UI thread.
+               ' Off the UI thread the control cannot be touched, so the rebinding is marshalled
+               ' to the UI thread.
                If Me.InvokeRequired Then
                    Me.Invoke(updateGridMethod)
                Else
                    ResumeBindingPostThread()
                End If
            Catch ex As Vallevan.Exception
+               If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
                ShowMessage(ex.Message)
            End Try
        End Sub

@@ -33,6 +33,7 @@ Public Class RADNIKDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.RADNIKDataSet)
             dsRADNIKDataSet1 = Value
+            dv1.Table = dsRADNIKDataSet1.RADNIK
         End Set
     End Property
 
@@ -56,7 +57,7 @@ Public Class RADNIKDataGrid
     End Property
 
     Private m_FillByPage As Boolean = False
-    <DefaultValue(True)> _
+    <DefaultValue(False)> _
     <Category("Vallevan Work With ")> Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -278,6 +279,7 @@ Public Class RADNIKDataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(ex.Message)
 
@@ -339,7 +341,7 @@ Public Class RADNIKDataGrid
 
         startRowThread = startRow
 
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf Me.ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 
@@ -367,6 +369,7 @@ Public Class RADNIKDataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(ex.Message)
 

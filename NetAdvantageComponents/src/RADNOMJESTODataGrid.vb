@@ -39,6 +39,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.RADNOMJESTODataSet)
             dsRADNOMJESTODataSet1 = Value
+            dv1.Table = dsRADNOMJESTODataSet1.RADNOMJESTO
         End Set
     End Property
 
@@ -65,7 +66,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
     End Property
 
 
-    <System.ComponentModel.DefaultValue(True), System.ComponentModel.Category("Vallevan Work With ")> Public Overridable Property FillByPage() As Boolean
+    <System.ComponentModel.DefaultValue(False), System.ComponentModel.Category("Vallevan Work With ")> Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
         End Get
@@ -160,6 +161,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
             End If
 
         Catch exp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(exp.Message)
         End Try
     End Sub
@@ -219,7 +221,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
     End Property
 
     ''' <summary>
-    ''' Loads the page that starts at startRow on a thread-pool thread, without clearing the
+    ''' Loads the page that starts at startRow on the calling thread, without clearing the
     ''' dataset first. startRowThread passes the offset to the worker. The scroll handler makes
     ''' no new call while GridLoading is True.
     ''' </summary>
@@ -228,7 +230,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
         Me.Cursor = Cursors.WaitCursor
         Me.m_GridLoading = True
         Me.startRowThread = startRow
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf Me.ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private startRowThread As Integer
@@ -256,6 +258,7 @@ Public Class RADNOMJESTODataGrid : Inherits VallevanDataGrid
             End If
 
         Catch exp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(exp.Message)
         End Try
 

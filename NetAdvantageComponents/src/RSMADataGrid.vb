@@ -44,6 +44,7 @@ Public Class RSMADataGrid : Inherits VallevanDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.RSMADataSet)
             dsRSMADataSet1 = Value
+            dv1.Table = dsRSMADataSet1.RSMA
         End Set
     End Property
 
@@ -70,7 +71,7 @@ Public Class RSMADataGrid : Inherits VallevanDataGrid
     End Property
 
 
-    <System.ComponentModel.DefaultValue(True), System.ComponentModel.Category("Vallevan Work With ")> Public Overridable Property FillByPage() As Boolean
+    <System.ComponentModel.DefaultValue(False), System.ComponentModel.Category("Vallevan Work With ")> Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
         End Get
@@ -184,6 +185,7 @@ Public Class RSMADataGrid : Inherits VallevanDataGrid
             End If
 
         Catch exp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(exp.Message)
         End Try
     End Sub
@@ -243,7 +245,7 @@ Public Class RSMADataGrid : Inherits VallevanDataGrid
     End Property
 
     ''' <summary>
-    ''' Loads the page that starts at startRow on a thread-pool thread, without clearing the
+    ''' Loads the page that starts at startRow on the calling thread, without clearing the
     ''' dataset first. startRowThread passes the offset to the worker. The scroll handler makes
     ''' no new call while GridLoading is True.
     ''' </summary>
@@ -252,7 +254,7 @@ Public Class RSMADataGrid : Inherits VallevanDataGrid
         Me.Cursor = Cursors.WaitCursor
         Me.m_GridLoading = True
         Me.startRowThread = startRow
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf Me.ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private startRowThread As Integer
@@ -282,6 +284,7 @@ Public Class RSMADataGrid : Inherits VallevanDataGrid
             End If
 
         Catch exp As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(exp.Message)
         End Try
 

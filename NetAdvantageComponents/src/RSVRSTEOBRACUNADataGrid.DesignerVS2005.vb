@@ -59,6 +59,7 @@ Public Class RSVRSTEOBRACUNADataGrid
         End Get
         Set(ByVal Value As ZalbeNex.RSVRSTEOBRACUNADataSet)
             dsRSVRSTEOBRACUNADataSet1 = Value
+            dv1.Table = dsRSVRSTEOBRACUNADataSet1.RSVRSTEOBRACUNA
         End Set
     End Property
 
@@ -86,7 +87,7 @@ Public Class RSVRSTEOBRACUNADataGrid
         End Get
     End Property
 
-    <DefaultValue(True), Category("Vallevan Work With ")> _
+    <DefaultValue(False), Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -196,6 +197,7 @@ Public Class RSVRSTEOBRACUNADataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub
@@ -252,12 +254,12 @@ Public Class RSVRSTEOBRACUNADataGrid
         PreFill()
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' The start row travels in a field because the queue state already carries the
+        ' The start row travels in a field because the state argument already carries the
         ' principal.
         startRowThread = startRow
-        ' Returns at once without clearing the dataset. Rows are fetched only when FillByPage
+        ' Loads on the calling thread without clearing the dataset. Rows are fetched only when FillByPage
         ' is set; otherwise the worker just resumes binding.
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
 
     End Sub
     Private Sub ReFillDataThread(ByVal state As Object)
@@ -279,6 +281,7 @@ Public Class RSVRSTEOBRACUNADataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub

@@ -58,6 +58,7 @@ Public Class RSVRSTEOBVEZNIKADataGrid
         End Get
         Set(ByVal Value As ZalbeNex.RSVRSTEOBVEZNIKADataSet)
             dsRSVRSTEOBVEZNIKADataSet1 = Value
+            dv1.Table = dsRSVRSTEOBVEZNIKADataSet1.RSVRSTEOBVEZNIKA
         End Set
     End Property
 
@@ -85,7 +86,7 @@ Public Class RSVRSTEOBVEZNIKADataGrid
         End Get
     End Property
 
-    <DefaultValue(True), Category("Vallevan Work With ")> _
+    <DefaultValue(False), Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -194,6 +195,7 @@ Public Class RSVRSTEOBVEZNIKADataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ' Only Vallevan exceptions are reported to the user; other exceptions leave this
             ' method.
             ShowMessage(de.Message)
@@ -250,11 +252,11 @@ Public Class RSVRSTEOBVEZNIKADataGrid
         PreFill()
         Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' Held in a field, since the work item state is used for the principal.
+        ' Held in a field, since the state argument is used for the principal.
         startRowThread = startRow
-        ' Returns immediately and keeps existing rows. Without FillByPage the worker fetches
+        ' Loads on the calling thread and keeps existing rows. Without FillByPage the worker fetches
         ' nothing and only resumes binding.
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
 
     End Sub
     Private Sub ReFillDataThread(ByVal state As Object)
@@ -276,6 +278,7 @@ Public Class RSVRSTEOBVEZNIKADataGrid
                 ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub

@@ -18,6 +18,7 @@ Partial Public Class SKUPPOREZAIDOPRINOSADataGrid
 		End Get
 		Set(ByVal Value As ZalbeNex.SKUPPOREZAIDOPRINOSADataSet)
 			dsSKUPPOREZAIDOPRINOSADataSet1 = Value
+			dv1.Table = dsSKUPPOREZAIDOPRINOSADataSet1.SKUPPOREZAIDOPRINOSA
 		End Set
 	End Property
 
@@ -43,7 +44,7 @@ Partial Public Class SKUPPOREZAIDOPRINOSADataGrid
 	End Property
 
 	Private m_FillByPage As Boolean = False
-	<System.ComponentModel.DefaultValue(True), System.ComponentModel.Category("Vallevan Work With ")> _
+	<System.ComponentModel.DefaultValue(False), System.ComponentModel.Category("Vallevan Work With ")> _
 		Public Overridable Property FillByPage() As Boolean
 		Get
 			Return m_FillByPage

@@ -83,6 +83,7 @@ Partial Public Class SKUPPOREZAIDOPRINOSADataGrid
 				ResumeBindingPostThread()
 			End If
 		Catch e As Vallevan.Exception
+			If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 			ShowMessage(e.Message)
 		End Try
 	End Sub
@@ -145,13 +146,12 @@ Partial Public Class SKUPPOREZAIDOPRINOSADataGrid
 		Me.Cursor = Cursors.WaitCursor
 		m_GridLoading = True
 		startRowThread = startRow
-		System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+		ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
        End Sub
 
 	Private startRowThread As Integer
 	Private Sub ReFillDataThread(ByVal state As Object)
-           ' The pool thread takes the caller's principal, so the data layer sees the same
-           ' identity as the UI thread.
+           ' The caller's principal is set again before any data access.
            System.Threading.Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
 
 		Try
@@ -172,6 +172,7 @@ Partial Public Class SKUPPOREZAIDOPRINOSADataGrid
 			End If
 
 		Catch e As Vallevan.Exception
+			If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 			ShowMessage(e.Message)
 		End Try
 	End Sub

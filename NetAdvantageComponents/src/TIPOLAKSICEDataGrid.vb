@@ -45,6 +45,7 @@ Public Class TIPOLAKSICEDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.TIPOLAKSICEDataSet)
             dsTIPOLAKSICEDataSet1 = Value
+            dv1.Table = dsTIPOLAKSICEDataSet1.TIPOLAKSICE
         End Set
     End Property
 
@@ -70,7 +71,7 @@ Public Class TIPOLAKSICEDataGrid
         End Get
     End Property
 
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -169,6 +170,7 @@ Public Class TIPOLAKSICEDataGrid
                 ResumeBindingPostThread()
             End If
         Catch VEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(VEx.Message)
         End Try
     End Sub
@@ -236,8 +238,8 @@ Public Class TIPOLAKSICEDataGrid
     End Property
 
     ''' <summary>
-    ''' Loads the page at startRow on a thread-pool thread without clearing the data set, unlike
-    ''' Fill. The worker reads the start row from startRowThread.
+    ''' Loads the page at startRow on the calling thread without clearing the data set, unlike
+    ''' Fill. ReFillDataThread reads the start row from startRowThread.
     ''' </summary>
     Public Overridable Sub Refill(ByVal startRow As Integer)
 
@@ -249,7 +251,7 @@ Public Class TIPOLAKSICEDataGrid
         m_GridLoading = True
 
         startRowThread = startRow
-        System.Threading.ThreadPool.QueueUserWorkItem(New WaitCallback(AddressOf ReFillDataThread), Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Private Sub ReFillDataThread(ByVal state As Object)
@@ -272,6 +274,7 @@ Public Class TIPOLAKSICEDataGrid
                 ResumeBindingPostThread()
             End If
         Catch VEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(VEx.Message)
         End Try
     End Sub

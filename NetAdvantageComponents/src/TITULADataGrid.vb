@@ -53,6 +53,7 @@ Public Class TITULADataGrid
         End Get
         Set(ByVal Value As ZalbeNex.TITULADataSet)
             dsTITULADataSet1 = Value
+            dv1.Table = dsTITULADataSet1.TITULA
         End Set
     End Property
 
@@ -82,7 +83,7 @@ Public Class TITULADataGrid
 
     End Property
     ' Begin paged datagrid
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
   Overridable Public Property FillByPage() As Boolean
 
         Get
@@ -190,6 +191,7 @@ Public Class TITULADataGrid
                 Me.ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
 
@@ -258,9 +260,9 @@ Public Class TITULADataGrid
 
         startRowThread = startRow
 
-        ' The one state slot carries the caller's principal, so the worker runs data access under
+        ' The one state slot carries the caller's principal, so ReFillDataThread runs data access under
         ' the same identity; the start row travels in startRowThread instead.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf Me.ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Private Sub ReFillDataThread(ByVal state As Object)
@@ -287,6 +289,7 @@ Public Class TITULADataGrid
                 Me.ResumeBindingPostThread()
             End If
         Catch de As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(de.Message)
         End Try
     End Sub

@@ -44,6 +44,7 @@ Public Class OSNOVAOSIGURANJADataGrid
         End Get
         Set(ByVal Value As OSNOVAOSIGURANJADataSet)
             dsOSNOVAOSIGURANJADataSet1 = Value
+            dv1.Table = dsOSNOVAOSIGURANJADataSet1.OSNOVAOSIGURANJA
         End Set
     End Property
 
@@ -69,7 +70,7 @@ Public Class OSNOVAOSIGURANJADataGrid
             Return dv1
         End Get
     End Property
-    <DefaultValue(True), _
+    <DefaultValue(False), _
         Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
@@ -173,6 +174,7 @@ Public Class OSNOVAOSIGURANJADataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub
@@ -233,16 +235,15 @@ Public Class OSNOVAOSIGURANJADataGrid
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
         startRowThread = startRow
-        ' The page is loaded on a pool thread so the form stays responsive. The callback
-        ' receives only the principal, which is why the start row is handed over in
-        ' startRowThread.
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ' The page is loaded on the calling thread, so the bound table changes on the UI
+        ' thread. ReFillDataThread receives only the principal, which is why the start row
+        ' is handed over in startRowThread.
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Dim startRowThread As Integer
     Private Sub ReFillDataThread(ByVal state As Object)
-        ' Pool threads do not carry the caller's identity, so the principal passed in by
-        ' Refill is installed before any data access.
+        ' The principal passed in by Refill is installed before any data access.
         Thread.CurrentPrincipal = CType(state, Security.Principal.IPrincipal)
         Try
             Dim MI As MethodInvoker
@@ -264,7 +265,7 @@ Public Class OSNOVAOSIGURANJADataGrid
 
             End If
             MI = New MethodInvoker(AddressOf ResumeBindingPostThread)
-            ' ResumeBindingPostThread touches the control, so from a pool thread it is
+            ' ResumeBindingPostThread touches the control, so off the UI thread it is
             ' marshalled to the UI thread. Invoke waits until it has finished.
             If Me.InvokeRequired Then
                 Invoke(MI)
@@ -272,6 +273,7 @@ Public Class OSNOVAOSIGURANJADataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub
@@ -326,6 +328,7 @@ Public Class OSOBNIODBITAKDataGrid
         End Get
         Set(ByVal Value As OSOBNIODBITAKDataSet)
             dsOSOBNIODBITAKDataSet1 = Value
+            dv1.Table = dsOSOBNIODBITAKDataSet1.OSOBNIODBITAK
         End Set
     End Property
 
@@ -350,7 +353,7 @@ Public Class OSOBNIODBITAKDataGrid
             Return dv1
         End Get
     End Property
-    <DefaultValue(True), _
+    <DefaultValue(False), _
         Category("Vallevan Work With ")> _
     Public Overridable Property FillByPage() As Boolean
         Get
@@ -443,6 +446,7 @@ Public Class OSOBNIODBITAKDataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub
@@ -497,15 +501,14 @@ Public Class OSOBNIODBITAKDataGrid
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
         startRowThread = startRow
-        ' The callback receives only the principal, so the start row is handed over in
+        ' ReFillDataThread receives only the principal, so the start row is handed over in
         ' startRowThread.
-        ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     Dim startRowThread As Integer
     Private Sub ReFillDataThread(ByVal state As Object)
-        ' Installs the caller's principal, which pool threads do not carry, before any data
-        ' access.
+        ' Installs the caller's principal before any data access.
         Thread.CurrentPrincipal = CType(state, Security.Principal.IPrincipal)
         Try
             Dim MI As MethodInvoker
@@ -531,6 +534,7 @@ Public Class OSOBNIODBITAKDataGrid
                 ResumeBindingPostThread()
             End If
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(ex.Message)
         End Try
     End Sub

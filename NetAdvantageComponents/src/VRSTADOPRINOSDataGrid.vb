@@ -32,6 +32,7 @@ Public Class VRSTADOPRINOSDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.VRSTADOPRINOSDataSet)
             dsVRSTADOPRINOSDataSet1 = Value
+            dv1.Table = dsVRSTADOPRINOSDataSet1.VRSTADOPRINOS
         End Set
     End Property
 
@@ -55,7 +56,7 @@ Public Class VRSTADOPRINOSDataGrid
     End Property
 
     Private m_FillByPage As Boolean = False
-    <DefaultValue(True)> _
+    <DefaultValue(False)> _
     <Category("Vallevan Work With ")> Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -157,6 +158,7 @@ Public Class VRSTADOPRINOSDataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(ex.Message)
 
@@ -218,7 +220,7 @@ Public Class VRSTADOPRINOSDataGrid
 
         startRowThread = startRow
 
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf Me.ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 
@@ -246,6 +248,7 @@ Public Class VRSTADOPRINOSDataGrid
             End If
 
         Catch ex As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(ex.Message)
 

@@ -73,6 +73,7 @@ Public Class VRSTAELEMENTDataGrid
         End Get
         Set(ByVal Value As VRSTAELEMENTDataSet)
             dsVRSTAELEMENTDataSet1 = Value
+            dv1.Table = dsVRSTAELEMENTDataSet1.VRSTAELEMENT
         End Set
     End Property
 
@@ -102,7 +103,7 @@ Public Class VRSTAELEMENTDataGrid
     End Property
 
 
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -214,6 +215,7 @@ Public Class VRSTAELEMENTDataGrid
                 ResumeBindingPostThread()
             End If
         Catch vallevanException As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(vallevanException.Message)
         End Try
     End Sub
@@ -286,10 +288,10 @@ Public Class VRSTAELEMENTDataGrid
         PreFill()
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' The page start reaches the pool thread through a field, so it is set before the work
-        ' item is queued.
+        ' The page start reaches ReFillDataThread through a field, so it is set before the
+        ' call.
         startRowThread = startRow
-        ThreadPool.QueueUserWorkItem(New WaitCallback(AddressOf ReFillDataThread), Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     ''' <summary>
@@ -317,6 +319,7 @@ Public Class VRSTAELEMENTDataGrid
             End If
         Catch vallevanException As Vallevan.Exception
             ShowMessage(vallevanException.Message)
+            Me.Invoke(New MethodInvoker(AddressOf ResumeBindingPostThread))
         End Try
     End Sub
 

@@ -74,6 +74,7 @@ Public Class VRSTAOBUSTAVEDataGrid
         End Get
         Set(ByVal Value As VRSTAOBUSTAVEDataSet)
             dsVRSTAOBUSTAVEDataSet1 = Value
+            dv1.Table = dsVRSTAOBUSTAVEDataSet1.VRSTEOBUSTAVA
         End Set
     End Property
 
@@ -103,7 +104,7 @@ Public Class VRSTAOBUSTAVEDataGrid
     End Property
 
 
-    <Category("Vallevan Work With "), DefaultValue(True)> _
+    <Category("Vallevan Work With "), DefaultValue(False)> _
     Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -216,6 +217,7 @@ Public Class VRSTAOBUSTAVEDataGrid
                 ResumeBindingPostThread()
             End If
         Catch vallevanException As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(vallevanException.Message)
         End Try
     End Sub
@@ -287,9 +289,9 @@ Public Class VRSTAOBUSTAVEDataGrid
         PreFill()
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' The pool thread reads the page start from this field, so it is assigned before queuing.
+        ' ReFillDataThread reads the page start from this field, so it is assigned before the call.
         startRowThread = startRow
-        ThreadPool.QueueUserWorkItem(New WaitCallback(AddressOf ReFillDataThread), Thread.CurrentPrincipal)
+        ReFillDataThread(Thread.CurrentPrincipal)
     End Sub
 
     ''' <summary>
@@ -316,6 +318,7 @@ Public Class VRSTAOBUSTAVEDataGrid
                 ResumeBindingPostThread()
             End If
         Catch vallevanException As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(vallevanException.Message)
         End Try
     End Sub

@@ -42,6 +42,7 @@ Public Class KORISNIKDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.KORISNIKDataSet)
             dsKORISNIKDataSet1 = Value
+            dv1.Table = dsKORISNIKDataSet1.KORISNIK
         End Set
     End Property
 #End Region
@@ -78,7 +79,7 @@ Public Class KORISNIKDataGrid
 
 #Region "--------=FillByPage ----------------------------------------------------------"
     <System.ComponentModel.Category("Vallevan Work With "), _
-     System.ComponentModel.DefaultValue(True)> _
+     System.ComponentModel.DefaultValue(False)> _
      Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -201,6 +202,7 @@ Public Class KORISNIKDataGrid
             End If
 
         Catch e As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(e.Message)
         End Try
     End Sub
@@ -271,12 +273,11 @@ Public Class KORISNIKDataGrid
         PreFill()
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
-        ' The start row goes through a field because the work item's state argument carries
+        ' The start row goes through a field because ReFillDataThread's state argument carries
         ' the principal.
         startRowThread = startRow
-        ' The caller's principal is passed along so the pool thread runs the query under the
-        ' same identity.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Threading.Thread.CurrentPrincipal)
+        ' The page loads on the calling thread, so the bound table changes on the UI thread.
+        ReFillDataThread(Threading.Thread.CurrentPrincipal)
     End Sub
 
     ''' <summary>
@@ -304,8 +305,7 @@ Public Class KORISNIKDataGrid
             End If
 
         Catch e As Vallevan.Exception
-            ' After a Vallevan.Exception, ResumeBindingPostThread is not reached, so
-            ' GridLoading stays True and scrolling requests no more pages.
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(e.Message)
         End Try
 
@@ -370,6 +370,7 @@ Public Class OBRACUNDataGrid
         End Get
         Set(ByVal Value As ZalbeNex.OBRACUNDataSet)
             dsOBRACUNDataSet1 = Value
+            dv1.Table = dsOBRACUNDataSet1.OBRACUN
         End Set
     End Property
 #End Region
@@ -406,7 +407,7 @@ Public Class OBRACUNDataGrid
 
 #Region "--------=FillByPage ----------------------------------------------------------"
     <System.ComponentModel.Category("Vallevan Work With "), _
-     System.ComponentModel.DefaultValue(True)> _
+     System.ComponentModel.DefaultValue(False)> _
      Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
@@ -525,6 +526,7 @@ Public Class OBRACUNDataGrid
             End If
 
         Catch e As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(e.Message)
         End Try
     End Sub
@@ -590,9 +592,9 @@ Public Class OBRACUNDataGrid
         Me.Cursor = Cursors.WaitCursor
         m_GridLoading = True
         startRowThread = startRow
-        ' The caller's principal is passed so the pool thread queries under the same identity.
+        ' The page loads on the calling thread, so the bound table changes on the UI thread.
         ' The start row travels through startRowThread.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(Threading.Thread.CurrentPrincipal)
     End Sub
 
     Private Sub ReFillDataThread(ByVal state As Object)
@@ -616,8 +618,7 @@ Public Class OBRACUNDataGrid
             End If
 
         Catch e As Vallevan.Exception
-            ' After this, ResumeBindingPostThread is not reached, so GridLoading stays True
-            ' and no further page is requested.
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
             ShowMessage(e.Message)
         End Try
 

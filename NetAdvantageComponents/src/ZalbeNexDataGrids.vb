@@ -35,6 +35,7 @@ Public Class OPCINADataGrid
         End Get
         Set(ByVal Value As ZalbeNex.OPCINADataSet)
             dsOPCINADataSet1 = Value
+            dv1.Table = dsOPCINADataSet1.OPCINA
         End Set
     End Property
 
@@ -66,7 +67,7 @@ Public Class OPCINADataGrid
     '''<summary>
     'Gets/Sets the boolean property that determines if the VallevanDataGrid will be filled by page or all rows
     '''</summary>
-    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(True)> Public Overridable Property FillByPage() As Boolean
+    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(False)> Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
         End Get
@@ -204,6 +205,7 @@ Public Class OPCINADataGrid
             End If
 
         Catch oEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(oEx.Message)
 
@@ -319,17 +321,16 @@ Public Class OPCINADataGrid
 
         startRowThread = startRow
 
-        ' The worker thread gets the caller's principal so the data adapter runs under the
-        ' same identity. startRowThread is passed in a field because the single state argument
+        ' The page loads on the calling thread, so the bound table changes on the UI thread.
+        ' startRowThread is passed in a field because the single state argument
         ' carries the principal.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 
     Private Sub ReFillDataThread(ByVal state As Object)
 
-        ' Runs on a thread-pool thread; Invoke below returns the binding and caption work to
-        ' the UI thread.
+        ' Off the UI thread, Invoke below returns the binding and caption work to the UI thread.
         System.Threading.Thread.CurrentPrincipal = CType(state, System.Security.Principal.IPrincipal)
 
         Try
@@ -366,6 +367,7 @@ Public Class OPCINADataGrid
             End If
 
         Catch oEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(oEx.Message)
 
@@ -451,6 +453,7 @@ Public Class ORGDIODataGrid
         End Get
         Set(ByVal Value As ZalbeNex.ORGDIODataSet)
             dsORGDIODataSet1 = Value
+            dv1.Table = dsORGDIODataSet1.ORGDIO
         End Set
     End Property
 
@@ -482,7 +485,7 @@ Public Class ORGDIODataGrid
     '''<summary>
     'Gets/Sets the boolean property that determines if the VallevanDataGrid will be filled by page or all rows
     '''</summary>
-    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(True)> Public Overridable Property FillByPage() As Boolean
+    <System.ComponentModel.Category("Vallevan Work With "), System.ComponentModel.DefaultValue(False)> Public Overridable Property FillByPage() As Boolean
         Get
             Return m_FillByPage
         End Get
@@ -613,6 +616,7 @@ Public Class ORGDIODataGrid
             End If
 
         Catch oEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(oEx.Message)
 
@@ -718,9 +722,8 @@ Public Class ORGDIODataGrid
 
         startRowThread = startRow
 
-        ' Same as OPCINADataGrid.Refill: the caller's principal is passed so the worker runs
-        ' under the same identity.
-        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf ReFillDataThread, System.Threading.Thread.CurrentPrincipal)
+        ' Same as OPCINADataGrid.Refill: the page loads on the calling thread.
+        ReFillDataThread(System.Threading.Thread.CurrentPrincipal)
 
     End Sub
 
@@ -760,6 +763,7 @@ Public Class ORGDIODataGrid
             End If
 
         Catch oEx As Vallevan.Exception
+            If Me.InvokeRequired Then Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf ResumeBindingPostThread)) Else ResumeBindingPostThread()
 
             ShowMessage(oEx.Message)
 
