@@ -411,7 +411,7 @@ Public Class CodeListTests
                                               filter.Text = "er"
                                               shown = grid.Rows.Count
                                               For Each c In {filter, grid}
-                                                  Dim m = Windows.Forms.Message.Create(c.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
+                                                  Dim m = Windows.Forms.Message.Create(c.Handle, Vallevan.Win.Helper.Win32.WM_KEYDOWN, New IntPtr(Keys.Enter), IntPtr.Zero)
                                                   GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {m})
                                               Next
                                           End Sub, Sub() controller.SelectBANKEIDBANKE(Nothing, Nothing))
