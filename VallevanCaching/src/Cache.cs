@@ -229,8 +229,7 @@ namespace Vallevan.Caching
 							ArrayUtil.IsEqual(parameters, key.ParameterNames) &&
 							ArrayUtil.IsEqual(args, key.ParameterValues)) {
 							DataSet byDataSet = GetCacheData(key.Key);
-							DataSet ds = DataSetUtil.GetFillPageRows(byDataSet, args, startRow, maxRows);
-							return ds; 
+							return DataSetUtil.GetFillPageRows(byDataSet, args, startRow, maxRows);
 						}						
 					}
 					break;
