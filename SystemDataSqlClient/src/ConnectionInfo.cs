@@ -598,11 +598,11 @@ namespace System.Data.SqlClient
 				// put in double quotes, with its own double quotes doubled, so that SqlConnection
 				// reads it whole. Parse does not read quotes and still splits such a value, as it
 				// does one containing a single '='.
-				stApplicationName = (ApplicationName == string.Empty || ApplicationName == null) ? string.Empty : "Application Name=" + QuoteValue(ApplicationName.ToString()) + ";";
+				stApplicationName = (ApplicationName == string.Empty || ApplicationName == null) ? string.Empty : "Application Name=" + QuoteValue(ApplicationName) + ";";
 				connectionstring.Append(stApplicationName);
-				stAttachDBFilename = (AttachDBFilename == string.Empty || AttachDBFilename == null) ? string.Empty : "AttachDBFilename=" + QuoteValue(AttachDBFilename.ToString()) + ";";
-				stextendedproperties = (extendedproperties == string.Empty || extendedproperties == null) ? string.Empty : "extended properties=" + QuoteValue(extendedproperties.ToString()) + ";";
-				stInitialFileName = (InitialFileName == string.Empty || InitialFileName == null) ? string.Empty : "Initial File Name=" + QuoteValue(InitialFileName.ToString()) + ";";
+				stAttachDBFilename = (AttachDBFilename == string.Empty || AttachDBFilename == null) ? string.Empty : "AttachDBFilename=" + QuoteValue(AttachDBFilename) + ";";
+				stextendedproperties = (extendedproperties == string.Empty || extendedproperties == null) ? string.Empty : "extended properties=" + QuoteValue(extendedproperties) + ";";
+				stInitialFileName = (InitialFileName == string.Empty || InitialFileName == null) ? string.Empty : "Initial File Name=" + QuoteValue(InitialFileName) + ";";
 				// Each group of alias properties writes only one key, picked by a fixed priority.
 				// Here AttachDBFilename wins over extended properties, which wins over Initial
 				// File Name, and the lower aliases are dropped even when set.
@@ -620,13 +620,13 @@ namespace System.Data.SqlClient
 					connectionstring.Append(stConnectTimeout);
 				else if (stConnectionTimeout != string.Empty)
 					connectionstring.Append(stConnectionTimeout);
-				stCurrentLanguage = (CurrentLanguage == string.Empty || CurrentLanguage == null) ? string.Empty : "Current Language=" + QuoteValue(CurrentLanguage.ToString()) + ";";
+				stCurrentLanguage = (CurrentLanguage == string.Empty || CurrentLanguage == null) ? string.Empty : "Current Language=" + QuoteValue(CurrentLanguage) + ";";
 				connectionstring.Append(stCurrentLanguage);
-				stDataSource = (DataSource == string.Empty || DataSource == null) ? string.Empty : "Data Source=" + QuoteValue(DataSource.ToString()) + ";";
-				stServer = (Server == string.Empty || Server == null) ? string.Empty : "Server=" + QuoteValue(Server.ToString()) + ";";
-				stAddress = (Address == string.Empty || Address == null) ? string.Empty : "Address=" + QuoteValue(Address.ToString()) + ";";
-				stAddr = (Addr == string.Empty || Addr == null) ? string.Empty : "Addr=" + QuoteValue(Addr.ToString()) + ";";
-				stNetworkAddress = (NetworkAddress == string.Empty || NetworkAddress == null) ? string.Empty : "Network Address=" + QuoteValue(NetworkAddress.ToString()) + ";";
+				stDataSource = (DataSource == string.Empty || DataSource == null) ? string.Empty : "Data Source=" + QuoteValue(DataSource) + ";";
+				stServer = (Server == string.Empty || Server == null) ? string.Empty : "Server=" + QuoteValue(Server) + ";";
+				stAddress = (Address == string.Empty || Address == null) ? string.Empty : "Address=" + QuoteValue(Address) + ";";
+				stAddr = (Addr == string.Empty || Addr == null) ? string.Empty : "Addr=" + QuoteValue(Addr) + ";";
+				stNetworkAddress = (NetworkAddress == string.Empty || NetworkAddress == null) ? string.Empty : "Network Address=" + QuoteValue(NetworkAddress) + ";";
 				// Data Source takes priority over Server, Address, Addr and Network Address, in
 				// that order, so only one server key appears in the output.
 				if (stDataSource != string.Empty)
@@ -664,8 +664,8 @@ namespace System.Data.SqlClient
 						break;
 				}
 				connectionstring.Append(stEncrypt);
-				stInitialCatalog = (InitialCatalog == string.Empty || InitialCatalog == null) ? string.Empty : "Initial Catalog=" + QuoteValue(InitialCatalog.ToString()) + ";";
-				stDatabase = (Database == string.Empty || Database == null) ? string.Empty : "Database=" + QuoteValue(Database.ToString()) + ";";
+				stInitialCatalog = (InitialCatalog == string.Empty || InitialCatalog == null) ? string.Empty : "Initial Catalog=" + QuoteValue(InitialCatalog) + ";";
+				stDatabase = (Database == string.Empty || Database == null) ? string.Empty : "Database=" + QuoteValue(Database) + ";";
 				if (stInitialCatalog != string.Empty)
 					connectionstring.Append(stInitialCatalog);
 				else if (stDatabase != string.Empty)
@@ -726,8 +726,8 @@ namespace System.Data.SqlClient
 					connectionstring.Append(stIntegratedSecurity);
 				else if (stTrusted_Connection != string.Empty)
 					connectionstring.Append(stTrusted_Connection);
-				stNetworkLibrary = (NetworkLibrary == string.Empty || NetworkLibrary == null) ? string.Empty : "Network Library=" + QuoteValue(NetworkLibrary.ToString()) + ";";
-				stNet = (Net == string.Empty || Net == null) ? string.Empty : "Net=" + QuoteValue(Net.ToString()) + ";";
+				stNetworkLibrary = (NetworkLibrary == string.Empty || NetworkLibrary == null) ? string.Empty : "Network Library=" + QuoteValue(NetworkLibrary) + ";";
+				stNet = (Net == string.Empty || Net == null) ? string.Empty : "Net=" + QuoteValue(Net) + ";";
 				if (stNetworkLibrary != string.Empty)
 					connectionstring.Append(stNetworkLibrary);
 				else if (stNet != string.Empty)
@@ -736,8 +736,8 @@ namespace System.Data.SqlClient
 				// written.
 				stPacketSize = (PacketSize == 0) ? string.Empty : "Packet Size=" + PacketSize.ToString() + ";";
 				connectionstring.Append(stPacketSize);
-				stPassword = (Password == string.Empty || Password == null) ? string.Empty : "Password=" + QuoteValue(Password.ToString()) + ";";
-				stPwd = (Pwd == string.Empty || Pwd == null) ? string.Empty : "Pwd=" + QuoteValue(Pwd.ToString()) + ";";
+				stPassword = (Password == string.Empty || Password == null) ? string.Empty : "Password=" + QuoteValue(Password) + ";";
+				stPwd = (Pwd == string.Empty || Pwd == null) ? string.Empty : "Pwd=" + QuoteValue(Pwd) + ";";
 				// Password wins over Pwd and the value is written unmasked into the returned
 				// string.
 				if (stPassword != string.Empty)
@@ -767,14 +767,14 @@ namespace System.Data.SqlClient
 						break;
 				}
 				connectionstring.Append(stPersistSecurityInfo);
-				stUserID = (UserID == string.Empty || UserID == null) ? string.Empty : "User ID=" + QuoteValue(UserID.ToString()) + ";";
-				stUid = (Uid == string.Empty || Uid == null) ? string.Empty : "Uid=" + QuoteValue(Uid.ToString()) + ";";
+				stUserID = (UserID == string.Empty || UserID == null) ? string.Empty : "User ID=" + QuoteValue(UserID) + ";";
+				stUid = (Uid == string.Empty || Uid == null) ? string.Empty : "Uid=" + QuoteValue(Uid) + ";";
 				// User ID wins over Uid when both are set.
 				if (stUserID != string.Empty)
 					connectionstring.Append(stUserID);
 				else if (stUid != string.Empty)
 					connectionstring.Append(stUid);
-				stWorkstationID = (WorkstationID == string.Empty || WorkstationID == null) ? string.Empty : "Workstation ID=" + QuoteValue(WorkstationID.ToString()) + ";";
+				stWorkstationID = (WorkstationID == string.Empty || WorkstationID == null) ? string.Empty : "Workstation ID=" + QuoteValue(WorkstationID) + ";";
 				connectionstring.Append(stWorkstationID);
 				// Numeric pooling and lifetime settings use 0 as "not set", so an explicit 0
 				// cannot be written out.
