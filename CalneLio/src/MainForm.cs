@@ -36,13 +36,13 @@ namespace CalneLio
 				{
 					if((input = openFileDialog1.OpenFile())!= null)
 					{
-						string str1 = "";
+						string text = "";
 						// One char per byte, so the text length equals the file length in bytes.
-						for(int i = 0; i < input.Length; i++) str1 += Convert.ToChar(input.ReadByte());
-						richTextBoxInput.Text = str1;
+						for(int i = 0; i < input.Length; i++) text += Convert.ToChar(input.ReadByte());
+						richTextBoxInput.Text = text;
 						// Processing reads this copy, so edits made in the text box are not
 						// written.
-						inputData = str1;
+						inputData = text;
 					}
 				}
 				catch (Exception ex)
@@ -65,20 +65,20 @@ namespace CalneLio
 			{
 				// Removing carriage returns first lets CRLF and LF files both split into one entry
 				// per line.
-				string str1 = inputData.Replace("\r","");
-				string[] str2 = str1.Split('\n');
+				string text = inputData.Replace("\r","");
+				string[] lines = text.Split('\n');
 				// The total counts every line, including skipped ones; "a\nb\n" gives 3 because of
 				// the empty last entry.
-				int oibCount = str2.Length;
+				int oibCount = lines.Length;
 				int oibEvidenced = 0;
 				
-				for(int i = 0; i < str2.Length; i++)
+				for(int i = 0; i < lines.Length; i++)
 				{
 					// Only lines with exactly three semicolon fields are used: field 1 is the old
 					// ID, field 2 the tax number.
-					if(str2[i].Split(';').Length == 3)
+					if(lines[i].Split(';').Length == 3)
 					{
-						string[] strInformation = str2[i].Split(';');
+						string[] strInformation = lines[i].Split(';');
 						strInformation[0] = strInformation[0].Trim();
 						strInformation[1] = strInformation[1].Trim();
 						strInformation[2] = strInformation[2].Trim();
