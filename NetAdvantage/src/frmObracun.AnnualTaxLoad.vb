@@ -65,9 +65,9 @@ Partial Public Class frmObracun
         Dim idRadnika As Integer = UltraGrid2.Selected.Rows(0).Cells("IdRadnik").Value
         ' Takes the first OBRACUN1 row for this worker. It expects exactly one such row in the
         ' dataset; with none, indexing (0) throws.
-        CType(ObracunDataSet1.OBRACUN1, DataTable).Select("IdRadnik = " & idRadnika.ToString)(0).BeginEdit()
+        ObracunDataSet1.OBRACUN1.Select("IdRadnik = " & idRadnika.ToString)(0).BeginEdit()
         UltraGrid2.Selected.Rows(0).Cells("PocetakPerioda").Value = PocetakPeriodaDateTimePicker.Value
-        CType(ObracunDataSet1.OBRACUN1, DataTable).Select("IdRadnik = " & idRadnika.ToString)(0).EndEdit()
+        ObracunDataSet1.OBRACUN1.Select("IdRadnik = " & idRadnika.ToString)(0).EndEdit()
 
         ' Update sends every pending change in the dataset to the database, not only this field.
         SpremiObracunBezPreracuna()
@@ -89,9 +89,9 @@ Partial Public Class frmObracun
         If UltraGrid2.Selected.Rows.Count = 0 Then Exit Sub
 
         Dim idRadnika As Integer = UltraGrid2.Selected.Rows(0).Cells("IdRadnik").Value
-        CType(ObracunDataSet1.OBRACUN1, DataTable).Select("IdRadnik = " & idRadnika.ToString)(0).BeginEdit()
+        ObracunDataSet1.OBRACUN1.Select("IdRadnik = " & idRadnika.ToString)(0).BeginEdit()
         UltraGrid2.Selected.Rows(0).Cells("ZavrsetakPerioda").Value = ZavrsetakPeriodaDateTimePicker.Value
-        CType(ObracunDataSet1.OBRACUN1, DataTable).Select("IdRadnik = " & idRadnika.ToString)(0).EndEdit()
+        ObracunDataSet1.OBRACUN1.Select("IdRadnik = " & idRadnika.ToString)(0).EndEdit()
 
         SpremiObracunBezPreracuna()
     End Sub
@@ -101,9 +101,9 @@ Partial Public Class frmObracun
         If UltraGrid2.Selected.Rows.Count = 0 Then Exit Sub
 
         Dim idRadnika As Integer = UltraGrid2.Selected.Rows(0).Cells("IdRadnik").Value
-        CType(ObracunDataSet1.OBRACUN1, DataTable).Select("IdRadnik = " & idRadnika.ToString)(0).BeginEdit()
+        ObracunDataSet1.OBRACUN1.Select("IdRadnik = " & idRadnika.ToString)(0).BeginEdit()
         UltraGrid2.Selected.Rows(0).Cells("ZasticeniIznos").Value = zasticeniIznosText.Text
-        CType(ObracunDataSet1.OBRACUN1, DataTable).Select("IdRadnik = " & idRadnika.ToString)(0).EndEdit()
+        ObracunDataSet1.OBRACUN1.Select("IdRadnik = " & idRadnika.ToString)(0).EndEdit()
 
         SpremiObracunBezPreracuna()
     End Sub

@@ -59,7 +59,7 @@ Partial Public Class frmObracun
         Satnica(drv.Row, pomSatnica, stazRadnika, pomSati, pomIznos)
 
         'staz u koeficijentu
-        If DirectCast(dskorisnik.KORISNIK, DataTable).Rows(0).Item("STAZUKOEFICIJENTU") = False Then
+        If dskorisnik.KORISNIK.Rows(0).Item("STAZUKOEFICIJENTU") = False Then
             ' Here service length raises the coefficient by half a percent per unit. Example:
             ' coefficient 2.0, service 10 gives 2.0 + 2.0 × 5 / 100 = 2.1. When STAZUKOEFICIJENTU
             ' is True, the coefficient is used as is.

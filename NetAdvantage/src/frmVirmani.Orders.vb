@@ -392,7 +392,7 @@ Partial Public Class frmVirmani
         ' A new run is loaded only when the picker returns OK. Cancelling keeps the current run
         ' and its orders.
         If (frm.ShowDialog() = DialogResult.OK) Then
-            odabrani = CStr(frm.OdabraniObracun)
+            odabrani = frm.OdabraniObracun
             sifraobracuna.Value = odabrani
             UltraExplorerBar1.Groups.Item("lista").Visible = True
             PrikaziVirmaneOdabranogObracuna()
