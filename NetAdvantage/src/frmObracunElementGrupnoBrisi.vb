@@ -248,7 +248,7 @@ Partial Public Class frmObracunElementGrupnoBrisi
 
 
     Private Sub PretvoriEnterUTab_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
         Else
             Return
@@ -257,7 +257,7 @@ Partial Public Class frmObracunElementGrupnoBrisi
 
 
     Private Sub ucboSifra_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ucboSifra.KeyPress
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
             Application.DoEvents()
             ' Enter moves focus off the combo, then F10 activates the main menu bar so the toolbar
