@@ -132,7 +132,7 @@ Partial Public Class frmObracunDD
         f.lblSifEle.Text = "Šifra bruto elementa:"
         f.lblNazEle.Text = "Naziv bruto elementa:"
         ' 2 marks a gross element. The net variants pass 1.
-        f._vrsta = 2
+        f._vrsta = TipElementaObracuna.Bruto
         f._CallerFormDD = Me
         If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The gross grid is redrawn before the bulk recalculation. The net paths skip this
@@ -154,7 +154,7 @@ Partial Public Class frmObracunDD
         f.Text = "Unesi neto element za označene radnike (" & BrojOznacenihRadnika() & " radnika)"
         f.lblSifEle.Text = "Šifra neto elementa:"
         f.lblNazEle.Text = "Naziv neto elementa:"
-        f._vrsta = 1
+        f._vrsta = TipElementaObracuna.Neto
         f._CallerFormDD = Me
         If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Obracun_Za_Sve()
@@ -172,7 +172,7 @@ Partial Public Class frmObracunDD
         f.Text = "Briši bruto element za označene radnike (" & BrojOznacenihRadnika() & " radnika)"
         f.lblSifEle.Text = "Šifra bruto elementa:"
         f.lblNazEle.Text = "Naziv bruto elementa:"
-        f._vrsta = 2
+        f._vrsta = TipElementaObracuna.Bruto
         f._CallerFormdd = Me
         If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ugrdBruto.Refresh()
@@ -191,7 +191,7 @@ Partial Public Class frmObracunDD
         f.Text = "Briši neto element za označene radnike (" & BrojOznacenihRadnika() & " radnika)"
         f.lblSifEle.Text = "Šifra neto elementa:"
         f.lblNazEle.Text = "Naziv neto elementa:"
-        f._vrsta = 1
+        f._vrsta = TipElementaObracuna.Neto
         f._CallerFormdd = Me
         If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Obracun_Za_Sve()
