@@ -161,7 +161,7 @@ Partial Public Class frmObracunElementGrupnoBrisi
             ultraToolbarsManager1.Toolbars(0).Tools(0).IsActiveTool = False
             Dim strMsg As String
             ' _vrsta = 1 gives "neto", and any other value gives "bruto".
-            strMsg += vbCrLf & "- polje 'šifra " & IIf(_vrsta = 1, "neto", "bruto") & " elementa' je obvezno za unos"
+            strMsg += vbCrLf & "- polje 'šifra " & IIf(_vrsta = TipElementaObracuna.Neto, "neto", "bruto") & " elementa' je obvezno za unos"
             MessageBox.Show(strMsg.Trim, "Briši element", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End If

@@ -195,7 +195,7 @@ Public Class frmObracunElementUnos
             ' exception text. It is reported as the element code already being assigned to this
             ' employee.
             If ex.Message.IndexOf("unique") > 0 Then
-                MessageBox.Show("Prije spremanja podataka, ispravite unos:" & CStr(vbCrLf & "- upisana šifra " & IIf(_vrsta = 1, "neto", "bruto") & " elementa je već zadužena za trenutnog radnika"), "Spremi", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Prije spremanja podataka, ispravite unos:" & CStr(vbCrLf & "- upisana šifra " & IIf(_vrsta = TipElementaObracuna.Neto, "neto", "bruto") & " elementa je već zadužena za trenutnog radnika"), "Spremi", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ucboSifra.Select()
             Else
                 MessageBox.Show("Došlo je do greške prilikom pokušaja spremanje podataka!" & vbCrLf & "Opis greške: " & ex.Message, "Spremi", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -214,7 +214,7 @@ Public Class frmObracunElementUnos
         Dim strPoruka As String
 
         If ucboSifra.Text.Trim = "" Then
-            strPoruka += vbCrLf & "- polje 'šifra " & IIf(_vrsta = 1, "neto", "bruto") & " elementa' je obvezno za unos"
+            strPoruka += vbCrLf & "- polje 'šifra " & IIf(_vrsta = TipElementaObracuna.Neto, "neto", "bruto") & " elementa' je obvezno za unos"
             blnGreska = True
         End If
 
