@@ -23,29 +23,29 @@ Partial Public Class GKSTAVKAUserDataGrid
         CType(Me.GKSTAVKADataGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
         Dim GKSTAVKA_Band0 As Infragistics.Win.UltraWinGrid.UltraGridBand = New Infragistics.Win.UltraWinGrid.UltraGridBand("GKSTAVKA", -1)
         Dim IDGKSTAVKA_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDGKSTAVKA")
-        Dim AUTORInsert_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDAKTIVNOST")
-        Dim AUTORVrste_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("SKRACENIDOKUMENT")
-        Dim AUTORFunkcije_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("DATUMDOKUMENTA")
-        Dim AUTORJedinice_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("BROJDOKUMENTA")
-        Dim AUTORDatumValuta As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("BROJSTAVKE")
-        Dim AUTORDatum_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDDOKUMENT")
-        Dim AUTOROpisAktivnosti_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("NAZIVDOKUMENT")
-        Dim AUTORNazivAktivnosti_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDMJESTOTROSKA")
-        Dim AUTORNalogodavac_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("NAZIVMJESTOTROSKA")
-        Dim AUTORNazivMT_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDORGJED")
-        Dim AUTORKonto_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("NAZIVORGJED")
-        Dim AUTORNazivKonto_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDKONTO")
-        Dim AUTORDonator_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("NAZIVKONTO")
-        Dim AUTORSifraPartnera_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("NAZIVAKTIVNOST")
-        Dim AUTORNazivPartnera_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("OPIS")
-        Dim AUTORSifraProjekta_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("duguje")
-        Dim AUTORNazivProjekta_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("POTRAZUJE")
-        Dim AUTORPlan_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("DATUMPRIJAVE")
-        Dim AUTORSrednjeVrijeme As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDPARTNER")
-        Dim AUTOREfektivnoVrijeme As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("NAZIVPARTNER")
-        Dim AUTORSifra As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("ZATVORENIIZNOS")
-        Dim AUTORSifraOJ As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("DATUMDVO")
-        Dim AUTORNaziv As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("DATUMVALUTE")
+        Dim IDAKTIVNOST_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDAKTIVNOST")
+        Dim SKRACENIDOKUMENT_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("SKRACENIDOKUMENT")
+        Dim DATUMDOKUMENTA_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("DATUMDOKUMENTA")
+        Dim BROJDOKUMENTA_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("BROJDOKUMENTA")
+        Dim BROJSTAVKE_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("BROJSTAVKE")
+        Dim IDDOKUMENT_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDDOKUMENT")
+        Dim NAZIVDOKUMENT_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("NAZIVDOKUMENT")
+        Dim IDMJESTOTROSKA_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDMJESTOTROSKA")
+        Dim NAZIVMJESTOTROSKA_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("NAZIVMJESTOTROSKA")
+        Dim IDORGJED_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDORGJED")
+        Dim NAZIVORGJED_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("NAZIVORGJED")
+        Dim IDKONTO_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDKONTO")
+        Dim NAZIVKONTO_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("NAZIVKONTO")
+        Dim NAZIVAKTIVNOST_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("NAZIVAKTIVNOST")
+        Dim OPIS_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("OPIS")
+        Dim duguje_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("duguje")
+        Dim POTRAZUJE_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("POTRAZUJE")
+        Dim DATUMPRIJAVE_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("DATUMPRIJAVE")
+        Dim IDPARTNER_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("IDPARTNER")
+        Dim NAZIVPARTNER_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("NAZIVPARTNER")
+        Dim ZATVORENIIZNOS_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("ZATVORENIIZNOS")
+        Dim DATUMDVO_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("DATUMDVO")
+        Dim DATUMVALUTE_Col As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("DATUMVALUTE")
         Dim Column1 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("statusgk")
         Dim Column2 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("ORIGINALNIDOKUMENT")
         Dim Column3 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("GODINA")
@@ -69,360 +69,360 @@ Partial Public Class GKSTAVKAUserDataGrid
         IDGKSTAVKA_Col.Format = ""
         IDGKSTAVKA_Col.Hidden = True
         '
-        'AUTORInsert_Col
+        'IDAKTIVNOST_Col
         '
         Dim Appearance8 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance8.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORInsert_Col.CellAppearance = Appearance8
-        AUTORInsert_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORInsert_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORInsert_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORInsert_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORInsert_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORInsert_Col.Header.Caption = "Šifra aktivnosti"
-        AUTORInsert_Col.Width = 107
+        IDAKTIVNOST_Col.CellAppearance = Appearance8
+        IDAKTIVNOST_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        IDAKTIVNOST_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        IDAKTIVNOST_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        IDAKTIVNOST_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        IDAKTIVNOST_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        IDAKTIVNOST_Col.Header.Caption = "Šifra aktivnosti"
+        IDAKTIVNOST_Col.Width = 107
         Appearance8.TextHAlign = Infragistics.Win.HAlign.Right
-        AUTORInsert_Col.MaskInput = "{LOC}-nnnnnn"
-        AUTORInsert_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        AUTORInsert_Col.Format = ""
+        IDAKTIVNOST_Col.MaskInput = "{LOC}-nnnnnn"
+        IDAKTIVNOST_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        IDAKTIVNOST_Col.Format = ""
         '
-        'AUTORVrste_Col
+        'SKRACENIDOKUMENT_Col
         '
         Dim Appearance21 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance21.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORVrste_Col.CellAppearance = Appearance21
-        AUTORVrste_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORVrste_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORVrste_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORVrste_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORVrste_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORVrste_Col.Header.Caption = "Skraćeni naziv"
-        AUTORVrste_Col.Width = 162
-        AUTORVrste_Col.Format = ""
+        SKRACENIDOKUMENT_Col.CellAppearance = Appearance21
+        SKRACENIDOKUMENT_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        SKRACENIDOKUMENT_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        SKRACENIDOKUMENT_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        SKRACENIDOKUMENT_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        SKRACENIDOKUMENT_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        SKRACENIDOKUMENT_Col.Header.Caption = "Skraćeni naziv"
+        SKRACENIDOKUMENT_Col.Width = 162
+        SKRACENIDOKUMENT_Col.Format = ""
         '
-        'AUTORFunkcije_Col
+        'DATUMDOKUMENTA_Col
         '
         Dim Appearance12 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance12.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORFunkcije_Col.CellAppearance = Appearance12
-        AUTORFunkcije_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORFunkcije_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORFunkcije_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORFunkcije_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORFunkcije_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORFunkcije_Col.Header.Caption = "DATUMDOKUMENTA"
-        AUTORFunkcije_Col.Width = 151
-        AUTORFunkcije_Col.Format = "d"
+        DATUMDOKUMENTA_Col.CellAppearance = Appearance12
+        DATUMDOKUMENTA_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        DATUMDOKUMENTA_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        DATUMDOKUMENTA_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        DATUMDOKUMENTA_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        DATUMDOKUMENTA_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        DATUMDOKUMENTA_Col.Header.Caption = "DATUMDOKUMENTA"
+        DATUMDOKUMENTA_Col.Width = 151
+        DATUMDOKUMENTA_Col.Format = "d"
         '
-        'AUTORJedinice_Col
+        'BROJDOKUMENTA_Col
         '
         Dim Appearance10 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance10.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORJedinice_Col.CellAppearance = Appearance10
-        AUTORJedinice_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORJedinice_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORJedinice_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORJedinice_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORJedinice_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORJedinice_Col.Header.Caption = "BROJDOKUMENTA"
-        AUTORJedinice_Col.Width = 89
+        BROJDOKUMENTA_Col.CellAppearance = Appearance10
+        BROJDOKUMENTA_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        BROJDOKUMENTA_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        BROJDOKUMENTA_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        BROJDOKUMENTA_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        BROJDOKUMENTA_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        BROJDOKUMENTA_Col.Header.Caption = "BROJDOKUMENTA"
+        BROJDOKUMENTA_Col.Width = 89
         Appearance10.TextHAlign = Infragistics.Win.HAlign.Right
-        AUTORJedinice_Col.MaskInput = "{LOC}-nnnnnn"
-        AUTORJedinice_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        AUTORJedinice_Col.Format = ""
+        BROJDOKUMENTA_Col.MaskInput = "{LOC}-nnnnnn"
+        BROJDOKUMENTA_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        BROJDOKUMENTA_Col.Format = ""
         '
-        'AUTORDatumValuta
+        'BROJSTAVKE_Col
         '
         Dim Appearance11 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance11.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORDatumValuta.CellAppearance = Appearance11
-        AUTORDatumValuta.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORDatumValuta.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORDatumValuta.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORDatumValuta.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORDatumValuta.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORDatumValuta.Header.Caption = "BROJSTAVKE"
-        AUTORDatumValuta.Width = 71
+        BROJSTAVKE_Col.CellAppearance = Appearance11
+        BROJSTAVKE_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        BROJSTAVKE_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        BROJSTAVKE_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        BROJSTAVKE_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        BROJSTAVKE_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        BROJSTAVKE_Col.Header.Caption = "BROJSTAVKE"
+        BROJSTAVKE_Col.Width = 71
         Appearance11.TextHAlign = Infragistics.Win.HAlign.Right
-        AUTORDatumValuta.MaskInput = "{LOC}-nnnnnn"
-        AUTORDatumValuta.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        AUTORDatumValuta.Format = ""
+        BROJSTAVKE_Col.MaskInput = "{LOC}-nnnnnn"
+        BROJSTAVKE_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        BROJSTAVKE_Col.Format = ""
         '
-        'AUTORDatum_Col
+        'IDDOKUMENT_Col
         '
         Dim Appearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance13.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORDatum_Col.CellAppearance = Appearance13
-        AUTORDatum_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORDatum_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORDatum_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORDatum_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORDatum_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORDatum_Col.Header.Caption = "Šifra dokumenta"
-        AUTORDatum_Col.Width = 101
+        IDDOKUMENT_Col.CellAppearance = Appearance13
+        IDDOKUMENT_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        IDDOKUMENT_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        IDDOKUMENT_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        IDDOKUMENT_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        IDDOKUMENT_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        IDDOKUMENT_Col.Header.Caption = "Šifra dokumenta"
+        IDDOKUMENT_Col.Width = 101
         Appearance13.TextHAlign = Infragistics.Win.HAlign.Right
-        AUTORDatum_Col.MaskInput = "{LOC}-nnnnnn"
-        AUTORDatum_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        AUTORDatum_Col.Format = ""
+        IDDOKUMENT_Col.MaskInput = "{LOC}-nnnnnn"
+        IDDOKUMENT_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        IDDOKUMENT_Col.Format = ""
         '
-        'AUTOROpisAktivnosti_Col
+        'NAZIVDOKUMENT_Col
         '
         Dim Appearance19 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance19.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTOROpisAktivnosti_Col.CellAppearance = Appearance19
-        AUTOROpisAktivnosti_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTOROpisAktivnosti_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTOROpisAktivnosti_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTOROpisAktivnosti_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTOROpisAktivnosti_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTOROpisAktivnosti_Col.Header.Caption = "Naziv dokumenta"
-        AUTOROpisAktivnosti_Col.Width = 421
-        AUTOROpisAktivnosti_Col.Format = ""
+        NAZIVDOKUMENT_Col.CellAppearance = Appearance19
+        NAZIVDOKUMENT_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        NAZIVDOKUMENT_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        NAZIVDOKUMENT_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        NAZIVDOKUMENT_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        NAZIVDOKUMENT_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        NAZIVDOKUMENT_Col.Header.Caption = "Naziv dokumenta"
+        NAZIVDOKUMENT_Col.Width = 421
+        NAZIVDOKUMENT_Col.Format = ""
         '
-        'AUTORNazivAktivnosti_Col
+        'IDMJESTOTROSKA_Col
         '
         Dim Appearance15 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance15.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORNazivAktivnosti_Col.CellAppearance = Appearance15
-        AUTORNazivAktivnosti_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORNazivAktivnosti_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORNazivAktivnosti_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORNazivAktivnosti_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORNazivAktivnosti_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORNazivAktivnosti_Col.Header.Caption = "Šifra MT"
-        AUTORNazivAktivnosti_Col.Width = 59
+        IDMJESTOTROSKA_Col.CellAppearance = Appearance15
+        IDMJESTOTROSKA_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        IDMJESTOTROSKA_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        IDMJESTOTROSKA_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        IDMJESTOTROSKA_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        IDMJESTOTROSKA_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        IDMJESTOTROSKA_Col.Header.Caption = "Šifra MT"
+        IDMJESTOTROSKA_Col.Width = 59
         Appearance15.TextHAlign = Infragistics.Win.HAlign.Right
-        AUTORNazivAktivnosti_Col.MaskInput = "{LOC}-nnnnnn"
-        AUTORNazivAktivnosti_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        AUTORNazivAktivnosti_Col.Format = ""
+        IDMJESTOTROSKA_Col.MaskInput = "{LOC}-nnnnnn"
+        IDMJESTOTROSKA_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        IDMJESTOTROSKA_Col.Format = ""
         '
-        'AUTORNalogodavac_Col
+        'NAZIVMJESTOTROSKA_Col
         '
         Dim Appearance20 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance20.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORNalogodavac_Col.CellAppearance = Appearance20
-        AUTORNalogodavac_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORNalogodavac_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORNalogodavac_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORNalogodavac_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORNalogodavac_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORNalogodavac_Col.Header.Caption = "Naziv MT"
-        AUTORNalogodavac_Col.Width = 421
-        AUTORNalogodavac_Col.Format = ""
+        NAZIVMJESTOTROSKA_Col.CellAppearance = Appearance20
+        NAZIVMJESTOTROSKA_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        NAZIVMJESTOTROSKA_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        NAZIVMJESTOTROSKA_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        NAZIVMJESTOTROSKA_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        NAZIVMJESTOTROSKA_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        NAZIVMJESTOTROSKA_Col.Header.Caption = "Naziv MT"
+        NAZIVMJESTOTROSKA_Col.Width = 421
+        NAZIVMJESTOTROSKA_Col.Format = ""
         '
-        'AUTORNazivMT_Col
+        'IDORGJED_Col
         '
         Dim Appearance17 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance17.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORNazivMT_Col.CellAppearance = Appearance17
-        AUTORNazivMT_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORNazivMT_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORNazivMT_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORNazivMT_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORNazivMT_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORNazivMT_Col.Header.Caption = "Šifra OJ"
-        AUTORNazivMT_Col.Width = 59
+        IDORGJED_Col.CellAppearance = Appearance17
+        IDORGJED_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        IDORGJED_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        IDORGJED_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        IDORGJED_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        IDORGJED_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        IDORGJED_Col.Header.Caption = "Šifra OJ"
+        IDORGJED_Col.Width = 59
         Appearance17.TextHAlign = Infragistics.Win.HAlign.Right
-        AUTORNazivMT_Col.MaskInput = "{LOC}-nnnnnnn"
-        AUTORNazivMT_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        AUTORNazivMT_Col.Format = ""
+        IDORGJED_Col.MaskInput = "{LOC}-nnnnnnn"
+        IDORGJED_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        IDORGJED_Col.Format = ""
         '
-        'AUTORKonto_Col
+        'NAZIVORGJED_Col
         '
         Dim Appearance18 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance18.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORKonto_Col.CellAppearance = Appearance18
-        AUTORKonto_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORKonto_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORKonto_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORKonto_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORKonto_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORKonto_Col.Header.Caption = "Naziv OJ"
-        AUTORKonto_Col.Width = 421
-        AUTORKonto_Col.Format = ""
+        NAZIVORGJED_Col.CellAppearance = Appearance18
+        NAZIVORGJED_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        NAZIVORGJED_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        NAZIVORGJED_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        NAZIVORGJED_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        NAZIVORGJED_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        NAZIVORGJED_Col.Header.Caption = "Naziv OJ"
+        NAZIVORGJED_Col.Width = 421
+        NAZIVORGJED_Col.Format = ""
         '
-        'AUTORNazivKonto_Col
+        'IDKONTO_Col
         '
         Dim Appearance14 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance14.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORNazivKonto_Col.CellAppearance = Appearance14
-        AUTORNazivKonto_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORNazivKonto_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORNazivKonto_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORNazivKonto_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORNazivKonto_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORNazivKonto_Col.Header.Caption = "Konto"
-        AUTORNazivKonto_Col.Width = 151
-        AUTORNazivKonto_Col.Format = ""
+        IDKONTO_Col.CellAppearance = Appearance14
+        IDKONTO_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        IDKONTO_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        IDKONTO_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        IDKONTO_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        IDKONTO_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        IDKONTO_Col.Header.Caption = "Konto"
+        IDKONTO_Col.Width = 151
+        IDKONTO_Col.Format = ""
         '
-        'AUTORDonator_Col
+        'NAZIVKONTO_Col
         '
         Dim Appearance22 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance22.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORDonator_Col.CellAppearance = Appearance22
-        AUTORDonator_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORDonator_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORDonator_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORDonator_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORDonator_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORDonator_Col.Header.Caption = "Naziv konta"
-        AUTORDonator_Col.Width = 421
-        AUTORDonator_Col.Format = ""
+        NAZIVKONTO_Col.CellAppearance = Appearance22
+        NAZIVKONTO_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        NAZIVKONTO_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        NAZIVKONTO_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        NAZIVKONTO_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        NAZIVKONTO_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        NAZIVKONTO_Col.Header.Caption = "Naziv konta"
+        NAZIVKONTO_Col.Width = 421
+        NAZIVKONTO_Col.Format = ""
         '
-        'AUTORSifraPartnera_Col
+        'NAZIVAKTIVNOST_Col
         '
         Dim Appearance16 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance16.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORSifraPartnera_Col.CellAppearance = Appearance16
-        AUTORSifraPartnera_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORSifraPartnera_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORSifraPartnera_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORSifraPartnera_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORSifraPartnera_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORSifraPartnera_Col.Header.Caption = "Naziv aktivnosti"
-        AUTORSifraPartnera_Col.Width = 421
-        AUTORSifraPartnera_Col.Format = ""
+        NAZIVAKTIVNOST_Col.CellAppearance = Appearance16
+        NAZIVAKTIVNOST_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        NAZIVAKTIVNOST_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        NAZIVAKTIVNOST_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        NAZIVAKTIVNOST_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        NAZIVAKTIVNOST_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        NAZIVAKTIVNOST_Col.Header.Caption = "Naziv aktivnosti"
+        NAZIVAKTIVNOST_Col.Width = 421
+        NAZIVAKTIVNOST_Col.Format = ""
         '
-        'AUTORNazivPartnera_Col
+        'OPIS_Col
         '
         Dim Appearance7 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance7.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORNazivPartnera_Col.CellAppearance = Appearance7
-        AUTORNazivPartnera_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORNazivPartnera_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORNazivPartnera_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORNazivPartnera_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORNazivPartnera_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORNazivPartnera_Col.Header.Caption = "OPIS"
-        AUTORNazivPartnera_Col.Width = 421
-        AUTORNazivPartnera_Col.Format = ""
+        OPIS_Col.CellAppearance = Appearance7
+        OPIS_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        OPIS_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        OPIS_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        OPIS_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        OPIS_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        OPIS_Col.Header.Caption = "OPIS"
+        OPIS_Col.Width = 421
+        OPIS_Col.Format = ""
         '
-        'AUTORSifraProjekta_Col
+        'duguje_Col
         '
         Dim Appearance23 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance23.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORSifraProjekta_Col.CellAppearance = Appearance23
-        AUTORSifraProjekta_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORSifraProjekta_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORSifraProjekta_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORSifraProjekta_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORSifraProjekta_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORSifraProjekta_Col.Header.Caption = "duguje"
-        AUTORSifraProjekta_Col.Width = 62
+        duguje_Col.CellAppearance = Appearance23
+        duguje_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        duguje_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        duguje_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        duguje_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        duguje_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        duguje_Col.Header.Caption = "duguje"
+        duguje_Col.Width = 62
         Appearance23.TextHAlign = Infragistics.Win.HAlign.Right
-        AUTORSifraProjekta_Col.MaskInput = "{LOC}-nnnnnn.nn"
-        AUTORSifraProjekta_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        AUTORSifraProjekta_Col.Format = "#,##0.00"
+        duguje_Col.MaskInput = "{LOC}-nnnnnn.nn"
+        duguje_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        duguje_Col.Format = "#,##0.00"
         '
-        'AUTORNazivProjekta_Col
+        'POTRAZUJE_Col
         '
         Dim Appearance24 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance24.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORNazivProjekta_Col.CellAppearance = Appearance24
-        AUTORNazivProjekta_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORNazivProjekta_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORNazivProjekta_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORNazivProjekta_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORNazivProjekta_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORNazivProjekta_Col.Header.Caption = "POTRAZUJE"
-        AUTORNazivProjekta_Col.Width = 68
+        POTRAZUJE_Col.CellAppearance = Appearance24
+        POTRAZUJE_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        POTRAZUJE_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        POTRAZUJE_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        POTRAZUJE_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        POTRAZUJE_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        POTRAZUJE_Col.Header.Caption = "POTRAZUJE"
+        POTRAZUJE_Col.Width = 68
         Appearance24.TextHAlign = Infragistics.Win.HAlign.Right
-        AUTORNazivProjekta_Col.MaskInput = "{LOC}-nnnnnn.nn"
-        AUTORNazivProjekta_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        AUTORNazivProjekta_Col.Format = "#,##0.00"
+        POTRAZUJE_Col.MaskInput = "{LOC}-nnnnnn.nn"
+        POTRAZUJE_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        POTRAZUJE_Col.Format = "#,##0.00"
         '
-        'AUTORPlan_Col
+        'DATUMPRIJAVE_Col
         '
         Dim Appearance25 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance25.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORPlan_Col.CellAppearance = Appearance25
-        AUTORPlan_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORPlan_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORPlan_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORPlan_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORPlan_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORPlan_Col.Header.Caption = "DATUMPRIJAVE"
-        AUTORPlan_Col.Width = 83
+        DATUMPRIJAVE_Col.CellAppearance = Appearance25
+        DATUMPRIJAVE_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        DATUMPRIJAVE_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        DATUMPRIJAVE_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        DATUMPRIJAVE_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        DATUMPRIJAVE_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        DATUMPRIJAVE_Col.Header.Caption = "DATUMPRIJAVE"
+        DATUMPRIJAVE_Col.Width = 83
         Appearance25.TextHAlign = Infragistics.Win.HAlign.Right
-        AUTORPlan_Col.MaskInput = "{LOC}-nnnnn"
-        AUTORPlan_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        AUTORPlan_Col.Format = ""
+        DATUMPRIJAVE_Col.MaskInput = "{LOC}-nnnnn"
+        DATUMPRIJAVE_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        DATUMPRIJAVE_Col.Format = ""
         '
-        'AUTORSrednjeVrijeme
+        'IDPARTNER_Col
         '
         Dim Appearance26 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance26.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORSrednjeVrijeme.CellAppearance = Appearance26
-        AUTORSrednjeVrijeme.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORSrednjeVrijeme.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORSrednjeVrijeme.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORSrednjeVrijeme.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORSrednjeVrijeme.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORSrednjeVrijeme.Header.Caption = "Šifra partnera"
-        AUTORSrednjeVrijeme.Width = 95
+        IDPARTNER_Col.CellAppearance = Appearance26
+        IDPARTNER_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        IDPARTNER_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        IDPARTNER_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        IDPARTNER_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        IDPARTNER_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        IDPARTNER_Col.Header.Caption = "Šifra partnera"
+        IDPARTNER_Col.Width = 95
         Appearance26.TextHAlign = Infragistics.Win.HAlign.Right
-        AUTORSrednjeVrijeme.MaskInput = "{LOC}-nnnnnnnnn"
-        AUTORSrednjeVrijeme.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        AUTORSrednjeVrijeme.Format = ""
+        IDPARTNER_Col.MaskInput = "{LOC}-nnnnnnnnn"
+        IDPARTNER_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        IDPARTNER_Col.Format = ""
         '
-        'AUTOREfektivnoVrijeme
+        'NAZIVPARTNER_Col
         '
         Dim Appearance27 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance27.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTOREfektivnoVrijeme.CellAppearance = Appearance27
-        AUTOREfektivnoVrijeme.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTOREfektivnoVrijeme.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTOREfektivnoVrijeme.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTOREfektivnoVrijeme.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTOREfektivnoVrijeme.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTOREfektivnoVrijeme.Header.Caption = "Naziv partnera"
-        AUTOREfektivnoVrijeme.Width = 421
-        AUTOREfektivnoVrijeme.Format = ""
+        NAZIVPARTNER_Col.CellAppearance = Appearance27
+        NAZIVPARTNER_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        NAZIVPARTNER_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        NAZIVPARTNER_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        NAZIVPARTNER_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        NAZIVPARTNER_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        NAZIVPARTNER_Col.Header.Caption = "Naziv partnera"
+        NAZIVPARTNER_Col.Width = 421
+        NAZIVPARTNER_Col.Format = ""
         '
-        'AUTORSifra
+        'ZATVORENIIZNOS_Col
         '
         Dim Appearance28 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance28.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORSifra.CellAppearance = Appearance28
-        AUTORSifra.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORSifra.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORSifra.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORSifra.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORSifra.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORSifra.Header.Caption = "ZATVORENIIZNOS"
-        AUTORSifra.Width = 98
+        ZATVORENIIZNOS_Col.CellAppearance = Appearance28
+        ZATVORENIIZNOS_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        ZATVORENIIZNOS_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        ZATVORENIIZNOS_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        ZATVORENIIZNOS_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        ZATVORENIIZNOS_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        ZATVORENIIZNOS_Col.Header.Caption = "ZATVORENIIZNOS"
+        ZATVORENIIZNOS_Col.Width = 98
         Appearance28.TextHAlign = Infragistics.Win.HAlign.Right
-        AUTORSifra.MaskInput = "{LOC}-nnnnnn.nn"
-        AUTORSifra.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
-        AUTORSifra.Format = "#,##0.00"
+        ZATVORENIIZNOS_Col.MaskInput = "{LOC}-nnnnnn.nn"
+        ZATVORENIIZNOS_Col.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
+        ZATVORENIIZNOS_Col.Format = "#,##0.00"
         '
-        'AUTORSifraOJ
+        'DATUMDVO_Col
         '
         Dim Appearance29 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance29.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORSifraOJ.CellAppearance = Appearance29
-        AUTORSifraOJ.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORSifraOJ.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORSifraOJ.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORSifraOJ.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORSifraOJ.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORSifraOJ.Header.Caption = "DATUMDVO"
-        AUTORSifraOJ.Width = 130
-        AUTORSifraOJ.Format = "d"
+        DATUMDVO_Col.CellAppearance = Appearance29
+        DATUMDVO_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        DATUMDVO_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        DATUMDVO_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        DATUMDVO_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        DATUMDVO_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        DATUMDVO_Col.Header.Caption = "DATUMDVO"
+        DATUMDVO_Col.Width = 130
+        DATUMDVO_Col.Format = "d"
         '
-        'AUTORNaziv
+        'DATUMVALUTE_Col
         '
         Dim Appearance30 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Appearance30.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-        AUTORNaziv.CellAppearance = Appearance30
-        AUTORNaziv.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
-        AUTORNaziv.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        AUTORNaziv.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-        AUTORNaziv.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        AUTORNaziv.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-        AUTORNaziv.Header.Caption = "DATUMVALUTE"
-        AUTORNaziv.Width = 130
-        AUTORNaziv.Format = "d"
+        DATUMVALUTE_Col.CellAppearance = Appearance30
+        DATUMVALUTE_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
+        DATUMVALUTE_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+        DATUMVALUTE_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+        DATUMVALUTE_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        DATUMVALUTE_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+        DATUMVALUTE_Col.Header.Caption = "DATUMVALUTE"
+        DATUMVALUTE_Col.Width = 130
+        DATUMVALUTE_Col.Format = "d"
         '
         'Column1
         '
@@ -479,29 +479,29 @@ Partial Public Class GKSTAVKAUserDataGrid
         GKSTAVKA_Band0.Override.SelectedRowAppearance.BackColor = System.Drawing.Color.CadetBlue
         GKSTAVKA_Band0.Override.SelectedRowAppearance.ForeColor = System.Drawing.Color.WhiteSmoke
         GKSTAVKA_Band0.Columns.Add(IDGKSTAVKA_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORInsert_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORVrste_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORFunkcije_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORJedinice_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORDatumValuta)
-        GKSTAVKA_Band0.Columns.Add(AUTORDatum_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTOROpisAktivnosti_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORNazivAktivnosti_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORNalogodavac_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORNazivMT_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORKonto_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORNazivKonto_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORDonator_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORSifraPartnera_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORNazivPartnera_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORSifraProjekta_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORNazivProjekta_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORPlan_Col)
-        GKSTAVKA_Band0.Columns.Add(AUTORSrednjeVrijeme)
-        GKSTAVKA_Band0.Columns.Add(AUTOREfektivnoVrijeme)
-        GKSTAVKA_Band0.Columns.Add(AUTORSifra)
-        GKSTAVKA_Band0.Columns.Add(AUTORSifraOJ)
-        GKSTAVKA_Band0.Columns.Add(AUTORNaziv)
+        GKSTAVKA_Band0.Columns.Add(IDAKTIVNOST_Col)
+        GKSTAVKA_Band0.Columns.Add(SKRACENIDOKUMENT_Col)
+        GKSTAVKA_Band0.Columns.Add(DATUMDOKUMENTA_Col)
+        GKSTAVKA_Band0.Columns.Add(BROJDOKUMENTA_Col)
+        GKSTAVKA_Band0.Columns.Add(BROJSTAVKE_Col)
+        GKSTAVKA_Band0.Columns.Add(IDDOKUMENT_Col)
+        GKSTAVKA_Band0.Columns.Add(NAZIVDOKUMENT_Col)
+        GKSTAVKA_Band0.Columns.Add(IDMJESTOTROSKA_Col)
+        GKSTAVKA_Band0.Columns.Add(NAZIVMJESTOTROSKA_Col)
+        GKSTAVKA_Band0.Columns.Add(IDORGJED_Col)
+        GKSTAVKA_Band0.Columns.Add(NAZIVORGJED_Col)
+        GKSTAVKA_Band0.Columns.Add(IDKONTO_Col)
+        GKSTAVKA_Band0.Columns.Add(NAZIVKONTO_Col)
+        GKSTAVKA_Band0.Columns.Add(NAZIVAKTIVNOST_Col)
+        GKSTAVKA_Band0.Columns.Add(OPIS_Col)
+        GKSTAVKA_Band0.Columns.Add(duguje_Col)
+        GKSTAVKA_Band0.Columns.Add(POTRAZUJE_Col)
+        GKSTAVKA_Band0.Columns.Add(DATUMPRIJAVE_Col)
+        GKSTAVKA_Band0.Columns.Add(IDPARTNER_Col)
+        GKSTAVKA_Band0.Columns.Add(NAZIVPARTNER_Col)
+        GKSTAVKA_Band0.Columns.Add(ZATVORENIIZNOS_Col)
+        GKSTAVKA_Band0.Columns.Add(DATUMDVO_Col)
+        GKSTAVKA_Band0.Columns.Add(DATUMVALUTE_Col)
         GKSTAVKA_Band0.Columns.Add(Column1)
         GKSTAVKA_Band0.Columns.Add(Column2)
         GKSTAVKA_Band0.Columns.Add(Column3)
