@@ -17,11 +17,11 @@ Partial Public Class AKTIVNEGODINEUserDataGrid
   Private Sub InitializeComponent()
 		Me.AKTIVNEGODINEDataGrid1 = New TalvaVio.Components.AKTIVNEGODINEDataGrid()
 		CType(Me.AKTIVNEGODINEDataGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
-		Dim abcAKTIVNEGODINE As New Infragistics.Win.UltraWinGrid.UltraGridBand("AKTIVNEGODINE", -1)
-    Dim ab1 As New Infragistics.Win.UltraWinGrid.UltraGridColumn("AKTIVNAGODINA")
-    Dim ac21 As New Infragistics.Win.Appearance
-    Dim ab2 As New Infragistics.Win.UltraWinGrid.UltraGridColumn("ZAKLJUCANA")
-    Dim ac2 As New Infragistics.Win.Appearance
+		Dim AKTIVNEGODINE_Band As New Infragistics.Win.UltraWinGrid.UltraGridBand("AKTIVNEGODINE", -1)
+    Dim AKTIVNAGODINA_Col As New Infragistics.Win.UltraWinGrid.UltraGridColumn("AKTIVNAGODINA")
+    Dim Appearance1 As New Infragistics.Win.Appearance
+    Dim ZAKLJUCANA_Col As New Infragistics.Win.UltraWinGrid.UltraGridColumn("ZAKLJUCANA")
+    Dim Appearance2 As New Infragistics.Win.Appearance
     Me.SuspendLayout()
     '
     'AKTIVNEGODINEDataGrid1
@@ -42,50 +42,50 @@ Partial Public Class AKTIVNEGODINEUserDataGrid
 		Me.AKTIVNEGODINEDataGrid1.DisplayLayout.Appearance.ForeColor = System.Drawing.Color.MidnightBlue
 		Me.AKTIVNEGODINEDataGrid1.DisplayLayout.Appearance.TextHAlign = Infragistics.Win.HAlign.Left
     '
-    'abcAKTIVNEGODINE
+    'AKTIVNEGODINE_Band
     '
-		abcAKTIVNEGODINE.Override.RowAlternateAppearance.BackColor = System.Drawing.Color.Lavender
-		abcAKTIVNEGODINE.Override.HeaderAppearance.BackColor = System.Drawing.Color.MidnightBlue
-    abcAKTIVNEGODINE.Override.HeaderAppearance.ForeColor = System.Drawing.Color.WhiteSmoke
-		abcAKTIVNEGODINE.Override.RowAppearance.BorderColor = System.Drawing.Color.DarkGray
-    abcAKTIVNEGODINE.Header.Appearance.FontData.SizeInPoints = 9.0!
-    abcAKTIVNEGODINE.Header.Appearance.FontData.Name = "Tahoma"
-    abcAKTIVNEGODINE.Header.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
-    abcAKTIVNEGODINE.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-		abcAKTIVNEGODINE.Override.SelectedRowAppearance.BackColor = System.Drawing.Color.CadetBlue
-		abcAKTIVNEGODINE.Override.SelectedRowAppearance.ForeColor = System.Drawing.Color.WhiteSmoke
+		AKTIVNEGODINE_Band.Override.RowAlternateAppearance.BackColor = System.Drawing.Color.Lavender
+		AKTIVNEGODINE_Band.Override.HeaderAppearance.BackColor = System.Drawing.Color.MidnightBlue
+    AKTIVNEGODINE_Band.Override.HeaderAppearance.ForeColor = System.Drawing.Color.WhiteSmoke
+		AKTIVNEGODINE_Band.Override.RowAppearance.BorderColor = System.Drawing.Color.DarkGray
+    AKTIVNEGODINE_Band.Header.Appearance.FontData.SizeInPoints = 9.0!
+    AKTIVNEGODINE_Band.Header.Appearance.FontData.Name = "Tahoma"
+    AKTIVNEGODINE_Band.Header.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
+    AKTIVNEGODINE_Band.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+		AKTIVNEGODINE_Band.Override.SelectedRowAppearance.BackColor = System.Drawing.Color.CadetBlue
+		AKTIVNEGODINE_Band.Override.SelectedRowAppearance.ForeColor = System.Drawing.Color.WhiteSmoke
     '
-    'ab1
+    'AKTIVNAGODINA_Col
     '
-    ac21.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-    ab1.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-		ab1.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-		ab1.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-		ab1.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
-		ab1.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-		ab1.Header.Caption = "AKTIVNAGODINA"
-		ab1.Width = 141
-		ab1.Format = ""
-		ab1.CellAppearance = ac21
-		ac2.ForeColorDisabled = System.Drawing.Color.MidnightBlue
-		ab2.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
-		ab2.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-		ab2.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
-		ab2.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
-		ab2.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-		ab2.Header.Caption = "ZAKLJUCANA"
-		ab2.Width = 110
-		ab2.Format = ""
-		ab2.CellAppearance = ac2
+    Appearance1.ForeColorDisabled = System.Drawing.Color.MidnightBlue
+    AKTIVNAGODINA_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+		AKTIVNAGODINA_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+		AKTIVNAGODINA_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+		AKTIVNAGODINA_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+		AKTIVNAGODINA_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+		AKTIVNAGODINA_Col.Header.Caption = "AKTIVNAGODINA"
+		AKTIVNAGODINA_Col.Width = 141
+		AKTIVNAGODINA_Col.Format = ""
+		AKTIVNAGODINA_Col.CellAppearance = Appearance1
+		Appearance2.ForeColorDisabled = System.Drawing.Color.MidnightBlue
+		ZAKLJUCANA_Col.Header.Appearance.BackColor = System.Drawing.Color.MidnightBlue
+		ZAKLJUCANA_Col.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+		ZAKLJUCANA_Col.Header.Appearance.ThemedElementAlpha = Infragistics.Win.Alpha.Opaque
+		ZAKLJUCANA_Col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+		ZAKLJUCANA_Col.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
+		ZAKLJUCANA_Col.Header.Caption = "ZAKLJUCANA"
+		ZAKLJUCANA_Col.Width = 110
+		ZAKLJUCANA_Col.Format = ""
+		ZAKLJUCANA_Col.CellAppearance = Appearance2
 		'
-		'abcAKTIVNEGODINE
+		'AKTIVNEGODINE_Band
 		'
-		abcAKTIVNEGODINE.Columns.Add(ab1)
-		abcAKTIVNEGODINE.Columns.Add(ab2)
+		AKTIVNEGODINE_Band.Columns.Add(AKTIVNAGODINA_Col)
+		AKTIVNEGODINE_Band.Columns.Add(ZAKLJUCANA_Col)
 		'
 		'AKTIVNEGODINEDataGrid1
 		'
-		Me.AKTIVNEGODINEDataGrid1.DisplayLayout.BandsSerializer.Add(abcAKTIVNEGODINE)
+		Me.AKTIVNEGODINEDataGrid1.DisplayLayout.BandsSerializer.Add(AKTIVNEGODINE_Band)
 		'
 		'AKTIVNEGODINEUserDataGrid
 		'
