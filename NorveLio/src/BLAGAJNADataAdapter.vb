@@ -648,7 +648,7 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
         End If
 
         BLAGAJNASet = New BLAGAJNADataSet
-        Fill(CType(BLAGAJNASet, BLAGAJNADataSet))
+        Fill(BLAGAJNASet)
         dataSet.Merge(BLAGAJNASet)
         Return 0
 

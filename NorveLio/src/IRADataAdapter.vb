@@ -575,7 +575,7 @@ Public Class IRADataAdapter
             If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
                 cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDDOKUMENT", System.Data.SqlDbType.Int))
             End If
-            cmIRASelect1.SetParameter(0, CType(iDDOKUMENT, Integer))
+            cmIRASelect1.SetParameter(0, iDDOKUMENT)
 
 
             IRASelect1 = cmIRASelect1.FetchData
@@ -660,7 +660,7 @@ Public Class IRADataAdapter
                 ' characters, so they can match a shorter stored value.
                 cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IRAGODINA", System.Data.SqlDbType.NVarChar, 4))
             End If
-            cmIRASelect1.SetParameter(0, CType(iRAGODINA, String))
+            cmIRASelect1.SetParameter(0, iRAGODINA)
 
 
             IRASelect1 = cmIRASelect1.FetchData
@@ -741,7 +741,7 @@ Public Class IRADataAdapter
             If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
                 cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDTIPIRA", System.Data.SqlDbType.Int))
             End If
-            cmIRASelect1.SetParameter(0, CType(iDTIPIRA, Integer))
+            cmIRASelect1.SetParameter(0, iDTIPIRA)
 
 
             IRASelect1 = cmIRASelect1.FetchData
@@ -822,7 +822,7 @@ Public Class IRADataAdapter
             If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
                 cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDPARTNER", System.Data.SqlDbType.Int))
             End If
-            cmIRASelect1.SetParameter(0, CType(iDPARTNER, Integer))
+            cmIRASelect1.SetParameter(0, iDPARTNER)
 
 
             IRASelect1 = cmIRASelect1.FetchData
@@ -904,7 +904,7 @@ Public Class IRADataAdapter
             If cmIRASelect1.IDbCommand.Parameters.Count = 0 Then
                 cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDIRA", System.Data.SqlDbType.Int))
             End If
-            cmIRASelect1.SetParameter(0, CType(iDIRA, Integer))
+            cmIRASelect1.SetParameter(0, iDIRA)
 
 
             IRASelect1 = cmIRASelect1.FetchData
@@ -991,8 +991,8 @@ Public Class IRADataAdapter
                 cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IDIRA", System.Data.SqlDbType.Int))
                 cmIRASelect1.IDbCommand.Parameters.Add(New System.Data.SqlClient.SqlParameter("@IRAGODINA", System.Data.SqlDbType.NVarChar, 4))
             End If
-            cmIRASelect1.SetParameter(0, CType(iDIRA, Integer))
-            cmIRASelect1.SetParameter(1, CType(iRAGODINA, String))
+            cmIRASelect1.SetParameter(0, iDIRA)
+            cmIRASelect1.SetParameter(1, iRAGODINA)
 
 
             IRASelect1 = cmIRASelect1.FetchData

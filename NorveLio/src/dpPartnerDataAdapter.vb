@@ -170,7 +170,7 @@ Public Class dpPartnerDataAdapter
             Return 0	'If it's in cache return
         End If
 
-        dpPartnerSet = CType(dataSet, dpPartnerDataSet)
+        dpPartnerSet = dataSet
         rowPARTNER = dpPartnerSet.PARTNER.NewPARTNERRow()
 
         ' Initialize the Adapter 
@@ -225,7 +225,7 @@ Public Class dpPartnerDataAdapter
             Return 0	'If it's in cache return
         End If
 
-        dpPartnerSet = CType(dataSet, dpPartnerDataSet)
+        dpPartnerSet = dataSet
         rowPARTNER = dpPartnerSet.PARTNER.NewPARTNERRow()
 
         ' Initialize the Adapter 
