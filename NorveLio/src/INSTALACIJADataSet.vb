@@ -333,7 +333,7 @@ Public Class INSTALACIJADataSet
             columnTKODOBIVAPAUSALIDDJELATNIK.Caption = "Šif.djelatnika"
             ' The key and quantity columns disallow DBNull yet default to it, so a row added
             ' without setting all four is rejected with NoNullAllowedException.
-            columnTKODOBIVAPAUSALIDDJELATNIK.DefaultValue = CType(System.Convert.DBNull, Object)
+            columnTKODOBIVAPAUSALIDDJELATNIK.DefaultValue = System.Convert.DBNull
             columnTKODOBIVAPAUSALIDDJELATNIK.ExtendedProperties.Add("SuperType", "IDDJELATNIK")
             columnTKODOBIVAPAUSALIDDJELATNIK.ExtendedProperties.Add("SubtypeGroup", "TKODOBIVAPAUSAL")
             columnTKODOBIVAPAUSALIDDJELATNIK.ExtendedProperties.Add("IsKey", "true")
@@ -357,7 +357,7 @@ Public Class INSTALACIJADataSet
             ' A string longer than 100 characters is rejected with an ArgumentException when it is
             ' assigned.
             columnTKODOBIVAPAUSALIME.MaxLength = 100
-            columnTKODOBIVAPAUSALIME.DefaultValue = CType(System.Convert.DBNull, Object)
+            columnTKODOBIVAPAUSALIME.DefaultValue = System.Convert.DBNull
             columnTKODOBIVAPAUSALIME.ExtendedProperties.Add("SuperType", "IME")
             columnTKODOBIVAPAUSALIME.ExtendedProperties.Add("SubtypeGroup", "TKODOBIVAPAUSAL")
             columnTKODOBIVAPAUSALIME.ExtendedProperties.Add("IsKey", "false")
@@ -376,7 +376,7 @@ Public Class INSTALACIJADataSet
             columnPARTNERZADUZENJEIDPARTNER = New DataColumn("PARTNERZADUZENJEIDPARTNER", GetType(Int32), "", System.Data.MappingType.Element)
             columnPARTNERZADUZENJEIDPARTNER.AllowDBNull = False
             columnPARTNERZADUZENJEIDPARTNER.Caption = "Šifra partnera"
-            columnPARTNERZADUZENJEIDPARTNER.DefaultValue = CType(System.Convert.DBNull, Object)
+            columnPARTNERZADUZENJEIDPARTNER.DefaultValue = System.Convert.DBNull
             columnPARTNERZADUZENJEIDPARTNER.ExtendedProperties.Add("SuperType", "IDPARTNER")
             columnPARTNERZADUZENJEIDPARTNER.ExtendedProperties.Add("SubtypeGroup", "PARTNERZADUZENJE")
             columnPARTNERZADUZENJEIDPARTNER.ExtendedProperties.Add("IsKey", "true")
@@ -396,7 +396,7 @@ Public Class INSTALACIJADataSet
             columnPARTNERZADUZENJENAZIVPARTNER.AllowDBNull = True
             columnPARTNERZADUZENJENAZIVPARTNER.Caption = "Naziv partnera"
             columnPARTNERZADUZENJENAZIVPARTNER.MaxLength = 100
-            columnPARTNERZADUZENJENAZIVPARTNER.DefaultValue = CType(System.Convert.DBNull, Object)
+            columnPARTNERZADUZENJENAZIVPARTNER.DefaultValue = System.Convert.DBNull
             columnPARTNERZADUZENJENAZIVPARTNER.ExtendedProperties.Add("SuperType", "NAZIVPARTNER")
             columnPARTNERZADUZENJENAZIVPARTNER.ExtendedProperties.Add("SubtypeGroup", "PARTNERZADUZENJE")
             columnPARTNERZADUZENJENAZIVPARTNER.ExtendedProperties.Add("IsKey", "false")
@@ -417,7 +417,7 @@ Public Class INSTALACIJADataSet
             columnPROIZVODZADUZENJEIDPROIZVOD = New DataColumn("PROIZVODZADUZENJEIDPROIZVOD", GetType(Int32), "", System.Data.MappingType.Element)
             columnPROIZVODZADUZENJEIDPROIZVOD.AllowDBNull = False
             columnPROIZVODZADUZENJEIDPROIZVOD.Caption = "Šifra proizvoda"
-            columnPROIZVODZADUZENJEIDPROIZVOD.DefaultValue = CType(System.Convert.DBNull, Object)
+            columnPROIZVODZADUZENJEIDPROIZVOD.DefaultValue = System.Convert.DBNull
             columnPROIZVODZADUZENJEIDPROIZVOD.ExtendedProperties.Add("SuperType", "IDPROIZVOD")
             columnPROIZVODZADUZENJEIDPROIZVOD.ExtendedProperties.Add("SubtypeGroup", "PROIZVODZADUZENJE")
             columnPROIZVODZADUZENJEIDPROIZVOD.ExtendedProperties.Add("IsKey", "true")
@@ -437,7 +437,7 @@ Public Class INSTALACIJADataSet
             columnPROIZVODZADUZENJENAZIVPROIZVOD.AllowDBNull = True
             columnPROIZVODZADUZENJENAZIVPROIZVOD.Caption = "Naziv proizvoda"
             columnPROIZVODZADUZENJENAZIVPROIZVOD.MaxLength = 150
-            columnPROIZVODZADUZENJENAZIVPROIZVOD.DefaultValue = CType(System.Convert.DBNull, Object)
+            columnPROIZVODZADUZENJENAZIVPROIZVOD.DefaultValue = System.Convert.DBNull
             columnPROIZVODZADUZENJENAZIVPROIZVOD.ExtendedProperties.Add("SuperType", "NAZIVPROIZVOD")
             columnPROIZVODZADUZENJENAZIVPROIZVOD.ExtendedProperties.Add("SubtypeGroup", "PROIZVODZADUZENJE")
             columnPROIZVODZADUZENJENAZIVPROIZVOD.ExtendedProperties.Add("IsKey", "false")
@@ -456,7 +456,7 @@ Public Class INSTALACIJADataSet
             columnKOLICINAZADUZENJA = New DataColumn("KOLICINAZADUZENJA", GetType(Int32), "", System.Data.MappingType.Element)
             columnKOLICINAZADUZENJA.AllowDBNull = False
             columnKOLICINAZADUZENJA.Caption = "Kolicina zaduzenja"
-            columnKOLICINAZADUZENJA.DefaultValue = CType(System.Convert.DBNull, Object)
+            columnKOLICINAZADUZENJA.DefaultValue = System.Convert.DBNull
             columnKOLICINAZADUZENJA.ExtendedProperties.Add("IsKey", "false")
             columnKOLICINAZADUZENJA.ExtendedProperties.Add("ReadOnly", "false")
             columnKOLICINAZADUZENJA.ExtendedProperties.Add("VallevanType", "int")

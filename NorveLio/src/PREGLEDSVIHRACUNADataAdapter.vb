@@ -653,7 +653,7 @@ Public Class PREGLEDSVIHRACUNADataAdapter
 
             ' Every nullable column is written as DBNull when its IsNull flag was set by the
             ' read.
-            Me.rowRACUN("IDRACUN") = IIf(Me.m__IDRACUNIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_IDRACUN))
+            Me.rowRACUN("IDRACUN") = IIf(Me.m__IDRACUNIsNull, System.Convert.DBNull, Me.m_IDRACUN)
 
             ' The totals are assigned through the typed properties and are never DBNull. An
             ' invoice without lines gets 0.
@@ -661,59 +661,59 @@ Public Class PREGLEDSVIHRACUNADataAdapter
 
             Me.rowRACUN.PDV = m_PDV
 
-            Me.rowRACUN("RACUNGODINA") = IIf(Me.m__RACUNGODINAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_RACUNGODINA))
+            Me.rowRACUN("RACUNGODINA") = IIf(Me.m__RACUNGODINAIsNull, System.Convert.DBNull, Me.m_RACUNGODINA)
 
-            Me.rowRACUN("DATUMRACUN") = IIf(Me.m__DATUMRACUNIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_DATUMRACUN))
+            Me.rowRACUN("DATUMRACUN") = IIf(Me.m__DATUMRACUNIsNull, System.Convert.DBNull, Me.m_DATUMRACUN)
 
-            Me.rowRACUN("VALUTARACUN") = IIf(Me.m__VALUTARACUNIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_VALUTARACUN))
+            Me.rowRACUN("VALUTARACUN") = IIf(Me.m__VALUTARACUNIsNull, System.Convert.DBNull, Me.m_VALUTARACUN)
 
-            Me.rowRACUN("PARTNERRACUNIDPARTNER") = IIf(Me.m__PARTNERRACUNIDPARTNERIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_PARTNERRACUNIDPARTNER))
+            Me.rowRACUN("PARTNERRACUNIDPARTNER") = IIf(Me.m__PARTNERRACUNIDPARTNERIsNull, System.Convert.DBNull, Me.m_PARTNERRACUNIDPARTNER)
 
-            Me.rowRACUN("PARTNERRACUNNAZIVPARTNER") = IIf(Me.m__PARTNERRACUNNAZIVPARTNERIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_PARTNERRACUNNAZIVPARTNER))
+            Me.rowRACUN("PARTNERRACUNNAZIVPARTNER") = IIf(Me.m__PARTNERRACUNNAZIVPARTNERIsNull, System.Convert.DBNull, Me.m_PARTNERRACUNNAZIVPARTNER)
 
-            Me.rowRACUN("PARTNERRACUNmjesto") = IIf(Me.m__PARTNERRACUNmjestoIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_PARTNERRACUNmjesto))
+            Me.rowRACUN("PARTNERRACUNmjesto") = IIf(Me.m__PARTNERRACUNmjestoIsNull, System.Convert.DBNull, Me.m_PARTNERRACUNmjesto)
 
-            Me.rowRACUN("ODDATUMA") = IIf(Me.m__ODDATUMAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_ODDATUMA))
+            Me.rowRACUN("ODDATUMA") = IIf(Me.m__ODDATUMAIsNull, System.Convert.DBNull, Me.m_ODDATUMA)
 
-            Me.rowRACUN("DODATUMA") = IIf(Me.m__DODATUMAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_DODATUMA))
+            Me.rowRACUN("DODATUMA") = IIf(Me.m__DODATUMAIsNull, System.Convert.DBNull, Me.m_DODATUMA)
 
-            Me.rowRACUN("NAPOMENARACUN") = IIf(Me.m__NAPOMENARACUNIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_NAPOMENARACUN))
+            Me.rowRACUN("NAPOMENARACUN") = IIf(Me.m__NAPOMENARACUNIsNull, System.Convert.DBNull, Me.m_NAPOMENARACUN)
 
-            Me.rowRACUN("poziv") = IIf(Me.m__pozivIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_poziv))
+            Me.rowRACUN("poziv") = IIf(Me.m__pozivIsNull, System.Convert.DBNull, Me.m_poziv)
 
-            Me.rowRACUN("PARTNERRACUNulica") = IIf(Me.m__PARTNERRACUNulicaIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_PARTNERRACUNulica))
+            Me.rowRACUN("PARTNERRACUNulica") = IIf(Me.m__PARTNERRACUNulicaIsNull, System.Convert.DBNull, Me.m_PARTNERRACUNulica)
 
-            Me.rowRACUN("PARTNERRACUNMB") = IIf(Me.m__PARTNERRACUNMBIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_PARTNERRACUNMB))
+            Me.rowRACUN("PARTNERRACUNMB") = IIf(Me.m__PARTNERRACUNMBIsNull, System.Convert.DBNull, Me.m_PARTNERRACUNMB)
 
-            Me.rowRACUN("MODEL") = IIf(Me.m__MODELIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_MODEL))
+            Me.rowRACUN("MODEL") = IIf(Me.m__MODELIsNull, System.Convert.DBNull, Me.m_MODEL)
 
-            Me.rowRACUN("osobamjestobroj") = IIf(Me.m__osobamjestobrojIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_osobamjestobroj))
+            Me.rowRACUN("osobamjestobroj") = IIf(Me.m__osobamjestobrojIsNull, System.Convert.DBNull, Me.m_osobamjestobroj)
 
-            Me.rowRACUN("slovima") = IIf(Me.m__slovimaIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_slovima))
+            Me.rowRACUN("slovima") = IIf(Me.m__slovimaIsNull, System.Convert.DBNull, Me.m_slovima)
 
-            Me.rowRACUN("IDIRASPRANCA") = IIf(Me.m__IDIRASPRANCAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_IDIRASPRANCA))
+            Me.rowRACUN("IDIRASPRANCA") = IIf(Me.m__IDIRASPRANCAIsNull, System.Convert.DBNull, Me.m_IDIRASPRANCA)
 
-            Me.rowRACUN("IDKONTAPDVIDKONTO") = IIf(Me.m__IDKONTAPDVIDKONTOIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_IDKONTAPDVIDKONTO))
+            Me.rowRACUN("IDKONTAPDVIDKONTO") = IIf(Me.m__IDKONTAPDVIDKONTOIsNull, System.Convert.DBNull, Me.m_IDKONTAPDVIDKONTO)
 
-            Me.rowRACUN("IDKONTAPOTRAZIVANJAIDKONTO") = IIf(Me.m__IDKONTAPOTRAZIVANJAIDKONTOIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_IDKONTAPOTRAZIVANJAIDKONTO))
+            Me.rowRACUN("IDKONTAPOTRAZIVANJAIDKONTO") = IIf(Me.m__IDKONTAPOTRAZIVANJAIDKONTOIsNull, System.Convert.DBNull, Me.m_IDKONTAPOTRAZIVANJAIDKONTO)
 
-            Me.rowRACUN("IDKONTAPRIHODAIDKONTO") = IIf(Me.m__IDKONTAPRIHODAIDKONTOIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_IDKONTAPRIHODAIDKONTO))
+            Me.rowRACUN("IDKONTAPRIHODAIDKONTO") = IIf(Me.m__IDKONTAPRIHODAIDKONTOIsNull, System.Convert.DBNull, Me.m_IDKONTAPRIHODAIDKONTO)
 
-            Me.rowRACUN("IDORGJED") = IIf(Me.m__IDORGJEDIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_IDORGJED))
+            Me.rowRACUN("IDORGJED") = IIf(Me.m__IDORGJEDIsNull, System.Convert.DBNull, Me.m_IDORGJED)
 
-            Me.rowRACUN("IDMJESTOTROSKA") = IIf(Me.m__IDMJESTOTROSKAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_IDMJESTOTROSKA))
+            Me.rowRACUN("IDMJESTOTROSKA") = IIf(Me.m__IDMJESTOTROSKAIsNull, System.Convert.DBNull, Me.m_IDMJESTOTROSKA)
 
-            Me.rowRACUN("IDTIPIRA") = IIf(Me.m__IDTIPIRAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_IDTIPIRA))
+            Me.rowRACUN("IDTIPIRA") = IIf(Me.m__IDTIPIRAIsNull, System.Convert.DBNull, Me.m_IDTIPIRA)
 
-            Me.rowRACUN("STRANAPDVIDSTRANA") = IIf(Me.m__STRANAPDVIDSTRANAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_STRANAPDVIDSTRANA))
+            Me.rowRACUN("STRANAPDVIDSTRANA") = IIf(Me.m__STRANAPDVIDSTRANAIsNull, System.Convert.DBNull, Me.m_STRANAPDVIDSTRANA)
 
-            Me.rowRACUN("STRANAPOTRAZIVANJEIDSTRANA") = IIf(Me.m__STRANAPOTRAZIVANJEIDSTRANAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_STRANAPOTRAZIVANJEIDSTRANA))
+            Me.rowRACUN("STRANAPOTRAZIVANJEIDSTRANA") = IIf(Me.m__STRANAPOTRAZIVANJEIDSTRANAIsNull, System.Convert.DBNull, Me.m_STRANAPOTRAZIVANJEIDSTRANA)
 
-            Me.rowRACUN("STRANAPRIHODIDSTRANA") = IIf(Me.m__STRANAPRIHODIDSTRANAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_STRANAPRIHODIDSTRANA))
+            Me.rowRACUN("STRANAPRIHODIDSTRANA") = IIf(Me.m__STRANAPRIHODIDSTRANAIsNull, System.Convert.DBNull, Me.m_STRANAPRIHODIDSTRANA)
 
-            Me.rowRACUN("PARTNERRACUNwww") = IIf(Me.m__PARTNERRACUNwwwIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_PARTNERRACUNwww))
+            Me.rowRACUN("PARTNERRACUNwww") = IIf(Me.m__PARTNERRACUNwwwIsNull, System.Convert.DBNull, Me.m_PARTNERRACUNwww)
 
-            Me.rowRACUN("PARTNERRACUNRacunPostom") = IIf(Me.m__PARTNERRACUNRacunPostomIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_PARTNERRACUNRacunPostom))
+            Me.rowRACUN("PARTNERRACUNRacunPostom") = IIf(Me.m__PARTNERRACUNRacunPostomIsNull, System.Convert.DBNull, Me.m_PARTNERRACUNRacunPostom)
 
             ' Adds the header row before its lines are read, so the lines can take its key.
             Me.AddRowRacun()
@@ -794,31 +794,31 @@ Public Class PREGLEDSVIHRACUNADataAdapter
 
                 Me.rowRACUN1 = Me.PREGLEDSVIHRACUNASet.RACUN1.NewRACUN1Row
 
-                Me.rowRACUN1("idstavkaracuna") = IIf(Me.m__idstavkaracunaIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_idstavkaracuna))
+                Me.rowRACUN1("idstavkaracuna") = IIf(Me.m__idstavkaracunaIsNull, System.Convert.DBNull, Me.m_idstavkaracuna)
 
-                Me.rowRACUN1("NAZIVPROIZVOD") = IIf(Me.m__NAZIVPROIZVODIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_NAZIVPROIZVOD))
+                Me.rowRACUN1("NAZIVPROIZVOD") = IIf(Me.m__NAZIVPROIZVODIsNull, System.Convert.DBNull, Me.m_NAZIVPROIZVOD)
 
-                Me.rowRACUN1("CIJENA") = IIf(Me.m__CIJENAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_CIJENA))
+                Me.rowRACUN1("CIJENA") = IIf(Me.m__CIJENAIsNull, System.Convert.DBNull, Me.m_CIJENA)
 
-                Me.rowRACUN1("NABAVNA") = IIf(Me.m__NABAVNAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_NABAVNA))
+                Me.rowRACUN1("NABAVNA") = IIf(Me.m__NABAVNAIsNull, System.Convert.DBNull, Me.m_NABAVNA)
 
-                Me.rowRACUN1("IDPROIZVOD") = IIf(Me.m__IDPROIZVODIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_IDPROIZVOD))
+                Me.rowRACUN1("IDPROIZVOD") = IIf(Me.m__IDPROIZVODIsNull, System.Convert.DBNull, Me.m_IDPROIZVOD)
 
-                Me.rowRACUN1("cijenaproizvoda") = IIf(Me.m__cijenaproizvodaIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_cijenaproizvoda))
+                Me.rowRACUN1("cijenaproizvoda") = IIf(Me.m__cijenaproizvodaIsNull, System.Convert.DBNull, Me.m_cijenaproizvoda)
 
-                Me.rowRACUN1("nabavnaproizvoda") = IIf(Me.m__nabavnaproizvodaIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_nabavnaproizvoda))
+                Me.rowRACUN1("nabavnaproizvoda") = IIf(Me.m__nabavnaproizvodaIsNull, System.Convert.DBNull, Me.m_nabavnaproizvoda)
 
-                Me.rowRACUN1("KOLICINAPROIZVODA") = IIf(Me.m__KOLICINAPROIZVODAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_KOLICINAPROIZVODA))
+                Me.rowRACUN1("KOLICINAPROIZVODA") = IIf(Me.m__KOLICINAPROIZVODAIsNull, System.Convert.DBNull, Me.m_KOLICINAPROIZVODA)
 
-                Me.rowRACUN1("rabat") = IIf(Me.m__rabatIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_rabat))
+                Me.rowRACUN1("rabat") = IIf(Me.m__rabatIsNull, System.Convert.DBNull, Me.m_rabat)
 
-                Me.rowRACUN1("TKOJEODRADIOIDDJELATNIK") = IIf(Me.m__TKOJEODRADIOIDDJELATNIKIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_TKOJEODRADIOIDDJELATNIK))
+                Me.rowRACUN1("TKOJEODRADIOIDDJELATNIK") = IIf(Me.m__TKOJEODRADIOIDDJELATNIKIsNull, System.Convert.DBNull, Me.m_TKOJEODRADIOIDDJELATNIK)
 
                 Me.rowRACUN1.netto = Me.m_netto
 
                 Me.rowRACUN1.rabatiznos = Me.m_rabatiznos
 
-                Me.rowRACUN1("STOPA") = IIf(Me.m__STOPAIsNull, CType(System.Convert.DBNull, Object), CObj(Me.m_STOPA))
+                Me.rowRACUN1("STOPA") = IIf(Me.m__STOPAIsNull, System.Convert.DBNull, Me.m_STOPA)
 
                 Me.rowRACUN1.pdvstavke = Me.m_pdvstavke
 
