@@ -68,8 +68,7 @@ Public Class AKTIVNEGODINEDataAdapter
 
 	Public ReadOnly Property TableMappings() As System.Data.ITableMappingCollection Implements System.Data.IDataAdapter.TableMappings
 		Get
-			Dim c As New System.Data.Common.DataTableMappingCollection
-			Return c
+			Return New System.Data.Common.DataTableMappingCollection
 		End Get
 	End Property
 

@@ -444,9 +444,7 @@ Public Class BLAGAJNADataAdapter : Inherits MarshalByRefObject : Implements Syst
     ''' </summary>
     Public ReadOnly Property TableMappings() As ITableMappingCollection Implements IDataAdapter.TableMappings
         Get
-            Dim tableMaps As System.Data.Common.DataTableMappingCollection
-            tableMaps = New System.Data.Common.DataTableMappingCollection
-            Return tableMaps
+            Return New System.Data.Common.DataTableMappingCollection
         End Get
     End Property
 

@@ -84,8 +84,7 @@ Public Class BLGVRSTEDOKDataAdapter
 	''' </summary>
 	Public ReadOnly Property TableMappings() As System.Data.ITableMappingCollection Implements System.Data.IDataAdapter.TableMappings
 		Get
-			Dim result As New DataTableMappingCollection
-			Return result
+			Return New DataTableMappingCollection
 		End Get
 	End Property
 

@@ -266,8 +266,7 @@ Public Class DJELATNIKDataAdapter
 		Get
 			' A new empty collection is returned on each call, so mappings added to it are not
 			' kept.
-			Dim mappings As New DataTableMappingCollection()
-			Return mappings
+			Return New DataTableMappingCollection()
 		End Get
 	End Property
 	#End Region

@@ -276,10 +276,7 @@ Public Class INSTALACIJADataAdapter
     ''' </summary>
     Public ReadOnly Property TableMappings() As ITableMappingCollection Implements System.Data.IDataAdapter.TableMappings
         Get
-            Dim localCollection As DataTableMappingCollection
-
-            localCollection = New DataTableMappingCollection
-            Return localCollection
+            Return New DataTableMappingCollection
         End Get
     End Property
 

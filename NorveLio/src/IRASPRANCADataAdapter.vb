@@ -111,8 +111,7 @@ Partial Public Class IRASPRANCADataAdapter
     ''' </summary>
     Public ReadOnly Property TableMappings() As System.Data.ITableMappingCollection Implements System.Data.IDataAdapter.TableMappings
         Get
-            Dim mappings As New System.Data.Common.DataTableMappingCollection
-            Return mappings
+            Return New System.Data.Common.DataTableMappingCollection
         End Get
     End Property
 

@@ -91,9 +91,7 @@ End Property
 ''' </summary>
 Public ReadOnly Property TableMappings() As System.Data.ITableMappingCollection Implements System.Data.IDataAdapter.TableMappings
     Get
-        Dim tableMappingCollection As System.Data.Common.DataTableMappingCollection
-        tableMappingCollection = New System.Data.Common.DataTableMappingCollection
-        Return (tableMappingCollection)
+        Return New System.Data.Common.DataTableMappingCollection
     End Get
 End Property
 

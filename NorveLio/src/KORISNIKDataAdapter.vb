@@ -135,8 +135,7 @@ Public Class KORISNIKDataAdapter
 		Get
 			' A new empty collection is returned on every read, so mappings added to it are
 			' not kept.
-			Dim mappings As System.Data.Common.DataTableMappingCollection = New System.Data.Common.DataTableMappingCollection()
-			Return mappings
+			Return New System.Data.Common.DataTableMappingCollection()
 		End Get
 	End Property
 

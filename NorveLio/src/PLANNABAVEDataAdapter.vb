@@ -52,8 +52,7 @@ Public Class PLANNABAVEDataAdapter
 	''' </summary>
 	Public ReadOnly Property TableMappings() As System.Data.ITableMappingCollection Implements System.Data.IDataAdapter.TableMappings
 		Get
-			Dim mappings As New System.Data.Common.DataTableMappingCollection
-			Return mappings
+			Return New System.Data.Common.DataTableMappingCollection
 		End Get
 	End Property
 

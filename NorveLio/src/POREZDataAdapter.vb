@@ -115,8 +115,7 @@ Public Class POREZDataAdapter
     ''' </summary>
     Public ReadOnly Property TableMappings() As System.Data.ITableMappingCollection Implements System.Data.IDataAdapter.TableMappings
         Get
-            Dim collection As New System.Data.Common.DataTableMappingCollection
-            Return collection
+            Return New System.Data.Common.DataTableMappingCollection
         End Get
     End Property
 

@@ -113,9 +113,7 @@ Public Class PREGLEDRACUNADataAdapter
 
     Public ReadOnly Property TableMappings() As ITableMappingCollection Implements System.Data.IDataAdapter.TableMappings
         Get
-            Dim mapping As New System.Data.Common.DataTableMappingCollection
-
-            Return mapping
+            Return New System.Data.Common.DataTableMappingCollection
         End Get
     End Property
 

@@ -335,8 +335,7 @@ Public Class PREGLEDSVIHRACUNADataAdapter
     ''' </summary>
     Public ReadOnly Property [TableMappings]() As ITableMappingCollection Implements IDataAdapter.TableMappings
         Get
-            Dim dg As New System.Data.Common.DataTableMappingCollection()
-            Return dg
+            Return New System.Data.Common.DataTableMappingCollection()
         End Get
     End Property
 

@@ -66,8 +66,7 @@ Public Class PROIZVODDataAdapter
     Public ReadOnly Property TableMappings() As ITableMappingCollection Implements IDataAdapter.TableMappings
         Get
             ' A new empty collection is returned on every call, so mappings added to it are lost.
-            Dim mappings As New System.Data.Common.DataTableMappingCollection
-            Return mappings
+            Return New System.Data.Common.DataTableMappingCollection
         End Get
     End Property
 

@@ -122,8 +122,7 @@ Public Class TIPPROIZVODADataAdapter
    ''' </summary>
    Public ReadOnly Property TableMappings() As System.Data.ITableMappingCollection Implements System.Data.IDataAdapter.TableMappings
       Get
-         Dim mappings As New System.Data.Common.DataTableMappingCollection()
-         Return mappings
+         Return New System.Data.Common.DataTableMappingCollection()
       End Get
    End Property
 

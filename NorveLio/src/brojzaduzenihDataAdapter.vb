@@ -131,9 +131,7 @@ Public Class brojzaduzenihDataAdapter
 
     Public ReadOnly Property TableMappings() As ITableMappingCollection Implements IDataAdapter.TableMappings
         Get
-            Dim Mappings As System.Data.Common.DataTableMappingCollection
-            Mappings = New System.Data.Common.DataTableMappingCollection
-            Return Mappings
+            Return New System.Data.Common.DataTableMappingCollection
         End Get
     End Property
 

@@ -113,8 +113,7 @@ Public Class dpPartnerDataAdapter
         Get
             ' A new empty collection is returned on each call, so mappings added to it are not
             ' kept.
-            Dim colMapping As System.Data.Common.DataTableMappingCollection = New System.Data.Common.DataTableMappingCollection
-            Return colMapping
+            Return New System.Data.Common.DataTableMappingCollection
         End Get
     End Property
 
