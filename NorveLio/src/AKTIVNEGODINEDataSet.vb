@@ -312,8 +312,7 @@ Imports System.Xml.Schema
         ''' AddAKTIVNEGODINERow.
         ''' </summary>
         Public Function NewAKTIVNEGODINERow() As AKTIVNEGODINERow
-            Dim rowAKTIVNEGODINERow As AKTIVNEGODINERow = CType(Me.NewRow, AKTIVNEGODINERow)
-            Return rowAKTIVNEGODINERow
+            Return CType(Me.NewRow, AKTIVNEGODINERow)
         End Function
         ''' <summary>
         ''' Makes NewRow and loading produce AKTIVNEGODINERow instances, which the casts in this

@@ -485,8 +485,7 @@ Public Class INSTALACIJADataSet
         ''' AddINSTALACIJARow.
         ''' </summary>
         Public Function NewINSTALACIJARow() As INSTALACIJARow
-            Dim rowINSTALACIJARow As INSTALACIJARow = CType(Me.NewRow(), INSTALACIJARow)
-            Return rowINSTALACIJARow
+            Return CType(Me.NewRow(), INSTALACIJARow)
         End Function
 
         ''' <summary>

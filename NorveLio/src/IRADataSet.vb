@@ -944,8 +944,7 @@ Public Class IRADataSet
         ''' to AddIRARow, and the key and required columns must be filled before that.
         ''' </summary>
         Public Function NewIRARow() As IRARow
-            Dim rowIRARow As IRARow = CType(NewRow, IRARow)
-            Return rowIRARow
+            Return CType(NewRow, IRARow)
         End Function
 
         ''' <summary>

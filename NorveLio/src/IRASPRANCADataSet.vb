@@ -909,8 +909,7 @@ Imports System.Xml
       Me.ExtendedProperties.Add("Vallevan.EditInDataGrid", "True")
     End Sub
     Public Function NewIRASPRANCARow() As IRASPRANCARow
-      Dim rowIRASPRANCARow As IRASPRANCARow = CType(Me.NewRow, IRASPRANCARow)
-      Return rowIRASPRANCARow
+      Return CType(Me.NewRow, IRASPRANCARow)
     End Function 'NewIRASPRANCARow
     ''' <summary>
     ''' DataTable calls this for every row it creates, including NewRow, loads and merges. Every row

@@ -291,8 +291,7 @@ Public Class MJESTOTROSKADataSet
     ''' the table.
     ''' </summary>
     Public Function NewMJESTOTROSKARow() As MJESTOTROSKARow
-      Dim rowMJESTOTROSKARow As MJESTOTROSKARow = CType(Me.NewRow, MJESTOTROSKARow)
-      Return rowMJESTOTROSKARow
+      Return CType(Me.NewRow, MJESTOTROSKARow)
     End Function
 
     Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow

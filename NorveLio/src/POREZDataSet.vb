@@ -363,8 +363,7 @@ Public Class POREZDataSet
            End Sub
 
        Public Function NewPOREZRow() As POREZRow
-           Dim rowPOREZRow As POREZRow = CType(Me.NewRow, POREZRow)
-           Return rowPOREZRow
+           Return CType(Me.NewRow, POREZRow)
        End Function
 
        ''' <summary>

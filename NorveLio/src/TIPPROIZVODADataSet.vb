@@ -396,8 +396,7 @@ Public Class TIPPROIZVODADataSet
 		''' The returned row is detached, so it must be filled and passed to AddTIPPROIZVODARow.
 		''' </summary>
 		Public Function NewTIPPROIZVODARow() As TIPPROIZVODARow
-			Dim rowTIPPROIZVODARow As TIPPROIZVODARow = CType(Me.NewRow,TIPPROIZVODARow)
-			Return rowTIPPROIZVODARow
+			Return CType(Me.NewRow,TIPPROIZVODARow)
 		End Function
 		
 		Protected Overrides Function NewRowFromBuilder(builder As DataRowBuilder) As DataRow

@@ -994,8 +994,7 @@ Public ReadOnly Property URA() As URADataTable
         End Sub
 
         Public Function NewURARow() As URARow
-            Dim rowURARow As URARow = CType(Me.NewRow, URARow)
-            Return rowURARow
+            Return CType(Me.NewRow, URARow)
         End Function
 
         ''' <summary>

@@ -289,8 +289,7 @@ Public Class dpPartnerDataSet
         End Sub
 
         Public Function NewPARTNERRow() As PARTNERRow
-            Dim rowPARTNERRow As PARTNERRow = CType(Me.NewRow, PARTNERRow)
-            Return rowPARTNERRow
+            Return CType(Me.NewRow, PARTNERRow)
         End Function
 
         ''' <summary>

@@ -430,8 +430,7 @@ Public Class DOKUMENTDataSet
 
         Public Function NewDOKUMENTRow() As DOKUMENTRow
 
-            Dim rowDOKUMENTRow As DOKUMENTRow = CType(Me.NewRow, DOKUMENTRow)
-            Return rowDOKUMENTRow
+            Return CType(Me.NewRow, DOKUMENTRow)
         End Function
 
         ''' <summary>
