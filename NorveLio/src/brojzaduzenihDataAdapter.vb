@@ -136,9 +136,9 @@ Public Class brojzaduzenihDataAdapter
     End Property
 
     Public Overridable Function FillSchema(ByVal dataSet As DataSet, ByVal schemaType As SchemaType) As DataTable() Implements IDataAdapter.FillSchema
-        Dim dummyArray(dataSet.Tables.Count - 1) As DataTable
-        dataSet.Tables.CopyTo(dummyArray, 0)
-        Return dummyArray
+        Dim tables(dataSet.Tables.Count - 1) As DataTable
+        dataSet.Tables.CopyTo(tables, 0)
+        Return tables
     End Function
 
 
