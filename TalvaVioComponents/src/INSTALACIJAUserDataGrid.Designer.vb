@@ -22,7 +22,7 @@ Partial Class INSTALACIJAUserDataGrid
         'Ne la modifiez pas à l'aide de l'éditeur de code.
         Me.INSTALACIJADataGrid1 = New TalvaVio.Components.INSTALACIJADataGrid
         CType(Me.INSTALACIJADataGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
-        Dim UltraDataBand1 As Infragistics.Win.UltraWinGrid.UltraGridBand = New Infragistics.Win.UltraWinGrid.UltraGridBand("INSTALACIJA", -1)
+        Dim UltraGridBand1 As Infragistics.Win.UltraWinGrid.UltraGridBand = New Infragistics.Win.UltraWinGrid.UltraGridBand("INSTALACIJA", -1)
         Dim UltraGridColumn7 As Infragistics.Win.UltraWinGrid.UltraGridColumn
         Dim UltraGridColumn2 As Infragistics.Win.UltraWinGrid.UltraGridColumn
         Dim UltraGridColumn5 As Infragistics.Win.UltraWinGrid.UltraGridColumn
@@ -148,25 +148,25 @@ Partial Class INSTALACIJAUserDataGrid
         UltraGridColumn7.CellAppearance = Appearance6
 
 
-        UltraDataBand1.Override.RowAlternateAppearance.BackColor = System.Drawing.Color.Lavender
-        UltraDataBand1.Override.HeaderAppearance.BackColor = System.Drawing.Color.MidnightBlue
-        UltraDataBand1.Override.HeaderAppearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        UltraDataBand1.Override.RowAppearance.BorderColor = System.Drawing.Color.DarkGray
+        UltraGridBand1.Override.RowAlternateAppearance.BackColor = System.Drawing.Color.Lavender
+        UltraGridBand1.Override.HeaderAppearance.BackColor = System.Drawing.Color.MidnightBlue
+        UltraGridBand1.Override.HeaderAppearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        UltraGridBand1.Override.RowAppearance.BorderColor = System.Drawing.Color.DarkGray
 
 
-        UltraDataBand1.Header.Appearance.FontData.SizeInPoints = 9.0!
-        UltraDataBand1.Header.Appearance.FontData.Name = "Tahoma"
-        UltraDataBand1.Header.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.[True]
-        UltraDataBand1.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        UltraDataBand1.Override.SelectedRowAppearance.BackColor = System.Drawing.Color.CadetBlue
-        UltraDataBand1.Override.SelectedRowAppearance.ForeColor = System.Drawing.Color.WhiteSmoke
-        UltraDataBand1.Columns.Add(UltraGridColumn1)
-        UltraDataBand1.Columns.Add(UltraGridColumn4)
-        UltraDataBand1.Columns.Add(UltraGridColumn2)
-        UltraDataBand1.Columns.Add(UltraGridColumn5)
-        UltraDataBand1.Columns.Add(UltraGridColumn3)
-        UltraDataBand1.Columns.Add(UltraGridColumn6)
-        UltraDataBand1.Columns.Add(UltraGridColumn7)
+        UltraGridBand1.Header.Appearance.FontData.SizeInPoints = 9.0!
+        UltraGridBand1.Header.Appearance.FontData.Name = "Tahoma"
+        UltraGridBand1.Header.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.[True]
+        UltraGridBand1.Header.Appearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        UltraGridBand1.Override.SelectedRowAppearance.BackColor = System.Drawing.Color.CadetBlue
+        UltraGridBand1.Override.SelectedRowAppearance.ForeColor = System.Drawing.Color.WhiteSmoke
+        UltraGridBand1.Columns.Add(UltraGridColumn1)
+        UltraGridBand1.Columns.Add(UltraGridColumn4)
+        UltraGridBand1.Columns.Add(UltraGridColumn2)
+        UltraGridBand1.Columns.Add(UltraGridColumn5)
+        UltraGridBand1.Columns.Add(UltraGridColumn3)
+        UltraGridBand1.Columns.Add(UltraGridColumn6)
+        UltraGridBand1.Columns.Add(UltraGridColumn7)
         Me.INSTALACIJADataGrid1.Visible = True
         Me.INSTALACIJADataGrid1.Location = New System.Drawing.Point(0, 0)
         Me.INSTALACIJADataGrid1.Name = "INSTALACIJADataGrid1"
@@ -182,7 +182,7 @@ Partial Class INSTALACIJAUserDataGrid
         Me.INSTALACIJADataGrid1.Font = New System.Drawing.Font("Tahoma", 9.0!)
         Me.INSTALACIJADataGrid1.DisplayLayout.Appearance.ForeColor = System.Drawing.Color.MidnightBlue
         Me.INSTALACIJADataGrid1.DisplayLayout.Appearance.TextHAlign = Infragistics.Win.HAlign.Left
-        Me.INSTALACIJADataGrid1.DisplayLayout.BandsSerializer.Add(UltraDataBand1)
+        Me.INSTALACIJADataGrid1.DisplayLayout.BandsSerializer.Add(UltraGridBand1)
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.INSTALACIJADataGrid1})
         Me.Name = "INSTALACIJAUserDataGrid"
         Me.Size = New System.Drawing.Size(512, 324)
