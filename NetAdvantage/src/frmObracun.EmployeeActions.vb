@@ -12,27 +12,27 @@ Partial Public Class frmObracun
         ' skips it while 2010/7 and 2011/1 run it. Val turns non-numeric text into 0, so an empty
         ' pay year also skips it.
         If Val(godinaisplate.Text) > 2010 Or (Val(godinaisplate.Text) = 2010 And Val(mjesecisplate.Text) >= 7) Then
-            Dim cmdSQLiyDBA As New SqlCommand
-            Dim cnnSQLiyDBA As New SqlConnection
+            Dim cmd As New SqlCommand
+            Dim cnn As New SqlConnection
 
-            cnnSQLiyDBA.ConnectionString = ZalbeNex.Configuration.ConnectionString
+            cnn.ConnectionString = ZalbeNex.Configuration.ConnectionString
 
             ' DISTINCT counts an employee once even with several matching reliefs. Because WHERE
             ' filters on t, rows without a relief type drop out, so the LEFT JOINs behave as inner
             ' joins.
-            cmdSQLiyDBA.CommandText = "SELECT Count(Distinct r4.IDRADNIK) FROM RADNIK4 r4 LEFT JOIN OLAKSICE o ON r4.ZADOLAKSICEIDOLAKSICE = o.IDOLAKSICE LEFT JOIN TIPOLAKSICE t ON o.IDTIPOLAKSICE = t.IDTIPOLAKSICE WHERE (t.NAZIVTIPOLAKSICE LIKE '%Životno%' OR t.NAZIVTIPOLAKSICE LIKE '%Zdravstveno%') AND" & vbTab & "r4.IDRADNIK IN (SELECT IDRADNIK FROM OBRACUN1 WHERE IDOBRACUN = @IdObracun)"
-            cmdSQLiyDBA.Parameters.AddWithValue("@IdObracun", sifraobracuna.Text)
-            cmdSQLiyDBA.CommandType = CommandType.Text
-            cmdSQLiyDBA.Connection = cnnSQLiyDBA
+            cmd.CommandText = "SELECT Count(Distinct r4.IDRADNIK) FROM RADNIK4 r4 LEFT JOIN OLAKSICE o ON r4.ZADOLAKSICEIDOLAKSICE = o.IDOLAKSICE LEFT JOIN TIPOLAKSICE t ON o.IDTIPOLAKSICE = t.IDTIPOLAKSICE WHERE (t.NAZIVTIPOLAKSICE LIKE '%Životno%' OR t.NAZIVTIPOLAKSICE LIKE '%Zdravstveno%') AND" & vbTab & "r4.IDRADNIK IN (SELECT IDRADNIK FROM OBRACUN1 WHERE IDOBRACUN = @IdObracun)"
+            cmd.Parameters.AddWithValue("@IdObracun", sifraobracuna.Text)
+            cmd.CommandType = CommandType.Text
+            cmd.Connection = cnn
 
-            cnnSQLiyDBA.Open()
-            Dim NadjeniRadniciSaZLiOsiguranje As Integer = 0
-            NadjeniRadniciSaZLiOsiguranje = cmdSQLiyDBA.ExecuteScalar 'vraća broj radnika sa olakšicama Životnog osiguranja
+            cnn.Open()
+            Dim NadjeniRadniciSaOsiguranjem As Integer = 0
+            NadjeniRadniciSaOsiguranjem = cmd.ExecuteScalar 'vraća broj radnika sa olakšicama Životnog osiguranja
 
-            cnnSQLiyDBA.Close()
+            cnn.Close()
 
-            If NadjeniRadniciSaZLiOsiguranje > 0 Then
-                Dim Poruka As String = "Nađeno " & NadjeniRadniciSaZLiOsiguranje.ToString & " radnika sa olakšicama Životnog i Zdravstvenog osiguranja. Prema izmjenama Zakona o porezu na dohodak od 1.7.2010. navedene olakšice više se ne priznaju i biti će obračunate samo kao obustave. Želite li svejedno obračunati olakšice?"
+            If NadjeniRadniciSaOsiguranjem > 0 Then
+                Dim Poruka As String = "Nađeno " & NadjeniRadniciSaOsiguranjem.ToString & " radnika sa olakšicama Životnog i Zdravstvenog osiguranja. Prema izmjenama Zakona o porezu na dohodak od 1.7.2010. navedene olakšice više se ne priznaju i biti će obračunate samo kao obustave. Želite li svejedno obračunati olakšice?"
                 ' Any answer but Yes leaves before the icon refresh and the recalculation, so the
                 ' relief setting stays as it was.
                 If MsgBox(Poruka, MsgBoxStyle.YesNo, "Nedopuštene olakšice") <> MsgBoxResult.Yes Then
