@@ -364,10 +364,10 @@ Partial Public Class frmObracun
     rpt.Database.Tables("OBRACUN5").SetDataSource(ObracunDataSet1.OBRACUN5)
     rpt.Database.Tables("OBRACUN6").SetDataSource(ObracunDataSet1.OBRACUN6)
     rpt.Database.Tables("OBRACUN7").SetDataSource(ObracunDataSet1.OBRACUN7)
-    Dim xraptOstale As CrystalDecisions.CrystalReports.Engine.ReportDocument
+    Dim rptOstale As CrystalDecisions.CrystalReports.Engine.ReportDocument
 
-    xraptOstale = rpt.OpenSubreport("rptOstaleIsplate.rpt")
-    xraptOstale.Database.Tables("PRETHODNEISPLATE").SetDataSource(Prethodneisplate1.PRETHODNEISPLATE)
+    rptOstale = rpt.OpenSubreport("rptOstaleIsplate.rpt")
+    rptOstale.Database.Tables("PRETHODNEISPLATE").SetDataSource(Prethodneisplate1.PRETHODNEISPLATE)
 
     rpt.RecordSelectionFormula = "{OBRACUN.IDOBRACUN} = '" & sifraobracuna.Value & "' AND {OBRACUN1.IDRADNIK} = " & Radnik.Item("IDRADNIK")
     rpt.SetParameterValue("NAZIV_FIRME", dskorisnik.KORISNIK.Rows(0).Item("KORISNIK1NAZIV"))
