@@ -406,9 +406,9 @@ Partial Public Class frmObracun
     Try
     For i As Integer = UltraGrid2.Rows.Count - 1 To 0 Step -1
       If UltraGrid2.Rows(i).Cells("oznacen").Value Then
-        Dim radnikayuslu As String
+        Dim idradnika As String
         Dim idobracuna As String
-        radnikayuslu = UltraGrid2.Rows(i).Cells("idradnik").Value
+        idradnika = UltraGrid2.Rows(i).Cells("idradnik").Value
         idobracuna = sifraobracuna.Text
 
         Dim Conn As New SqlConnection
@@ -418,7 +418,7 @@ Partial Public Class frmObracun
         Dim cmd As New SqlCommand("DELETE FROM KrizniPorezStavke" _
                 & " WHERE RadnikID = @RadnikID" _
                 & " AND ObracunID = @ObracunID")
-        cmd.Parameters.AddWithValue("@RadnikID", radnikayuslu)
+        cmd.Parameters.AddWithValue("@RadnikID", idradnika)
         cmd.Parameters.AddWithValue("@ObracunID", idobracuna)
 
         If Conn.State = ConnectionState.Closed Then
