@@ -14,7 +14,7 @@ Partial Public Class frmObracun
         Dim zaIsplatu As Object
         Dim ukupnoolaksicazageneriranjeizracun As Decimal = 0
         Dim ur As DataRow
-        Dim ukuponkpriznato As Decimal = 0
+        Dim ukupnoobustave As Decimal = 0
         Dim overview1 As Decimal
 
         Dim pomocna As Decimal = 0
@@ -254,14 +254,14 @@ Partial Public Class frmObracun
                 ur("iznos") = String.Format("{0:#,##0.00}", dr!obracunataobustava)
                 DsRekapitulacija1.b.Rows.Add(ur)
 
-                ukuponkpriznato = ukuponkpriznato + dr.Item("obracunataobustava")
+                ukupnoobustave = ukupnoobustave + dr.Item("obracunataobustava")
 
             End If
         Next
 
         ur = DsRekapitulacija1.b.NewRow()
         ur("opis") = "Ukupno obustave"
-        ur("iznos") = String.Format("{0:#,##0.00}", ukuponkpriznato)
+        ur("iznos") = String.Format("{0:#,##0.00}", ukupnoobustave)
         DsRekapitulacija1.b.Rows.Add(ur)
 
 
@@ -273,9 +273,9 @@ Partial Public Class frmObracun
         If zaIsplatu > 0 Then
             ' When calculated reliefs exceed recognised ones, the excess is subtracted from the
             ' payout. For example, 1000 calculated and 800 recognised lowers the payout by 200.
-            ur("iznos") = String.Format("{0:#,##0.00}", ((overview - porezniprirez - ukupnoporez) + ukupnoneto1 - ukuponkpriznato) - zaIsplatu)
+            ur("iznos") = String.Format("{0:#,##0.00}", ((overview - porezniprirez - ukupnoporez) + ukupnoneto1 - ukupnoobustave) - zaIsplatu)
         Else
-            ur("iznos") = String.Format("{0:#,##0.00}", (overview - porezniprirez - ukupnoporez) + ukupnoneto1 - ukuponkpriznato)
+            ur("iznos") = String.Format("{0:#,##0.00}", (overview - porezniprirez - ukupnoporez) + ukupnoneto1 - ukupnoobustave)
         End If
         If chkKrizniPorez.Checked Then
             Dim ooo As Decimal
