@@ -33,7 +33,7 @@ Partial Public Class frmObracunDD
         Dim UkupanPrirez As Decimal
         Dim ukupnigz As Decimal
         Dim ukupnidoprinosi As Decimal
-        Dim isleDoprinosi As Decimal
+        Dim osnovicaNakonDoprinosa As Decimal
         Dim osnovicaBezDoprinosa As Decimal
         Dim ukupanPDV As Decimal
         Dim iznosPorez As Decimal
@@ -140,12 +140,12 @@ Partial Public Class frmObracunDD
 
 
         osnovicaBezDoprinosa = 0
-        isleDoprinosi = 0
+        osnovicaNakonDoprinosa = 0
         ' Example: 1000 - 250 = 750 is the base for every contribution.
         osnovicaBezDoprinosa = UkupniBrutoRadnika - UkupniOdbitak
         ' The tax base starts equal to the contribution base, so it stays unchanged when no
         ' from-gross contribution applies.
-        isleDoprinosi = osnovicaBezDoprinosa
+        osnovicaNakonDoprinosa = osnovicaBezDoprinosa
 
 
         BindingContext(ObracunDataSet1.OBRACUN8).EndCurrentEdit()
@@ -258,7 +258,7 @@ Partial Public Class frmObracunDD
                 End If
 
                 ' Example: base 750 with a 20% contribution gives 150, leaving a tax base of 600.
-                isleDoprinosi = osnovicaBezDoprinosa - ukupnidoprinosi
+                osnovicaNakonDoprinosa = osnovicaBezDoprinosa - ukupnidoprinosi
 
             End If
 
@@ -374,9 +374,9 @@ Partial Public Class frmObracunDD
             iznosPorez = 0
 
             ' Every tax uses the same base. Example: 600 at rate 10 gives 60 before RoundUP.
-            iznosPorez = VGHelper.DBFunkcije.RoundUP(isleDoprinosi * DVPOREZ(index).Row.Item("stopaporeza") / 100)
+            iznosPorez = VGHelper.DBFunkcije.RoundUP(osnovicaNakonDoprinosa * DVPOREZ(index).Row.Item("stopaporeza") / 100)
             rw3("obracunatiporez") = iznosPorez
-            rw3("osnovicaporez") = isleDoprinosi
+            rw3("osnovicaporez") = osnovicaNakonDoprinosa
             rw3("idradnik") = drv("idradnik")
 
             dsPorez = New DataStore(New SqlServerHandler(), ZalbeNex.Configuration.ConnectionString)
