@@ -53,8 +53,8 @@ Partial Public Class frmObracunDD
 
         Dim UkupnoBruto As Decimal
 
-        Dim LIKserge As Decimal
-        Dim LIKserge2 As Decimal
+        Dim UkupnoDoprinosi As Decimal
+        Dim UkupnoBruto2 As Decimal
 
 
         Dim prirez As Decimal
@@ -67,7 +67,7 @@ Partial Public Class frmObracunDD
         UkupnoBruto = UkupniBruto(DRV("idradnik"))
         UkupnoBrutoPoreznaOsnovica = UkupniNeto(DRV("idradnik"))
 
-        LIKserge2 = UkupnoBruto
+        UkupnoBruto2 = UkupnoBruto
 
 
         odbici = 0
@@ -125,7 +125,7 @@ Partial Public Class frmObracunDD
                 NETOOLAKSICAU2 = NETOOLAKSICAU2 - drg("obracunatidoprinos")
 
 
-                LIKserge = LIKserge + drg("obracunatidoprinos")
+                UkupnoDoprinosi = UkupnoDoprinosi + drg("obracunatidoprinos")
 
             End If
         Next
@@ -232,13 +232,13 @@ Partial Public Class frmObracunDD
         dv("opis") = "Neto plaća"
         ' Net pay starts from gross rather than from the contribution base. It takes off
         ' contributions, tax and surtax, then adds back the capped reliefs.
-        dv("iznos") = String.Format("{0:#,##0.00}", UkupnoBruto - LIKserge - prirez - porez + UkupnoOlaksice)
+        dv("iznos") = String.Format("{0:#,##0.00}", UkupnoBruto - UkupnoDoprinosi - prirez - porez + UkupnoOlaksice)
         DsRekapitulacija1.Rekapitulacija.Rows.Add(dv)
 
         dv = DsRekapitulacija1.Rekapitulacija.NewRow
         dv("opis") = "Neto primanja"
         ' Net receipts are net pay plus the employee's UkupniNeto amount.
-        dv("iznos") = String.Format("{0:#,##0.00}", UkupnoBruto - LIKserge - prirez - porez + neto + UkupnoOlaksice)
+        dv("iznos") = String.Format("{0:#,##0.00}", UkupnoBruto - UkupnoDoprinosi - prirez - porez + neto + UkupnoOlaksice)
         DsRekapitulacija1.Rekapitulacija.Rows.Add(dv)
 
 
@@ -270,9 +270,9 @@ Partial Public Class frmObracunDD
         ' when it is positive.
         konacno = UkupnoOlaksiceMJ - UkupnoOlaksice
         If konacno > 0 Then
-            dv("iznos") = String.Format("{0:#,##0.00}", UkupnoBruto - LIKserge - prirez - porez + neto - obustava - konacno + pdv)
+            dv("iznos") = String.Format("{0:#,##0.00}", UkupnoBruto - UkupnoDoprinosi - prirez - porez + neto - obustava - konacno + pdv)
         Else
-            dv("iznos") = String.Format("{0:#,##0.00}", UkupnoBruto - LIKserge - prirez - porez + neto - obustava + pdv)
+            dv("iznos") = String.Format("{0:#,##0.00}", UkupnoBruto - UkupnoDoprinosi - prirez - porez + neto - obustava + pdv)
         End If
         DsRekapitulacija1.Rekapitulacija.Rows.Add(dv)
 
