@@ -180,7 +180,7 @@ Partial Public Class frmObracunElementGrupnoBrisi
 
     Private Sub ucboSifra_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ucboSifra.TextChanged
 
-        Dim rowijeSet As Boolean
+        Dim elementPronadjen As Boolean
         Dim foundRows As System.Data.DataRow()
 
         If ucboSifra.Text.Trim <> "" Then
@@ -193,10 +193,10 @@ Partial Public Class frmObracunElementGrupnoBrisi
 
         If Not foundRows Is Nothing AndAlso foundRows.Length > 0 Then
             lblNaziv.Text = foundRows(0).Item("NAZIVELEMENT")
-            rowijeSet = True
+            elementPronadjen = True
         End If
 
-        If Not rowijeSet Then
+        If Not elementPronadjen Then
             lblNaziv.Text = ""
         End If
 
