@@ -122,11 +122,11 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Dim IBANtool = New IBAN
 
         Dim IBANKreditnogRacuna As String
-        Dim BROJIZLiziDana As String
+        Dim BrojIzDana As String
         Dim IzvorDokumentaNaloga As String
-        Dim BROJULiziDana As String
-        Dim IZNOSULiziDana As String
-        Dim IDENLiziDana As String
+        Dim BrojUDanu As String
+        Dim IznosUDanu As String
+        Dim OIBPosiljatelja As String
         Dim VALUTAtransakcija As String
         Dim IznosGrupno As String
         Dim SWITCH = "1"
@@ -138,12 +138,12 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         IzvorDokumentaNaloga = VirmaniDataSet1.VIRMANI.Rows(0).Item("izvordokumenta")
         ' Rows(0) cannot fail here because the check above proves at least one row exists.
         ' Document source and payer account come from the first row, marked or not.
-        IDENLiziDana = ""
-        IZNOSULiziDana = ""
-        BROJULiziDana = ""
-        BROJIZLiziDana = ""
+        OIBPosiljatelja = ""
+        IznosUDanu = ""
+        BrojUDanu = ""
+        BrojIzDana = ""
 
-        OVO_JE_DATOTEKA.GenerirajSLOG_300(DATUMPREDAJE.Value, SWITCH, IzvorDokumentaNaloga, String.Empty, "1", IDENLiziDana, BROJULiziDana, BROJIZLiziDana, IZNOSULiziDana)
+        OVO_JE_DATOTEKA.GenerirajSLOG_300(DATUMPREDAJE.Value, SWITCH, IzvorDokumentaNaloga, String.Empty, "1", OIBPosiljatelja, BrojUDanu, BrojIzDana, IznosUDanu)
 
         'ISPLATITELJ INTRO
         IBANKreditnogRacuna = IBANtool.GenerirajIBANIzBrojaRacuna(VirmaniDataSet1.VIRMANI.Rows(0).Item("BROJRACUNAPLA").ToString, True, False)
