@@ -47,9 +47,9 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 
 
     Private Sub DATUMPREDAJE_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DATUMPREDAJE.ValueChanged
-        Dim drIFRE As DataRow
-        For Each drIFRE In VirmaniDataSet1.VIRMANI
-            drIFRE("DATUMPODNOSENJA") = If(DATUMPREDAJE.Value, DBNull.Value)
+        Dim drow As DataRow
+        For Each drow In VirmaniDataSet1.VIRMANI
+            drow("DATUMPODNOSENJA") = If(DATUMPREDAJE.Value, DBNull.Value)
         Next
         ' EndCurrentEdit commits the row being edited in the bound grid so that Update also saves
         ' it.
@@ -62,9 +62,9 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
     End Sub
 
     Private Sub DATUMIZVRSENJA_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DATUMIZVRSENJA.ValueChanged
-        Dim drIFRE As DataRow
-        For Each drIFRE In VirmaniDataSet1.VIRMANI
-            drIFRE("DATUMVALUTE") = If(DATUMIZVRSENJA.Value, DBNull.Value)
+        Dim drow As DataRow
+        For Each drow In VirmaniDataSet1.VIRMANI
+            drow("DATUMVALUTE") = If(DATUMIZVRSENJA.Value, DBNull.Value)
         Next
         Me.BindingContext(VirmaniDataSet1.VIRMANI).EndCurrentEdit()
         Try
