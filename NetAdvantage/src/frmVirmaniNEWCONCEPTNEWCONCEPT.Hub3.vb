@@ -273,25 +273,25 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
         Dim rds As New dsIBAN
 
         Dim iban As String
-        Dim brojmjescarac, planet As String
+        Dim brojracunapri, brojracunapla As String
 
         ' IBAN rows are built for every row of the table, marked or not. IDVIRMAN must parse as an
         ' Int32 or the report is not shown.
         For Each dr As DataRow In VirmaniDataSet1.tableVIRMANI.Rows
-            brojmjescarac = String.Empty
-            planet = String.Empty
+            brojracunapri = String.Empty
+            brojracunapla = String.Empty
 
             ' A null account number is passed to the IBAN generator as an empty string.
             If Not IsDBNull(dr("BROJRACUNAPRI")) Then
-                brojmjescarac = dr("BROJRACUNAPRI").ToString
+                brojracunapri = dr("BROJRACUNAPRI").ToString
             End If
 
 
             If Not IsDBNull(dr("BROJRACUNAPLA")) Then
-                planet = dr("BROJRACUNAPLA").ToString
+                brojracunapla = dr("BROJRACUNAPLA").ToString
             End If
 
-            rds.IBAN.AddIBANRow(Int32.Parse(dr("IDVIRMAN").ToString), iban1.GenerirajIBANIzBrojaRacuna(brojmjescarac, False, True), iban1.GenerirajIBANIzBrojaRacuna(planet, False, True))
+            rds.IBAN.AddIBANRow(Int32.Parse(dr("IDVIRMAN").ToString), iban1.GenerirajIBANIzBrojaRacuna(brojracunapri, False, True), iban1.GenerirajIBANIzBrojaRacuna(brojracunapla, False, True))
 
         Next
 
