@@ -360,18 +360,18 @@ Public Class frmObracunElementUnos
     End Sub
 
     Private Sub SelectELEMENT()
-        Dim SelektiranReid As New NetAdvantage.ELEMENTWorkWith
-        SelektiranReid.WorkWithController = New NetAdvantage.WorkWithController
-        SelektiranReid.WorkWithController.SelectRow = True
-        SelektiranReid.WorkWithController.AddTasks = True
+        Dim OdabirElementa As New NetAdvantage.ELEMENTWorkWith
+        OdabirElementa.WorkWithController = New NetAdvantage.WorkWithController
+        OdabirElementa.WorkWithController.SelectRow = True
+        OdabirElementa.WorkWithController.AddTasks = True
 
-        SelektiranReid.ShowDialog()
+        OdabirElementa.ShowDialog()
         ' The list is refilled after the picker closes so a code chosen there is found in the
         ' combo.
         NapuniElemente()
 
-        If Not SelektiranReid.WorkWithController.KeysRow Is Nothing Then
-            Me.ucboSifra.Text = CStr(SelektiranReid.WorkWithController.KeysRow("IDELEMENT"))
+        If Not OdabirElementa.WorkWithController.KeysRow Is Nothing Then
+            Me.ucboSifra.Text = CStr(OdabirElementa.WorkWithController.KeysRow("IDELEMENT"))
         End If
     End Sub
 
