@@ -428,7 +428,7 @@ Public Class BANKEWorkWith
 
 
         Try
-            Dim liningRow As String = m_FillByMethod
+            Dim fillByMethod As String = m_FillByMethod
 
             userControlDataGridBANKE.FillMethod = "Fill"
             userControlDataGridBANKE.Fill()
