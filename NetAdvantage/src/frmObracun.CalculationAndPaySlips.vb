@@ -401,7 +401,7 @@ Partial Public Class frmObracun
         spParam(0).Value = sifraobracuna.Value
         tempds = New DataSet
 
-        Dim sdelta As String
+        Dim selFormula As String
         Try
             ' If loading earlier payments fails, the cursor is reset, the error is shown and
             ' nothing is printed.
@@ -438,18 +438,18 @@ Partial Public Class frmObracun
 
         iplispogrj.MjBrojSati = Val(mjesecnifondsati.Text)
         iplispogrj.ObracunDS = ObracunDataSet1
-        sdelta = ""
+        selFormula = ""
         ' Builds a Crystal record selection formula from the marked rows, e.g.
         ' "{OBRACUN1.IDRADNIK} = 12 OR {OBRACUN1.IDRADNIK} = 57".
         For i As Integer = 0 To Me.UltraGrid2.Rows.Count - 1
             If CBool(UltraGrid2.Rows.Item(i).Cells.Item("oznacen").Value) Then
-                If Not sdelta = "" Then
-                    sdelta = sdelta + " OR "
+                If Not selFormula = "" Then
+                    selFormula = selFormula + " OR "
                 End If
-                sdelta = sdelta & "{OBRACUN1.IDRADNIK} = " & UltraGrid2.Rows.Item(i).Cells.Item("IDRADNIK").Value.ToString
+                selFormula = selFormula & "{OBRACUN1.IDRADNIK} = " & UltraGrid2.Rows.Item(i).Cells.Item("IDRADNIK").Value.ToString
             End If
         Next
-        iplispogrj.ListaRadnika = sdelta
+        iplispogrj.ListaRadnika = selFormula
         iplispogrj.KorisnikDS = Me.dskorisnik
 
         iplispogrj.ShowDialog()
@@ -488,7 +488,7 @@ Partial Public Class frmObracun
         spParam(0).Value = sifraobracuna.Value
         tempds = New DataSet
 
-        Dim sdelta As String
+        Dim selFormula As String
         Try
             SqlHelper.FillDataset(productConn, CommandType.StoredProcedure, "S_OD_OBRACUN_PRETHODNE_ISPLATE_U_MJESECU", Prethodneisplate1, New String() {"PRETHODNEISPLATE"}, spParam)
             iplispogrj.PrethodneIsplate = Prethodneisplate1
@@ -518,16 +518,16 @@ Partial Public Class frmObracun
 
         iplispogrj.MjBrojSati = Val(mjesecnifondsati.Text)
         iplispogrj.ObracunDS = ObracunDataSet1
-        sdelta = ""
+        selFormula = ""
         For i As Integer = 0 To Me.UltraGrid2.Rows.Count - 1
             If CBool(UltraGrid2.Rows.Item(i).Cells.Item("oznacen").Value) Then
-                If Not sdelta = "" Then
-                    sdelta = sdelta + " OR "
+                If Not selFormula = "" Then
+                    selFormula = selFormula + " OR "
                 End If
-                sdelta = sdelta & "{OBRACUN1.IDRADNIK} = " & UltraGrid2.Rows.Item(i).Cells.Item("IDRADNIK").Value.ToString
+                selFormula = selFormula & "{OBRACUN1.IDRADNIK} = " & UltraGrid2.Rows.Item(i).Cells.Item("IDRADNIK").Value.ToString
             End If
         Next
-        iplispogrj.ListaRadnika = sdelta
+        iplispogrj.ListaRadnika = selFormula
         iplispogrj.KorisnikDS = Me.dskorisnik
         ' This setting makes the shared print form produce the signature list instead of payslips.
         iplispogrj.odabirIzvjestaja = "PotpisnaLista"
