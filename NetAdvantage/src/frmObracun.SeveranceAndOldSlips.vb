@@ -88,15 +88,15 @@ Partial Public Class frmObracun
         ' Each row in OBRACUN2 gets ZBRAJASATEUFONDSATI for its element, using its own connection.
         ' The cost grows with the row count.
         For Each roww As DataRow In ObracunDataSet1.OBRACUN2.Rows
-            Dim elNth As New SqlCommand("SELECT ZBRAJASATEUFONDSATI FROM " & _
+            Dim cmd As New SqlCommand("SELECT ZBRAJASATEUFONDSATI FROM " & _
                                         "ELEMENT WHERE IDELEMENT = @IDELEMENT")
-            elNth.Parameters.AddWithValue("@IDELEMENT", roww("IDELEMENT"))
-            elNth.Connection = New SqlClient.SqlConnection(g_sCnnString)
-            If elNth.Connection.State = ConnectionState.Closed Then
-                elNth.Connection.Open()
+            cmd.Parameters.AddWithValue("@IDELEMENT", roww("IDELEMENT"))
+            cmd.Connection = New SqlClient.SqlConnection(g_sCnnString)
+            If cmd.Connection.State = ConnectionState.Closed Then
+                cmd.Connection.Open()
             End If
-            roww("ULAZIUZBROJSATI") = elNth.ExecuteScalar
-            elNth.Connection.Close()
+            roww("ULAZIUZBROJSATI") = cmd.ExecuteScalar
+            cmd.Connection.Close()
         Next
         report.Database.Tables("OBRACUN2").SetDataSource(ObracunDataSet1.OBRACUN2)
         report.Database.Tables("OBRACUN3").SetDataSource(ObracunDataSet1.OBRACUN3)
