@@ -248,7 +248,7 @@ Partial Public Class frmObracunNEW
     Dim decDoprinosiIz As Decimal
     Dim decPoreznaOsnovica As Decimal
     Dim decPorez As Decimal
-    Dim decNeturaNaknada As Decimal
+    Dim decNetoPlaca As Decimal
     Dim decNetoPrimanja As Decimal
     Dim decObustave As Decimal
     Dim decOlaksice As Decimal
@@ -297,15 +297,15 @@ Partial Public Class frmObracunNEW
 
     ' Net pay subtracts only contributions and tax plus surtax from gross. Reliefs and the
     ' personal deduction are not subtracted here.
-    decNeturaNaknada = decBruto - decDoprinosiIz - decPorezIPrirez
-    ulblNetoPlaca.Text = String.Format("{0:#,##0.00}", decNeturaNaknada)
+    decNetoPlaca = decBruto - decDoprinosiIz - decPorezIPrirez
+    ulblNetoPlaca.Text = String.Format("{0:#,##0.00}", decNetoPlaca)
 
     decNetoPrimanja = DBFunkcije.N20(dvNeto.Table.Compute("SUM(OBRIZNOS)", dvNeto.RowFilter))
     ulblNetoNaknade.Text = String.Format("{0:#,##0.00}", decNetoPrimanja)
 
     ' Reuses decNetoPrimanja: before this line it holds only the allowances sum, after it holds
     ' net pay plus allowances.
-    decNetoPrimanja = decNeturaNaknada + decNetoPrimanja
+    decNetoPrimanja = decNetoPlaca + decNetoPrimanja
     ulblNetoPrimanja.Text = String.Format("{0:#,##0.00}", decNetoPrimanja)
 
     decObustave = DBFunkcije.N20(dvObustave.Table.Compute("SUM(OBRACUNATAOBUSTAVA)", dvObustave.RowFilter))
