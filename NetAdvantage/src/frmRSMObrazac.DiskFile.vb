@@ -15,7 +15,7 @@ Partial Public Class frmRSMObrazac
             MsgBox("Potrebno je učitati podatke!")
             Exit Sub
         End If
-        Dim rsmDatasornica As DataRow
+        Dim dr_rsma1 As DataRow
         Dim sKontrolniString As String
         Dim reportRSObrazac As stranicaAnova
         Dim hash1, hash2, hash3, hash4
@@ -135,21 +135,21 @@ Partial Public Class frmRSMObrazac
         ''''''''''''''''''''''''''''''''
         Print(1, sHashString)
         'SAD RED
-        For Each rsmDatasornica In RsmaDataSet1.RSMA1.Rows
+        For Each dr_rsma1 In RsmaDataSet1.RSMA1.Rows
             'IDENTIFIKATOROBRASCA
             'IDENTIFIKATORSTRANICE
             'rednibroj
 
-            If rsmDatasornica("oibosiguranika") IsNot DBNull.Value Then
-                sOsiguranikOIB = rsmDatasornica("oibosiguranika")
+            If dr_rsma1("oibosiguranika") IsNot DBNull.Value Then
+                sOsiguranikOIB = dr_rsma1("oibosiguranika")
             Else
                 ' A missing OIB becomes 11 zeros. That still passes the length-11 test below, so
                 ' with the box unchecked it is written as two spaces plus zeros.
                 sOsiguranikOIB = "00000000000"
             End If
 
-            If rsmDatasornica("mbgosiguranika") IsNot DBNull.Value Then
-                sMBGOsiguranika = rsmDatasornica("mbgosiguranika")
+            If dr_rsma1("mbgosiguranika") IsNot DBNull.Value Then
+                sMBGOsiguranika = dr_rsma1("mbgosiguranika")
             Else
                 ' A missing MBG becomes 13 zeros, which has the 13-character length the MBG branch
                 ' accepts.
@@ -165,24 +165,24 @@ Partial Public Class frmRSMObrazac
             End If
 
             '''''B 
-            sHashString = rsmDatasornica("rednibroj")
+            sHashString = dr_rsma1("rednibroj")
             sHashString = sHashString & sMBOOsiguranika
-            sHashString = sHashString & DUZINA(rsmDatasornica("prezimeiime"), 30)
+            sHashString = sHashString & DUZINA(dr_rsma1("prezimeiime"), 30)
 
             ' These columns are appended with no padding. The stored values must already have
             ' their exact field widths, or every later column shifts.
-            sHashString = sHashString + rsmDatasornica("sifragradarada") ' od 36 do 38
-            sHashString = sHashString + rsmDatasornica("OO")
-            sHashString = sHashString + rsmDatasornica("b")
-            sHashString = sHashString + rsmDatasornica("OD")
+            sHashString = sHashString + dr_rsma1("sifragradarada") ' od 36 do 38
+            sHashString = sHashString + dr_rsma1("OO")
+            sHashString = sHashString + dr_rsma1("b")
+            sHashString = sHashString + dr_rsma1("OD")
 
-            sHashString = sHashString + rsmDatasornica("DOO")
+            sHashString = sHashString + dr_rsma1("DOO")
 
-            sHashString = sHashString & VGHelper.DBFunkcije.DoubleToString(rsmDatasornica("iznosobracunaneplacersmb"))
-            sHashString = sHashString + VGHelper.DBFunkcije.DoubleToString(rsmDatasornica("IZNOSOSNOVICEZADOPRINOSERSMB"))
-            sHashString = sHashString + VGHelper.DBFunkcije.DoubleToString(rsmDatasornica("mio1rsmb"))
-            sHashString = sHashString + VGHelper.DBFunkcije.DoubleToString(rsmDatasornica("mio2rsmb"))
-            sHashString = sHashString + VGHelper.DBFunkcije.DoubleToString(rsmDatasornica("IZNOSISPLACENEPLACERSMB"))
+            sHashString = sHashString & VGHelper.DBFunkcije.DoubleToString(dr_rsma1("iznosobracunaneplacersmb"))
+            sHashString = sHashString + VGHelper.DBFunkcije.DoubleToString(dr_rsma1("IZNOSOSNOVICEZADOPRINOSERSMB"))
+            sHashString = sHashString + VGHelper.DBFunkcije.DoubleToString(dr_rsma1("mio1rsmb"))
+            sHashString = sHashString + VGHelper.DBFunkcije.DoubleToString(dr_rsma1("mio2rsmb"))
+            sHashString = sHashString + VGHelper.DBFunkcije.DoubleToString(dr_rsma1("IZNOSISPLACENEPLACERSMB"))
 
             ' Pads each page B record before its type digit "5".
             sHashString = sHashString & Space(7 + 84 + 24)
@@ -364,15 +364,15 @@ Partial Public Class frmRSMObrazac
     End Sub
 
     Private Sub ucboVrstaObracuna_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ucboVrstaObracuna.Validating
-        Dim DataSornica As DataRow
+        Dim dr_rsma1 As DataRow
         If Not ucboVrstaObracuna.SelectedRow Is Nothing Then
             ' For calculation type "03", the user may reset the from-to period of every page B row
             ' to "00" before the save below.
             If ucboVrstaObracuna.SelectedRow.Cells("IDRSVRSTEOBRACUNA").Value = "03" Then
                 If MsgBox("Želite li svim osiguranicima na stranici B postaviti razdoblje od-do na 00 do 00", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                    For Each DataSornica In RsmaDataSet1.RSMA1.Rows
-                        DataSornica("OD") = "00"
-                        DataSornica("DOO") = "00"
+                    For Each dr_rsma1 In RsmaDataSet1.RSMA1.Rows
+                        dr_rsma1("OD") = "00"
+                        dr_rsma1("DOO") = "00"
                     Next
 
                 End If
