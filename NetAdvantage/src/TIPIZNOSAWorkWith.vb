@@ -584,16 +584,16 @@ Public Class TIPIZNOSAWorkWith
         ultraExplorerBarGroup1.Text = m_Resources.GetString("Tasks")
         Dim ultraExplorerBarGroup2 As UltraExplorerBarGroup
 
-        Dim ultraExplorerBarItemSell As New UltraExplorerBarItem()
-        DirectCast(ultraExplorerBarItemSell, Infragistics.Shared.SubObjectBase).Tag = "SEL"
-        ultraExplorerBarItemSell.Text = m_Resources.GetString("toolSelect")
-        ultraExplorerBarItemSell.Visible = False
-        ultraExplorerBarGroup1.Items.Add(ultraExplorerBarItemSell)
+        Dim ultraExplorerBarItemSelect As New UltraExplorerBarItem()
+        DirectCast(ultraExplorerBarItemSelect, Infragistics.Shared.SubObjectBase).Tag = "SEL"
+        ultraExplorerBarItemSelect.Text = m_Resources.GetString("toolSelect")
+        ultraExplorerBarItemSelect.Visible = False
+        ultraExplorerBarGroup1.Items.Add(ultraExplorerBarItemSelect)
         ' The Select item is always added, in first place, but shown only in select mode.
         If m_SelectRow Then
-            ultraExplorerBarItemSell.Visible = True
-            ultraExplorerBarItemSell.Settings.AppearancesSmall.Appearance.Image = 4
-            ultraExplorerBarItemSell.Settings.AppearancesLarge.Appearance.Image = 4
+            ultraExplorerBarItemSelect.Visible = True
+            ultraExplorerBarItemSelect.Settings.AppearancesSmall.Appearance.Image = 4
+            ultraExplorerBarItemSelect.Settings.AppearancesLarge.Appearance.Image = 4
         End If
 
         Dim ultraExplorerBarItemInsert As New UltraExplorerBarItem()
