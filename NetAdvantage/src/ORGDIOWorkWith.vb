@@ -638,16 +638,16 @@ Public Class ORGDIOWorkWith
         Dim ultLocal2 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
 
         ' Select
-        Dim ultUndoMenuItem As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        ultUndoMenuItem.Tag = "SEL"
-        ultUndoMenuItem.Text = m_Resources.GetString("toolSelect")
+        Dim ultSelectMenuItem As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        ultSelectMenuItem.Tag = "SEL"
+        ultSelectMenuItem.Text = m_Resources.GetString("toolSelect")
         ' The Select item is always added but is visible only in pick mode.
-        ultUndoMenuItem.Visible = False
-        ultLocal1.Items.Add(ultUndoMenuItem)
+        ultSelectMenuItem.Visible = False
+        ultLocal1.Items.Add(ultSelectMenuItem)
         If m_SelectRow Then
-            ultUndoMenuItem.Visible = True
-            ultUndoMenuItem.Settings.AppearancesSmall.Appearance.Image = 4
-            ultUndoMenuItem.Settings.AppearancesLarge.Appearance.Image = 4
+            ultSelectMenuItem.Visible = True
+            ultSelectMenuItem.Settings.AppearancesSmall.Appearance.Image = 4
+            ultSelectMenuItem.Settings.AppearancesLarge.Appearance.Image = 4
         End If
 
 
