@@ -483,7 +483,7 @@ Public Class DRUGIDOHODAKDataAdapter
       cmDefault.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDDRUGIDOHODAK", SqlDbType.Int))
       cmDefault.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDDOPRINOS", SqlDbType.Int))
     End If
-    cmDefault.ErrorMask = CType(2, Vallevan.Data.ErrorMask)
+    cmDefault.ErrorMask = Vallevan.Data.ErrorMask.DupKey
     cmDefault.SetParameter(0, rowDRUGIDOHODAK3("IDDRUGIDOHODAK"))
     cmDefault.SetParameter(1, rowDRUGIDOHODAK3("IDDOPRINOS"))
     cmDefault.ExecuteStmt()
@@ -765,7 +765,7 @@ Public Class DRUGIDOHODAKDataAdapter
       cmDefault.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDDRUGIDOHODAK", SqlDbType.Int))
       cmDefault.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDPOREZ", SqlDbType.Int))
     End If
-    cmDefault.ErrorMask = CType(2, Vallevan.Data.ErrorMask)
+    cmDefault.ErrorMask = Vallevan.Data.ErrorMask.DupKey
     cmDefault.SetParameter(0, rowDRUGIDOHODAK2("IDDRUGIDOHODAK"))
     cmDefault.SetParameter(1, rowDRUGIDOHODAK2("IDPOREZ"))
     cmDefault.ExecuteStmt()
@@ -998,7 +998,7 @@ Public Class DRUGIDOHODAKDataAdapter
       cmDefault.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDDRUGIDOHODAK", SqlDbType.Int))
       cmDefault.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDDRUGIDOHODAKODBITAK", SqlDbType.Int))
     End If
-    cmDefault.ErrorMask = CType(2, Vallevan.Data.ErrorMask)
+    cmDefault.ErrorMask = Vallevan.Data.ErrorMask.DupKey
     cmDefault.SetParameter(0, rowDRUGIDOHODAK1("IDDRUGIDOHODAK"))
     cmDefault.SetParameter(1, rowDRUGIDOHODAK1("IDDRUGIDOHODAKODBITAK"))
     cmDefault.ExecuteStmt()
@@ -1272,7 +1272,7 @@ Public Class DRUGIDOHODAKDataAdapter
     If cmDefault.IDbCommand.Parameters.Count = 0 Then
       cmDefault.IDbCommand.Parameters.Add(New SqlClient.SqlParameter("@IDDRUGIDOHODAK", SqlDbType.Int))
     End If
-    cmDefault.ErrorMask = CType(2, Vallevan.Data.ErrorMask)
+    cmDefault.ErrorMask = Vallevan.Data.ErrorMask.DupKey
     cmDefault.SetParameter(0, rowDRUGIDOHODAK("IDDRUGIDOHODAK"))
     cmDefault.ExecuteStmt()
     OnDRUGIDOHODAKUpdated(New DRUGIDOHODAKEventArgs(rowDRUGIDOHODAK, StatementType.Delete))

@@ -285,7 +285,7 @@ Partial Public Class OBRACUNDataAdapter
             commandDefault.IDbCommand.Parameters.Add(New SqlParameter("@IDOBRACUN", SqlDbType.NVarChar, 11))
             
         End If
-        commandDefault.ErrorMask = 2
+        commandDefault.ErrorMask = ErrorMask.DupKey
         commandDefault.SetParameter(0, rowOBRACUN.Item("IDOBRACUN"))
         commandDefault.ExecuteStmt()
         ' Handlers of the event get the row before rowOBRACUN.Delete() marks it deleted, so its
