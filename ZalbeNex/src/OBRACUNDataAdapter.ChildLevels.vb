@@ -31,7 +31,7 @@ Partial Public Class OBRACUNDataAdapter
       Gx_mode = Global.System.Data.StatementType.Select
       ' When the reader has no more rows, RcdFound80 keeps its previous value and rowOBRACUN1 is
       ' left untouched.
-      If CType(cmOBRACUN1Select2, Vallevan.Data.Command).HasMoreRows Then
+      If cmOBRACUN1Select2.HasMoreRows Then
         RcdFound80 = 1
         ' Ordinals 1 to 64 must match the column order of the select behind cmOBRACUN1Select2;
         ' adding or reordering a column shifts every index after it.

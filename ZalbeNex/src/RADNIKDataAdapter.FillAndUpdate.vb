@@ -840,7 +840,7 @@ startRow As Integer, maxRows As Integer) As Integer
 
 		End If
 
-		CType(cmRADNIK4, Vallevan.Data.Command).ErrorMask = CType((ErrorMask.NotFound), Vallevan.Data.ErrorMask)
+		cmRADNIK4.ErrorMask = ErrorMask.NotFound
 
 
 		cmRADNIK4.SetParameter(0, rowRADNIK4("IDRADNIK"))

@@ -198,7 +198,7 @@ Partial Public Class RADNIKDataAdapter
     Private Sub ScanNextRadnik()
         ' Read moves to the next row and returns False after the last one. The command's
         ' HasMoreRows therefore shows whether a current row exists when ScanLoadRadnik runs.
-        CType(cmRADNIKSelect5, Vallevan.Data.Command).HasMoreRows = RADNIKSelect5.Read()
+        cmRADNIKSelect5.HasMoreRows = RADNIKSelect5.Read()
         RcdFound23 = 0
         ScanLoadRadnik()
     End Sub

@@ -63,12 +63,12 @@ Partial Public Class RADNIKDataAdapter
         ' The command may already carry the parameter from an earlier call. Adding it only when
         ' the collection is empty keeps a single @IDRADNOMJESTO at index 0, which SetParameter(0,
         ' ...) relies on.
-        If CType(cmRADNIKSelect5, Command).IDbCommand.Parameters.Count = 0 Then
-            CType(cmRADNIKSelect5, Command).IDbCommand.Parameters.Add(New SqlParameter("@IDRADNOMJESTO", SqlDbType.Int))
+        If cmRADNIKSelect5.IDbCommand.Parameters.Count = 0 Then
+            cmRADNIKSelect5.IDbCommand.Parameters.Add(New SqlParameter("@IDRADNOMJESTO", SqlDbType.Int))
         End If
         ' Only the workplace ID goes in as a parameter. startRow and maxRows are Integers, so only
         ' their digits are placed in the text.
-        CType(cmRADNIKSelect5, Command).SetParameter(0, rowRADNIK("IDRADNOMJESTO"))
+        cmRADNIKSelect5.SetParameter(0, rowRADNIK("IDRADNOMJESTO"))
         RADNIKSelect5 = cmRADNIKSelect5.FetchData
         ' RcdFound23 is cleared before the scan so nothing left from a previous scan carries into
         ' this one.
