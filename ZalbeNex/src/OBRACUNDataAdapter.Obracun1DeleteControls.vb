@@ -417,7 +417,7 @@ Partial Public Class OBRACUNDataAdapter
         If Not rowOBRACUN.IsDATUMOBRACUNASTAZANull AndAlso Not rowOBRACUN.IstjednifondsatiobracunNull AndAlso Not rowOBRACUN1.IsBROJPRIZNATIHMJESECINull Then
             ' The recognised months are stored as Int16 and widened here with CInt. The helper is
             ' given the configured connection string, not the dsDefault connection used above.
-            rowOBRACUN1.POSTOTAKNASTAZ = PovecanjeKoeficijentaZaStaz(rowOBRACUN1.IDRADNIK, CType(rowOBRACUN.DATUMOBRACUNASTAZA, Date), rowOBRACUN.tjednifondsatiobracun, CInt(rowOBRACUN1.BROJPRIZNATIHMJESECI), Configuration.ConnectionString.ToString)
+            rowOBRACUN1.POSTOTAKNASTAZ = PovecanjeKoeficijentaZaStaz(rowOBRACUN1.IDRADNIK, rowOBRACUN.DATUMOBRACUNASTAZA, rowOBRACUN.tjednifondsatiobracun, CInt(rowOBRACUN1.BROJPRIZNATIHMJESECI), Configuration.ConnectionString.ToString)
         End If
 
     End Sub
