@@ -253,7 +253,7 @@ Public Class olaksiceupdateredundancy
         m__IDTIPOLAKSICEIsNull = False
         m_IDTIPOLAKSICE = 0
         m__IZNOSOLAKSICEIsNull = False
-        m_IZNOSOLAKSICE = CType(0, Decimal)
+        m_IZNOSOLAKSICE = 0
         m__MOOLAKSICAIsNull = False
         m_MOOLAKSICA = ""
         m__POOLAKSICAIsNull = False
@@ -279,7 +279,7 @@ Public Class olaksiceupdateredundancy
         newNAZIVOLAKSICE = ""
         newIDGRUPEOLAKSICA = 0
         newIDTIPOLAKSICE = 0
-        newIZNOSOLAKSICE = CType(0, Decimal)
+        newIZNOSOLAKSICE = 0
         newMOOLAKSICA = ""
         newPOOLAKSICA = ""
         newMZOLAKSICA = ""
