@@ -6,7 +6,7 @@ Imports System.Data.SqlClient
 Imports System.Data.SqlDbType
 
 Imports Vallevan.Data
-Imports ZalbeNex.VGHelper
+Imports VGHelper
 
 Public Class VALUTEDataReader
     Implements IDisposable
