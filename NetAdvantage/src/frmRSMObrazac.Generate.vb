@@ -5,10 +5,10 @@ Partial Public Class frmRSMObrazac
     Inherits System.Windows.Forms.Form
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        ' Key messages 256 and 260 are WM_KEYDOWN and WM_SYSKEYDOWN. Escape (27) closes the form.
+        ' Key messages 256 and 260 are WM_KEYDOWN and WM_SYSKEYDOWN. Escape closes the form.
         If msg.Msg = 256 Or msg.Msg = 260 Then
             Select Case keyData
-                Case 27
+                Case Keys.Escape
                     Close() : Return True
             End Select
             Return MyBase.ProcessCmdKey(msg, keyData)

@@ -152,7 +152,7 @@ Partial Public Class frmRadnikObustaveUnos
     ''' calls could change which control is focused when F10 arrives.
     ''' </summary>
     Private Sub ucboValute_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ucboValute.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
             Application.DoEvents()
             ultraToolbarsManager1.Toolbars(0).IsMainMenuBar = True
@@ -165,7 +165,7 @@ Partial Public Class frmRadnikObustaveUnos
     ''' Same Enter handling as the currency combo: focus moves on, then to the menu bar.
     ''' </summary>
     Private Sub textPOSTOTAKOBUSTAVE_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles textPOSTOTAKOBUSTAVE.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
             Application.DoEvents()
             ultraToolbarsManager1.Toolbars(0).IsMainMenuBar = True
@@ -198,7 +198,7 @@ Partial Public Class frmRadnikObustaveUnos
     ''' Same Enter handling as the other editors: focus moves on, then to the menu bar.
     ''' </summary>
     Private Sub saldodos_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles saldodos.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
             Application.DoEvents()
             ultraToolbarsManager1.Toolbars(0).IsMainMenuBar = True

@@ -217,7 +217,7 @@ Public Class frmRadnikOlaksiceUnos
 
     Private Sub PretvoriEnterUTab_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         ' Ako je pritisnut enter
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             ' prebaci na sljedeće polje
             SendKeys.Send("{TAB}")
         End If
@@ -238,7 +238,7 @@ Public Class frmRadnikOlaksiceUnos
     ''' Two tabs skip the zero-size btnFocus, whose tab index lies between the combo and txtPoziv.
     ''' </summary>
     Private Sub ucboSifra_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ucboSifra.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
             SendKeys.Send("{TAB}")
             Application.DoEvents()
@@ -246,7 +246,7 @@ Public Class frmRadnikOlaksiceUnos
     End Sub
 
     Private Sub txtPoziv_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPoziv.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
             System.Windows.Forms.Application.DoEvents()
             ' After the reference is entered, F10 activates the main menu bar so Save can be
