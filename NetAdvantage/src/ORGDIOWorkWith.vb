@@ -188,8 +188,8 @@ Public Class ORGDIOWorkWith
     Private Sub EnterEditModeOnFilter()
         Me.userControlDataGridORGDIO.DataGrid.Focus()
         Me.userControlDataGridORGDIO.DataGrid.ActiveCell = Me.userControlDataGridORGDIO.DataGrid.Rows.FilterRow.Cells(0)
-        Me.userControlDataGridORGDIO.DataGrid.PerformAction(CType(35, UltraGridAction), False, False)
-        Me.userControlDataGridORGDIO.DataGrid.PerformAction(CType(24, UltraGridAction), False, False)
+        Me.userControlDataGridORGDIO.DataGrid.PerformAction(UltraGridAction.EnterEditMode, False, False)
+        Me.userControlDataGridORGDIO.DataGrid.PerformAction(UltraGridAction.ExitEditMode, False, False)
     End Sub
 
     ''' <summary>
@@ -198,7 +198,7 @@ Public Class ORGDIOWorkWith
     Private Sub SelectFirstRowInGrid()
         Me.userControlDataGridORGDIO.DataGrid.Focus()
 
-        Me.userControlDataGridORGDIO.DataGrid.PerformAction(CType(31, UltraGridAction), False, False)
+        Me.userControlDataGridORGDIO.DataGrid.PerformAction(UltraGridAction.FirstRowInGrid, False, False)
 
         Me.userControlDataGridORGDIO.DataGrid.ActiveRow = Me.userControlDataGridORGDIO.DataGrid.GetRow(ChildRow.First)
 
@@ -272,11 +272,11 @@ Public Class ORGDIOWorkWith
 
             Dim explorerBarPane As DockableControlPane = New Infragistics.Win.UltraWinDock.DockableControlPane("explorerbar2", "Akcije", ultraExplorerBar1)
             Dim groupPane As New DockableGroupPane
-            groupPane.ChildPaneStyle = CType(1, ChildPaneStyle)
+            groupPane.ChildPaneStyle = ChildPaneStyle.VerticalSplit
             groupPane.Panes.Add(explorerBarPane)
             groupPane.Size = New Size(189, 521)
 
-            Dim dockAreaPane As New DockAreaPane(CType(2, DockedLocation))
+            Dim dockAreaPane As New DockAreaPane(DockedLocation.DockedLeft)
             dockAreaPane.Panes.Add(groupPane)
             dockAreaPane.Size = New Size(194, 521)
             ultraDockManager1.DockAreas.Add(dockAreaPane)

@@ -161,8 +161,8 @@ Public Class OSNOVAOSIGURANJAWorkWith
     Private Sub EnterEditModeOnFilter()
         userControlDataGridOSNOVAOSIGURANJA.DataGrid.Focus()
         userControlDataGridOSNOVAOSIGURANJA.DataGrid.ActiveCell = userControlDataGridOSNOVAOSIGURANJA.DataGrid.Rows.FilterRow.Cells(0)
-        userControlDataGridOSNOVAOSIGURANJA.DataGrid.PerformAction(CType(35, Infragistics.Win.UltraWinGrid.UltraGridAction), False, False)
-        userControlDataGridOSNOVAOSIGURANJA.DataGrid.PerformAction(CType(24, Infragistics.Win.UltraWinGrid.UltraGridAction), False, False)
+        userControlDataGridOSNOVAOSIGURANJA.DataGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, False, False)
+        userControlDataGridOSNOVAOSIGURANJA.DataGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode, False, False)
     End Sub
 
     ''' <summary>
@@ -238,10 +238,10 @@ Public Class OSNOVAOSIGURANJAWorkWith
             ultraExplorerBar1.Name = "ultraExplorerBar1"
             Dim e2 As New DockableControlPane("explorerbar2", "Akcije", ultraExplorerBar1)
             Dim groupPane As New DockableGroupPane
-            groupPane.ChildPaneStyle = CType(1, ChildPaneStyle)
+            groupPane.ChildPaneStyle = ChildPaneStyle.VerticalSplit
             groupPane.Panes.Add(e2)
             groupPane.Size = New System.Drawing.Size(189, 521)
-            Dim dockArea As DockAreaPane = New DockAreaPane(CType(2, DockedLocation))
+            Dim dockArea As DockAreaPane = New DockAreaPane(DockedLocation.DockedLeft)
             dockArea.Panes.Add(groupPane)
             dockArea.Size = New System.Drawing.Size(194, 521)
             ultraDockManager1.DockAreas.Add(dockArea)

@@ -155,8 +155,8 @@ Public Class TIPIZNOSAWorkWith
         userControlDataGridTIPIZNOSA.DataGrid.Focus()
         ' A filter row exists because FilterUIType is set to FilterRow in Load.
         userControlDataGridTIPIZNOSA.DataGrid.ActiveCell = userControlDataGridTIPIZNOSA.DataGrid.Rows.FilterRow.Cells(0)
-        userControlDataGridTIPIZNOSA.DataGrid.PerformAction(CType(35, UltraGridAction), False, False)
-        userControlDataGridTIPIZNOSA.DataGrid.PerformAction(CType(24, UltraGridAction), False, False)
+        userControlDataGridTIPIZNOSA.DataGrid.PerformAction(UltraGridAction.EnterEditMode, False, False)
+        userControlDataGridTIPIZNOSA.DataGrid.PerformAction(UltraGridAction.ExitEditMode, False, False)
     End Sub
 
     ''' <summary>
@@ -164,7 +164,7 @@ Public Class TIPIZNOSAWorkWith
     ''' </summary>
     Private Sub SelectFirstRowInGrid()
         userControlDataGridTIPIZNOSA.DataGrid.Focus()
-        userControlDataGridTIPIZNOSA.DataGrid.PerformAction(CType(31, UltraGridAction), False, False)
+        userControlDataGridTIPIZNOSA.DataGrid.PerformAction(UltraGridAction.FirstRowInGrid, False, False)
         userControlDataGridTIPIZNOSA.DataGrid.ActiveRow = userControlDataGridTIPIZNOSA.DataGrid.GetRow(ChildRow.First)
         If Not userControlDataGridTIPIZNOSA.DataGrid.ActiveRow Is Nothing Then
             userControlDataGridTIPIZNOSA.DataGrid.ActiveRow.Selected = True
@@ -239,11 +239,11 @@ Public Class TIPIZNOSAWorkWith
             Dim dockableControlPane1 As New DockableControlPane("explorerbar2", "Akcije", ultraExplorerBar1)
 
             Dim dockableGroupPane1 As New DockableGroupPane()
-            dockableGroupPane1.ChildPaneStyle = CType(1, ChildPaneStyle)
+            dockableGroupPane1.ChildPaneStyle = ChildPaneStyle.VerticalSplit
             dockableGroupPane1.Panes.Add(dockableControlPane1)
             dockableGroupPane1.Size = New System.Drawing.Size(189, 521)
 
-            Dim dockAreaPane1 As New DockAreaPane(CType(2, DockedLocation))
+            Dim dockAreaPane1 As New DockAreaPane(DockedLocation.DockedLeft)
             dockAreaPane1.Panes.Add(dockableGroupPane1)
             dockAreaPane1.Size = New System.Drawing.Size(194, 521)
             ultraDockManager1.DockAreas.Add(dockAreaPane1)

@@ -160,7 +160,7 @@ Public Class TITULAWorkWith
     Private Sub SelectFirstRowInGrid()
         userControlDataGridTITULA.DataGrid.Focus()
         userControlDataGridTITULA.DataGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.FirstRowInGrid, False, False)
-        userControlDataGridTITULA.DataGrid.ActiveRow = userControlDataGridTITULA.DataGrid.GetRow(CType(0, Infragistics.Win.UltraWinGrid.ChildRow))
+        userControlDataGridTITULA.DataGrid.ActiveRow = userControlDataGridTITULA.DataGrid.GetRow(Infragistics.Win.UltraWinGrid.ChildRow.First)
         ' ActiveRow stays Nothing when the grid has no rows.
         If Not (userControlDataGridTITULA.DataGrid.ActiveRow Is Nothing) Then
             userControlDataGridTITULA.DataGrid.ActiveRow.Selected = True

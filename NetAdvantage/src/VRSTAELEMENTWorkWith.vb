@@ -154,7 +154,7 @@ Public Class VRSTAELEMENTWorkWith
         Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortSingle
         Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.Override.FilterUIType = Infragistics.Win.UltraWinGrid.FilterUIType.FilterRow
-        Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.ViewStyleBand = CType(1, Infragistics.Win.UltraWinGrid.ViewStyleBand)
+        Me.userControlDataGridVRSTAELEMENT.DataGrid.DisplayLayout.ViewStyleBand = Infragistics.Win.UltraWinGrid.ViewStyleBand.Horizontal
         Dim i As Integer
         ' Only the first band is shown. The loop starts at 1, so it runs zero times when there is
         ' a single band.
@@ -191,13 +191,13 @@ Public Class VRSTAELEMENTWorkWith
     Private Sub EnterEditModeOnFilter()
         Me.userControlDataGridVRSTAELEMENT.DataGrid.Focus()
         Me.userControlDataGridVRSTAELEMENT.DataGrid.ActiveCell = Me.userControlDataGridVRSTAELEMENT.DataGrid.Rows.FilterRow.Cells(0)
-        Me.userControlDataGridVRSTAELEMENT.DataGrid.PerformAction(CType(35, Infragistics.Win.UltraWinGrid.UltraGridAction), False, False)
-        Me.userControlDataGridVRSTAELEMENT.DataGrid.PerformAction(CType(24, Infragistics.Win.UltraWinGrid.UltraGridAction), False, False)
+        Me.userControlDataGridVRSTAELEMENT.DataGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, False, False)
+        Me.userControlDataGridVRSTAELEMENT.DataGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode, False, False)
     End Sub
 
     Private Sub SelectFirstRowInGrid()
         Me.userControlDataGridVRSTAELEMENT.DataGrid.Focus()
-        Me.userControlDataGridVRSTAELEMENT.DataGrid.PerformAction(CType(31, Infragistics.Win.UltraWinGrid.UltraGridAction), False, False)
+        Me.userControlDataGridVRSTAELEMENT.DataGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.FirstRowInGrid, False, False)
         ' GetRow returns Nothing on an empty grid, hence the check below.
         Me.userControlDataGridVRSTAELEMENT.DataGrid.ActiveRow = Me.userControlDataGridVRSTAELEMENT.DataGrid.GetRow(Infragistics.Win.UltraWinGrid.ChildRow.First)
 
@@ -276,11 +276,11 @@ Public Class VRSTAELEMENTWorkWith
             Dim dockExplorerBarPane As Infragistics.Win.UltraWinDock.DockableControlPane = New Infragistics.Win.UltraWinDock.DockableControlPane("explorerbar2", "Akcije", ultraExplorerBar1)
 
             Dim dockAreaGroupPane As Infragistics.Win.UltraWinDock.DockableGroupPane = New Infragistics.Win.UltraWinDock.DockableGroupPane
-            dockAreaGroupPane.ChildPaneStyle = CType(1, Infragistics.Win.UltraWinDock.ChildPaneStyle)
+            dockAreaGroupPane.ChildPaneStyle = Infragistics.Win.UltraWinDock.ChildPaneStyle.VerticalSplit
             dockAreaGroupPane.Panes.Add(dockExplorerBarPane)
             dockAreaGroupPane.Size = New System.Drawing.Size(189, 521)
 
-            Dim ultraLeftDockArea As Infragistics.Win.UltraWinDock.DockAreaPane = New Infragistics.Win.UltraWinDock.DockAreaPane(CType(2, Infragistics.Win.UltraWinDock.DockedLocation))
+            Dim ultraLeftDockArea As Infragistics.Win.UltraWinDock.DockAreaPane = New Infragistics.Win.UltraWinDock.DockAreaPane(Infragistics.Win.UltraWinDock.DockedLocation.DockedLeft)
             ultraLeftDockArea.Panes.Add(dockAreaGroupPane)
             ultraLeftDockArea.Size = New System.Drawing.Size(194, 521)
 
