@@ -488,8 +488,8 @@ Public Class RSVRSTEOBRACUNAWorkWith
         If m_LastMouseDown = MouseButtons.Left Then
             ' These tags must match the strings set in AddExplorerBarTasks. A tag with no case is
             ' ignored.
-            If TypeOf CType(e.Item, Infragistics.Shared.SubObjectBase).Tag Is String Then
-                Select Case CType(e.Item, Infragistics.Shared.SubObjectBase).Tag
+            If TypeOf e.Item.Tag Is String Then
+                Select Case e.Item.Tag
                     Case "DLT" '"Delete"
                         Delete_Click(sender, e)
                     Case "UPD" '"Update/Open"
@@ -635,7 +635,7 @@ Public Class RSVRSTEOBRACUNAWorkWith
         ultraExplorerBarGroup1.Text = m_Resources.GetString("Tasks")
 
         Dim ultraExplorerBarItemSelect As New UltraExplorerBarItem
-        CType(ultraExplorerBarItemSelect, Infragistics.Shared.SubObjectBase).Tag = "SEL"
+        ultraExplorerBarItemSelect.Tag = "SEL"
         ultraExplorerBarItemSelect.Text = m_Resources.GetString("toolSelect")
         ultraExplorerBarItemSelect.Visible = False
         ultraExplorerBarGroup1.Items.Add(ultraExplorerBarItemSelect)
@@ -648,21 +648,21 @@ Public Class RSVRSTEOBRACUNAWorkWith
 
 
         Dim ultraExplorerBarItemInsert As New UltraExplorerBarItem
-        CType(ultraExplorerBarItemInsert, Infragistics.Shared.SubObjectBase).Tag = "INS"
+        ultraExplorerBarItemInsert.Tag = "INS"
         ultraExplorerBarItemInsert.Text = "Insert - " + m_Resources.GetString("toolInsert")
         ultraExplorerBarGroup1.Items.Add(ultraExplorerBarItemInsert)
         ultraExplorerBarItemInsert.Settings.AppearancesSmall.Appearance.Image = 0
         ultraExplorerBarItemInsert.Settings.AppearancesLarge.Appearance.Image = 0
 
         Dim ultraExplorerBarItemInsertCopy As New UltraExplorerBarItem
-        CType(ultraExplorerBarItemInsertCopy, Infragistics.Shared.SubObjectBase).Tag = "ICO"
+        ultraExplorerBarItemInsertCopy.Tag = "ICO"
         ultraExplorerBarItemInsertCopy.Text = m_Resources.GetString("toolCopy")
         ultraExplorerBarGroup1.Items.Add(ultraExplorerBarItemInsertCopy)
         ultraExplorerBarItemInsertCopy.Settings.AppearancesSmall.Appearance.Image = 12
         ultraExplorerBarItemInsertCopy.Settings.AppearancesLarge.Appearance.Image = 12
 
         Dim ultraExplorerBarItemUpdate As New UltraExplorerBarItem
-        CType(ultraExplorerBarItemUpdate, Infragistics.Shared.SubObjectBase).Tag = "UPD"
+        ultraExplorerBarItemUpdate.Tag = "UPD"
         ' In select mode Enter selects the row, so the update label shows F2 instead.
         If Me.WorkWithController.SelectRow Then
             ultraExplorerBarItemUpdate.Text = "F2 - " + m_Resources.GetString("toolUpdate")
@@ -675,14 +675,14 @@ Public Class RSVRSTEOBRACUNAWorkWith
         ultraExplorerBarItemUpdate.Settings.AppearancesLarge.Appearance.Image = 1
 
         Dim ultraExplorerBarItemDelete As New UltraExplorerBarItem
-        CType(ultraExplorerBarItemDelete, Infragistics.Shared.SubObjectBase).Tag = "DLT"
+        ultraExplorerBarItemDelete.Tag = "DLT"
         ultraExplorerBarItemDelete.Text = "Delete - " + m_Resources.GetString("toolDelete")
         ultraExplorerBarGroup1.Items.Add(ultraExplorerBarItemDelete)
         ultraExplorerBarItemDelete.Settings.AppearancesSmall.Appearance.Image = 2
         ultraExplorerBarItemDelete.Settings.AppearancesLarge.Appearance.Image = 2
 
         Dim ultraExplorerBarItemPrint As New UltraExplorerBarItem
-        CType(ultraExplorerBarItemPrint, Infragistics.Shared.SubObjectBase).Tag = "PRN"
+        ultraExplorerBarItemPrint.Tag = "PRN"
         ultraExplorerBarItemPrint.Text = "F4 - " + m_Resources.GetString("toolPrint")
         ultraExplorerBarGroup1.Items.Add(ultraExplorerBarItemPrint)
         ultraExplorerBarItemPrint.Settings.AppearancesSmall.Appearance.Image = 5
@@ -693,7 +693,7 @@ Public Class RSVRSTEOBRACUNAWorkWith
         ultraExplorerBarGroup2.Text = m_Resources.GetString("toolImportExport")
 
         Dim ultraExplorerBarItemSaveToExcel As New UltraExplorerBarItem
-        CType(ultraExplorerBarItemSaveToExcel, Infragistics.Shared.SubObjectBase).Tag = "SAX"
+        ultraExplorerBarItemSaveToExcel.Tag = "SAX"
         ultraExplorerBarItemSaveToExcel.Text = "F12 - " + m_Resources.GetString("toolSaveExcel")
         ultraExplorerBarGroup2.Items.Add(ultraExplorerBarItemSaveToExcel)
         ultraExplorerBarItemSaveToExcel.Settings.AppearancesSmall.Appearance.Image = 8

@@ -585,7 +585,7 @@ Public Class TIPIZNOSAWorkWith
         Dim ultraExplorerBarGroup2 As UltraExplorerBarGroup
 
         Dim ultraExplorerBarItemSelect As New UltraExplorerBarItem()
-        DirectCast(ultraExplorerBarItemSelect, Infragistics.Shared.SubObjectBase).Tag = "SEL"
+        ultraExplorerBarItemSelect.Tag = "SEL"
         ultraExplorerBarItemSelect.Text = m_Resources.GetString("toolSelect")
         ultraExplorerBarItemSelect.Visible = False
         ultraExplorerBarGroup1.Items.Add(ultraExplorerBarItemSelect)
@@ -597,14 +597,14 @@ Public Class TIPIZNOSAWorkWith
         End If
 
         Dim ultraExplorerBarItemInsert As New UltraExplorerBarItem()
-        DirectCast(ultraExplorerBarItemInsert, Infragistics.Shared.SubObjectBase).Tag = "INS"
+        ultraExplorerBarItemInsert.Tag = "INS"
         ultraExplorerBarItemInsert.Text = "Insert - " & m_Resources.GetString("toolInsert")
         ultraExplorerBarGroup1.Items.Add(ultraExplorerBarItemInsert)
         ultraExplorerBarItemInsert.Settings.AppearancesSmall.Appearance.Image = 0
         ultraExplorerBarItemInsert.Settings.AppearancesLarge.Appearance.Image = 0
 
         Dim ultraExplorerBarItemCopy As New UltraExplorerBarItem()
-        DirectCast(ultraExplorerBarItemCopy, Infragistics.Shared.SubObjectBase).Tag = "ICO"
+        ultraExplorerBarItemCopy.Tag = "ICO"
         ultraExplorerBarItemCopy.Text = m_Resources.GetString("toolCopy")
         ultraExplorerBarGroup1.Items.Add(ultraExplorerBarItemCopy)
         ultraExplorerBarItemCopy.Settings.AppearancesSmall.Appearance.Image = 12
@@ -612,7 +612,7 @@ Public Class TIPIZNOSAWorkWith
 
 
         Dim ultraExplorerBarItemUpdate As New UltraExplorerBarItem()
-        DirectCast(ultraExplorerBarItemUpdate, Infragistics.Shared.SubObjectBase).Tag = "UPD"
+        ultraExplorerBarItemUpdate.Tag = "UPD"
         ' In select mode Enter picks the row (see DataGrid_KeyDown), so editing is shown on F2
         ' there. Otherwise Enter opens the update dialog. Keep these labels in step with the
         ' key handling.
@@ -626,14 +626,14 @@ Public Class TIPIZNOSAWorkWith
         ultraExplorerBarItemUpdate.Settings.AppearancesLarge.Appearance.Image = 1
 
         Dim ultraExplorerBarItemDelete As New UltraExplorerBarItem()
-        DirectCast(ultraExplorerBarItemDelete, Infragistics.Shared.SubObjectBase).Tag = "DLT"
+        ultraExplorerBarItemDelete.Tag = "DLT"
         ultraExplorerBarItemDelete.Text = "Delete - " & m_Resources.GetString("toolDelete")
         ultraExplorerBarGroup1.Items.Add(ultraExplorerBarItemDelete)
         ultraExplorerBarItemDelete.Settings.AppearancesSmall.Appearance.Image = 2
         ultraExplorerBarItemDelete.Settings.AppearancesLarge.Appearance.Image = 2
 
         Dim ultraExplorerBarItemPrint As New UltraExplorerBarItem()
-        DirectCast(ultraExplorerBarItemPrint, Infragistics.Shared.SubObjectBase).Tag = "PRN"
+        ultraExplorerBarItemPrint.Tag = "PRN"
         ultraExplorerBarItemPrint.Text = "F4 - " & m_Resources.GetString("toolPrint")
         ultraExplorerBarGroup1.Items.Add(ultraExplorerBarItemPrint)
         ultraExplorerBarItemPrint.Settings.AppearancesSmall.Appearance.Image = 5
@@ -642,7 +642,7 @@ Public Class TIPIZNOSAWorkWith
         ultraExplorerBarGroup2 = New UltraExplorerBarGroup()
         ultraExplorerBarGroup2.Text = m_Resources.GetString("toolImportExport")
         Dim ultraExplorerBarItemSaveExcel As New UltraExplorerBarItem()
-        DirectCast(ultraExplorerBarItemSaveExcel, Infragistics.Shared.SubObjectBase).Tag = "SAX"
+        ultraExplorerBarItemSaveExcel.Tag = "SAX"
         ultraExplorerBarItemSaveExcel.Text = "F12 - " & m_Resources.GetString("toolSaveExcel")
         ultraExplorerBarGroup2.Items.Add(ultraExplorerBarItemSaveExcel)
         ultraExplorerBarItemSaveExcel.Settings.AppearancesSmall.Appearance.Image = 8

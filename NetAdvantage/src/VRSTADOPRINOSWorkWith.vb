@@ -492,7 +492,7 @@ Public Class VRSTADOPRINOSWorkWith
 
   Private Sub ultraExplorerBar1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
     'If current from not active return
-    If Me.MdiParent IsNot Nothing AndAlso DirectCast(Me.MdiParent, Form).ActiveMdiChild IsNot Me Then Return
+    If Me.MdiParent IsNot Nothing AndAlso Me.MdiParent.ActiveMdiChild IsNot Me Then Return
 
     ' If the Work With record grid is in Loading state, do not perform any user interaction.
     If userControlDataGridVRSTADOPRINOS.DataGrid.GridLoading Then Return
@@ -503,7 +503,7 @@ Public Class VRSTADOPRINOSWorkWith
 
   Private Sub ultraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs)
     'If current from not active return
-    If Me.MdiParent IsNot Nothing AndAlso DirectCast(Me.MdiParent, Form).ActiveMdiChild IsNot Me Then Return
+    If Me.MdiParent IsNot Nothing AndAlso Me.MdiParent.ActiveMdiChild IsNot Me Then Return
 
     ' If the Work With record grid is in Loading state, do not perform any user interaction.
     If userControlDataGridVRSTADOPRINOS.DataGrid.GridLoading Then Return
