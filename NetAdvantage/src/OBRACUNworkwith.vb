@@ -233,7 +233,7 @@ Public Class OBRACUNWorkWith
             AddHandler explorerWorkWith.MouseDown, AddressOf ultraExplorerBar1_MouseDown
 
             ' DockAreas(0) is the area added above while it is the only dock area.
-            CType(ultraDockManager1.DockAreas(0), Infragistics.Win.UltraWinDock.DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
 
             Me.ResumeLayout()
         End If

@@ -285,7 +285,7 @@ Partial Public Class OBUSTAVAWorkWith
             AddHandler ultraExplorerBarOBUSTAVA.ItemClick, AddressOf ultraExplorerBar1_ItemClick
             AddHandler ultraExplorerBarOBUSTAVA.MouseDown, AddressOf ultraExplorerBar1_MouseDown
 
-            DirectCast(Me.ultraDockManager1.DockAreas(0), DockableGroupPane).DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
+            Me.ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
             Me.ResumeLayout()
         End If
 

@@ -292,7 +292,7 @@ Public Class ORGDIOWorkWith
             AddHandler ultraExplorerBar1.MouseDown, AddressOf ultraExplorerBar1_MouseDown
 
             ' DockAreas(0) is the area added above only if the manager had no dock areas before.
-            CType(Me.ultraDockManager1.DockAreas(0), DockableGroupPane).DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
+            Me.ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
 
             Me.ResumeLayout()
 

@@ -255,7 +255,7 @@ Public Class OSNOVAOSIGURANJAWorkWith
             AddHandler ultraExplorerBar1.MouseDown, AddressOf ultraExplorerBar1_MouseDown
 
             ' pour ne plus pouvoir drag le dock
-            CType(ultraDockManager1.DockAreas(0), DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
             ResumeLayout()
         End If
     End Sub

@@ -307,7 +307,7 @@ Public Class POREZWorkWith
             ultraToolbars.Visible = True
 
             ' Dragging is disabled so the pane cannot be moved off the right edge.
-            CType(targetDockArea, Infragistics.Win.UltraWinDock.DockableGroupPane).DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
+            targetDockArea.DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
 
             AddExplorerBarTasks(ultraToolbars)
 
@@ -316,7 +316,7 @@ Public Class POREZWorkWith
 
             ' DockAreas(0) is the area added above only while the dock manager held no other area
             ' before this call.
-            CType(Me.ultraDockManager1.DockAreas(0), Infragistics.Win.UltraWinDock.DockableGroupPane).DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
+            Me.ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
             Me.ResumeLayout()
         End If
 

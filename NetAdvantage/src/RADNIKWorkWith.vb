@@ -326,7 +326,7 @@ Public Class RADNIKWorkWith
 
             ' Index 0 must be the area added just above; the designer adds no dock areas of its
             ' own.
-            DirectCast(Me.ultraDockManager1.DockAreas(0), Infragistics.Win.UltraWinDock.DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            Me.ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
 
             Me.ResumeLayout()
         End If

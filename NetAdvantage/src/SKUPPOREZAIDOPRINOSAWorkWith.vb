@@ -256,7 +256,7 @@ Public Class SKUPPOREZAIDOPRINOSAWorkWith
          AddHandler UltraExplorerBar1.ItemClick, AddressOf ultraExplorerBar1_ItemClick
          AddHandler UltraExplorerBar1.MouseDown, AddressOf ultraExplorerBar1_MouseDown
 
-         DirectCast(Me.ultraDockManager1.DockAreas(0), Infragistics.Win.UltraWinDock.DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+         Me.ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
          Me.ResumeLayout()
       End If
    End Sub

@@ -255,7 +255,7 @@ Public Class TIPIZNOSAWorkWith
             AddHandler ultraExplorerBar1.ItemClick, New ItemClickEventHandler(AddressOf Me.ultraExplorerBar1_ItemClick)
             AddHandler ultraExplorerBar1.MouseDown, New MouseEventHandler(AddressOf Me.ultraExplorerBar1_MouseDown)
 
-            CType(ultraDockManager1.DockAreas(0), DockableGroupPane).DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
+            ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
 
             Me.ResumeLayout()
         End If

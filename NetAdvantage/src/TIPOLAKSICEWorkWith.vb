@@ -315,7 +315,7 @@ Public Class TIPOLAKSICEWorkWith
             AddHandler oExplorerBarTasks.MouseDown, AddressOf ultraExplorerBar1_MouseDown
 
             ' Index 0 is the area added just above, since the designer adds no dock areas.
-            CType(Me.ultraDockManager1.DockAreas(0), Infragistics.Win.UltraWinDock.DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            Me.ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
 
             Me.ResumeLayout()
         End If

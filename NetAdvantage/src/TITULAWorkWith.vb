@@ -253,7 +253,7 @@ Public Class TITULAWorkWith
             ultraExplorerBarExternal.Visible = True
 
             ' Panes cannot be dragged out of the right-hand dock area.
-            DirectCast(dockAreaPane1, Infragistics.Win.UltraWinDock.DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            dockAreaPane1.DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
 
             ' Only ItemClick and MouseDown are wired here; keys reach KeyDownEvents through
             ' Form_KeyDown because KeyPreview is on.
@@ -263,7 +263,7 @@ Public Class TITULAWorkWith
 
             ' DockAreas(0) is the area added above only while the dock manager holds no other
             ' area.
-            DirectCast(ultraDockManager1.DockAreas(0), Infragistics.Win.UltraWinDock.DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
             Me.ResumeLayout()
         End If
     End Sub
