@@ -632,10 +632,10 @@ Public Class ORGDIOWorkWith
     ''' clear, the groups would pile up. Image numbers are indexes into imageListExplorerbar.
     ''' </summary>
     Public Sub AddExplorerBarTasks(ByVal ultraExplorerBarExtern As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
-        Dim ultLocal1 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
-        ultLocal1.Text = m_Resources.GetString("Tasks")
+        Dim ultTasksGroup As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        ultTasksGroup.Text = m_Resources.GetString("Tasks")
 
-        Dim ultLocal2 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        Dim ultImportExportGroup As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
 
         ' Select
         Dim ultSelectMenuItem As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
@@ -643,7 +643,7 @@ Public Class ORGDIOWorkWith
         ultSelectMenuItem.Text = m_Resources.GetString("toolSelect")
         ' The Select item is always added but is visible only in pick mode.
         ultSelectMenuItem.Visible = False
-        ultLocal1.Items.Add(ultSelectMenuItem)
+        ultTasksGroup.Items.Add(ultSelectMenuItem)
         If m_SelectRow Then
             ultSelectMenuItem.Visible = True
             ultSelectMenuItem.Settings.AppearancesSmall.Appearance.Image = 4
@@ -655,7 +655,7 @@ Public Class ORGDIOWorkWith
         Dim ultInsertMenuItem As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
         ultInsertMenuItem.Tag = "INS"
         ultInsertMenuItem.Text = "Insert - " & m_Resources.GetString("toolInsert")
-        ultLocal1.Items.Add(ultInsertMenuItem)
+        ultTasksGroup.Items.Add(ultInsertMenuItem)
         ultInsertMenuItem.Settings.AppearancesSmall.Appearance.Image = 0
         ultInsertMenuItem.Settings.AppearancesLarge.Appearance.Image = 0
 
@@ -663,53 +663,53 @@ Public Class ORGDIOWorkWith
         Dim ultInsertCopyMenuItem As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
         ultInsertCopyMenuItem.Tag = "ICO"
         ultInsertCopyMenuItem.Text = m_Resources.GetString("toolCopy")
-        ultLocal1.Items.Add(ultInsertCopyMenuItem)
+        ultTasksGroup.Items.Add(ultInsertCopyMenuItem)
         ultInsertCopyMenuItem.Settings.AppearancesSmall.Appearance.Image = 12
         ultInsertCopyMenuItem.Settings.AppearancesLarge.Appearance.Image = 12
 
         ' Update
-        Dim ultTempMenuItem2 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        ultTempMenuItem2.Tag = "UPD"
+        Dim ultUpdateMenuItem As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        ultUpdateMenuItem.Tag = "UPD"
         ' In pick mode Enter chooses the row, so the Update item advertises F2 instead.
         If Me.WorkWithController.SelectRow Then
-            ultTempMenuItem2.Text = "F2 - " & m_Resources.GetString("toolUpdate")
+            ultUpdateMenuItem.Text = "F2 - " & m_Resources.GetString("toolUpdate")
         Else
-            ultTempMenuItem2.Text = "Enter - " & m_Resources.GetString("toolUpdate")
+            ultUpdateMenuItem.Text = "Enter - " & m_Resources.GetString("toolUpdate")
         End If
-        ultLocal1.Items.Add(ultTempMenuItem2)
-        ultTempMenuItem2.Settings.AppearancesSmall.Appearance.Image = 1
-        ultTempMenuItem2.Settings.AppearancesLarge.Appearance.Image = 1
+        ultTasksGroup.Items.Add(ultUpdateMenuItem)
+        ultUpdateMenuItem.Settings.AppearancesSmall.Appearance.Image = 1
+        ultUpdateMenuItem.Settings.AppearancesLarge.Appearance.Image = 1
 
         ' Delete
-        Dim ultTempMenuItem3 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        ultTempMenuItem3.Tag = "DLT"
-        ultTempMenuItem3.Text = "Delete - " & m_Resources.GetString("toolDelete")
-        ultLocal1.Items.Add(ultTempMenuItem3)
-        ultTempMenuItem3.Settings.AppearancesSmall.Appearance.Image = 2
-        ultTempMenuItem3.Settings.AppearancesLarge.Appearance.Image = 2
+        Dim ultDeleteMenuItem As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        ultDeleteMenuItem.Tag = "DLT"
+        ultDeleteMenuItem.Text = "Delete - " & m_Resources.GetString("toolDelete")
+        ultTasksGroup.Items.Add(ultDeleteMenuItem)
+        ultDeleteMenuItem.Settings.AppearancesSmall.Appearance.Image = 2
+        ultDeleteMenuItem.Settings.AppearancesLarge.Appearance.Image = 2
 
         'Print
         Dim ultPrintMenuItem As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
         ultPrintMenuItem.Tag = "PRN"
         ultPrintMenuItem.Text = "F4 - " & m_Resources.GetString("toolPrint")
-        ultLocal1.Items.Add(ultPrintMenuItem)
+        ultTasksGroup.Items.Add(ultPrintMenuItem)
         ultPrintMenuItem.Settings.AppearancesSmall.Appearance.Image = 5
         ultPrintMenuItem.Settings.AppearancesLarge.Appearance.Image = 5
 
-        ultLocal2 = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
-        ultLocal2.Text = m_Resources.GetString("toolImportExport")
+        ultImportExportGroup = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        ultImportExportGroup.Text = m_Resources.GetString("toolImportExport")
 
         ' Save to excel
-        Dim ultTempMenuItem11 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        ultTempMenuItem11.Tag = "SAX"
-        ultTempMenuItem11.Text = "F12 - " & m_Resources.GetString("toolSaveExcel")
-        ultLocal2.Items.Add(ultTempMenuItem11)
-        ultTempMenuItem11.Settings.AppearancesSmall.Appearance.Image = 8
-        ultTempMenuItem11.Settings.AppearancesLarge.Appearance.Image = 8
+        Dim ultSaveExcelMenuItem As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        ultSaveExcelMenuItem.Tag = "SAX"
+        ultSaveExcelMenuItem.Text = "F12 - " & m_Resources.GetString("toolSaveExcel")
+        ultImportExportGroup.Items.Add(ultSaveExcelMenuItem)
+        ultSaveExcelMenuItem.Settings.AppearancesSmall.Appearance.Image = 8
+        ultSaveExcelMenuItem.Settings.AppearancesLarge.Appearance.Image = 8
 
 
         ultraExplorerBarExtern.Groups.Clear()
-        ultraExplorerBarExtern.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {ultLocal1, ultLocal2})
+        ultraExplorerBarExtern.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {ultTasksGroup, ultImportExportGroup})
         ultraExplorerWorkWith = ultraExplorerBarExtern
     End Sub
 

@@ -1071,90 +1071,90 @@ Public Class RADNIKWorkWith
 
         ' Clears and rebuilds both groups every time; this runs on each activation. The item Text
         ' values name the hotkeys handled in KeyDownEvents and the grid KeyDown handler.
-        Dim oLevel0Group As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
-        oLevel0Group = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
-        oLevel0Group.Text = m_Resources.GetString("Tasks")
+        Dim groupTasks As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        groupTasks = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        groupTasks.Text = m_Resources.GetString("Tasks")
 
-        Dim item As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item = New UltraExplorerBarItem
-        item.Tag = "SEL"
-        item.Text = m_Resources.GetString("toolSelect")
+        Dim itemSelect As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemSelect = New UltraExplorerBarItem
+        itemSelect.Tag = "SEL"
+        itemSelect.Text = m_Resources.GetString("toolSelect")
         ' The Select item exists in every mode but is shown only in select mode.
-        item.Visible = False
-        oLevel0Group.Items.Add(item)
+        itemSelect.Visible = False
+        groupTasks.Items.Add(itemSelect)
         If (m_SelectRow) Then
-            item.Visible = True
-            item.Settings.AppearancesSmall.Appearance.Image = 4
-            item.Settings.AppearancesLarge.Appearance.Image = 4
+            itemSelect.Visible = True
+            itemSelect.Settings.AppearancesSmall.Appearance.Image = 4
+            itemSelect.Settings.AppearancesLarge.Appearance.Image = 4
         End If
 
-        Dim item2 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item2 = New UltraExplorerBarItem
-        item2.Tag = "INS"
-        item2.Text = "Insert" & " - " & m_Resources.GetString("toolInsert")
-        oLevel0Group.Items.Add(item2)
-        item2.Settings.AppearancesSmall.Appearance.Image = 0
-        item2.Settings.AppearancesLarge.Appearance.Image = 0
+        Dim itemInsert As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemInsert = New UltraExplorerBarItem
+        itemInsert.Tag = "INS"
+        itemInsert.Text = "Insert" & " - " & m_Resources.GetString("toolInsert")
+        groupTasks.Items.Add(itemInsert)
+        itemInsert.Settings.AppearancesSmall.Appearance.Image = 0
+        itemInsert.Settings.AppearancesLarge.Appearance.Image = 0
 
-        Dim item7 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item7 = New UltraExplorerBarItem
-        item7.Tag = "ICO"
-        item7.Text = m_Resources.GetString("toolCopy")
-        oLevel0Group.Items.Add(item7)
-        item7.Settings.AppearancesSmall.Appearance.Image = 12
-        item7.Settings.AppearancesLarge.Appearance.Image = 12
+        Dim itemCopy As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemCopy = New UltraExplorerBarItem
+        itemCopy.Tag = "ICO"
+        itemCopy.Text = m_Resources.GetString("toolCopy")
+        groupTasks.Items.Add(itemCopy)
+        itemCopy.Settings.AppearancesSmall.Appearance.Image = 12
+        itemCopy.Settings.AppearancesLarge.Appearance.Image = 12
 
-        Dim item3 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item3 = New UltraExplorerBarItem
-        item3.Tag = "UPD"
+        Dim itemUpdate As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemUpdate = New UltraExplorerBarItem
+        itemUpdate.Tag = "UPD"
         ' In select mode Enter selects a row, so the update item advertises F2 instead.
         If (Me.WorkWithController.SelectRow) Then
-            item3.Text = "F2" & " - " & m_Resources.GetString("toolUpdate")
+            itemUpdate.Text = "F2" & " - " & m_Resources.GetString("toolUpdate")
         Else
-            item3.Text = "Enter" & " - " & m_Resources.GetString("toolUpdate")
+            itemUpdate.Text = "Enter" & " - " & m_Resources.GetString("toolUpdate")
         End If
         
-        oLevel0Group.Items.Add(item3)
-        item3.Settings.AppearancesSmall.Appearance.Image = 1
-        item3.Settings.AppearancesLarge.Appearance.Image = 1
+        groupTasks.Items.Add(itemUpdate)
+        itemUpdate.Settings.AppearancesSmall.Appearance.Image = 1
+        itemUpdate.Settings.AppearancesLarge.Appearance.Image = 1
 
-        Dim item4 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item4 = New UltraExplorerBarItem
-        item4.Tag = "DLT"
-        item4.Text = "Delete" & " - " & m_Resources.GetString("toolDelete")
-        oLevel0Group.Items.Add(item4)
-        item4.Settings.AppearancesSmall.Appearance.Image = 2
-        item4.Settings.AppearancesLarge.Appearance.Image = 2
+        Dim itemDelete As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemDelete = New UltraExplorerBarItem
+        itemDelete.Tag = "DLT"
+        itemDelete.Text = "Delete" & " - " & m_Resources.GetString("toolDelete")
+        groupTasks.Items.Add(itemDelete)
+        itemDelete.Settings.AppearancesSmall.Appearance.Image = 2
+        itemDelete.Settings.AppearancesLarge.Appearance.Image = 2
 
-        Dim item5 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item5 = New UltraExplorerBarItem
-        item5.Tag = "PRN"
-        item5.Text = "F4" & " - " & m_Resources.GetString("toolPrint")
-        oLevel0Group.Items.Add(item5)
-        item5.Settings.AppearancesSmall.Appearance.Image = 5
-        item5.Settings.AppearancesLarge.Appearance.Image = 5
+        Dim itemPrint As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemPrint = New UltraExplorerBarItem
+        itemPrint.Tag = "PRN"
+        itemPrint.Text = "F4" & " - " & m_Resources.GetString("toolPrint")
+        groupTasks.Items.Add(itemPrint)
+        itemPrint.Settings.AppearancesSmall.Appearance.Image = 5
+        itemPrint.Settings.AppearancesLarge.Appearance.Image = 5
 
 
         '*******************
         '*******************
-        Dim oLevel0Group9 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
-        oLevel0Group9 = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
-        oLevel0Group9.Text = m_Resources.GetString("toolImportExport")
+        Dim groupImportExport As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        groupImportExport = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        groupImportExport.Text = m_Resources.GetString("toolImportExport")
 
-        Dim item9 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item9 = New UltraExplorerBarItem
-        item9.Tag = "SAX"
-        item9.Text = "F12" & " - " & m_Resources.GetString("toolSaveExcel")
-        oLevel0Group9.Items.Add(item9)
-        item9.Settings.AppearancesSmall.Appearance.Image = 8
-        item9.Settings.AppearancesLarge.Appearance.Image = 8
+        Dim itemSaveExcel As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemSaveExcel = New UltraExplorerBarItem
+        itemSaveExcel.Tag = "SAX"
+        itemSaveExcel.Text = "F12" & " - " & m_Resources.GetString("toolSaveExcel")
+        groupImportExport.Items.Add(itemSaveExcel)
+        itemSaveExcel.Settings.AppearancesSmall.Appearance.Image = 8
+        itemSaveExcel.Settings.AppearancesLarge.Appearance.Image = 8
         '*******************
         '*******************
 
         '*******************
         '*******************
         ultraExplorerBarExtern.Groups.Clear()
-        ultraExplorerBarExtern.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {oLevel0Group, oLevel0Group9})
+        ultraExplorerBarExtern.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {groupTasks, groupImportExport})
         ' Keeps a reference to the bar so the Activated handler can rebuild its tasks.
         Me.ultraExplorerWorkWith = ultraExplorerBarExtern
     End Sub

@@ -551,70 +551,70 @@ Public Class RADNOMJESTOWorkWith
     ''' again on every activation.
     ''' </summary>
     Public Sub AddExplorerBarTasks(ByVal ultraExplorerBarExtern As UltraExplorerBar)
-        Dim newGroup As UltraExplorerBarGroup = New UltraExplorerBarGroup
-        newGroup.Text = m_Resources.GetString("Tasks")
-        Dim itemA As UltraExplorerBarItem = New UltraExplorerBarItem
-        itemA.Tag = "SEL"
-        itemA.Text = m_Resources.GetString("toolSelect")
+        Dim groupTasks As UltraExplorerBarGroup = New UltraExplorerBarGroup
+        groupTasks.Text = m_Resources.GetString("Tasks")
+        Dim itemSelect As UltraExplorerBarItem = New UltraExplorerBarItem
+        itemSelect.Tag = "SEL"
+        itemSelect.Text = m_Resources.GetString("toolSelect")
         ' The Select item is always added but shown only in select mode.
-        itemA.Visible = False
-        newGroup.Items.Add(itemA)
+        itemSelect.Visible = False
+        groupTasks.Items.Add(itemSelect)
         If m_SelectRow Then
-            itemA.Visible = True
+            itemSelect.Visible = True
             ' Image numbers are indexes into imageListExplorerbar.
-            itemA.Settings.AppearancesSmall.Appearance.Image = 4
-            itemA.Settings.AppearancesLarge.Appearance.Image = 4
+            itemSelect.Settings.AppearancesSmall.Appearance.Image = 4
+            itemSelect.Settings.AppearancesLarge.Appearance.Image = 4
 
         End If
-        Dim itemB As UltraExplorerBarItem = New UltraExplorerBarItem
+        Dim itemInsert As UltraExplorerBarItem = New UltraExplorerBarItem
 
-        itemB.Tag = "INS"
-        itemB.Text = "Insert - " + m_Resources.GetString("toolInsert")
-        newGroup.Items.Add(itemB)
-        itemB.Settings.AppearancesSmall.Appearance.Image = 0
-        itemB.Settings.AppearancesLarge.Appearance.Image = 0
-        Dim itemD As UltraExplorerBarItem = New UltraExplorerBarItem
-        itemD.Tag = "ICO"
-        itemD.Text = m_Resources.GetString("toolCopy")
-        newGroup.Items.Add(itemD)
-        itemD.Settings.AppearancesSmall.Appearance.Image = 12
-        itemD.Settings.AppearancesLarge.Appearance.Image = 12
+        itemInsert.Tag = "INS"
+        itemInsert.Text = "Insert - " + m_Resources.GetString("toolInsert")
+        groupTasks.Items.Add(itemInsert)
+        itemInsert.Settings.AppearancesSmall.Appearance.Image = 0
+        itemInsert.Settings.AppearancesLarge.Appearance.Image = 0
+        Dim itemCopy As UltraExplorerBarItem = New UltraExplorerBarItem
+        itemCopy.Tag = "ICO"
+        itemCopy.Text = m_Resources.GetString("toolCopy")
+        groupTasks.Items.Add(itemCopy)
+        itemCopy.Settings.AppearancesSmall.Appearance.Image = 12
+        itemCopy.Settings.AppearancesLarge.Appearance.Image = 12
 
-        Dim itemC As UltraExplorerBarItem = New UltraExplorerBarItem
-        itemC.Tag = "UPD"
+        Dim itemUpdate As UltraExplorerBarItem = New UltraExplorerBarItem
+        itemUpdate.Tag = "UPD"
         If Me.WorkWithController.SelectRow Then
-            itemC.Text = "F2 - " + m_Resources.GetString("toolUpdate")
+            itemUpdate.Text = "F2 - " + m_Resources.GetString("toolUpdate")
         Else
-            itemC.Text = "Enter - " + m_Resources.GetString("toolUpdate")
+            itemUpdate.Text = "Enter - " + m_Resources.GetString("toolUpdate")
         End If
-        newGroup.Items.Add(itemC)
-        itemC.Settings.AppearancesSmall.Appearance.Image = 1
-        itemC.Settings.AppearancesLarge.Appearance.Image = 1
+        groupTasks.Items.Add(itemUpdate)
+        itemUpdate.Settings.AppearancesSmall.Appearance.Image = 1
+        itemUpdate.Settings.AppearancesLarge.Appearance.Image = 1
 
-        Dim itemF As UltraExplorerBarItem = New UltraExplorerBarItem
-        itemF.Tag = "DLT"
-        itemF.Text = "Delete - " + m_Resources.GetString("toolDelete")
-        newGroup.Items.Add(itemF)
-        itemF.Settings.AppearancesSmall.Appearance.Image = 2
-        itemF.Settings.AppearancesLarge.Appearance.Image = 2
-        Dim itemG As UltraExplorerBarItem = New UltraExplorerBarItem
-        itemG.Tag = "PRN"
-        itemG.Text = "F4 - " + m_Resources.GetString("toolPrint")
-        newGroup.Items.Add(itemG)
-        itemG.Settings.AppearancesSmall.Appearance.Image = 5
-        itemG.Settings.AppearancesLarge.Appearance.Image = 5
+        Dim itemDelete As UltraExplorerBarItem = New UltraExplorerBarItem
+        itemDelete.Tag = "DLT"
+        itemDelete.Text = "Delete - " + m_Resources.GetString("toolDelete")
+        groupTasks.Items.Add(itemDelete)
+        itemDelete.Settings.AppearancesSmall.Appearance.Image = 2
+        itemDelete.Settings.AppearancesLarge.Appearance.Image = 2
+        Dim itemPrint As UltraExplorerBarItem = New UltraExplorerBarItem
+        itemPrint.Tag = "PRN"
+        itemPrint.Text = "F4 - " + m_Resources.GetString("toolPrint")
+        groupTasks.Items.Add(itemPrint)
+        itemPrint.Settings.AppearancesSmall.Appearance.Image = 5
+        itemPrint.Settings.AppearancesLarge.Appearance.Image = 5
 
-        Dim newGroup2 As UltraExplorerBarGroup = New UltraExplorerBarGroup
-        newGroup2.Text = m_Resources.GetString("toolImportExport")
-        Dim itemH As UltraExplorerBarItem = New UltraExplorerBarItem
-        itemH.Tag = "SAX"
-        itemH.Text = "F12 - " + m_Resources.GetString("toolSaveExcel")
-        newGroup2.Items.Add(itemH)
-        itemH.Settings.AppearancesSmall.Appearance.Image = 8
-        itemH.Settings.AppearancesLarge.Appearance.Image = 8
+        Dim groupImportExport As UltraExplorerBarGroup = New UltraExplorerBarGroup
+        groupImportExport.Text = m_Resources.GetString("toolImportExport")
+        Dim itemSaveExcel As UltraExplorerBarItem = New UltraExplorerBarItem
+        itemSaveExcel.Tag = "SAX"
+        itemSaveExcel.Text = "F12 - " + m_Resources.GetString("toolSaveExcel")
+        groupImportExport.Items.Add(itemSaveExcel)
+        itemSaveExcel.Settings.AppearancesSmall.Appearance.Image = 8
+        itemSaveExcel.Settings.AppearancesLarge.Appearance.Image = 8
 
         ultraExplorerBarExtern.Groups.Clear()
-        ultraExplorerBarExtern.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {newGroup, newGroup2})
+        ultraExplorerBarExtern.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {groupTasks, groupImportExport})
         ' The bar is remembered so Activated can rebuild its items each time the form is
         ' activated.
         ultraExplorerWorkWith = ultraExplorerBarExtern

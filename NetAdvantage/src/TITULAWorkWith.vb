@@ -618,91 +618,91 @@ Public Class TITULAWorkWith
     ''' </summary>
     Public Sub AddExplorerBarTasks(ByVal ultraExplorerBarExtern As UltraExplorerBar)
         '=== Display Group ===
-        Dim group1 As New UltraExplorerBarGroup
-        group1.Text = m_Resources.GetString("Tasks")
+        Dim groupTasks As New UltraExplorerBarGroup
+        groupTasks.Text = m_Resources.GetString("Tasks")
         '--------------------
 
         ' === Select ====
-        Dim item4 As New UltraExplorerBarItem
-        item4.Tag = "SEL"
-        item4.Text = m_Resources.GetString("toolSelect")
+        Dim itemSelect As New UltraExplorerBarItem
+        itemSelect.Tag = "SEL"
+        itemSelect.Text = m_Resources.GetString("toolSelect")
         ' The Select item is shown only in selection mode.
-        item4.Visible = False
-        group1.Items.Add(item4)
+        itemSelect.Visible = False
+        groupTasks.Items.Add(itemSelect)
         ' ==============
 
         If m_SelectRow Then
-            item4.Visible = True
-            item4.Settings.AppearancesSmall.Appearance.Image = 4
-            item4.Settings.AppearancesLarge.Appearance.Image = 4
+            itemSelect.Visible = True
+            itemSelect.Settings.AppearancesSmall.Appearance.Image = 4
+            itemSelect.Settings.AppearancesLarge.Appearance.Image = 4
 
         End If
 
         '=== Insert ===
-        Dim item1 As New UltraExplorerBarItem()
-        item1.Tag = "INS"
-        item1.Text = "Insert - " & m_Resources.GetString("toolInsert")
-        group1.Items.Add(item1)
-        item1.Settings.AppearancesSmall.Appearance.Image = 0
-        item1.Settings.AppearancesLarge.Appearance.Image = 0
+        Dim itemInsert As New UltraExplorerBarItem()
+        itemInsert.Tag = "INS"
+        itemInsert.Text = "Insert - " & m_Resources.GetString("toolInsert")
+        groupTasks.Items.Add(itemInsert)
+        itemInsert.Settings.AppearancesSmall.Appearance.Image = 0
+        itemInsert.Settings.AppearancesLarge.Appearance.Image = 0
         ' ==============
 
         ' === InsertCopy ===
-        Dim item6 As New UltraExplorerBarItem
-        item6.Tag = "ICO"
-        item6.Text = m_Resources.GetString("toolCopy")
-        group1.Items.Add(item6)
-        item6.Settings.AppearancesSmall.Appearance.Image = 12
-        item6.Settings.AppearancesLarge.Appearance.Image = 12
+        Dim itemCopy As New UltraExplorerBarItem
+        itemCopy.Tag = "ICO"
+        itemCopy.Text = m_Resources.GetString("toolCopy")
+        groupTasks.Items.Add(itemCopy)
+        itemCopy.Settings.AppearancesSmall.Appearance.Image = 12
+        itemCopy.Settings.AppearancesLarge.Appearance.Image = 12
         ' ==================
 
         '=== Update===
-        Dim item2 As New UltraExplorerBarItem()
-        item2.Tag = "UPD"
+        Dim itemUpdate As New UltraExplorerBarItem()
+        itemUpdate.Tag = "UPD"
         ' In selection mode Enter selects, so updating is offered under F2.
         If WorkWithController.SelectRow Then
-            item2.Text = "F2 - " & m_Resources.GetString("toolUpdate")
+            itemUpdate.Text = "F2 - " & m_Resources.GetString("toolUpdate")
         Else
-            item2.Text = "Enter - " & m_Resources.GetString("toolUpdate")
+            itemUpdate.Text = "Enter - " & m_Resources.GetString("toolUpdate")
 
         End If
-        group1.Items.Add(item2)
-        item2.Settings.AppearancesSmall.Appearance.Image = 1
-        item2.Settings.AppearancesLarge.Appearance.Image = 1
+        groupTasks.Items.Add(itemUpdate)
+        itemUpdate.Settings.AppearancesSmall.Appearance.Image = 1
+        itemUpdate.Settings.AppearancesLarge.Appearance.Image = 1
         '============
 
         '=== Delete===
-        Dim item3 As New UltraExplorerBarItem()
-        item3.Tag = "DLT"
-        item3.Text = "Delete - " & m_Resources.GetString("toolDelete")
-        group1.Items.Add(item3)
-        item3.Settings.AppearancesSmall.Appearance.Image = 2
-        item3.Settings.AppearancesLarge.Appearance.Image = 2
+        Dim itemDelete As New UltraExplorerBarItem()
+        itemDelete.Tag = "DLT"
+        itemDelete.Text = "Delete - " & m_Resources.GetString("toolDelete")
+        groupTasks.Items.Add(itemDelete)
+        itemDelete.Settings.AppearancesSmall.Appearance.Image = 2
+        itemDelete.Settings.AppearancesLarge.Appearance.Image = 2
         '=============
 
         '=== Print ===
-        Dim item5 As New UltraExplorerBarItem()
-        item5.Tag = "PRN"
-        item5.Text = "F4 - " & m_Resources.GetString("toolPrint")
-        group1.Items.Add(item5)
-        item5.Settings.AppearancesSmall.Appearance.Image = 5
-        item5.Settings.AppearancesLarge.Appearance.Image = 5
+        Dim itemPrint As New UltraExplorerBarItem()
+        itemPrint.Tag = "PRN"
+        itemPrint.Text = "F4 - " & m_Resources.GetString("toolPrint")
+        groupTasks.Items.Add(itemPrint)
+        itemPrint.Settings.AppearancesSmall.Appearance.Image = 5
+        itemPrint.Settings.AppearancesLarge.Appearance.Image = 5
         ' =============
 
         '=== Import Export ===
         Dim groupImportExport As New UltraExplorerBarGroup
         groupImportExport.Text = m_Resources.GetString("toolImportExport")
-        Dim item8 As New UltraExplorerBarItem()
-        item8.Tag = "SAX"
-        item8.Text = "F12 - " & m_Resources.GetString("toolSaveExcel")
-        groupImportExport.Items.Add(item8)
-        item8.Settings.AppearancesSmall.Appearance.Image = 8
-        item8.Settings.AppearancesLarge.Appearance.Image = 8
+        Dim itemSaveExcel As New UltraExplorerBarItem()
+        itemSaveExcel.Tag = "SAX"
+        itemSaveExcel.Text = "F12 - " & m_Resources.GetString("toolSaveExcel")
+        groupImportExport.Items.Add(itemSaveExcel)
+        itemSaveExcel.Settings.AppearancesSmall.Appearance.Image = 8
+        itemSaveExcel.Settings.AppearancesLarge.Appearance.Image = 8
         ' ====================
 
         '=== Finally Add Items and Groups ===
         ultraExplorerBarExtern.Groups.Clear()
-        ultraExplorerBarExtern.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {group1, groupImportExport})
+        ultraExplorerBarExtern.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {groupTasks, groupImportExport})
         ultraExplorerWorkWith = ultraExplorerBarExtern
         ' ==================================
 

@@ -666,76 +666,76 @@ Partial Public Class VALUTEWorkWith
     ''' </summary>
     Public Sub AddExplorerBarTasks(ByVal ultraExplorerBarExtern As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
 
-        Dim group3 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
-        group3.Text = m_Resources.GetString("Tasks")
+        Dim groupTasks As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        groupTasks.Text = m_Resources.GetString("Tasks")
 
-        Dim item As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        Dim itemSelect As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
         'Add the Items to the Group.
-        item = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item.Tag = "SEL"
-        item.Text = m_Resources.GetString("toolSelect")
+        itemSelect = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemSelect.Tag = "SEL"
+        itemSelect.Text = m_Resources.GetString("toolSelect")
         ' The select task is always added but is shown only in select mode.
-        item.Visible = False
-        group3.Items.Add(item)
+        itemSelect.Visible = False
+        groupTasks.Items.Add(itemSelect)
         If m_SelectRow Then
-            item.Visible = True
-            item.Settings.AppearancesSmall.Appearance.Image = 4
-            item.Settings.AppearancesLarge.Appearance.Image = 4
+            itemSelect.Visible = True
+            itemSelect.Settings.AppearancesSmall.Appearance.Image = 4
+            itemSelect.Settings.AppearancesLarge.Appearance.Image = 4
         End If
-        Dim item2 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item2.Tag = "INS"
-        item2.Text = "Insert - " & m_Resources.GetString("toolInsert")
-        group3.Items.Add(item2)
-        item2.Settings.AppearancesSmall.Appearance.Image = 0
-        item2.Settings.AppearancesLarge.Appearance.Image = 0
+        Dim itemInsert As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemInsert.Tag = "INS"
+        itemInsert.Text = "Insert - " & m_Resources.GetString("toolInsert")
+        groupTasks.Items.Add(itemInsert)
+        itemInsert.Settings.AppearancesSmall.Appearance.Image = 0
+        itemInsert.Settings.AppearancesLarge.Appearance.Image = 0
 
-        Dim item5 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item5.Tag = "ICO"
-        item5.Text = m_Resources.GetString("toolCopy")
-        group3.Items.Add(item5)
-        item5.Settings.AppearancesSmall.Appearance.Image = 12
-        item5.Settings.AppearancesLarge.Appearance.Image = 12
+        Dim itemCopy As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemCopy.Tag = "ICO"
+        itemCopy.Text = m_Resources.GetString("toolCopy")
+        groupTasks.Items.Add(itemCopy)
+        itemCopy.Settings.AppearancesSmall.Appearance.Image = 12
+        itemCopy.Settings.AppearancesLarge.Appearance.Image = 12
 
-        Dim item6 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item6.Tag = "UPD"
+        Dim itemUpdate As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemUpdate.Tag = "UPD"
         ' Enter selects in select mode, so update is labelled F2 there and Enter otherwise.
         If Me.WorkWithController.SelectRow Then
-            item6.Text = "F2 - " & m_Resources.GetString("toolUpdate")
+            itemUpdate.Text = "F2 - " & m_Resources.GetString("toolUpdate")
         Else
-            item6.Text = "Enter - " & m_Resources.GetString("toolUpdate")
+            itemUpdate.Text = "Enter - " & m_Resources.GetString("toolUpdate")
         End If
-        group3.Items.Add(item6)
-        item6.Settings.AppearancesSmall.Appearance.Image = 1
-        item6.Settings.AppearancesLarge.Appearance.Image = 1
+        groupTasks.Items.Add(itemUpdate)
+        itemUpdate.Settings.AppearancesSmall.Appearance.Image = 1
+        itemUpdate.Settings.AppearancesLarge.Appearance.Image = 1
 
-        Dim item4 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item4.Tag = "DLT"
-        item4.Text = "Delete - " & m_Resources.GetString("toolDelete")
-        group3.Items.Add(item4)
-        item4.Settings.AppearancesSmall.Appearance.Image = 2
-        item4.Settings.AppearancesLarge.Appearance.Image = 2
+        Dim itemDelete As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemDelete.Tag = "DLT"
+        itemDelete.Text = "Delete - " & m_Resources.GetString("toolDelete")
+        groupTasks.Items.Add(itemDelete)
+        itemDelete.Settings.AppearancesSmall.Appearance.Image = 2
+        itemDelete.Settings.AppearancesLarge.Appearance.Image = 2
 
-        Dim item7 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item7.Tag = "PRN"
-        item7.Text = "F4 - " & m_Resources.GetString("toolPrint")
-        group3.Items.Add(item7)
-        item7.Settings.AppearancesSmall.Appearance.Image = 5
-        item7.Settings.AppearancesLarge.Appearance.Image = 5
+        Dim itemPrint As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemPrint.Tag = "PRN"
+        itemPrint.Text = "F4 - " & m_Resources.GetString("toolPrint")
+        groupTasks.Items.Add(itemPrint)
+        itemPrint.Settings.AppearancesSmall.Appearance.Image = 5
+        itemPrint.Settings.AppearancesLarge.Appearance.Image = 5
 
-        Dim group31 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
-        group31.Text = m_Resources.GetString("toolImportExport")
+        Dim groupImportExport As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        groupImportExport.Text = m_Resources.GetString("toolImportExport")
 
-        Dim item8 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
-        item8.Tag = "SAX"
-        item8.Text = "F12 - " & m_Resources.GetString("toolSaveExcel")
-        group31.Items.Add(item8)
-        item8.Settings.AppearancesSmall.Appearance.Image = 8
-        item8.Settings.AppearancesLarge.Appearance.Image = 8
+        Dim itemSaveExcel As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        itemSaveExcel.Tag = "SAX"
+        itemSaveExcel.Text = "F12 - " & m_Resources.GetString("toolSaveExcel")
+        groupImportExport.Items.Add(itemSaveExcel)
+        itemSaveExcel.Settings.AppearancesSmall.Appearance.Image = 8
+        itemSaveExcel.Settings.AppearancesLarge.Appearance.Image = 8
 
 
         ultraExplorerBarExtern.Groups.Clear()
         'Finally, add the Groups to the UltraExplorerBar's Groups collection.
-        ultraExplorerBarExtern.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {group3, group31})
+        ultraExplorerBarExtern.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {groupTasks, groupImportExport})
 
         ' Kept so Activated can rebuild this bar's tasks.
         Me.ultraExplorerWorkWith = ultraExplorerBarExtern
