@@ -122,11 +122,11 @@ Public Class POREZForm
         If ConfirmForm() Then
             ' The new record keeps the same ForeignKeys, so it goes under the same parent, and
             ' column extended properties are copied from the saved dataset.
-            Dim S001Controller As New POREZController
-            S001Controller.Mode = VallevanMode.Insert
-            S001Controller.ForeignKeys = Me.POREZController.ForeignKeys
-            FormHelperClass.CopyAddColumnExtendedProperty(Me.POREZController.DataSet, S001Controller.DataSet)
-            Me.POREZController = S001Controller
+            Dim newController As New POREZController
+            newController.Mode = VallevanMode.Insert
+            newController.ForeignKeys = Me.POREZController.ForeignKeys
+            FormHelperClass.CopyAddColumnExtendedProperty(Me.POREZController.DataSet, newController.DataSet)
+            Me.POREZController = newController
             Me.POREZFormUserControl1.POREZController = Me.POREZController
             Me.POREZFormUserControl1.LoadComponent()
         End If

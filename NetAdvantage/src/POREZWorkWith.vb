@@ -115,16 +115,16 @@ Public Class POREZWorkWith
 
         ' Load Toolbar
 
-        Dim ultraToolbarConst As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+        Dim ultraExplorerBar1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
         ' Both constructors set AddTasks to True. This branch runs only when a caller sets
         ' AddTasks to False or supplies another controller. The bar built here is not added to any
         ' control collection in this form.
         If Not m_AddTasks Then
-            ultraToolbarConst = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-            AddHandler ultraToolbarConst.ItemClick, AddressOf ultraExplorerBar1_ItemClick
-            AddHandler ultraToolbarConst.MouseDown, AddressOf ultraExplorerBar1_MouseDown
-            AddHandler ultraToolbarConst.KeyDown, AddressOf ultraExplorerBar1_KeyDown
-            AddExplorerBarTasks(ultraToolbarConst)
+            ultraExplorerBar1 = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+            AddHandler ultraExplorerBar1.ItemClick, AddressOf ultraExplorerBar1_ItemClick
+            AddHandler ultraExplorerBar1.MouseDown, AddressOf ultraExplorerBar1_MouseDown
+            AddHandler ultraExplorerBar1.KeyDown, AddressOf ultraExplorerBar1_KeyDown
+            AddExplorerBarTasks(ultraExplorerBar1)
         End If
 
         LoadDockManager()
@@ -285,13 +285,13 @@ Public Class POREZWorkWith
 
             Me.SuspendLayout()
 
-            Dim ultraToolbars As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-            ultraToolbars.ImageListLarge = Me.imageListExplorerbar
-            ultraToolbars.ImageListSmall = Me.imageListExplorerbar
-            ultraToolbars.Name = "ultraExplorerBar1"
+            Dim ultraExplorerBar1 As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+            ultraExplorerBar1.ImageListLarge = Me.imageListExplorerbar
+            ultraExplorerBar1.ImageListSmall = Me.imageListExplorerbar
+            ultraExplorerBar1.Name = "ultraExplorerBar1"
 
 
-            Dim dockableWindow2 As New Infragistics.Win.UltraWinDock.DockableControlPane("explorerbar2", "Akcije", ultraToolbars)
+            Dim dockableWindow2 As New Infragistics.Win.UltraWinDock.DockableControlPane("explorerbar2", "Akcije", ultraExplorerBar1)
             Dim dockableGroupPane As New Infragistics.Win.UltraWinDock.DockableGroupPane
             dockableGroupPane.ChildPaneStyle = Infragistics.Win.UltraWinDock.ChildPaneStyle.VerticalSplit
             dockableGroupPane.Panes.Add(dockableWindow2)
@@ -303,16 +303,16 @@ Public Class POREZWorkWith
             targetDockArea.Size = New System.Drawing.Size(194, 521)
             Me.ultraDockManager1.DockAreas.Add(targetDockArea)
 
-            ultraToolbars.Dock = System.Windows.Forms.DockStyle.Fill
-            ultraToolbars.Visible = True
+            ultraExplorerBar1.Dock = System.Windows.Forms.DockStyle.Fill
+            ultraExplorerBar1.Visible = True
 
             ' Dragging is disabled so the pane cannot be moved off the right edge.
             targetDockArea.DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
 
-            AddExplorerBarTasks(ultraToolbars)
+            AddExplorerBarTasks(ultraExplorerBar1)
 
-            AddHandler ultraToolbars.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
-            AddHandler ultraToolbars.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
+            AddHandler ultraExplorerBar1.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
+            AddHandler ultraExplorerBar1.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
 
             ' DockAreas(0) is the area added above only while the dock manager held no other area
             ' before this call.

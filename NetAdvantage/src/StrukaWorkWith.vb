@@ -79,11 +79,11 @@ Public Class STRUKAWorkWith
         ' When tasks are not docked, this bar still gets the task items and handlers, and
         ' AddExplorerBarTasks keeps it in ultraExplorerWorkWith for rebuilding on Activated.
         If Not m_AddTasks Then ' Add ExplorerBar
-            Dim uebWorkWidth As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-            AddHandler uebWorkWidth.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
-            AddHandler uebWorkWidth.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
-            AddHandler uebWorkWidth.KeyDown, AddressOf Me.ultraExplorerBar1_KeyDown
-            AddExplorerBarTasks(uebWorkWidth)
+            Dim uebWorkWith As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+            AddHandler uebWorkWith.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
+            AddHandler uebWorkWith.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
+            AddHandler uebWorkWith.KeyDown, AddressOf Me.ultraExplorerBar1_KeyDown
+            AddExplorerBarTasks(uebWorkWith)
         End If
         LoadDockManager()
 
