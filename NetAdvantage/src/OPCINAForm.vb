@@ -238,19 +238,19 @@ Partial Public Class OPCINAForm
         ultraToolbarsManager1.Tools.AddRange(New ToolBase() {toolNew})
         tb.Tools.AddTool("New")
 
-        Dim Com10 As New ButtonTool("RADNIK1")
-        Com10.SharedProps.Caption = "RADNIK"
-        Com10.SharedProps.CustomizerCaption = "RADNIK"
-        Com10.SharedProps.AppearancesSmall.Appearance.Image = 3
-        ultraToolbarsManager1.Tools.AddRange(New ToolBase() {Com10})
-        toolNew.Tools.AddRange(New ToolBase() {Com10})
+        Dim toolRADNIK1 As New ButtonTool("RADNIK1")
+        toolRADNIK1.SharedProps.Caption = "RADNIK"
+        toolRADNIK1.SharedProps.CustomizerCaption = "RADNIK"
+        toolRADNIK1.SharedProps.AppearancesSmall.Appearance.Image = 3
+        ultraToolbarsManager1.Tools.AddRange(New ToolBase() {toolRADNIK1})
+        toolNew.Tools.AddRange(New ToolBase() {toolRADNIK1})
 
-        Dim Com11 As New ButtonTool("RADNIK")
-        Com11.SharedProps.Caption = "RADNIK"
-        Com11.SharedProps.CustomizerCaption = "RADNIK"
-        Com11.SharedProps.AppearancesSmall.Appearance.Image = 3
-        ultraToolbarsManager1.Tools.AddRange(New ToolBase() {Com11})
-        toolNew.Tools.AddRange(New ToolBase() {Com11})
+        Dim toolRADNIK As New ButtonTool("RADNIK")
+        toolRADNIK.SharedProps.Caption = "RADNIK"
+        toolRADNIK.SharedProps.CustomizerCaption = "RADNIK"
+        toolRADNIK.SharedProps.AppearancesSmall.Appearance.Image = 3
+        ultraToolbarsManager1.Tools.AddRange(New ToolBase() {toolRADNIK})
+        toolNew.Tools.AddRange(New ToolBase() {toolRADNIK})
 
         Dim toolView As PopupMenuTool
         toolView = New PopupMenuTool("View")
@@ -262,18 +262,18 @@ Partial Public Class OPCINAForm
         ultraToolbarsManager1.Tools.AddRange(New ToolBase() {toolView})
         tb.Tools.AddTool("View")
 
-        Dim Com20 As New ButtonTool("ViewRADNIK1")
-        Com20.SharedProps.Caption = "RADNIK"
-        Com20.SharedProps.CustomizerCaption = "RADNIK"
-        Com20.SharedProps.AppearancesSmall.Appearance.Image = 3
-        ultraToolbarsManager1.Tools.AddRange(New ToolBase() {Com20})
-        toolView.Tools.AddRange(New ToolBase() {Com20})
+        Dim toolViewRADNIK1 As New ButtonTool("ViewRADNIK1")
+        toolViewRADNIK1.SharedProps.Caption = "RADNIK"
+        toolViewRADNIK1.SharedProps.CustomizerCaption = "RADNIK"
+        toolViewRADNIK1.SharedProps.AppearancesSmall.Appearance.Image = 3
+        ultraToolbarsManager1.Tools.AddRange(New ToolBase() {toolViewRADNIK1})
+        toolView.Tools.AddRange(New ToolBase() {toolViewRADNIK1})
 
-        Dim Com21 As New ButtonTool("ViewRADNIK")
-        Com21.SharedProps.Caption = "RADNIK"
-        Com21.SharedProps.CustomizerCaption = "RADNIK"
-        Com21.SharedProps.AppearancesSmall.Appearance.Image = 3
-        ultraToolbarsManager1.Tools.AddRange(New ToolBase() {Com21})
-        toolView.Tools.AddRange(New ToolBase() {Com21})
+        Dim toolViewRADNIK As New ButtonTool("ViewRADNIK")
+        toolViewRADNIK.SharedProps.Caption = "RADNIK"
+        toolViewRADNIK.SharedProps.CustomizerCaption = "RADNIK"
+        toolViewRADNIK.SharedProps.AppearancesSmall.Appearance.Image = 3
+        ultraToolbarsManager1.Tools.AddRange(New ToolBase() {toolViewRADNIK})
+        toolView.Tools.AddRange(New ToolBase() {toolViewRADNIK})
     End Sub
 End Class

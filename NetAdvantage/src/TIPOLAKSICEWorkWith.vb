@@ -602,20 +602,20 @@ Public Class TIPOLAKSICEWorkWith
                     ' task pane.
                     Case "OLAKSICE"
                         If GetSelectedRow() Then
-                            Dim WorkWith12 As New OLAKSICEWorkWith
+                            Dim workWithOLAKSICE As New OLAKSICEWorkWith
 
-                            WorkWith12.WorkWithController.FillByMethod = "FillByIDTIPOLAKSICE"
-                            WorkWith12.WorkWithController.FillByRow = m_KeysRow
+                            workWithOLAKSICE.WorkWithController.FillByMethod = "FillByIDTIPOLAKSICE"
+                            workWithOLAKSICE.WorkWithController.FillByRow = m_KeysRow
                             If Not Me.MdiParent Is Nothing Then
-                                WorkWith12.MdiParent = Me.MdiParent
+                                workWithOLAKSICE.MdiParent = Me.MdiParent
                                 ' Adding the child to the container ties its disposal to that
                                 ' container.
-                                If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(WorkWith12)
-                                WorkWith12.Show()
+                                If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(workWithOLAKSICE)
+                                workWithOLAKSICE.Show()
                             Else
-                                WorkWith12.WorkWithController.AddTasks = True
-                                WorkWith12.ShowDialog()
-                                WorkWith12.Dispose()
+                                workWithOLAKSICE.WorkWithController.AddTasks = True
+                                workWithOLAKSICE.ShowDialog()
+                                workWithOLAKSICE.Dispose()
                             End If
                         End If
                 End Select

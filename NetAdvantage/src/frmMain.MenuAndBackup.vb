@@ -133,8 +133,8 @@ Partial Public Class frmMain
                 Dim krizn As New frmKrizniPorez
                 krizn.ShowDialog()
             Case "ObrazacIPP"
-                Dim krizn As New frmIPP
-                krizn.ShowDialog()
+                Dim frm As New frmIPP
+                frm.ShowDialog()
             Case "PocistiStavkeKriznogPoreza"
                 Dim frm As New frmBrisanjeStavkiKriznog
                 frm.ShowDialog()

@@ -465,11 +465,11 @@ Partial Public Class frmRSMObrazac
                 Dim reportDstranica As stranicabnova
                 reportDstranica = New stranicabnova
                 reportDstranica.SetDataSource(RsmaDataSet1)
-                Dim PPFB1 As Boolean
-                If CheckBoxUseMBoverOIB.Checked Then PPFB1 = True Else PPFB1 = False
+                Dim forsirajMB As Boolean
+                If CheckBoxUseMBoverOIB.Checked Then forsirajMB = True Else forsirajMB = False
                 ' Passes the checkbox state so page B chooses MB or OIB the same way the file
                 ' does.
-                reportDstranica.SetParameterValue("ForsirajMB", PPFB1)
+                reportDstranica.SetParameterValue("ForsirajMB", forsirajMB)
                 Dim intBrojStranic As Integer
                 ' Uses 12 rows per page here, while the page A count uses 11.
                 intBrojStranic = (RsmaDataSet1.RSMA1.Rows.Count \ 12) + IIf((RsmaDataSet1.RSMA1.Rows.Count Mod 12) > 0, 1, 0)
