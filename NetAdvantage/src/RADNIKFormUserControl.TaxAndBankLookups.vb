@@ -36,18 +36,18 @@ Partial Public Class RADNIKFormUserControl
         If Not result Is Nothing Then
             ' Each column is written to the row and passed under the same name to SetValue, so
             ' renaming a column means changing both strings.
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINARADAIDOPCINE") = result("IDOPCINE")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINARADAIDOPCINE") = result("IDOPCINE")
             m_BaseMethods.SetValue("OPCINARADAIDOPCINE", result("IDOPCINE").ToString)
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINARADANAZIVOPCINE") = result("NAZIVOPCINE")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINARADANAZIVOPCINE") = result("NAZIVOPCINE")
             m_BaseMethods.SetValue("OPCINARADANAZIVOPCINE", result("NAZIVOPCINE").ToString)
             ' EndEdit commits the proposed values so the row's current version holds them.
             Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
         Else
             ' Exceptions are swallowed here so EndEdit below still runs if an assignment fails.
             Try
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINARADAIDOPCINE") = ""
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINARADAIDOPCINE") = ""
                 m_BaseMethods.SetValue("OPCINARADAIDOPCINE", "")
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINARADANAZIVOPCINE") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINARADANAZIVOPCINE") = DBNull.Value
                 m_BaseMethods.SetValue("OPCINARADANAZIVOPCINE", "")
 
             Catch doe As Exception
@@ -152,28 +152,28 @@ Partial Public Class RADNIKFormUserControl
         'popunjavanje kontrola
 
         If Not result Is Nothing Then
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINASTANOVANJAIDOPCINE") = result("IDOPCINE")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINASTANOVANJAIDOPCINE") = result("IDOPCINE")
             m_BaseMethods.SetValue("OPCINASTANOVANJAIDOPCINE", result("IDOPCINE").ToString)
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINASTANOVANJANAZIVOPCINE") = result("NAZIVOPCINE")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINASTANOVANJANAZIVOPCINE") = result("NAZIVOPCINE")
             m_BaseMethods.SetValue("OPCINASTANOVANJANAZIVOPCINE", result("NAZIVOPCINE").ToString)
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINASTANOVANJAPRIREZ") = result("PRIREZ")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINASTANOVANJAPRIREZ") = result("PRIREZ")
             m_BaseMethods.SetValue("OPCINASTANOVANJAPRIREZ", result("PRIREZ").ToString)
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINASTANOVANJAVBDIOPCINA") = result("VBDIOPCINA")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINASTANOVANJAVBDIOPCINA") = result("VBDIOPCINA")
             m_BaseMethods.SetValue("OPCINASTANOVANJAVBDIOPCINA", result("VBDIOPCINA").ToString)
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINASTANOVANJAZRNOPCINA") = result("ZRNOPCINA")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINASTANOVANJAZRNOPCINA") = result("ZRNOPCINA")
             m_BaseMethods.SetValue("OPCINASTANOVANJAZRNOPCINA", result("ZRNOPCINA").ToString)
             Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
         Else
             Try
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINASTANOVANJAIDOPCINE") = ""
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINASTANOVANJAIDOPCINE") = ""
                 m_BaseMethods.SetValue("OPCINASTANOVANJAIDOPCINE", "")
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINASTANOVANJANAZIVOPCINE") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINASTANOVANJANAZIVOPCINE") = DBNull.Value
                 m_BaseMethods.SetValue("OPCINASTANOVANJANAZIVOPCINE", "")
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINASTANOVANJAPRIREZ") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINASTANOVANJAPRIREZ") = DBNull.Value
                 m_BaseMethods.SetValue("OPCINASTANOVANJAPRIREZ", "")
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINASTANOVANJAVBDIOPCINA") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINASTANOVANJAVBDIOPCINA") = DBNull.Value
                 m_BaseMethods.SetValue("OPCINASTANOVANJAVBDIOPCINA", "")
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("OPCINASTANOVANJAZRNOPCINA") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("OPCINASTANOVANJAZRNOPCINA") = DBNull.Value
                 m_BaseMethods.SetValue("OPCINASTANOVANJAZRNOPCINA", "")
 
             Catch doe As Exception
@@ -273,17 +273,17 @@ Partial Public Class RADNIKFormUserControl
         'popunjavanje kontrola
 
         If Not result Is Nothing Then
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA") = result("IDSKUPPOREZAIDOPRINOSA")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA") = result("IDSKUPPOREZAIDOPRINOSA")
             m_BaseMethods.SetValue("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA", result("IDSKUPPOREZAIDOPRINOSA").ToString)
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA") = result("NAZIVSKUPPOREZAIDOPRINOSA")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA") = result("NAZIVSKUPPOREZAIDOPRINOSA")
             m_BaseMethods.SetValue("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA", result("NAZIVSKUPPOREZAIDOPRINOSA").ToString)
             Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
         Else
             Try
                 ' The key takes no null: 0, the editor's empty value, stands for none.
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA") = 0
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA") = 0
                 m_BaseMethods.SetValue("RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA", "0")
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA") = DBNull.Value
                 m_BaseMethods.SetValue("RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA", "")
 
             Catch doe As Exception
@@ -382,33 +382,33 @@ Partial Public Class RADNIKFormUserControl
         'popunjavanje kontrola
 
         If Not result Is Nothing Then
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("IDBANKE") = result("IDBANKE")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDBANKE") = result("IDBANKE")
             m_BaseMethods.SetValue("IDBANKE", result("IDBANKE").ToString)
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("NAZIVBANKE1") = result("NAZIVBANKE1")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVBANKE1") = result("NAZIVBANKE1")
             m_BaseMethods.SetValue("NAZIVBANKE1", result("NAZIVBANKE1").ToString)
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("NAZIVBANKE2") = result("NAZIVBANKE2")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVBANKE2") = result("NAZIVBANKE2")
             m_BaseMethods.SetValue("NAZIVBANKE2", result("NAZIVBANKE2").ToString)
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("NAZIVBANKE3") = result("NAZIVBANKE3")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVBANKE3") = result("NAZIVBANKE3")
             m_BaseMethods.SetValue("NAZIVBANKE3", result("NAZIVBANKE3").ToString)
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("VBDIBANKE") = result("VBDIBANKE")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("VBDIBANKE") = result("VBDIBANKE")
             m_BaseMethods.SetValue("VBDIBANKE", result("VBDIBANKE").ToString)
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("ZRNBANKE") = result("ZRNBANKE")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("ZRNBANKE") = result("ZRNBANKE")
             m_BaseMethods.SetValue("ZRNBANKE", result("ZRNBANKE").ToString)
             Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
         Else
             Try
                 ' The key takes no null: 0, the editor's empty value, stands for none.
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("IDBANKE") = 0
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDBANKE") = 0
                 m_BaseMethods.SetValue("IDBANKE", "0")
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("NAZIVBANKE1") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVBANKE1") = DBNull.Value
                 m_BaseMethods.SetValue("NAZIVBANKE1", "")
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("NAZIVBANKE2") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVBANKE2") = DBNull.Value
                 m_BaseMethods.SetValue("NAZIVBANKE2", "")
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("NAZIVBANKE3") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVBANKE3") = DBNull.Value
                 m_BaseMethods.SetValue("NAZIVBANKE3", "")
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("VBDIBANKE") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("VBDIBANKE") = DBNull.Value
                 m_BaseMethods.SetValue("VBDIBANKE", "")
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("ZRNBANKE") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("ZRNBANKE") = DBNull.Value
                 m_BaseMethods.SetValue("ZRNBANKE", "")
 
             Catch doe As Exception
@@ -506,16 +506,16 @@ Partial Public Class RADNIKFormUserControl
         'popunjavanje kontrola
 
         If Not result Is Nothing Then
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("IDBENEFICIRANI") = result("IDBENEFICIRANI")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDBENEFICIRANI") = result("IDBENEFICIRANI")
             m_BaseMethods.SetValue("IDBENEFICIRANI", result("IDBENEFICIRANI").ToString)
-            CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("NAZIVBENEFICIRANI") = result("NAZIVBENEFICIRANI")
+            Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVBENEFICIRANI") = result("NAZIVBENEFICIRANI")
             m_BaseMethods.SetValue("NAZIVBENEFICIRANI", result("NAZIVBENEFICIRANI").ToString)
             Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0).EndEdit()
         Else
             Try
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("IDBENEFICIRANI") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("IDBENEFICIRANI") = DBNull.Value
                 m_BaseMethods.SetValue("IDBENEFICIRANI", "")
-                CType(Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0), RADNIKDataSet.RADNIKRow)("NAZIVBENEFICIRANI") = DBNull.Value
+                Me.RADNIKController.RADNIKDataSet.RADNIK.Rows(0)("NAZIVBENEFICIRANI") = DBNull.Value
                 m_BaseMethods.SetValue("NAZIVBENEFICIRANI", "")
 
             Catch doe As Exception
