@@ -598,7 +598,7 @@ End Sub
 
         ' The grid row's ListObject is a DataRowView. Writing to its underlying DataRow
         ' updates every copied column in the dataset at once, not only the clicked cell.
-        dataRowToUpdate = CType(CType(e.Cell.Row.ListObject, DataRowView).Row(), DataRow)
+        dataRowToUpdate = CType(e.Cell.Row.ListObject, DataRowView).Row()
 
         ' The pick is read back from KeysRow, not from this call. When KeysRow is Nothing, the
         ' row is left untouched.

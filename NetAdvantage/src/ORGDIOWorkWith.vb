@@ -533,7 +533,7 @@ Public Class ORGDIOWorkWith
                             frmWorkWith.WorkWithController.FillByRow = m_KeysRow
                             If Me.MdiParent IsNot Nothing Then
                                 frmWorkWith.MdiParent = Me.MdiParent
-                                If CType(Me.MdiParent, Form).Site IsNot Nothing Then CType(Me.MdiParent, Form).Site.Container.Add(frmWorkWith)
+                                If Me.MdiParent.Site IsNot Nothing Then Me.MdiParent.Site.Container.Add(frmWorkWith)
                                 frmWorkWith.Show()
                             Else
                                 frmWorkWith.WorkWithController.AddTasks = True
