@@ -27,9 +27,8 @@ Partial Public Class frmRSMObrazac
                                                     "Ukoliko ste mijenjali obračun u međuvremenu, potrebno je ponovno stvoriti obrazac R-Sm." & ControlChars.CrLf & _
                                                     "Želite li to odmah učiniti tako da vam se učita novostvoreni obrazac R-Sm na temelju trenutnih podataka obračuna?", "Obrazac R-Sm", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
-                ' 6 is the value of DialogResult.Yes, so regeneration happens only when the user
-                ' confirms.
-                If pr = 6 Then
+                ' Regeneration happens only when the user confirms.
+                If pr = DialogResult.Yes Then
                     Dim frm1 As New frmUnosPojma
                     frm1.TextBox1.MaxLength = 4
                     ' Column 1 of the first row is used as the existing report's identifier, both
