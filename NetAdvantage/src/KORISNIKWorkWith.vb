@@ -149,8 +149,8 @@ Public Class KORISNIKWorkWith
     Private Sub EnterEditModeOnFilter()
         userControlDataGridKORISNIK.DataGrid.Focus()
         userControlDataGridKORISNIK.DataGrid.ActiveCell = userControlDataGridKORISNIK.DataGrid.Rows.FilterRow.Cells(0)
-        userControlDataGridKORISNIK.DataGrid.PerformAction(CType(35, Infragistics.Win.UltraWinGrid.UltraGridAction), False, False)
-        userControlDataGridKORISNIK.DataGrid.PerformAction(CType(24, Infragistics.Win.UltraWinGrid.UltraGridAction), False, False)
+        userControlDataGridKORISNIK.DataGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, False, False)
+        userControlDataGridKORISNIK.DataGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode, False, False)
     End Sub
 
     Private Sub SelectFirstRowInGrid()
