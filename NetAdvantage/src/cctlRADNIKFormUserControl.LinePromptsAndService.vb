@@ -291,23 +291,23 @@ Partial Public Class cctlRADNIKFormUserControl
 
 
     Private Sub textIPIDENTIFIKATOR_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles textIPIDENTIFIKATOR.KeyPress
-        ' ChrW(13) is the Enter key. Pressing Enter in the last field of a tab moves to the next
+        ' ControlChars.Cr is the Enter key. Pressing Enter in the last field of a tab moves to the next
         ' tab, and tab 2 leads back to tab 0.
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Me.UltraTabControl1.SelectedTab = Me.UltraTabControl1.Tabs(1)
         End If
     End Sub
 
 
     Private Sub datePickerDATUMPRESTANKARADNOGODNOSA_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles datePickerDATUMPRESTANKARADNOGODNOSA.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Me.UltraTabControl1.SelectedTab = Me.UltraTabControl1.Tabs(2)
         End If
     End Sub
 
 
     Private Sub textIDBRACNOSTANJE_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles textIDBRACNOSTANJE.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Me.UltraTabControl1.SelectedTab = Me.UltraTabControl1.Tabs(0)
         End If
     End Sub

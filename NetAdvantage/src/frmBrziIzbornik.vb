@@ -98,7 +98,7 @@ Public Class frmBrziIzbornik
   End Sub
 
     Private Sub frmBrziIzbornik_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        If (e.KeyChar = Chr(13)) Then
+        If (e.KeyChar = ControlChars.Cr) Then
             If lsvIzbor.SelectedItems.Count > 0 Then
                 Dim de As DictionaryEntry = m_alIzbor.Item(lsvIzbor.SelectedItems.Item(0).Index)
                 m_sMyChoice = de.Key

@@ -84,7 +84,7 @@ Public Class frmKarticeObustava
 
     End Sub
     Private Sub PretvoriEnterUTab(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If e.KeyChar = ChrW(13) Then SendKeys.Send("{TAB}")
+        If e.KeyChar = ControlChars.Cr Then SendKeys.Send("{TAB}")
     End Sub
     Private Sub Kontrola_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
         sender.SelectAll()
@@ -132,7 +132,7 @@ Public Class frmKarticeObustava
     End Sub
 
     Private Sub ucboDoRadnika_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ucboDoRadnika.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
             Application.DoEvents()
 
