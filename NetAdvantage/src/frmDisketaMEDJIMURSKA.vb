@@ -191,7 +191,7 @@ Public Class frmDisketaMEDJIMURSKA
                 objKartice.Write(VGHelper.DBFunkcije.BrojVodeceNule(sMBOJPJ, 10, 0, False, "") & "*")
                 objKartice.Write("*")
                 objKartice.Write(sOpisPlacanjaBanke & "*")
-                objKartice.Write(Chr(13) & Chr(10))
+                objKartice.Write(vbCrLf)
             Next
 
             End Using

@@ -175,7 +175,7 @@ Public Class frmDisketaOTP
             RedoviTxt.Write("0") 'rezervirano
             ' CRLF is written explicitly, so the line ending does not depend on the writer's
             ' NewLine setting.
-            RedoviTxt.Write(Chr(13) & Chr(10))
+            RedoviTxt.Write(vbCrLf)
 
             'slogovi plaćanja
             For i As Integer = 0 To dt.Rows.Count - 1
@@ -192,7 +192,7 @@ Public Class frmDisketaOTP
                 ' match only for a 17-character account.
                 RedoviTxt.Write(Space(122)) 'rezervirano
                 RedoviTxt.Write("3") 'vrsta glave naloga
-                RedoviTxt.Write(Chr(13) & Chr(10))
+                RedoviTxt.Write(vbCrLf)
 
             Next
 

@@ -138,7 +138,7 @@ Public Class frmDisketaPBZ
                 sw.Write(utxtPozivNaBrojZaduzenja.Text.PadRight(22)) ' 4. POZIV NA BROJ ZADUZENJE
                 sw.Write(New String(" "c, 3)) ' PRAZNO
                 ' Each record ends with an explicit CR LF.
-                sw.Write(Chr(13) & Chr(10))
+                sw.Write(vbCrLf)
 
                 ' Totals record, 43 characters: 1+1+5+13+8+8+7. The count and the sum must match
                 ' the detail records written below.
@@ -150,7 +150,7 @@ Public Class frmDisketaPBZ
                 sw.Write(IIf(udteDatumUplate.Text.Trim = "", "        ", CDate(udteDatumUplate.Value).ToString("ddMMyyyy"))) ' 14. DATUM UPLATE
                 sw.Write(BrojVodeceNule(utxtOznakaPodruznice.Text, 8)) ' 15. MATIČN BROJ PLACATELJA (opcionalno i nepotrebno)
                 sw.Write(New String(" "c, 7)) ' 16. UPRAZNO
-                sw.Write(Chr(13) & Chr(10))
+                sw.Write(vbCrLf)
 
                 'DETALJI
                 For iRow As Integer = 0 To dtDataReport.Rows.Count - 1
@@ -163,7 +163,7 @@ Public Class frmDisketaPBZ
                     sw.Write(Space(1)) ' 4. PRAZNO
                     sw.Write(BrojVodeceNule(N20(dtDataReport.Rows(iRow)("UKUPNOZAISPLATU")), 13, 2)) ' 5. UKUPAN IZNOS KOJI TERETI RACUN KORISNIKA
                     sw.Write(New String(" "c, 13)) ' 16. OSTALO - razrada po potrebi
-                    sw.Write(Chr(13) & Chr(10))
+                    sw.Write(vbCrLf)
                 Next
 
                 sw.Close()
