@@ -9,11 +9,11 @@ Partial Public Class cfrmRADNIKWorkWith
         Dim CaptionAddon As String = ""
         userControlDataGridRADNIK.FillMethod = "FillByOPCINARADAIDOPCINE"
 
-        CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).FillByOPCINARADAIDOPCINEOPCINARADAIDOPCINE = CStr(GetValueFromRow("IDOPCINE", "OPCINARADAIDOPCINE"))
+        userControlDataGridRADNIK.FillByOPCINARADAIDOPCINEOPCINARADAIDOPCINE = CStr(GetValueFromRow("IDOPCINE", "OPCINARADAIDOPCINE"))
 
         ' The addon starts with a comma that Substring(1) removes later. For example, key 12 gives
         ' ",12 ", and the caption ends in "12 ".
-        CaptionAddon &= "," & CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).FillByOPCINARADAIDOPCINEOPCINARADAIDOPCINE.ToString & " "
+        CaptionAddon &= "," & userControlDataGridRADNIK.FillByOPCINARADAIDOPCINEOPCINARADAIDOPCINE.ToString & " "
 
         ' The caption is rebuilt only when the fill-by row has no description of its own.
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
@@ -31,9 +31,9 @@ Partial Public Class cfrmRADNIKWorkWith
         Dim CaptionAddon As String = ""
         userControlDataGridRADNIK.FillMethod = "FillByRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA"
 
-        CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).FillByRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSARADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA = CInt(GetValueFromRow("IDSKUPPOREZAIDOPRINOSA", "RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA"))
+        userControlDataGridRADNIK.FillByRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSARADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA = CInt(GetValueFromRow("IDSKUPPOREZAIDOPRINOSA", "RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA"))
 
-        CaptionAddon &= "," & CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).FillByRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSARADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA.ToString & " "
+        CaptionAddon &= "," & userControlDataGridRADNIK.FillByRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSARADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA.ToString & " "
 
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
             If m_SelectRow Then
@@ -58,7 +58,7 @@ Partial Public Class cfrmRADNIKWorkWith
     Private Sub SelectRowEvent()
         Dim idx As Integer
 
-        idx = CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).DataGrid.CurrentRowIndex
+        idx = userControlDataGridRADNIK.DataGrid.CurrentRowIndex
 
         ' CurrentRowIndex is -1 when no row is current. In that case the user gets a message and
         ' the form stays open.
@@ -89,7 +89,7 @@ Partial Public Class cfrmRADNIKWorkWith
 
         If saveFileDialog.ShowDialog() = DialogResult.OK Then
             Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
-            excelExporter.Export(CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).DataGrid, saveFileDialog.FileName)
+            excelExporter.Export(userControlDataGridRADNIK.DataGrid, saveFileDialog.FileName)
             ' After the export, the saved file opens in whatever program is registered for .xls.
             System.Diagnostics.Process.Start(saveFileDialog.FileName)
         End If
@@ -103,7 +103,7 @@ Partial Public Class cfrmRADNIKWorkWith
 
     Private Sub ultraExplorerBar1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles UltraExplorerBar1.KeyDown
         If Not MdiParent Is Nothing AndAlso Not MdiParent.ActiveMdiChild Is Me Then Return
-        If CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).DataGrid.GridLoading Then Exit Sub
+        If userControlDataGridRADNIK.DataGrid.GridLoading Then Exit Sub
 
     End Sub
 
@@ -112,7 +112,7 @@ Partial Public Class cfrmRADNIKWorkWith
         ' Commands run only when this form is the active MDI child and the grid has finished
         ' loading.
         If Not MdiParent Is Nothing AndAlso Not MdiParent.ActiveMdiChild Is Me Then Return
-        If CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).DataGrid.GridLoading Then Exit Sub
+        If userControlDataGridRADNIK.DataGrid.GridLoading Then Exit Sub
 
         ' Select which item was ticked... 
         If m_LastMouseDown = MouseButtons.Left AndAlso (TryCast(e.Item.Key, String) IsNot Nothing) Then
@@ -173,17 +173,17 @@ Partial Public Class cfrmRADNIKWorkWith
     End Sub
 
     Private Sub DataGrid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        If CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).DataGrid.GridLoading Then Exit Sub
+        If userControlDataGridRADNIK.DataGrid.GridLoading Then Exit Sub
 
         ' Both an active row and an active cell are needed, so a double-click that doesn't leave a
         ' cell active doesn't open the edit form.
-        If Not CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).DataGrid.ActiveRow Is Nothing AndAlso Not CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).DataGrid.ActiveCell Is Nothing Then
+        If Not userControlDataGridRADNIK.DataGrid.ActiveRow Is Nothing AndAlso Not userControlDataGridRADNIK.DataGrid.ActiveCell Is Nothing Then
             Update_Click(sender, e)
         End If
     End Sub
 
     Private Sub DataGrid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles userControlDataGridRADNIK.KeyDown
-        If CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).DataGrid.GridLoading Then Exit Sub
+        If userControlDataGridRADNIK.DataGrid.GridLoading Then Exit Sub
 
         If e.KeyCode = Keys.Delete Then
             ' Plain Delete removes the employee and then moves to the first row. Shift+Delete
@@ -233,7 +233,7 @@ Partial Public Class cfrmRADNIKWorkWith
         KeyUpEvents(sender, e)
     End Sub
     Private Sub KeyUpEvents(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).DataGrid.GridLoading Then Exit Sub
+        If userControlDataGridRADNIK.DataGrid.GridLoading Then Exit Sub
 
         ' Insert adds a new employee. Ctrl+Insert adds a copy of the current one, and Shift+Insert
         ' adds a row to the active detail grid.
@@ -274,9 +274,9 @@ Partial Public Class cfrmRADNIKWorkWith
     Private Sub DataGrid_SetFocus()
         ' The first row is activated only when the grid has rows, so an empty list is left with no
         ' active row.
-        If CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).DataGrid.Rows.Count > 0 AndAlso _
-            Not CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).DataGrid.Rows(0) Is Nothing Then
-            CType(userControlDataGridRADNIK, NetAdvantage.Components.RADNIKUserDataGrid).DataGrid.Rows(0).Activate()
+        If userControlDataGridRADNIK.DataGrid.Rows.Count > 0 AndAlso _
+            Not userControlDataGridRADNIK.DataGrid.Rows(0) Is Nothing Then
+            userControlDataGridRADNIK.DataGrid.Rows(0).Activate()
         End If
     End Sub
 
