@@ -169,7 +169,7 @@ Partial Public Class cfrmRADNIKForm
 
     Private Sub ultraToolbarsManager1_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles ultraToolbarsManager1.ToolClick
         Dim _popupMenuTool As PopupMenuTool
-        Select Case CType(e, Infragistics.Win.UltraWinToolbars.ToolEventArgs).Tool.Key
+        Select Case e.Tool.Key
             Case "Close"
                 Me.Close()
             Case "Save and Close"
@@ -179,13 +179,13 @@ Partial Public Class cfrmRADNIKForm
             Case "SaveAndNew"
                 Me.ConfirmAndNew()
             Case "New"
-                If TypeOf CType(e, Infragistics.Win.UltraWinToolbars.ToolEventArgs).Tool Is PopupMenuTool Then
-                    _popupMenuTool = CType(CType(e, Infragistics.Win.UltraWinToolbars.ToolEventArgs).Tool, PopupMenuTool)
+                If TypeOf e.Tool Is PopupMenuTool Then
+                    _popupMenuTool = CType(e.Tool, PopupMenuTool)
                     _popupMenuTool.ShowPopup()
                 End If
             Case "View"
-                If TypeOf CType(e, Infragistics.Win.UltraWinToolbars.ToolEventArgs).Tool Is PopupMenuTool Then
-                    _popupMenuTool = CType(CType(e, Infragistics.Win.UltraWinToolbars.ToolEventArgs).Tool, PopupMenuTool)
+                If TypeOf e.Tool Is PopupMenuTool Then
+                    _popupMenuTool = CType(e.Tool, PopupMenuTool)
                     _popupMenuTool.ShowPopup()
                 End If
         End Select
