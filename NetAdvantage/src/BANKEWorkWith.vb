@@ -106,10 +106,10 @@ Public Class BANKEWorkWith
         If m_SelectRow = True Then
             Me.Text = "  Banke: " & m_Resources.GetString("Select")
             ' The cast to UltraGrid is needed to reach DoubleClickRow.
-            AddHandler CType(userControlDataGridBANKE.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).DoubleClickRow, AddressOf Select_Double_Click
+            AddHandler userControlDataGridBANKE.DataGrid.DoubleClickRow, AddressOf Select_Double_Click
         Else
             Me.Text = "  Banke"
-            AddHandler CType(userControlDataGridBANKE.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).DoubleClickRow, AddressOf DataGrid_DoubleClickRow
+            AddHandler userControlDataGridBANKE.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If
 
         AddHandler userControlDataGridBANKE.DataGrid.KeyDown, AddressOf DataGrid_KeyDown

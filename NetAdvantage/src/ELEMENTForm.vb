@@ -48,15 +48,15 @@ Public Class ELEMENTForm
             ' in Delete mode, so clicking it still runs Confirm(True), without the required-field
             ' check, as with the Delete key.
             With ultraToolbarsManager1.Toolbars("Main").Tools.Item(0)
-                CType(.SharedProps, Infragistics.Win.UltraWinToolbars.ToolPropsBase).AppearancesSmall.Appearance.Image = 1
-                CType(.SharedProps, Infragistics.Win.UltraWinToolbars.ToolPropsBase).Caption = "Delete - " & m_Resources.GetString("captiondelete")
+                .SharedProps.AppearancesSmall.Appearance.Image = 1
+                .SharedProps.Caption = "Delete - " & m_Resources.GetString("captiondelete")
                 .SharedProps.CustomizerCaption = m_Resources.GetString("captiondelete")
             End With
 
 
         Else
             With ultraToolbarsManager1.Toolbars("Main").Tools.Item(0)
-                CType(.SharedProps, Infragistics.Win.UltraWinToolbars.ToolPropsBase).Caption = "F3 - " & m_Resources.GetString("captionSaveAndClose")
+                .SharedProps.Caption = "F3 - " & m_Resources.GetString("captionSaveAndClose")
                 .SharedProps.CustomizerCaption = m_Resources.GetString("captionSaveAndClose")
             End With
 
@@ -69,9 +69,9 @@ Public Class ELEMENTForm
 
 
                 With ButtonTool7
-                    CType(.SharedProps, Infragistics.Win.UltraWinToolbars.ToolPropsBase).Caption = "Shift+F3 - " & m_Resources.GetString("captionSaveAndNew")
+                    .SharedProps.Caption = "Shift+F3 - " & m_Resources.GetString("captionSaveAndNew")
                     .SharedProps.CustomizerCaption = m_Resources.GetString("captionSaveAndNew")
-                    CType(.SharedProps, Infragistics.Win.UltraWinToolbars.ToolPropsBase).AppearancesSmall.Appearance.Image = 5
+                    .SharedProps.AppearancesSmall.Appearance.Image = 5
                 End With
 
                 ultraToolbarsManager1.Toolbars("Main").Tools.AddTool("SaveAndNew")
@@ -82,9 +82,9 @@ Public Class ELEMENTForm
         ultraToolbarsManager1.Tools.Add(ButtonTool8)
 
         With ButtonTool8
-            CType(.SharedProps, Infragistics.Win.UltraWinToolbars.ToolPropsBase).Caption = "Esc - " & m_Resources.GetString("captionCloseweb")
+            .SharedProps.Caption = "Esc - " & m_Resources.GetString("captionCloseweb")
             .SharedProps.CustomizerCaption = m_Resources.GetString("captionCloseweb")
-            CType(.SharedProps, Infragistics.Win.UltraWinToolbars.ToolPropsBase).AppearancesSmall.Appearance.Image = 1
+            .SharedProps.AppearancesSmall.Appearance.Image = 1
         End With
 
         ultraToolbarsManager1.Toolbars("Main").Tools.AddTool("Close")

@@ -63,7 +63,7 @@ Public Class KORISNIKForm
             ' Tools before the toolbar can add it by key.
             If (Me.KORISNIKController.Mode = VallevanMode.Insert) Then
                 Dim saveAndNew As ButtonTool = New ButtonTool("SaveAndNew")
-                Me.ultraToolbarsManager1.Tools.Add(CType(saveAndNew, ToolBase))
+                Me.ultraToolbarsManager1.Tools.Add(saveAndNew)
                 saveAndNew.SharedProps.Caption = "Shift+F3 - " & m_Resources.GetString("captionSaveAndNew")
                 saveAndNew.SharedProps.CustomizerCaption = m_Resources.GetString("captionSaveAndNew")
                 saveAndNew.SharedProps.AppearancesSmall.Appearance.Image = 5
@@ -72,7 +72,7 @@ Public Class KORISNIKForm
         End If
 
         Dim close As ButtonTool = New ButtonTool("Close")
-        Me.ultraToolbarsManager1.Tools.Add(CType(close, ToolBase))
+        Me.ultraToolbarsManager1.Tools.Add(close)
         close.SharedProps.Caption = "Esc - " & m_Resources.GetString("captionCloseweb")
         close.SharedProps.CustomizerCaption = m_Resources.GetString("captionCloseweb")
         close.SharedProps.AppearancesSmall.Appearance.Image = 1

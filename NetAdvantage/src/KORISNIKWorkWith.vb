@@ -54,7 +54,7 @@ Public Class KORISNIKWorkWith
     ''' </summary>
     Public Property WorkWithController() As WorkWithController
         Get
-            Return CType(m_WorkWithController, WorkWithController)
+            Return m_WorkWithController
         End Get
         Set(ByVal Value As WorkWithController)
             m_WorkWithController = Value
