@@ -151,8 +151,8 @@ Public Class frmDisketaHPB
             sw.Write(sNazivPartnera.PadRight(21)) ' (21) Naziv poduzeća
             ' An empty date editor writes six spaces so the record width holds. Otherwise the date
             ' is day, month and two-digit year, six digits in all.
-            sw.Write(IIf((CType(udteDatumUplate, Infragistics.Win.UltraWinEditors.UltraWinEditorMaskedControlBase).Text.Trim = ""), "      ", CType(udteDatumUplate.Value, Date).ToString("ddMMyy"))) ' (6) Datum uplate
-            sw.Write(IIf((CType(udteDatumUplate, Infragistics.Win.UltraWinEditors.UltraWinEditorMaskedControlBase).Text.Trim = ""), "      ", CType(udteDatumUplate.Value, Date).ToString("ddMMyy"))) ' (6) Datum valute
+            sw.Write(IIf((udteDatumUplate.Text.Trim = ""), "      ", CType(udteDatumUplate.Value, Date).ToString("ddMMyy"))) ' (6) Datum uplate
+            sw.Write(IIf((udteDatumUplate.Text.Trim = ""), "      ", CType(udteDatumUplate.Value, Date).ToString("ddMMyy"))) ' (6) Datum valute
             sw.Write(BrojVodeceNule(nUkupnoNaIsplatu, 13, 2, False, "")) ' (13) iznos za zaduženje
             sw.Write(StrDup(60, "0"c)) ' (60) slobodno polje za banku
             sw.Write(Space(11)) ' (11) slobodno polje za banku
@@ -168,7 +168,7 @@ Public Class frmDisketaHPB
                 sw.Write(Space(10)) ' (10) broj modela 
                 sw.Write(BrojVodeceNule(N20(dtbIsplate.Rows(nIsplata).Item("TEKUCI")), 11, 0, False, "")) ' (11) Preduzece koje treba platiti iznos
                 sw.Write(BrojVodeceNule(N20(dtbIsplate.Rows(nIsplata).Item("UKUPNOZAISPLATU")), 9, 2, False, "")) ' (9) iznos za isplatu
-                sw.Write(IIf((CType(udteDatumUplate, Infragistics.Win.UltraWinEditors.UltraWinEditorMaskedControlBase).Text.Trim = ""), "      ", CType(udteDatumUplate.Value, Date).ToString("ddMMyy"))) ' (6) Datum valute
+                sw.Write(IIf((udteDatumUplate.Text.Trim = ""), "      ", CType(udteDatumUplate.Value, Date).ToString("ddMMyy"))) ' (6) Datum valute
                 sw.Write(Space(73)) ' (73) Slobodno polje
                 sw.Write("0") ' (1) Tip sloga
                 sw.Write(vbCrLf)  ' nova linija
@@ -196,7 +196,7 @@ Public Class frmDisketaHPB
         udteDatumUplate.Value = DateTime.Today
         Me.udteDatumUplate.Focus()
         Me.udteDatumUplate.Select()
-        CType(Me.udteDatumUplate, Infragistics.Win.UltraWinEditors.UltraWinEditorMaskedControlBase).SelectAll()
+        Me.udteDatumUplate.SelectAll()
         AddHandler udteDatumUplate.KeyPress, AddressOf VGHelper.InfraCustom.G_PretvoriEnterUTab_UltraKeyPress
     End Sub
 
