@@ -428,7 +428,6 @@ Public Class BANKEWorkWith
 
 
         Try
-            Dim fillByMethod As String = m_FillByMethod
 
             userControlDataGridBANKE.FillMethod = "Fill"
             userControlDataGridBANKE.Fill()

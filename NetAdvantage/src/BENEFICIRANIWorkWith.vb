@@ -420,7 +420,6 @@ Public Class BENEFICIRANIWorkWith
     Public Overridable Sub FillData()
 
         Try
-            Dim sFillByMethod As String = m_FillByMethod
             ' Loads through the grid's "Fill" method. Only Vallevan.Exception is caught and shown,
             ' and anything else reaches the caller.
             Me.userControlDataGridBENEFICIRANI.FillMethod = "Fill"

@@ -396,7 +396,6 @@ Public Class BRACNOSTANJEWorkWith
     Public Overridable Sub FillData()
 
         Try
-            Dim currentFillMethod As String = Me.m_FillByMethod
 
             ' Only ValleVan.Exception is caught; any other exception leaves this method.
             Me.userControlDataGridBRACNOSTANJE.FillMethod = "Fill"

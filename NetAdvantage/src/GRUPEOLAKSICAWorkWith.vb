@@ -411,7 +411,6 @@ Partial Public Class GRUPEOLAKSICAWorkWith
 
 	Public Overridable Sub FillData()
 		Try
-			Dim fillByMethod As String = m_FillByMethod
 			Me.userControlDataGridGRUPEOLAKSICA.FillMethod = "Fill"
 			Me.userControlDataGridGRUPEOLAKSICA.Fill()
 		Catch vallevanEx As Vallevan.Exception

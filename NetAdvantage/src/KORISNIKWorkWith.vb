@@ -399,8 +399,6 @@ Public Class KORISNIKWorkWith
 
         Try
 
-            Dim oldMethod As String = m_FillByMethod
-
             userControlDataGridKORISNIK.FillMethod = "Fill"
 
             userControlDataGridKORISNIK.Fill()
