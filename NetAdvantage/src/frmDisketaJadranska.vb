@@ -90,7 +90,6 @@ Public Class frmDisketaJadranska
     ''' </summary>
     Private Function SnimiDisketuZABA(ByVal sDatoteka As String) As Boolean
         Try
-            Dim sSQL As String = "0"
             Dim DBConnection As New SqlConnection(g_sCnnString)
             Dim DBCommand As New SqlCommand
             Dim dbDataAdapter As New SqlDataAdapter(DBCommand)

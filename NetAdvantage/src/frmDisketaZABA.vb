@@ -90,8 +90,6 @@ Public Class frmDisketaZABA
     Private Function SnimiDisketuZABA(ByVal sDatoteka As String) As Boolean
         Dim MyStreamWriter As StreamWriter = Nothing
         Try
-            Dim sSelect As String
-
             Dim sInterniBroj As String = CStr(utxtInterniBrojPoslovnice.Value)
 
             Dim sVBDINaloda As String = "0"
