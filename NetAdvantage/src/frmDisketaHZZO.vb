@@ -94,9 +94,9 @@ Public Class frmDisketaHZZO
                     strUKIJ += KontrolniBroj(strUKIJ)
                     sDatoteka += "up5924-" + rkdp.Text + "-" + strUKIJ
 
-                    ' On failure, SnimiDisketuPBZ has already shown its own error, so the user
+                    ' On failure, SnimiDisketuHZZO has already shown its own error, so the user
                     ' sees two messages.
-                    If SnimiDisketuPBZ(sDatoteka) Then
+                    If SnimiDisketuHZZO(sDatoteka) Then
                         Dim sTekst As String = "Disketa za HZZO uspješno generirana!" + vbCrLf + vbCrLf
                         sTekst += "Izlazna datoteka spremljena kao: " + sDatoteka
                         MessageBox.Show(sTekst, "Disketa za banku", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -121,7 +121,7 @@ Public Class frmDisketaHZZO
     ''' Writes a header line starting with "0:" and then one "1:" line per matching deduction row,
     ''' with fields separated by ':'. Errors are shown here and reported to the caller as False.
     ''' </summary>
-    Private Function SnimiDisketuPBZ(ByVal sDatoteka As String) As Boolean
+    Private Function SnimiDisketuHZZO(ByVal sDatoteka As String) As Boolean
         Dim sw As IO.StreamWriter = Nothing
         Try
 

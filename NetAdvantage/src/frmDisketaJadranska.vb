@@ -61,7 +61,7 @@ Public Class frmDisketaJadranska
                 sDatoteka = IIf(dlg.SelectedPath.Substring(dlg.SelectedPath.Length - 1, 1) = "\", dlg.SelectedPath, dlg.SelectedPath & "\")
                 sDatoteka &= "PLACA.TXT"
 
-                If SnimiDisketuZABA(sDatoteka) Then
+                If SnimiDisketuJadranska(sDatoteka) Then
                     MessageBox.Show("Disketa za " & m_sNazivBankeGenitiv & " uspješno generirana!" & vbCrLf & vbCrLf & _
                                     "Izlazna datoteka spremljena kao: " & sDatoteka, "Disketa za banku", _
                                     MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -88,7 +88,7 @@ Public Class frmDisketaJadranska
     ''' <summary>
     ''' Returns True only after the whole file has been written and closed.
     ''' </summary>
-    Private Function SnimiDisketuZABA(ByVal sDatoteka As String) As Boolean
+    Private Function SnimiDisketuJadranska(ByVal sDatoteka As String) As Boolean
         Try
             Dim DBConnection As New SqlConnection(g_sCnnString)
             Dim DBCommand As New SqlCommand
