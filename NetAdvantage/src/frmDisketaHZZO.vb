@@ -23,7 +23,7 @@ Public Class frmDisketaHZZO
     ''' <summary>
     ''' KeyPreview is on, so F9, F5 and Escape reach the form even while an editor has focus.
     ''' </summary>
-    Private Sub frmDisketaPBZ_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmDisketaHZZO_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.F9
                 Call Generiraj()
@@ -208,7 +208,7 @@ Public Class frmDisketaHZZO
     ''' gm_sIDObracun must be set before the form loads. If the fill fails, DV stays bound to the
     ''' empty table and Generiraj reports no deductions.
     ''' </summary>
-    Private Sub frmDisketaPBZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDisketaHZZO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         udteDatumUplate.Value = Today
         udteDatumUplate.Focus()
         udteDatumUplate.Select()

@@ -25,7 +25,7 @@ Public Class frmDisketaJadranska
     Private m_sNazivBankeGenitiv As String = "Jadranska banka d.d."
     Private m_sVBDIBanka As String = "2411006"
 
-    Private Sub frmDisketaZABA_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmDisketaJadranska_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Form KeyPreview is on, so F9 and Esc reach this handler even while the text box has
         ' focus.
         Select Case e.KeyCode
@@ -177,7 +177,7 @@ Public Class frmDisketaJadranska
 
     End Function
 
-    Private Sub frmDisketaZABA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDisketaJadranska_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim DBConnection As New SqlConnection(g_sCnnString)
         Dim DBCommand As New SqlCommand
         Dim dbDataAdapter As New SqlDataAdapter(DBCommand)

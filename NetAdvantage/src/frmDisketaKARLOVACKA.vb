@@ -17,7 +17,7 @@ Public Class frmDisketaKARLOVACKA
   ''' <summary>
   ''' F9 and Esc reach this handler from any focused control because KeyPreview is True on the form.
   ''' </summary>
-  Private Sub frmDisketaZABA_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+  Private Sub frmDisketaKARLOVACKA_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
     Select Case e.KeyCode
       Case Keys.F9
         Generiraj()
@@ -116,7 +116,7 @@ Public Class frmDisketaKARLOVACKA
     End Try
   End Function
 
-  Private Sub frmDisketaZABA_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub frmDisketaKARLOVACKA_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Dim cnnDB As New SqlClient.SqlConnection(g_sCnnString)
     Dim cmComm As New SqlClient.SqlCommand
     Dim adpAdapter As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter(cmComm)

@@ -19,7 +19,7 @@ Public Class frmDisketaSlavonska
     ''' KeyPreview is on in the designer, so F9 and Esc reach this handler even while an editor has
     ''' focus.
     ''' </summary>
-    Private Sub frmDisketaZABA_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmDisketaSlavonska_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.F9
                 Generiraj()

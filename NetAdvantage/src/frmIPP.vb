@@ -2,7 +2,7 @@ Public Class frmIPP
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub frmZbirnaListaIznosa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmIPP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.cn.ConnectionString = g_sCnnString
 

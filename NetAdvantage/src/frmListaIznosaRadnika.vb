@@ -16,7 +16,7 @@ Partial Public Class frmListaIznosaRadnika
         End If
     End Sub
 
-    Private Sub frmZbirnaListaIznosa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListaIznosaRadnika_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This replaces the connection string set in the designer.
         cn.ConnectionString = g_sCnnString
         ' Two digits, e.g. March gives "03", to match the "nn" mask and the VarChar(2) parameter.
