@@ -163,13 +163,13 @@ Public Partial Class DOPRINOSForm
                 ConfirmAndNew()
             Case "New"
                 If TypeOf e.Tool Is Infragistics.Win.UltraWinToolbars.PopupMenuTool Then
-                    Dim tlmenput As Infragistics.Win.UltraWinToolbars.PopupMenuTool = CType(e.Tool, Infragistics.Win.UltraWinToolbars.PopupMenuTool)
-                    tlmenput.ShowPopup()
+                    Dim popupMenu As Infragistics.Win.UltraWinToolbars.PopupMenuTool = CType(e.Tool, Infragistics.Win.UltraWinToolbars.PopupMenuTool)
+                    popupMenu.ShowPopup()
                 End If
             Case "View"
                 If TypeOf e.Tool Is Infragistics.Win.UltraWinToolbars.PopupMenuTool Then
-                    Dim tlmenput As Infragistics.Win.UltraWinToolbars.PopupMenuTool = CType(e.Tool, Infragistics.Win.UltraWinToolbars.PopupMenuTool)
-                    tlmenput.ShowPopup()
+                    Dim popupMenu As Infragistics.Win.UltraWinToolbars.PopupMenuTool = CType(e.Tool, Infragistics.Win.UltraWinToolbars.PopupMenuTool)
+                    popupMenu.ShowPopup()
                 End If
         End Select
     End Sub
