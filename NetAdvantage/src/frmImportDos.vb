@@ -632,7 +632,7 @@ Public Class frmImportDos
         End If
 
 
-        Dim daHHH As New ZalbeNex.OSOBNIODBITAKDataAdapter
+        Dim daOdbitak As New ZalbeNex.OSOBNIODBITAKDataAdapter
         Dim dsOdbitak As New ZalbeNex.OSOBNIODBITAKDataSet
         Dim ds1 As New DataSet
 
@@ -665,7 +665,7 @@ Public Class frmImportDos
 
         Try
             ' Save errors are shown; the count below still reports source rows.
-            daHHH.Update(dsOdbitak)
+            daOdbitak.Update(dsOdbitak)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
