@@ -342,7 +342,6 @@ Public Class OBRACUNWorkWith
     ''' </summary>
     Public Overridable Sub FillData()
         Try
-            Dim method As String = m_FillByMethod
             userControlDataGridOBRACUN.FillMethod = "Fill"
             userControlDataGridOBRACUN.Fill()
         Catch ex As Vallevan.Exception

@@ -439,8 +439,6 @@ Public Class OPCINAWorkWith
         Try
 
             ' PA ISPUNIMO
-            Dim methodName As String = m_FillByMethod
-
             Me.userControlDataGridOPCINA.FillMethod = "Fill"
             Me.userControlDataGridOPCINA.Fill()
 

@@ -414,7 +414,6 @@ Public Class ORGDIOWorkWith
     ''' </summary>
     Public Overridable Sub FillData()
         Try
-            Dim strTemp As String = m_FillByMethod
             userControlDataGridORGDIO.FillMethod = "Fill"
             userControlDataGridORGDIO.Fill()
         Catch ex As Vallevan.Exception

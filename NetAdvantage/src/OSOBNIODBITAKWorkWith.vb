@@ -470,7 +470,6 @@ Public Class OSOBNIODBITAKWorkWith
     ''' </summary>
     Public Overridable Sub FillData()
         Try
-            Dim psave As String = m_FillByMethod
             Me.userControlDataGridOSOBNIODBITAK.FillMethod = "Fill"
             Me.userControlDataGridOSOBNIODBITAK.Fill()
         Catch myEx As Vallevan.Exception

@@ -435,7 +435,6 @@ Public Class POREZWorkWith
     Public Overridable Sub FillData()
 
         Try
-            Dim FillByMethod As String = Me.m_FillByMethod
             userControlDataGridPOREZ.FillMethod = "Fill"
             userControlDataGridPOREZ.Fill()
 

@@ -338,8 +338,6 @@ Public Class RADNOMJESTOWorkWith
     Public Overridable Sub FillData()
         Dim myex As Vallevan.Exception
         Try
-            Dim method As String
-            method = m_FillByMethod
             userControlDataGridRADNOMJESTO.FillMethod = "Fill"
             userControlDataGridRADNOMJESTO.Fill()
 

@@ -397,7 +397,6 @@ Public Class RSVRSTEOBRACUNAWorkWith
     Public Overridable Sub FillData()
         Dim ex As Vallevan.Exception
         Try
-            Dim FillByMethodLocal As String = m_FillByMethod
             userControlDataGridRSVRSTEOBRACUNA.FillMethod = "Fill"
             userControlDataGridRSVRSTEOBRACUNA.Fill()
 

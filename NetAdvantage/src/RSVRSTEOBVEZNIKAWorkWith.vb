@@ -388,7 +388,6 @@ Public Class RSVRSTEOBVEZNIKAWorkWith
     ''' </summary>
     Public Overridable Sub FillData()
         Try
-            Dim save As String = m_FillByMethod
             Me.userControlDataGridRSVRSTEOBVEZNIKA.FillMethod = "Fill"
             Me.userControlDataGridRSVRSTEOBVEZNIKA.Fill()
         Catch ex As Vallevan.Exception

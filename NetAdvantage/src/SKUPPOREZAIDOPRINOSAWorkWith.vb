@@ -397,8 +397,6 @@ Public Class SKUPPOREZAIDOPRINOSAWorkWith
    ' Fill each UserControlDataGrid
     Public Overridable Sub FillData()
         Try
-            Dim localFillByMethod As String = m_FillByMethod
-
             ' The fill method is always "Fill". Only Vallevan.Exception is caught and shown, and
             ' any other exception propagates to the caller.
             userControlDataGridSKUPPOREZAIDOPRINOSA.FillMethod = "Fill"

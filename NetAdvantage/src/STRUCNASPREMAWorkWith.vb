@@ -386,8 +386,6 @@ Partial Public Class STRUCNASPREMAWorkWith
 
         Try
 
-            Dim methodName As String = m_FillByMethod
-
             Me.userControlDataGridSTRUCNASPREMA.FillMethod = "Fill"
             userControlDataGridSTRUCNASPREMA.Fill()
 

@@ -383,8 +383,6 @@ Public Class STRUKAWorkWith
     ''' </summary>
     Public Overridable Sub FillData()
 		Try
-			Dim temp As String = m_FillByMethod
-
 			Me.userControlDataGridSTRUKA.FillMethod = "Fill"
 
             Me.userControlDataGridSTRUKA.Fill()

@@ -373,7 +373,6 @@ Public Class TIPIZNOSAWorkWith
     ''' </summary>
     Public Overridable Sub FillData()
         Try
-            Dim TempFillByMethod As String = m_FillByMethod
             userControlDataGridTIPIZNOSA.FillMethod = "Fill"
             userControlDataGridTIPIZNOSA.Fill()
         Catch e As Vallevan.Exception

@@ -448,7 +448,6 @@ Public Class TIPOLAKSICEWorkWith
     Public Overridable Sub FillData()
         Try
             ' Creates a filter expression and calls the fill method of the datagrid.
-            Dim expression As String = m_FillByMethod
             userControlDataGridTIPOLAKSICE.FillMethod = "Fill"
             userControlDataGridTIPOLAKSICE.Fill()
 

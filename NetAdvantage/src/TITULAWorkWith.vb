@@ -379,8 +379,6 @@ Public Class TITULAWorkWith
         Try
 
             ' Only Vallevan exceptions are reported; any other exception propagates to the caller.
-            Dim bakFillMethod As String = m_FillByMethod
-
             userControlDataGridTITULA.FillMethod = "Fill"
             userControlDataGridTITULA.Fill()
         Catch ex As Vallevan.Exception

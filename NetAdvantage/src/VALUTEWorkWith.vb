@@ -425,7 +425,6 @@ Partial Public Class VALUTEWorkWith
     Public Overridable Sub FillData()
 
         Try
-            Dim fillMethod As String = m_FillByMethod
             userControlDataGridVALUTE.FillMethod = "Fill"
             userControlDataGridVALUTE.Fill()
         Catch vallevanException As Vallevan.Exception

@@ -473,7 +473,6 @@ Partial Public Class VIRMANIWorkWith
 
     Public Overridable Sub FillData()
         Try
-            Dim FillByMethod As String = m_FillByMethod
             'Filling the DataGrid.
             userControlDataGridVIRMANI.FillMethod = "Fill"
             ' Always loads through "Fill", so m_FillByMethod and m_FillByRow do not narrow the

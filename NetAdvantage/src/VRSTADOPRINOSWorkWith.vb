@@ -404,8 +404,6 @@ Public Class VRSTADOPRINOSWorkWith
   Public Overridable Sub FillData()
     ' Only Vallevan.Exception is caught and shown; any other exception reaches the caller.
     Try
-      Dim temp As String = m_FillByMethod
-
       Me.userControlDataGridVRSTADOPRINOS.FillMethod = "Fill"
       Me.userControlDataGridVRSTADOPRINOS.Fill()
     Catch exception As Vallevan.Exception

@@ -417,13 +417,9 @@ Public Class VRSTAELEMENTWorkWith
     End Function
 
     Public Overridable Sub FillData()
-        Dim fillByMethodName As String
-
         ' Only Vallevan.Exception is caught and shown. Any other exception from Fill propagates to
         ' the caller.
         Try
-            fillByMethodName = Me.m_FillByMethod
-
             Me.userControlDataGridVRSTAELEMENT.FillMethod = "Fill"
 
             Me.userControlDataGridVRSTAELEMENT.Fill()

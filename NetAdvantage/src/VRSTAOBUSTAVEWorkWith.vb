@@ -408,7 +408,6 @@ Public Class VRSTAOBUSTAVEWorkWith
 	''' </summary>
 	Public Overridable Sub FillData()
 		Try
-			Dim fillByMethod As String = m_FillByMethod
 			userControlDataGridVRSTAOBUSTAVE.FillMethod = "Fill"
 			userControlDataGridVRSTAOBUSTAVE.Fill()
 		Catch ex As Vallevan.Exception
