@@ -287,16 +287,15 @@ Public Class BANKEWorkWith
             ultraExplorerBar1.Dock = System.Windows.Forms.DockStyle.Fill
             ultraExplorerBar1.Visible = True
 
-            ' A DockAreaPane is a DockableGroupPane, so this cast succeeds; dragging is turned off
-            ' so the task pane stays docked left.
-            CType(dockMainArea, DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            ' Dragging is turned off so the task pane stays docked left.
+            dockMainArea.DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
 
             AddExplorerBarTasks(ultraExplorerBar1)
             AddHandler ultraExplorerBar1.ItemClick, AddressOf ultraExplorerBar1_ItemClick
             AddHandler ultraExplorerBar1.MouseDown, AddressOf ultraExplorerBar1_MouseDown
 
             ' This assumes the area added above is the first dock area.
-            CType(Me.ultraDockManager1.DockAreas(0), DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            Me.ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
 
             Me.ResumeLayout()
 

@@ -282,7 +282,7 @@ Public Class BENEFICIRANIWorkWith
             dockableGroupExplorerbar.Size = New System.Drawing.Size(189, 521)
 
             dockAreaPane = New Infragistics.Win.UltraWinDock.DockAreaPane(Infragistics.Win.UltraWinDock.DockedLocation.DockedLeft)
-            CType(dockAreaPane, Infragistics.Win.UltraWinDock.DockableGroupPane).Panes.Add(dockableGroupExplorerbar)
+            dockAreaPane.Panes.Add(dockableGroupExplorerbar)
             dockAreaPane.Size = New System.Drawing.Size(194, 521)
             ultraDockManager1.DockAreas.Add(dockAreaPane)
 

@@ -261,7 +261,7 @@ Public Class BRACNOSTANJEWorkWith
             AddHandler uExplorerBar.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
             AddHandler uExplorerBar.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
 
-            CType(Me.ultraDockManager1.DockAreas(0), Infragistics.Win.UltraWinDock.DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            Me.ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
             Me.ResumeLayout()
         End If
 

@@ -275,7 +275,7 @@ Partial Public Class DOPRINOSWorkWith
             explorerBar.Visible = True
 
             ' Dragging is turned off so the task pane stays docked on the right.
-            CType(dockAreaPane1, Infragistics.Win.UltraWinDock.DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            dockAreaPane1.DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
 
             AddExplorerBarTasks(explorerBar)
 
@@ -283,7 +283,7 @@ Partial Public Class DOPRINOSWorkWith
             AddHandler explorerBar.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
 
             ' This assumes the area added above is the first dock area.
-            CType(Me.ultraDockManager1.DockAreas(0), Infragistics.Win.UltraWinDock.DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            Me.ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
 
 
             Me.ResumeLayout()

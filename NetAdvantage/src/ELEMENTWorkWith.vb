@@ -239,7 +239,7 @@ Partial Public Class ELEMENTWorkWith
             AddHandler ultraExplorerBar.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
 
             ' DockAreas(0) is the area added above, since the designer adds no dock areas.
-            CType(ultraDockManager1.DockAreas(0), Infragistics.Win.UltraWinDock.DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
 
             'Resume Layout
             Me.ResumeLayout()

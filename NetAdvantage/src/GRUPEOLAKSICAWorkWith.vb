@@ -293,9 +293,8 @@ Partial Public Class GRUPEOLAKSICAWorkWith
 			AddHandler eBarAkcije.ItemClick, AddressOf Me.ultraExplorerBar1_ItemClick
 			AddHandler eBarAkcije.MouseDown, AddressOf Me.ultraExplorerBar1_MouseDown
 
-			' This assumes the area just added is the first dock area. DockAreaPane derives
-			' from DockableGroupPane, so the cast holds.
-			CType(Me.ultraDockManager1.DockAreas(0), DockableGroupPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+			' This assumes the area just added is the first dock area.
+			Me.ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
 			Me.ResumeLayout()
 
 		End If

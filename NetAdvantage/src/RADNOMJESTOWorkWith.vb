@@ -232,7 +232,7 @@ Public Class RADNOMJESTOWorkWith
 
             ' DockAreas(0) is the pane added just above only when the dock manager had no areas
             ' before.
-            CType(Me.ultraDockManager1.DockAreas(0), DockAreaPane).DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
+            Me.ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = DefaultableBoolean.False
             Me.ResumeLayout()
         End If
 

@@ -288,7 +288,7 @@ Partial Public Class VALUTEWorkWith
             AddHandler explbar1.ItemClick, AddressOf ultraExplorerBar1_ItemClick
             AddHandler explbar1.MouseDown, AddressOf ultraExplorerBar1_MouseDown
 
-            CType(Me.ultraDockManager1.DockAreas(0), Infragistics.Win.UltraWinDock.DockAreaPane).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
+            Me.ultraDockManager1.DockAreas(0).DefaultPaneSettings.AllowDragging = Infragistics.Win.DefaultableBoolean.False
 
             Me.ResumeLayout()
 
