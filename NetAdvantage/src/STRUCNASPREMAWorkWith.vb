@@ -594,7 +594,7 @@ Partial Public Class STRUCNASPREMAWorkWith
         ' Insert alone adds and Ctrl+Insert copies; other modifiers do nothing, but focus still
         ' returns to the grid.
         If e.KeyCode = Keys.Insert Then
-            If e.Modifiers = 0 Then
+            If e.Modifiers = Keys.None Then
                 Insert_Click(sender, e)
             ElseIf e.Modifiers = System.Windows.Forms.Keys.Control Then
                 InsertCopy_Click(sender, e)
