@@ -679,8 +679,7 @@ Public Class BENEFICIRANIWorkWith
         End If
     End Sub
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
-            ' WM_KEYDOWN || WM_SYSKEYDOWN
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case (keyData)
                 Case Keys.Escape
                     ' The form is closed.

@@ -603,7 +603,7 @@ Public Class BRACNOSTANJEWorkWith
 
         ' 256 is WM_KEYDOWN. Escape closes the form whether a key arrives as a normal key or as a
         ' system key.
-        If msg.Msg = 256 Or msg.Msg = 260 Then  ' WM_SYSKEYDOWN=260
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Me.Close()

@@ -613,7 +613,7 @@ Partial Public Class DOPRINOSWorkWith
         ' &H100 and &H104 are the Win32 WM_KEYDOWN and WM_SYSKEYDOWN messages. For any other
         ' message the function ends without a Return, so it yields False and the key counts as not
         ' handled.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Close()

@@ -491,7 +491,7 @@ Partial Public Class ELEMENTWorkWith
         ' &H100 and &H104 are the Win32 key-down and system-key-down messages, so Escape closes
         ' the form even with Alt held. Any other message falls through and the function returns
         ' its default False.
-        If (msg.Msg = &H100) Or (msg.Msg = &H104) Then
+        If (msg.Msg = Win32.WM_KEYDOWN) Or (msg.Msg = Win32.WM_SYSKEYDOWN) Then
             Select Case keyData
                 Case Keys.Escape
                     Close()

@@ -616,7 +616,7 @@ Public Class KORISNIKWorkWith
     Protected Overloads Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' Escape closes the form on key-down and system-key-down messages (0x100 and 0x104),
         ' before the focused control gets the key.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Me.Close()

@@ -693,7 +693,7 @@ Partial Public Class OBUSTAVAWorkWith
 
         ' &H100 and &H104 are WM_KEYDOWN and WM_SYSKEYDOWN; Escape closes the window on key-down
         ' and consumes the key.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
 
             Select Case keyData
                 Case Keys.Escape

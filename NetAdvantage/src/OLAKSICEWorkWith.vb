@@ -638,7 +638,7 @@ Public Class OLAKSICEWorkWith
     Protected Overrides Function ProcessCmdKey(ByRef msg As Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' Only WM_KEYDOWN (&H100) and WM_SYSKEYDOWN (&H104) are inspected, so Escape closes the
         ' form before any child control receives it.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case System.Windows.Forms.Keys.Escape
                     Me.Close()

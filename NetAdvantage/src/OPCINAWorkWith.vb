@@ -688,7 +688,7 @@ Public Class OPCINAWorkWith
 
 	Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
 		' 256 and 260 are WM_KEYDOWN and WM_SYSKEYDOWN, and Escape on either closes the form.
-		If ((msg.Msg = 256) Or (msg.Msg = 260)) Then
+		If ((msg.Msg = Win32.WM_KEYDOWN) Or (msg.Msg = Win32.WM_SYSKEYDOWN)) Then
 
 			Select Case keyData
 

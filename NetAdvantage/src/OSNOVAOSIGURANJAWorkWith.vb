@@ -598,7 +598,7 @@ Public Class OSNOVAOSIGURANJAWorkWith
     ''' the base handler.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        If (msg.Msg = 256 Or msg.Msg = 260) Then
+        If (msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN) Then
             Select Case (keyData)
 
                 Case (Keys.Escape)

@@ -710,7 +710,7 @@ Public Class OSOBNIODBITAKWorkWith
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' keyData includes modifiers, so Shift+Esc does not match Keys.Escape and goes to the base
         ' class.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then         '  256 = WM_KEYDOWN  260=WM_SYSKEYDOWN
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
 
             Select Case keyData '(make sure its a key message)
 

@@ -615,8 +615,7 @@ Public Class POREZWorkWith
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
-        ' note msg.Msg = 256 = WM_KEYDOWN and 260 = WM_SYSKEYDOWN 
-        If msg.Msg = 256 Or msg.Msg = 260 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Me.Close()

@@ -1037,7 +1037,7 @@ Public Class RADNIKWorkWith
     ''' Returning True stops the key from reaching the focused control.
     ''' </summary>
     Protected Overloads Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
-        If (msg.Msg = &H100 Or msg.Msg = &H104) Then
+        If (msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN) Then
 
             Select Case keyData
                 Case Keys.Escape

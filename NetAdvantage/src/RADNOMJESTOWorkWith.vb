@@ -528,7 +528,7 @@ Public Class RADNOMJESTOWorkWith
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' 256 and 260 are the Windows key-down and system-key-down messages. Escape closes the
         ' form from any focused control.
-        If ((msg.Msg = 256) Or (msg.Msg = 260)) Then
+        If ((msg.Msg = Win32.WM_KEYDOWN) Or (msg.Msg = Win32.WM_SYSKEYDOWN)) Then
             Select Case keyData
                 Case Keys.Escape
                     Me.Close()

@@ -561,7 +561,7 @@ Public Class RSMAWorkWith
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' &H100 is WM_KEYDOWN and &H104 is WM_SYSKEYDOWN. A plain Escape in either closes the
         ' window. Any other key, or Escape with a modifier held, goes on to the base handling.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Dim key As Keys = keyData
             Select Case (key)
                 Case Keys.Escape

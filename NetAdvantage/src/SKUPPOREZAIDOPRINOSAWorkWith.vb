@@ -619,7 +619,7 @@ Public Class SKUPPOREZAIDOPRINOSAWorkWith
 
 #Region "Escape "
    Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-      If msg.Msg = &H100 Or msg.Msg = &H104 Then ' WM_KEYDOWN || WM_SYSKEYDOWN
+      If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
          Select Case keyData
             Case Keys.Escape
                ' Escape closes the form in select mode too, and RowSelected then stays Nothing.

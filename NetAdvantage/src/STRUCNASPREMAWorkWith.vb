@@ -619,7 +619,7 @@ Partial Public Class STRUCNASPREMAWorkWith
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         ' &H100 and &H104 are WM_KEYDOWN and WM_SYSKEYDOWN, so Escape closes on key press.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Me.Close()

@@ -568,7 +568,7 @@ Public Class STRUKAWorkWith
 	End Sub
 	Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
-		If msg.Msg = 256 Or msg.Msg = 260 Then
+		If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
 			Select Case keyData
 				Case Keys.Escape
 					' Escape closes the form in every mode. In select mode this returns no row.

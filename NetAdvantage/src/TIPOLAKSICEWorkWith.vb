@@ -709,7 +709,7 @@ Public Class TIPOLAKSICEWorkWith
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
-        If (msg.Msg = 256) Or (msg.Msg = 260) Then
+        If (msg.Msg = Win32.WM_KEYDOWN) Or (msg.Msg = Win32.WM_SYSKEYDOWN) Then
             Select Case keyData
                 Case Keys.Escape
                     Me.Close()

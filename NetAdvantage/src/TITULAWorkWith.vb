@@ -588,7 +588,7 @@ Public Class TITULAWorkWith
 
         ' Escape closes the form before any control sees the key. For other message values the
         ' function ends without Return, so it yields False and the base handler is not called.
-        If msg.Msg = 256 Or msg.Msg = 260 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
 

@@ -678,7 +678,7 @@ Partial Public Class VIRMANIWorkWith
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' &H100 and &H104 are WM_KEYDOWN and WM_SYSKEYDOWN; Escape closes the form from either.
         ' Other messages fall through and return False, the default for a Function with no Return.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Me.Close()

@@ -636,7 +636,7 @@ Public Class VRSTADOPRINOSWorkWith
   Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
     ' Only key-down messages (WM_KEYDOWN and WM_SYSKEYDOWN) are examined. Escape closes the form
     ' before the focused control can handle it, whatever has focus.
-    If msg.Msg = &H100 Or msg.Msg = &H104 Then
+    If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
       Select Case (keyData)
         Case Keys.Escape
           Me.Close()

@@ -648,7 +648,7 @@ Public Class VRSTAELEMENTWorkWith
     ''' Ctrl+Escape does not match and is passed on.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        If (msg.Msg = &H100 Or msg.Msg = &H104) Then 'soporta WM_KEYDOWN o WM_SYSKEYDOWN
+        If (msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN) Then
 
             Dim key As Keys = keyData
             Select Case key

@@ -602,7 +602,7 @@ Public Class VRSTAOBUSTAVEWorkWith
 	''' function returns False.
 	''' </summary>
 	Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-		If msg.Msg = &H100 Or msg.Msg = &H104 Then
+		If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
 			Select Case keyData
 				Case Keys.Escape
 					Me.Close()

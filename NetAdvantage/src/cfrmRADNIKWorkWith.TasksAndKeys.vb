@@ -211,7 +211,7 @@ Partial Public Class cfrmRADNIKWorkWith
         ' Only WM_KEYDOWN (&H100) and WM_SYSKEYDOWN (&H104) are handled here. Returning True after
         ' Close stops Escape from reaching any control, so Escape always closes the form, even
         ' while a grid cell is being edited.
-        If (msg.Msg = &H100) Or (msg.Msg = &H104) Then
+        If (msg.Msg = Win32.WM_KEYDOWN) Or (msg.Msg = Win32.WM_SYSKEYDOWN) Then
 
             Select Case (keyData)
 

@@ -167,7 +167,7 @@ Public Class frmIPP
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' 256 and 260 are WM_KEYDOWN and WM_SYSKEYDOWN. Escape closes the form whichever control
         ' has focus.
-        If msg.Msg = 256 Or msg.Msg = 260 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Zatvori() : Return True

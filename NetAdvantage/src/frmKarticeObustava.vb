@@ -42,7 +42,7 @@ Public Class frmKarticeObustava
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         ' Only key-down messages (WM_KEYDOWN, and WM_SYSKEYDOWN when Alt is held) are handled
         ' here.
-        If (msg.Msg = &H100 Or msg.Msg = &H104) Then
+        If (msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN) Then
             Select Case keyData
                 Case Keys.F4
                     Ispis()

@@ -186,7 +186,7 @@ Public Class frmKratkaSumarnaRekap
         ' 256 and 260 are WM_KEYDOWN and WM_SYSKEYDOWN. Any other message skips the base call and
         ' returns False, the function's default. Keys other than Esc and F4 go to the base
         ' handler.
-        If msg.Msg = 256 Or msg.Msg = 260 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
 
             ' thier should be only one WM_KEYDOWN in msg.msg [if user hold down the key, it still counts as one.]
             Select Case keyData

@@ -36,7 +36,7 @@ Partial Public Class frmListaIznosaRadnika
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         ' Only key-down and system-key-down messages are checked, so Escape closes the form even
         ' when a child control has focus.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Zatvori()

@@ -34,7 +34,7 @@ Public Class frmNetoUBruto
     Protected Overloads Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         Dim RetVal As Boolean
         ' Only key-down and system-key-down messages are handled. Others return False.
-        If (msg.Msg = &H100) Or (msg.Msg = &H104) Then
+        If (msg.Msg = Win32.WM_KEYDOWN) Or (msg.Msg = Win32.WM_SYSKEYDOWN) Then
 
 
             Select Case keyData

@@ -14,7 +14,7 @@ Partial Public Class frmObracun
         ' because keyData carries modifier bits. The form closes and True consumes the key, so
         ' plain Escape never reaches frmObracun_KeyDown, while Shift+Escape falls through to the
         ' base call.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape : Me.Close() : Return True
                 Case Else : Return MyBase.ProcessCmdKey(msg, keyData)

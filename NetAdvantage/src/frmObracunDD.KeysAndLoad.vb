@@ -22,7 +22,7 @@ Partial Public Class frmObracunDD
         ' plain Escape matches, and it closes the form. Shift+Escape carries the Shift flag in
         ' keyData, so it falls to the base call and is left to the Shift+Escape exit in the
         ' KeyDown handler.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Me.Close()

@@ -37,7 +37,7 @@ Partial Public Class frmObracunElementGrupnoBrisi
 
         ' Only WM_KEYDOWN and WM_SYSKEYDOWN are handled. Every other message returns False without
         ' reaching the base class.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     If Me.Zatvori Then

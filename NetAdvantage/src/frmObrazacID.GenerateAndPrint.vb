@@ -6,7 +6,7 @@ Partial Public Class frmObrazacID
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' Only key-down and system key-down messages (the latter come with Alt) are handled here.
         ' F9 on any tab other than the first falls out of the Select and goes to the base class.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.F4, Keys.F5
                     Ispis()

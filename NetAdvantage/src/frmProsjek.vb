@@ -16,7 +16,7 @@ Public Class frmProsjek
 
         ' &H100 and &H104 are WM_KEYDOWN and WM_SYSKEYDOWN, so F4 and Escape work even when a
         ' control has focus.
-        If (msg.Msg = &H100) Or (msg.Msg = &H104) Then
+        If (msg.Msg = Win32.WM_KEYDOWN) Or (msg.Msg = Win32.WM_SYSKEYDOWN) Then
             Select Case keyData
                 Case Keys.F4
                     Ispis()

@@ -6,7 +6,7 @@ Partial Public Class frmRSMObrazac
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' Key messages 256 and 260 are WM_KEYDOWN and WM_SYSKEYDOWN. Escape closes the form.
-        If msg.Msg = 256 Or msg.Msg = 260 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Close() : Return True

@@ -112,7 +112,7 @@ Partial Public Class frmRadnikObustaveUnos
     Protected Overloads Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' Only WM_KEYDOWN (&H100) and WM_SYSKEYDOWN (&H104) are handled. F3 saves and closes, and
         ' Esc cancels and closes. If the save fails, the key goes on to the base handling.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.F3
                     If Spremi() Then

@@ -45,7 +45,7 @@ Public Class frmRadnikOlaksiceUnos
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' &H100 and &H104 are WM_KEYDOWN and WM_SYSKEYDOWN. F3 and Esc close the form only when
         ' their handler succeeds; otherwise the key goes on to base processing.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.F3
                     If Spremi() Then

@@ -25,7 +25,7 @@ Public Class frmUnosPojma
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' &H100 and &H104 are WM_KEYDOWN and WM_SYSKEYDOWN.
-        If (msg.Msg = &H100 Or msg.Msg = &H104) Then
+        If (msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN) Then
             Select Case keyData
                 ' Enter keeps the typed text, and returning True stops the key reaching the
                 ' TextBox.

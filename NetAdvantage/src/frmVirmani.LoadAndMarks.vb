@@ -24,7 +24,7 @@ Partial Public Class frmVirmani
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' &H100 and &H104 are WM_KEYDOWN and WM_SYSKEYDOWN, so Escape is acted on when the key
         ' goes down, including as a system key.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Me.Close()

@@ -34,7 +34,7 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' &H100 and &H104 are the Win32 WM_KEYDOWN and WM_SYSKEYDOWN messages, so Escape closes
         ' the form even with Alt held; other keys go to the base handling.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Me.Close()

@@ -13,7 +13,7 @@ Public Class frmVirmaniNaloziPrilog1
 	Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 		' 256 and &H104 are WM_KEYDOWN and WM_SYSKEYDOWN, so Escape closes the form only on
 		' key-down messages.
-		If msg.Msg = 256 Or msg.Msg = &H104 Then
+		If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
 
 			Select Case keyData
 				Case Keys.Escape

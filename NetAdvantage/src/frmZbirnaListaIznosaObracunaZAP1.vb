@@ -45,7 +45,7 @@ Public Class frmZbirnaListaIznosaObracunaZAP1
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' ProcessCmdKey runs before the focused control sees the key, so Escape closes the form
         ' from any field, and returning True stops further handling.
-        If msg.Msg = &H100 Or msg.Msg = &H104 Then 'WM_KEYDOWN or WM_SYSKEYDOWN
+        If msg.Msg = Win32.WM_KEYDOWN Or msg.Msg = Win32.WM_SYSKEYDOWN Then
             Select Case keyData
                 Case Keys.Escape
                     Zatvori()
