@@ -12,7 +12,8 @@ Public Class crvglobalvariables
             ' Runs only when wininet reports a connection, since fetching the public IP is slow.
             Dim ipIzInterneta As String = GetComputerIP()
             Dim operativniSustav As String = GetOSFriendlyName()
-            Dim strConn As String = String.Format("Data Source={0};Initial Catalog={1};User ID={2};Password={3};", "sql.example,1555", "activity_db", "DB_USER", "DB_PASSWORD")
+            Dim appreader As New System.Configuration.AppSettingsReader
+            Dim strConn As String = CStr(appreader.GetValue("AktivnostConnectionString", GetType(String)))
             Dim conn As New SqlConnection(strConn)
             Dim cmd As New SqlCommand
             cmd.Connection = conn

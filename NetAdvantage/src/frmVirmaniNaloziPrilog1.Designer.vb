@@ -456,8 +456,8 @@ Partial Class frmVirmaniNaloziPrilog1
         '
         'cn
         '
-        Me.cn.ConnectionString = "workstation id=dbhost.example;packet size=4096;user id=sa;data source=dbhost.example;persist secu" & _
-            "rity info=True;initial catalog=VGOD_RAZVOJ;password=<password>"
+        Me.cn.ConnectionString = "workstation id=dbhost.example;packet size=4096;integrated security=SSPI;data source=dbhost.example;persist secu" & _
+            "rity info=False;initial catalog=VGOD_RAZVOJ"
         '
         'cmS_OD_ZBIRNA_LISTA_IZNOSA_ZA_OBRACUN
         '
