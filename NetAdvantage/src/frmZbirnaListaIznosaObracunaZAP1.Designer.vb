@@ -123,8 +123,8 @@ Partial Class frmZbirnaListaIznosaObracunaZAP1
         '
         'cn
         '
-        Me.cn.ConnectionString = "workstation id=devhost;packet size=4096;user id=sa;data source=dbserver.example;persist secu" & _
-            "rity info=True;initial catalog=VGOD_RAZVOJ;password=YOUR_PASSWORD"
+        Me.cn.ConnectionString = "workstation id=devhost;packet size=4096;integrated security=SSPI;data source=dbserver.example;persist secu" & _
+            "rity info=False;initial catalog=VGOD_RAZVOJ"
         '
         'cmS_OD_ZBIRNA_LISTA_IZNOSA_ZA_OBRACUN
         '
