@@ -55,12 +55,14 @@ Public Class bankeupdateredundancy
             If Not m__NAZIVBANKE2IsNull Then
                 newNAZIVBANKE2 = m_NAZIVBANKE2
             End If
-            cmBANKEUpdat3 = connDefault.GetCommand("UPDATE [OBRACUN1] SET [NAZIVBANKE2]=@NAZIVBANKE2 ", False)
+            cmBANKEUpdat3 = connDefault.GetCommand("UPDATE [OBRACUN1] SET [NAZIVBANKE2]=@NAZIVBANKE2  WHERE [IDRADNIK] IN (SELECT [IDRADNIK] FROM [RADNIK] WHERE [IDBANKE] = @IDBANKE)", False)
             If cmBANKEUpdat3.IDbCommand.Parameters.Count = 0 Then
                 ' With size 20, ADO.NET truncates longer names to 20 characters when sending them.
                 cmBANKEUpdat3.IDbCommand.Parameters.Add(New SqlParameter("@NAZIVBANKE2", SqlDbType.NVarChar, 20))
+                cmBANKEUpdat3.IDbCommand.Parameters.Add(New SqlParameter("@IDBANKE", SqlDbType.Int))
             End If
             cmBANKEUpdat3.SetParameter(0, newNAZIVBANKE2)
+            cmBANKEUpdat3.SetParameter(1, m_IDBANKE)
             cmBANKEUpdat3.ExecuteStmt()
             m_IDBANKE = savedIDBANKE
             ' Only the first matching row is used. If no bank row matches, no update runs and the

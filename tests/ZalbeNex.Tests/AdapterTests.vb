@@ -16,6 +16,7 @@ Public Class AdapterTests
                 "INSERT INTO OPCINA (IDOPCINE, NAZIVOPCINE, PRIREZ, VBDIOPCINA, ZRNOPCINA) VALUES ('0001', 'Zagreb', 18, '2360000', '1234567890')",
                 "INSERT INTO SKUPPOREZAIDOPRINOSA (IDSKUPPOREZAIDOPRINOSA, NAZIVSKUPPOREZAIDOPRINOSA) VALUES (1, 'Redovni')",
                 "INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, NAZIVBANKE2, NAZIVBANKE3, VBDIBANKE, ZRNBANKE) VALUES (1, 'Banka', 'B2', 'B3', '2360000', '1100000000')",
+                "INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, NAZIVBANKE2, VBDIBANKE, ZRNBANKE) VALUES (2, 'Druga', 'D2', '2400000', '1100000001')",
                 "INSERT INTO OSNOVAOSIGURANJA (IDOSNOVAOSIGURANJA, NAZIVOSNOVAOSIGURANJA) VALUES ('01', 'Osnovno')",
                 "INSERT INTO ELEMENT (IDELEMENT, NAZIVELEMENT, IDVRSTAELEMENTA, IDOSNOVAOSIGURANJA) VALUES (10, 'Redovni rad', 1, '01')",
                 "INSERT INTO BENEFICIRANI (IDBENEFICIRANI, NAZIVBENEFICIRANI, BROJPRIZNATIHMJESECI) VALUES ('1', 'Bez beneficiranog', 12)",
@@ -138,6 +139,23 @@ Public Class AdapterTests
         da.Fill(netipizirani)
         Assert.True(netipizirani.Tables.Contains("RADNIK"))
         Assert.Equal(netipizirani.Tables.Count, da.FillSchema(netipizirani, SchemaType.Source).Length)
+    End Sub
+
+    <Fact>
+    Public Sub NazivBankeIdeSamoUObracuneRadnikaTeBanke()
+        Dim radnici As New ZalbeNex.RADNIKDataSet
+        NoviRadnik(radnici, 4)
+        NoviRadnik(radnici, 5).IDBANKE = 2
+        Call New ZalbeNex.RADNIKDataAdapter().Update(radnici)
+        Using cn As New SqlConnection(Baza)
+            cn.Open()
+            For Each id As Integer In New Integer() {4, 5}
+                Call New SqlCommand("INSERT INTO OBRACUN1 (IDOBRACUN, IDRADNIK, FAKTOO, IPIDENTIFIKATOR, KOEFICIJENT, NAZIVBANKE2, OBRACUNATIPRIREZ, OBRACUNSKIKOEFICIJENT, SIFRAOPCINESTANOVANJA) VALUES ('2026-12-B', " & id & ", 1, '01', 2, 'B2', 0, 2, '0001')", cn).ExecuteNonQuery()
+            Next
+            Call New ZalbeNex.bankeupdateredundancy(New Vallevan.Data.DataStore(New Vallevan.Data.SqlServerHandler(), Baza)).execute(2)
+            Assert.Equal("B2", New SqlCommand("SELECT NAZIVBANKE2 FROM OBRACUN1 WHERE IDOBRACUN = '2026-12-B' AND IDRADNIK = 4", cn).ExecuteScalar())
+            Assert.Equal("D2", New SqlCommand("SELECT NAZIVBANKE2 FROM OBRACUN1 WHERE IDOBRACUN = '2026-12-B' AND IDRADNIK = 5", cn).ExecuteScalar())
+        End Using
     End Sub
 
 End Class
