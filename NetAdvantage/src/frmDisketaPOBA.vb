@@ -151,6 +151,7 @@ Public Class frmDisketaPOBA
             MyFile.Write(ControlChars.CrLf)
 
             For iRow As Integer = 0 To dt.Rows.Count - 1
+                BrojStavka = CStr(iRow + 1)
                 MyFile.Write("031")
                 MyFile.Write("0000000")
                 MyFile.Write(DBFunkcije.BrojVodeceNule(BrojStavka, 6, 0, False, ""))

@@ -92,7 +92,7 @@ Public Class frmDisketaZABA
         Try
             Dim sInterniBroj As String = CStr(utxtInterniBrojPoslovnice.Value)
 
-            Dim sVBDINaloda As String = "0"
+            Dim sBrojStavke As String = "0"
             Dim sMBKorisnika As String = "0"
             Dim sMBKorisnikaJedinica As String = "0"
 
@@ -168,10 +168,10 @@ Public Class frmDisketaZABA
 
             ''''''STAVKE ZA UPLATU
             For i As Integer = 0 To daDataTable1.Rows.Count - 1
-
+                sBrojStavke = CStr(i + 1)
                 MyStreamWriter.Write("031") 'oznaka sloga
                 MyStreamWriter.Write("0000000") 'vodeće nule
-                MyStreamWriter.Write(BrojVodeceNule(sVBDINaloda, 6, 0, False, ""))
+                MyStreamWriter.Write(BrojVodeceNule(sBrojStavke, 6, 0, False, ""))
                 MyStreamWriter.Write(IIf(udteDatumUplate.Text.Trim = "", "      ", CDate(udteDatumUplate.Value).ToString("ddMMyy"))) 'datum uplate
                 MyStreamWriter.Write("01") 'šifra uplatnice
                 MyStreamWriter.Write("50") 'šifra vrste prihoda

@@ -45,9 +45,24 @@ Public Class DisketaTests
             Dim datum = Date.Today.ToString("ddMMyy")
             Dim slogovi = File.ReadAllLines(Path.Combine(mapa, "PL" & datum & ".TXT"))
             Assert.Equal({"030" & "0000000" & "3234495" & datum & "0000000000000" & "00000074336" & "0001" & "01234567" & "000" & "000000" & "000000" & "*   ",
-                          "031" & "0000000" & "000000" & datum & "01" & "50" & "000074336" & "3200000001" & "000000" & "01234567" & "000" & "000000000000" & "*   "}, slogovi)
+                          "031" & "0000000" & "000001" & datum & "01" & "50" & "000074336" & "3200000001" & "000000" & "01234567" & "000" & "000000000000" & "*   "}, slogovi)
             Assert.Contains(ekran.Poruke, Function(p) p.Contains("uspješno generirana"))
         End Using
+    End Sub
+
+    ''' <summary>ZABA and Podravska (the same layout), both employees paid there: the payment lines are numbered 1 and 2 (each carried 000000).</summary>
+    <Theory, InlineData("2360000"), InlineData("2386002")>
+    Public Sub DisketaZABAIPOBABrojiStavke(vbdi As String)
+        Izvrsi("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1, VBDIBANKE, ZRNBANKE) VALUES (5, 'Podravska', '2386002', '1000000005'); UPDATE RADNIK SET IDBANKE = " & If(vbdi = "2360000", 1, 5))
+        Try
+            Using ekran As New Ekran
+                ekran.OdaberiObracun()
+                Dim slogovi = File.ReadAllLines(Path.Combine(Disketa(ekran, vbdi, "btnGeneriraj"), "PL" & Date.Today.ToString("ddMMyy") & ".TXT"))
+                Assert.Equal({"000001", "000002"}, slogovi.Skip(1).Select(Function(s) s.Substring(10, 6)))
+            End Using
+        Finally
+            Izvrsi("UPDATE RADNIK SET IDBANKE = IDRADNIK; DELETE FROM BANKE WHERE IDBANKE = 5")
+        End Try
     End Sub
 
     ''' <summary>Other banks' forms, each given the bank of Kovač in turn: Erste (a form of its own), HPB (its
