@@ -180,7 +180,7 @@ Partial Public Class frmObracun
        "   IsNull((SELECT Sum(o2.ObrIznos) FROM OBRACUN2 o2 WHERE o.IdObracun = o2.IdObracun AND o1.IdRadnik = o2.IdRadnik AND o2.IdVrstaElementa = 2) , 0)        As Bruto, " & _
        "   IsNull((SELECT Sum(o3.ObracunatiDoprinos) FROM OBRACUN3 o3 WHERE o.IdObracun = o3.IdObracun AND o1.IdRadnik = o3.IdRadnik AND o3.IdDoprinos IN (1, 3)) , 0)        As DoprinosiMIO1, " & _
        "   IsNull((SELECT Sum(o3.ObracunatiDoprinos) FROM OBRACUN3 o3 WHERE o.IdObracun = o3.IdObracun AND o1.IdRadnik = o3.IdRadnik AND o3.IdDoprinos =2) , 0)        As DoprinosiMIO2, " & _
-       "   IsNull((SELECT Sum(o3.ObracunatiDoprinos) FROM OBRACUN3 o3 WHERE o.IdObracun = o3.IdObracun AND o1.IdRadnik = o3.IdRadnik AND NOT o3.IdVrstaDoprinos IN (1, 2, 3)) , 0)        As DoprinosiOstalo, " & _
+       "   IsNull((SELECT Sum(o3.ObracunatiDoprinos) FROM OBRACUN3 o3 WHERE o.IdObracun = o3.IdObracun AND o1.IdRadnik = o3.IdRadnik AND NOT o3.IdDoprinos IN (1, 2, 3)) , 0)        As DoprinosiOstalo, " & _
        "   IsNull(Sum(o1.IskoristenoOO), 0)        As Odbitak, " & _
        "   IsNull((SELECT Sum(o6.IznosOlaksice) FROM OBRACUN6 o6 WHERE o.IdObracun = o6.IdObracun AND o1.IdRadnik = o6.IdRadnik) , 0)        As Olaksice, " & _
        "   IsNull((SELECT Sum(o4.OsnovicaPorez) FROM OBRACUN4 o4 WHERE o.IdObracun = o4.IdObracun AND o1.IdRadnik = o4.IdRadnik) , 0)        As Osnovica, " & _

@@ -48,6 +48,8 @@ Public Class AnnualTaxTests
                 Assert.Equal({26400D, 69600D, 13968D, 1396.8D}, Enumerable.Range(0, 4).Select(Function(i) CDec(year(i))))
                 year.Close()
                 Assert.Equal(0D, CDec(New SqlCommand("SELECT SUM(OBRACUNATIPOREZ) FROM OBRACUN4 WHERE IDOBRACUN = '2023-12-001' AND IDRADNIK = 1", cn).ExecuteScalar()))
+                ' December's MIO II stup of Horvat booked as another contribution from pay: the printout lists it apart.
+                Call New SqlCommand("INSERT INTO DOPRINOS (IDDOPRINOS, IDVRSTADOPRINOS, NAZIVDOPRINOS) VALUES (4, 2, 'Poseban'); UPDATE OBRACUN3 SET IDDOPRINOS = 4 WHERE IDOBRACUN = '2023-12-001' AND IDRADNIK = 1 AND IDDOPRINOS = 2", cn).ExecuteNonQuery()
             End Using
 
             ' The preview shows the parameters the printout sets after handing the report over.
@@ -63,6 +65,7 @@ Public Class AnnualTaxTests
             Dim printed = screen.Field(Of DataSet)("povratPorezaDS").Tables(0)
             Assert.Equal(24, printed.Rows.Count)
             Assert.Equal(69600D, CDec(printed.Rows(11)("PoreznaOsnovicaCorr")))
+            Assert.Equal(500D, CDec(printed.Rows(11)("DoprinosiOstalo")))
         End Using
     End Sub
 
