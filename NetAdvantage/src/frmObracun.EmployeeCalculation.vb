@@ -571,21 +571,21 @@ Partial Public Class frmObracun
                 obracunataolaksica = DBFunkcije.N20(dvObracunatolaksica.Table.Compute("SUM(obracunataolaksica)", "idradnik=  " & drv("idradnik") & " and IDGRUPEOLAKSICA= " & lkrizrow("idgrupeolaksica")))
 
                 ' Relief already used by this employee in the month for this group, deducted
-                ' before the cap is applied.
+                ' from the group cap.
                 iskoriscenaolaksica = UkupnoOlaksicaUMjesecu(drv("idradnik"), sifraobracuna.Text, lkrizrow("idgrupeolaksica"))
 
-                ' Per group: if this run's reliefs minus what the month has already used is 0 or
-                ' less, nothing counts. If the remainder is above the group cap, the cap counts.
-                ' Otherwise the remainder counts. Example: sum 500, used 100, cap 300 gives
-                ' 300; sum 200, used 0, cap 300 gives 200.
-                ostalo = obracunataolaksica - iskoriscenaolaksica
+                ' Per group: if the group cap minus what the month has already used is 0 or
+                ' less, nothing counts. If this run's reliefs are below what the cap has left,
+                ' they count. Otherwise what the cap has left counts. Example: sum 500, used 100,
+                ' cap 300 gives 200; sum 200, used 0, cap 300 gives 200.
+                ostalo = maxiznos - iskoriscenaolaksica
                 If ostalo <= 0 Then
                     olaksicauostalo = 0
                 Else
                     olaksicauostalo = ostalo
 
-                    If olaksicauostalo > maxiznos Then
-                        olaksicauostalo = maxiznos
+                    If olaksicauostalo > obracunataolaksica Then
+                        olaksicauostalo = obracunataolaksica
                     Else
                         olaksicauostalo = ostalo
                     End If

@@ -90,17 +90,17 @@ Partial Public Class frmObracun
             ukupnoolaksica = N20(dsss.Table.Compute("SUM(obracunataolaksica)", "idradnik= " & " " & DRV("idradnik") & " " & "and IDGRUPEOLAKSICA= " & rrrr!idgrupeolaksica))
             ISKORISTENOOO = UkupnoOlaksicaUMjesecu(DRV("idradnik"), sifraobracuna.Text, rrrr!idgrupeolaksica)
 
-            Dim porezOsnivica As Decimal = ukupnoolaksica - ISKORISTENOOO
+            Dim porezOsnivica As Decimal = maxolaksica - ISKORISTENOOO
 
             Dim KoefUmanjDopraDec As Decimal
             ' A group contributes nothing when reliefs already used this month cover its whole
-            ' sum. Otherwise it is held to the group maximum.
+            ' maximum. Otherwise its reliefs count, held to what the maximum has left.
             If (porezOsnivica <= 0) Then
                 KoefUmanjDopraDec = 0
             Else
                 KoefUmanjDopraDec = porezOsnivica
-                If (KoefUmanjDopraDec > maxolaksica) Then
-                    KoefUmanjDopraDec = maxolaksica
+                If (KoefUmanjDopraDec > ukupnoolaksica) Then
+                    KoefUmanjDopraDec = ukupnoolaksica
                 Else
                     KoefUmanjDopraDec = porezOsnivica
                 End If

@@ -400,14 +400,14 @@ Public Class SubJobTests
             id & ", 1, " & type & ", '" & name & "', " & amount & ", '', '', '', '', '2402006', '1234567892', 'Fond', '', '', '99', 'Uplata')"
     End Function
 
-    ''' <summary>Kovač's relief of 50 (group cap 1000) is in the month's first run; a second run of the month with his new
-    ''' relief of 80 in the group counts what is left after the month's 50: 30, in the recap and in the taxed base
-    ''' (4800 - 30, his allowance used by the first run).</summary>
+    ''' <summary>Kovač's relief of 50 (group cap 100) is in the month's first run; a second run of the month with his new
+    ''' relief of 80 in the group counts what the cap has left after the month's 50: 50, in the recap and in the taxed
+    ''' base (4800 - 50, his allowance used by the first run).</summary>
     <Fact>
     Public Sub SecondRunOfTheMonthCountsTheGroupsReliefLeftAfterTheMonthsUse()
         Dim connection = PayrollScreen.CreateCatalog("PayrollReliefLeft")
         Execute(connection,
-            "INSERT INTO GRUPEOLAKSICA (IDGRUPEOLAKSICA, NAZIVGRUPEOLAKSICA, MAXIMALNIIZNOSGRUPE) VALUES (1, 'Dobrovoljno', 1000)",
+            "INSERT INTO GRUPEOLAKSICA (IDGRUPEOLAKSICA, NAZIVGRUPEOLAKSICA, MAXIMALNIIZNOSGRUPE) VALUES (1, 'Dobrovoljno', 100)",
             "INSERT INTO TIPOLAKSICE (IDTIPOLAKSICE, NAZIVTIPOLAKSICE) VALUES (1, 'Dobrovoljno mirovinsko')",
             Relief(1, 1, "Mirovinski fond", 50), Relief(2, 1, "Drugi fond", 80),
             "INSERT INTO RADNIK4 (IDRADNIK, ZADOLAKSICEIDOLAKSICE) VALUES (2, 1)")
@@ -419,8 +419,8 @@ Public Class SubJobTests
             screen.StartRun()
             screen.ClickItem("obracunajolaksice")
             screen.SelectEmployee(1)
-            Assert.Equal("30,00", screen.Recap("Ukupno porezno priznate olakšice"))
-            Assert.Equal(4770D, CDec(Scalar(screen, "SELECT SUM(OSNOVICAPOREZ) FROM OBRACUN4 WHERE IDRADNIK = 2 AND IDOBRACUN LIKE '%-002'")))
+            Assert.Equal("50,00", screen.Recap("Ukupno porezno priznate olakšice"))
+            Assert.Equal(4750D, CDec(Scalar(screen, "SELECT SUM(OSNOVICAPOREZ) FROM OBRACUN4 WHERE IDRADNIK = 2 AND IDOBRACUN LIKE '%-002'")))
         End Using
     End Sub
 
