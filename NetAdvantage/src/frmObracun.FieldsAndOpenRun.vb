@@ -95,6 +95,7 @@ Partial Public Class frmObracun
                         Case 3
                             ugrdAktivniGrid = ugrdOlaksice
                     End Select
+                    If ugrdAktivniGrid Is Nothing Then Exit Sub
                     If ugrdAktivniGrid.ActiveRow Is Nothing Then
                         nAktivniIndexReda = 0
                     Else
@@ -123,6 +124,7 @@ Partial Public Class frmObracun
                         Case 3
                             ugrdAktivniGrid = ugrdOlaksice
                     End Select
+                    If ugrdAktivniGrid Is Nothing Then Exit Sub
 
                     If ugrdAktivniGrid.ActiveRow Is Nothing Then
                         nAktivniIndexReda = 0

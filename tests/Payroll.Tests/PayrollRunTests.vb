@@ -332,4 +332,16 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>Ctrl+Up in the run's employee grid on the tab "Radni period i isplata", which has no grid to move in.</summary>
+    <Fact>
+    Public Sub CtrlUpOnTheWorkPeriodTabLeavesTheScreenWorking()
+        Using screen As New PayrollScreen(PayrollScreen.CreateCatalog("PayrollPeriodKey"))
+            screen.StartRun()
+            Dim tabs = screen.Field(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)("utabRadnikZaduzenja")
+            tabs.SelectedTab = tabs.Tabs("period")
+            screen.Run("UltraGrid2_KeyDown", Nothing, New KeyEventArgs(Keys.Control Or Keys.Up))
+            Assert.Equal("period", tabs.SelectedTab.Key)
+        End Using
+    End Sub
+
 End Class
