@@ -147,18 +147,18 @@ Partial Public Class frmObracunDD
             dvt = UkupnoOlaksicaUMjesecu(DRV("idradnik"), Me.sifraobracuna.Text, drg("idgrupeolaksica"))
 
 
-            ' iz is what is left of this run's reliefs after what the month has already used. For
-            ' example, 500 in reliefs with 100 already used gives 400, which a group maximum of
-            ' 300 caps to 300.
-            iz = OLAKSICEUMAX - dvt
+            ' iz is what is left of the group maximum after what the month has already used; this
+            ' run's reliefs count up to it. For example, a group maximum of 300 with 100 already
+            ' used gives 200, so 500 in reliefs counts 200 and 150 in reliefs counts 150.
+            iz = dvO - dvt
 
             If iz <= 0 Then
                 OLAKSICEUMJ = 0
             Else
                 OLAKSICEUMJ = iz
 
-                If OLAKSICEUMJ > dvO Then
-                    OLAKSICEUMJ = dvO
+                If OLAKSICEUMJ > OLAKSICEUMAX Then
+                    OLAKSICEUMJ = OLAKSICEUMAX
                 Else
                     OLAKSICEUMJ = iz
                 End If
