@@ -459,6 +459,7 @@ Partial Public Class frmObracun
                 End If
                 cmd.ExecuteNonQuery()
             End If
+            cn.Close()
 
             ' The check box is set from chkkriznivalue with the guard on, so this assignment does
             ' not start another save.
