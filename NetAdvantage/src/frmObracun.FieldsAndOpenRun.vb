@@ -458,11 +458,12 @@ Partial Public Class frmObracun
                     cn.Open()
                 End If
                 cmd.ExecuteNonQuery()
+                chkkriznivalue = BTVal
             End If
             cn.Close()
 
-            ' The check box is set from chkkriznivalue with the guard on, so this assignment does
-            ' not start another save.
+            ' The check box is set from chkkriznivalue (after a save, the value just written) with
+            ' the guard on, so this assignment does not start another save.
             chkkriznichanging = True
             If chkkriznivalue Then
                 chkKrizniPorez.Checked = True

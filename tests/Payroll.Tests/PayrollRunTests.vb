@@ -256,6 +256,26 @@ Public Class PayrollRunTests
         End Using
     End Sub
 
+    ''' <summary>Unticking the crisis-tax box of a 2010 run, after ticking it, leaves it unticked and stores False.</summary>
+    <Fact>
+    Public Sub CrisisTaxBoxUntickedStaysUntickedAndIsStored()
+        Dim connection = PayrollScreen.CreateCatalog("PayrollCrisisBox")
+        Using screen As New PayrollScreen(connection)
+            For Each field In {"godinaobracuna|2010", "mjesecobracuna|06", "godinaisplate|2010", "mjesecisplate|07"}
+                screen.Field(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)(field.Split("|"c)(0)).Value = field.Split("|"c)(1)
+            Next
+            screen.StartRun()
+            Dim box = screen.Field(Of CheckBox)("chkKrizniPorez")
+            box.Checked = True
+            box.Checked = False
+            Assert.False(box.Checked)
+            Using cn As New SqlConnection(connection)
+                cn.Open()
+                Assert.False(CBool(New SqlCommand("SELECT KrizniPorezAktivan FROM KrizniPorezStatus", cn).ExecuteScalar()))
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>A staž date typed for the run's month typed as "1" is the run's: padding the month to "01" at the
     ''' start changes no month, so the date is not set back to the previous month's last day.</summary>
     <Fact>
