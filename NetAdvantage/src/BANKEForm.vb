@@ -90,6 +90,7 @@ Public Class BANKEForm
                 Return
             End Try
         End If
+        If Me.BANKEController.Mode = VallevanMode.Update Then AddRelations()
         ' The user control must get the controller before LoadComponent, which reads from it.
         BANKEFormUserControl1.BANKEController = Me.BANKEController
 

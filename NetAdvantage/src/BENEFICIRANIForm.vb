@@ -83,6 +83,7 @@ Public Class BENEFICIRANIForm
                 Return
             End Try
         End If
+        If Me.BENEFICIRANIController.Mode = VallevanMode.Update Then AddRelations()
 
         ' The control must get the controller before LoadComponent, which binds to it.
         Me.BENEFICIRANIFormUserControl1.BENEFICIRANIController = Me.BENEFICIRANIController

@@ -47,7 +47,8 @@ Public Class BRACNOSTANJEForm
         Else
             SaveandClose.SharedProps.Caption = "F3 - " & m_Resources.GetString("captionSaveAndClose")
             SaveandClose.SharedProps.CustomizerCaption = m_Resources.GetString("captionSaveAndClose")
-            ' Only Insert mode gets a SaveAndNew button. Update mode has Save and Close and Close.
+            ' Only Insert mode gets a SaveAndNew button. Update mode has Save and Close, Close,
+            ' New and View.
             If Me.BRACNOSTANJEController.Mode = Vallevan.VallevanMode.Insert Then
                 Dim SaveAndNew As New Infragistics.Win.UltraWinToolbars.ButtonTool("SaveAndNew")
                 ' A tool must be in the manager's Tools collection before AddTool can place it on
@@ -79,6 +80,7 @@ Public Class BRACNOSTANJEForm
                 Return
             End Try
         End If
+        If Me.BRACNOSTANJEController.Mode = VallevanMode.Update Then AddRelations()
         ' The controller must be set on the user control before LoadComponent binds to it.
         BRACNOSTANJEFormUserControl1.BRACNOSTANJEController = Me.BRACNOSTANJEController
         BRACNOSTANJEFormUserControl1.LoadComponent()

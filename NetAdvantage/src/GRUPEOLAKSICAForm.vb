@@ -83,6 +83,7 @@ Public Class GRUPEOLAKSICAForm
                 Return
             End Try
         End If
+        If Me.GRUPEOLAKSICAController.Mode = VallevanMode.Update Then AddRelations()
         ' The user control must get the controller before LoadComponent binds to it.
         GRUPEOLAKSICAFormUserControl1.GRUPEOLAKSICAController = Me.GRUPEOLAKSICAController
 

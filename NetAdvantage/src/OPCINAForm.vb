@@ -91,6 +91,7 @@ Partial Public Class OPCINAForm
 				Return
 			End Try
 		End If
+		If OPCINAController.Mode = VallevanMode.Update Then AddRelations()
 
 		'Set Controller and Load Controls on Fill_Panel
 		OPCINAFormUserControl1.OPCINAController = Me.OPCINAController

@@ -78,6 +78,7 @@ Partial Public Class ORGDIOForm
                 Return
             End Try
         End If
+        If Me.ORGDIOController.Mode = VallevanMode.Update Then AddRelations()
         ' The control is bound after Fill so that LoadComponent sees the loaded row.
         ORGDIOFormUserControl1.ORGDIOController = Me.ORGDIOController
         ORGDIOFormUserControl1.LoadComponent()

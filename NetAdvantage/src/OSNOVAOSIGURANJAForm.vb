@@ -87,6 +87,7 @@ Public Class OSNOVAOSIGURANJAForm
         Return
       End Try
     End If
+    If OSNOVAOSIGURANJAController.Mode = VallevanMode.Update Then AddRelations()
 
     OSNOVAOSIGURANJAFormUserControl1.OSNOVAOSIGURANJAController = OSNOVAOSIGURANJAController
     OSNOVAOSIGURANJAFormUserControl1.LoadComponent()

@@ -79,6 +79,7 @@ Public Class RADNOMJESTOForm
 				Return
 			End Try
 		End If
+		If Me.RADNOMJESTOController.Mode = VallevanMode.Update Then AddRelations()
 
 		' The user control gets the controller after Fill so it binds to the loaded row.
 		Me.RADNOMJESTOFormUserControl1.RADNOMJESTOController = Me.RADNOMJESTOController

@@ -93,6 +93,7 @@ Public Class RSVRSTEOBRACUNAForm
                 Return
             End Try
         End If
+        If Me.RSVRSTEOBRACUNAController.Mode = VallevanMode.Update Then AddRelations()
 
 
         ' The user control binds to whatever controller it holds, so it must get this one before

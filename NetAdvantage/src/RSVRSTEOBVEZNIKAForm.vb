@@ -85,6 +85,7 @@ Partial Public Class RSVRSTEOBVEZNIKAForm
                 Return
             End Try
         End If
+        If RSVRSTEOBVEZNIKAController.Mode = VallevanMode.Update Then AddRelations()
 
         ' The controller is handed over after Fill, so the user control loads the fetched
         ' record rather than an empty one.

@@ -86,6 +86,7 @@ Public Class SKUPPOREZAIDOPRINOSAForm
                 Return
             End Try
         End If
+        If Me.SKUPPOREZAIDOPRINOSAController.Mode = VallevanMode.Update Then AddRelations()
 
         ' The controller must be assigned before LoadComponent, which binds to it.
         Me.SKUPPOREZAIDOPRINOSAFormUserControl1.SKUPPOREZAIDOPRINOSAController = Me.SKUPPOREZAIDOPRINOSAController

@@ -81,6 +81,7 @@ Partial Class STRUCNASPREMAForm
                 Return
             End Try
         End If
+        If Me.STRUCNASPREMAController.Mode = VallevanMode.Update Then AddRelations()
 
 
         ' The user control gets the controller only after Fill, so LoadComponent binds to the

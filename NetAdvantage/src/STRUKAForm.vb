@@ -92,6 +92,7 @@ Public Class STRUKAForm
                 Return
             End Try
         End If
+        If Me.STRUKAController.Mode = VallevanMode.Update Then AddRelations()
 
         'load control
         Me.STRUKAFormUserControl1.STRUKAController = Me.STRUKAController

@@ -102,6 +102,7 @@ Public Class TIPOLAKSICEForm
                 Return
             End Try
         End If
+        If Me.TIPOLAKSICEController.Mode = VallevanMode.Update Then AddRelations()
         ' The user control is bound to the controller only after any Fill, so it loads the fetched
         ' row.
         Me.TIPOLAKSICEFormUserControl1.TIPOLAKSICEController = Me.TIPOLAKSICEController

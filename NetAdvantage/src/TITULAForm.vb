@@ -79,6 +79,7 @@ Partial Public Class TITULAForm
 
             End Try
         End If
+        If Me.TITULAController.Mode = VallevanMode.Update Then AddRelations()
 
         ' The controller must be assigned before LoadComponent, which binds the user control to
         ' it.

@@ -80,6 +80,7 @@ Partial Public Class VRSTADOPRINOSForm
 
             End Try
         End If
+        If Me.VRSTADOPRINOSController.Mode = VallevanMode.Update Then AddRelations()
         VRSTADOPRINOSFormUserControl1.VRSTADOPRINOSController = Me.VRSTADOPRINOSController
         VRSTADOPRINOSFormUserControl1.LoadComponent()
 

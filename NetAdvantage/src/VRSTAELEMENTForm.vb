@@ -86,6 +86,7 @@ Public Class VRSTAELEMENTForm
 
             End Try
         End If
+        If Me.VRSTAELEMENTController.Mode = VallevanMode.Update Then AddRelations()
 
         ' The user control gets the controller only after Fill, so it binds the loaded data rather
         ' than an empty set.

@@ -83,6 +83,7 @@ Public Class VRSTAOBUSTAVEForm
                 Return
             End Try
         End If
+        If Me.VRSTAOBUSTAVEController.Mode = VallevanMode.Update Then AddRelations()
         VRSTAOBUSTAVEFormUserControl1.VRSTAOBUSTAVEController = Me.VRSTAOBUSTAVEController
         VRSTAOBUSTAVEFormUserControl1.LoadComponent()
     End Sub

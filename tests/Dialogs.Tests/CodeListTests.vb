@@ -497,6 +497,52 @@ Public Class CodeListTests
         Assert.Contains("tablica RSMA", Assert.Single(messages))
     End Sub
 
+    <Fact>
+    Public Sub MaritalStatusOpenedForChangeAddsAndListsItsEmployees()
+        ' Opened for change, the dialog had no New and View menus, so its employees could be neither added nor listed from it.
+        Sql("INSERT INTO BRACNOSTANJE (IDBRACNOSTANJE, NAZIVBRACNOSTANJE) VALUES (@p0, @p1), (@p2, @p3)", 1, "Oženjen", 2, "Neoženjen")
+        Sql("INSERT INTO OPCINA (IDOPCINE, NAZIVOPCINE, PRIREZ) VALUES (@p0, @p1, @p2)", "0133", "Zagreb", 18)
+        Sql("INSERT INTO BANKE (IDBANKE, NAZIVBANKE1) VALUES (@p0, @p1)", 1, "Erste")
+        Sql("INSERT INTO SKUPPOREZAIDOPRINOSA (IDSKUPPOREZAIDOPRINOSA, NAZIVSKUPPOREZAIDOPRINOSA) VALUES (@p0, @p1)", 1, "Grupa A")
+        For Each status In {1, 2} ' employee 1 is married, employee 2 is not
+            Sql("INSERT INTO RADNIK (IDRADNIK, AKTIVAN, DANISTAZA, DATUMRODJENJA, DATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI, GODINESTAZA, IDBANKE, IME, IPIDENTIFIKATOR, JMBG, " &
+                "KOEFICIJENT, KUCNIBROJ, MJESECISTAZA, MJESTO, OIB, OPCINARADAIDOPCINE, OPCINASTANOVANJAIDOPCINE, OPISPLACANJANETO, POSTOTAKOSLOBODJENJAODPOREZA, PREZIME, " &
+                "RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA, SIFRAOPISAPLACANJANETO, SPOL, TEKUCI, TJEDNIFONDSATI, TJEDNIFONDSATISTAZ, ULICA, UZIMAUOBZIROSNOVICEDOPRINOSA, ZBIRNINETO, IDBRACNOSTANJE) " &
+                "VALUES (@p0, 1, 0, '1980-05-01', '2020-01-01', 0, 1, 'Ivan', '0', '0105980330001', 1, '1', 0, 'Zagreb', '12345678903', '0133', '0133', 'Plaća', 0, 'Horvat', 1, '00', 'M', '1234567890', 40, 40, 'Ilica', 1, 0, @p0)", status)
+        Next
+        Dim keys As New ZalbeNex.BRACNOSTANJEDataSet
+        ZalbeNex.DataAdapterFactory.GetBRACNOSTANJEDataAdapter().Fill(keys, 1)
+        Using dialog As New NetAdvantage.BRACNOSTANJEForm
+            dialog.BRACNOSTANJEController.Mode = Vallevan.VallevanMode.Update
+            dialog.BRACNOSTANJEController.KeysRow = keys.BRACNOSTANJE(0)
+            dialog.Show()
+            Application.DoEvents()
+            ' New > RADNIK starts an employee of this status; View > RADNIK lists this status's employees.
+            Dim status As Object = Nothing
+            Dim employees As New List(Of Integer)
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.RADNIKForm)
+                                                  status = d.RADNIKController.RADNIKDataSet.RADNIK(0).IDBRACNOSTANJE
+                                                  d.Close()
+                                              End Sub, Sub() ClickMenuItem(dialog, "Novi", "RADNIK"))
+            BankDialogTests.WhileDialogIsOpen(Sub(l As NetAdvantage.RADNIKWorkWith)
+                                                  Dim grid = BankDialogTests.Descendants(l).OfType(Of UltraGrid)().First()
+                                                  employees.AddRange(grid.Rows.Cast(Of UltraGridRow)().Select(Function(r) CInt(r.Cells("IDRADNIK").Value)))
+                                                  l.Close()
+                                              End Sub, Sub() ClickMenuItem(dialog, "Prikaz", "RADNIK"))
+            Assert.Equal(1, status)
+            Assert.Equal({1}, employees)
+        End Using
+    End Sub
+
+    ''' <summary>An item of one of the dialog's toolbar menus, clicked once the menu is opened.</summary>
+    Private Shared Sub ClickMenuItem(dialog As Form, menu As String, item As String)
+        Dim opened = BankDialogTests.Descendants(dialog).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripDropDownItem)()).First(Function(i) i.Text = menu)
+        opened.ShowDropDown()
+        Dim clicked = opened.DropDownItems.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text = item)
+        opened.HideDropDown()
+        clicked.PerformClick()
+    End Sub
+
     Private Sub Sql(text As String, ParamArray values As Object())
         Using cn As New SqlConnection(connection)
             cn.Open()
