@@ -18,6 +18,19 @@ namespace Vallevan.Data
 			return new System.Data.SqlClient.SqlConnection(connectionString);
 		}
 
+		/// <summary>
+		/// A lookup that found no row (a key of 0 or blank that stands for none) still reads its
+		/// columns: with no current row they are NULL.
+		/// </summary>
+		static bool IsNull(IDataReader reader, int index)
+		{
+			try {
+				return reader.IsDBNull(index);
+			} catch (InvalidOperationException) {
+				return true;
+			}
+		}
+
 		public object GetString(IDataReader reader, int index)
 		{
 			bool isNull = false;
@@ -27,7 +40,7 @@ namespace Vallevan.Data
 
 		public string GetString(IDataReader reader, int index, ref bool isNull)
 		{
-			isNull = reader.IsDBNull(index);
+			isNull = IsNull(reader, index);
 			return isNull ? string.Empty : Convert.ToString(reader.GetValue(index));
 		}
 
@@ -47,7 +60,7 @@ namespace Vallevan.Data
 
 		public decimal GetDecimal(IDataReader reader, int index, ref bool isNull)
 		{
-			isNull = reader.IsDBNull(index);
+			isNull = IsNull(reader, index);
 			return isNull ? 0m : Convert.ToDecimal(reader.GetValue(index));
 		}
 
@@ -60,7 +73,7 @@ namespace Vallevan.Data
 
 		public double GetDouble(IDataReader reader, int index, ref bool isNull)
 		{
-			isNull = reader.IsDBNull(index);
+			isNull = IsNull(reader, index);
 			return isNull ? 0d : Convert.ToDouble(reader.GetValue(index));
 		}
 
@@ -73,7 +86,7 @@ namespace Vallevan.Data
 
 		public int GetInt32(IDataReader reader, int index, ref bool isNull)
 		{
-			isNull = reader.IsDBNull(index);
+			isNull = IsNull(reader, index);
 			return isNull ? 0 : Convert.ToInt32(reader.GetValue(index));
 		}
 
@@ -86,7 +99,7 @@ namespace Vallevan.Data
 
 		public short GetInt16(IDataReader reader, int index, ref bool isNull)
 		{
-			isNull = reader.IsDBNull(index);
+			isNull = IsNull(reader, index);
 			return isNull ? (short) 0 : Convert.ToInt16(reader.GetValue(index));
 		}
 
@@ -99,7 +112,7 @@ namespace Vallevan.Data
 
 		public bool GetBoolean(IDataReader reader, int index, ref bool isNull)
 		{
-			isNull = reader.IsDBNull(index);
+			isNull = IsNull(reader, index);
 			return !isNull && Convert.ToBoolean(reader.GetValue(index));
 		}
 
@@ -112,7 +125,7 @@ namespace Vallevan.Data
 
 		public DateTime GetDateTime(IDataReader reader, int index, ref bool isNull)
 		{
-			isNull = reader.IsDBNull(index);
+			isNull = IsNull(reader, index);
 			return isNull ? DateTime.MinValue : Convert.ToDateTime(reader.GetValue(index));
 		}
 	}
