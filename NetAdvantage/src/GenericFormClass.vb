@@ -141,12 +141,26 @@ Public Class GenericFormClass
         Next
     End Sub
 
-    ''' <summary>Adds the new first-level row, taking the parent's keys from foreignKeys where the names match.</summary>
+    ''' <summary>Adds the new first-level row, taking the parent's keys from foreignKeys. A column tagged
+    ''' "AddColumnName" names its counterpart: a new row's column names the parent column that feeds it (the
+    ''' dialogs' relations), a parent column names the column it feeds (the lists' relations); untagged
+    ''' columns go by the same name, where the new row has no tagged column.</summary>
     Public Sub CreateNewRow(ByVal dataSet As DataSet, ByVal foreignKeys As DataRow)
         Dim red As DataRow = dataSet.Tables(m_TableName).NewRow()
         If foreignKeys IsNot Nothing Then
+            Dim oznaceni As Boolean = False
+            For Each col As DataColumn In red.Table.Columns
+                If col.ExtendedProperties.Contains("AddColumnName") AndAlso foreignKeys.Table.Columns.Contains(CStr(col.ExtendedProperties("AddColumnName"))) Then
+                    red(col) = foreignKeys(CStr(col.ExtendedProperties("AddColumnName")))
+                    oznaceni = True
+                End If
+            Next
             For Each col As DataColumn In foreignKeys.Table.Columns
-                If red.Table.Columns.Contains(col.ColumnName) Then red(col.ColumnName) = foreignKeys(col)
+                If col.ExtendedProperties.Contains("AddColumnName") Then
+                    If red.Table.Columns.Contains(CStr(col.ExtendedProperties("AddColumnName"))) Then red(CStr(col.ExtendedProperties("AddColumnName"))) = foreignKeys(col)
+                ElseIf Not oznaceni AndAlso red.Table.Columns.Contains(col.ColumnName) Then
+                    red(col.ColumnName) = foreignKeys(col)
+                End If
             Next
         End If
         dataSet.Tables(m_TableName).Rows.Add(red)
