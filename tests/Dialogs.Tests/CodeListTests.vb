@@ -529,6 +529,7 @@ Public Class CodeListTests
                                                   employees.AddRange(grid.Rows.Cast(Of UltraGridRow)().Select(Function(r) CInt(r.Cells("IDRADNIK").Value)))
                                                   l.Close()
                                               End Sub, Sub() ClickMenuItem(dialog, "Prikaz", "RADNIK"))
+            Assert.True(dialog.ContainsFocus, "no window has the keys once the list closes")
             Assert.Equal(1, status)
             Assert.Equal({1}, employees)
         End Using

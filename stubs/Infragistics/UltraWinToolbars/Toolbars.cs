@@ -374,6 +374,7 @@ namespace Infragistics.Win.UltraWinToolbars
         protected virtual void OnToolClick(ToolClickEventArgs e)
         {
             if (ToolClick != null) ToolClick(this, e);
+            if (dockWithinContainer != null) DialogKeys.Back(dockWithinContainer);
         }
     }
 
