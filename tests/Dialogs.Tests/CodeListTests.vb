@@ -535,11 +535,31 @@ Public Class CodeListTests
         End Using
     End Sub
 
-    ''' <summary>An item of one of the dialog's toolbar menus, clicked once the menu is opened.</summary>
-    Private Shared Sub ClickMenuItem(dialog As Form, menu As String, item As String)
+    <Fact>
+    Public Sub MunicipalityOpenedForChangeStartsAnEmployeeLivingThere()
+        ' New > the second RADNIK (residence) gave an employee with no municipality of residence: only same-named columns were copied.
+        Sql("INSERT INTO OPCINA (IDOPCINE, NAZIVOPCINE, PRIREZ) VALUES (@p0, @p1, @p2)", "0133", "Zagreb", 18)
+        Dim keys As New ZalbeNex.OPCINADataSet
+        ZalbeNex.DataAdapterFactory.GetOPCINADataAdapter().Fill(keys, "0133")
+        Using dialog As New NetAdvantage.OPCINAForm
+            dialog.OPCINAController.Mode = Vallevan.VallevanMode.Update
+            dialog.OPCINAController.KeysRow = keys.OPCINA(0)
+            dialog.Show()
+            Application.DoEvents()
+            Dim residence As Object = Nothing
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.RADNIKForm)
+                                                  residence = d.RADNIKController.RADNIKDataSet.RADNIK(0)("OPCINASTANOVANJAIDOPCINE")
+                                                  d.Close()
+                                              End Sub, Sub() ClickMenuItem(dialog, "Novi", "RADNIK", 1))
+            Assert.Equal("0133", residence)
+        End Using
+    End Sub
+
+    ''' <summary>An item of one of the dialog's toolbar menus (the nth of those so named), clicked once the menu is opened.</summary>
+    Private Shared Sub ClickMenuItem(dialog As Form, menu As String, item As String, Optional nth As Integer = 0)
         Dim opened = BankDialogTests.Descendants(dialog).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripDropDownItem)()).First(Function(i) i.Text = menu)
         opened.ShowDropDown()
-        Dim clicked = opened.DropDownItems.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text = item)
+        Dim clicked = opened.DropDownItems.OfType(Of ToolStripMenuItem)().Where(Function(i) i.Text = item).ElementAt(nth)
         opened.HideDropDown()
         clicked.PerformClick()
     End Sub
