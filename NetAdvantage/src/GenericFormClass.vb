@@ -143,8 +143,8 @@ Public Class GenericFormClass
 
     ''' <summary>Adds the new first-level row, taking the parent's keys from foreignKeys. A column tagged
     ''' "AddColumnName" names its counterpart: a new row's column names the parent column that feeds it (the
-    ''' dialogs' relations), a parent column names the column it feeds (the lists' relations); untagged
-    ''' columns go by the same name, where the new row has no tagged column.</summary>
+    ''' dialogs' relations); where none is, a parent column names the column it feeds (the lists'
+    ''' relations), and an untagged one feeds the column of its own name.</summary>
     Public Sub CreateNewRow(ByVal dataSet As DataSet, ByVal foreignKeys As DataRow)
         Dim red As DataRow = dataSet.Tables(m_TableName).NewRow()
         If foreignKeys IsNot Nothing Then
@@ -155,13 +155,12 @@ Public Class GenericFormClass
                     oznaceni = True
                 End If
             Next
-            For Each col As DataColumn In foreignKeys.Table.Columns
-                If col.ExtendedProperties.Contains("AddColumnName") Then
-                    If red.Table.Columns.Contains(CStr(col.ExtendedProperties("AddColumnName"))) Then red(CStr(col.ExtendedProperties("AddColumnName"))) = foreignKeys(col)
-                ElseIf Not oznaceni AndAlso red.Table.Columns.Contains(col.ColumnName) Then
-                    red(col.ColumnName) = foreignKeys(col)
-                End If
-            Next
+            If Not oznaceni Then
+                For Each col As DataColumn In foreignKeys.Table.Columns
+                    Dim cilj As String = If(col.ExtendedProperties.Contains("AddColumnName"), CStr(col.ExtendedProperties("AddColumnName")), col.ColumnName)
+                    If red.Table.Columns.Contains(cilj) Then red(cilj) = foreignKeys(col)
+                Next
+            End If
         End If
         dataSet.Tables(m_TableName).Rows.Add(red)
     End Sub

@@ -205,6 +205,14 @@ Partial Public Class OPCINAForm
             Case "ViewRADNIK"
                 Dim frmWorkWith As New RADNIKWorkWith
                 frmWorkWith.WorkWithController.FillByMethod = "FillByOPCINASTANOVANJAIDOPCINE"
+                ' An employee added in the list lives here: each column names the employee's column it feeds, as the list's task does.
+                With OPCINAController.OPCINADataSet.OPCINA
+                    .Columns("IDOPCINE").ExtendedProperties("AddColumnName") = "OPCINASTANOVANJAIDOPCINE"
+                    .Columns("NAZIVOPCINE").ExtendedProperties("AddColumnName") = "OPCINASTANOVANJANAZIVOPCINE"
+                    .Columns("PRIREZ").ExtendedProperties("AddColumnName") = "OPCINASTANOVANJAPRIREZ"
+                    .Columns("VBDIOPCINA").ExtendedProperties("AddColumnName") = "OPCINASTANOVANJAVBDIOPCINA"
+                    .Columns("ZRNOPCINA").ExtendedProperties("AddColumnName") = "OPCINASTANOVANJAZRNOPCINA"
+                End With
                 frmWorkWith.WorkWithController.FillByRow = OPCINAController.OPCINADataSet.OPCINA(0)
                 frmWorkWith.WorkWithController.AddTasks = True
                 frmWorkWith.ShowDialog()
@@ -212,6 +220,14 @@ Partial Public Class OPCINAForm
             Case "ViewRADNIK1"
                 Dim frmWorkWith As New RADNIKWorkWith
                 frmWorkWith.WorkWithController.FillByMethod = "FillByOPCINARADAIDOPCINE"
+                ' An employee added in the list works here.
+                With OPCINAController.OPCINADataSet.OPCINA
+                    .Columns("IDOPCINE").ExtendedProperties("AddColumnName") = "OPCINARADAIDOPCINE"
+                    .Columns("NAZIVOPCINE").ExtendedProperties("AddColumnName") = "OPCINARADANAZIVOPCINE"
+                    .Columns("PRIREZ").ExtendedProperties.Remove("AddColumnName")
+                    .Columns("VBDIOPCINA").ExtendedProperties.Remove("AddColumnName")
+                    .Columns("ZRNOPCINA").ExtendedProperties.Remove("AddColumnName")
+                End With
                 frmWorkWith.WorkWithController.FillByRow = OPCINAController.OPCINADataSet.OPCINA(0)
                 frmWorkWith.WorkWithController.AddTasks = True
                 frmWorkWith.ShowDialog()

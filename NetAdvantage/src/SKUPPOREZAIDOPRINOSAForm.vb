@@ -206,6 +206,9 @@ Public Class SKUPPOREZAIDOPRINOSAForm
                 Dim radnikworkwith As New RADNIKWorkWith
                 ' Limits the employee list to those belonging to this group row.
                 radnikworkwith.WorkWithController.FillByMethod = "FillByRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA"
+                ' An employee added in the list belongs to this group: the columns name the ones they feed.
+                Me.SKUPPOREZAIDOPRINOSAController.SKUPPOREZAIDOPRINOSADataSet.SKUPPOREZAIDOPRINOSA.Columns("IDSKUPPOREZAIDOPRINOSA").ExtendedProperties("AddColumnName") = "RADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA"
+                Me.SKUPPOREZAIDOPRINOSAController.SKUPPOREZAIDOPRINOSADataSet.SKUPPOREZAIDOPRINOSA.Columns("NAZIVSKUPPOREZAIDOPRINOSA").ExtendedProperties("AddColumnName") = "RADNIKPOREZIDOPRINOSNAZIVSKUPPOREZAIDOPRINOSA"
                 radnikworkwith.WorkWithController.FillByRow = Me.SKUPPOREZAIDOPRINOSAController.SKUPPOREZAIDOPRINOSADataSet.SKUPPOREZAIDOPRINOSA(0)
                 radnikworkwith.WorkWithController.AddTasks = True
                 radnikworkwith.ShowDialog()

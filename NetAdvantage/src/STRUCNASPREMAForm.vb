@@ -250,6 +250,9 @@ Partial Class STRUCNASPREMAForm
                 ' The two view tools differ only in the fill method name passed to the employee
                 ' list. Both use the same current row.
                 frm.WorkWithController.FillByMethod = "FillByPOTREBNASTRUCNASPREMAIDSTRUCNASPREMA"
+                ' An employee added in the list requires this qualification: the columns name the ones they feed.
+                Me.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Columns("IDSTRUCNASPREMA").ExtendedProperties("AddColumnName") = "POTREBNASTRUCNASPREMAIDSTRUCNASPREMA"
+                Me.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Columns("NAZIVSTRUCNASPREMA").ExtendedProperties("AddColumnName") = "POTREBNASTRUCNASPREMANAZIVSTRUCNASPREMA"
                 frm.WorkWithController.FillByRow = Me.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Item(0)
                 frm.WorkWithController.AddTasks = True
                 frm.ShowDialog()
@@ -257,6 +260,8 @@ Partial Class STRUCNASPREMAForm
             Case "ViewRADNIK1"
                 Dim frm As New RADNIKWorkWith
                 frm.WorkWithController.FillByMethod = "FillByIDSTRUCNASPREMA"
+                Me.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Columns("IDSTRUCNASPREMA").ExtendedProperties.Remove("AddColumnName")
+                Me.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Columns("NAZIVSTRUCNASPREMA").ExtendedProperties.Remove("AddColumnName")
                 frm.WorkWithController.FillByRow = Me.STRUCNASPREMAController.STRUCNASPREMADataSet.STRUCNASPREMA.Item(0)
                 frm.WorkWithController.AddTasks = True
                 frm.ShowDialog()

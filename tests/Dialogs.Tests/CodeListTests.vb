@@ -552,6 +552,26 @@ Public Class CodeListTests
                                                   d.Close()
                                               End Sub, Sub() ClickMenuItem(dialog, "Novi", "RADNIK", 1))
             Assert.Equal("0133", residence)
+            ' Prikaz > the first RADNIK lists those working here; an employee added in that list got no municipality of work.
+            Dim work As Object = Nothing, added As Boolean
+            Using steps As New Timer With {.Interval = 100}
+                AddHandler steps.Tick, Sub()
+                                           Dim d = Application.OpenForms.OfType(Of NetAdvantage.RADNIKForm)().FirstOrDefault(Function(f) f.Visible)
+                                           Dim l = Application.OpenForms.OfType(Of NetAdvantage.RADNIKWorkWith)().FirstOrDefault(Function(f) f.Visible)
+                                           If d IsNot Nothing Then
+                                               work = d.RADNIKController.RADNIKDataSet.RADNIK(0)("OPCINARADAIDOPCINE")
+                                               d.Close()
+                                           ElseIf l IsNot Nothing AndAlso Not added Then
+                                               added = True
+                                               l.BeginInvoke(Sub() BankDialogTests.Task(l, "INS"))
+                                           ElseIf l IsNot Nothing AndAlso work IsNot Nothing Then
+                                               l.Close()
+                                           End If
+                                       End Sub
+                steps.Start()
+                ClickMenuItem(dialog, "Prikaz", "RADNIK")
+            End Using
+            Assert.Equal("0133", work)
         End Using
     End Sub
 
