@@ -97,6 +97,19 @@ Public Class AdapterTests
     End Sub
 
     <Fact>
+    Public Sub RadnikBezTituleSeSprema()
+        ' As the employee dialog saves: a title code of 0 stands for none and has no TITULA row.
+        ZalbeNex.DataAdapterFactory.Provider = New ZalbeNex.SimpleDataAdapterFactory
+        Dim ds As New ZalbeNex.RADNIKDataSet
+        NoviRadnik(ds, 6).IDTITULA = 0
+        ZalbeNex.DataAdapterFactory.GetRADNIKDataAdapter().Update(ds)
+        Using cn As New SqlConnection(Baza)
+            cn.Open()
+            Assert.Equal(1, CInt(New SqlCommand("SELECT COUNT(*) FROM RADNIK WHERE IDRADNIK = 6", cn).ExecuteScalar()))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PromjenaIspodRuke_DataChanged()
         Dim ds As New ZalbeNex.RADNIKDataSet
         NoviRadnik(ds, 3)
