@@ -129,6 +129,7 @@ Partial Public Class RADNIKFormUserControl
         GridBagConstraint3.OriginX = 1
         GridBagConstraint3.OriginY = 26
         Me.layoutManagerformRADNIK.SetGridBagConstraint(Me.checkZBIRNINETO, GridBagConstraint3)
+        Me.checkZBIRNINETO.DataBindings.Add(New System.Windows.Forms.Binding("CheckedValue", Me.dsRADNIKDataSet1, "RADNIK.ZBIRNINETO"))
         Me.checkZBIRNINETO.Location = New System.Drawing.Point(271, 652)
         Me.layoutManagerformRADNIK.SetMinimumSize(Me.checkZBIRNINETO, New System.Drawing.Size(28, 13))
         Me.checkZBIRNINETO.Name = "checkZBIRNINETO"
@@ -549,6 +550,7 @@ Partial Public Class RADNIKFormUserControl
         GridBagConstraint17.OriginX = 1
         GridBagConstraint17.OriginY = 33
         Me.layoutManagerformRADNIK.SetGridBagConstraint(Me.checkUZIMAUOBZIROSNOVICEDOPRINOSA, GridBagConstraint17)
+        Me.checkUZIMAUOBZIROSNOVICEDOPRINOSA.DataBindings.Add(New System.Windows.Forms.Binding("CheckedValue", Me.dsRADNIKDataSet1, "RADNIK.UZIMAUOBZIROSNOVICEDOPRINOSA"))
         Me.checkUZIMAUOBZIROSNOVICEDOPRINOSA.Location = New System.Drawing.Point(271, 827)
         Me.layoutManagerformRADNIK.SetMinimumSize(Me.checkUZIMAUOBZIROSNOVICEDOPRINOSA, New System.Drawing.Size(28, 13))
         Me.checkUZIMAUOBZIROSNOVICEDOPRINOSA.Name = "checkUZIMAUOBZIROSNOVICEDOPRINOSA"

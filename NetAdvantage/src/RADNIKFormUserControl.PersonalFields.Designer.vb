@@ -245,6 +245,7 @@ Partial Public Class RADNIKFormUserControl
         gridBagConstraint136.OriginX = 1
         gridBagConstraint136.OriginY = 1
         Me.layoutManagerformRADNIK.SetGridBagConstraint(Me.checkAKTIVAN, gridBagConstraint136)
+        Me.checkAKTIVAN.DataBindings.Add(New System.Windows.Forms.Binding("CheckedValue", Me.dsRADNIKDataSet1, "RADNIK.AKTIVAN"))
         Me.checkAKTIVAN.Location = New System.Drawing.Point(271, 26)
         Me.layoutManagerformRADNIK.SetMinimumSize(Me.checkAKTIVAN, New System.Drawing.Size(28, 13))
         Me.checkAKTIVAN.Name = "checkAKTIVAN"
@@ -479,6 +480,7 @@ Partial Public Class RADNIKFormUserControl
         gridBagConstraint144.OriginX = 1
         gridBagConstraint144.OriginY = 5
         Me.layoutManagerformRADNIK.SetGridBagConstraint(Me.datePickerDATUMRODJENJA, gridBagConstraint144)
+        Me.datePickerDATUMRODJENJA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRADNIKDataSet1, "RADNIK.DATUMRODJENJA"))
         Me.datePickerDATUMRODJENJA.Location = New System.Drawing.Point(271, 126)
         Me.layoutManagerformRADNIK.SetMinimumSize(Me.datePickerDATUMRODJENJA, New System.Drawing.Size(115, 24))
         Me.datePickerDATUMRODJENJA.Name = "datePickerDATUMRODJENJA"

@@ -134,6 +134,7 @@ Partial Public Class RADNIKFormUserControl
         gridBagConstraint3.OriginX = 1
         gridBagConstraint3.OriginY = 35
         Me.layoutManagerformRADNIK.SetGridBagConstraint(Me.datePickerDATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI, gridBagConstraint3)
+        Me.datePickerDATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRADNIKDataSet1, "RADNIK.DATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI"))
         Me.datePickerDATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI.Location = New System.Drawing.Point(271, 877)
         Me.layoutManagerformRADNIK.SetMinimumSize(Me.datePickerDATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI, New System.Drawing.Size(115, 24))
         Me.datePickerDATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI.Name = "datePickerDATUMZADNJEGZAPOSLENJAPROMJENEFONDASATI"
@@ -502,6 +503,7 @@ Partial Public Class RADNIKFormUserControl
         gridBagConstraint15.OriginX = 1
         gridBagConstraint15.OriginY = 41
         Me.layoutManagerformRADNIK.SetGridBagConstraint(Me.datePickerDATUMPRESTANKARADNOGODNOSA, gridBagConstraint15)
+        Me.datePickerDATUMPRESTANKARADNOGODNOSA.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.dsRADNIKDataSet1, "RADNIK.DATUMPRESTANKARADNOGODNOSA"))
         Me.datePickerDATUMPRESTANKARADNOGODNOSA.Location = New System.Drawing.Point(271, 1028)
         Me.layoutManagerformRADNIK.SetMinimumSize(Me.datePickerDATUMPRESTANKARADNOGODNOSA, New System.Drawing.Size(115, 24))
         Me.datePickerDATUMPRESTANKARADNOGODNOSA.Name = "datePickerDATUMPRESTANKARADNOGODNOSA"

@@ -518,10 +518,15 @@ Public Class CodeListTests
             dialog.Show()
             Application.DoEvents()
             ' New > RADNIK starts an employee of this status; View > RADNIK lists this status's employees.
-            Dim status As Object = Nothing
+            Dim status As Object = Nothing, active As Boolean
             Dim employees As New List(Of Integer)
             BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.RADNIKForm)
                                                   status = d.RADNIKController.RADNIKDataSet.RADNIK(0).IDBRACNOSTANJE
+                                                  ' The employee's tick "Aktivan" is kept: it was bound to nothing, so the new employee was stored inactive.
+                                                  Dim aktivan = CType(BankDialogTests.Editor(d, "checkAKTIVAN"), Infragistics.Win.UltraWinEditors.UltraCheckEditor)
+                                                  aktivan.Checked = True
+                                                  aktivan.DataBindings(0).WriteValue()
+                                                  active = d.RADNIKController.RADNIKDataSet.RADNIK(0).AKTIVAN
                                                   d.Close()
                                               End Sub, Sub() ClickMenuItem(dialog, "Novi", "RADNIK"))
             BankDialogTests.WhileDialogIsOpen(Sub(l As NetAdvantage.RADNIKWorkWith)
@@ -531,6 +536,7 @@ Public Class CodeListTests
                                               End Sub, Sub() ClickMenuItem(dialog, "Prikaz", "RADNIK"))
             Assert.True(dialog.ContainsFocus, "no window has the keys once the list closes")
             Assert.Equal(1, status)
+            Assert.True(active)
             Assert.Equal({1}, employees)
         End Using
     End Sub
