@@ -299,8 +299,8 @@ Public Class ORGDIODataAdapter
 	End Sub
 
 	''' <summary>
-	''' A row still referred to elsewhere is not deleted: the database refuses it and the table that
-	''' refers to it is named in the exception.
+	''' A row still referred to by an employee is not deleted: RADNIK has no foreign key to it, so RADNIK
+	''' is looked at before the delete, and named in the exception.
 	''' </summary>
 	Private Sub Delete()
 		Gx_mode = StatementType.Delete
@@ -311,6 +311,7 @@ Public Class ORGDIODataAdapter
 		End If
 		command.ErrorMask = ErrorMask.ForeignKey
 		command.SetParameter(0, rowORGDIO("IDORGDIO"))
+		CheckDeleteErrorsORGDIO()
 		command.ExecuteStmt()
 		If command.ForeignKeyError Then
 			CheckDeleteErrorsORGDIO()

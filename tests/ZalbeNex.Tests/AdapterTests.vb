@@ -110,6 +110,28 @@ Public Class AdapterTests
     End Sub
 
     <Fact>
+    Public Sub TitulaKojuImaRadnikSeNeBrise()
+        ' RADNIK has no foreign key on IDTITULA, so the title's list looks at RADNIK itself.
+        ZalbeNex.DataAdapterFactory.Provider = New ZalbeNex.SimpleDataAdapterFactory
+        Dim radnici As New ZalbeNex.RADNIKDataSet
+        NoviRadnik(radnici, 7).IDTITULA = 5
+        Using cn As New SqlConnection(Baza)
+            cn.Open()
+            Call New SqlCommand("INSERT INTO TITULA (IDTITULA, NAZIVTITULA) VALUES (5, 'dr.')", cn).ExecuteNonQuery()
+        End Using
+        ZalbeNex.DataAdapterFactory.GetRADNIKDataAdapter().Update(radnici)
+        Dim da As ZalbeNex.ITITULADataAdapter = ZalbeNex.DataAdapterFactory.GetTITULADataAdapter()
+        Dim ds As New ZalbeNex.TITULADataSet
+        da.Fill(ds, 5)
+        ds.TITULA(0).Delete()
+        Assert.Throws(Of ZalbeNex.TITULADataAdapter.RADNIKInvalidDeleteException)(Sub() da.Update(ds))
+        Using cn As New SqlConnection(Baza)
+            cn.Open()
+            Assert.Equal(1, CInt(New SqlCommand("SELECT COUNT(*) FROM TITULA WHERE IDTITULA = 5", cn).ExecuteScalar()))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PromjenaIspodRuke_DataChanged()
         Dim ds As New ZalbeNex.RADNIKDataSet
         NoviRadnik(ds, 3)
