@@ -536,6 +536,7 @@ Partial Public Class RADNIKFormUserControl
 #Region "Check for Foreign Key Value Existence"
 
   Private Sub CheckForeignKeyValueExistanceOPCINAOPCINARADAIDOPCINE(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textOPCINARADAIDOPCINE.Validating
+    If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
 
     Dim Data As OPCINADataSet
     Dim promptRow As DataRow = Nothing

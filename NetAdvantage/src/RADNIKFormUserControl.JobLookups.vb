@@ -46,6 +46,7 @@ Partial Public Class RADNIKFormUserControl
   ''' erased.
   ''' </summary>
   Private Sub CheckForeignKeyValueExistanceTITULAIDTITULA(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textIDTITULA.Validating
+    If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
     Dim dataSet As ZalbeNex.TITULADataSet
     Dim foundRow As System.Data.DataRow = Nothing
     dataSet = New ZalbeNex.TITULADataSet()
@@ -140,6 +141,7 @@ Partial Public Class RADNIKFormUserControl
   ''' rejected.
   ''' </summary>
   Private Sub CheckForeignKeyValueExistanceRADNOMJESTOIDRADNOMJESTO(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textIDRADNOMJESTO.Validating
+    If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
     Dim dataSet As ZalbeNex.RADNOMJESTODataSet
     Dim foundRow As System.Data.DataRow = Nothing
     dataSet = New ZalbeNex.RADNOMJESTODataSet()
@@ -226,6 +228,7 @@ Partial Public Class RADNIKFormUserControl
   ''' Blank text or a qualification code with no match clears both required qualification columns.
   ''' </summary>
   Private Sub CheckForeignKeyValueExistanceSTRUCNASPREMAPOTREBNASTRUCNASPREMAIDSTRUCNASPREMA(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textPOTREBNASTRUCNASPREMAIDSTRUCNASPREMA.Validating
+    If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
     Dim dataSet As ZalbeNex.STRUCNASPREMADataSet
     Dim foundRow As System.Data.DataRow = Nothing
     dataSet = New ZalbeNex.STRUCNASPREMADataSet()
@@ -315,6 +318,7 @@ Partial Public Class RADNIKFormUserControl
   ''' value.
   ''' </summary>
   Private Sub CheckForeignKeyValueExistanceSTRUKAIDSTRUKA(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textIDSTRUKA.Validating
+    If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
     Dim dataSet As ZalbeNex.STRUKADataSet
     Dim foundRow As System.Data.DataRow = Nothing
     dataSet = New ZalbeNex.STRUKADataSet()
@@ -398,6 +402,7 @@ Partial Public Class RADNIKFormUserControl
   ''' Blank text or an unknown marital status code clears the code and name.
   ''' </summary>
   Private Sub CheckForeignKeyValueExistanceBRACNOSTANJEIDBRACNOSTANJE(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textIDBRACNOSTANJE.Validating
+    If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
     Dim dataSet As ZalbeNex.BRACNOSTANJEDataSet
     Dim foundRow As System.Data.DataRow = Nothing
     dataSet = New ZalbeNex.BRACNOSTANJEDataSet()
@@ -483,6 +488,7 @@ Partial Public Class RADNIKFormUserControl
   ''' Blank text or an unknown organisational unit code results in a Nothing row being passed on.
   ''' </summary>
   Private Sub CheckForeignKeyValueExistanceORGDIOIDORGDIO(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles textIDORGDIO.Validating
+    If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
     Dim dataSet As ZalbeNex.ORGDIODataSet
     Dim foundRow As System.Data.DataRow = Nothing
     dataSet = New ZalbeNex.ORGDIODataSet()

@@ -123,6 +123,7 @@ Partial Public Class RADNIKFormUserControl
     ''' </summary>
     Private Sub CheckForeignKeyValueExistanceOPCINAOPCINASTANOVANJAIDOPCINE(ByVal sender As Object, _
                                      ByVal e As CancelEventArgs) Handles textOPCINASTANOVANJAIDOPCINE.Validating
+        If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
 
 
         Dim result As DataRow = Nothing
@@ -245,6 +246,7 @@ Partial Public Class RADNIKFormUserControl
     ''' </summary>
     Private Sub CheckForeignKeyValueExistanceSKUPPOREZAIDOPRINOSARADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA(ByVal sender As Object, _
                                      ByVal e As CancelEventArgs) Handles textRADNIKPOREZIDOPRINOSIDSKUPPOREZAIDOPRINOSA.Validating
+        If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
 
 
         Dim result As DataRow = Nothing
@@ -354,6 +356,7 @@ Partial Public Class RADNIKFormUserControl
     ''' </summary>
     Private Sub CheckForeignKeyValueExistanceBANKEIDBANKE(ByVal sender As Object, _
                                      ByVal e As CancelEventArgs) Handles textIDBANKE.Validating
+        If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
 
 
         Dim result As DataRow = Nothing
@@ -480,6 +483,7 @@ Partial Public Class RADNIKFormUserControl
     ''' </summary>
     Private Sub CheckForeignKeyValueExistanceBENEFICIRANIIDBENEFICIRANI(ByVal sender As Object, _
                                      ByVal e As CancelEventArgs) Handles textIDBENEFICIRANI.Validating
+        If m_BaseMethods.IsDelete Then Exit Sub ' in a delete the row is gone, or marked deleted if the delete was refused
 
 
         Dim result As DataRow = Nothing

@@ -539,6 +539,13 @@ Public Class CodeListTests
             Assert.True(active)
             Assert.Equal({1}, employees)
         End Using
+        ' The employee list's delete: closing the dialog after it checked each lookup of the row that was gone.
+        Using list As New NetAdvantage.RADNIKWorkWith
+            list.Show()
+            Application.DoEvents()
+            BankDialogTests.WhileDialogIsOpen(Sub(d As NetAdvantage.RADNIKForm) d.Confirm(True, True), Sub() BankDialogTests.Task(list, "DLT"))
+        End Using
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM RADNIK")))
     End Sub
 
     <Fact>
