@@ -410,7 +410,8 @@ Partial Public Class frmVirmaniNEWCONCEPTNEWCONCEPT
 		If UltraGrid1.ActiveCell.Column.Key = "BROJRACUNAPRI" Then
 			If Not System.Text.RegularExpressions.Regex.IsMatch(UltraGrid1.ActiveCell.Value, re) Then
 				MsgBox("Greška kod unosa broja računa primatelja!")
-				e.Cancel = False
+				e.Cancel = True
+				Exit Sub
 			End If
 		End If
 		' Every cell exit commits the current row and writes the table back to the database.

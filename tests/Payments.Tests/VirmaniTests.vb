@@ -76,6 +76,27 @@ Public Class VirmaniTests
         End Using
     End Sub
 
+    ''' <summary>A recipient account not in the 7-digit, hyphen, 10-digit form keeps its cell and is not written to the database.</summary>
+    <Fact>
+    Public Sub NeispravanRacunPrimateljaOstajeUCelijiINeSprema()
+        Using ekran As New Ekran
+            ekran.OdaberiObracun()
+            Dim grid = Ekran.Potomci(ekran.Forma).OfType(Of Infragistics.Win.UltraWinGrid.UltraGrid)().Single()
+            Dim red = grid.Rows(Enumerable.Range(0, grid.Rows.Count).First(Function(i) CStr(grid.Rows(i).Cells("PRI1").Value) = "Horvat Ivan"))
+            grid.ActiveCell = red.Cells("BROJRACUNAPRI")
+            grid.ActiveCell.Value = "123"
+            grid.ActiveCell = grid.ActiveRow.Cells("IZNOS")
+            Assert.Equal("BROJRACUNAPRI", grid.ActiveCell.Column.Key)
+            Assert.Contains(ekran.Poruke, Function(p) p.Contains("Greška kod unosa broja računa primatelja!"))
+            Using cn As New SqlConnection(Obracun.Baza())
+                cn.Open()
+                Dim cmd As New SqlCommand("SELECT BROJRACUNAPRI FROM VIRMANI WHERE SIFRAOBRACUNAVIRMAN = @s AND PRI1 = 'Horvat Ivan'", cn)
+                cmd.Parameters.AddWithValue("@s", Obracun.Sifra)
+                Assert.Equal("2360000-3200000001", CStr(cmd.ExecuteScalar()))
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>"Dodaj virman" adds an order and moves the grid to it.</summary>
     <Fact>
     Public Sub DodajVirmanPrelaziNaNoviVirman()
